@@ -1,0 +1,6 @@
+''' <summary>
+''' Has no members, so instances carry no data.
+''' </summary>
+Public Class AutoServicioRegistrarVentaOutput
+
+End Class

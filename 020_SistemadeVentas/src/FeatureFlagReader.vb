@@ -1,0 +1,45 @@
+Imports System.Data.SqlClient
+
+Public Class FeatureFlagReader
+
+    Private Const CacheSegundos As Integer = 60
+
+    Private Shared ReadOnly _lock As New Object()
+    Private Shared _ultimaLectura As DateTime = DateTime.MinValue
+    Private Shared _valorCache As String = "NO"
+
+    ''' <summary>
+    ''' Returns True only when the stored value, trimmed and upper-cased, is "SI". A missing row, a
+    ''' non-text value or any error counts as off.
+    ''' </summary>
+    Public Shared Function EstaActivo(nombreFlag As String) As Boolean
+        SyncLock _lock
+            ' Within 60 seconds of the last successful read, the cached answer is returned without
+            ' touching the database.
+            If (DateTime.Now - _ultimaLectura).TotalSeconds < CacheSegundos Then
+                Return _valorCache = "SI"
+            End If
+
+            Try
+                Using conn As New SqlConnection(MdlVariables.stringConnectionAdminMaster)
+                    conn.Open()
+                    Using cmd As New SqlCommand(
+                        "SELECT Valor FROM PriFeatureFlags WHERE NombreFlag = @n", conn)
+                        cmd.CommandTimeout = 5
+                        cmd.Parameters.AddWithValue("@n", nombreFlag)
+                        Dim resultado = TryCast(cmd.ExecuteScalar(), String)
+                        _valorCache = If(resultado, "NO").Trim().ToUpper()
+                        _ultimaLectura = DateTime.Now
+                    End Using
+                End Using
+            Catch
+                ' _ultimaLectura is left unchanged here, so after a failure the next call queries
+                ' the database again instead of waiting out the cache.
+                _valorCache = "NO"
+            End Try
+
+            Return _valorCache = "SI"
+        End SyncLock
+    End Function
+
+End Class

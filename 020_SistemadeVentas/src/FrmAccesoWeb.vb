@@ -1,0 +1,151 @@
+Imports System.Data.SqlClient
+Public Class FrmAccesoWeb
+
+    Dim oConexión As New ClsConexión
+    Dim Cls_Utiles As New Cls_Utiles
+    Dim unaMoneda As Monedas
+
+    Private Sub FrmAccesoWeb_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+
+        ' Runs before Monedas is built from StrCon.
+        oConexión.BDD_("Contabilidad")
+        unaMoneda = New Monedas(StrCon)
+
+        WebBrowser1.Navigate("http://www.sii.cl/pagina/valores/uf/uf2009.htm")
+        WebBrowser2.Navigate("http://www.sii.cl/pagina/valores/dolar/dolar2009.htm")
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim mipagina As String
+        Dim Dim1 As String
+        Dim Dim2 As String
+        Dim Tabla_uf As Integer
+        Dim Tabla_dolar As Integer
+        Dim Dia As Integer
+        Dim Mes As Integer
+        Dim Ano As Integer
+
+        Dia = DateTimePicker1.Value.Day
+        Mes = DateTimePicker1.Value.Month
+        Ano = DateTimePicker1.Value.Year
+
+        ' Load already opened the 2009 pages, so only other years navigate again.
+        If Ano <> 2009 Then
+            mipagina = "http://www.sii.cl/pagina/valores/uf/uf" + CStr(Ano) + ".htm"
+            WebBrowser1.Navigate(mipagina)
+
+            mipagina = "http://www.sii.cl/pagina/valores/dolar/dolar" + CStr(Ano) + ".htm"
+            WebBrowser2.Navigate(mipagina)
+        End If
+
+        Dim col1 As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
+        Dim col2 As HtmlElementCollection = Me.WebBrowser2.Document.GetElementsByTagName("td")
+
+        ' Each day advances 13 cells and each month one cell in the page's flat "td" list. For 5
+        ' March: UF cell 13*5+3+8 = 76, dollar cell 13*5+3+4 = 72.
+        Tabla_uf = 13 * Dia + Mes + 8
+        Tabla_dolar = 13 * Dia + Mes + 4
+
+        Dim1 = col1.Item(Tabla_uf).OuterText
+
+        Dim2 = col2.Item(Tabla_dolar).OuterText
+
+        TextBox1.Text = Dim1
+        TextBox2.Text = Dim2
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim col1 As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
+        Dim col2 As HtmlElementCollection = Me.WebBrowser2.Document.GetElementsByTagName("td")
+        Dim T_uf As Integer
+        Dim T_dolar As Integer
+        Dim Dim1 As String
+        Dim Dim2 As String
+        Dim fec_uf As Date
+        Dim Dia As Integer
+        Dim Mes As Integer
+        Dim Ano As Integer
+        ' The loop date is read back from the picker, so the picker has to start on the first day
+        ' being loaded.
+        DateTimePicker1.Value = #1/1/2009#
+
+        fec_uf = #1/1/2009#
+        Dia = DateTimePicker1.Value.Day
+        Mes = DateTimePicker1.Value.Month
+        Ano = DateTimePicker1.Value.Year
+
+        ' Walks every day of 2009 and stops once AddDays reaches 1 January 2010.
+        While Ano = 2009
+
+
+            'Carga tabla dólar
+                T_dolar = 13 * Dia + Mes + 4
+                Dim2 = col2.Item(T_dolar).OuterText
+                TextBox2.Text = Dim2
+
+            unaMoneda.codmon = 2
+            unaMoneda.fecpar = DateTimePicker1.Value
+            If unaMoneda.LeerParidad Then
+
+            Else
+
+            End If
+            ' Only the decimal comma is turned into a dot for the dollar value.
+            unaMoneda.monpar = TextBox2.Text.Replace(",", ".")
+            If unaMoneda.GrabarParidad Then
+
+            Else
+
+            End If
+
+
+            'Carga tabla uf
+            T_uf = 13 * Dia + Mes + 8
+
+            Dim1 = col1.Item(T_uf).OuterText
+
+            TextBox1.Text = Dim1.Replace(".", "")
+
+            unaMoneda.codmon = 4
+            unaMoneda.fecpar = DateTimePicker1.Value
+            If unaMoneda.LeerParidad Then
+
+            Else
+
+            End If
+            unaMoneda.monpar = TextBox1.Text.Replace(",", ".")
+            If unaMoneda.GrabarParidad Then
+
+            Else
+
+            End If
+
+
+            fec_uf = fec_uf.AddDays(1)
+
+
+            DateTimePicker1.Value = fec_uf
+
+            Dia = DateTimePicker1.Value.Day
+            Mes = DateTimePicker1.Value.Month
+            Ano = DateTimePicker1.Value.Year
+
+        End While
+
+
+        MsgBox("Proceso Finalizado", MsgBoxStyle.Exclamation, "Paridades")
+
+    End Sub
+
+    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
+        ' Either page finishing enables both buttons.
+        Button1.Enabled = True
+        Button2.Enabled = True
+    End Sub
+
+    Private Sub WebBrowser2_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser2.DocumentCompleted
+        Button1.Enabled = True
+        Button2.Enabled = True
+    End Sub
+End Class

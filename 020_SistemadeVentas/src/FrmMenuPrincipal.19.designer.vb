@@ -1,0 +1,63 @@
+Partial Class FrmMenuPrincipal
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Friend WithEvents dgvEstacionamientoMonto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents RibbonItemBarInformesGra As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents ButtonItem24 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem18 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem20 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RibbonItemBarInformesCot As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents BtnCotInfporVendedor As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnCotInfporUniNeg As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnCotInfporAnalisis As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem23 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RibbonBar22 As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents BtnCotizar As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer4 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents BtnCotEmitidas As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem88 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnCotPendientes As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RibbonBar23 As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents btnEstadosOp As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCanales As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnTipoActividad As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnInformeDGI As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnMovimientoFormasDePago As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents SuperTabControlPanel8 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents DgvMovimientoFormasDePago As DevComponents.DotNetBar.Controls.DataGridViewX
+    Public WithEvents GroupPanel29 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LabelX140 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TextBoxX2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents IntegerInput8 As DevComponents.Editors.IntegerInput
+    Friend WithEvents CheckBoxX18 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents LabelX141 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelX142 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelX143 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents ComboBox8 As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelX144 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents ComboBox9 As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelX145 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents DateTimePicker7 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker8 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents CheckBoxX19 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ButtonX20 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX21 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX23 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents CheckBoxX20 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents CheckBoxX21 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents CheckBoxX24 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents SuperTabItemMovimientoFormasPago As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents BtnListarArticulos As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents SuperTabControlPanel9 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents DgvListadoArt As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents GroupPanel30 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents lblInfoArt As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX146 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX147 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX148 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX149 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX150 As DevComponents.DotNetBar.LabelX
+
+End Class

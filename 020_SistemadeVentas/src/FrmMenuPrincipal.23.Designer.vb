@@ -1,0 +1,66 @@
+Partial Class FrmMenuPrincipal
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Friend WithEvents dgvDocumRecibExento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDocumRecibNeto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDocumRecibIva As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDocumRecibAdicional As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDocumRecibTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDocumRecibHash As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDocumRecibEstadoSii As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvDocumRecibMotivoSii As System.Windows.Forms.DataGridViewTextBoxColumn
+
+    Friend WithEvents DataGridViewTextBoxColumn62 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LblAcuse As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmbEstadoAcuse As System.Windows.Forms.ComboBox
+    Friend WithEvents Rechazar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnAceptar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnActualizaEstadoDTEDoc As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnFiltrarDoc As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnKlapConf As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer16 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents BtnGenerarDeuda As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents rbEstValesDeuda As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents SuperTabControlPanel14 As DevComponents.DotNetBar.SuperTabControlPanel
+    Friend WithEvents DgvGuiaDetallada As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents GroupPanel39 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LblInfoGD As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX184 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxbTotalGD As System.Windows.Forms.TextBox
+    Public WithEvents GroupPanel40 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents BtnFiltrarGD As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LabelX196 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxbNumGuiaGD As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX197 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbTipoGuiaGD As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelX198 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX199 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX200 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbGDSucursal As System.Windows.Forms.ComboBox
+    Friend WithEvents TxbDvGD As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents BtnExportarGD As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ChkPorRangoGD As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents DtpFechaTerminoGD As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DtpFechaInicioGD As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TxbRutCteGD As DevComponents.Editors.IntegerInput
+    Friend WithEvents ButtonX34 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ChkGDMesActual As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ChkGDHoy As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ChkGDMesAnterior As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents ChkGDAnioAnterior As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents SPIGuiasDetalladas As DevComponents.DotNetBar.SuperTabItem
+    Friend WithEvents ChkGDAnioActual As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents BtnGuiasDetallada As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents CmbItemGD As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelX202 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX183 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbUninegGD As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnPreciosHistoricos As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ItemContainer17 As DevComponents.DotNetBar.ItemContainer
+    Friend WithEvents BtnContSinFacturar As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents CmbTipoContrato As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelX185 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents CmbTipoContratoSF As System.Windows.Forms.ComboBox
+End Class

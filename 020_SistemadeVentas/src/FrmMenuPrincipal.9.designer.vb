@@ -1,0 +1,55 @@
+Partial Class FrmMenuPrincipal
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Friend WithEvents LabelX56 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbUniNegPedidos As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelX55 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbAnalisisPedido As System.Windows.Forms.ComboBox
+    Friend WithEvents ButtonItem4 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem5 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem6 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem7 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem11 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem12 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem10 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem8 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem9 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem13 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem30 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonItem14 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem32 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem40 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem42 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem43 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem25 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem44 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem41 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem51 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem38 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem52 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem53 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem54 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem55 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem59 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem74 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents LabelX59 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX58 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX57 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbValeEstado As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbValeFormaPago As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbValeVendedor As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnItemPosListadoDoc As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem16 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem21 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem27 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem3 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem29 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem60 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem61 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents LabelX60 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX63 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX61 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX64 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX66 As DevComponents.DotNetBar.LabelX
+End Class

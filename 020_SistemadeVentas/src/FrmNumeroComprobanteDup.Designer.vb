@@ -1,0 +1,147 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmNumeroComprobanteDup
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmNumeroComprobanteDup))
+        Me.TxtNumDocto = New System.Windows.Forms.TextBox()
+        Me.BtnAceptar = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Highlighter1 = New DevComponents.DotNetBar.Validator.Highlighter()
+        Me.cmbTipoComprobante = New System.Windows.Forms.ComboBox()
+        Me.QatCustomizeItem1 = New DevComponents.DotNetBar.QatCustomizeItem()
+        Me.RibbonBar1 = New DevComponents.DotNetBar.RibbonBar()
+        Me.SuspendLayout()
+        '
+        'TxtNumDocto
+        '
+        Me.TxtNumDocto.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Highlighter1.SetHighlightOnFocus(Me.TxtNumDocto, True)
+        Me.TxtNumDocto.Location = New System.Drawing.Point(49, 68)
+        Me.TxtNumDocto.Name = "TxtNumDocto"
+        Me.TxtNumDocto.Size = New System.Drawing.Size(157, 29)
+        Me.TxtNumDocto.TabIndex = 0
+        Me.TxtNumDocto.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'BtnAceptar
+        '
+        Me.Highlighter1.SetHighlightOnFocus(Me.BtnAceptar, True)
+        Me.BtnAceptar.Location = New System.Drawing.Point(49, 103)
+        Me.BtnAceptar.Name = "BtnAceptar"
+        Me.BtnAceptar.Size = New System.Drawing.Size(75, 25)
+        Me.BtnAceptar.TabIndex = 2
+        Me.BtnAceptar.Text = "Aceptar"
+        Me.BtnAceptar.UseVisualStyleBackColor = True
+        '
+        'Button2
+        '
+        Me.Highlighter1.SetHighlightOnFocus(Me.Button2, True)
+        Me.Button2.Location = New System.Drawing.Point(130, 103)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(76, 25)
+        Me.Button2.TabIndex = 3
+        Me.Button2.Text = "Cancelar"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Highlighter1
+        '
+        Me.Highlighter1.ContainerControl = Me
+        Me.Highlighter1.FocusHighlightColor = DevComponents.DotNetBar.Validator.eHighlightColor.Orange
+        Me.Highlighter1.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
+        '
+        'cmbTipoComprobante
+        '
+        Me.cmbTipoComprobante.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbTipoComprobante.FormattingEnabled = True
+        Me.Highlighter1.SetHighlightOnFocus(Me.cmbTipoComprobante, True)
+        Me.cmbTipoComprobante.Location = New System.Drawing.Point(49, 39)
+        Me.cmbTipoComprobante.Name = "cmbTipoComprobante"
+        Me.cmbTipoComprobante.Size = New System.Drawing.Size(157, 21)
+        Me.cmbTipoComprobante.TabIndex = 5
+        '
+        'QatCustomizeItem1
+        '
+        Me.QatCustomizeItem1.Name = "QatCustomizeItem1"
+        '
+        'RibbonBar1
+        '
+        Me.RibbonBar1.AutoOverflowEnabled = True
+        '
+        '
+        '
+        Me.RibbonBar1.BackgroundMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        '
+        '
+        '
+        Me.RibbonBar1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.RibbonBar1.ContainerControlProcessDialogKey = True
+        Me.RibbonBar1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.RibbonBar1.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
+        Me.RibbonBar1.Location = New System.Drawing.Point(5, 1)
+        Me.RibbonBar1.Name = "RibbonBar1"
+        Me.RibbonBar1.Size = New System.Drawing.Size(241, 32)
+        Me.RibbonBar1.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.RibbonBar1.TabIndex = 4
+        Me.RibbonBar1.Text = "FACTURA ELECTRONICA"
+        '
+        '
+        '
+        Me.RibbonBar1.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        '
+        '
+        '
+        Me.RibbonBar1.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        '
+        'FrmNumeroComprobanteDup
+        '
+        Me.AcceptButton = Me.BtnAceptar
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.ClientSize = New System.Drawing.Size(251, 136)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.cmbTipoComprobante)
+        Me.Controls.Add(Me.RibbonBar1)
+        Me.Controls.Add(Me.BtnAceptar)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.TxtNumDocto)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MaximumSize = New System.Drawing.Size(251, 136)
+        Me.MinimizeBox = False
+        Me.MinimumSize = New System.Drawing.Size(251, 136)
+        Me.Name = "FrmNumeroComprobanteDup"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "FOLIO"
+        Me.TopMost = True
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents TxtNumDocto As System.Windows.Forms.TextBox
+    Friend WithEvents BtnAceptar As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Highlighter1 As DevComponents.DotNetBar.Validator.Highlighter
+    Friend WithEvents RibbonBar1 As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents QatCustomizeItem1 As DevComponents.DotNetBar.QatCustomizeItem
+    Friend WithEvents cmbTipoComprobante As ComboBox
+End Class

@@ -1,0 +1,80 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ayuUnidades
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.dgvAyuda = New System.Windows.Forms.DataGridView()
+        Me.Pn_Buscar = New System.Windows.Forms.Panel()
+        Me.txtBuscar = New System.Windows.Forms.TextBox()
+        CType(Me.dgvAyuda, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Pn_Buscar.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'dgvAyuda
+        '
+        Me.dgvAyuda.AllowUserToAddRows = False
+        Me.dgvAyuda.AllowUserToDeleteRows = False
+        Me.dgvAyuda.AllowUserToOrderColumns = True
+        Me.dgvAyuda.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvAyuda.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dgvAyuda.Location = New System.Drawing.Point(0, 0)
+        Me.dgvAyuda.Name = "dgvAyuda"
+        Me.dgvAyuda.ReadOnly = True
+        Me.dgvAyuda.Size = New System.Drawing.Size(340, 156)
+        Me.dgvAyuda.TabIndex = 0
+        '
+        'Pn_Buscar
+        '
+        Me.Pn_Buscar.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Pn_Buscar.Controls.Add(Me.txtBuscar)
+        Me.Pn_Buscar.Location = New System.Drawing.Point(59, 12)
+        Me.Pn_Buscar.Name = "Pn_Buscar"
+        Me.Pn_Buscar.Size = New System.Drawing.Size(214, 40)
+        Me.Pn_Buscar.TabIndex = 3
+        Me.Pn_Buscar.Visible = False
+        '
+        'txtBuscar
+        '
+        Me.txtBuscar.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtBuscar.Location = New System.Drawing.Point(7, 8)
+        Me.txtBuscar.Name = "txtBuscar"
+        Me.txtBuscar.Size = New System.Drawing.Size(200, 20)
+        Me.txtBuscar.TabIndex = 0
+        '
+        'ayuUnidades
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(340, 156)
+        Me.Controls.Add(Me.Pn_Buscar)
+        Me.Controls.Add(Me.dgvAyuda)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.Name = "ayuUnidades"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Unidades de Medida"
+        CType(Me.dgvAyuda, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Pn_Buscar.ResumeLayout(False)
+        Me.Pn_Buscar.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents dgvAyuda As System.Windows.Forms.DataGridView
+    Friend WithEvents Pn_Buscar As System.Windows.Forms.Panel
+    Friend WithEvents txtBuscar As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,105 @@
+using Soltarix.POSIntegrado;
+using Newtonsoft.Json;
+using System;
+
+namespace MivaVio
+{
+    public class ReadingData
+    {
+        /// <summary>
+        /// Returns (success, text, code). Text is the prompt text, the raw transaction data or a
+        /// response message; code is a message, function or response code. The default is (false,
+        /// "", "0") when nothing matches.
+        /// </summary>
+        public (bool, string, string) RecibingData()
+        { 
+            (bool, string, string) response = new(false,"","0");
+            try
+            {
+                // Text containing "MessageText" is treated as an intermediate prompt; anything
+                // else is passed to ProcessData as a transaction result.
+                var readData = POSIntegrado.Instance.ReadData();
+                if (readData.Contains("MessageText"))
+                {
+                    if (readData.Contains("{\"Received\":true}")){
+                        readData = readData.Replace("{\"Received\":true}", "");
+                    }
+                    // Escaped quotes are removed before deserializing, so quotes inside string
+                    // values are lost too.
+                    string data = readData.Replace("\\\"", "");
+                    var intermediateMessage = new IntermediateMessage();
+                    intermediateMessage = JsonConvert.DeserializeObject<IntermediateMessage>(data);
+                    // Only message codes 78 through 84 inclusive report success; any other prompt
+                    // returns the default.
+                    if(intermediateMessage.GetJsonData().MessageCode >= 78 && intermediateMessage.GetJsonData().MessageCode <= 84)
+                    {
+                        response.Item1 = true;
+                        response.Item2 = intermediateMessage.GetJsonData().MessageText!;
+                        response.Item3 = intermediateMessage.GetJsonData().MessageCode.ToString(); 
+                    }
+                }
+                else
+                {
+                    // The marker is prepended when absent, so ProcessData always receives it at
+                    // the front.
+                    if (!readData.Contains("{\"Received\":true}"))
+                    {
+                        readData = "{\"Received\":true}" + readData;
+                    }
+                    var prueba = POSIntegrado.Instance.ProcessData(readData);
+                    if (prueba != null)
+                    {
+                        // On an approval with these function codes the caller gets the raw
+                        // transaction data with the marker stripped, not just the message.
+                        if ((prueba.FunctionCode == 100
+                       || prueba.FunctionCode == 102
+                       || prueba.FunctionCode == 104
+                       || prueba.FunctionCode == 108
+                       || prueba.FunctionCode == 105)
+                            && (prueba.ResponseMessage == "Aprobado"
+                            || prueba.ResponseMessage == "Aprobada"))
+                        {
+                            response.Item1 = true;
+                            response.Item2 = readData.Contains("{\"Received\":true}") ? readData.Replace("{\"Received\":true}", "") : readData;
+                            response.Item3 = prueba.FunctionCode.ToString();
+                        }
+                        else if (prueba.FunctionCode == 101
+                            && (prueba.ResponseMessage == "Aprobado"
+                            || prueba.ResponseMessage == "Aprobada"))
+                        {
+                            response.Item1 = true;
+                            response.Item2 = prueba.ResponseMessage;
+                            response.Item3 = prueba.FunctionCode.ToString();
+                        }
+                        else if (prueba.FunctionCode == 100
+                            && prueba.ResponseMessage != "Aprobado"
+                            && prueba.ResponseMessage != "Aprobada")
+                        {
+                            response.Item1 = false;
+                            response.Item2 = prueba.ResponseMessage;
+                            response.Item3 = prueba.ResponseCode.ToString();
+                        }
+                        else
+                        {
+                            // Every other result, including non-approved codes other than 100,
+                            // reports success.
+                            response.Item1 = true;
+                            response.Item2 = prueba.ResponseMessage;
+                            response.Item3 = prueba.FunctionCode.ToString();
+                        }
+                    }
+                }
+                
+            }
+            catch(JsonException e)
+            {
+                response.Item2 = e.Message;
+            }
+            catch(Exception e)
+            {
+                response.Item2 = e.Message;
+            }
+            return response;
+        }
+    }
+}
