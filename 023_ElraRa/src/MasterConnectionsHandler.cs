@@ -1,4 +1,4 @@
-using Peldarex_offline_dte;
+using PeldarexOfflineDte;
 using System;
 using System.Collections.Generic;
 using System.Diagnostics;
