@@ -50,11 +50,11 @@ Partial Public Class FrmMenuPrincipal
     Private WithEvents LblServidor As DevComponents.DotNetBar.LabelItem
     Private WithEvents LabelItem6 As DevComponents.DotNetBar.LabelItem
     Private WithEvents LabelItem7 As DevComponents.DotNetBar.LabelItem
-    Friend WithEvents BackgroundWorkerEnviarLog As ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorkerEnviarLog As System.ComponentModel.BackgroundWorker
     Friend WithEvents MicroChartItem1 As MicroChartItem
     Friend WithEvents NuevaVentana As ContextMenuStrip
     Friend WithEvents AbrirNuevaVentanaToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents BackgroundWorkerSensor As ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorkerSensor As System.ComponentModel.BackgroundWorker
     Friend WithEvents bd_ON As ButtonItem
     Friend WithEvents bd_OFF As ButtonItem
     Friend WithEvents BtnCotAceptadas As RibbonPanel
