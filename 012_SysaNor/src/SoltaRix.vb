@@ -234,7 +234,7 @@ Public Class SoltaRix
     ''' Maps terminal response codes to messages. Membership marks a code as a known result; it is
     ''' used both to end reads and to pick the error text.
     ''' </summary>
-    Private dic As Generic.Dictionary(Of Integer, String) = Dictioraries.GetDicTbkResponses
+    Private dic As Generic.Dictionary(Of Integer, String) = Dictionaries.GetDicTbkResponses
     Private token As CancellationToken
 
     ''' <summary>

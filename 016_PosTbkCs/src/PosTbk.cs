@@ -190,7 +190,7 @@ namespace PosTbkCs
                     if (TryConnect())
                     {
                         byte[] ackByte = new byte[1];
-                        string pooling = String.Empty;
+                        string pooling = Utils.MessageWithLRC("\u00020100\u0003");
                         Console.WriteLine("Out (Hex): " + Utils.ToHexString(pooling));
                         Console.WriteLine("Out (ASCII): " + pooling);
                         Write(pooling);

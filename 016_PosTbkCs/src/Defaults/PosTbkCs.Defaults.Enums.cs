@@ -42,7 +42,10 @@ namespace PosTbkCs.Defaults
         public enum TipoEquipoTbk
         {
             PosIntegrado = 1,
-            PosAutoServicio = 2
+            PosAutoServicio = 2,
+            // Other names the self-service screens use for the self-service terminal.
+            AutoServicio = PosAutoServicio,
+            Verifone = PosAutoServicio
         }
         
         /// <summary>

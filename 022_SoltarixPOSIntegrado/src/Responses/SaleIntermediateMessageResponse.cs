@@ -5,6 +5,7 @@ namespace Soltarix.POSIntegrado.Responses
     /// </summary>
     public class SaleIntermediateMessageResponse
     {
+        public int FunctionCode { get; set; }
         public int MessageCode { get; set; }
         public string MessageText { get; set; }
     }
