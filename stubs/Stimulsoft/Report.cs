@@ -1,0 +1,487 @@
+// Stand-in for Stimulsoft.Report.StiReport: loads a compiled report, fills its fields and variables,
+// and renders it by running the report's own code (Connecting, BeginRender/Rendering/EndRender,
+// BeforePrint, GetValue) over the rows of its data sources, band by band, into plain pages of text.
+using System;
+using System.Collections.Generic;
+using System.Data;
+using System.Drawing.Printing;
+using System.Globalization;
+using System.IO;
+using System.Linq;
+using System.Reflection;
+using System.Drawing;
+using System.Windows.Forms;
+using Stimulsoft.Base.Drawing;
+using Stimulsoft.Report.Components;
+using Stimulsoft.Report.Dictionary;
+using Stimulsoft.Report.Engine;
+using Stimulsoft.Report.Print;
+
+namespace Stimulsoft.Report.Engine
+{
+    public enum StiEngineVersion { EngineV1, EngineV2 }
+}
+
+namespace Stimulsoft.Report.Print
+{
+    public class StiPrinterSettings { }
+}
+
+namespace Stimulsoft.Report
+{
+    public enum StiReportUnitType { Centimeters, HundredthsOfInch, Inches, Millimeters }
+    public enum StiReportLanguageType { CSharp, VB }
+    public enum StiExportFormat { None, Pdf }
+    public enum StiPreviewMode { Standard, StandardAndDotMatrix, DotMatrix }
+
+    public class StiStylesCollection : StiCollection<StiBaseStyle> { }
+
+    public class StiReport : IDisposable
+    {
+        public StiReport() { }
+
+        public StiDictionary Dictionary { get; } = new StiDictionary();
+        public StiDataSourcesCollection DataSources { get { return Dictionary.DataSources; } }
+        public StiPagesCollection Pages { get; } = new StiPagesCollection();
+        public StiStylesCollection Styles { get; } = new StiStylesCollection();
+        public StiPagesCollection RenderedPages { get; } = new StiPagesCollection();
+        /// <summary>A report built from an assembly is its own compiled report.</summary>
+        public StiReport CompiledReport { get { return this; } }
+        public bool IsRendered { get; set; }
+        /// <summary>Whether the viewer asks for the report's parameters; the stand-in never asks.</summary>
+        public bool RequestParameters { get; set; }
+
+        public object[] AggregateFunctions { get; set; }
+        public StiEngineVersion EngineVersion { get; set; }
+        public bool NeedsCompiling { get; set; }
+        public StiPrinterSettings PrinterSettings { get; set; }
+        public string[] ReferencedAssemblies { get; set; }
+        public string ReportAlias { get; set; }
+        public DateTime ReportChanged { get; set; }
+        public DateTime ReportCreated { get; set; }
+        public string ReportFile { get; set; }
+        public string ReportGuid { get; set; }
+        public string ReportName { get; set; }
+        public StiReportUnitType ReportUnit { get; set; }
+        public string ReportVersion { get; set; }
+        public StiReportLanguageType ScriptLanguage { get; set; }
+        public StiPreviewMode PreviewMode { get; set; }
+
+        public event EventHandler EndRender;
+
+        // The system variables the handlers read while rendering.
+        public int Line { get; private set; }
+        public int PageNumber { get; private set; }
+        public int TotalPageCount { get; private set; }
+        public string PageNofM { get { return string.Format("Page {0} of {1}", PageNumber, TotalPageCount); } }
+        public DateTime Time { get; private set; } = DateTime.Now;
+        public DateTime Today { get { return DateTime.Today; } }
+
+        #region Loading and parameters
+        /// <summary>Creates the report class compiled into the assembly at assemblyFile.</summary>
+        public static StiReport GetReportFromAssembly(string assemblyFile, bool lockAssembly)
+        {
+            var assembly = lockAssembly ? Assembly.LoadFrom(assemblyFile) : Assembly.Load(File.ReadAllBytes(assemblyFile));
+            var type = assembly.GetTypes().First(t => typeof(StiReport).IsAssignableFrom(t) && !t.IsAbstract);
+            return (StiReport)Activator.CreateInstance(type);
+        }
+
+        /// <summary>A public field or property of the report class, else a dictionary variable of that name.</summary>
+        public object this[string name]
+        {
+            get
+            {
+                var member = FindMember(name);
+                if (member is FieldInfo field) return field.GetValue(this);
+                if (member is PropertyInfo property) return property.GetValue(this, null);
+                return Dictionary.Variables[name]?.ValueObject;
+            }
+            set
+            {
+                var member = FindMember(name);
+                if (member is FieldInfo field) field.SetValue(this, ChangeType(value, field.FieldType, true));
+                else if (member is PropertyInfo property) property.SetValue(this, ChangeType(value, property.PropertyType, true), null);
+                var variable = Dictionary.Variables[name];
+                if (variable != null) variable.ValueObject = ChangeType(value, variable.Type ?? typeof(object), true);
+                else if (member == null) Dictionary.Variables.Add(name, value);
+            }
+        }
+
+        private MemberInfo FindMember(string name)
+        {
+            var type = GetType();
+            if (type == typeof(StiReport)) return null;
+            return (MemberInfo)type.GetField(name, BindingFlags.Public | BindingFlags.Instance)
+                ?? type.GetProperty(name, BindingFlags.Public | BindingFlags.Instance | BindingFlags.DeclaredOnly);
+        }
+
+        private readonly Dictionary<string, DataTable> registered = new Dictionary<string, DataTable>(StringComparer.OrdinalIgnoreCase);
+
+        /// <summary>Registers the tables of dataSet for the table data sources, as "DataSet.Table" and as "Table".</summary>
+        public void RegData(DataSet dataSet)
+        {
+            foreach (DataTable table in dataSet.Tables)
+            {
+                registered[dataSet.DataSetName + "." + table.TableName] = table;
+                registered[table.TableName] = table;
+            }
+        }
+
+        internal DataTable FindRegisteredTable(string name)
+        {
+            if (name == null) return null;
+            DataTable table;
+            if (registered.TryGetValue(name, out table)) return table;
+            var dot = name.LastIndexOf('.');
+            return dot >= 0 && registered.TryGetValue(name.Substring(dot + 1), out table) ? table : null;
+        }
+
+        private byte[] definition;
+
+        /// <summary>A report file (.mrt) is kept as it is, to be saved again; its layout is not read.</summary>
+        public void Load(byte[] bytes) { definition = bytes; }
+        public void Load(string path) { definition = File.ReadAllBytes(path); ReportFile = path; }
+        public void Load(Stream stream)
+        {
+            var buffer = new MemoryStream();
+            stream.CopyTo(buffer);
+            definition = buffer.ToArray();
+        }
+        public void Save(Stream stream) { if (definition != null) stream.Write(definition, 0, definition.Length); }
+        public void Save(string path) { File.WriteAllBytes(path, definition ?? new byte[0]); ReportFile = path; }
+        /// <summary>The report's code is compiled already, so there is nothing to compile.</summary>
+        public void Compile() { }
+
+        /// <summary>Every component of the layout's pages.</summary>
+        public StiComponentsCollection GetComponents()
+        {
+            var all = new StiComponentsCollection();
+            foreach (StiPage page in Pages) Collect(page, all);
+            return all;
+        }
+
+        private static void Collect(StiContainer container, StiComponentsCollection all)
+        {
+            foreach (StiComponent component in container.Components)
+            {
+                all.Add(component);
+                if (component is StiContainer inner) Collect(inner, all);
+            }
+        }
+
+        public void Dispose() { RenderedPages.Clear(); }
+        #endregion
+
+        #region Rendering
+        private StiPage template, current;
+        private double cursor, contentHeight, footerHeight;
+        private readonly List<StiPage> templatePages = new List<StiPage>();
+        private readonly List<StiSimpleText> deferred = new List<StiSimpleText>();
+
+        public void Render() { Render(true); }
+
+        public void Render(bool showProgress)
+        {
+            RenderedPages.Clear();
+            deferred.Clear();
+            Time = DateTime.Now;
+            TotalPageCount = 0;
+            foreach (StiPage page in Pages) Attach(page);
+            foreach (StiDataSource source in Dictionary.DataSources) source.Connect(this);
+            foreach (StiPage page in Pages) RenderPage(page);
+            if (Pages.Count == 0 && definition != null) RenderRegisteredData();
+            TotalPageCount = RenderedPages.Count;
+            EndRender?.Invoke(this, EventArgs.Empty);
+            foreach (var copy in deferred.ToList())
+            {
+                var end = ((StiSimpleText)copy.Template).EndValue;
+                PageNumber = copy.Page.Number;
+                copy.Text = end != null ? end(copy) : "";
+            }
+            deferred.Clear();
+            IsRendered = true;
+        }
+
+        /// <summary>
+        /// A report loaded from a report file has no layout here (the file is not read): its pages list
+        /// the rows registered with RegData, one line a row, so that the data still reaches the viewer,
+        /// the printer and the PDF.
+        /// </summary>
+        private void RenderRegisteredData()
+        {
+            template = new StiPage();
+            templatePages.Clear();
+            footerHeight = 0;
+            NewPage();
+            var width = template.PageWidth - template.Margins.Left - template.Margins.Right;
+            foreach (var table in registered.Values.Distinct())
+            {
+                AddLine(table.TableName, width, FontStyle.Bold);
+                foreach (DataRow row in table.Rows)
+                    AddLine(string.Join("  ", table.Columns.Cast<DataColumn>().Select(c => c.ColumnName + ": " + ToString(row[c]))), width, FontStyle.Regular);
+            }
+        }
+
+        private void AddLine(string text, double width, FontStyle style)
+        {
+            if (cursor + 0.5 > contentHeight) NewPage();
+            current.Components.Add(new StiText { Text = text, ClientRectangle = new RectangleD(0, cursor, width, 0.5), Font = new Font("Arial", 8f, style), Page = current });
+            cursor += 0.5;
+        }
+
+        private void Attach(StiContainer container)
+        {
+            container.Report = this;
+            foreach (StiComponent component in container.Components)
+            {
+                component.Report = this;
+                if (component is StiContainer inner) Attach(inner);
+            }
+        }
+
+        /// <summary>Gives the copies of template rendered so far with StoreToPrinted their final text.</summary>
+        internal void ResolveDeferred(StiSimpleText template)
+        {
+            foreach (var copy in deferred.Where(c => c.Template == template).ToList())
+            {
+                PageNumber = copy.Page.Number;
+                copy.Text = template.EndValue(copy);
+                deferred.Remove(copy);
+            }
+            if (current != null) PageNumber = current.Number;
+        }
+
+        private void RenderPage(StiPage page)
+        {
+            template = page;
+            templatePages.Clear();
+            page.InvokeBeforePrint();
+            var items = page.Components.Cast<StiComponent>().ToList();
+            footerHeight = items.OfType<StiPageFooterBand>().Sum(b => b.ClientRectangle.Height);
+            NewPage();
+            for (int i = 0; i < items.Count; i++)
+            {
+                var item = items[i];
+                if (item is StiPageHeaderBand || item is StiPageFooterBand || item is StiGroupHeaderBand || item is StiGroupFooterBand) continue;
+                if (item is StiDataBand data)
+                {
+                    int first = i, last = i;
+                    while (first > 0 && items[first - 1] is StiGroupHeaderBand) first--;
+                    while (last + 1 < items.Count && items[last + 1] is StiGroupFooterBand) last++;
+                    RenderDataBand(data, items.GetRange(first, i - first).Cast<StiGroupHeaderBand>().ToList(),
+                        items.GetRange(i + 1, last - i).Cast<StiGroupFooterBand>().ToList());
+                }
+                else if (item is StiBand band)
+                {
+                    band.InvokeBeginRender();
+                    band.InvokeRendering();
+                    PlaceBand(band);
+                    band.InvokeEndRender();
+                }
+                else RenderComponent(item, 0, 0);
+            }
+            var footers = items.OfType<StiPageFooterBand>().ToList();
+            foreach (var rendered in templatePages)
+            {
+                current = rendered;
+                PageNumber = rendered.Number;
+                double y = contentHeight;
+                foreach (var footer in footers)
+                {
+                    bool last = rendered == templatePages[templatePages.Count - 1];
+                    if (footer.PrintOn != StiPrintOnType.OnlyLastPage || last) RenderBandAt(footer, y, last);
+                    y += footer.ClientRectangle.Height;
+                }
+            }
+        }
+
+        private void NewPage()
+        {
+            current = new StiPage
+            {
+                Name = template.Name, Guid = template.Guid, PageWidth = template.PageWidth, PageHeight = template.PageHeight,
+                Margins = template.Margins, Orientation = template.Orientation, Border = template.Border, Report = this,
+                Number = RenderedPages.Count + 1, Unit = ReportUnit,
+            };
+            RenderedPages.Add(current);
+            templatePages.Add(current);
+            PageNumber = current.Number;
+            cursor = 0;
+            contentHeight = template.PageHeight - template.Margins.Top - template.Margins.Bottom - footerHeight;
+            foreach (var header in template.Components.OfType<StiPageHeaderBand>()) PlaceBand(header);
+        }
+
+        private void RenderDataBand(StiDataBand data, List<StiGroupHeaderBand> groups, List<StiGroupFooterBand> groupFooters)
+        {
+            var source = string.IsNullOrEmpty(data.DataSourceName) ? null : Dictionary.DataSources[data.DataSourceName];
+            int count = source != null ? source.Count : string.IsNullOrEmpty(data.DataSourceName) ? 1 : 0;
+            var order = Enumerable.Range(0, count).ToList();
+            if (source != null) order = Sort(source, order, data.Sort);
+            var rows = new List<int>();
+            var conditions = new List<object[]>();
+            foreach (var index in order)
+            {
+                if (source != null) source.Position = index;
+                if (!data.Accepts()) continue;
+                rows.Add(index);
+                conditions.Add(groups.Select(g => g.GetCondition()).ToArray());
+            }
+            data.InvokeBeginRender();
+            for (int r = 0; r < rows.Count; r++)
+            {
+                if (source != null) source.Position = rows[r];
+                int opened = r == 0 ? 0 : FirstChange(conditions[r - 1], conditions[r]);
+                for (int k = opened; k < groups.Count; k++)
+                {
+                    groups[k].InvokeBeginRender();
+                    PlaceBand(groups[k]);
+                }
+                foreach (var group in groups) group.InvokeRendering();
+                Line = r + 1;
+                data.InvokeRendering();
+                PlaceBand(data);
+                int closed = r == rows.Count - 1 ? 0 : FirstChange(conditions[r], conditions[r + 1]);
+                for (int k = groups.Count - 1; k >= closed; k--)
+                {
+                    int footer = groups.Count - 1 - k;
+                    if (footer < groupFooters.Count) PlaceBand(groupFooters[footer]);
+                    groups[k].InvokeEndRender();
+                }
+            }
+            data.InvokeEndRender();
+        }
+
+        private static int FirstChange(object[] before, object[] after)
+        {
+            for (int k = 0; k < before.Length; k++)
+                if (!Equals(before[k], after[k])) return k;
+            return before.Length;
+        }
+
+        /// <summary>Sort holds pairs of direction ("ASC"/"DESC") and column name.</summary>
+        private static List<int> Sort(StiDataSource source, List<int> order, string[] sort)
+        {
+            if (sort == null || sort.Length < 2) return order;
+            IOrderedEnumerable<int> sorted = null;
+            for (int i = 0; i + 1 < sort.Length; i += 2)
+            {
+                var column = sort[i + 1];
+                bool descending = sort[i] == "DESC";
+                Func<int, object> key = index => { source.Position = index; var v = source[column]; return v is DBNull ? null : v; };
+                sorted = sorted == null
+                    ? (descending ? order.OrderByDescending(key) : order.OrderBy(key))
+                    : (descending ? sorted.ThenByDescending(key) : sorted.ThenBy(key));
+            }
+            return sorted.ToList();
+        }
+
+        private void PlaceBand(StiBand band)
+        {
+            var height = band.ClientRectangle.Height;
+            if (cursor + height > contentHeight && cursor > 0 && !(band is StiPageHeaderBand)) NewPage();
+            if (RenderBandAt(band, cursor, false)) cursor += height;
+        }
+
+        private bool RenderBandAt(StiBand band, double y, bool lastPage)
+        {
+            var copy = band.CloneForRender();
+            copy.InvokeBeforePrint();
+            if (!copy.Enabled) return false;
+            foreach (StiComponent component in band.Components)
+                if (component.PrintOn != StiPrintOnType.OnlyLastPage || lastPage || !(band is StiPageFooterBand)) RenderComponent(component, 0, y);
+            return true;
+        }
+
+        private void RenderComponent(StiComponent component, double x, double y)
+        {
+            var copy = component.CloneForRender();
+            var r = component.ClientRectangle;
+            copy.ClientRectangle = new RectangleD(x + r.X, y + r.Y, r.Width, r.Height);
+            copy.Page = current;
+            copy.InvokeBeforePrint();
+            if (!copy.Enabled) return;
+            if (copy is StiSimpleText text)
+            {
+                text.Evaluate();
+                if (text is StiText full) full.EvaluateTagAndToolTip();
+                if (text.Deferred) deferred.Add(text);
+            }
+            if (copy is BarCodes.StiBarCode barCode) barCode.Evaluate();
+            current.Components.Add(copy);
+            if (component is StiContainer container && !(component is StiBand))
+                foreach (StiComponent child in container.Components) RenderComponent(child, x + r.X, y + r.Y);
+        }
+        #endregion
+
+        #region Output
+        public void ExportDocument(StiExportFormat format, string fileName)
+        {
+            if (format != StiExportFormat.Pdf) throw new NotSupportedException("Only PDF export is available: " + format);
+            if (!IsRendered) Render(false);
+            using (var stream = File.Create(fileName)) Export.StiPdfExport.Write(this, stream);
+        }
+
+        /// <summary>Shows the rendered report in a window with the viewer.</summary>
+        public void Show()
+        {
+            var form = new Form { Text = ReportName ?? "", Width = 900, Height = 700 };
+            form.Controls.Add(new Viewer.StiViewerControl { Dock = DockStyle.Fill, Report = this });
+            form.Show();
+        }
+
+        public void Print() { Print(true); }
+        public void Print(bool showPrintDialog) { Print(showPrintDialog, new PrinterSettings()); }
+
+        /// <summary>Sends the rendered pages to the printer through a PrintDocument.</summary>
+        public void Print(bool showPrintDialog, PrinterSettings printerSettings)
+        {
+            if (!IsRendered) Render(false);
+            using (var document = new PrintDocument { PrinterSettings = printerSettings, DocumentName = ReportName ?? "" })
+            {
+                int next = 0;
+                document.PrintPage += (sender, e) =>
+                {
+                    StiPagePainter.Paint(e.Graphics, RenderedPages[next], 100f / 72f, new PointF(0, 0));
+                    e.HasMorePages = ++next < RenderedPages.Count;
+                };
+                if (showPrintDialog)
+                    using (var dialog = new PrintDialog { Document = document, UseEXDialog = true })
+                        if (dialog.ShowDialog() != DialogResult.OK) return;
+                if (RenderedPages.Count > 0) document.Print();
+            }
+        }
+        #endregion
+
+        #region Functions the report code calls
+        /// <summary>value converted to type; with convertNulls a missing value becomes the type's empty value.</summary>
+        public static object ChangeType(object value, Type type, bool convertNulls)
+        {
+            if (value == null || value is DBNull)
+            {
+                if (!convertNulls) return null;
+                if (type == typeof(string)) return "";
+                return type.IsValueType ? Activator.CreateInstance(type) : null;
+            }
+            if (type.IsInstanceOfType(value)) return value;
+            var target = Nullable.GetUnderlyingType(type) ?? type;
+            if (target.IsEnum) return Enum.ToObject(target, value);
+            if (target == typeof(string)) return Convert.ToString(value, CultureInfo.CurrentCulture);
+            if (value is string s && s.Length == 0 && target.IsValueType) return Activator.CreateInstance(target);
+            return Convert.ChangeType(value, target, CultureInfo.CurrentCulture);
+        }
+
+        /// <summary>The value unchanged: it only matters for an Excel export.</summary>
+        public object CheckExcelValue(object sender, object value) { return value; }
+
+        public string Format(string format, params object[] args) { return string.Format(CultureInfo.CurrentCulture, format, args); }
+
+        public object IIF(bool condition, object whenTrue, object whenFalse) { return condition ? whenTrue : whenFalse; }
+
+        public string ToString(object sender, object value, bool allowHtmlTags) { return ToString(value); }
+
+        public string ToString(object sender, object value) { return ToString(value); }
+
+        public string ToString(object value) { return value == null || value is DBNull ? "" : Convert.ToString(value, CultureInfo.CurrentCulture); }
+        #endregion
+    }
+}
