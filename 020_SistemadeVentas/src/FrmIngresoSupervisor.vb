@@ -198,7 +198,7 @@ Public Class FrmIngresoSupervisor
         ' 115 is the key code of F4.
         If e.KeyValue = 115 Then
             codigoven = 0
-            ayuVendedores.ShowDialog()
+            ayuVenVendedores.ShowDialog()
             If codigoven <> 0 Then
                 CodVendedor.Text = codigoven
 
@@ -211,7 +211,7 @@ Public Class FrmIngresoSupervisor
         ' codigoven is reset first, so 0 after the lookup means no seller was picked and the code
         ' box is left as it was.
         codigoven = 0
-        ayuVendedores.ShowDialog()
+        ayuVenVendedores.ShowDialog()
         If codigoven <> 0 Then
             CodVendedor.Text = codigoven
 

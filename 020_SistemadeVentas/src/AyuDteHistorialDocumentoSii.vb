@@ -1,0 +1,8 @@
+' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
+' Its working screen comes in a later issue.
+Public Class AyuDteHistorialDocumentoSii
+    Public Overloads Function ShowDialog(ByVal tipoDte As String, ByVal folio As String) As DialogResult
+        Text = "Historial del Documento en el SII " & tipoDte & " N° " & folio
+        Return ShowDialog()
+    End Function
+End Class

@@ -1,0 +1,6 @@
+' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
+' Its working screen comes in a later issue.
+Public Class FrmCambioEstado
+    ''' <summary>Id of the opportunity whose state is changed.</summary>
+    Public id As Integer
+End Class

@@ -1,0 +1,15 @@
+' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
+' Its working screen comes in a later issue.
+Public Class FrmImpresoras
+    ' The caller prints on the printer named in Tag; Tag stays Nothing when none is chosen.
+    Private Sub FrmImpresoras_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        For Each impresora As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
+            CmbImpresoras.Items.Add(impresora)
+        Next
+    End Sub
+
+    Private Sub BtnAceptar_Click(sender As Object, e As EventArgs) Handles BtnAceptar.Click
+        If CmbImpresoras.SelectedIndex >= 0 Then Tag = CmbImpresoras.Text
+        Close()
+    End Sub
+End Class

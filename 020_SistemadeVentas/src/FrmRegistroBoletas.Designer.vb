@@ -1,0 +1,49 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmRegistroBoletas
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.TxtNumIni = New DevComponents.Editors.IntegerInput()
+        Me.SuspendLayout()
+        '
+        'TxtNumIni
+        '
+        Me.TxtNumIni.Location = New System.Drawing.Point(12, 12)
+        Me.TxtNumIni.Name = "TxtNumIni"
+        Me.TxtNumIni.Size = New System.Drawing.Size(200, 20)
+        Me.TxtNumIni.TabIndex = 0
+        '
+        'FrmRegistroBoletas
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.Controls.Add(Me.TxtNumIni)
+        Me.Name = "FrmRegistroBoletas"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Registro de Boletas"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents TxtNumIni As DevComponents.Editors.IntegerInput
+End Class
