@@ -915,15 +915,16 @@ namespace ElraRa
 
         #region PROPIDADES_PARA_SOPORTE_FORM________________________________________________
         public Func<string> FuncGetReport;
-        private string _pathPendiente = @"C:\PeldarexDTE\Offline\0_Pendientes"; //carpeta de pendientes de envio 
-        private string _pathEnProcesoEnvio = @"C:\PeldarexDTE\Offline\1_EnProceso"; //carpeta en proceso de envio 
-        private string _pathAlmacen = @"C:\PeldarexDTE\Offline\3_Almacen";
-        private string _pathLog = @"C:\PeldarexDTE\Offline\Log";//carpeta defecto para guardar archivo log de ejecución.
+        private static string _pathOffline = Environment.GetEnvironmentVariable("DTE_OFFLINE_CARPETA") ?? @"C:\PeldarexDTE\Offline"; //carpeta raíz, o la de la variable de entorno.
+        private string _pathPendiente = Path.Combine(_pathOffline, "0_Pendientes"); //carpeta de pendientes de envio 
+        private string _pathEnProcesoEnvio = Path.Combine(_pathOffline, "1_EnProceso"); //carpeta en proceso de envio 
+        private string _pathAlmacen = Path.Combine(_pathOffline, "3_Almacen");
+        private string _pathLog = Path.Combine(_pathOffline, "Log");//carpeta defecto para guardar archivo log de ejecución.
         private Action _actionHideForm;
         private Action _actionShowReport;
-        private string _pathLogConnectionsMasterDb = Path.Combine(@"C:\PeldarexDTE\Offline\Log", "configA.peldarex");
-        private string _pathLogCurrentProccessFile = Path.Combine(@"C:\PeldarexDTE\Offline\Log", "InProccessFile.peldarex");
-        private string _globalConnection = Helper.ConstruirCadenaConexion("YOUR_DB_PASSWORD", "sql.example,5001", "facturas", "sa");
+        private string _pathLogConnectionsMasterDb = Path.Combine(_pathOffline, "Log", "configA.peldarex");
+        private string _pathLogCurrentProccessFile = Path.Combine(_pathOffline, "Log", "InProccessFile.peldarex");
+        private string _globalConnection = Helper.ConstruirCadenaConexion("YOUR_DB_PASSWORD", Environment.GetEnvironmentVariable("DTE_OFFLINE_SERVIDOR") ?? "sql.example,5001", "facturas", "sa");
 
         private string GetAppVersion()
         {

@@ -1,0 +1,203 @@
+using System;
+using System.Data;
+using System.Data.SqlClient;
+using Xunit;
+
+namespace SqlServer.Tests
+{
+    /// <summary>Talks to the stand-in through System.Data.SqlClient, as the program does under Mono.</summary>
+    public class SqlServerTests : IClassFixture<ServerFixture>
+    {
+        readonly ServerFixture server;
+
+        public SqlServerTests(ServerFixture server) { this.server = server; }
+
+        SqlConnection Open(string database = "Tienda")
+        {
+            var c = new SqlConnection(server.ConnectionString(database));
+            c.Open();
+            return c;
+        }
+
+        static DataTable Fill(SqlCommand cmd)
+        {
+            var dt = new DataTable();
+            new SqlDataAdapter(cmd).Fill(dt);
+            return dt;
+        }
+
+        [Fact]
+        public void Select_RewritesTSqlFunctions()
+        {
+            using (var c = Open())
+            {
+                var cmd = new SqlCommand(
+                    "SELECT TOP(1) [nombre] + ' (' + rut + ')' AS etiqueta, ISNULL(NULL, saldo) AS saldo, " +
+                    "CONVERT(varchar(10), CONVERT(datetime, '05/03/2024', 103), 105) AS f105, " +
+                    "CONVERT(varchar, CAST('2024-03-05 14:07:09' AS datetime), 22) AS f22, " +
+                    "DATEDIFF(day, '2024-03-01', DATEADD(month, 1, '2024-03-01')) AS dias, " +
+                    "LTRIM(RTRIM(N'  x  ')) AS recortado, CAST(saldo AS int) + 1 AS suma, GETDATE() AS ahora " +
+                    "FROM dbo.Clientes WHERE nombre LIKE '%' + @buscar + '%' ORDER BY id DESC", c);
+                cmd.Parameters.AddWithValue("@buscar", "an");
+                var row = Fill(cmd).Rows[0];
+                Assert.Equal("Ana (1-9)", row["etiqueta"]);
+                Assert.Equal(10.5m, row["saldo"]);
+                Assert.Equal("05-03-2024", row["f105"]);
+                Assert.Equal("03/05/24 02:07:09 PM", row["f22"]);
+                Assert.Equal(31, row["dias"]);
+                Assert.Equal("x", row["recortado"]);
+                Assert.Equal(11, row["suma"]);
+                Assert.IsType<DateTime>(row["ahora"]);
+            }
+        }
+
+        [Fact]
+        public void Batch_InsertsAndReturnsIdentity()
+        {
+            using (var c = Open())
+            {
+                var cmd = new SqlCommand("INSERT INTO Clientes (rut, nombre) VALUES (@rut, 'Nuevo'); SELECT SCOPE_IDENTITY()", c);
+                cmd.Parameters.AddWithValue("@rut", "9-" + Guid.NewGuid().ToString("N").Substring(0, 6));
+                int id = Convert.ToInt32(cmd.ExecuteScalar());
+                Assert.True(id > 2);
+                var check = new SqlCommand("SELECT rut FROM Clientes WHERE id = " + id + "; SELECT @@IDENTITY", c);
+                using (var r = check.ExecuteReader())
+                {
+                    Assert.True(r.Read());
+                    Assert.Equal(cmd.Parameters[0].Value, r.GetString(0));
+                }
+                Assert.Equal(1, new SqlCommand("DELETE Clientes WHERE id = " + id, c).ExecuteNonQuery());
+            }
+        }
+
+        [Fact]
+        public void IfNotExists_InsertsThenUpdates()
+        {
+            const string sql = "IF NOT EXISTS (SELECT 1 FROM Ventas WHERE numero = @n) BEGIN INSERT INTO Ventas (numero, rut, total) VALUES (@n, '2-7', @t) END " +
+                               "ELSE BEGIN UPDATE Ventas SET total = total + @t WHERE numero = @n END";
+            using (var c = Open())
+            {
+                for (int i = 0; i < 2; i++)
+                {
+                    var cmd = new SqlCommand(sql, c);
+                    cmd.Parameters.AddWithValue("@n", 50);
+                    cmd.Parameters.AddWithValue("@t", 100m);
+                    Assert.Equal(1, cmd.ExecuteNonQuery());
+                }
+                Assert.Equal(200m, new SqlCommand("SELECT total FROM Ventas WHERE numero = 50", c).ExecuteScalar());
+                new SqlCommand("DELETE FROM Ventas WHERE numero = 50", c).ExecuteNonQuery();
+            }
+        }
+
+        [Fact]
+        public void Where_ComparesTextWithoutCaseAndDatesByValue()
+        {
+            using (var c = Open())
+            {
+                Assert.Equal("Ana", new SqlCommand("SELECT nombre FROM Clientes WHERE nombre = 'ANA '", c).ExecuteScalar());
+                var cmd = new SqlCommand("SELECT COUNT(*) FROM Ventas WHERE fecha >= @d AND CONVERT(DATE, fecha) <= '2024-04-01'", c);
+                cmd.Parameters.AddWithValue("@d", new DateTime(2024, 3, 20));
+                Assert.Equal(2, cmd.ExecuteScalar());
+            }
+        }
+
+        [Fact]
+        public void StoredProcedure_TakesParametersAndReturnsOutputAndStatus()
+        {
+            using (var c = Open())
+            {
+                var cmd = new SqlCommand("sp_VentasCliente", c) { CommandType = CommandType.StoredProcedure };
+                cmd.Parameters.AddWithValue("@rut", "1-9");
+                cmd.Parameters.AddWithValue("@desde", new DateTime(2024, 3, 10));
+                var total = cmd.Parameters.Add("@total", SqlDbType.Money);
+                total.Direction = ParameterDirection.Output;
+                var status = cmd.Parameters.Add("@return", SqlDbType.Int);
+                status.Direction = ParameterDirection.ReturnValue;
+                var dt = Fill(cmd);
+                Assert.Equal(1, dt.Rows.Count);
+                Assert.Equal(2, dt.Rows[0]["numero"]);
+                Assert.Equal(2500m, dt.Rows[0]["total"]);
+                Assert.Equal(4000m, total.Value);
+                Assert.Equal(3, status.Value);
+
+                using (var r = new SqlCommand("exec sp_VentasCliente '1-9'", c).ExecuteReader())
+                {
+                    Assert.True(r.Read());
+                    Assert.Equal(1, r.GetInt32(0));
+                    Assert.Equal(new DateTime(2024, 3, 5, 10, 30, 0), r.GetDateTime(2));
+                }
+            }
+        }
+
+        [Fact]
+        public void StoredProcedure_MissingParameterRaises201()
+        {
+            using (var c = Open())
+            {
+                var e = Assert.Throws<SqlException>(() => new SqlCommand("EXEC sp_VentasCliente", c).ExecuteNonQuery());
+                Assert.Equal(201, e.Number);
+            }
+        }
+
+        [Fact]
+        public void DuplicateKey_Raises2627()
+        {
+            using (var c = Open())
+            {
+                var e = Assert.Throws<SqlException>(() => new SqlCommand("INSERT INTO Clientes (rut, nombre) VALUES ('1-9', 'Otra')", c).ExecuteNonQuery());
+                Assert.Equal(2627, e.Number);
+            }
+        }
+
+        [Fact]
+        public void MissingTable_Raises208()
+        {
+            using (var c = Open())
+            {
+                var e = Assert.Throws<SqlException>(() => new SqlCommand("SELECT * FROM NoExiste", c).ExecuteReader());
+                Assert.Equal(208, e.Number);
+            }
+        }
+
+        [Fact]
+        public void Batch_ReturnsSeveralResultSets()
+        {
+            using (var c = Open())
+            using (var r = new SqlCommand("SELECT nombre FROM vVentas WHERE numero = 3; UPDATE Clientes SET activo = 1 WHERE 1 = 0; SELECT COUNT(*) AS n FROM Ventas", c).ExecuteReader())
+            {
+                Assert.True(r.Read());
+                Assert.Equal("Beto", r.GetString(0));
+                Assert.True(r.NextResult());
+                Assert.True(r.Read());
+                Assert.Equal(3, r.GetInt32(0));
+                Assert.False(r.NextResult());
+            }
+        }
+
+        [Fact]
+        public void UseAndThreePartNames_ReachOtherDatabases()
+        {
+            using (var c = Open())
+            {
+                var cmd = new SqlCommand("SELECT e.nombre FROM CENTRAL.dbo.Empresas e WHERE e.rut = 76123456", c);
+                Assert.Equal("Comercial Uno", cmd.ExecuteScalar());
+                new SqlCommand("USE Central", c).ExecuteNonQuery();
+                Assert.Equal("Central", c.Database);
+                Assert.Equal(1, new SqlCommand("SELECT COUNT(*) FROM Empresas", c).ExecuteScalar());
+                Assert.Equal("Ana", new SqlCommand("SELECT nombre FROM Tienda..Clientes WHERE id = 1", c).ExecuteScalar());
+            }
+        }
+
+        [Fact]
+        public void SysProcesses_ListsThisConnection()
+        {
+            using (var c = Open("master"))
+            {
+                var cmd = new SqlCommand("SELECT b.name FROM sys.sysprocesses AS a INNER JOIN sys.sysdatabases AS b ON a.dbid = b.dbid " +
+                                         "WHERE a.hostname = @host AND a.spid = @@SPID", c);
+                cmd.Parameters.AddWithValue("@host", Environment.MachineName);
+                Assert.Equal("master", cmd.ExecuteScalar());
+            }
+        }
+    }
+}
