@@ -310,7 +310,7 @@ namespace Stimulsoft.Report.Dictionary
 
     public static class StiFunctionsStrings
     {
-        public static string ToProperCase(string value) { return value == null ? null : CultureInfo.CurrentCulture.TextInfo.ToTitleCase(value.ToLower()); }
+        public static string ToProperCase(object value) { return value == null ? null : CultureInfo.CurrentCulture.TextInfo.ToTitleCase(Convert.ToString(value).ToLower()); }
         public static string ToUpperCase(string value) { return value?.ToUpper(); }
     }
 }
