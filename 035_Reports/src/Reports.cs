@@ -8,48 +8,6 @@ namespace Reports {
     /// </summary>
     public partial class Report : Stimulsoft.Report.StiReport {
         
-        public Stimulsoft.Report.Components.StiText Text154;
-
-        public Stimulsoft.Report.Components.StiText Text82;
-
-        public Stimulsoft.Report.Dictionary.StiSumDecimalFunctionService Text82_Sum;
-
-        public Stimulsoft.Report.Components.StiText Text89;
-
-        public Stimulsoft.Report.Dictionary.StiSumDecimalFunctionService Text89_Sum;
-
-        public Stimulsoft.Report.Components.StiText Text91;
-
-        public Stimulsoft.Report.Dictionary.StiSumDecimalFunctionService Text91_Sum;
-
-        public Stimulsoft.Report.Components.StiText Text92;
-
-        public Stimulsoft.Report.Dictionary.StiSumDecimalFunctionService Text92_Sum;
-
-        public Stimulsoft.Report.Components.StiText Text84;
-
-        public Stimulsoft.Report.Dictionary.StiSumDecimalFunctionService Text84_Sum;
-
-        public Stimulsoft.Report.Components.StiText Text41;
-
-        public Stimulsoft.Report.Dictionary.StiSumDecimalFunctionService Text41_Sum;
-
-        public Stimulsoft.Report.Components.StiText Text86;
-
-        public Stimulsoft.Report.Dictionary.StiSumDecimalFunctionService Text86_Sum;
-
-        public Stimulsoft.Report.Components.StiText Text43;
-
-        public Stimulsoft.Report.Dictionary.StiSumDecimalFunctionService Text43_Sum;
-        
-        public Report.conPlanificacionDataSource conPlanificacion;
-        
-        public Report.despachosDataSource despachos;
-        
-        public Report.facturacionDataSource facturacion;
-        
-        public Report.npDetalleDataSource npDetalle;
-        
         /// <summary>
         /// Runs once the band has rendered every row, so the sum collected row by row in
         /// DataBand1__Rendering is complete. It hands Text82 a getter that is read at that point,

@@ -14,41 +14,9 @@ namespace StiReports
     /// variables, and each Get..._SqlCommand handler splices them into the SQL text of its data
     /// source before that source is fetched.
     /// </summary>
-    public class Report : Stimulsoft.Report.StiReport
+    public partial class Report : Stimulsoft.Report.StiReport
     {
 		
-        /// <summary>
-        /// Company key. It is the only value that goes into a SQL string literal, so it is escaped
-        /// when the command is built rather than passed bare.
-        /// </summary>
-        public string RutEmpresa;
-        public int Cliente;
-        /// <summary>
-        /// Npini and Npfin bound the order number range. They are passed to the procedure in the
-        /// order Npini, Npfin, so swapping them changes the range that is requested.
-        /// </summary>
-        public long Npfin;
-        public long Npini;
-        /// <summary>
-        /// FecIni and FecFin reach the procedure as typed command parameters, not as text. This
-        /// keeps them independent of any date format.
-        /// </summary>
-        public System.DateTime FecIni;
-        public System.DateTime FecFin;
-        public int Vendedores;
-        public int codsuc;
-		public int unineg;
-		public int analisis;
-		public int tipo;
-        public sp_Registro_SelDataSource sp_Registro_Sel;
-        public DatosSucursalDataSource DatosSucursal;
-        public conCtacteDataSource conCtacte;
-        public priSucursalesDataSource priSucursales;
-        public sp_cotDespachosPendientesDataSource sp_cotDespachosPendientes;
-        public venVendedoresDataSource venVendedores;
-		public ConAnalisisDataSource ConAnalisis;
-		public ConUnidadNegocioDataSource ConUnidadNegocio;
-		public datosfiltroDataSource datosfiltro;
 		
         public void Getsp_Registro_Sel_SqlCommand(object sender, EventArgs e)
         {
