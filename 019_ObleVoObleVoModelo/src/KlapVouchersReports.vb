@@ -167,6 +167,8 @@ Public Class KlapVouchersReports
     Private Sub InitializeDataGridView()
         ' Configurar DataGridView para mostrar ventas con checkbox
         dgvSales.Columns.Clear()
+        ' Without the new-row line: Mono's DataGridView fails adding columns beside it with AllCells sizing
+        dgvSales.AllowUserToAddRows = False
 
         ' Agregar columna de checkbox para selección
         Dim chkColumn As New DataGridViewCheckBoxColumn()

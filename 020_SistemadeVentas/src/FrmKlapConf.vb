@@ -12,7 +12,7 @@ Public Class FrmKlapConf
     ''' </summary>
     Private Sub FrmKlapConf_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            confKlap = New Modelo.KlapConf(MdlVariables.StrCon)
+            confKlap = New KlapConf(MdlVariables.StrCon)
 
             ' Cargar configuración desde archivo INI
             Ini = New CIniClass

@@ -197,6 +197,7 @@ namespace SqlServer
             c.CreateFunction("like", (string pattern, string v) => Like(pattern, v, null));
             c.CreateFunction("like", (string pattern, string v, string escape) => Like(pattern, v, escape));
             c.CreateFunction("GETDATE", () => DateTime.Now.ToString(DateFormat, Inv), false);
+            c.CreateFunction("GETUTCDATE", () => DateTime.UtcNow.ToString(DateFormat, Inv), false);
             c.CreateFunction("SYSDATETIME", () => DateTime.Now.ToString(DateFormat, Inv), false);
             c.CreateFunction("NEWID", () => Guid.NewGuid().ToString().ToUpperInvariant(), false);
             c.CreateFunction("DB_NAME", () => s.Database, false);

@@ -142,7 +142,7 @@ INSERT INTO [dbo].[Transaction_Callback] (
     [categoria_pago], [entidad_pago], [ultimos_digitos],
     [codigo_multicaja], [codigo_autorizacion], [estado], [mensaje],
     [voucher], [payload_json], [hash_payload],
-    [ip_origen], [request_id], [fecha_callback]
+    [ip_origen], [request_id], [fecha_callback], [origen], [transaction_type]
 )
 VALUES (
     @id_transaccion, @id_operador, @id_terminal,
@@ -150,7 +150,7 @@ VALUES (
     @categoria_pago, @entidad_pago, @ultimos_digitos,
     @codigo_multicaja, @codigo_autorizacion, @estado, @mensaje,
     @voucher, @payload_json, @hash_payload,
-    @ip_origen, @request_id, GETUTCDATE()
+    @ip_origen, @request_id, GETUTCDATE(), @origen, @transaction_type
 )";
 
                     using (var command = new SqlCommand(query, connection))
@@ -175,6 +175,8 @@ VALUES (
                         command.Parameters.AddWithValue("@hash_payload", hashPayload);
                         command.Parameters.AddWithValue("@ip_origen", (object)ipOrigen ?? System.DBNull.Value);
                         command.Parameters.AddWithValue("@request_id", (object)requestId ?? System.DBNull.Value);
+                        command.Parameters.AddWithValue("@origen", payload.Origen);
+                        command.Parameters.AddWithValue("@transaction_type", payload.TransactionType);
 
                         int rowsAffected = command.ExecuteNonQuery();
                         return rowsAffected > 0;

@@ -85,5 +85,11 @@ namespace ZalvoFen.Modelos
 
         [JsonProperty("transaction_type")]
         public int TransactionType { get; set; }
+
+        /// <summary>
+        /// Estado 1 es aprobada
+        /// </summary>
+        [JsonIgnore]
+        public bool IsSuccessful => Estado == 1;
     }
 }
