@@ -1,4 +1,3 @@
-Imports Sistema_de_Ventas.Articulos
 Imports System.Data.SqlClient
 Imports System.ComponentModel
 

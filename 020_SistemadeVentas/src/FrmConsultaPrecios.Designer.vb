@@ -222,7 +222,7 @@ Partial Class FrmConsultaPrecios
         '
         Me.PicLogo.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.PicLogo.BackColor = System.Drawing.Color.Transparent
-        Me.PicLogo.Image = My.Resources.Resources.logoPeldarexRojo
+        Me.PicLogo.Image = My.Resources.Resources.logoPrixusRojo
         Me.PicLogo.Location = New System.Drawing.Point(1034, 738)
         Me.PicLogo.Name = "PicLogo"
         Me.PicLogo.Size = New System.Drawing.Size(92, 24)

@@ -36,7 +36,7 @@ Partial Public Class FrmMenuPrincipal
                     dFecIni = DateAdd(DateInterval.Day, -1, Date.Now)
                     ' Rebuilding with DateSerial drops the time of day, so yesterday runs from
                     ' midnight to midnight.
-                    dFecIni = DateSerial(Year(dFecIni), Month(dFecIni), Day(dFecIni))
+                    dFecIni = DateSerial(Year(dFecIni), Month(dFecIni), DateAndTime.Day(dFecIni))
                     dFecFin = dFecIni
                 Case ChecKHoyDoc.Checked
                     ' Unlike the yesterday case, the current time of day is kept here.

@@ -56,7 +56,7 @@ Partial Public Class FrmMenuPrincipal
             ' Launch arguments are split on "&&&". At least four fields are required: table,
             ' server, user and encrypted password. For example "t&&&srv&&&u&&&x" gives four parts.
             ' Fields after the fourth are ignored, and fewer than four stops startup.
-            linev = Split(Command(), "&&&")  'separador de argumentos
+            linev = Split(Interaction.Command(), "&&&")  'separador de argumentos
             If linev.Length >= 4 Then
                 tablatemp = linev(0)
                 mi_Servidor = linev(1)
@@ -76,7 +76,7 @@ Partial Public Class FrmMenuPrincipal
             Dim opcion As Integer = 0
 
             'CARGA DE COMPANIA logueada 
-            Dim args As String = Command()
+            Dim args As String = Interaction.Command()
             If num = 0 Then
 
                 'Modo Prog  DESKTOP-DEV01

@@ -45,7 +45,7 @@ Partial Public Class FrmMenuPrincipal
             .AllowUserToOrderColumns = True
             .AllowUserToResizeRows = False
             .ScrollBars = ScrollBars.Both
-            .BorderStyle = BorderStyle.None
+            .BorderStyle = System.Windows.Forms.BorderStyle.None
             .ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize
             .DisplayedRowCount(True)
             .Font = New Font("Tahoma", 8)

@@ -139,7 +139,7 @@ Partial Public Class FrmMenuPrincipal
     Private Sub CLickRutContrato(sender As System.Object, e As System.EventArgs) Handles TxtDigrutContrato.ButtonCustomClick
         codigocte = 0
         TxtrutContrato.Focus()
-        codigocte = (New AyuClientes(StrCon, "", CType(0, AyuClientes.enumTipoBusqueda), "0", Nothing).ShowDialog())
+        codigocte = (New PrixusAyudantes.AyuClientes(StrCon, "", CType(0, PrixusAyudantes.AyuClientes.enumTipoBusqueda), "0", Nothing).ShowDialog())
         If codigocte = 0 Then Exit Sub
         TxtrutContrato.Tag = 1
         TxtrutContrato.Text = codigocte
@@ -165,9 +165,9 @@ Partial Public Class FrmMenuPrincipal
                 Arch = Path.GetDirectoryName(Arch)
                 Arch = Path.Combine(Arch, "Prixus One - Menu Principal")
                 Arch = Path.Combine(Arch, "config.ini")
-                oMdlIniPrixus.Archivo_Config_Prixus = Arch
+                oMdlIniPrixus.Archivo_Config_Peldarex = Arch
                 If proxy = True Then
-                    If CDbl(oMdlIniPrixus.LeeIniPrixus("PROXY", "DEFAULT", "0")) = 1 Then
+                    If CDbl(oMdlIniPrixus.LeeIniPeldarex("PROXY", "DEFAULT", "0")) = 1 Then
                         myProxy = WebProxy.GetDefaultProxy
                     End If
                 End If
@@ -211,7 +211,7 @@ Partial Public Class FrmMenuPrincipal
     End Sub
 
     Private Sub CmbUniNegPedidos_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbUniNegPedidos.KeyDown
-        If e.KeyCode = vbKeyF4 Then
+        If e.KeyCode = Keys.F4 Then
             codigocen = Nothing
             Dim Ayu As New ayuCentroCosto
             Ayu.StartPosition = FormStartPosition.Manual
@@ -226,7 +226,7 @@ Partial Public Class FrmMenuPrincipal
     End Sub
 
     Private Sub cmbNegocioDocumentos_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbNegocioDocumentos.KeyDown
-        If e.KeyCode = vbKeyF4 Then
+        If e.KeyCode = Keys.F4 Then
             codigocen = Nothing
             Dim Ayu As New ayuCentroCosto
             Ayu.StartPosition = FormStartPosition.Manual

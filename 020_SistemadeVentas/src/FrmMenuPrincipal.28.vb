@@ -14,7 +14,6 @@ Partial Public Class FrmMenuPrincipal
 
     Private ParametrosVentas As ParametrosVen
     Private valorBruto1 As Decimal
-    Private Declare Function ShowWindowAsync Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal nCmdShow As Integer) As Boolean
 
 #Region "Ecommerce"
     ''' <summary>

@@ -331,7 +331,7 @@ Partial Public Class FrmMenuPrincipal
             Dim msgBoxResc As String
             ' The Yes/No prompt and the warning log appear only on the first failed check, because
             ' Tag is cleared after the first pass; answering No keeps retrying silently.
-            While ConexionOK() = False
+            While ConexionOK(False) = False
                 intentosC += 1
                 If Me.Tag = True Then
                     If intentosC < 2 Then

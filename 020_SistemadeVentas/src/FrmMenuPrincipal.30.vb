@@ -295,7 +295,7 @@ Partial Public Class FrmMenuPrincipal
 
     Private Sub txtDocumRecibDv_ButtonCustomClick(sender As Object, e As EventArgs) Handles txtDocumRecibDv.ButtonCustomClick
         codigocte = 0
-        Dim busquedadeclientes As New AyuClientes(StrCon, "", AyuClientes.enumTipoBusqueda.Clientes, "0", Nothing)
+        Dim busquedadeclientes As New PrixusAyudantes.AyuClientes(StrCon, "", PrixusAyudantes.AyuClientes.enumTipoBusqueda.Clientes, "0", Nothing)
         codigocte = busquedadeclientes.ShowDialog
 
         If codigocte = 0 Then Exit Sub

@@ -86,9 +86,9 @@ Partial Public Class FrmMenuPrincipal
 
         Dim sql As String = ""
         If Not chxRcofListarPorSecuenciaMasAlta.Checked Then
-            sql = String.Format("EXECUTE spListarRcof '{0}','{1}','{2}','xmlrcof_{3}'", fecini, fecfin, cmbRcofEstadoSii.SelectedIndex + 1, Empresa.mdlEmpresa.Rut)
+            sql = String.Format("EXECUTE spListarRcof '{0}','{1}','{2}','xmlrcof_{3}'", fecini, fecfin, cmbRcofEstadoSii.SelectedIndex + 1, Estructuras.Empresa.mdlEmpresa.Rut)
         Else
-            sql = String.Format("EXECUTE spListarRcofConSecuenciaMasAlta '{0}','{1}','{2}','xmlrcof_{3}'", fecini, fecfin, cmbRcofEstadoSii.SelectedIndex + 1, Empresa.mdlEmpresa.Rut)
+            sql = String.Format("EXECUTE spListarRcofConSecuenciaMasAlta '{0}','{1}','{2}','xmlrcof_{3}'", fecini, fecfin, cmbRcofEstadoSii.SelectedIndex + 1, Estructuras.Empresa.mdlEmpresa.Rut)
         End If
 
         Try
@@ -226,13 +226,13 @@ Partial Public Class FrmMenuPrincipal
         Dim sql As String = ""
 
         If cmbCesionEstado.SelectedIndex = 0 Then
-            sql = String.Format("EXECUTE [sp_venListarFacturasSinCesion]  @rut = '{0}', @fecini='{1}', @fecfin='{2}', @rutdeudor = 0, @codsii = 0, @numdoc = 0 ", Empresa.mdlEmpresa.Rut, fecini, fecfin)
+            sql = String.Format("EXECUTE [sp_venListarFacturasSinCesion]  @rut = '{0}', @fecini='{1}', @fecfin='{2}', @rutdeudor = 0, @codsii = 0, @numdoc = 0 ", Estructuras.Empresa.mdlEmpresa.Rut, fecini, fecfin)
 
         ElseIf cmbCesionEstado.SelectedIndex = 1 Then
-            sql = String.Format("EXECUTE [sp_venListarFacturasConCesion]  @rut = '{0}', @fecini='{1}', @fecfin='{2}', @rutdeudor = 0,  @codsii = 0, @numdoc = 0 ", Empresa.mdlEmpresa.Rut, fecini, fecfin)
+            sql = String.Format("EXECUTE [sp_venListarFacturasConCesion]  @rut = '{0}', @fecini='{1}', @fecfin='{2}', @rutdeudor = 0,  @codsii = 0, @numdoc = 0 ", Estructuras.Empresa.mdlEmpresa.Rut, fecini, fecfin)
 
         Else
-            sql = String.Format("EXECUTE [sp_venListarFacturasTodas]      @rut = '{0}', @fecini='{1}', @fecfin='{2}', @rutdeudor = 0,  @codsii = 0, @numdoc = 0 ", Empresa.mdlEmpresa.Rut, fecini, fecfin)
+            sql = String.Format("EXECUTE [sp_venListarFacturasTodas]      @rut = '{0}', @fecini='{1}', @fecfin='{2}', @rutdeudor = 0,  @codsii = 0, @numdoc = 0 ", Estructuras.Empresa.mdlEmpresa.Rut, fecini, fecfin)
 
         End If
 

@@ -43,14 +43,14 @@ Partial Public Class FrmMenuPrincipal
 
         ' The command is kept per slot so Filtrar_CotNuevo can call Cancel on a running query from
         ' the UI thread.
-        cmdgrilla.Item(e.Result) = New SqlClient.SqlCommand(strsql, cnx)
+        cmdgrilla(e.Result) = New SqlClient.SqlCommand(strsql, cnx)
 
         Try
 
             cnx.Open()
             Ds = New DataSet
 
-            Dim adapter = New SqlClient.SqlDataAdapter(cmdgrilla.Item(e.Result))
+            Dim adapter = New SqlClient.SqlDataAdapter(cmdgrilla(e.Result))
             adapter.Fill(Ds)
             cnx.Close()
         Catch ex As Exception
@@ -58,7 +58,7 @@ Partial Public Class FrmMenuPrincipal
             Ds = Nothing
         End Try
 
-        dsgrillas.Item(e.Result) = Ds
+        dsgrillas(e.Result) = Ds
 
     End Sub
 
@@ -72,8 +72,8 @@ Partial Public Class FrmMenuPrincipal
         Dim idworker As Integer = e.Result
         Select Case e.Result
             Case 1
-                Dim filtro = filtros.Item(idworker)
-                Dim ds = dsgrillas.Item(idworker)
+                Dim filtro = filtros(idworker)
+                Dim ds = dsgrillas(idworker)
                 If ds.Tables.Count > 0 Then
                     DgvListaCotizaciones.DataSource = ds.Tables(0)
                     SuperTabItemCotizaciones.Visible = True
@@ -107,8 +107,8 @@ Partial Public Class FrmMenuPrincipal
                 DgvListaCotizaciones.Tag = 1
 
             Case 2
-                Dim filtro = filtros.Item(idworker)
-                Dim ds = dsgrillas.Item(idworker)
+                Dim filtro = filtros(idworker)
+                Dim ds = dsgrillas(idworker)
 
                 If Not IsNothing(ds) Then
                     If ds.Tables.Count > 0 Then
@@ -139,17 +139,17 @@ Partial Public Class FrmMenuPrincipal
     ''' </summary>
     Private Sub WorkerGrilla(indice As Integer, filtro As Dictionary(Of String, String))
 
-        filtros.Item(indice) = filtro
-        Workers.Item(indice) = New BackgroundWorker
+        filtros(indice) = filtro
+        Workers(indice) = New BackgroundWorker
 
-        Workers.Item(indice).WorkerReportsProgress = True
-        Workers.Item(indice).WorkerSupportsCancellation = True
+        Workers(indice).WorkerReportsProgress = True
+        Workers(indice).WorkerSupportsCancellation = True
 
-        AddHandler Workers.Item(indice).DoWork, AddressOf WorkerDoWork
-        AddHandler Workers.Item(indice).ProgressChanged, AddressOf WorkerProgressChanged
-        AddHandler Workers.Item(indice).RunWorkerCompleted, AddressOf WorkerCompleted
+        AddHandler Workers(indice).DoWork, AddressOf WorkerDoWork
+        AddHandler Workers(indice).ProgressChanged, AddressOf WorkerProgressChanged
+        AddHandler Workers(indice).RunWorkerCompleted, AddressOf WorkerCompleted
 
-        Workers.Item(indice).RunWorkerAsync(filtro)
+        Workers(indice).RunWorkerAsync(filtro)
 
     End Sub
 
@@ -164,15 +164,15 @@ Partial Public Class FrmMenuPrincipal
         filtro.Item("idworker") = IIf(filtro.Item("CodDoc") = 1, 1, 2)
         Dim idworker As String = filtro.Item("idworker")
 
-        If Not IsNothing(Workers.Item(idworker)) Then
-            If Workers.Item(idworker).IsBusy Then
+        If Not IsNothing(Workers(idworker)) Then
+            If Workers(idworker).IsBusy Then
                 ' CancelAsync only raises a flag that WorkerDoWork never reads; the running query
                 ' is stopped by cancelling the stored command below.
-                Workers.Item(idworker).CancelAsync()
-                Workers.Item(idworker).Dispose()
+                Workers(idworker).CancelAsync()
+                Workers(idworker).Dispose()
             End If
-            If Not IsNothing(cmdgrilla.Item(idworker)) Then
-                cmdgrilla.Item(idworker).Cancel()
+            If Not IsNothing(cmdgrilla(idworker)) Then
+                cmdgrilla(idworker).Cancel()
             End If
 
         End If
@@ -225,13 +225,13 @@ Partial Public Class FrmMenuPrincipal
     ''' Acts on slot 2, the order worker and its command, whatever idworker is passed.
     ''' </summary>
     Private Sub CancelarworkerGrilla(idworker As Integer)
-        If Not IsNothing(Workers.Item(2)) Then
-            If Workers.Item(2).IsBusy Then
-                Workers.Item(2).CancelAsync()
-                Workers.Item(2).Dispose()
+        If Not IsNothing(Workers(2)) Then
+            If Workers(2).IsBusy Then
+                Workers(2).CancelAsync()
+                Workers(2).Dispose()
             End If
-            If Not IsNothing(cmdgrilla.Item(2)) Then
-                cmdgrilla.Item(2).Cancel()
+            If Not IsNothing(cmdgrilla(2)) Then
+                cmdgrilla(2).Cancel()
             End If
         End If
     End Sub

@@ -74,7 +74,7 @@ Partial Public Class FrmMenuPrincipal
         AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf CurrentDomain_UnhandledException
 
         InitializeComponent()
-        Threading.Thread.CurrentThread.SetApartmentState(Threading.ApartmentState.STA)
+        If Threading.Thread.CurrentThread.GetApartmentState() <> Threading.ApartmentState.STA Then Threading.Thread.CurrentThread.SetApartmentState(Threading.ApartmentState.STA)
         SuperTabControl1.TabLayoutType = DevComponents.DotNetBar.eSuperTabLayoutType.SingleLine
 
         Dim eh As New ExceptionHandler()

@@ -28,7 +28,7 @@ Partial Class FrmSplash
         '
         'PictureBox1
         '
-        Me.PictureBox1.BackgroundImage = My.Resources.Resources.FondoPeldarex
+        Me.PictureBox1.BackgroundImage = My.Resources.Resources.FondoPrixus
         Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.PictureBox1.Location = New System.Drawing.Point(13, 13)

@@ -1,15 +1,15 @@
 Imports DevComponents.DotNetBar
 
 Module MdlVariables
-    Public cnxGlobalProducion As String = "Data Source = db1.example,5001 ;Initial Catalog= facturas;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40;Asynchronous Processing=true;Asynchronous Processing=true"
+    Public cnxGlobalProducion As String = "Data Source = " & If(Environment.GetEnvironmentVariable("VENTAS_SERVIDOR_FACTURAS"), "db1.example,5001") & " ;Initial Catalog= facturas;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40"
 
-    Public cnxGlobalCertificacion As String = "Data Source = db1.example,5001 ;Initial Catalog= facturasCert;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40;Asynchronous Processing=true;Asynchronous Processing=true"
+    Public cnxGlobalCertificacion As String = "Data Source = " & If(Environment.GetEnvironmentVariable("VENTAS_SERVIDOR_FACTURAS"), "db1.example,5001") & " ;Initial Catalog= facturasCert;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40"
 
-    Public stringConnectionAdmin As String = "Data Source = db2.example,57209;Initial Catalog=AutoServicio;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40;Asynchronous Processing=true;Asynchronous Processing=true"
+    Public stringConnectionAdmin As String = "Data Source = " & If(Environment.GetEnvironmentVariable("VENTAS_SERVIDOR_MAESTROS"), "db2.example,57209") & ";Initial Catalog=AutoServicio;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40"
 
-    Public stringConnectionAdminMaster As String = "Data Source = db2.example,57209;Initial Catalog=Maestros;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40;Asynchronous Processing=true;Asynchronous Processing=true"
+    Public stringConnectionAdminMaster As String = "Data Source = " & If(Environment.GetEnvironmentVariable("VENTAS_SERVIDOR_MAESTROS"), "db2.example,57209") & ";Initial Catalog=Maestros;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40"
 
-    Public stringConnectionKlap As String = "Data Source = db2.example,57209;Initial Catalog=Klap_Api;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40;Asynchronous Processing=true;Asynchronous Processing=true"
+    Public stringConnectionKlap As String = "Data Source = " & If(Environment.GetEnvironmentVariable("VENTAS_SERVIDOR_MAESTROS"), "db2.example,57209") & ";Initial Catalog=Klap_Api;Persist Security Info=True;User ID= <user>; Password= <password>;Connect Timeout=40"
 
     ''' <summary>
     ''' Picks the production or certification invoicing database from
@@ -340,25 +340,6 @@ Module MdlVariables
     <System.Runtime.InteropServices.DllImport("user32.dll", EntryPoint:="ShowWindow")>
     Private Function ShowWindow(ByVal hWnd As IntPtr, ByVal nCmdShow As IntPtr) As Boolean
     End Function
-
-    ''' <summary>
-    ''' Registers MyHandler, then throws twice. The first exception is caught and written to the
-    ''' console; the second is not caught and reaches MyHandler through UnhandledException.
-    ''' </summary>
-    Public Sub Main()
-        Dim currentDomain As AppDomain = AppDomain.CurrentDomain
-        AddHandler currentDomain.UnhandledException, AddressOf MyHandler
-
-        Try
-            Throw (New Exception("1"))
-        Catch e As Exception
-            Console.WriteLine("Catch clause caught : " & e.Message)
-            Console.WriteLine()
-        End Try
-
-
-        Throw (New Exception("2"))
-    End Sub
 
     Public Sub MyHandler(ByVal sender As Object, ByVal args As UnhandledExceptionEventArgs)
         Dim e As Exception = CType(args.ExceptionObject, Exception)

@@ -12,7 +12,7 @@ Public Class Stock_Bodegas
 
     Dim oConexion As New ClsConexión
 
-    Dim Documentos As Cls_MDocumentos
+    Dim Documentos As ClsMDocumentos
     Dim unArticulo As Articulos
     Dim ListaPrecio As ClsListaPrecio
 

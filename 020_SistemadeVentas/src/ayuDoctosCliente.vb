@@ -68,7 +68,7 @@ Public Class ayuDoctosCliente
 
     Private Sub ayuDoctos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim Conexion As New ClsConexión
-        Conexion.BDD_(NameBDConf)
+        Conexion.BDD_(bdempresa)
 
         Dim Comando As SqlCommand
         Dim SqlDat As SqlDataAdapter
@@ -160,7 +160,7 @@ Public Class ayuDoctosCliente
     End Sub
     Public Sub FILTRAR()
         Dim Conexion As New ClsConexión
-        Conexion.BDD_(NameBDConf)
+        Conexion.BDD_(bdempresa)
 
         Dim sql As String
         Dim con As SqlConnection = New SqlConnection(StrCon)

@@ -6,6 +6,7 @@ namespace DevComponents.DotNetBar
     public class OfficeForm : Form
     {
         public bool EnableGlass { get; set; }
+        public bool FlattenMDIBorder { get; set; }
     }
 
     public class Office2007Form : OfficeForm { }

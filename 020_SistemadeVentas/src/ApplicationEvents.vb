@@ -1,0 +1,13 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        ' Before the main form loads: lets FrmMenuPrincipal's ElraRaInstalled find the Windows
+        ' Installer classes by ProgId under Mono (does nothing on Windows).
+        Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
+            WindowsInstaller.Installer.Register()
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,3 @@
+''' <summary>Work handed to the UI thread with Invoke (FrmPosAutoServicio, PanelPrincipal).</summary>
+Public Delegate Sub cambioVista()
+Public Delegate Sub UpdateUI()

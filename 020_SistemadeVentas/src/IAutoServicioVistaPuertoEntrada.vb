@@ -1,0 +1,8 @@
+''' <summary>
+''' A view that receives data from the view before it.
+''' </summary>
+Public Interface IAutoServicioVistaPuertoEntrada(Of T)
+
+    Property DatosEntrada As T
+
+End Interface

@@ -1,0 +1,29 @@
+''' <summary>
+''' Base of clsEmitirDTE: records a generated electronic document (DTE) in the company database
+''' (VenDte: SII code, folio and the signed XML), so it can be sent and printed later.
+''' </summary>
+Public Class clsIngresarDTE
+
+    ''' <summary>
+    ''' Reads the DTE XML at uriDTE and stores it under the SII code (TipoDTE) and folio of its
+    ''' IdDoc, replacing a copy stored before.
+    ''' </summary>
+    Protected Sub GuardarDTE(ByVal uriDTE As Uri)
+        Dim xml As String = IO.File.ReadAllText(uriDTE.LocalPath)
+        Dim doc = XDocument.Parse(xml)
+        Dim idDoc = doc.Descendants().First(Function(e) e.Name.LocalName = "IdDoc")
+        Dim codsii As Integer = CInt(idDoc.Elements().First(Function(e) e.Name.LocalName = "TipoDTE").Value)
+        Dim folio As Long = CLng(idDoc.Elements().First(Function(e) e.Name.LocalName = "Folio").Value)
+
+        Using cn As New SqlClient.SqlConnection(MdlVariables.StrCon)
+            Dim cmd As New SqlClient.SqlCommand("DELETE FROM VenDte WHERE codsii = @codsii AND folio = @folio; INSERT INTO VenDte (codsii, folio, xml, fecha) VALUES (@codsii, @folio, @xml, @fecha)", cn)
+            cmd.Parameters.AddWithValue("@codsii", codsii)
+            cmd.Parameters.AddWithValue("@folio", folio)
+            cmd.Parameters.AddWithValue("@xml", xml)
+            cmd.Parameters.AddWithValue("@fecha", Now)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+End Class
