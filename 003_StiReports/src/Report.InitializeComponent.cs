@@ -44,6 +44,7 @@ namespace StiReports
             this.Page1.PageWidth = 21.6;
             this.Page1.PageHeight = 27.9;
             this.Page1.Margins = new Stimulsoft.Report.Components.StiMargins(1, 1, 1, 1);
+            this.Page1.GetExcelSheet += new Stimulsoft.Report.Events.StiGetExcelSheetEventHandler(this.Page1__GetExcelSheet);
             // 
             // PageFooterBand2
             // 
@@ -354,6 +355,7 @@ namespace StiReports
             this.Text25.TextBrush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black);
             this.Text25.BeforePrint += new System.EventHandler(this.Text25_Conditions);
             this.Text25.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text25__GetValue);
+            this.Text25.TextProcess += new Stimulsoft.Report.Events.StiValueEventHandler(this.Text25_ConditionsTextValue);
             // Text26
             this.Text26 = new Stimulsoft.Report.Components.StiText();
             this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
@@ -390,6 +392,7 @@ namespace StiReports
             this.Text27.Font = new System.Drawing.Font("Arial", 8F);
             this.Text27.TextBrush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black);
             this.Text27.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text27__GetValue);
+            this.Text27.Click += new System.EventHandler(this.Text27_Click);
             // Text30
             this.Text30 = new Stimulsoft.Report.Components.StiText();
             this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 3.92, 0.5);

@@ -369,6 +369,7 @@ namespace Reports
             this.Text15.TextBrush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black);
             this.Text15.BeforePrint += new System.EventHandler(this.Text15_Conditions);
             this.Text15.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text15__GetValue);
+            this.Text15.TextProcess += new Stimulsoft.Report.Events.StiValueEventHandler(this.Text15_ConditionsTextValue);
             // Text16
             this.Text16 = new Stimulsoft.Report.Components.StiText();
             this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);

@@ -930,15 +930,18 @@ namespace Reports
             // StartPointPrimitive14
             this.StartPointPrimitive14 = new Stimulsoft.Report.Components.StiStartPointPrimitive();
             this.StartPointPrimitive14.Name = "StartPointPrimitive14";
-            // Tablesp_venDetalle
+            // Tablesp_venDetalle: a header row of captions (Cell1-7), printed once, over the data row
+            // (Cell8-14, columns as InitializeComponent3 places Cell11-14), printed for each sp_venDetalle row
             this.Tablesp_venDetalle = new Stimulsoft.Report.Components.Table.StiTable();
-            this.Tablesp_venDetalle.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.5, 19.6, 2.0);
+            this.Tablesp_venDetalle.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.5, 19.6, 1.2);
             this.Tablesp_venDetalle.Name = "Tablesp_venDetalle";
+            this.Tablesp_venDetalle.DataSourceName = "sp_venDetalle";
+            this.Tablesp_venDetalle.HeaderRowsCount = 1;
             this.Tablesp_venDetalle.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Tablesp_venDetalle_Cell1
             this.Tablesp_venDetalle_Cell1 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0, 2.0, 0.8);
             this.Tablesp_venDetalle_Cell1.Name = "Tablesp_venDetalle_Cell1";
             this.Tablesp_venDetalle_Cell1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle_Cell1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -947,7 +950,7 @@ namespace Reports
             this.Tablesp_venDetalle_Cell1.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Tablesp_venDetalle_Cell1__GetValue);
             // Tablesp_venDetalle_Cell2
             this.Tablesp_venDetalle_Cell2 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.4, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.0, 0, 5.8, 0.8);
             this.Tablesp_venDetalle_Cell2.Name = "Tablesp_venDetalle_Cell2";
             this.Tablesp_venDetalle_Cell2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle_Cell2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -956,7 +959,7 @@ namespace Reports
             this.Tablesp_venDetalle_Cell2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Tablesp_venDetalle_Cell2__GetValue);
             // Tablesp_venDetalle_Cell3
             this.Tablesp_venDetalle_Cell3 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.8, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.8, 0, 1.4, 0.8);
             this.Tablesp_venDetalle_Cell3.Name = "Tablesp_venDetalle_Cell3";
             this.Tablesp_venDetalle_Cell3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle_Cell3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -965,7 +968,7 @@ namespace Reports
             this.Tablesp_venDetalle_Cell3.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Tablesp_venDetalle_Cell3__GetValue);
             // Tablesp_venDetalle_Cell4
             this.Tablesp_venDetalle_Cell4 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.2, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.2, 0, 1.0, 0.8);
             this.Tablesp_venDetalle_Cell4.Name = "Tablesp_venDetalle_Cell4";
             this.Tablesp_venDetalle_Cell4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle_Cell4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -974,7 +977,7 @@ namespace Reports
             this.Tablesp_venDetalle_Cell4.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Tablesp_venDetalle_Cell4__GetValue);
             // Tablesp_venDetalle_Cell5
             this.Tablesp_venDetalle_Cell5 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.6, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.2, 0, 2.6, 0.8);
             this.Tablesp_venDetalle_Cell5.Name = "Tablesp_venDetalle_Cell5";
             this.Tablesp_venDetalle_Cell5.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle_Cell5.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -983,7 +986,7 @@ namespace Reports
             this.Tablesp_venDetalle_Cell5.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Tablesp_venDetalle_Cell5__GetValue);
             // Tablesp_venDetalle_Cell6
             this.Tablesp_venDetalle_Cell6 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.0, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.8, 0, 2.8, 0.8);
             this.Tablesp_venDetalle_Cell6.Name = "Tablesp_venDetalle_Cell6";
             this.Tablesp_venDetalle_Cell6.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle_Cell6.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -992,7 +995,7 @@ namespace Reports
             this.Tablesp_venDetalle_Cell6.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Tablesp_venDetalle_Cell6__GetValue);
             // Tablesp_venDetalle_Cell7
             this.Tablesp_venDetalle_Cell7 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.4, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.6, 0, 3.2, 0.8);
             this.Tablesp_venDetalle_Cell7.Name = "Tablesp_venDetalle_Cell7";
             this.Tablesp_venDetalle_Cell7.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle_Cell7.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -1001,7 +1004,7 @@ namespace Reports
             this.Tablesp_venDetalle_Cell7.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Tablesp_venDetalle_Cell7__GetValue);
             // Tablesp_venDetalle_Cell8
             this.Tablesp_venDetalle_Cell8 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.8, 2.0, 0.4);
             this.Tablesp_venDetalle_Cell8.Name = "Tablesp_venDetalle_Cell8";
             this.Tablesp_venDetalle_Cell8.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle_Cell8.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -1010,7 +1013,7 @@ namespace Reports
             this.Tablesp_venDetalle_Cell8.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Tablesp_venDetalle_Cell8__GetValue);
             // Tablesp_venDetalle_Cell9
             this.Tablesp_venDetalle_Cell9 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.2, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.0, 0.8, 5.8, 0.4);
             this.Tablesp_venDetalle_Cell9.Name = "Tablesp_venDetalle_Cell9";
             this.Tablesp_venDetalle_Cell9.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Tablesp_venDetalle_Cell9.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -1019,7 +1022,7 @@ namespace Reports
             this.Tablesp_venDetalle_Cell9.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Tablesp_venDetalle_Cell9__GetValue);
             // Tablesp_venDetalle_Cell10
             this.Tablesp_venDetalle_Cell10 = new Stimulsoft.Report.Components.Table.StiTableCell();
-            this.Tablesp_venDetalle_Cell10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.6, 0, 1.4, 0.5);
+            this.Tablesp_venDetalle_Cell10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.8, 0.8, 1.4, 0.4);
             this.InitializeComponent3();
             // Tablesp_venDetalle_Cell11
             // Tablesp_venDetalle_Cell12

@@ -3,6 +3,9 @@
 // place on the page with the text its handlers produced.
 using System;
 using System.Collections;
+using System.Collections.Generic;
+using System.Linq;
+using System.Text;
 using System.Drawing;
 using System.Drawing.Printing;
 using Stimulsoft.Base.Drawing;
@@ -112,6 +115,8 @@ namespace Stimulsoft.Report.Components
         public string ToolTipValue { get; set; }
         public string HyperlinkValue { get; set; }
         public event EventHandler BeforePrint;
+        /// <summary>Raised by the viewer when the rendered component is clicked.</summary>
+        public event EventHandler Click;
 
         /// <summary>The layout component a rendered copy was made from.</summary>
         public StiComponent Template { get; private set; }
@@ -124,6 +129,7 @@ namespace Stimulsoft.Report.Components
         }
 
         internal void InvokeBeforePrint() { BeforePrint?.Invoke(this, EventArgs.Empty); }
+        internal void InvokeClick() { Click?.Invoke(this, EventArgs.Empty); }
     }
 
     public class StiContainer : StiComponent
@@ -149,6 +155,8 @@ namespace Stimulsoft.Report.Components
         public bool LargeHeight { get; set; }
         public string ExcelSheetValue { get; set; }
         public StiWatermark Watermark { get; set; }
+        /// <summary>Names the page's sheet in an Excel export, which the stand-in does not have: never raised.</summary>
+        public event StiGetExcelSheetEventHandler GetExcelSheet;
 
         public void NewGuid() { Guid = global::System.Guid.NewGuid().ToString("N"); }
 
@@ -224,6 +232,8 @@ namespace Stimulsoft.Report.Components
     public class StiSimpleText : StiComponent
     {
         public event StiGetValueEventHandler GetValue;
+        /// <summary>Raised after GetValue with the text as Value: a handler that sets TextValue replaces the text (a condition's text).</summary>
+        public event StiValueEventHandler TextProcess;
         /// <summary>The value the code gives the text; shown when no GetValue handler sets one.</summary>
         public string TextValue { get; set; }
         /// <summary>The text shown on a rendered page.</summary>
@@ -244,6 +254,10 @@ namespace Stimulsoft.Report.Components
             GetValue?.Invoke(this, e);
             Text = e.Value == null ? "" : e.Value.ToString();
             Deferred = e.StoreToPrinted;
+            if (TextProcess == null) return;
+            TextValue = Text;
+            TextProcess(this, new StiValueEventArgs { Value = Text });
+            Text = TextValue ?? "";
         }
     }
 
@@ -274,7 +288,58 @@ namespace Stimulsoft.Report.Components
         public Image Image { get; set; }
     }
 
-    public class StiRichText : StiComponent { }
+    public class StiRichText : StiComponent
+    {
+        public event StiGetValueEventHandler GetValue;
+        /// <summary>On a rendered page: the plain text of the RTF value that GetValue gave.</summary>
+        public string Text { get; set; }
+
+        internal void Evaluate()
+        {
+            var e = new StiGetValueEventArgs();
+            GetValue?.Invoke(this, e);
+            Text = PlainText(e.Value == null ? "" : e.Value.ToString());
+        }
+
+        /// <summary>
+        /// The text an RTF value shows (__LP__ and __RP__ stand for its braces): paragraphs become lines,
+        /// \tab a tab, \'hh a character; formatting, the font and colour tables and \* groups are dropped.
+        /// </summary>
+        internal static string PlainText(string rtf)
+        {
+            rtf = rtf.Replace("__LP__", "{").Replace("__RP__", "}");
+            var text = new StringBuilder();
+            var outer = new Stack<bool>();
+            bool skipping = false;
+            for (int i = 0; i < rtf.Length; i++)
+            {
+                char c = rtf[i];
+                if (c == '{') outer.Push(skipping);
+                else if (c == '}') skipping = outer.Count > 0 && outer.Pop();
+                else if (c == '\r' || c == '\n') continue;
+                else if (c != '\\') { if (!skipping) text.Append(c); }
+                else if (++i < rtf.Length)
+                {
+                    c = rtf[i];
+                    if (c == '\'') { if (!skipping && i + 2 < rtf.Length) text.Append((char)global::System.Convert.ToByte(rtf.Substring(i + 1, 2), 16)); i += 2; }
+                    else if (c == '*') skipping = true;
+                    else if (!char.IsLetter(c)) { if (!skipping && (c == '\\' || c == '{' || c == '}')) text.Append(c); }
+                    else
+                    {
+                        int start = i;
+                        while (i < rtf.Length && char.IsLetter(rtf[i])) i++;
+                        var word = rtf.Substring(start, i - start);
+                        while (i < rtf.Length && (char.IsDigit(rtf[i]) || rtf[i] == '-')) i++;
+                        if (i < rtf.Length && rtf[i] != ' ') i--;
+                        if (word == "fonttbl" || word == "colortbl" || word == "stylesheet" || word == "info" || word == "pict") skipping = true;
+                        else if (!skipping && (word == "par" || word == "line")) text.Append('\n');
+                        else if (!skipping && word == "tab") text.Append('\t');
+                    }
+                }
+            }
+            return text.ToString().TrimEnd();
+        }
+    }
 
     public class StiLinePrimitive : StiComponent
     {
@@ -305,7 +370,15 @@ namespace Stimulsoft.Report.Components
 
 namespace Stimulsoft.Report.Components.Table
 {
-    public class StiTable : StiContainer { }
+    /// <summary>A data band whose cells are laid out in rows: its first HeaderRowsCount rows print once, before the data rows.</summary>
+    public class StiTable : StiDataBand
+    {
+        public int HeaderRowsCount { get; set; }
+
+        /// <summary>Where the data rows start: the top of the first cell row below the header rows.</summary>
+        internal double HeaderHeight => HeaderRowsCount <= 0 ? 0 : Components.Cast<StiComponent>().Select(c => c.ClientRectangle.Y).Distinct()
+            .OrderBy(y => y).Skip(HeaderRowsCount).DefaultIfEmpty(ClientRectangle.Height).First();
+    }
 
     public class StiTableCell : StiText
     {

@@ -7,6 +7,7 @@ namespace Stimulsoft.Report.Events
     public delegate void StiValueEventHandler(object sender, StiValueEventArgs e);
     public delegate void StiGetTitleEventHandler(object sender, StiGetTitleEventArgs e);
     public delegate void StiFilterEventHandler(object sender, StiFilterEventArgs e);
+    public delegate void StiGetExcelSheetEventHandler(object sender, StiGetExcelSheetEventArgs e);
 
     public class StiGetValueEventArgs : EventArgs
     {

@@ -72,6 +72,7 @@ namespace Stimulsoft.Report
         internal static string TextOf(StiComponent component)
         {
             if (component is StiSimpleText text) return text.Text;
+            if (component is StiRichText rich) return rich.Text;
             if (component is StiBarCode barCode && barCode.ShowLabelText) return barCode.Code;
             return null;
         }
@@ -81,7 +82,7 @@ namespace Stimulsoft.Report
             if (component is StiText text)
                 return text.HorAlignment == StiTextHorAlignment.Center ? StringAlignment.Center
                     : text.HorAlignment == StiTextHorAlignment.Right ? StringAlignment.Far : StringAlignment.Near;
-            return StringAlignment.Center;
+            return component is StiRichText ? StringAlignment.Near : StringAlignment.Center;
         }
 
         internal static StringAlignment Vertical(StiComponent component)

@@ -40,6 +40,9 @@ namespace Stimulsoft.Report
     {
         public StiReport() { }
 
+        /// <summary>The engine keeps every fetched row for the render; rows are kept anyway here.</summary>
+        public bool CacheAllData { get; set; }
+
         public StiDictionary Dictionary { get; } = new StiDictionary();
         public StiDataSourcesCollection DataSources { get { return Dictionary.DataSources; } }
         public StiPagesCollection Pages { get; } = new StiPagesCollection();
@@ -253,9 +256,10 @@ namespace Stimulsoft.Report
 
         private void RenderPage(StiPage page)
         {
-            template = page;
+            template = (StiPage)page.CloneForRender();
             templatePages.Clear();
-            page.InvokeBeforePrint();
+            template.InvokeBeforePrint();
+            if (!template.Enabled) return;
             var items = page.Components.Cast<StiComponent>().ToList();
             footerHeight = items.OfType<StiPageFooterBand>().Sum(b => b.ClientRectangle.Height);
             NewPage();
@@ -263,12 +267,14 @@ namespace Stimulsoft.Report
             {
                 var item = items[i];
                 if (item is StiPageHeaderBand || item is StiPageFooterBand || item is StiGroupHeaderBand || item is StiGroupFooterBand) continue;
+                if (item is StiHeaderBand && HeadersBefore(items, i).OfType<StiGroupHeaderBand>().Any()) continue;
                 if (item is StiDataBand data)
                 {
-                    int first = i, last = i;
-                    while (first > 0 && items[first - 1] is StiGroupHeaderBand) first--;
+                    int last = i;
                     while (last + 1 < items.Count && items[last + 1] is StiGroupFooterBand) last++;
-                    RenderDataBand(data, items.GetRange(first, i - first).Cast<StiGroupHeaderBand>().ToList(),
+                    var headers = HeadersBefore(items, i);
+                    RenderDataBand(data, headers.OfType<StiGroupHeaderBand>().ToList(),
+                        headers.SkipWhile(b => !(b is StiGroupHeaderBand)).OfType<StiHeaderBand>().ToList(),
                         items.GetRange(i + 1, last - i).Cast<StiGroupFooterBand>().ToList());
                 }
                 else if (item is StiBand band)
@@ -295,6 +301,17 @@ namespace Stimulsoft.Report
             }
         }
 
+        /// <summary>
+        /// The group header and header bands standing right before items[i], in order. The groups are
+        /// the data band's; a header band below a group header prints each time a group opens.
+        /// </summary>
+        private static List<StiBand> HeadersBefore(List<StiComponent> items, int i)
+        {
+            int first = i;
+            while (first > 0 && (items[first - 1] is StiGroupHeaderBand || items[first - 1] is StiHeaderBand)) first--;
+            return items.GetRange(first, i - first).Cast<StiBand>().ToList();
+        }
+
         private void NewPage()
         {
             current = new StiPage
@@ -311,8 +328,10 @@ namespace Stimulsoft.Report
             foreach (var header in template.Components.OfType<StiPageHeaderBand>()) PlaceBand(header);
         }
 
-        private void RenderDataBand(StiDataBand data, List<StiGroupHeaderBand> groups, List<StiGroupFooterBand> groupFooters)
+        private void RenderDataBand(StiDataBand data, List<StiGroupHeaderBand> groups, List<StiHeaderBand> headers, List<StiGroupFooterBand> groupFooters)
         {
+            var table = data as Components.Table.StiTable;
+            double rowsTop = table?.HeaderHeight ?? 0;
             var source = string.IsNullOrEmpty(data.DataSourceName) ? null : Dictionary.DataSources[data.DataSourceName];
             int count = source != null ? source.Count : string.IsNullOrEmpty(data.DataSourceName) ? 1 : 0;
             var order = Enumerable.Range(0, count).ToList();
@@ -330,16 +349,25 @@ namespace Stimulsoft.Report
             for (int r = 0; r < rows.Count; r++)
             {
                 if (source != null) source.Position = rows[r];
+                if (r == 0 && rowsTop > 0) PlaceBand(data, 0, rowsTop);
                 int opened = r == 0 ? 0 : FirstChange(conditions[r - 1], conditions[r]);
                 for (int k = opened; k < groups.Count; k++)
                 {
                     groups[k].InvokeBeginRender();
                     PlaceBand(groups[k]);
                 }
+                if (opened < groups.Count)
+                    foreach (var header in headers)
+                    {
+                        header.InvokeBeginRender();
+                        header.InvokeRendering();
+                        PlaceBand(header);
+                        header.InvokeEndRender();
+                    }
                 foreach (var group in groups) group.InvokeRendering();
                 Line = r + 1;
                 data.InvokeRendering();
-                PlaceBand(data);
+                PlaceBand(data, rowsTop);
                 int closed = r == rows.Count - 1 ? 0 : FirstChange(conditions[r], conditions[r + 1]);
                 for (int k = groups.Count - 1; k >= closed; k--)
                 {
@@ -375,20 +403,22 @@ namespace Stimulsoft.Report
             return sorted.ToList();
         }
 
-        private void PlaceBand(StiBand band)
+        /// <summary>Places band at the cursor; with top (and bottom) only its components that start from top (up to bottom).</summary>
+        private void PlaceBand(StiBand band, double top = 0, double? bottom = null)
         {
-            var height = band.ClientRectangle.Height;
+            var height = (bottom ?? band.ClientRectangle.Height) - top;
             if (cursor + height > contentHeight && cursor > 0 && !(band is StiPageHeaderBand)) NewPage();
-            if (RenderBandAt(band, cursor, false)) cursor += height;
+            if (RenderBandAt(band, cursor - top, false, top, bottom ?? double.MaxValue)) cursor += height;
         }
 
-        private bool RenderBandAt(StiBand band, double y, bool lastPage)
+        private bool RenderBandAt(StiBand band, double y, bool lastPage, double top = 0, double bottom = double.MaxValue)
         {
             var copy = band.CloneForRender();
             copy.InvokeBeforePrint();
             if (!copy.Enabled) return false;
             foreach (StiComponent component in band.Components)
-                if (component.PrintOn != StiPrintOnType.OnlyLastPage || lastPage || !(band is StiPageFooterBand)) RenderComponent(component, 0, y);
+                if ((component.PrintOn != StiPrintOnType.OnlyLastPage || lastPage || !(band is StiPageFooterBand))
+                    && component.ClientRectangle.Y >= top && component.ClientRectangle.Y < bottom) RenderComponent(component, 0, y);
             return true;
         }
 
@@ -407,6 +437,7 @@ namespace Stimulsoft.Report
                 if (text.Deferred) deferred.Add(text);
             }
             if (copy is BarCodes.StiBarCode barCode) barCode.Evaluate();
+            if (copy is StiRichText rich) rich.Evaluate();
             current.Components.Add(copy);
             if (component is StiContainer container && !(component is StiBand))
                 foreach (StiComponent child in container.Components) RenderComponent(child, x + r.X, y + r.Y);

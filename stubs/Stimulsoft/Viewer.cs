@@ -25,7 +25,7 @@ namespace Stimulsoft.Report.Viewer
             tools.Items.Add("Close", null, (sender, e) => Close?.Invoke(this, EventArgs.Empty));
             Controls.Add(tools);
             canvas.Paint += (sender, e) => PaintPages(e.Graphics);
-            canvas.MouseClick += (sender, e) => Raise(ClickComponent, e.Location);
+            canvas.MouseClick += (sender, e) => { ComponentAt(e.Location)?.InvokeClick(); Raise(ClickComponent, e.Location); };
             canvas.MouseDoubleClick += (sender, e) => { Raise(DoubleClickComponent, e.Location); OnDoubleClick(e); };
             canvas.KeyDown += (sender, e) => OnKeyDown(e);
         }
@@ -93,7 +93,14 @@ namespace Stimulsoft.Report.Viewer
 
         private void Raise(EventHandler handler, Point location)
         {
-            if (handler == null || report == null) return;
+            var component = handler == null ? null : ComponentAt(location);
+            if (component != null) handler(component, EventArgs.Empty);
+        }
+
+        /// <summary>The rendered component under location, if any.</summary>
+        private StiComponent ComponentAt(Point location)
+        {
+            if (report == null) return null;
             float top = Gap + canvas.AutoScrollPosition.Y;
             foreach (StiPage page in report.RenderedPages)
             {
@@ -103,10 +110,11 @@ namespace Stimulsoft.Report.Viewer
                     var r = component.ClientRectangle;
                     var box = new RectangleF(Gap + canvas.AutoScrollPosition.X + (float)(page.Margins.Left + r.X) * k,
                         top + (float)(page.Margins.Top + r.Y) * k, (float)r.Width * k, (float)r.Height * k);
-                    if (box.Contains(location)) { handler(component, EventArgs.Empty); return; }
+                    if (box.Contains(location)) return component;
                 }
                 top += (float)page.PageHeight * k + Gap;
             }
+            return null;
         }
 
         private void SavePdf()
