@@ -440,7 +440,7 @@ namespace Reports
             this.Text150_Sum,
             this.Text151_Sum};
             ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.ReportTitleBand1)).Components)).Clear();
-            ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.ReportTitleBand1)).Components)).AddRange(new Stimulsoft.Report.Components.StiComponent[] {
+            ((Stimulsoft.Report.Components.StiContainer)(this.ReportTitleBand1)).Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
             this.Text27,
             this.Text83,
             this.Text84,
@@ -456,7 +456,7 @@ namespace Reports
             this.Text94,
             this.Text32});
             ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.HeaderBand1)).Components)).Clear();
-            ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.HeaderBand1)).Components)).AddRange(new Stimulsoft.Report.Components.StiComponent[] {
+            ((Stimulsoft.Report.Components.StiContainer)(this.HeaderBand1)).Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
             this.Text5,
             this.Text6,
             this.Text7,
@@ -478,7 +478,7 @@ namespace Reports
             this.Text63,
             this.Text65});
             ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.Datasp_venVentasAcumuladas)).Components)).Clear();
-            ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.Datasp_venVentasAcumuladas)).Components)).AddRange(new Stimulsoft.Report.Components.StiComponent[] {
+            ((Stimulsoft.Report.Components.StiContainer)(this.Datasp_venVentasAcumuladas)).Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
             this.Datasp_venVentasAcumuladas_periodo,
             this.Text2,
             this.Text3,
@@ -494,12 +494,12 @@ namespace Reports
             this.Text26,
             this.Text29});
             ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.FooterBand1)).Components)).Clear();
-            ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.FooterBand1)).Components)).AddRange(new Stimulsoft.Report.Components.StiComponent[] {
+            ((Stimulsoft.Report.Components.StiContainer)(this.FooterBand1)).Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
             this.Text30,
             this.Text31,
             this.HorizontalLinePrimitive1});
             ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.HeaderBand3)).Components)).Clear();
-            ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.HeaderBand3)).Components)).AddRange(new Stimulsoft.Report.Components.StiComponent[] {
+            ((Stimulsoft.Report.Components.StiContainer)(this.HeaderBand3)).Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
             this.Text110,
             this.Text111,
             this.Text112,
@@ -519,7 +519,7 @@ namespace Reports
             this.Text157,
             this.Text158});
             ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.DataBand2)).Components)).Clear();
-            ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.DataBand2)).Components)).AddRange(new Stimulsoft.Report.Components.StiComponent[] {
+            ((Stimulsoft.Report.Components.StiContainer)(this.DataBand2)).Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
             this.Text124,
             this.Text125,
             this.Text126,
@@ -535,7 +535,7 @@ namespace Reports
             this.Text136,
             this.Text137});
             ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.FooterBand3)).Components)).Clear();
-            ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.FooterBand3)).Components)).AddRange(new Stimulsoft.Report.Components.StiComponent[] {
+            ((Stimulsoft.Report.Components.StiContainer)(this.FooterBand3)).Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
             this.Text138,
             this.Text139,
             this.Text140,
@@ -552,7 +552,7 @@ namespace Reports
             this.Text151,
             this.HorizontalLinePrimitive3});
             ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.Por_Años)).Components)).Clear();
-            ((System.Collections.CollectionBase)(((Stimulsoft.Report.Components.StiContainer)(this.Por_Años)).Components)).AddRange(new Stimulsoft.Report.Components.StiComponent[] {
+            ((Stimulsoft.Report.Components.StiContainer)(this.Por_Años)).Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
             this.Text154,
             this.Text1,
             this.Text155,
@@ -564,7 +564,7 @@ namespace Reports
             this.DataBand2,
             this.FooterBand3});
             ((System.Collections.CollectionBase)(this.Pages)).Clear();
-            ((System.Collections.CollectionBase)(this.Pages)).AddRange(new Stimulsoft.Report.Components.StiPage[] {
+            this.Pages.AddRange(new Stimulsoft.Report.Components.StiPage[] {
             this.Por_Años});
             ((Stimulsoft.Report.Dictionary.StiDataSource)(this.sp_venVentasAcumuladas)).Columns.AddRange(new Stimulsoft.Report.Dictionary.StiDataColumn[] {
             new Stimulsoft.Report.Dictionary.StiDataColumn("periodo", "periodo", "periodo", typeof(string)),
