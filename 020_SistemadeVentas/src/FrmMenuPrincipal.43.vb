@@ -20,19 +20,68 @@ Partial Public Class FrmMenuPrincipal
     Private ReadOnly moServiceDTE As New LibreDte.Rest.ServiceDTE(MdlVariables.urlApiSync)
 
     ''' <summary>
-    ''' Opens report number tipo (variant subtipo, 0 when it has none) from the Informes folder
-    ''' beside the program: Informes\Informe&lt;tipo&gt;.dll, or Informe&lt;tipo&gt;_&lt;subtipo&gt;.dll
-    ''' (a .mrt of the same name is compiled instead when there is no .dll). The report reads the
-    ''' company database; RutEmpresa is set and the report asks for its other parameters.
+    ''' Opens report tipo (variant subtipo, 0 when it has none) from the Informes folder beside the
+    ''' program. The table below is the one list of which compiled report each menu option opens
+    ''' (Informes\&lt;archivo&gt;.dll, or a .mrt of that name compiled instead), the title it shows,
+    ''' the fields the option itself sets and the fields asked of the user (FrmParametrosInforme).
+    ''' An option with no report says so. The report reads the company database and RutEmpresa.
     ''' </summary>
     Public Sub Informe(ByVal tipo As Integer, ByVal subtipo As Integer)
-        Dim nombre As String = "Informe" & tipo & If(subtipo > 0, "_" & subtipo, "")
+        Dim archivo As String = ""
+        Dim titulo As String = ""
+        Dim fijos As New Dictionary(Of String, Object)
+        Dim pedir() As String = {}
+        ' The order reports filter by these; their tipo 1 shows the issued orders, 2 the pending ones.
+        Dim filtrosPedidos() As String = {"FecIni", "FecFin", "codsuc", "Cliente", "Vendedores", "Npini", "Npfin", "unineg", "analisis"}
+        Dim estado As String = If(subtipo = 1, "Emitidos", "Pendientes")
+
+        Select Case tipo
+            Case 2 ' cotNotaPedido.coddoc 1 = cotizaciones
+                archivo = "CotInformePorUnidad" : titulo = "Cotizaciones por Unidad de Negocio"
+                fijos("Coddoc") = 1 : pedir = {"FECINI", "FECFIN", "Sucursales", "Unidad"}
+            Case 4
+                archivo = "ReportEstadistjicaPorVendedor" : titulo = "Gráfico de Cotizaciones"
+                pedir = {"FECINI", "FECFIN", "Sucursales", "Vendedores", "MostrarRotulo"}
+            Case 6 ' cotNotaPedido.coddoc 2 = notas de pedido
+                archivo = "CotInformePorUnidad" : titulo = "Pedidos por Unidad de Negocio"
+                fijos("Coddoc") = 2 : pedir = {"FECINI", "FECFIN", "Sucursales", "Unidad"}
+            Case 14
+                If subtipo = 1 Then
+                    archivo = "VenLibro_VentaExtendido" : titulo = "Libro de Ventas (Extendido)"
+                    pedir = {"FECINI", "FECFIN", "Sucursales"}
+                End If
+            Case 17
+                archivo = "VenPedidosUniNeg" : titulo = "Pedidos " & estado & " por U.Negocio"
+                fijos("tipo") = subtipo : pedir = filtrosPedidos
+            Case 18
+                archivo = "VenDespachosPendientesCliente" : titulo = "Pedidos " & estado & " por Análisis"
+                fijos("tipo") = subtipo : pedir = filtrosPedidos
+            Case 19
+                archivo = "VenDespachosPendientesArticulo" : titulo = "Pedidos " & estado & " por Artículo"
+                fijos("tipo") = subtipo : pedir = filtrosPedidos
+            Case 20
+                archivo = "VenPedidosUnineg-Analisis" : titulo = "Pedidos " & estado & " por U.Negocio/Análisis"
+                fijos("tipo") = subtipo : pedir = filtrosPedidos
+            Case 21 ' tipo 1 and 2 by customer, 3 and 4 by business unit; odd = detail, even = summary
+                archivo = "ventasAnalisis"
+                titulo = "Ventas Análisis por " & If(subtipo <= 2, "Cliente", "U.Negocio") & If(subtipo Mod 2 = 1, " (Detalle)", " (Resumen)")
+                fijos("tipo") = subtipo : pedir = filtrosPedidos
+            Case 22
+                archivo = "VenDespachosPendientesUniNeg_Analisis" : titulo = "Pedidos " & estado & " por Análisis/U.Negocio"
+                fijos("tipo") = subtipo : pedir = filtrosPedidos
+        End Select
+
+        If archivo = "" Then
+            Alerta_Msgbox("No existe un informe para esta opción (" & tipo & If(subtipo > 0, "-" & subtipo, "") & ")", "Informes")
+            Exit Sub
+        End If
+
         Try
             Dim dirInformes = IO.Path.Combine(My.Application.Info.DirectoryPath, "Informes")
-            Dim rutaInforme = IO.Path.Combine(dirInformes, nombre & ".dll")
-            If Not IO.File.Exists(rutaInforme) Then rutaInforme = IO.Path.Combine(dirInformes, nombre & ".mrt")
+            Dim rutaInforme = IO.Path.Combine(dirInformes, archivo & ".dll")
+            If Not IO.File.Exists(rutaInforme) Then rutaInforme = IO.Path.Combine(dirInformes, archivo & ".mrt")
             If Not IO.File.Exists(rutaInforme) Then
-                Alerta_Msgbox("No se encontró el informe " & nombre & " en " & dirInformes)
+                Alerta_Msgbox("No se encontró el informe " & archivo & " en " & dirInformes, "Informes")
                 Exit Sub
             End If
 
@@ -44,6 +93,13 @@ Partial Public Class FrmMenuPrincipal
                 report.Compile()
             End If
 
+            Using parametros As New FrmParametrosInforme(report, titulo, pedir)
+                If parametros.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            End Using
+            For Each fijo In fijos
+                report(fijo.Key) = fijo.Value
+            Next
+
             Dim conexion As Stimulsoft.Report.Dictionary.StiSqlDatabase = CType(report.Dictionary.Databases(0), Stimulsoft.Report.Dictionary.StiSqlDatabase)
             conexion.ConnectionString = "Data Source=" & mi_Servidor & ";Initial Catalog=" & bdempresa & ";Persist Security Info=True;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=100"
             If TypeOf report("RutEmpresa") Is String Then
@@ -51,11 +107,13 @@ Partial Public Class FrmMenuPrincipal
             Else
                 report("RutEmpresa") = CInt(rutempresa)
             End If
+            ' Every value is set above, so the viewer must not prompt for parameters.
+            report.RequestParameters = False
             report.Render()
 
             Dim visor As New FrmVisorStimulsoft
             visor.StiViewerControl1.Localize()
-            visor.Text = nombre
+            visor.Text = titulo
             visor.StiViewerControl1.Zoom = 0.91
             visor.StiViewerControl1.Report = report
             visor.Show()

@@ -2615,112 +2615,112 @@ Partial Class FrmMenuPrincipal
         Me.ButtonItem4.Name = "ButtonItem4"
         Me.ButtonItem4.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem11, Me.ButtonItem8})
         Me.ButtonItem4.AutoExpandOnClick = True
-        Me.ButtonItem4.Text = "Informe 17"
+        Me.ButtonItem4.Text = "Pedidos por U.Negocio"
         '
         'ButtonItem11
         '
         Me.ButtonItem11.Name = "ButtonItem11"
-        Me.ButtonItem11.Text = "Informe 17 - 1"
+        Me.ButtonItem11.Text = "Pedidos Emitidos por U.Negocio"
         '
         'ButtonItem8
         '
         Me.ButtonItem8.Name = "ButtonItem8"
-        Me.ButtonItem8.Text = "Informe 17 - 2"
+        Me.ButtonItem8.Text = "Pedidos Pendientes por U.Negocio"
         '
         'ButtonItem5
         '
         Me.ButtonItem5.Name = "ButtonItem5"
         Me.ButtonItem5.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem10, Me.ButtonItem6})
         Me.ButtonItem5.AutoExpandOnClick = True
-        Me.ButtonItem5.Text = "Informe 18"
+        Me.ButtonItem5.Text = "Pedidos por Análisis"
         '
         'ButtonItem10
         '
         Me.ButtonItem10.Name = "ButtonItem10"
-        Me.ButtonItem10.Text = "Informe 18 - 1"
+        Me.ButtonItem10.Text = "Pedidos Emitidos por Análisis"
         '
         'ButtonItem6
         '
         Me.ButtonItem6.Name = "ButtonItem6"
-        Me.ButtonItem6.Text = "Informe 18 - 2"
+        Me.ButtonItem6.Text = "Pedidos Pendientes por Análisis"
         '
         'ButtonItem14
         '
         Me.ButtonItem14.Name = "ButtonItem14"
         Me.ButtonItem14.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem12, Me.ButtonItem9})
         Me.ButtonItem14.AutoExpandOnClick = True
-        Me.ButtonItem14.Text = "Informe 19"
+        Me.ButtonItem14.Text = "Pedidos por Artículo"
         '
         'ButtonItem12
         '
         Me.ButtonItem12.Name = "ButtonItem12"
-        Me.ButtonItem12.Text = "Informe 19 - 1"
+        Me.ButtonItem12.Text = "Pedidos Emitidos por Artículo"
         '
         'ButtonItem9
         '
         Me.ButtonItem9.Name = "ButtonItem9"
-        Me.ButtonItem9.Text = "Informe 19 - 2"
+        Me.ButtonItem9.Text = "Pedidos Pendientes por Artículo"
         '
         'ButtonItem32
         '
         Me.ButtonItem32.Name = "ButtonItem32"
         Me.ButtonItem32.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem7, Me.ButtonItem13})
         Me.ButtonItem32.AutoExpandOnClick = True
-        Me.ButtonItem32.Text = "Informe 20"
+        Me.ButtonItem32.Text = "Pedidos por U.Negocio/Análisis"
         '
         'ButtonItem7
         '
         Me.ButtonItem7.Name = "ButtonItem7"
-        Me.ButtonItem7.Text = "Informe 20 - 1"
+        Me.ButtonItem7.Text = "Pedidos Emitidos por U.Negocio/Análisis"
         '
         'ButtonItem13
         '
         Me.ButtonItem13.Name = "ButtonItem13"
-        Me.ButtonItem13.Text = "Informe 20 - 2"
+        Me.ButtonItem13.Text = "Pedidos Pendientes por U.Negocio/Análisis"
         '
         'ButtonItem54
         '
         Me.ButtonItem54.Name = "ButtonItem54"
         Me.ButtonItem54.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem52, Me.ButtonItem53, Me.ButtonItem55, Me.ButtonItem59})
         Me.ButtonItem54.AutoExpandOnClick = True
-        Me.ButtonItem54.Text = "Informe 21"
+        Me.ButtonItem54.Text = "Ventas Análisis"
         '
         'ButtonItem52
         '
         Me.ButtonItem52.Name = "ButtonItem52"
-        Me.ButtonItem52.Text = "Informe 21 - 1"
+        Me.ButtonItem52.Text = "Ventas Análisis por Cliente (Detalle)"
         '
         'ButtonItem53
         '
         Me.ButtonItem53.Name = "ButtonItem53"
-        Me.ButtonItem53.Text = "Informe 21 - 2"
+        Me.ButtonItem53.Text = "Ventas Análisis por Cliente (Resumen)"
         '
         'ButtonItem55
         '
         Me.ButtonItem55.Name = "ButtonItem55"
-        Me.ButtonItem55.Text = "Informe 21 - 3"
+        Me.ButtonItem55.Text = "Ventas Análisis por U.Negocio (Detalle)"
         '
         'ButtonItem59
         '
         Me.ButtonItem59.Name = "ButtonItem59"
-        Me.ButtonItem59.Text = "Informe 21 - 4"
+        Me.ButtonItem59.Text = "Ventas Análisis por U.Negocio (Resumen)"
         '
         'ButtonItem16
         '
         Me.ButtonItem16.Name = "ButtonItem16"
         Me.ButtonItem16.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem21, Me.ButtonItem27})
         Me.ButtonItem16.AutoExpandOnClick = True
-        Me.ButtonItem16.Text = "Informe 22"
+        Me.ButtonItem16.Text = "Pedidos por Análisis/U.Negocio"
         '
         'ButtonItem21
         '
         Me.ButtonItem21.Name = "ButtonItem21"
-        Me.ButtonItem21.Text = "Informe 22 - 1"
+        Me.ButtonItem21.Text = "Pedidos Emitidos por Análisis/U.Negocio"
         '
         'ButtonItem27
         '
         Me.ButtonItem27.Name = "ButtonItem27"
-        Me.ButtonItem27.Text = "Informe 22 - 2"
+        Me.ButtonItem27.Text = "Pedidos Pendientes por Análisis/U.Negocio"
         '
         'ButtonItem42
         '
