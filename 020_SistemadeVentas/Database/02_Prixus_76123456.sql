@@ -44,7 +44,8 @@ CREATE TABLE PriSucursales (
 GO
 INSERT INTO PriSucursales (codsuc, nomsuc, dirsuc, comsuc) VALUES (1, 'CASA MATRIZ', 'Av. Providencia 1234', 13123)
 GO
--- One row: ParametrosVen.Leer. version must equal the program's assembly version.
+-- One row: ParametrosVen.Leer. version must equal the program's assembly version; ecomdelay and
+-- woocom_delay are the pauses (ms) of the web-shop polling workers.
 CREATE TABLE VenParametros (
     año int NULL,
     fecha datetime NULL,
@@ -168,8 +169,8 @@ CREATE TABLE VenParametros (
     dteCertificado varchar(max) NULL
 )
 GO
-INSERT INTO VenParametros (version, moniva, fechafija, autoServicio, dteHab, dtePro, notiVenci, default_sucursal)
-VALUES ('1.0.0.0', 19, 0, 0, 0, 0, 0, 1)
+INSERT INTO VenParametros (version, moniva, fechafija, autoServicio, dteHab, dtePro, notiVenci, default_sucursal, ecomdelay, woocom_delay)
+VALUES ('1.0.0.0', 19, 0, 0, 0, 0, 0, 1, 30000, 30000)
 GO
 CREATE TABLE priParametrosUsuario (
     login varchar(100) NOT NULL PRIMARY KEY,
@@ -182,6 +183,7 @@ GO
 INSERT INTO priParametrosUsuario (login, unineg, vendedor, bodega, sucursal) VALUES ('DEMO', 0, 0, 1, 1)
 GO
 -- Document types; group 10 are the documents entered by hand (the Ingreso de Documentos menu).
+-- afecto 'T' = taxed document (ClsAcepta).
 CREATE TABLE VenDocumentos (
     grudoc int NOT NULL,
     coddoc int NOT NULL,
@@ -189,11 +191,13 @@ CREATE TABLE VenDocumentos (
     codsii int NOT NULL DEFAULT 0,
     folact int NOT NULL DEFAULT 0,
     copias int NOT NULL DEFAULT 1,
+    afecto varchar(1) NOT NULL DEFAULT 'T',
+    largo_descripcion int NULL,
     PRIMARY KEY (grudoc, coddoc)
 )
 GO
 INSERT INTO VenDocumentos (grudoc, coddoc, nomdoc, codsii) VALUES (10, 1, 'FACTURA ELECTRONICA', 33)
-INSERT INTO VenDocumentos (grudoc, coddoc, nomdoc, codsii) VALUES (10, 2, 'FACTURA EXENTA ELECTRONICA', 34)
+INSERT INTO VenDocumentos (grudoc, coddoc, nomdoc, codsii, afecto) VALUES (10, 2, 'FACTURA EXENTA ELECTRONICA', 34, 'E')
 INSERT INTO VenDocumentos (grudoc, coddoc, nomdoc, codsii) VALUES (10, 3, 'NOTA DE CREDITO ELECTRONICA', 61)
 GO
 -- Profiles, menu options (NODO001..NODO196, one per flag of ClsIngModulos) and what each profile

@@ -6,6 +6,7 @@ Namespace My
         ' Installer classes by ProgId under Mono (does nothing on Windows).
         Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
             WindowsInstaller.Installer.Register()
+            MonoSerialEvents.SerialEvents.Register() ' FrmPtbk's SerialPort raises DataReceived under Mono too
         End Sub
 
     End Class

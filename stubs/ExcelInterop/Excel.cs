@@ -1,16 +1,35 @@
 // Stand-in for Microsoft.Office.Interop.Excel (Excel is a host program that cannot run here): the
 // members 020 calls, kept in ClosedXML workbooks. Showing Excel (Visible = True) writes each
 // workbook that has no file yet to the temp folder; Quit closes them. The objects are managed, so
-// Marshal.ReleaseComObject refuses them.
+// the first Application patches Marshal.ReleaseComObject / FinalReleaseComObject (Lib.Harmony) to
+// release them as Excel's wrappers are released (count 0) instead of refusing them.
 using System;
 using System.Collections.Generic;
 using System.IO;
+using System.Runtime.InteropServices;
 using ClosedXML.Excel;
+using HarmonyLib;
 
 namespace Microsoft.Office.Interop.Excel
 {
     public class Application : _Application
     {
+        static Application()
+        {
+            var release = new HarmonyMethod(typeof(Application), nameof(Release));
+            var harmony = new Harmony(typeof(Application).FullName);
+            harmony.Patch(typeof(Marshal).GetMethod(nameof(Marshal.ReleaseComObject)), release);
+            harmony.Patch(typeof(Marshal).GetMethod(nameof(Marshal.FinalReleaseComObject)), release);
+        }
+
+        /// <summary>The objects of this assembly have no reference count left to release: 0.</summary>
+        private static bool Release(object o, ref int __result)
+        {
+            if (o == null || o.GetType().Assembly != typeof(Application).Assembly)
+                return true;
+            __result = 0;
+            return false;
+        }
     }
 
     /// <summary>What Application offers; a type cannot hold a member of its own name.</summary>

@@ -1,0 +1,119 @@
+''' <summary>
+''' The program's start-up as the launcher runs it: "tabla&&&server&&&user&&&encrypted password" on the
+''' seeded demo database, with config.ini beside the exe.
+''' </summary>
+Public Class InicioTests
+
+    <Fact>
+    Public Sub Inicio_AbreLaVentanaPrincipalConLaEmpresaEnElTitulo()
+        Using demo As New ProgramaDemo()
+            Assert.True(demo.EsperarVentana("COMERCIAL DEMO SPA   [ 76123456-0 ]"), "la ventana principal no se abrió")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SinSuFilaObusToken_ElProgramaSeCierra()
+        Using demo As New ProgramaDemo()
+            Assert.True(demo.EsperarVentana("COMERCIAL DEMO SPA"), "la ventana principal no se abrió")
+            demo.Ejecutar("DELETE FROM ObusToken WHERE usuario = 'DEMO'")
+            Assert.True(demo.Programa.WaitForExit(60000), "el programa siguió abierto sin sesión")
+        End Using
+    End Sub
+
+End Class
+
+''' <summary>
+''' Starts the SQL Server stand-in with 020_SistemadeVentas/Database (the central database answers to
+''' both of its names through links in the data folder, and the launcher's session row names this
+''' machine), then the program from its build folder on an X display of its own (Xvfb), so that other
+''' tests' windows do not count; stops all three on Dispose.
+''' </summary>
+Public NotInheritable Class ProgramaDemo
+    Implements IDisposable
+
+    Private ReadOnly servidor As Process
+    Private ReadOnly xvfb As Process
+    Private ReadOnly pantalla As String
+    Private ReadOnly datos As String = Path.Combine(Path.GetTempPath(), "ventas-tests-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly puerto As Integer
+    Public ReadOnly Programa As Process
+
+    Public Sub New()
+        Dim carpeta = Path.GetDirectoryName(New Uri(GetType(ProgramaDemo).Assembly.CodeBase).LocalPath)
+        Dim raiz = carpeta
+        While Not Directory.Exists(Path.Combine(raiz, "020_SistemadeVentas"))
+            raiz = Path.GetDirectoryName(raiz)
+        End While
+        Dim exe = Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "Sistema de Ventas.exe")
+        Assert.True(File.Exists(exe), exe & " no existe: compile 020")
+
+        Dim sonda As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        sonda.Start()
+        puerto = CType(sonda.LocalEndpoint, Net.IPEndPoint).Port
+        sonda.Stop()
+
+        Directory.CreateDirectory(datos)
+        Process.Start("ln", "-s peldarex.db """ & Path.Combine(datos, "prixus.db") & """").WaitForExit()
+        Process.Start("ln", "-s prixus_76123456.db """ & Path.Combine(datos, "peldarex_76123456.db") & """").WaitForExit()
+        Dim sesion = Path.Combine(datos, "sesion.sql")
+        File.WriteAllText(sesion, "USE PELDAREX" & vbLf & "GO" & vbLf &
+            "INSERT INTO ObusToken (contrato, usuario, token, host) VALUES (1, 'DEMO', 'demo', '" & Environment.MachineName & "')" & vbLf & "GO" & vbLf)
+        Dim scripts = String.Join(" ", Directory.GetFiles(Path.Combine(raiz, "020_SistemadeVentas", "Database"), "*.sql").OrderBy(Function(f) f).Select(Function(f) """" & f & """"))
+        Dim inicio As New ProcessStartInfo("dotnet", """" & Path.Combine(raiz, "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll") & """ --port " & puerto &
+                                           " --data """ & datos & """ " & scripts & " """ & sesion & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        servidor = Process.Start(inicio)
+        Assert.StartsWith("listening on", servidor.StandardOutput.ReadLine())
+
+        xvfb = Process.Start(New ProcessStartInfo("Xvfb", "-displayfd 1 -screen 0 1280x1024x24 -nolisten tcp") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        pantalla = ":" & xvfb.StandardOutput.ReadLine()
+
+        Dim ec As New EncDec.Clase_EncDec
+        ec.a("<CLAVE_ENCRIPTACION>")
+        Dim programa As New ProcessStartInfo("mono", """" & exe & """ ""demo&&&127.0.0.1," & puerto & "&&&sa&&&" & ec.EncryptText("demo") & """") With {
+            .UseShellExecute = False, .WorkingDirectory = Path.GetDirectoryName(exe)}
+        programa.EnvironmentVariables("MONO_IOMAP") = "all"
+        programa.EnvironmentVariables("DISPLAY") = pantalla
+        Me.Programa = Process.Start(programa)
+    End Sub
+
+    ''' <summary>
+    ''' True once the program's only window on the display (beside Mono's own "mono" window) is the
+    ''' main window, whose title holds texto, on two looks 2 s apart: while Load runs the splash
+    ''' screen is open, and a message box would stand beside it.
+    ''' </summary>
+    Public Function EsperarVentana(ByVal texto As String) As Boolean
+        Dim limite = Date.Now.AddMinutes(3)
+        Dim vistas = 0
+        While Date.Now < limite AndAlso Not Programa.HasExited
+            Dim xwininfo As New ProcessStartInfo("xwininfo", "-display " & pantalla & " -root -children") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+            Dim ventanas As String()
+            Using p = Process.Start(xwininfo)
+                ventanas = p.StandardOutput.ReadToEnd().Split(ChrW(10)).Where(Function(l) l.Contains("""") AndAlso Not l.Contains("""mono""")).ToArray()
+            End Using
+            vistas = If(ventanas.Length = 1 AndAlso ventanas(0).Contains(texto), vistas + 1, 0)
+            If vistas = 2 Then Return True
+            Threading.Thread.Sleep(2000)
+        End While
+        Return False
+    End Function
+
+    Public Sub Ejecutar(ByVal sql As String)
+        Using cn As New SqlClient.SqlConnection("Data Source=127.0.0.1," & puerto & ";Initial Catalog=PELDAREX;User ID=sa;Password=x")
+            cn.Open()
+            Call New SqlClient.SqlCommand(sql, cn).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Programa.HasExited Then Programa.Kill()
+        Programa.WaitForExit()
+        servidor.Kill()
+        servidor.WaitForExit()
+        xvfb.Kill()
+        xvfb.WaitForExit()
+        Directory.Delete(datos, True)
+    End Sub
+
+End Class
