@@ -67,7 +67,10 @@ CREATE TABLE Usuarios (
     rutCliente int NOT NULL,
     ADMIN int NOT NULL DEFAULT 0,
     superADM int NOT NULL DEFAULT 0,
-    perfilVen varchar(20) NULL
+    perfilVen varchar(20) NULL,
+    cargo varchar(100) NOT NULL DEFAULT '',
+    cajeropvt int NOT NULL DEFAULT 0,
+    idContrato int NOT NULL DEFAULT 1
 )
 GO
 INSERT INTO Usuarios (login, nombre, rutCliente, ADMIN, superADM, perfilVen) VALUES ('DEMO', 'Usuario Demo', 76123456, 1, 0, 'ADMIN')

@@ -204,7 +204,10 @@ GO
 -- may do with each option (S/N).
 CREATE TABLE venPerfiles (
     Codigo varchar(20) NOT NULL PRIMARY KEY,
-    Nombre varchar(100) NOT NULL
+    Nombre varchar(100) NOT NULL,
+    nivel int NOT NULL DEFAULT 1,
+    maestro int NOT NULL DEFAULT 0,
+    nodo170 int NOT NULL DEFAULT 0
 )
 GO
 CREATE TABLE venModulos (

@@ -3771,6 +3771,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbEstadoCotEmitidas.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbEstadoCotEmitidas.FormattingEnabled = True
         Me.CmbEstadoCotEmitidas.Location = New System.Drawing.Point(455, 72)
+        Me.CmbEstadoCotEmitidas.Items.AddRange(New Object() {"TODAS", "PENDIENTES", "CON PEDIDO", "CERRADAS"})
         Me.CmbEstadoCotEmitidas.Name = "CmbEstadoCotEmitidas"
         Me.CmbEstadoCotEmitidas.Size = New System.Drawing.Size(150, 23)
         Me.CmbEstadoCotEmitidas.TabIndex = 22
@@ -3929,6 +3930,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemCotizaciones
         '
         Me.SuperTabItemCotizaciones.AttachedControl = Me.SuperTabControlPanelCotizaciones
+        Me.SuperTabItemCotizaciones.Tag = "0"
         Me.SuperTabItemCotizaciones.Name = "SuperTabItemCotizaciones"
         Me.SuperTabItemCotizaciones.Text = "Cotizaciones"
         Me.SuperTabItemCotizaciones.Visible = False
@@ -4380,6 +4382,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemPedidos
         '
         Me.SuperTabItemPedidos.AttachedControl = Me.SuperTabControlPanelPedidos
+        Me.SuperTabItemPedidos.Tag = "0"
         Me.SuperTabItemPedidos.Name = "SuperTabItemPedidos"
         Me.SuperTabItemPedidos.Text = "Pedidos"
         Me.SuperTabItemPedidos.Visible = False
@@ -4788,6 +4791,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemCotiPVT
         '
         Me.SuperTabItemCotiPVT.AttachedControl = Me.SuperTabControlPanelCotiPVT
+        Me.SuperTabItemCotiPVT.Tag = "0"
         Me.SuperTabItemCotiPVT.Name = "SuperTabItemCotiPVT"
         Me.SuperTabItemCotiPVT.Text = "Cotizaciones Punto de Venta"
         Me.SuperTabItemCotiPVT.Visible = False
@@ -5153,6 +5157,7 @@ Partial Class FrmMenuPrincipal
         Me.cmbEstadoSii.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbEstadoSii.FormattingEnabled = True
         Me.cmbEstadoSii.Location = New System.Drawing.Point(717, 72)
+        Me.cmbEstadoSii.Items.AddRange(New Object() {"TODOS", "ACEPTADOS", "ACEPTADOS CON REPAROS", "RECHAZADOS", "EN ESPERA"})
         Me.cmbEstadoSii.Name = "cmbEstadoSii"
         Me.cmbEstadoSii.Size = New System.Drawing.Size(150, 23)
         Me.cmbEstadoSii.TabIndex = 32
@@ -5194,6 +5199,7 @@ Partial Class FrmMenuPrincipal
         Me.cmbEstadoComDocEmitidos.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbEstadoComDocEmitidos.FormattingEnabled = True
         Me.cmbEstadoComDocEmitidos.Location = New System.Drawing.Point(324, 99)
+        Me.cmbEstadoComDocEmitidos.Items.AddRange(New Object() {"TODOS", "ACEPTADOS", "RECHAZADOS", "ACEPTADOS (13)", "PENDIENTES"})
         Me.cmbEstadoComDocEmitidos.Name = "cmbEstadoComDocEmitidos"
         Me.cmbEstadoComDocEmitidos.Size = New System.Drawing.Size(150, 23)
         Me.cmbEstadoComDocEmitidos.TabIndex = 37
@@ -5211,6 +5217,7 @@ Partial Class FrmMenuPrincipal
         Me.cmbOrigenDoc.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbOrigenDoc.FormattingEnabled = True
         Me.cmbOrigenDoc.Location = New System.Drawing.Point(581, 99)
+        Me.cmbOrigenDoc.Items.AddRange(New Object() {"TODOS", "ORIGEN 1", "ORIGEN 2"})
         Me.cmbOrigenDoc.Name = "cmbOrigenDoc"
         Me.cmbOrigenDoc.Size = New System.Drawing.Size(150, 23)
         Me.cmbOrigenDoc.TabIndex = 39
@@ -5413,6 +5420,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemDocs
         '
         Me.SuperTabItemDocs.AttachedControl = Me.SuperTabControlPanelDocumentos
+        Me.SuperTabItemDocs.Tag = "0"
         Me.SuperTabItemDocs.Name = "SuperTabItemDocs"
         Me.SuperTabItemDocs.Text = "Documentos"
         Me.SuperTabItemDocs.Visible = False
@@ -5740,6 +5748,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItem10
         '
         Me.SuperTabItem10.AttachedControl = Me.SuperTabControlPanel4
+        Me.SuperTabItem10.Tag = "0"
         Me.SuperTabItem10.Name = "SuperTabItem10"
         Me.SuperTabItem10.Text = "Documentos"
         Me.SuperTabItem10.Visible = False
@@ -5930,6 +5939,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbTipoGUIA.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbTipoGUIA.FormattingEnabled = True
         Me.CmbTipoGUIA.Location = New System.Drawing.Point(632, 45)
+        Me.CmbTipoGUIA.Items.AddRange(New Object() {"TODAS", "SOLO TRASLADOS", "SIN TRASLADOS"})
         Me.CmbTipoGUIA.Name = "CmbTipoGUIA"
         Me.CmbTipoGUIA.Size = New System.Drawing.Size(150, 23)
         Me.CmbTipoGUIA.TabIndex = 15
@@ -6263,6 +6273,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemGuias
         '
         Me.SuperTabItemGuias.AttachedControl = Me.SuperTabControlPanelGuias
+        Me.SuperTabItemGuias.Tag = "0"
         Me.SuperTabItemGuias.Name = "SuperTabItemGuias"
         Me.SuperTabItemGuias.Text = "Guías"
         Me.SuperTabItemGuias.Visible = False
@@ -6449,6 +6460,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItem11
         '
         Me.SuperTabItem11.AttachedControl = Me.SuperTabControlPanel5
+        Me.SuperTabItem11.Tag = "0"
         Me.SuperTabItem11.Name = "SuperTabItem11"
         Me.SuperTabItem11.Text = "Guías"
         Me.SuperTabItem11.Visible = False
@@ -6635,6 +6647,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItem12
         '
         Me.SuperTabItem12.AttachedControl = Me.TabItemGuia
+        Me.SuperTabItem12.Tag = "0"
         Me.SuperTabItem12.Name = "SuperTabItem12"
         Me.SuperTabItem12.Text = "Guías"
         Me.SuperTabItem12.Visible = False
@@ -6858,6 +6871,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbValeEstado.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbValeEstado.FormattingEnabled = True
         Me.CmbValeEstado.Location = New System.Drawing.Point(107, 45)
+        Me.CmbValeEstado.Items.AddRange(New Object() {"TODOS", "IMPRESOS", "NO IMPRESOS"})
         Me.CmbValeEstado.Name = "CmbValeEstado"
         Me.CmbValeEstado.Size = New System.Drawing.Size(150, 23)
         Me.CmbValeEstado.TabIndex = 16
@@ -7225,6 +7239,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemBoletas
         '
         Me.SuperTabItemBoletas.AttachedControl = Me.SuperTabControlPanelBoletas
+        Me.SuperTabItemBoletas.Tag = "0"
         Me.SuperTabItemBoletas.Name = "SuperTabItemBoletas"
         Me.SuperTabItemBoletas.Text = "Documentos Punto Venta"
         Me.SuperTabItemBoletas.Visible = False
@@ -7480,6 +7495,7 @@ Partial Class FrmMenuPrincipal
         Me.cmbHabilitados.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbHabilitados.FormattingEnabled = True
         Me.cmbHabilitados.Location = New System.Drawing.Point(569, 73)
+        Me.cmbHabilitados.Items.AddRange(New Object() {"TODOS", "HABILITADOS", "INHABILITADOS"})
         Me.cmbHabilitados.Name = "cmbHabilitados"
         Me.cmbHabilitados.Size = New System.Drawing.Size(150, 23)
         Me.cmbHabilitados.TabIndex = 11
@@ -7732,6 +7748,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemContratos
         '
         Me.SuperTabItemContratos.AttachedControl = Me.SuperTabControlPanelBContratos
+        Me.SuperTabItemContratos.Tag = "0"
         Me.SuperTabItemContratos.Name = "SuperTabItemContratos"
         Me.SuperTabItemContratos.Text = "Contratos"
         Me.SuperTabItemContratos.Visible = False
@@ -7870,6 +7887,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbSFMes.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbSFMes.FormattingEnabled = True
         Me.CmbSFMes.Location = New System.Drawing.Point(456, 18)
+        Me.CmbSFMes.Items.AddRange(New Object() {"ENERO", "FEBRERO", "MARZO", "ABRIL", "MAYO", "JUNIO", "JULIO", "AGOSTO", "SEPTIEMBRE", "OCTUBRE", "NOVIEMBRE", "DICIEMBRE"})
         Me.CmbSFMes.Name = "CmbSFMes"
         Me.CmbSFMes.Size = New System.Drawing.Size(150, 23)
         Me.CmbSFMes.TabIndex = 5
@@ -7937,6 +7955,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbSFEstadoDeuda.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbSFEstadoDeuda.FormattingEnabled = True
         Me.CmbSFEstadoDeuda.Location = New System.Drawing.Point(621, 45)
+        Me.CmbSFEstadoDeuda.Items.AddRange(New Object() {"TODOS", "CON DEUDA", "SIN DEUDA"})
         Me.CmbSFEstadoDeuda.Name = "CmbSFEstadoDeuda"
         Me.CmbSFEstadoDeuda.Size = New System.Drawing.Size(150, 23)
         Me.CmbSFEstadoDeuda.TabIndex = 13
@@ -7996,6 +8015,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemSinFacturar
         '
         Me.SuperTabItemSinFacturar.AttachedControl = Me.SuperTabControlPanelSinFacturar
+        Me.SuperTabItemSinFacturar.Tag = "0"
         Me.SuperTabItemSinFacturar.Name = "SuperTabItemSinFacturar"
         Me.SuperTabItemSinFacturar.Text = "Contratos sin Facturar"
         Me.SuperTabItemSinFacturar.Visible = False
@@ -8206,6 +8226,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbMovimientoEstado.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbMovimientoEstado.FormattingEnabled = True
         Me.CmbMovimientoEstado.Location = New System.Drawing.Point(878, 45)
+        Me.CmbMovimientoEstado.Items.AddRange(New Object() {"TODOS", "ABIERTOS", "CERRADOS"})
         Me.CmbMovimientoEstado.Name = "CmbMovimientoEstado"
         Me.CmbMovimientoEstado.Size = New System.Drawing.Size(150, 23)
         Me.CmbMovimientoEstado.TabIndex = 17
@@ -8396,6 +8417,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemListadoCierre
         '
         Me.SuperTabItemListadoCierre.AttachedControl = Me.SuperTabControlPanel1
+        Me.SuperTabItemListadoCierre.Tag = "0"
         Me.SuperTabItemListadoCierre.Name = "SuperTabItemListadoCierre"
         Me.SuperTabItemListadoCierre.Text = "Listado de Cierres"
         Me.SuperTabItemListadoCierre.Visible = False
@@ -9891,6 +9913,7 @@ Partial Class FrmMenuPrincipal
         Me.cmbRcofEstadoSii.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbRcofEstadoSii.FormattingEnabled = True
         Me.cmbRcofEstadoSii.Location = New System.Drawing.Point(329, 45)
+        Me.cmbRcofEstadoSii.Items.AddRange(New Object() {"TODOS"})
         Me.cmbRcofEstadoSii.Name = "cmbRcofEstadoSii"
         Me.cmbRcofEstadoSii.Size = New System.Drawing.Size(150, 23)
         Me.cmbRcofEstadoSii.TabIndex = 12
@@ -10441,6 +10464,7 @@ Partial Class FrmMenuPrincipal
         Me.cmbCesionEstado.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbCesionEstado.FormattingEnabled = True
         Me.cmbCesionEstado.Location = New System.Drawing.Point(235, 18)
+        Me.cmbCesionEstado.Items.AddRange(New Object() {"SIN CESIÓN", "CON CESIÓN", "TODAS"})
         Me.cmbCesionEstado.Name = "cmbCesionEstado"
         Me.cmbCesionEstado.Size = New System.Drawing.Size(150, 23)
         Me.cmbCesionEstado.TabIndex = 2
@@ -10895,6 +10919,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemMovimientoFormasPago
         '
         Me.SuperTabItemMovimientoFormasPago.AttachedControl = Me.SuperTabControlPanel8
+        Me.SuperTabItemMovimientoFormasPago.Tag = "0"
         Me.SuperTabItemMovimientoFormasPago.Name = "SuperTabItemMovimientoFormasPago"
         Me.SuperTabItemMovimientoFormasPago.Text = "Movimientos por Forma de Pago"
         Me.SuperTabItemMovimientoFormasPago.Visible = False
@@ -11080,6 +11105,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbEstadoArticulos.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbEstadoArticulos.FormattingEnabled = True
         Me.CmbEstadoArticulos.Location = New System.Drawing.Point(203, 18)
+        Me.CmbEstadoArticulos.Items.AddRange(New Object() {"TODOS", "ACTIVOS", "INACTIVOS"})
         Me.CmbEstadoArticulos.Name = "CmbEstadoArticulos"
         Me.CmbEstadoArticulos.Size = New System.Drawing.Size(150, 23)
         Me.CmbEstadoArticulos.TabIndex = 14
@@ -11123,6 +11149,7 @@ Partial Class FrmMenuPrincipal
         Me.cmbComercio.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbComercio.FormattingEnabled = True
         Me.cmbComercio.Location = New System.Drawing.Point(107, 18)
+        Me.cmbComercio.Items.AddRange(New Object() {"TODOS", "JUMPSELLER", "WOOCOMMERCE"})
         Me.cmbComercio.Name = "cmbComercio"
         Me.cmbComercio.Size = New System.Drawing.Size(150, 23)
         Me.cmbComercio.TabIndex = 1
@@ -11156,6 +11183,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbbusquedaArt.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbbusquedaArt.FormattingEnabled = True
         Me.CmbbusquedaArt.Location = New System.Drawing.Point(576, 18)
+        Me.CmbbusquedaArt.Items.AddRange(New Object() {"(SELECCIONE)", "TODOS", "CODIGO", "CODIGO DE BARRAS", "NOMBRE"})
         Me.CmbbusquedaArt.Name = "CmbbusquedaArt"
         Me.CmbbusquedaArt.Size = New System.Drawing.Size(150, 23)
         Me.CmbbusquedaArt.TabIndex = 5
@@ -11410,6 +11438,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemArticulos
         '
         Me.SuperTabItemArticulos.AttachedControl = Me.SuperTabControlPanel9
+        Me.SuperTabItemArticulos.Tag = "0"
         Me.SuperTabItemArticulos.Name = "SuperTabItemArticulos"
         Me.SuperTabItemArticulos.Text = "Listado Articulos"
         Me.SuperTabItemArticulos.Visible = False
@@ -11505,6 +11534,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbActividadOpor.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbActividadOpor.FormattingEnabled = True
         Me.CmbActividadOpor.Location = New System.Drawing.Point(491, 18)
+        Me.CmbActividadOpor.Items.AddRange(New Object() {"TODAS", "CON ACTIVIDAD", "SIN ACTIVIDAD"})
         Me.CmbActividadOpor.Name = "CmbActividadOpor"
         Me.CmbActividadOpor.Size = New System.Drawing.Size(150, 23)
         Me.CmbActividadOpor.TabIndex = 5
@@ -11729,6 +11759,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemOportunidades
         '
         Me.SuperTabItemOportunidades.AttachedControl = Me.SuperTabControlPanel10
+        Me.SuperTabItemOportunidades.Tag = "0"
         Me.SuperTabItemOportunidades.Name = "SuperTabItemOportunidades"
         Me.SuperTabItemOportunidades.Text = "OPORTUNIDADES"
         Me.SuperTabItemOportunidades.Visible = False
@@ -11884,6 +11915,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbEstadoActividad.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbEstadoActividad.FormattingEnabled = True
         Me.CmbEstadoActividad.Location = New System.Drawing.Point(652, 18)
+        Me.CmbEstadoActividad.Items.AddRange(New Object() {"TODAS", "PENDIENTES", "REALIZADAS"})
         Me.CmbEstadoActividad.Name = "CmbEstadoActividad"
         Me.CmbEstadoActividad.Size = New System.Drawing.Size(150, 23)
         Me.CmbEstadoActividad.TabIndex = 7
@@ -11979,6 +12011,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemActividades
         '
         Me.SuperTabItemActividades.AttachedControl = Me.SuperTabControlPanel11
+        Me.SuperTabItemActividades.Tag = "0"
         Me.SuperTabItemActividades.Name = "SuperTabItemActividades"
         Me.SuperTabItemActividades.Text = "ACTIVIDADES"
         Me.SuperTabItemActividades.Visible = False
@@ -12171,6 +12204,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemConvertidas
         '
         Me.SuperTabItemConvertidas.AttachedControl = Me.SuperTabControlPanel12
+        Me.SuperTabItemConvertidas.Tag = "0"
         Me.SuperTabItemConvertidas.Name = "SuperTabItemConvertidas"
         Me.SuperTabItemConvertidas.Text = "CONVERTIDAS"
         Me.SuperTabItemConvertidas.Visible = False
@@ -12518,6 +12552,7 @@ Partial Class FrmMenuPrincipal
         'SuperTabItemFacturasPagadas
         '
         Me.SuperTabItemFacturasPagadas.AttachedControl = Me.SuperTabControlPanel13
+        Me.SuperTabItemFacturasPagadas.Tag = "0"
         Me.SuperTabItemFacturasPagadas.Name = "SuperTabItemFacturasPagadas"
         Me.SuperTabItemFacturasPagadas.Text = "Facturas Pagadas"
         Me.SuperTabItemFacturasPagadas.Visible = False
@@ -12626,6 +12661,7 @@ Partial Class FrmMenuPrincipal
         Me.CmbTipoGuiaGD.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbTipoGuiaGD.FormattingEnabled = True
         Me.CmbTipoGuiaGD.Location = New System.Drawing.Point(420, 18)
+        Me.CmbTipoGuiaGD.Items.AddRange(New Object() {"TODAS", "SOLO TRASLADOS", "SIN TRASLADOS"})
         Me.CmbTipoGuiaGD.Name = "CmbTipoGuiaGD"
         Me.CmbTipoGuiaGD.Size = New System.Drawing.Size(150, 23)
         Me.CmbTipoGuiaGD.TabIndex = 5
@@ -13164,60 +13200,70 @@ Partial Class FrmMenuPrincipal
         '
         'SuperTabItem1
         '
+        Me.SuperTabItem1.Tag = "0"
         Me.SuperTabItem1.Name = "SuperTabItem1"
         Me.SuperTabItem1.Text = "SuperTabItem1"
         Me.SuperTabItem1.Visible = False
         '
         'SuperTabItem2
         '
+        Me.SuperTabItem2.Tag = "0"
         Me.SuperTabItem2.Name = "SuperTabItem2"
         Me.SuperTabItem2.Text = "SuperTabItem2"
         Me.SuperTabItem2.Visible = False
         '
         'SuperTabItem3
         '
+        Me.SuperTabItem3.Tag = "0"
         Me.SuperTabItem3.Name = "SuperTabItem3"
         Me.SuperTabItem3.Text = "SuperTabItem3"
         Me.SuperTabItem3.Visible = False
         '
         'SuperTabItem4
         '
+        Me.SuperTabItem4.Tag = "0"
         Me.SuperTabItem4.Name = "SuperTabItem4"
         Me.SuperTabItem4.Text = "SuperTabItem4"
         Me.SuperTabItem4.Visible = False
         '
         'SuperTabItem5
         '
+        Me.SuperTabItem5.Tag = "0"
         Me.SuperTabItem5.Name = "SuperTabItem5"
         Me.SuperTabItem5.Text = "SuperTabItem5"
         Me.SuperTabItem5.Visible = False
         '
         'SuperTabItem6
         '
+        Me.SuperTabItem6.Tag = "0"
         Me.SuperTabItem6.Name = "SuperTabItem6"
         Me.SuperTabItem6.Text = "SuperTabItem6"
         Me.SuperTabItem6.Visible = False
         '
         'SuperTabItem7
         '
+        Me.SuperTabItem7.Tag = "0"
         Me.SuperTabItem7.Name = "SuperTabItem7"
         Me.SuperTabItem7.Text = "SuperTabItem7"
         Me.SuperTabItem7.Visible = False
         '
         'SuperTabItem8
         '
+        Me.SuperTabItem8.Tag = "0"
         Me.SuperTabItem8.Name = "SuperTabItem8"
         Me.SuperTabItem8.Text = "SuperTabItem8"
         Me.SuperTabItem8.Visible = False
         '
         'SuperTabItem9
         '
+        Me.SuperTabItem9.Tag = "0"
         Me.SuperTabItem9.Name = "SuperTabItem9"
         Me.SuperTabItem9.Text = "SuperTabItem9"
         Me.SuperTabItem9.Visible = False
         '
         'SuperTabItem15
         '
+        Me.SuperTabItem15.Tag = "0"
         Me.SuperTabItem15.Name = "SuperTabItem15"
         Me.SuperTabItem15.Text = "SuperTabItem15"
         Me.SuperTabItem15.Visible = False

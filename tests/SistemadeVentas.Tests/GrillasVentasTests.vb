@@ -1,0 +1,77 @@
+''' <summary>
+''' The sales grids' queries as the main window builds them (FrmMenuPrincipal.Filtrar_Cot and
+''' Filtrar_Contratos): the program's own ClsPedido and ClsContrato on the seeded demo database
+''' (BaseDemo), the tab's Tag sent as the status.
+''' </summary>
+Public Class GrillasVentasTests
+
+    Private Shared Function Numeros(ByVal ds As Data.DataSet) As String
+        Return String.Join(",", ds.Tables(0).Rows.Cast(Of Data.DataRow).Select(Function(r) r("numdoc").ToString()))
+    End Function
+
+    <Fact>
+    Public Sub Cotizaciones_EmitidasAceptadasYVencidas()
+        Using bd As New BaseDemo()
+            Dim cot = bd.Nuevo("ClsPedido")
+            Dim filtro = Function(estado As Integer, estadoFiltro As Integer)
+                             Dim p As New Collections.Generic.Dictionary(Of String, String)
+                             p("FecIni") = DateSerial(Year(Date.Now), Month(Date.Now), 1)
+                             p("FecFin") = DateSerial(Year(Date.Now), Month(Date.Now) + 1, 0)
+                             p("Rut") = 0 : p("CodDoc") = 1 : p("login") = "*" : p("analisis") = 0 : p("unineg") = 0
+                             p("codloc") = 0 : p("tipoVenta") = -1 : p("Estado") = estado
+                             p("Fecha_Validez") = If(estado = 3, Date.Now.ToString(), "")
+                             p("Vendedor") = "0" : p("numPedido") = "0" : p("numCotizacion") = "0" : p("EstadoFiltro") = estadoFiltro
+                             Return p
+                         End Function
+            Assert.Equal("104,103,102,101", Numeros(cot.Lista_Cotizaciones(filtro(1, 0), "")))
+            Assert.Equal("103", Numeros(cot.Lista_Cotizaciones(filtro(1, 3), "")))
+            Assert.Equal("102", Numeros(cot.Lista_Cotizaciones(filtro(2, 0), "")))
+            Assert.Equal("104", Numeros(cot.Lista_Cotizaciones(filtro(3, 0), "")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Pedidos_PendientesYEntregadosDeHoy()
+        Using bd As New BaseDemo()
+            Dim ped = bd.Nuevo("ClsPedido")
+            Dim filtro = Function(estado As Integer, vendedor As String)
+                             Dim p As New Collections.Generic.Dictionary(Of String, String)
+                             p("FecIni") = Date.Now : p("FecFin") = Date.Now
+                             p("Rut") = 0 : p("CodDoc") = 2 : p("login") = "*" : p("analisis") = 0 : p("unineg") = 0
+                             p("codloc") = 0 : p("tipoVenta") = -1 : p("Estado") = estado : p("Fecha_Validez") = ""
+                             p("Vendedor") = vendedor : p("numOrdenCompra") = "" : p("numPedido") = "0"
+                             Return p
+                         End Function
+            Assert.Equal("202,201", Numeros(ped.Lista_Pedidos(filtro(0, "0"), "")))
+            Assert.Equal("201", Numeros(ped.Lista_Pedidos(filtro(3, "0"), "")))
+            Assert.Equal("202", Numeros(ped.Lista_Pedidos(filtro(2, "0"), "")))
+            Assert.Equal("202", Numeros(ped.Lista_Pedidos(filtro(0, "1"), "")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Contratos_VigentesVencidosDetalleYFacturados()
+        Using bd As New BaseDemo()
+            Dim contratos = bd.Nuevo("ClsContrato")
+            Dim filtro = Function(tipo As Integer, menorIgualA As Date, mayorA As Date)
+                             Dim p As New Collections.Generic.Dictionary(Of String, String)
+                             p("CodDoc") = 0 : p("Estado") = 0 : p("Fecha_Validez") = 0 : p("analisis") = 0 : p("unineg") = "0"
+                             p("codloc") = 0 : p("FecIni") = DateSerial(1900, 1, 1) : p("FecFin") = DateSerial(9999, 12, 31)
+                             p("Filtro") = 1 : p("puntoventa") = 1 : p("login") = "*" : p("Rut") = "0" : p("tipo") = tipo
+                             p("inhabilitado") = "-1" : p("tipoContrato") = "0"
+                             p("fechaTerminoMenorIgualA") = menorIgualA.ToString : p("fechaTerminoMayorA") = mayorA.ToString
+                             Return p
+                         End Function
+            Dim nada = DateSerial(1900, 1, 1)
+            Dim hoy = Date.Today
+            Assert.Equal("1,2", Numeros(contratos.Lista_Contratos(filtro(1, nada, hoy), "")))
+            Assert.Equal("", Numeros(contratos.Lista_Contratos(filtro(1, hoy, nada), "")))
+            bd.Ejecutar("UPDATE cotContrato SET fecha_termino = DATEADD(day, -1, GETDATE()) WHERE numdoc = 2")
+            Assert.Equal("1", Numeros(contratos.Lista_Contratos(filtro(1, nada, hoy), "")))
+            Assert.Equal("2", Numeros(contratos.Lista_Contratos(filtro(1, hoy, nada), "")))
+            Assert.Equal("1,1,2", Numeros(contratos.Lista_Contratos(filtro(3, nada, nada), "")))
+            Assert.Equal("2", Numeros(contratos.Lista_Contratos(filtro(4, nada, nada), "")))
+        End Using
+    End Sub
+
+End Class
