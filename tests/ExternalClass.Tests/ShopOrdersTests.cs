@@ -1,34 +1,16 @@
-using System;
-using System.Diagnostics;
 using System.IO;
-using System.Net;
-using System.Net.Sockets;
-using System.Threading;
+using Tests.Shared;
 using ExternalClass;
 using Newtonsoft.Json;
 using Xunit;
 
 namespace ExternalClass.Tests {
   /// <summary>Runs the shop stand-in (stubs/ShopApi) on 127.0.0.1 over an orders file of the test's own.</summary>
-  public sealed class ShopStandIn : IDisposable {
-    private readonly Process process;
-    public readonly string File = Path.GetTempFileName();
-    public readonly string Url;
-
-    public ShopStandIn() {
-      string dir = AppDomain.CurrentDomain.BaseDirectory;
-      while (!System.IO.File.Exists(Path.Combine(dir, "Enterprise.sln"))) dir = Path.GetDirectoryName(dir);
-      var probe = new TcpListener(IPAddress.Loopback, 0);
-      probe.Start();
-      int port = ((IPEndPoint)probe.LocalEndpoint).Port;
-      probe.Stop();
-      Url = "http://127.0.0.1:" + port;
-      process = Process.Start(new ProcessStartInfo("dotnet", $"\"{Path.Combine(dir, "stubs/ShopApi/bin/Debug/ShopApi.dll")}\" {port} \"{File}\"") {
-        UseShellExecute = false, RedirectStandardOutput = true });
-      process.StandardOutput.ReadLine();
-    }
-
-    public void Dispose() { process.Kill(); process.WaitForExit(); }
+  public sealed class ShopStandIn : StandIn {
+    public static readonly string Orders = Path.GetTempFileName();
+    public ShopStandIn() : base("stubs/ShopApi/bin/Debug/ShopApi.dll", "{0} \"" + Orders + "\"") { }
+    public string File => Orders;
+    public string Url => "http://127.0.0.1:" + Port;
   }
 
   public class ShopOrdersTests : IClassFixture<ShopStandIn> {
