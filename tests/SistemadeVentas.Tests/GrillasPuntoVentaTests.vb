@@ -57,7 +57,7 @@ Public NotInheritable Class BaseDemo
     Implements IDisposable
 
     Private ReadOnly servidor As Process
-    Private ReadOnly xvfb As Process
+    Private Shared xvfb As Process
     Private ReadOnly datos As String = Path.Combine(Path.GetTempPath(), "ventas-pv-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly programa As Reflection.Assembly
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
@@ -68,9 +68,14 @@ Public NotInheritable Class BaseDemo
         While Not Directory.Exists(Path.Combine(raiz, "020_SistemadeVentas"))
             raiz = Path.GetDirectoryName(raiz)
         End While
-        xvfb = Process.Start(New ProcessStartInfo("Xvfb", "-displayfd 1 -screen 0 1024x768x24 -nolisten tcp") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
-        Environment.SetEnvironmentVariable("DISPLAY", ":" & xvfb.StandardOutput.ReadLine())
+        ' The program's classes may open the display; a display of its own only when there is none, kept
+        ' to the end of the run, since the test host keeps its connection to it.
+        If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("DISPLAY")) Then
+            xvfb = Process.Start(New ProcessStartInfo("Xvfb", "-displayfd 1 -screen 0 1024x768x24 -nolisten tcp") With {
+                .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Environment.SetEnvironmentVariable("DISPLAY", ":" & xvfb.StandardOutput.ReadLine())
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() xvfb.Kill()
+        End If
         programa = Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "Sistema de Ventas.exe"))
 
         Dim sonda As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -103,8 +108,6 @@ Public NotInheritable Class BaseDemo
         Threading.Thread.CurrentThread.CurrentCulture = cultura
         servidor.Kill()
         servidor.WaitForExit()
-        xvfb.Kill()
-        xvfb.WaitForExit()
         Directory.Delete(datos, True)
     End Sub
 
