@@ -97,6 +97,31 @@ Public NotInheritable Class BaseDemo
         Return Activator.CreateInstance(programa.GetType("Sistema_de_Ventas." & clase), StrCon)
     End Function
 
+    ''' <summary>
+    ''' Sets the program's globals (MdlVariables) as its start does for the demo session (company
+    ''' 76123456, user DEMO, this stand-in), then creates the form or class named, with no arguments.
+    ''' </summary>
+    Public Function Formulario(ByVal nombre As String) As Object
+        Variable("mi_Servidor") = StrCon.Split(";"c)(0).Substring("Data Source=".Length)
+        Variable("usuario") = "sa"
+        Variable("pass") = "x"
+        Variable("rutempresa") = "76123456"
+        Variable("bdempresa") = "Prixus_76123456"
+        Variable("login_id") = "DEMO"
+        Variable("StrCon") = StrCon
+        Return Activator.CreateInstance(programa.GetType("Sistema_de_Ventas." & nombre))
+    End Function
+
+    ''' <summary>Reads or writes one of the program's globals (MdlVariables).</summary>
+    Public Property Variable(ByVal nombre As String) As Object
+        Get
+            Return programa.GetType("Sistema_de_Ventas.MdlVariables").GetField(nombre).GetValue(Nothing)
+        End Get
+        Set(value As Object)
+            programa.GetType("Sistema_de_Ventas.MdlVariables").GetField(nombre).SetValue(Nothing, value)
+        End Set
+    End Property
+
     Public Sub Ejecutar(ByVal sql As String)
         Using cn As New SqlClient.SqlConnection(StrCon)
             cn.Open()
