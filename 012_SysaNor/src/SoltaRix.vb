@@ -216,6 +216,7 @@ Public Class SoltaRix
     ''' </summary>
     Public dirdellog As String = My.Application.Info.DirectoryPath & "\log\" & "T_Log.txt"
     Dim cancelSale As Boolean = False
+    Dim saliendo As Boolean = False
     Dim saleMode As Boolean = False
     Dim voucher As String
     Dim voucherType As String
@@ -1115,6 +1116,10 @@ Public Class SoltaRix
             ' On the UI thread InvokeRequired is False, so this second call takes the Else branch.
             Invoke(Sub() ExitPOS())
         Else
+            ' A step that ends the operation calls ExitPOS from ResponseWorker and from Send; the
+            ' second call, let in by the first one's DoEvents, must not close the form again.
+            If saliendo Then Exit Sub
+            saliendo = True
             FillProgressBar(100)
             Thread.Sleep(2000)
             Application.DoEvents()

@@ -4,7 +4,7 @@ Public Class SoltaRixTests
     ''' The dialog polls the terminal stand-in, sends the close and hands back its function code.
     ''' It needs a display: without DISPLAY the test starts its own Xvfb.
     ''' </summary>
-    <Fact(Skip:="Under Mono the dialog at times stays open after the terminal has answered (its last progress report is dropped as stale), which would hang the run; see the README")>
+    <Fact>
     Public Sub CloseThroughTheDialogReturnsTheCloseCode()
         Dim folder = Path.Combine(Path.GetTempPath(), "pty-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
