@@ -515,6 +515,8 @@ Partial Public Class FrmMenuPrincipal
 
         BackgroundWorker3.RunWorkerAsync()
         BackgroundWorker4.RunWorkerAsync()
+        ' The WooCommerce poll loops without pause while the shop is off, so it runs only when it is on.
+        If ParametrosVentas.woocomhabilitar Then BackgroundWorker5_WooCommerce.RunWorkerAsync()
 
         ' The form is never shown. Its Load handler is called directly so BorrarBuffer runs on
         ' loaded state, and then the form is disposed.

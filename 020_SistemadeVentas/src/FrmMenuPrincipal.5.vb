@@ -164,6 +164,27 @@ Partial Public Class FrmMenuPrincipal
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Shows what the sensor found on the UI thread: 1 the server answers (a message left for this
+    ''' session in the Log table is shown once), 2 the server does not answer, 3 the session was
+    ''' closed remotely, so the program ends as it does when the session row is gone.
+    ''' </summary>
+    Private Sub BackgroundWorkerSensor_ProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles BackgroundWorkerSensor.ProgressChanged
+        Select Case e.ProgressPercentage
+            Case 1
+                If Not String.IsNullOrEmpty(msgusr) Then
+                    Mensaje_Balloom(Me, "Sistema de Ventas", msgusr, 10, 1)
+                    msgusr = ""
+                End If
+            Case 2
+                Mensaje_Balloom(Me, "Sistema de Ventas", "Sin conexión con " & mi_Servidor, 5, 3)
+            Case 3
+                Mensaje_Balloom(Me, "Sistema de Ventas", "Sesión cerrada por el administrador. Se cerrará modulo actual", 5, 4)
+                modoexit = 1
+                Application.Exit()
+        End Select
+    End Sub
+
     Private Sub BtnPedido_Click(sender As Object, e As EventArgs) Handles BtnPedido.Click
         Try 'VALIDA QUE EL FORMULARIO DOCUMENTO NO ESTE ABIERTO
             Dim formX As Form = Nothing

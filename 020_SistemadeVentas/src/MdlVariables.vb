@@ -333,7 +333,7 @@ Module MdlVariables
     ''' Miproceso.Id.
     ''' </summary>
     Public Miproceso As System.Diagnostics.Process
-    Private msgusr As String
+    Public msgusr As String
     Public fechaGenerarDeuda As Date
     Public horaGenerarDeuda As Date
 

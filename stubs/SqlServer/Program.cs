@@ -3,6 +3,7 @@
 using System;
 using System.Collections.Generic;
 using System.IO;
+using System.Linq;
 using System.Net;
 using System.Net.Sockets;
 using System.Text.RegularExpressions;
@@ -54,11 +55,38 @@ namespace SqlServer
                 try
                 {
                     client.NoDelay = true;
-                    new TdsConnection(client.GetStream(), session).Run();
+                    new TdsConnection(client.GetStream(), session) { ClientProcess = PeerProcess((IPEndPoint)client.Client.RemoteEndPoint) }.Run();
                 }
                 catch (IOException) { }
                 catch (Exception e) { Console.Error.WriteLine("session " + session.Spid + ": " + e); }
             }
+        }
+
+        /// <summary>
+        /// The id of the process of this machine that holds the client end of a connection (from
+        /// /proc), or 0. SQL Server shows the process id a client gives at login; Mono's SqlClient
+        /// gives a random number there, so the program's own id is found from its socket.
+        /// </summary>
+        static int PeerProcess(IPEndPoint peer)
+        {
+            try
+            {
+                string port = ":" + peer.Port.ToString("X4");
+                string inode = File.ReadLines("/proc/net/tcp").Concat(File.ReadLines("/proc/net/tcp6"))
+                    .Select(l => l.Split(' ', StringSplitOptions.RemoveEmptyEntries))
+                    .Where(f => f.Length > 9 && f[1].EndsWith(port)).Select(f => "socket:[" + f[9] + "]").FirstOrDefault();
+                foreach (var dir in inode == null ? new string[0] : Directory.GetDirectories("/proc"))
+                {
+                    if (!int.TryParse(Path.GetFileName(dir), out int pid)) continue;
+                    try
+                    {
+                        if (Directory.GetFiles(dir + "/fd").Any(fd => new FileInfo(fd).LinkTarget == inode)) return pid;
+                    }
+                    catch (Exception) { }
+                }
+            }
+            catch (Exception) { }
+            return 0;
         }
 
         /// <summary>Runs a T-SQL script batch by batch (GO lines separate them); returns the number of failed batches.</summary>

@@ -34,6 +34,10 @@ namespace SqlServer
 
         public long DbId(string name)
         {
+            // A second name of a database is a link to its file, and shares its id.
+            string file = Path.Combine(DataDir, name.ToLowerInvariant() + ".db");
+            string target = File.Exists(file) ? new FileInfo(file).LinkTarget : null;
+            if (target != null) name = Path.GetFileNameWithoutExtension(target);
             lock (ids)
             {
                 int i = ids.FindIndex(x => x.Equals(name, StringComparison.OrdinalIgnoreCase));
@@ -42,10 +46,12 @@ namespace SqlServer
             }
         }
 
+        /// <summary>Every database name, second names included.</summary>
         public List<string> Databases()
         {
-            foreach (var f in Directory.GetFiles(DataDir, "*.db")) DbId(Path.GetFileNameWithoutExtension(f));
-            lock (ids) return ids.ToList();
+            var names = Directory.GetFiles(DataDir, "*.db").Select(f => Path.GetFileNameWithoutExtension(f)).ToList();
+            foreach (var n in names) DbId(n);
+            lock (ids) return ids.Union(names, StringComparer.OrdinalIgnoreCase).ToList();
         }
 
         public Session Open()

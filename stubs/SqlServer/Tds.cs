@@ -19,6 +19,9 @@ namespace SqlServer
         bool inProc;
         string loginDatabase;
 
+        /// <summary>The client's process id when it is known from the connection, else 0.</summary>
+        public int ClientProcess;
+
         public TdsConnection(Stream stream, Session session)
         {
             this.stream = stream;
@@ -131,7 +134,7 @@ namespace SqlServer
             int pid = BitConverter.ToInt32(m, 16);
             if (db.Length == 0) db = "master";
             session.HostName = host;
-            session.HostProcess = pid;
+            session.HostProcess = ClientProcess > 0 ? ClientProcess : pid;
             session.Program = app;
             session.Login = user;
             try

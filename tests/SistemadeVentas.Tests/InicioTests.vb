@@ -20,6 +20,22 @@ Public Class InicioTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MensajeYCierreRemotos_PorLaTablaLog()
+        Using demo As New ProgramaDemo()
+            Assert.True(demo.EsperarVentana("COMERCIAL DEMO SPA"), "la ventana principal no se abrió")
+            demo.Ejecutar("UPDATE [Log] SET estado = 2, msg = 'Aviso' WHERE login_id = 'DEMO'")
+            Dim mostrado = Function() demo.Ventanas().Any(Function(v) v.Contains("""Información"""))
+            Dim limite = Date.Now.AddSeconds(60)
+            While Date.Now < limite AndAlso Not mostrado()
+                Threading.Thread.Sleep(1000)
+            End While
+            Assert.True(mostrado(), "el mensaje no se mostró")
+            demo.Ejecutar("UPDATE [Log] SET estado = 1 WHERE login_id = 'DEMO'")
+            Assert.True(demo.Programa.WaitForExit(60000), "el programa siguió abierto tras el cierre remoto")
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
@@ -87,16 +103,20 @@ Public NotInheritable Class ProgramaDemo
         Dim limite = Date.Now.AddMinutes(3)
         Dim vistas = 0
         While Date.Now < limite AndAlso Not Programa.HasExited
-            Dim xwininfo As New ProcessStartInfo("xwininfo", "-display " & pantalla & " -root -children") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-            Dim ventanas As String()
-            Using p = Process.Start(xwininfo)
-                ventanas = p.StandardOutput.ReadToEnd().Split(ChrW(10)).Where(Function(l) l.Contains("""") AndAlso Not l.Contains("""mono""")).ToArray()
-            End Using
+            Dim ventanas = Me.Ventanas()
             vistas = If(ventanas.Length = 1 AndAlso ventanas(0).Contains(texto), vistas + 1, 0)
             If vistas = 2 Then Return True
             Threading.Thread.Sleep(2000)
         End While
         Return False
+    End Function
+
+    ''' <summary>The program's windows on its display (xwininfo lines), without Mono's own.</summary>
+    Public Function Ventanas() As String()
+        Dim xwininfo As New ProcessStartInfo("xwininfo", "-display " & pantalla & " -root -children") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p = Process.Start(xwininfo)
+            Return p.StandardOutput.ReadToEnd().Split(ChrW(10)).Where(Function(l) l.Contains("""") AndAlso Not l.Contains("""mono""")).ToArray()
+        End Using
     End Function
 
     Public Sub Ejecutar(ByVal sql As String)

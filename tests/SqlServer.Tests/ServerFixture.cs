@@ -10,7 +10,7 @@ namespace SqlServer.Tests
     public sealed class ServerFixture : IDisposable
     {
         readonly Process process;
-        readonly string data;
+        public readonly string Data;
         public readonly int Port;
 
         public ServerFixture()
@@ -25,8 +25,8 @@ namespace SqlServer.Tests
             probe.Start();
             Port = ((IPEndPoint)probe.LocalEndpoint).Port;
             probe.Stop();
-            data = Path.Combine(Path.GetTempPath(), "sqlserver-tests-" + Guid.NewGuid().ToString("N"));
-            var start = new ProcessStartInfo("dotnet", "\"" + dll + "\" --port " + Port + " --data \"" + data + "\" \"" + Path.Combine(dir, "schema.sql") + "\"")
+            Data = Path.Combine(Path.GetTempPath(), "sqlserver-tests-" + Guid.NewGuid().ToString("N"));
+            var start = new ProcessStartInfo("dotnet", "\"" + dll + "\" --port " + Port + " --data \"" + Data + "\" \"" + Path.Combine(dir, "schema.sql") + "\"")
             {
                 UseShellExecute = false,
                 RedirectStandardOutput = true
@@ -49,7 +49,7 @@ namespace SqlServer.Tests
         {
             if (!process.HasExited) process.Kill();
             process.WaitForExit();
-            if (Directory.Exists(data)) Directory.Delete(data, true);
+            if (Directory.Exists(Data)) Directory.Delete(Data, true);
         }
     }
 }

@@ -189,14 +189,20 @@ namespace SqlServer.Tests
         }
 
         [Fact]
-        public void SysProcesses_ListsThisConnection()
+        public void SysProcesses_ListsThisConnectionWithItsProcessAndDatabaseNames()
         {
-            using (var c = Open("master"))
+            // a second name of Tienda: a link to its file, as the program's company database has
+            System.Diagnostics.Process.Start("ln", "-s tienda.db \"" + System.IO.Path.Combine(server.Data, "segunda.db") + "\"").WaitForExit();
+            using (var c = Open())
             {
-                var cmd = new SqlCommand("SELECT b.name FROM sys.sysprocesses AS a INNER JOIN sys.sysdatabases AS b ON a.dbid = b.dbid " +
-                                         "WHERE a.hostname = @host AND a.spid = @@SPID", c);
+                var cmd = new SqlCommand("SELECT a.hostprocess, b.name FROM sys.sysprocesses AS a INNER JOIN sys.sysdatabases AS b ON a.dbid = b.dbid " +
+                                         "WHERE a.hostname = @host AND a.spid = @@SPID ORDER BY b.name", c);
                 cmd.Parameters.AddWithValue("@host", Environment.MachineName);
-                Assert.Equal("master", cmd.ExecuteScalar());
+                var rows = Fill(cmd).Rows;
+                Assert.Equal(2, rows.Count);
+                Assert.Equal(System.Diagnostics.Process.GetCurrentProcess().Id.ToString(), rows[0][0].ToString());
+                Assert.Equal("segunda", rows[0][1]);
+                Assert.Equal("tienda", rows[1][1]);
             }
         }
     }
