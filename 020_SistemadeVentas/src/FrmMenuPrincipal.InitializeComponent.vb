@@ -26,6 +26,7 @@ Partial Class FrmMenuPrincipal
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.PanelContab = New System.Windows.Forms.Panel()
         Me.Office2007StartButton1 = New DevComponents.DotNetBar.Office2007StartButton()
         Me.GalleryContainer2 = New DevComponents.DotNetBar.GalleryContainer()
         Me.LabelItem1 = New DevComponents.DotNetBar.LabelItem()
@@ -4843,9 +4844,7 @@ Partial Class FrmMenuPrincipal
         Me.GroupPanel6.Controls.Add(Me.BtnEmitirDte)
         Me.GroupPanel6.Controls.Add(Me.CmbUsuarioS)
         Me.GroupPanel6.Controls.Add(Me.LabelX62)
-        Me.GroupPanel6.Controls.Add(Me.CheckContab)
-        Me.GroupPanel6.Controls.Add(Me.CheckNoContab)
-        Me.GroupPanel6.Controls.Add(Me.CheckTodos)
+        Me.GroupPanel6.Controls.Add(Me.PanelContab)
         Me.GroupPanel6.Controls.Add(Me.CmbCodloc)
         Me.GroupPanel6.Controls.Add(Me.TxtdigcteDoc)
         Me.GroupPanel6.Controls.Add(Me.CmbCodDoc)
@@ -4872,6 +4871,15 @@ Partial Class FrmMenuPrincipal
         Me.GroupPanel6.Name = "GroupPanel6"
         Me.GroupPanel6.Size = New System.Drawing.Size(990, 157)
         Me.GroupPanel6.TabIndex = 1
+        '
+        'PanelContab: the three accounting options are one option group of their own.
+        '
+        Me.PanelContab.Controls.Add(Me.CheckContab)
+        Me.PanelContab.Controls.Add(Me.CheckNoContab)
+        Me.PanelContab.Controls.Add(Me.CheckTodos)
+        Me.PanelContab.Location = New System.Drawing.Point(576, 45)
+        Me.PanelContab.Name = "PanelContab"
+        Me.PanelContab.Size = New System.Drawing.Size(333, 23)
         '
         'BtnExportarDocumentos
         '
@@ -5068,8 +5076,9 @@ Partial Class FrmMenuPrincipal
         'CheckTodos
         '
         Me.CheckTodos.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.CheckTodos.Location = New System.Drawing.Point(576, 45)
+        Me.CheckTodos.Location = New System.Drawing.Point(0, 0)
         Me.CheckTodos.Name = "CheckTodos"
+        Me.CheckTodos.Checked = True
         Me.CheckTodos.Size = New System.Drawing.Size(105, 23)
         Me.CheckTodos.TabIndex = 22
         Me.CheckTodos.Text = "Todos"
@@ -5077,7 +5086,7 @@ Partial Class FrmMenuPrincipal
         'CheckNoContab
         '
         Me.CheckNoContab.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.CheckNoContab.Location = New System.Drawing.Point(687, 45)
+        Me.CheckNoContab.Location = New System.Drawing.Point(111, 0)
         Me.CheckNoContab.Name = "CheckNoContab"
         Me.CheckNoContab.Size = New System.Drawing.Size(105, 23)
         Me.CheckNoContab.TabIndex = 23
@@ -5086,7 +5095,7 @@ Partial Class FrmMenuPrincipal
         'CheckContab
         '
         Me.CheckContab.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.CheckContab.Location = New System.Drawing.Point(798, 45)
+        Me.CheckContab.Location = New System.Drawing.Point(222, 0)
         Me.CheckContab.Name = "CheckContab"
         Me.CheckContab.Size = New System.Drawing.Size(105, 23)
         Me.CheckContab.TabIndex = 24
@@ -7377,6 +7386,7 @@ Partial Class FrmMenuPrincipal
         Me.CheckBoxContratoTodo.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
         Me.CheckBoxContratoTodo.Location = New System.Drawing.Point(117, 20)
         Me.CheckBoxContratoTodo.Name = "CheckBoxContratoTodo"
+        Me.CheckBoxContratoTodo.Checked = True
         Me.CheckBoxContratoTodo.Size = New System.Drawing.Size(105, 23)
         Me.CheckBoxContratoTodo.TabIndex = 1
         Me.CheckBoxContratoTodo.Text = "Todos"
@@ -7403,6 +7413,7 @@ Partial Class FrmMenuPrincipal
         '
         Me.CheckBoxContratoResumen.Location = New System.Drawing.Point(864, 18)
         Me.CheckBoxContratoResumen.Name = "CheckBoxContratoResumen"
+        Me.CheckBoxContratoResumen.Checked = True
         Me.CheckBoxContratoResumen.Size = New System.Drawing.Size(105, 23)
         Me.CheckBoxContratoResumen.TabIndex = 5
         Me.CheckBoxContratoResumen.Text = "Resumen"
@@ -7460,6 +7471,7 @@ Partial Class FrmMenuPrincipal
         Me.CheckBoxContratoTodas.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
         Me.CheckBoxContratoTodas.Location = New System.Drawing.Point(117, 20)
         Me.CheckBoxContratoTodas.Name = "CheckBoxContratoTodas"
+        Me.CheckBoxContratoTodas.Checked = True
         Me.CheckBoxContratoTodas.Size = New System.Drawing.Size(105, 23)
         Me.CheckBoxContratoTodas.TabIndex = 1
         Me.CheckBoxContratoTodas.Text = "Todas"
@@ -9409,6 +9421,7 @@ Partial Class FrmMenuPrincipal
         Me.chxDocumRecibMesActua.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
         Me.chxDocumRecibMesActua.Location = New System.Drawing.Point(6, 45)
         Me.chxDocumRecibMesActua.Name = "chxDocumRecibMesActua"
+        Me.chxDocumRecibMesActua.Checked = True
         Me.chxDocumRecibMesActua.Size = New System.Drawing.Size(105, 23)
         Me.chxDocumRecibMesActua.TabIndex = 10
         Me.chxDocumRecibMesActua.Text = "Mes Actual"
@@ -9860,6 +9873,7 @@ Partial Class FrmMenuPrincipal
         Me.chxRcofMesActual.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
         Me.chxRcofMesActual.Location = New System.Drawing.Point(627, 18)
         Me.chxRcofMesActual.Name = "chxRcofMesActual"
+        Me.chxRcofMesActual.Checked = True
         Me.chxRcofMesActual.Size = New System.Drawing.Size(105, 23)
         Me.chxRcofMesActual.TabIndex = 6
         Me.chxRcofMesActual.Text = "Mes Actual"
@@ -10525,6 +10539,7 @@ Partial Class FrmMenuPrincipal
         Me.rbCesionMesActual.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
         Me.rbCesionMesActual.Location = New System.Drawing.Point(6, 45)
         Me.rbCesionMesActual.Name = "rbCesionMesActual"
+        Me.rbCesionMesActual.Checked = True
         Me.rbCesionMesActual.Size = New System.Drawing.Size(105, 23)
         Me.rbCesionMesActual.TabIndex = 9
         Me.rbCesionMesActual.Text = "Mes Actual"
@@ -13576,4 +13591,5 @@ Partial Class FrmMenuPrincipal
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents PanelContab As System.Windows.Forms.Panel
 End Class

@@ -1,24 +1,53 @@
 ''' <summary>
-''' The filters of the main window's document and guide grids, as Filtrar_Documentos and
-''' Filtrar_Guias hand them to the program's own ClsEncabezado (Lista_DocumentoS, Lista_Guias), on
-''' the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb): dates as es-CL text, both bounds
-''' at this instant for "today".
+''' The main window's document grid through its own ribbon button and filter (FrmMenuPrincipal), and
+''' the guide filters as Filtrar_Guias hands them to the program's own ClsEncabezado (Lista_Guias), on
+''' the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb).
 ''' </summary>
 Public Class GrillasDocumentosTests
 
     <Fact>
-    Public Sub DocumentosDeHoy_EmitidosYPorEmitirSeparadosPorFlgImp()
+    Public Sub DocumentosEmitidos_ElBotonDeLaCintaListaLosDeHoyConSusFiltros()
         Using bd As New BaseDemo()
-            Dim enc = bd.Nuevo("ClsEncabezado")
-            Dim emitidos = Folios(enc.Lista_DocumentoS(Documentos("S")))
-            Dim porEmitir = Folios(enc.Lista_DocumentoS(Documentos("N")))
+            EnHiloSta(Sub()
+                Dim menu = bd.Formulario("FrmMenuPrincipal")
+                Dim miembro = Function(nombre As String) menu.GetType().GetProperty(nombre, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(menu)
+                Dim grilla = Function() CType(miembro("DgvListaDoc").Rows, IEnumerable).Cast(Of Object)().Select(Function(f) f.Cells("numinv").Value.ToString()).ToArray()
+                ' What the window's Load sets up for the grid: the session's classes and the check column.
+                Dim campos = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+                For Each campo In {"unusuario:Usuarios", "unEncabezado:ClsEncabezado", "ParametrosVen:ParametrosVen"}
+                    menu.GetType().GetField(campo.Split(":"c)(0), campos).SetValue(menu, bd.Nuevo(campo.Split(":"c)(1)))
+                Next
+                menu.GetType().GetField("chek", campos).GetValue(menu).Name = "Sel"
+                ' A click as the window's hidden buttons take it.
+                Dim pulsar = Sub(nombre As String) miembro(nombre).GetType().GetMethod("OnClick", campos).Invoke(miembro(nombre), {EventArgs.Empty})
+                pulsar("BtnDocumentosEmitidos")
+                Dim emitidos = grilla()
+                Assert.Contains("1001", emitidos)
+                Assert.Contains("501", emitidos)
+                Assert.DoesNotContain("1002", emitidos)
 
-            Assert.Contains("1001", emitidos)
-            Assert.Contains("501", emitidos)
-            Assert.DoesNotContain("1002", emitidos)
-            Assert.Contains("1002", porEmitir)
-            Assert.DoesNotContain("1001", porEmitir)
+                miembro("CheckContab").Checked = True
+                pulsar("BtnFiltrarDoc")
+                Assert.Empty(grilla())
+            End Sub)
         End Using
+    End Sub
+
+    ' The main window asks for a single-threaded apartment on the thread that creates it, as the
+    ' program's own start thread is.
+    Friend Shared Sub EnHiloSta(ByVal cuerpo As Action)
+        Dim fallo As Exception = Nothing
+        Dim hilo As New Threading.Thread(Sub()
+                                             Try
+                                                 cuerpo()
+                                             Catch ex As Exception
+                                                 fallo = ex
+                                             End Try
+                                         End Sub)
+        hilo.SetApartmentState(Threading.ApartmentState.STA)
+        hilo.Start()
+        hilo.Join()
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
     End Sub
 
     <Fact>
@@ -34,16 +63,6 @@ Public Class GrillasDocumentosTests
             Assert.Empty(facturadas.Select("numinv = 2002"))
         End Using
     End Sub
-
-    ' The keys Filtrar_Documentos fills when the tab opens on "today" with every combo on its
-    ' "all" row; the business-unit combo has no selection, so unineg goes empty.
-    Private Shared Function Documentos(ByVal flgimp As String) As Dictionary(Of String, String)
-        Return New Dictionary(Of String, String) From {
-            {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"Filtro", "1"},
-            {"codloc", "0"}, {"FlgImp", flgimp}, {"puntoventa", "0"}, {"codpag", "0"}, {"login", "*"},
-            {"vendedor", "0"}, {"cajero", "0"}, {"unineg", ""}, {"contab", "-1"}, {"numdoc", ""},
-            {"origen", "-1"}, {"muestraCompra", "0"}}
-    End Function
 
     ' Filtrar_Guias on "this month" (CheckUltMesGuia), every guide type and number.
     Private Shared Function Guias(ByVal filtro As String) As Dictionary(Of String, String)
