@@ -73,7 +73,21 @@ INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag) V
 GO
 CREATE TABLE InvFamilia (
     codfam varchar(10) NOT NULL PRIMARY KEY,
-    nomfam varchar(100) NOT NULL
+    nomfam varchar(100) NOT NULL,
+    facturable int NOT NULL DEFAULT 1,
+    controlstock int NOT NULL DEFAULT 1,
+    validastock int NOT NULL DEFAULT 0,
+    validastockNP int NOT NULL DEFAULT 0,
+    exento int NOT NULL DEFAULT 0,
+    materiaprima int NULL,
+    productoterminado int NULL,
+    departamento int NULL,
+    merma int NULL,
+    ctaproductoterminado varchar(50) NULL,
+    idcategoria_Jumpseller int NULL,
+    idcategoria_WooCommerce int NULL,
+    activaWooCommerce int NULL,
+    activaJumpSeller int NULL
 )
 INSERT INTO InvFamilia (codfam, nomfam) VALUES ('01', 'HERRAMIENTAS')
 GO
