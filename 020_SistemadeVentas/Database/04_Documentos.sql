@@ -11,7 +11,12 @@ GO
 CREATE TABLE conUnidadNegocio (
     idUniNeg int NOT NULL PRIMARY KEY,
     descripcion varchar(100) NOT NULL,
-    activo bit NOT NULL DEFAULT 1
+    activo bit NOT NULL DEFAULT 1,
+    comentario varchar(200) NULL,
+    ctacontable int NULL,
+    loging varchar(100) NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
 )
 INSERT INTO conUnidadNegocio (idUniNeg, descripcion, activo) VALUES (1, 'VENTAS', 1)
 INSERT INTO conUnidadNegocio (idUniNeg, descripcion, activo) VALUES (2, 'SERVICIOS', 1)
@@ -95,6 +100,12 @@ CREATE TABLE InvSubFamilia (
     codfam varchar(10) NOT NULL,
     codsub varchar(10) NOT NULL,
     nomsub varchar(100) NOT NULL,
+    ctacontable varchar(50) NULL,
+    codgrupo int NULL,
+    ctaproductoterminado varchar(50) NULL,
+    ctamateriaprima varchar(50) NULL,
+    idWooCommerce int NULL,
+    activaWooCommerce int NULL,
     PRIMARY KEY (codfam, codsub)
 )
 INSERT INTO InvSubFamilia (codfam, codsub, nomsub) VALUES ('01', '01', 'MANUALES')
@@ -110,7 +121,8 @@ CREATE TABLE InvArticulos (
     nomart varchar(200) NOT NULL,
     precio decimal(18,4) NOT NULL DEFAULT 0,
     costo decimal(18,4) NOT NULL DEFAULT 0,
-    stogen decimal(18,4) NOT NULL DEFAULT 0
+    stogen decimal(18,4) NOT NULL DEFAULT 0,
+    coduni int NULL DEFAULT 1
 )
 INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101001', '01', '01', '001', '7800000000017', 'MART-16', 'MARTILLO CARPINTERO 16 OZ', 10000, 6000, 40)
 INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101002', '01', '01', '002', '7800000000024', 'DEST-6', 'DESTORNILLADOR PALETA 6 MM', 2500, 1200, 120)
@@ -119,7 +131,11 @@ CREATE TABLE InvBodega (
     codbod int NOT NULL PRIMARY KEY,
     nombod varchar(100) NOT NULL,
     tipo int NULL,
-    codSuc int NULL
+    codSuc int NULL,
+    loging varchar(100) NULL,
+    fecing varchar(30) NULL,
+    logmod varchar(100) NULL,
+    fecmod varchar(30) NULL
 )
 INSERT INTO InvBodega (codbod, nombod, tipo, codSuc) VALUES (1, 'BODEGA CENTRAL', 1, 1)
 GO

@@ -10,3 +10,66 @@ CREATE PROCEDURE sp_InvBusca_Familia @codfam varchar(10)
 AS
 SELECT TOP 1 codbus FROM InvArticulos WHERE codfam = @codfam
 GO
+-- Any row means the sub-family has articles (SubFamilias.SubEnUso).
+CREATE PROCEDURE sp_invBusca_SubFamilia @codfam varchar(10), @codsub varchar(10)
+AS
+SELECT TOP 1 codbus FROM InvArticulos WHERE codfam = @codfam AND codsub = @codsub
+GO
+-- Units of measure; decimal = 1 when quantities take decimals.
+CREATE TABLE InvUnidadMedida (
+    coduni int NOT NULL PRIMARY KEY,
+    nomuni varchar(50) NOT NULL,
+    abruni varchar(10) NULL,
+    [decimal] int NOT NULL DEFAULT 0
+)
+INSERT INTO InvUnidadMedida (coduni, nomuni, abruni, [decimal]) VALUES (1, 'UNIDAD', 'UN', 0)
+INSERT INTO InvUnidadMedida (coduni, nomuni, abruni, [decimal]) VALUES (2, 'KILOGRAMO', 'KG', 1)
+GO
+-- The *_uso procedures count where a code is used: TOTVEN sales documents, TOTCOT quotes and orders,
+-- TOTINV inventory (articles, stock).
+CREATE PROCEDURE sp_InvUnidad_uso @coduni int
+AS
+SELECT 0 AS TOTVEN, 0 AS TOTCOT, (SELECT COUNT(*) FROM InvArticulos WHERE coduni = @coduni) AS TOTINV
+GO
+CREATE PROCEDURE sp_conUnidadNegocio_uso @unineg int
+AS
+SELECT (SELECT COUNT(*) FROM venEncabezado WHERE unineg = @unineg) AS TOTVEN,
+    (SELECT COUNT(*) FROM cotNotaPedido WHERE unineg = @unineg) AS TOTCOT, 0 AS TOTINV
+GO
+CREATE PROCEDURE sp_InvBodega_uso @codbod int
+AS
+SELECT (SELECT COUNT(*) FROM venDetalle WHERE codbod = @codbod) AS TOTVEN, 0 AS TOTCOT,
+    (SELECT COUNT(*) FROM InvStock WHERE codbod = @codbod) AS TOTINV
+GO
+-- Reasons a quote is closed (cotNotaPedido.motivo).
+CREATE TABLE CotMotivos (
+    codmot int NOT NULL PRIMARY KEY,
+    descripcion varchar(100) NOT NULL
+)
+INSERT INTO CotMotivos (codmot, descripcion) VALUES (1, 'PRECIO')
+INSERT INTO CotMotivos (codmot, descripcion) VALUES (2, 'PLAZO DE ENTREGA')
+GO
+-- Zones (restaurant areas, delivery zones).
+CREATE TABLE RestZonas (
+    id int NOT NULL PRIMARY KEY,
+    nombre varchar(100) NOT NULL,
+    activo int NOT NULL DEFAULT 1
+)
+INSERT INTO RestZonas (id, nombre, activo) VALUES (1, 'SALON', 1)
+INSERT INTO RestZonas (id, nombre, activo) VALUES (2, 'TERRAZA', 1)
+GO
+CREATE TABLE CobCobradores (
+    codcob int NOT NULL PRIMARY KEY,
+    nomcob varchar(100) NOT NULL
+)
+INSERT INTO CobCobradores (codcob, nomcob) VALUES (1, 'JUAN PEREZ')
+GO
+-- Additional taxes; valor is the rate in percent.
+CREATE TABLE VenImpuestos (
+    codigo varchar(10) NOT NULL PRIMARY KEY,
+    descripcion varchar(100) NOT NULL,
+    valor varchar(20) NULL
+)
+INSERT INTO VenImpuestos (codigo, descripcion, valor) VALUES ('27', 'BEBIDAS ANALCOHOLICAS', '10')
+INSERT INTO VenImpuestos (codigo, descripcion, valor) VALUES ('24', 'LICORES', '31.5')
+GO

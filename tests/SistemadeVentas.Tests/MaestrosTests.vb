@@ -35,6 +35,13 @@ Public Class MaestrosTests
         Return form
     End Function
 
+    ''' <summary>Types "Control=text" pairs into the form's text boxes.</summary>
+    Private Shared Sub Llenar(ByVal form As Form, ByVal ParamArray campos() As String)
+        For Each campo In campos
+            form.Controls(campo.Split("="c)(0)).Text = campo.Substring(campo.IndexOf("="c) + 1)
+        Next
+    End Sub
+
     <Fact>
     Public Sub Familias_AltaEdicionBajaYEnUso()
         Using bd As New BaseDemo()
@@ -58,6 +65,160 @@ Public Class MaestrosTests
             familia.codfam = "01"
             Assert.True(familia.Leer())
             form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SubFamilias_AltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmSubFamilia")
+            Dim subfamilia = bd.Nuevo("SubFamilias")
+            Llenar(form, "TxtFamilia=09", "TxtCodigo=02", "TxtNombre=ELECTRICAS")
+            Assert.Contains("La familia no existe", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtFamilia=01", "TxtCodigo=02", "TxtNombre=ELECTRICAS")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtFamilia=01", "TxtCodigo=02", "TxtNombre=HERRAMIENTAS ELECTRICAS")
+            Pulsar(form, "BtnGrabar")
+            subfamilia.codfam = "01" : subfamilia.codsub = "02"
+            Assert.True(subfamilia.Leer())
+            Assert.Equal("HERRAMIENTAS ELECTRICAS", subfamilia.nomsub)
+            Llenar(form, "TxtFamilia=01", "TxtCodigo=01")
+            Assert.Contains("no se puede eliminar", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtFamilia=01", "TxtCodigo=02")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(subfamilia.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Unidades_AltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmUniMedida")
+            Dim unidad = bd.Nuevo("Unidades")
+            Llenar(form, "TxtCodigo=CJ", "TxtNombre=CAJA")
+            Assert.Contains("código numérico", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=CAJA", "TxtAbreviatura=CJ")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=CAJA 12", "TxtAbreviatura=CJ")
+            Pulsar(form, "BtnGrabar")
+            unidad.coduni = "3"
+            Assert.True(unidad.Leer())
+            Assert.Equal("CAJA 12", unidad.nomuni)
+            Llenar(form, "TxtCodigo=1")
+            Assert.Contains("Sistema de Inventario", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(unidad.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnidadesDeNegocio_AltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmCentroCosto")
+            Dim unidad = bd.Nuevo("UniNeg")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=")
+            Assert.Contains("nombre de la unidad", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=ARRIENDOS")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=ARRIENDOS Y LEASING", "TxtComentario=SUR")
+            Pulsar(form, "BtnGrabar")
+            unidad.codcen = "3"
+            Assert.True(unidad.Leer())
+            Assert.Equal("ARRIENDOS Y LEASING", unidad.nomcen)
+            Assert.Equal("SUR", unidad.coment)
+            bd.Ejecutar("UPDATE cotNotaPedido SET unineg = 1")
+            Llenar(form, "TxtCodigo=1")
+            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(unidad.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Motivos_AltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmMotivos")
+            Dim motivo = bd.Nuevo("ClsMotivo")
+            Llenar(form, "TxtCodigo=", "TxtNombre=STOCK")
+            Assert.Contains("código numérico", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=STOCK")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=SIN STOCK")
+            Pulsar(form, "BtnGrabar")
+            motivo.codmotivo = "3"
+            Assert.True(motivo.Leer())
+            Assert.Equal("SIN STOCK", motivo.descripcion)
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(motivo.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Zonas_AltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmZonas")
+            Dim zona = bd.Nuevo("Zona")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=")
+            Assert.Contains("nombre de la zona", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=BARRA")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=BARRA ALTA")
+            CType(form.Controls("ChkActivo"), CheckBox).Checked = False
+            Pulsar(form, "BtnGrabar")
+            zona.id = 3
+            Assert.True(zona.Leer())
+            Assert.Equal("BARRA ALTA", zona.nombre)
+            Assert.Equal(0, zona.Activo)
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(zona.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cobradores_AltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmCobradores")
+            Dim cobrador = bd.Nuevo("Cobradores")
+            Llenar(form, "TxtCodigo=2", "TxtNombre=")
+            Assert.Contains("nombre del cobrador", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=2", "TxtNombre=LUIS DIAZ")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=2", "TxtNombre=LUIS DIAZ MORA")
+            Pulsar(form, "BtnGrabar")
+            cobrador.codcob = "2"
+            Assert.True(cobrador.Leer())
+            Assert.Equal("LUIS DIAZ MORA", cobrador.nomcob)
+            Llenar(form, "TxtCodigo=2")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(cobrador.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImpuestosAdicionales_ListaAltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmImpAdicional")
+            Dim impuesto = bd.Nuevo("ClsImpuestos")
+            Dim lista = CType(form.Controls("DgvImpuestos"), DataGridView)
+            Assert.Equal(2, lista.Rows.Count)
+            Llenar(form, "TxtCodigo=25", "TxtNombre=VINOS", "TxtValor=")
+            Assert.Contains("valor del impuesto", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=25", "TxtNombre=VINOS", "TxtValor=20.5")
+            Pulsar(form, "BtnGrabar")
+            Assert.Equal(3, lista.Rows.Count)
+            Llenar(form, "TxtCodigo=25", "TxtNombre=VINOS Y CHICHAS", "TxtValor=20.5")
+            Pulsar(form, "BtnGrabar")
+            impuesto.codigo = "25"
+            Assert.True(impuesto.Leer())
+            Assert.Equal("VINOS Y CHICHAS", impuesto.descripcion)
+            Llenar(form, "TxtCodigo=25")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(impuesto.Leer())
+            Assert.Equal(2, lista.Rows.Count)
         End Using
     End Sub
 
