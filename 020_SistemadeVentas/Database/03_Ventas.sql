@@ -18,6 +18,7 @@ CREATE TABLE cotNotaPedido (
     vendedor int NOT NULL DEFAULT 0,
     codloc int NOT NULL DEFAULT 1,
     unineg int NOT NULL DEFAULT 0,
+    analisis int NOT NULL DEFAULT 0,
     login varchar(100) NULL,
     estado int NOT NULL DEFAULT 0,
     motivo varchar(200) NULL,

@@ -28,14 +28,26 @@ CREATE TABLE conitem (
 INSERT INTO conitem (codigo, descripcion) VALUES (1, 'VENTAS NACIONALES')
 INSERT INTO conitem (codigo, descripcion) VALUES (2, 'ARRIENDOS')
 GO
--- Payment terms; dias = 0 is a cash term (contado), more days a credit term (plazo).
+-- Payment terms; candia (days) = 0 is a cash term (contado), more days a credit term (plazo).
 CREATE TABLE venCondicionPago (
     codpag int NOT NULL PRIMARY KEY,
     nompag varchar(100) NOT NULL,
-    dias int NOT NULL DEFAULT 0
+    candia int NOT NULL DEFAULT 0,
+    tippag varchar(10) NULL,
+    coment varchar(200) NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL,
+    cuentacontable varchar(50) NULL,
+    depositable int NULL,
+    ctacomisionbancaria varchar(50) NULL,
+    ctagastosfactoring varchar(50) NULL,
+    dctoaFecha int NULL,
+    conceptoCartola varchar(50) NULL
 )
-INSERT INTO venCondicionPago (codpag, nompag, dias) VALUES (1, 'CONTADO', 0)
-INSERT INTO venCondicionPago (codpag, nompag, dias) VALUES (2, 'CREDITO 30 DIAS', 30)
+INSERT INTO venCondicionPago (codpag, nompag, candia) VALUES (1, 'CONTADO', 0)
+INSERT INTO venCondicionPago (codpag, nompag, candia) VALUES (2, 'CREDITO 30 DIAS', 30)
 GO
 -- The SII document types; marcaventas = 1 for the ones issued by sales, marcapvt = 1 for the point of
 -- sale's.
@@ -356,7 +368,7 @@ WHERE e.grudoc = 10 AND e.codsii IN (33, 34) AND e.flgimp = 'S' AND e.estado <> 
     AND (@tipodoc = 0 OR e.codsii = @tipodoc)
     AND (@codpag = 0 OR e.codpag = @codpag)
     AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
-    AND (@condicion NOT IN (1, 2) OR (@condicion = 1 AND p.dias = 0) OR (@condicion = 2 AND p.dias > 0))
+    AND (@condicion NOT IN (1, 2) OR (@condicion = 1 AND p.candia = 0) OR (@condicion = 2 AND p.candia > 0))
 ORDER BY e.fecdoc, e.numinv
 GO
 -- Cesión (factoring) of issued invoices: the assignments sent for company @rut are in

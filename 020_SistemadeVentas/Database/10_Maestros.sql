@@ -73,3 +73,32 @@ CREATE TABLE VenImpuestos (
 INSERT INTO VenImpuestos (codigo, descripcion, valor) VALUES ('27', 'BEBIDAS ANALCOHOLICAS', '10')
 INSERT INTO VenImpuestos (codigo, descripcion, valor) VALUES ('24', 'LICORES', '31.5')
 GO
+-- Sales analysis codes (conAnalisis) grouped by type (conTipoAnalisis); cotNotaPedido.analisis uses them.
+CREATE TABLE conTipoAnalisis (
+    tipoanalisis varchar(10) NOT NULL PRIMARY KEY,
+    descripcion varchar(100) NOT NULL
+)
+INSERT INTO conTipoAnalisis (tipoanalisis, descripcion) VALUES ('1', 'VENTAS')
+GO
+CREATE TABLE conAnalisis (
+    tipoAnalisis varchar(10) NOT NULL,
+    codigoAnalisis varchar(10) NOT NULL,
+    descripcion varchar(100) NOT NULL,
+    ctacontable varchar(50) NULL,
+    item varchar(10) NULL,
+    PRIMARY KEY (tipoAnalisis, codigoAnalisis)
+)
+INSERT INTO conAnalisis (tipoAnalisis, codigoAnalisis, descripcion, ctacontable) VALUES ('1', '1', 'MESON', '0')
+INSERT INTO conAnalisis (tipoAnalisis, codigoAnalisis, descripcion, ctacontable) VALUES ('1', '2', 'TERRENO', '0')
+GO
+CREATE PROCEDURE sp_ConAnalisis_uso @codigo int
+AS
+SELECT 0 AS TOTVEN, (SELECT COUNT(*) FROM cotNotaPedido WHERE analisis = @codigo) AS TOTCOT, 0 AS TOTINV
+GO
+-- The sync role of this database (ClsSyncMaestros): EsMaestro = 1 publishes the masters saved here.
+CREATE TABLE PriSyncConfig (
+    Id int NOT NULL PRIMARY KEY,
+    EsMaestro int NOT NULL DEFAULT 0
+)
+INSERT INTO PriSyncConfig (Id, EsMaestro) VALUES (1, 1)
+GO

@@ -1,7 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmBodegas
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
-
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -22,18 +21,160 @@ Partial Class FrmBodegas
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.DgvBodegas = New DevComponents.DotNetBar.Controls.DataGridViewX()
+        Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtCodigo = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LabelX2 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtNombre = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LabelX3 = New DevComponents.DotNetBar.LabelX()
+        Me.CmbSucursal = New System.Windows.Forms.ComboBox()
+        Me.BtnGrabar = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnEliminar = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnLimpiar = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnSalir = New DevComponents.DotNetBar.ButtonX()
         Me.SuspendLayout()
+        '
+        'DgvBodegas
+        '
+        Me.DgvBodegas.AllowUserToAddRows = False
+        Me.DgvBodegas.ReadOnly = True
+        Me.DgvBodegas.RowHeadersVisible = False
+        Me.DgvBodegas.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DgvBodegas.Location = New System.Drawing.Point(12, 15)
+        Me.DgvBodegas.Name = "DgvBodegas"
+        Me.DgvBodegas.Size = New System.Drawing.Size(396, 150)
+        Me.DgvBodegas.TabIndex = 0
+        '
+        'LabelX1
+        '
+        Me.LabelX1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LabelX1.Location = New System.Drawing.Point(12, 171)
+        Me.LabelX1.Name = "LabelX1"
+        Me.LabelX1.Size = New System.Drawing.Size(95, 23)
+        Me.LabelX1.TabIndex = 1
+        Me.LabelX1.Text = "Código"
+        '
+        'TxtCodigo
+        '
+        Me.TxtCodigo.Border.Class = "TextBoxBorder"
+        Me.TxtCodigo.Location = New System.Drawing.Point(110, 171)
+        Me.TxtCodigo.Name = "TxtCodigo"
+        Me.TxtCodigo.Size = New System.Drawing.Size(100, 20)
+        Me.TxtCodigo.TabIndex = 2
+        '
+        'LabelX2
+        '
+        Me.LabelX2.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LabelX2.Location = New System.Drawing.Point(12, 199)
+        Me.LabelX2.Name = "LabelX2"
+        Me.LabelX2.Size = New System.Drawing.Size(95, 23)
+        Me.LabelX2.TabIndex = 3
+        Me.LabelX2.Text = "Nombre"
+        '
+        'TxtNombre
+        '
+        Me.TxtNombre.Border.Class = "TextBoxBorder"
+        Me.TxtNombre.Location = New System.Drawing.Point(110, 199)
+        Me.TxtNombre.Name = "TxtNombre"
+        Me.TxtNombre.Size = New System.Drawing.Size(280, 20)
+        Me.TxtNombre.TabIndex = 4
+        '
+        'LabelX3
+        '
+        Me.LabelX3.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LabelX3.Location = New System.Drawing.Point(12, 227)
+        Me.LabelX3.Name = "LabelX3"
+        Me.LabelX3.Size = New System.Drawing.Size(95, 23)
+        Me.LabelX3.TabIndex = 5
+        Me.LabelX3.Text = "Sucursal"
+        '
+        'CmbSucursal
+        '
+        Me.CmbSucursal.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbSucursal.Location = New System.Drawing.Point(110, 227)
+        Me.CmbSucursal.Name = "CmbSucursal"
+        Me.CmbSucursal.Size = New System.Drawing.Size(200, 21)
+        Me.CmbSucursal.TabIndex = 6
+        '
+        'BtnGrabar
+        '
+        Me.BtnGrabar.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnGrabar.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.BtnGrabar.Location = New System.Drawing.Point(12, 265)
+        Me.BtnGrabar.Name = "BtnGrabar"
+        Me.BtnGrabar.Size = New System.Drawing.Size(75, 23)
+        Me.BtnGrabar.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.BtnGrabar.TabIndex = 7
+        Me.BtnGrabar.Text = "Grabar"
+        '
+        'BtnEliminar
+        '
+        Me.BtnEliminar.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnEliminar.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.BtnEliminar.Location = New System.Drawing.Point(93, 265)
+        Me.BtnEliminar.Name = "BtnEliminar"
+        Me.BtnEliminar.Size = New System.Drawing.Size(75, 23)
+        Me.BtnEliminar.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.BtnEliminar.TabIndex = 8
+        Me.BtnEliminar.Text = "Eliminar"
+        '
+        'BtnLimpiar
+        '
+        Me.BtnLimpiar.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnLimpiar.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.BtnLimpiar.Location = New System.Drawing.Point(174, 265)
+        Me.BtnLimpiar.Name = "BtnLimpiar"
+        Me.BtnLimpiar.Size = New System.Drawing.Size(75, 23)
+        Me.BtnLimpiar.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.BtnLimpiar.TabIndex = 9
+        Me.BtnLimpiar.Text = "Nuevo"
+        '
+        'BtnSalir
+        '
+        Me.BtnSalir.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnSalir.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.BtnSalir.Location = New System.Drawing.Point(255, 265)
+        Me.BtnSalir.Name = "BtnSalir"
+        Me.BtnSalir.Size = New System.Drawing.Size(75, 23)
+        Me.BtnSalir.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.BtnSalir.TabIndex = 10
+        Me.BtnSalir.Text = "Salir"
         '
         'FrmBodegas
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(420, 300)
+        Me.Controls.Add(Me.BtnSalir)
+        Me.Controls.Add(Me.BtnLimpiar)
+        Me.Controls.Add(Me.BtnEliminar)
+        Me.Controls.Add(Me.BtnGrabar)
+        Me.Controls.Add(Me.CmbSucursal)
+        Me.Controls.Add(Me.LabelX3)
+        Me.Controls.Add(Me.TxtNombre)
+        Me.Controls.Add(Me.LabelX2)
+        Me.Controls.Add(Me.TxtCodigo)
+        Me.Controls.Add(Me.LabelX1)
+        Me.Controls.Add(Me.DgvBodegas)
+        Me.EnableGlass = False
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
         Me.Name = "FrmBodegas"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Bodegas"
         Me.ResumeLayout(False)
-        Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents DgvBodegas As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtCodigo As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtNombre As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbSucursal As System.Windows.Forms.ComboBox
+    Friend WithEvents BtnGrabar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnEliminar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnLimpiar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnSalir As DevComponents.DotNetBar.ButtonX
 End Class

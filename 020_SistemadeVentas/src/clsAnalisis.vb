@@ -172,7 +172,7 @@ Public Class Analisis
         Dim sqlstr As String
         If _isondatabase Then
             sqlstr = " DELETE conTipoAnalisis "
-            sqlstr += " WHERE  tipoanalisis = " & ValorSql(_codana)
+            sqlstr += " WHERE  tipoanalisis = " & ValorSql(_tipo)
             _bd.EjecutarSQL(sqlstr, False, True)
             BorrarTipo = True
 

@@ -47,6 +47,8 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmFamilia")
             Dim familia = bd.Nuevo("Familias")
+            Dim registro = Path.Combine(Path.GetTempPath(), "maestros-log-" & Guid.NewGuid().ToString("N"))
+            bd.Variable("dirdellog") = registro
             Assert.Contains("código y nombre", Pulsar(form, "BtnGrabar"))
             form.Controls("TxtCodigo").Text = "02" : form.Controls("TxtNombre").Text = "PINTURAS"
             Pulsar(form, "BtnGrabar")
@@ -57,6 +59,8 @@ Public Class MaestrosTests
             Assert.True(familia.Leer())
             Assert.Equal("PINTURAS Y BARNICES", familia.nomfam)
             Assert.Equal(1L, familia.exento)
+            ' The sync service has no address or token here: its own log line, and the save stands.
+            Assert.Contains("[SYNC] URL o token no configurados; se omite la notificacion de familia", File.ReadAllText(Directory.GetFiles(registro).Single()))
             form.Controls("TxtCodigo").Text = "01"
             Assert.Contains("no se puede eliminar", Pulsar(form, "BtnEliminar"))
             form.Controls("TxtCodigo").Text = "02"
@@ -218,6 +222,87 @@ Public Class MaestrosTests
             Llenar(form, "TxtCodigo=25")
             Pulsar(form, "BtnEliminar")
             Assert.False(impuesto.Leer())
+            Assert.Equal(2, lista.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Bodegas_ListaAltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmBodegas")
+            Dim bodega = bd.Nuevo("Bodega")
+            Dim lista = CType(form.Controls("DgvBodegas"), DataGridView)
+            Llenar(form, "TxtCodigo=2", "TxtNombre=")
+            Assert.Contains("nombre y sucursal", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=2", "TxtNombre=BODEGA SUR")
+            Pulsar(form, "BtnGrabar")
+            Assert.Equal(2, lista.Rows.Count)
+            Llenar(form, "TxtCodigo=2", "TxtNombre=BODEGA SUR 2")
+            Pulsar(form, "BtnGrabar")
+            bodega.codbod = "2"
+            Assert.True(bodega.Leer())
+            Assert.Equal("BODEGA SUR 2", bodega.nombod)
+            Assert.Equal(1, bodega.CodSuc)
+            Llenar(form, "TxtCodigo=1")
+            Assert.Contains("Sistema de Inventario", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtCodigo=2")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(bodega.Leer())
+            Assert.Equal(1, lista.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Analisis_TiposYCodigosAltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmAnalisis")
+            Dim analisis = bd.Nuevo("Analisis")
+            Llenar(form, "TxtTipo=2", "TxtNomTipo=COMPRAS")
+            Pulsar(form, "BtnGrabarTipo")
+            Llenar(form, "TxtTipo=9", "TxtCodigo=3", "TxtNombre=WEB")
+            Assert.Contains("El tipo de análisis no existe", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtTipo=2", "TxtCodigo=3", "TxtNombre=WEB")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtTipo=2", "TxtCodigo=3", "TxtNombre=TIENDA WEB")
+            Pulsar(form, "BtnGrabar")
+            analisis.tipo = "2" : analisis.codana = "3"
+            Assert.True(analisis.Leer())
+            Assert.Equal("TIENDA WEB", analisis.nomana)
+            Assert.Equal(3, CType(form.Controls("DgvAnalisis"), DataGridView).Rows.Count)
+            bd.Ejecutar("UPDATE cotNotaPedido SET analisis = 1")
+            Llenar(form, "TxtTipo=1", "TxtCodigo=1")
+            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtTipo=2", "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(analisis.Leer())
+            Llenar(form, "TxtTipo=2")
+            Pulsar(form, "BtnEliminarTipo")
+            Assert.False(analisis.LeerTipo())
+            analisis.tipo = "1"
+            Assert.True(analisis.LeerTipo())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CondicionesDePago_ListaAltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmCondicionesDePago")
+            Dim condicion = bd.Nuevo("ClsCondicionPago")
+            Dim lista = CType(form.Controls("DgvCondiciones"), DataGridView)
+            Llenar(form, "TxtCodigo=3", "TxtNombre=", "TxtDias=60")
+            Assert.Contains("nombre y días", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=CREDITO 60", "TxtDias=60")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=CREDITO 60 DIAS", "TxtDias=60")
+            Pulsar(form, "BtnGrabar")
+            Assert.Equal(3, lista.Rows.Count)
+            condicion.codpag = "3"
+            Assert.True(condicion.Leer())
+            Assert.Equal("CREDITO 60 DIAS", condicion.nompag)
+            Assert.Equal("60", condicion.candia)
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(condicion.Leer())
             Assert.Equal(2, lista.Rows.Count)
         End Using
     End Sub
