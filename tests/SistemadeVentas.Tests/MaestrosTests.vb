@@ -307,4 +307,27 @@ Public Class MaestrosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Monedas_AltaEdicionParidadYBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmMonedas")
+            Dim moneda = bd.Nuevo("Monedas")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=")
+            Assert.Contains("nombre de la moneda", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=DOLAR")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=DOLAR USA", "TxtParidad=950,25")
+            Pulsar(form, "BtnGrabar")
+            Pulsar(form, "BtnGrabarParidad")
+            moneda.codmon = 3 : moneda.fecpar = Date.Today
+            Assert.True(moneda.LeerParidad())
+            Assert.Equal(950.25D, Decimal.Parse(moneda.monpar, Globalization.CultureInfo.InvariantCulture))
+            Llenar(form, "TxtCodigo=9", "TxtParidad=1")
+            Assert.Contains("moneda existente", Pulsar(form, "BtnGrabarParidad"))
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.Contains("La moneda no existe", Pulsar(form, "BtnEliminar"))
+        End Using
+    End Sub
+
 End Class
