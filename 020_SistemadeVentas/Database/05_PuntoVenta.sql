@@ -22,7 +22,15 @@ CREATE TABLE venVendedores (
     nomven varchar(100) NOT NULL,
     codloc int NULL,
     cajero int NOT NULL DEFAULT 0,
-    deshabilitado int NOT NULL DEFAULT 0
+    deshabilitado int NOT NULL DEFAULT 0,
+    comision varchar(20) NOT NULL DEFAULT '0',
+    cargo varchar(50) NULL,
+    fono1 varchar(30) NULL,
+    fono2 varchar(30) NULL,
+    celu varchar(30) NULL,
+    fax varchar(30) NULL,
+    email varchar(100) NULL,
+    supervisor int NOT NULL DEFAULT 0
 )
 INSERT INTO venVendedores (codven, nomven, codloc, cajero) VALUES (1, 'ANA ROJAS', 1, 1)
 INSERT INTO venVendedores (codven, nomven, codloc, cajero) VALUES (2, 'PEDRO SOTO', 1, 0)

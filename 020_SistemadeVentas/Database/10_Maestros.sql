@@ -102,3 +102,35 @@ CREATE TABLE PriSyncConfig (
 )
 INSERT INTO PriSyncConfig (Id, EsMaestro) VALUES (1, 1)
 GO
+-- Sellers, cashiers (cajero = 1) and supervisors (supervisor = 1) of venVendedores, as ClsLocales and
+-- ClsVendedores call them; ClsVendedores sends only code, name and commission, the rest keep defaults.
+CREATE PROCEDURE sp_VenVendedores_Sel @codven int
+AS
+SELECT * FROM venVendedores WHERE codven = @codven
+GO
+CREATE PROCEDURE sp_Venvendedores_Ins @codven int, @nomven varchar(100), @comision varchar(20), @codloc int = 0,
+    @cargo varchar(50) = '', @fono1 varchar(30) = '', @fono2 varchar(30) = '', @celu varchar(30) = '', @fax varchar(30) = '',
+    @email varchar(100) = '', @cajero int = 0, @supervisor int = 0, @deshabilitado int = 0
+AS
+INSERT INTO venVendedores (codven, nomven, comision, codloc, cargo, fono1, fono2, celu, fax, email, cajero, supervisor, deshabilitado)
+VALUES (@codven, @nomven, @comision, @codloc, @cargo, @fono1, @fono2, @celu, @fax, @email, @cajero, @supervisor, @deshabilitado)
+GO
+CREATE PROCEDURE sp_Venvendedores_Up @codven int, @nomven varchar(100), @comision varchar(20), @codloc int = NULL,
+    @cargo varchar(50) = NULL, @fono1 varchar(30) = NULL, @fono2 varchar(30) = NULL, @celu varchar(30) = NULL, @fax varchar(30) = NULL,
+    @email varchar(100) = NULL, @cajero int = NULL, @supervisor int = NULL, @deshabilitado int = NULL
+AS
+UPDATE venVendedores SET nomven = @nomven, comision = @comision, codloc = ISNULL(@codloc, codloc), cargo = ISNULL(@cargo, cargo),
+    fono1 = ISNULL(@fono1, fono1), fono2 = ISNULL(@fono2, fono2), celu = ISNULL(@celu, celu), fax = ISNULL(@fax, fax),
+    email = ISNULL(@email, email), cajero = ISNULL(@cajero, cajero), supervisor = ISNULL(@supervisor, supervisor),
+    deshabilitado = ISNULL(@deshabilitado, deshabilitado)
+WHERE codven = @codven
+GO
+CREATE PROCEDURE sp_Venvendedores_Del @codven int
+AS
+DELETE FROM venVendedores WHERE codven = @codven
+GO
+CREATE PROCEDURE sp_venVendedores_uso @codven int
+AS
+SELECT (SELECT COUNT(*) FROM venEncabezado WHERE codven = @codven) AS TOTVEN,
+    (SELECT COUNT(*) FROM cotNotaPedido WHERE vendedor = @codven) AS TOTCOT, 0 AS TOTINV
+GO

@@ -330,4 +330,43 @@ Public Class MaestrosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Vendedores_CajeroSupervisorTarjetaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmVendedores")
+            Dim vendedor = bd.Nuevo("ClsVendedores")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=")
+            Assert.Contains("nombre del vendedor", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=maria lopez", "TxtComision=2")
+            CType(form.Controls("ChkCajero"), CheckBox).Checked = True
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=MARIA LOPEZ", "TxtComision=2")
+            CType(form.Controls("ChkSupervisor"), CheckBox).Checked = True
+            Pulsar(form, "BtnGrabar")
+            vendedor.codigo = "3"
+            Assert.True(vendedor.Leer())
+            Assert.Equal("MARIA LOPEZ", vendedor.nombre)
+            Assert.Equal("1", vendedor.supervisor)
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnTarjeta")
+            Dim visor = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft")
+            Dim informe = visor.GetType().GetProperty("StiViewerControl1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(visor).Report
+            Dim textos As New List(Of String)
+            For Each pagina In informe.RenderedPages
+                For Each componente In pagina.Components
+                    If componente.GetType().Name = "StiText" Then textos.Add(componente.Text)
+                Next
+            Next
+            Assert.Contains("SUPERVISOR", textos)
+            Assert.Contains("MARIA LOPEZ", textos)
+            Assert.Contains("CODIGO: 3", textos)
+            visor.Close()
+            Llenar(form, "TxtCodigo=1")
+            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(vendedor.Leer())
+        End Using
+    End Sub
+
 End Class
