@@ -11,7 +11,12 @@ GO
 CREATE TABLE conUnidadNegocio (
     idUniNeg int NOT NULL PRIMARY KEY,
     descripcion varchar(100) NOT NULL,
-    activo bit NOT NULL DEFAULT 1
+    activo bit NOT NULL DEFAULT 1,
+    comentario varchar(200) NULL,
+    ctacontable int NULL,
+    loging varchar(100) NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
 )
 INSERT INTO conUnidadNegocio (idUniNeg, descripcion, activo) VALUES (1, 'VENTAS', 1)
 INSERT INTO conUnidadNegocio (idUniNeg, descripcion, activo) VALUES (2, 'SERVICIOS', 1)
@@ -23,14 +28,26 @@ CREATE TABLE conitem (
 INSERT INTO conitem (codigo, descripcion) VALUES (1, 'VENTAS NACIONALES')
 INSERT INTO conitem (codigo, descripcion) VALUES (2, 'ARRIENDOS')
 GO
--- Payment terms; dias = 0 is a cash term (contado), more days a credit term (plazo).
+-- Payment terms; candia (days) = 0 is a cash term (contado), more days a credit term (plazo).
 CREATE TABLE venCondicionPago (
     codpag int NOT NULL PRIMARY KEY,
     nompag varchar(100) NOT NULL,
-    dias int NOT NULL DEFAULT 0
+    candia int NOT NULL DEFAULT 0,
+    tippag varchar(10) NULL,
+    coment varchar(200) NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL,
+    cuentacontable varchar(50) NULL,
+    depositable int NULL,
+    ctacomisionbancaria varchar(50) NULL,
+    ctagastosfactoring varchar(50) NULL,
+    dctoaFecha int NULL,
+    conceptoCartola varchar(50) NULL
 )
-INSERT INTO venCondicionPago (codpag, nompag, dias) VALUES (1, 'CONTADO', 0)
-INSERT INTO venCondicionPago (codpag, nompag, dias) VALUES (2, 'CREDITO 30 DIAS', 30)
+INSERT INTO venCondicionPago (codpag, nompag, candia) VALUES (1, 'CONTADO', 0)
+INSERT INTO venCondicionPago (codpag, nompag, candia) VALUES (2, 'CREDITO 30 DIAS', 30)
 GO
 -- The SII document types; marcaventas = 1 for the ones issued by sales, marcapvt = 1 for the point of
 -- sale's.
@@ -73,7 +90,21 @@ INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag) V
 GO
 CREATE TABLE InvFamilia (
     codfam varchar(10) NOT NULL PRIMARY KEY,
-    nomfam varchar(100) NOT NULL
+    nomfam varchar(100) NOT NULL,
+    facturable int NOT NULL DEFAULT 1,
+    controlstock int NOT NULL DEFAULT 1,
+    validastock int NOT NULL DEFAULT 0,
+    validastockNP int NOT NULL DEFAULT 0,
+    exento int NOT NULL DEFAULT 0,
+    materiaprima int NULL,
+    productoterminado int NULL,
+    departamento int NULL,
+    merma int NULL,
+    ctaproductoterminado varchar(50) NULL,
+    idcategoria_Jumpseller int NULL,
+    idcategoria_WooCommerce int NULL,
+    activaWooCommerce int NULL,
+    activaJumpSeller int NULL
 )
 INSERT INTO InvFamilia (codfam, nomfam) VALUES ('01', 'HERRAMIENTAS')
 GO
@@ -81,6 +112,12 @@ CREATE TABLE InvSubFamilia (
     codfam varchar(10) NOT NULL,
     codsub varchar(10) NOT NULL,
     nomsub varchar(100) NOT NULL,
+    ctacontable varchar(50) NULL,
+    codgrupo int NULL,
+    ctaproductoterminado varchar(50) NULL,
+    ctamateriaprima varchar(50) NULL,
+    idWooCommerce int NULL,
+    activaWooCommerce int NULL,
     PRIMARY KEY (codfam, codsub)
 )
 INSERT INTO InvSubFamilia (codfam, codsub, nomsub) VALUES ('01', '01', 'MANUALES')
@@ -96,7 +133,8 @@ CREATE TABLE InvArticulos (
     nomart varchar(200) NOT NULL,
     precio decimal(18,4) NOT NULL DEFAULT 0,
     costo decimal(18,4) NOT NULL DEFAULT 0,
-    stogen decimal(18,4) NOT NULL DEFAULT 0
+    stogen decimal(18,4) NOT NULL DEFAULT 0,
+    coduni int NULL DEFAULT 1
 )
 INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101001', '01', '01', '001', '7800000000017', 'MART-16', 'MARTILLO CARPINTERO 16 OZ', 10000, 6000, 40)
 INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101002', '01', '01', '002', '7800000000024', 'DEST-6', 'DESTORNILLADOR PALETA 6 MM', 2500, 1200, 120)
@@ -105,7 +143,11 @@ CREATE TABLE InvBodega (
     codbod int NOT NULL PRIMARY KEY,
     nombod varchar(100) NOT NULL,
     tipo int NULL,
-    codSuc int NULL
+    codSuc int NULL,
+    loging varchar(100) NULL,
+    fecing varchar(30) NULL,
+    logmod varchar(100) NULL,
+    fecmod varchar(30) NULL
 )
 INSERT INTO InvBodega (codbod, nombod, tipo, codSuc) VALUES (1, 'BODEGA CENTRAL', 1, 1)
 GO
@@ -326,7 +368,7 @@ WHERE e.grudoc = 10 AND e.codsii IN (33, 34) AND e.flgimp = 'S' AND e.estado <> 
     AND (@tipodoc = 0 OR e.codsii = @tipodoc)
     AND (@codpag = 0 OR e.codpag = @codpag)
     AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
-    AND (@condicion NOT IN (1, 2) OR (@condicion = 1 AND p.dias = 0) OR (@condicion = 2 AND p.dias > 0))
+    AND (@condicion NOT IN (1, 2) OR (@condicion = 1 AND p.candia = 0) OR (@condicion = 2 AND p.candia > 0))
 ORDER BY e.fecdoc, e.numinv
 GO
 -- Cesión (factoring) of issued invoices: the assignments sent for company @rut are in

@@ -1,0 +1,372 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' The master screens on the demo database (BaseDemo): each one adds, edits and deletes through its own
+''' buttons and its first-commit class, and refuses what its code refuses (an empty field, a code in use).
+''' </summary>
+Public Class MaestrosTests
+
+    ''' <summary>
+    ''' Runs the form's handler of the button named, answering every message box it opens with the box's
+    ''' first button (Sí / Aceptar); returns the texts of the boxes, one a line.
+    ''' </summary>
+    Private Shared Function Pulsar(ByVal form As Form, ByVal boton As String) As String
+        Dim textos As New Text.StringBuilder()
+        Dim reloj As New Timer With {.Interval = 50}
+        AddHandler reloj.Tick, Sub()
+                                   For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                       textos.AppendLine(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
+                                       caja.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).First().PerformClick()
+                                   Next
+                               End Sub
+        reloj.Start()
+        Try
+            form.GetType().GetMethod(boton & "_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, EventArgs.Empty})
+        Finally
+            reloj.Stop()
+        End Try
+        Return textos.ToString()
+    End Function
+
+    Private Shared Function Abrir(ByVal bd As BaseDemo, ByVal nombre As String) As Form
+        Dim form = CType(bd.Formulario(nombre), Form)
+        form.Show()
+        Return form
+    End Function
+
+    ''' <summary>Types "Control=text" pairs into the form's text boxes.</summary>
+    Private Shared Sub Llenar(ByVal form As Form, ByVal ParamArray campos() As String)
+        For Each campo In campos
+            form.Controls(campo.Split("="c)(0)).Text = campo.Substring(campo.IndexOf("="c) + 1)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Familias_AltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmFamilia")
+            Dim familia = bd.Nuevo("Familias")
+            Dim registro = Path.Combine(Path.GetTempPath(), "maestros-log-" & Guid.NewGuid().ToString("N"))
+            bd.Variable("dirdellog") = registro
+            Assert.Contains("código y nombre", Pulsar(form, "BtnGrabar"))
+            form.Controls("TxtCodigo").Text = "02" : form.Controls("TxtNombre").Text = "PINTURAS"
+            Pulsar(form, "BtnGrabar")
+            form.Controls("TxtCodigo").Text = "02" : form.Controls("TxtNombre").Text = "PINTURAS Y BARNICES"
+            CType(form.Controls("ChkExento"), CheckBox).Checked = True
+            Pulsar(form, "BtnGrabar")
+            familia.codfam = "02"
+            Assert.True(familia.Leer())
+            Assert.Equal("PINTURAS Y BARNICES", familia.nomfam)
+            Assert.Equal(1L, familia.exento)
+            ' The sync service has no address or token here: its own log line, and the save stands.
+            Assert.Contains("[SYNC] URL o token no configurados; se omite la notificacion de familia", File.ReadAllText(Directory.GetFiles(registro).Single()))
+            form.Controls("TxtCodigo").Text = "01"
+            Assert.Contains("no se puede eliminar", Pulsar(form, "BtnEliminar"))
+            form.Controls("TxtCodigo").Text = "02"
+            Pulsar(form, "BtnEliminar")
+            Assert.False(familia.Leer())
+            familia.codfam = "01"
+            Assert.True(familia.Leer())
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SubFamilias_AltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmSubFamilia")
+            Dim subfamilia = bd.Nuevo("SubFamilias")
+            Llenar(form, "TxtFamilia=09", "TxtCodigo=02", "TxtNombre=ELECTRICAS")
+            Assert.Contains("La familia no existe", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtFamilia=01", "TxtCodigo=02", "TxtNombre=ELECTRICAS")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtFamilia=01", "TxtCodigo=02", "TxtNombre=HERRAMIENTAS ELECTRICAS")
+            Pulsar(form, "BtnGrabar")
+            subfamilia.codfam = "01" : subfamilia.codsub = "02"
+            Assert.True(subfamilia.Leer())
+            Assert.Equal("HERRAMIENTAS ELECTRICAS", subfamilia.nomsub)
+            Llenar(form, "TxtFamilia=01", "TxtCodigo=01")
+            Assert.Contains("no se puede eliminar", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtFamilia=01", "TxtCodigo=02")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(subfamilia.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Unidades_AltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmUniMedida")
+            Dim unidad = bd.Nuevo("Unidades")
+            Llenar(form, "TxtCodigo=CJ", "TxtNombre=CAJA")
+            Assert.Contains("código numérico", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=CAJA", "TxtAbreviatura=CJ")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=CAJA 12", "TxtAbreviatura=CJ")
+            Pulsar(form, "BtnGrabar")
+            unidad.coduni = "3"
+            Assert.True(unidad.Leer())
+            Assert.Equal("CAJA 12", unidad.nomuni)
+            Llenar(form, "TxtCodigo=1")
+            Assert.Contains("Sistema de Inventario", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(unidad.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnidadesDeNegocio_AltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmCentroCosto")
+            Dim unidad = bd.Nuevo("UniNeg")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=")
+            Assert.Contains("nombre de la unidad", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=ARRIENDOS")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=ARRIENDOS Y LEASING", "TxtComentario=SUR")
+            Pulsar(form, "BtnGrabar")
+            unidad.codcen = "3"
+            Assert.True(unidad.Leer())
+            Assert.Equal("ARRIENDOS Y LEASING", unidad.nomcen)
+            Assert.Equal("SUR", unidad.coment)
+            bd.Ejecutar("UPDATE cotNotaPedido SET unineg = 1")
+            Llenar(form, "TxtCodigo=1")
+            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(unidad.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Motivos_AltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmMotivos")
+            Dim motivo = bd.Nuevo("ClsMotivo")
+            Llenar(form, "TxtCodigo=", "TxtNombre=STOCK")
+            Assert.Contains("código numérico", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=STOCK")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=SIN STOCK")
+            Pulsar(form, "BtnGrabar")
+            motivo.codmotivo = "3"
+            Assert.True(motivo.Leer())
+            Assert.Equal("SIN STOCK", motivo.descripcion)
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(motivo.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Zonas_AltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmZonas")
+            Dim zona = bd.Nuevo("Zona")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=")
+            Assert.Contains("nombre de la zona", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=BARRA")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=BARRA ALTA")
+            CType(form.Controls("ChkActivo"), CheckBox).Checked = False
+            Pulsar(form, "BtnGrabar")
+            zona.id = 3
+            Assert.True(zona.Leer())
+            Assert.Equal("BARRA ALTA", zona.nombre)
+            Assert.Equal(0, zona.Activo)
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(zona.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cobradores_AltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmCobradores")
+            Dim cobrador = bd.Nuevo("Cobradores")
+            Llenar(form, "TxtCodigo=2", "TxtNombre=")
+            Assert.Contains("nombre del cobrador", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=2", "TxtNombre=LUIS DIAZ")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=2", "TxtNombre=LUIS DIAZ MORA")
+            Pulsar(form, "BtnGrabar")
+            cobrador.codcob = "2"
+            Assert.True(cobrador.Leer())
+            Assert.Equal("LUIS DIAZ MORA", cobrador.nomcob)
+            Llenar(form, "TxtCodigo=2")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(cobrador.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImpuestosAdicionales_ListaAltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmImpAdicional")
+            Dim impuesto = bd.Nuevo("ClsImpuestos")
+            Dim lista = CType(form.Controls("DgvImpuestos"), DataGridView)
+            Assert.Equal(2, lista.Rows.Count)
+            Llenar(form, "TxtCodigo=25", "TxtNombre=VINOS", "TxtValor=")
+            Assert.Contains("valor del impuesto", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=25", "TxtNombre=VINOS", "TxtValor=20.5")
+            Pulsar(form, "BtnGrabar")
+            Assert.Equal(3, lista.Rows.Count)
+            Llenar(form, "TxtCodigo=25", "TxtNombre=VINOS Y CHICHAS", "TxtValor=20.5")
+            Pulsar(form, "BtnGrabar")
+            impuesto.codigo = "25"
+            Assert.True(impuesto.Leer())
+            Assert.Equal("VINOS Y CHICHAS", impuesto.descripcion)
+            Llenar(form, "TxtCodigo=25")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(impuesto.Leer())
+            Assert.Equal(2, lista.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Bodegas_ListaAltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmBodegas")
+            Dim bodega = bd.Nuevo("Bodega")
+            Dim lista = CType(form.Controls("DgvBodegas"), DataGridView)
+            Llenar(form, "TxtCodigo=2", "TxtNombre=")
+            Assert.Contains("nombre y sucursal", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=2", "TxtNombre=BODEGA SUR")
+            Pulsar(form, "BtnGrabar")
+            Assert.Equal(2, lista.Rows.Count)
+            Llenar(form, "TxtCodigo=2", "TxtNombre=BODEGA SUR 2")
+            Pulsar(form, "BtnGrabar")
+            bodega.codbod = "2"
+            Assert.True(bodega.Leer())
+            Assert.Equal("BODEGA SUR 2", bodega.nombod)
+            Assert.Equal(1, bodega.CodSuc)
+            Llenar(form, "TxtCodigo=1")
+            Assert.Contains("Sistema de Inventario", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtCodigo=2")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(bodega.Leer())
+            Assert.Equal(1, lista.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Analisis_TiposYCodigosAltaEdicionBajaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmAnalisis")
+            Dim analisis = bd.Nuevo("Analisis")
+            Llenar(form, "TxtTipo=2", "TxtNomTipo=COMPRAS")
+            Pulsar(form, "BtnGrabarTipo")
+            Llenar(form, "TxtTipo=9", "TxtCodigo=3", "TxtNombre=WEB")
+            Assert.Contains("El tipo de análisis no existe", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtTipo=2", "TxtCodigo=3", "TxtNombre=WEB")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtTipo=2", "TxtCodigo=3", "TxtNombre=TIENDA WEB")
+            Pulsar(form, "BtnGrabar")
+            analisis.tipo = "2" : analisis.codana = "3"
+            Assert.True(analisis.Leer())
+            Assert.Equal("TIENDA WEB", analisis.nomana)
+            Assert.Equal(3, CType(form.Controls("DgvAnalisis"), DataGridView).Rows.Count)
+            bd.Ejecutar("UPDATE cotNotaPedido SET analisis = 1")
+            Llenar(form, "TxtTipo=1", "TxtCodigo=1")
+            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtTipo=2", "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(analisis.Leer())
+            Llenar(form, "TxtTipo=2")
+            Pulsar(form, "BtnEliminarTipo")
+            Assert.False(analisis.LeerTipo())
+            analisis.tipo = "1"
+            Assert.True(analisis.LeerTipo())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CondicionesDePago_ListaAltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmCondicionesDePago")
+            Dim condicion = bd.Nuevo("ClsCondicionPago")
+            Dim lista = CType(form.Controls("DgvCondiciones"), DataGridView)
+            Llenar(form, "TxtCodigo=3", "TxtNombre=", "TxtDias=60")
+            Assert.Contains("nombre y días", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=CREDITO 60", "TxtDias=60")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=CREDITO 60 DIAS", "TxtDias=60")
+            Pulsar(form, "BtnGrabar")
+            Assert.Equal(3, lista.Rows.Count)
+            condicion.codpag = "3"
+            Assert.True(condicion.Leer())
+            Assert.Equal("CREDITO 60 DIAS", condicion.nompag)
+            Assert.Equal("60", condicion.candia)
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(condicion.Leer())
+            Assert.Equal(2, lista.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Monedas_AltaEdicionParidadYBaja()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmMonedas")
+            Dim moneda = bd.Nuevo("Monedas")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=")
+            Assert.Contains("nombre de la moneda", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=DOLAR")
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=DOLAR USA", "TxtParidad=950,25")
+            Pulsar(form, "BtnGrabar")
+            Pulsar(form, "BtnGrabarParidad")
+            moneda.codmon = 3 : moneda.fecpar = Date.Today
+            Assert.True(moneda.LeerParidad())
+            Assert.Equal(950.25D, Decimal.Parse(moneda.monpar, Globalization.CultureInfo.InvariantCulture))
+            Llenar(form, "TxtCodigo=9", "TxtParidad=1")
+            Assert.Contains("moneda existente", Pulsar(form, "BtnGrabarParidad"))
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.Contains("La moneda no existe", Pulsar(form, "BtnEliminar"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Vendedores_CajeroSupervisorTarjetaYEnUso()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmVendedores")
+            Dim vendedor = bd.Nuevo("ClsVendedores")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=")
+            Assert.Contains("nombre del vendedor", Pulsar(form, "BtnGrabar"))
+            Llenar(form, "TxtCodigo=3", "TxtNombre=maria lopez", "TxtComision=2")
+            CType(form.Controls("ChkCajero"), CheckBox).Checked = True
+            Pulsar(form, "BtnGrabar")
+            Llenar(form, "TxtCodigo=3", "TxtNombre=MARIA LOPEZ", "TxtComision=2")
+            CType(form.Controls("ChkSupervisor"), CheckBox).Checked = True
+            Pulsar(form, "BtnGrabar")
+            vendedor.codigo = "3"
+            Assert.True(vendedor.Leer())
+            Assert.Equal("MARIA LOPEZ", vendedor.nombre)
+            Assert.Equal("1", vendedor.supervisor)
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnTarjeta")
+            Dim visor = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft")
+            Dim informe = visor.GetType().GetProperty("StiViewerControl1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(visor).Report
+            Dim textos As New List(Of String)
+            For Each pagina In informe.RenderedPages
+                For Each componente In pagina.Components
+                    If componente.GetType().Name = "StiText" Then textos.Add(componente.Text)
+                Next
+            Next
+            Assert.Contains("SUPERVISOR", textos)
+            Assert.Contains("MARIA LOPEZ", textos)
+            Assert.Contains("CODIGO: 3", textos)
+            visor.Close()
+            Llenar(form, "TxtCodigo=1")
+            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar"))
+            Llenar(form, "TxtCodigo=3")
+            Pulsar(form, "BtnEliminar")
+            Assert.False(vendedor.Leer())
+        End Using
+    End Sub
+
+End Class
