@@ -48,6 +48,21 @@ Partial Class FrmDocumentos
         Me.TxtIva = New System.Windows.Forms.TextBox()
         Me.TxtTotal = New System.Windows.Forms.TextBox()
         Me.TxtComent1 = New System.Windows.Forms.TextBox()
+        Me.DtpFecdoc = New DevComponents.Editors.DateTimeAdv.DateTimeInput()
+        Me.CmbCodpag = New System.Windows.Forms.ComboBox()
+        Me.CmbCodven = New System.Windows.Forms.ComboBox()
+        Me.DgvDetalle = New System.Windows.Forms.DataGridView()
+        Me.TxtExento = New System.Windows.Forms.TextBox()
+        Me.TxtImpAdi = New System.Windows.Forms.TextBox()
+        Me.BtnNuevo = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnGrabar = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnEliminar = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnImprimir = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnDte = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnArticulos = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnCliente = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnReferencias = New DevComponents.DotNetBar.ButtonX()
+        Me.LblEstado = New DevComponents.DotNetBar.LabelX()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage2.SuspendLayout()
@@ -55,6 +70,7 @@ Partial Class FrmDocumentos
         Me.TabPage4.SuspendLayout()
         Me.TabPage5.SuspendLayout()
         CType(Me.DgvReferencias, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DgvDetalle, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'TabControl1
@@ -66,7 +82,7 @@ Partial Class FrmDocumentos
         Me.TabControl1.Controls.Add(Me.TabPage5)
         Me.TabControl1.Location = New System.Drawing.Point(12, 12)
         Me.TabControl1.Name = "TabControl1"
-        Me.TabControl1.Size = New System.Drawing.Size(600, 300)
+        Me.TabControl1.Size = New System.Drawing.Size(760, 300)
         Me.TabControl1.TabIndex = 0
         '
         'TabPage1
@@ -80,12 +96,17 @@ Partial Class FrmDocumentos
         Me.TabPage1.Controls.Add(Me.CmbCodSucCliente)
         Me.TabPage1.Controls.Add(Me.CmbCodlocEmpresa)
         Me.TabPage1.Controls.Add(Me.CmbCodlis)
+        Me.TabPage1.Controls.Add(Me.DtpFecdoc)
+        Me.TabPage1.Controls.Add(Me.CmbCodpag)
+        Me.TabPage1.Controls.Add(Me.CmbCodven)
+        Me.TabPage1.Controls.Add(Me.BtnCliente)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Text = "Documento"
         '
         'TabPage2
         '
         Me.TabPage2.Controls.Add(Me.DgvReferencias)
+        Me.TabPage2.Controls.Add(Me.BtnReferencias)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Text = "Referencias"
         '
@@ -97,6 +118,8 @@ Partial Class FrmDocumentos
         Me.TabPage3.Controls.Add(Me.TxtPoriva)
         Me.TabPage3.Controls.Add(Me.TxtIva)
         Me.TabPage3.Controls.Add(Me.TxtTotal)
+        Me.TabPage3.Controls.Add(Me.TxtExento)
+        Me.TabPage3.Controls.Add(Me.TxtImpAdi)
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.Text = "Totales"
         '
@@ -247,12 +270,140 @@ Partial Class FrmDocumentos
         Me.TxtComent1.Size = New System.Drawing.Size(200, 20)
         Me.TxtComent1.TabIndex = 25
         '
+        'DtpFecdoc
+        '
+        Me.DtpFecdoc.Location = New System.Drawing.Point(230, 12)
+        Me.DtpFecdoc.Name = "DtpFecdoc"
+        Me.DtpFecdoc.Size = New System.Drawing.Size(200, 20)
+        Me.DtpFecdoc.TabIndex = 30
+        Me.DtpFecdoc.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        '
+        'CmbCodpag
+        '
+        Me.CmbCodpag.Location = New System.Drawing.Point(230, 41)
+        Me.CmbCodpag.Name = "CmbCodpag"
+        Me.CmbCodpag.Size = New System.Drawing.Size(200, 21)
+        Me.CmbCodpag.TabIndex = 31
+        Me.CmbCodpag.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        '
+        'CmbCodven
+        '
+        Me.CmbCodven.Location = New System.Drawing.Point(230, 70)
+        Me.CmbCodven.Name = "CmbCodven"
+        Me.CmbCodven.Size = New System.Drawing.Size(200, 21)
+        Me.CmbCodven.TabIndex = 32
+        Me.CmbCodven.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        '
+        'BtnCliente
+        '
+        Me.BtnCliente.Location = New System.Drawing.Point(230, 96)
+        Me.BtnCliente.Name = "BtnCliente"
+        Me.BtnCliente.Size = New System.Drawing.Size(90, 26)
+        Me.BtnCliente.TabIndex = 33
+        Me.BtnCliente.Text = "Cliente..."
+        '
+        'BtnReferencias
+        '
+        Me.BtnReferencias.Location = New System.Drawing.Point(12, 170)
+        Me.BtnReferencias.Name = "BtnReferencias"
+        Me.BtnReferencias.Size = New System.Drawing.Size(90, 26)
+        Me.BtnReferencias.TabIndex = 34
+        Me.BtnReferencias.Text = "Referencia..."
+        '
+        'TxtExento
+        '
+        Me.TxtExento.Location = New System.Drawing.Point(230, 12)
+        Me.TxtExento.Name = "TxtExento"
+        Me.TxtExento.Size = New System.Drawing.Size(200, 20)
+        Me.TxtExento.TabIndex = 35
+        Me.TxtExento.ReadOnly = True
+        '
+        'TxtImpAdi
+        '
+        Me.TxtImpAdi.Location = New System.Drawing.Point(230, 40)
+        Me.TxtImpAdi.Name = "TxtImpAdi"
+        Me.TxtImpAdi.Size = New System.Drawing.Size(200, 20)
+        Me.TxtImpAdi.TabIndex = 36
+        Me.TxtImpAdi.ReadOnly = True
+        '
+        'DgvDetalle
+        '
+        Me.DgvDetalle.Location = New System.Drawing.Point(12, 318)
+        Me.DgvDetalle.Name = "DgvDetalle"
+        Me.DgvDetalle.Size = New System.Drawing.Size(760, 180)
+        Me.DgvDetalle.TabIndex = 37
+        Me.DgvDetalle.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DgvDetalle.AllowUserToAddRows = False
+        '
+        'BtnNuevo
+        '
+        Me.BtnNuevo.Location = New System.Drawing.Point(12, 506)
+        Me.BtnNuevo.Name = "BtnNuevo"
+        Me.BtnNuevo.Size = New System.Drawing.Size(90, 26)
+        Me.BtnNuevo.TabIndex = 40
+        Me.BtnNuevo.Text = "Nuevo"
+        '
+        'BtnArticulos
+        '
+        Me.BtnArticulos.Location = New System.Drawing.Point(108, 506)
+        Me.BtnArticulos.Name = "BtnArticulos"
+        Me.BtnArticulos.Size = New System.Drawing.Size(90, 26)
+        Me.BtnArticulos.TabIndex = 41
+        Me.BtnArticulos.Text = "Artículos..."
+        '
+        'BtnGrabar
+        '
+        Me.BtnGrabar.Location = New System.Drawing.Point(204, 506)
+        Me.BtnGrabar.Name = "BtnGrabar"
+        Me.BtnGrabar.Size = New System.Drawing.Size(90, 26)
+        Me.BtnGrabar.TabIndex = 42
+        Me.BtnGrabar.Text = "Grabar"
+        '
+        'BtnEliminar
+        '
+        Me.BtnEliminar.Location = New System.Drawing.Point(300, 506)
+        Me.BtnEliminar.Name = "BtnEliminar"
+        Me.BtnEliminar.Size = New System.Drawing.Size(90, 26)
+        Me.BtnEliminar.TabIndex = 43
+        Me.BtnEliminar.Text = "Eliminar"
+        '
+        'BtnImprimir
+        '
+        Me.BtnImprimir.Location = New System.Drawing.Point(396, 506)
+        Me.BtnImprimir.Name = "BtnImprimir"
+        Me.BtnImprimir.Size = New System.Drawing.Size(90, 26)
+        Me.BtnImprimir.TabIndex = 44
+        Me.BtnImprimir.Text = "Imprimir"
+        '
+        'BtnDte
+        '
+        Me.BtnDte.Location = New System.Drawing.Point(492, 506)
+        Me.BtnDte.Name = "BtnDte"
+        Me.BtnDte.Size = New System.Drawing.Size(90, 26)
+        Me.BtnDte.TabIndex = 45
+        Me.BtnDte.Text = "Emitir DTE"
+        '
+        'LblEstado
+        '
+        Me.LblEstado.Location = New System.Drawing.Point(600, 506)
+        Me.LblEstado.Name = "LblEstado"
+        Me.LblEstado.Size = New System.Drawing.Size(170, 26)
+        Me.LblEstado.TabIndex = 47
+        '
         'FrmDocumentos
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(624, 324)
+        Me.ClientSize = New System.Drawing.Size(784, 540)
         Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.DgvDetalle)
+        Me.Controls.Add(Me.BtnNuevo)
+        Me.Controls.Add(Me.BtnArticulos)
+        Me.Controls.Add(Me.BtnGrabar)
+        Me.Controls.Add(Me.BtnEliminar)
+        Me.Controls.Add(Me.BtnImprimir)
+        Me.Controls.Add(Me.BtnDte)
+        Me.Controls.Add(Me.LblEstado)
         Me.Name = "FrmDocumentos"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Documentos"
@@ -263,6 +414,7 @@ Partial Class FrmDocumentos
         Me.TabPage4.ResumeLayout(False)
         Me.TabPage5.ResumeLayout(False)
         CType(Me.DgvReferencias, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DgvDetalle, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -293,4 +445,19 @@ Partial Class FrmDocumentos
     Friend WithEvents TxtIva As System.Windows.Forms.TextBox
     Friend WithEvents TxtTotal As System.Windows.Forms.TextBox
     Friend WithEvents TxtComent1 As System.Windows.Forms.TextBox
+    Friend WithEvents DtpFecdoc As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents CmbCodpag As System.Windows.Forms.ComboBox
+    Friend WithEvents CmbCodven As System.Windows.Forms.ComboBox
+    Friend WithEvents DgvDetalle As System.Windows.Forms.DataGridView
+    Friend WithEvents TxtExento As System.Windows.Forms.TextBox
+    Friend WithEvents TxtImpAdi As System.Windows.Forms.TextBox
+    Friend WithEvents BtnNuevo As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnGrabar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnEliminar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnImprimir As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnDte As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnArticulos As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnCliente As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnReferencias As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LblEstado As DevComponents.DotNetBar.LabelX
 End Class
