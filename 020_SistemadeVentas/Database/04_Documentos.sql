@@ -213,6 +213,7 @@ CREATE TABLE venEncabezado (
     monpar decimal(18,4) NOT NULL DEFAULT 0,
     loging varchar(100) NULL,
     logmod varchar(100) NULL,
+    timestamp datetime NULL,
     PRIMARY KEY (grudoc, coddoc, numinv)
 )
 INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, fecdoc, fecven, rutcte, codpag, unineg, item, login, subtotal, neto, iva, total, saldodocumento, flgimp, estado_sii, estado_com)

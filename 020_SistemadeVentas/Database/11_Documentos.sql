@@ -65,12 +65,12 @@ BEGIN
     INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, fecdoc, fecven, rutcte, codloc, codsuc, codpag, item, login, codven,
         cajero, subtotal, descuentos, exento, neto, iva, totimpadi, redondeo, total, saldodocumento, flgimp, origen, fecmod,
         tipref1, docref1, fecref1, tipref2, docref2, fecref2, tipref3, docref3, fecref3, tipref4, docref4, fecref4,
-        tipref5, docref5, fecref5, glosa, coment, codlis, codbod, boddes, plapag, motivo, poriva, codmon, monpar, loging, logmod)
+        tipref5, docref5, fecref5, glosa, coment, codlis, codbod, boddes, plapag, motivo, poriva, codmon, monpar, loging, logmod, timestamp)
     VALUES (@grudoc, @coddoc, @codsii, @numinv, @fecdoc, ISNULL(@fecven, @fecdoc), @rutcte, @codloc, @codsuc, @codpag, @coditem,
         @loging, @codven, @cajero, @subtotal, @descuentos, @exento, @neto, @iva, @totimpadi, @redondeo, @total, @total, @flgimp,
         @origen, GETDATE(), @tipref1, @docref1, @fecref1, @tipref2, @docref2, @fecref2, @tipref3, @docref3, @fecref3, @tipref4,
         @docref4, @fecref4, @tipref5, @docref5, @fecref5, @glosa, @coment, @codlis, @codbod, @boddes, @plapag, @motivo, @poriva,
-        @codmon, @monpar, @loging, @logmod)
+        @codmon, @monpar, @loging, @logmod, GETDATE())
 END
 GO
 -- ClsDetalle.Grabar_Detalle: one line of the header saved above.

@@ -1,6 +1,7 @@
 // Stand-in for SIMPLE_API's document generator. It reads the flat file 020 writes for a document
 // (records closed by "}", blocks by "~": header, issuer, receiver and totals; detail lines;
-// discount; additional data; see AutoServicioGeneradorArchivoBoleta.vb), builds the DTE XML with
+// discount; additional data; see AutoServicioGeneradorArchivoBoleta.vb; an invoice's file from
+// ClsAcepta.ArchivoFACTURA adds a transport record and a block of references), builds the DTE XML with
 // the issuer from the Empresa the caller filled, stamps it (TED) with the folio authorisation
 // (CAF) the caller passes, signs it with the caller's certificate and writes it into dteRaiz.
 // The schemas folder is not read: the SII's XSD files are not shipped.
@@ -59,8 +60,15 @@ namespace SIMPLE_API.AutoGeneradorDTE
                 .Select(b => b.Split('}').Select(r => r.Trim('\r', '\n')).Where(r => r.Length > 0 && r != "\\").Select(r => r.Split('|')).ToList())
                 .ToList();
             string[] Registro(int bloque, int n) => bloque < bloques.Count && n < bloques[bloque].Count ? bloques[bloque][n] : new string[0];
-            string[] enc = Registro(0, 0), rec = Registro(0, 2), tot = Registro(0, 3), dsc = Registro(2, 0);
+            // The invoice file (ClsAcepta.ArchivoFACTURA) has a transport record before the totals and
+            // its own field order; the receipt file has four header records.
+            bool factura = bloques[0].Count >= 5;
+            string[] enc = Registro(0, 0), rec = Registro(0, 2), tot = Registro(0, factura ? 4 : 3), dsc = Registro(2, 0);
+            int[] pEnc = factura ? new[] { 7, 8 } : new[] { 3, 6 }, pRec = factura ? new[] { 4, 6, 7, 8 } : new[] { 3, 4, 5, 6 };
+            int[] pTot = factura ? new[] { 0, 1, 2, 3, 15 } : new[] { 6, 0, 8, 7, 2 }, pDet = factura ? new[] { 5, 6, 7, 8, 9, 15 } : new[] { 3, 4, 5, 6, 7, 8 };
+            int[] pDsc = factura ? new[] { 2, 3 } : new[] { 3, 4 };
             var detalles = bloques.Count > 1 ? bloques[1] : new List<string[]>();
+            var referencias = factura && bloques.Count > 3 ? bloques[3].Where(r => Campo(r, 0) != "").ToList() : new List<string[]>();
 
             int tipo = int.Parse(Campo(enc, 0));
             long folio = long.Parse(Campo(enc, 1));
@@ -72,21 +80,23 @@ namespace SIMPLE_API.AutoGeneradorDTE
 
             string rutEmisor = empresa.Rut + "-" + empresa.DV, fecha = Campo(enc, 2);
             var encabezado = new XElement(ns + "Encabezado",
-                new XElement(ns + "IdDoc", El("TipoDTE", tipo.ToString()), El("Folio", folio.ToString()), El("FchEmis", fecha), El("FmaPago", Campo(enc, 3)), El("FchVenc", Campo(enc, 6))),
+                new XElement(ns + "IdDoc", El("TipoDTE", tipo.ToString()), El("Folio", folio.ToString()), El("FchEmis", fecha), El("FmaPago", Campo(enc, pEnc[0])), El("FchVenc", Campo(enc, pEnc[1]))),
                 new XElement(ns + "Emisor", El("RUTEmisor", rutEmisor), El("RznSoc", empresa.RazonSocial), El("GiroEmis", empresa.GiroComercial), El("DirOrigen", empresa.Direccion), El("CmnaOrigen", empresa.Comuna)),
-                new XElement(ns + "Receptor", El("RUTRecep", Campo(rec, 0)), El("CdgIntRecep", Campo(rec, 1)), El("RznSocRecep", Campo(rec, 2)), El("Contacto", Campo(rec, 3)), El("DirRecep", Campo(rec, 4)), El("CmnaRecep", Campo(rec, 5)), El("CiudadRecep", Campo(rec, 6))),
-                new XElement(ns + "Totales", El("MntNeto", Campo(tot, 6)), El("MntExe", Campo(tot, 0)), El("TasaIVA", Campo(tot, 8)), El("IVA", Campo(tot, 7)), El("MntTotal", Campo(tot, 2))));
+                new XElement(ns + "Receptor", El("RUTRecep", Campo(rec, 0)), El("CdgIntRecep", Campo(rec, 1)), El("RznSocRecep", Campo(rec, 2)), El("Contacto", Campo(rec, pRec[0])), El("DirRecep", Campo(rec, pRec[1])), El("CmnaRecep", Campo(rec, pRec[2])), El("CiudadRecep", Campo(rec, pRec[3]))),
+                new XElement(ns + "Totales", El("MntNeto", Campo(tot, pTot[0])), El("MntExe", Campo(tot, pTot[1])), El("TasaIVA", Campo(tot, pTot[2])), El("IVA", Campo(tot, pTot[3])), El("MntTotal", Campo(tot, pTot[4]))));
             var lineas = detalles.Select((d, i) => new XElement(ns + "Detalle", El("NroLinDet", (i + 1).ToString()),
                 Campo(d, 1) == "" ? null : new XElement(ns + "CdgItem", El("TpoCodigo", "INT1"), El("VlrCodigo", Campo(d, 1))),
-                El("NmbItem", Campo(d, 3)), El("DscItem", Campo(d, 4)), El("QtyItem", Campo(d, 5)), El("UnmdItem", Campo(d, 6)), El("PrcItem", Campo(d, 7)), El("MontoItem", Campo(d, 8)))).ToList();
-            var descuento = Campo(dsc, 0) == "" ? null : new XElement(ns + "DscRcgGlobal", El("NroLinDR", "1"), El("TpoMov", Campo(dsc, 0)), El("TpoValor", Campo(dsc, 3)), El("ValorDR", Campo(dsc, 4)));
+                El("NmbItem", Campo(d, pDet[0])), El("DscItem", Campo(d, pDet[1])), El("QtyItem", Campo(d, pDet[2])), El("UnmdItem", Campo(d, pDet[3])), El("PrcItem", Campo(d, pDet[4])), El("MontoItem", Campo(d, pDet[5])))).ToList();
+            var descuento = Campo(dsc, 0) == "" ? null : new XElement(ns + "DscRcgGlobal", El("NroLinDR", "1"), El("TpoMov", Campo(dsc, 0)), El("TpoValor", Campo(dsc, pDsc[0])), El("ValorDR", Campo(dsc, pDsc[1])));
+            var refs = referencias.Select((r, i) => new XElement(ns + "Referencia", El("NroLinRef", (i + 1).ToString()), El("TpoDocRef", Campo(r, 0)), El("IndGlobal", Campo(r, 1)),
+                El("FolioRef", Campo(r, 2)), El("FchRef", Campo(r, 4)), El("CodRef", Campo(r, 5)), El("RazonRef", Campo(r, 6)))).ToList();
 
             // The stamp: the document's basic data with the CAF, signed with the CAF's key over
             // its flat text, as it goes into the PDF417 barcode.
             string ahora = DateTime.Now.ToString("yyyy-MM-ddTHH:mm:ss");
             var dd = new XElement("DD", new XElement("RE", rutEmisor), new XElement("TD", tipo), new XElement("F", folio), new XElement("FE", fecha),
-                new XElement("RR", Campo(rec, 0)), new XElement("RSR", Corto(Campo(rec, 2))), new XElement("MNT", Campo(tot, 2)),
-                new XElement("IT1", Corto(detalles.Select(d => Campo(d, 3)).FirstOrDefault() ?? "")), XElement.Parse(caf.CAF.OuterXml), new XElement("TSTED", ahora));
+                new XElement("RR", Campo(rec, 0)), new XElement("RSR", Corto(Campo(rec, 2))), new XElement("MNT", Campo(tot, pTot[4])),
+                new XElement("IT1", Corto(detalles.Select(d => Campo(d, pDet[0])).FirstOrDefault() ?? "")), XElement.Parse(caf.CAF.OuterXml), new XElement("TSTED", ahora));
             byte[] firmaDD;
             using (var llave = LlaveRsa(caf.RSASK))
                 firmaDD = llave.SignData(FirmaXml.Latin1.GetBytes(dd.ToString(SaveOptions.DisableFormatting)), HashAlgorithmName.SHA1, RSASignaturePadding.Pkcs1);
@@ -96,7 +106,7 @@ namespace SIMPLE_API.AutoGeneradorDTE
 
             string id = "F" + folio + "T" + tipo;
             var documento = new XElement(ns + (tipo >= 110 && tipo <= 112 ? "Exportaciones" : "Documento"), new XAttribute("ID", id),
-                encabezado, lineas, descuento, ted, new XElement(ns + "TmstFirma", ahora));
+                encabezado, lineas, descuento, refs, ted, new XElement(ns + "TmstFirma", ahora));
             var doc = new XmlDocument { PreserveWhitespace = true };
             doc.LoadXml(new XElement(ns + "DTE", new XAttribute("version", "1.0"), documento).ToString(SaveOptions.DisableFormatting));
             FirmaXml.Firmar(doc, id, certificado);

@@ -30,6 +30,48 @@ Public Class DocumentosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FacturaElectronica_DteEscritoFirmadoYGuardado()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Empresa(bd)
+            Factura(frm, "1003")
+            Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
+
+            Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
+            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND folio = 1003"))
+            Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
+            firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
+            Assert.True(firma.CheckSignature())
+            Assert.Equal("35700", xml.GetElementsByTagName("MntTotal")(0).InnerText)
+            Assert.Equal(2, xml.GetElementsByTagName("Detalle").Count)
+            Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1003"))
+        End Using
+    End Sub
+
+    ' The demo invoice: client 77111222, two hammers and four screwdrivers, saved under folio.
+    Private Shared Sub Factura(ByVal frm As Object, ByVal folio As String)
+        Campo(frm, "txtRutcte").Text = "77111222"
+        frm.Consulta_Cte(False)
+        frm.AgregarArticulo("0101001", 2D)
+        frm.AgregarArticulo("0101002", 4D)
+        Campo(frm, "txtNuminv").Text = folio
+        Assert.True(frm.Grabar())
+    End Sub
+
+    ' The issuing company as the start-up loads it (My.DTE mdlEmpresa.Actualizar).
+    Private Shared Sub Empresa(ByVal bd As BaseDemo)
+        bd.Nuevo("Registro").GetType().Assembly _
+            .GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+    End Sub
+
+    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
+        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return Convert.ToString(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar())
+        End Using
+    End Function
+
     ' The form as BtnIngresoDocumentos (modo "1") or BtnGuias ("2") opens it: shown, types loaded, a new document.
     Private Shared Function Abrir(ByVal bd As BaseDemo, ByVal modo As String) As Object
         Dim frm = bd.Formulario("FrmDocumentos")
@@ -44,4 +86,23 @@ Public Class DocumentosTests
         Return frm.Controls.Find(nombre, True)(0)
     End Function
 
+End Class
+
+''' <summary>Closes the message boxes and dialogs the program opens while a test runs, keeping their texts.</summary>
+Public NotInheritable Class Dialogos
+    Implements IDisposable
+
+    Public ReadOnly Textos As New List(Of String)
+    Private WithEvents Reloj As New Windows.Forms.Timer With {.Interval = 300, .Enabled = True}
+
+    Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
+        For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(x) x.Modal).ToList()
+            Textos.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Windows.Forms.Control)().Select(Function(c) c.Text)))
+            f.Close()
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Reloj.Dispose()
+    End Sub
 End Class
