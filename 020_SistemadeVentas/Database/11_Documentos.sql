@@ -138,3 +138,29 @@ SELECT a.*, '' AS nomart2, '' AS coment, 0 AS monori, 0 AS comision, 'UN' AS abr
 FROM InvArticulos AS a
 WHERE a.codbus = @codbus
 GO
+-- The lines of a document (AyuSeleccionLineasNC: what a credit note may credit).
+CREATE PROCEDURE sp_vendetalle @coddoc int, @grudoc int, @numinv bigint
+AS
+SELECT numlin, codbus, nomart, glolin, codfam, codsub, cantidad, preuni, descuento, pretot, porcadicional, tip_impadi, exento
+FROM venDetalle WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv ORDER BY numlin
+GO
+-- What the credit notes (61) that reference a document already credited, by article: the quantities
+-- (cantidadNC); a credit of quantities leaves the price (precioNC) whole.
+CREATE PROCEDURE sp_venSaldoReferenciaNC @codsiiref int, @numinvref varchar(20)
+AS
+SELECT '' AS idlinearef, d.codbus, SUM(d.cantidad) AS cantidadNC, 0 AS precioNC, 0 AS precioBrutoNC, SUM(d.pretot) AS total, 0 AS motivo
+FROM venEncabezado AS e
+    INNER JOIN venDetalle AS d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv
+WHERE e.codsii = 61 AND e.estado <> 9 AND e.tipref1 = @codsiiref AND e.docref1 = @numinvref
+GROUP BY d.codbus
+GO
+-- The documents that reference one (FrmReferencias): type name, number and date.
+CREATE PROCEDURE sp_venReferencias @tipo int, @coddoc int, @numdoc bigint
+AS
+SELECT t.nomdoc, e.numinv AS numdocref, e.fecdoc AS fecdocref, '' AS vale, NULL AS fechavale
+FROM venEncabezado AS e
+    INNER JOIN VenDocumentos AS t ON t.grudoc = e.grudoc AND t.coddoc = e.coddoc
+WHERE (e.tipref1 = @tipo AND e.docref1 = CAST(@numdoc AS varchar(20))) OR (e.tipref2 = @tipo AND e.docref2 = CAST(@numdoc AS varchar(20)))
+    OR (e.tipref3 = @tipo AND e.docref3 = CAST(@numdoc AS varchar(20)))
+ORDER BY e.fecdoc
+GO

@@ -62,6 +62,7 @@ Partial Class FrmDocumentos
         Me.BtnArticulos = New DevComponents.DotNetBar.ButtonX()
         Me.BtnCliente = New DevComponents.DotNetBar.ButtonX()
         Me.BtnReferencias = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnLineasNC = New DevComponents.DotNetBar.ButtonX()
         Me.LblEstado = New DevComponents.DotNetBar.LabelX()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
@@ -107,6 +108,7 @@ Partial Class FrmDocumentos
         '
         Me.TabPage2.Controls.Add(Me.DgvReferencias)
         Me.TabPage2.Controls.Add(Me.BtnReferencias)
+        Me.TabPage2.Controls.Add(Me.BtnLineasNC)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Text = "Referencias"
         '
@@ -310,6 +312,14 @@ Partial Class FrmDocumentos
         Me.BtnReferencias.TabIndex = 34
         Me.BtnReferencias.Text = "Referencia..."
         '
+        'BtnLineasNC
+        '
+        Me.BtnLineasNC.Location = New System.Drawing.Point(108, 170)
+        Me.BtnLineasNC.Name = "BtnLineasNC"
+        Me.BtnLineasNC.Size = New System.Drawing.Size(90, 26)
+        Me.BtnLineasNC.TabIndex = 48
+        Me.BtnLineasNC.Text = "Líneas NC..."
+        '
         'TxtExento
         '
         Me.TxtExento.Location = New System.Drawing.Point(230, 12)
@@ -459,5 +469,6 @@ Partial Class FrmDocumentos
     Friend WithEvents BtnArticulos As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnCliente As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnReferencias As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnLineasNC As DevComponents.DotNetBar.ButtonX
     Friend WithEvents LblEstado As DevComponents.DotNetBar.LabelX
 End Class

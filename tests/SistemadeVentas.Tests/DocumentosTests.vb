@@ -16,7 +16,7 @@ Public Class DocumentosTests
             Assert.Equal("5700", Campo(frm, "TxtIva").Text)
             Assert.Equal("35700", Campo(frm, "TxtTotal").Text)
 
-            Campo(frm, "txtNuminv").Text = "1003"
+            Campo(frm, "txtNuminv").Text = "1004"
             Assert.True(frm.Grabar())
             frm.Close()
 
@@ -25,7 +25,7 @@ Public Class DocumentosTests
                 {"codloc", "0"}, {"FlgImp", "N"}, {"puntoventa", "0"}, {"codpag", "0"}, {"login", "*"},
                 {"vendedor", "0"}, {"cajero", "0"}, {"unineg", ""}, {"contab", "-1"}, {"numdoc", ""},
                 {"origen", "-1"}, {"muestraCompra", "0"}}
-            Dim fila = CType(bd.Nuevo("ClsEncabezado").Lista_DocumentoS(filtro), Data.DataSet).Tables(0).Select("numinv = 1003").Single()
+            Dim fila = CType(bd.Nuevo("ClsEncabezado").Lista_DocumentoS(filtro), Data.DataSet).Tables(0).Select("numinv = 1004").Single()
             Assert.Equal(35700D, Convert.ToDecimal(fila("total")))
         End Using
     End Sub
@@ -35,19 +35,80 @@ Public Class DocumentosTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
             Empresa(bd)
-            Factura(frm, "1003")
+            Factura(frm, "1004")
             Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
 
             Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
-            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND folio = 1003"))
+            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND folio = 1004"))
             Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
             firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
             Assert.True(firma.CheckSignature())
             Assert.Equal("35700", xml.GetElementsByTagName("MntTotal")(0).InnerText)
             Assert.Equal(2, xml.GetElementsByTagName("Detalle").Count)
-            Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1003"))
+            Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub NotaCredito_ReferenciaLaFacturaAcreditaUnaLineaYDejaSuSaldo()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Empresa(bd)
+            Factura(frm, "1004")
+            frm.NuevoDocumento()
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 3
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            Campo(frm, "DgvReferencias").Rows.Add("33", "1004", Date.Today.ToString("dd-MM-yyyy"))
+            Dim lineas = SaldoLineas(bd, "1004")
+            lineas.Rows(0)("cantidadNC") = 1D
+            frm.AgregarLineasNC(Ayuda(bd).InvokeMember("ConstruirLineasNC", Reflection.BindingFlags.InvokeMethod, Nothing, Nothing, {lineas}))
+            Assert.Equal("11900", Campo(frm, "TxtTotal").Text)
+            Campo(frm, "txtNuminv").Text = "1"
+            Assert.True(frm.Grabar())
+            Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
+
+            Dim xml As New Xml.XmlDocument
+            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 61 AND folio = 1"))
+            Assert.Equal("33", xml.GetElementsByTagName("TpoDocRef")(0).InnerText)
+            Assert.Equal("1004", xml.GetElementsByTagName("FolioRef")(0).InnerText)
+            Assert.Equal("11900", xml.GetElementsByTagName("MntTotal")(0).InnerText)
+            Assert.Equal(1D, Convert.ToDecimal(SaldoLineas(bd, "1004").Select("codbus = '0101001'").Single()("saldoCantidad")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GuiaDespacho_DesdeBtnGuias_GrabadaEnElGrupoDeGuias()
+        Using bd As New BaseDemo()
+            Dim frm = Abrir(bd, "2")
+            Assert.Equal("50", Campo(frm, "Cmb_TipoDoctoGrupo").Text)
+            Factura(frm, "2004")
+            Assert.Equal("52", Valor(bd, "SELECT codsii FROM venEncabezado WHERE grudoc = 50 AND coddoc = 1 AND numinv = 2004"))
+            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM venDetalle WHERE grudoc = 50 AND numinv = 2004"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DocumentoSinCliente_RechazadoSinGrabar()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            frm.AgregarArticulo("0101001", 1D)
+            Campo(frm, "txtNuminv").Text = "1004"
+            Assert.False(frm.Grabar())
+            Assert.Single(avisos.Textos)
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
+        End Using
+    End Sub
+
+    ' The lines of invoice folio with what credit notes left of them, as AyuSeleccionLineasNC lists them.
+    Private Shared Function SaldoLineas(ByVal bd As BaseDemo, ByVal folio As String) As Data.DataTable
+        Dim acreditado = bd.Nuevo("ClsEncabezado").SaldosReferenciaNC(33L, folio).Tables(0)
+        Return Ayuda(bd).InvokeMember("ObtenerLineasConSaldo", Reflection.BindingFlags.InvokeMethod, Nothing, Nothing, {1, 10, CLng(folio), acreditado})
+    End Function
+
+    Private Shared Function Ayuda(ByVal bd As BaseDemo) As Type
+        Return bd.Nuevo("Registro").GetType().Assembly.GetType("Sistema_de_Ventas.AyuSeleccionLineasNC")
+    End Function
 
     ' The demo invoice: client 77111222, two hammers and four screwdrivers, saved under folio.
     Private Shared Sub Factura(ByVal frm As Object, ByVal folio As String)
