@@ -100,6 +100,31 @@ Public Class DocumentosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DteMasivo_DosDocumentosGrabados_EscribeSusDteYRechazaUnoSinGrabar()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Empresa(bd)
+            Factura(frm, "1004")
+            frm.Close()
+            ' As MP.21 GeneraDTEMasivo drives it: hidden, mode 1, no messages of its own.
+            Dim oculto = bd.Formulario("FrmDocumentos")
+            oculto.Opacity = 0
+            oculto.Tag = New String() {"1", Nothing, Nothing, Nothing, Nothing, Nothing}
+            oculto.visiblefrom = False
+            oculto.Show()
+            oculto.Hide()
+            Assert.True(oculto.DteMasivo(33, 1002), String.Join(" | ", avisos.Textos))
+            Assert.True(oculto.DteMasivo(33, 1004), String.Join(" | ", avisos.Textos))
+            Assert.False(oculto.DteMasivo(33, 1999))
+
+            Dim xml As New Xml.XmlDocument
+            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND folio = 1002"))
+            Assert.Equal("29750", xml.GetElementsByTagName("MntTotal")(0).InnerText)
+            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND folio IN (1002, 1004)"))
+        End Using
+    End Sub
+
     ' The lines of invoice folio with what credit notes left of them, as AyuSeleccionLineasNC lists them.
     Private Shared Function SaldoLineas(ByVal bd As BaseDemo, ByVal folio As String) As Data.DataTable
         Dim acreditado = bd.Nuevo("ClsEncabezado").SaldosReferenciaNC(33L, folio).Tables(0)
