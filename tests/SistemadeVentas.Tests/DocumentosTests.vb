@@ -125,6 +125,26 @@ Public Class DocumentosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TipoDeDocumento_AgregadoYEditadoEnFrmMDocumentos_LoOfreceFrmDocumentos()
+        Using bd As New BaseDemo()
+            Dim cfg = bd.Formulario("FrmMDocumentos")
+            cfg.Show()
+            Campo(cfg, "TxtCoddoc").Text = "6"
+            Campo(cfg, "TxtNomdoc").Text = "Nota de debito"
+            Campo(cfg, "TxtCodsii").Text = "56"
+            Assert.True(cfg.Grabar())
+            Campo(cfg, "TxtNomdoc").Text = "Nota de debito electronica"
+            Assert.True(cfg.Grabar())
+            cfg.Close()
+
+            Dim frm = Abrir(bd, "1")
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 6
+            Assert.Equal("NOTA DE DEBITO ELECTRONICA", Campo(frm, "Cmb_TipoDocto").Text)
+            Assert.Equal("56", frm.Documentos.CodSII)
+        End Using
+    End Sub
+
     ' The lines of invoice folio with what credit notes left of them, as AyuSeleccionLineasNC lists them.
     Private Shared Function SaldoLineas(ByVal bd As BaseDemo, ByVal folio As String) As Data.DataTable
         Dim acreditado = bd.Nuevo("ClsEncabezado").SaldosReferenciaNC(33L, folio).Tables(0)
