@@ -138,10 +138,10 @@ SELECT a.*, '' AS nomart2, '' AS coment, 0 AS monori, 0 AS comision, 'UN' AS abr
 FROM InvArticulos AS a
 WHERE a.codbus = @codbus
 GO
--- The lines of a document (AyuSeleccionLineasNC: what a credit note may credit).
+-- The lines of a document (AyuSeleccionLineasNC: what a credit note may credit; report 027's lines).
 CREATE PROCEDURE sp_vendetalle @coddoc int, @grudoc int, @numinv bigint
 AS
-SELECT numlin, codbus, nomart, glolin, codfam, codsub, cantidad, preuni, descuento, pretot, porcadicional, tip_impadi, exento
+SELECT numlin, codbus, nomart, glolin, codfam, codsub, cantidad, '' AS abruni, preuni, descuento, pretot, porcadicional, tip_impadi, exento
 FROM venDetalle WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv ORDER BY numlin
 GO
 -- What the credit notes (61) that reference a document already credited, by article: the quantities
@@ -163,4 +163,21 @@ FROM venEncabezado AS e
 WHERE (e.tipref1 = @tipo AND e.docref1 = CAST(@numdoc AS varchar(20))) OR (e.tipref2 = @tipo AND e.docref2 = CAST(@numdoc AS varchar(20)))
     OR (e.tipref3 = @tipo AND e.docref3 = CAST(@numdoc AS varchar(20)))
 ORDER BY e.fecdoc
+GO
+-- A document's header for its printed form (report 027 VenImpresion_Doctos_1_6): client, terms, references.
+CREATE PROCEDURE sp_venImpresion_Doctos_1_6 @coddoc int, @grudoc int, @numdoc bigint
+AS
+SELECT e.numinv, e.fecdoc, e.fecven, e.subtotal, e.descuentos, e.neto, e.iva, e.total, e.coment, e.motivo, '' AS gloser,
+    t.nomdoc, c.nomcte, c.dircte, c.gircte, c.ciucte AS ciudad, p.descripcion AS Comuna, g.nompag,
+    e.docref1, e.fecref1, r1.nomsii AS nomdoc1, e.docref2, e.fecref2, r2.nomsii AS nomdoc2, e.docref3, e.fecref3, r3.nomsii AS nomdoc3,
+    '' AS pattra, '' AS ruttra, '' AS digtra, '' AS dirdes, '' AS comdes, '' AS ciudes
+FROM venEncabezado AS e
+    INNER JOIN VenDocumentos AS t ON t.grudoc = e.grudoc AND t.coddoc = e.coddoc
+    LEFT JOIN conCtacte AS c ON c.rutcte = e.rutcte
+    LEFT JOIN PriComuna AS p ON p.idComuna = c.comcte
+    LEFT JOIN venCondicionPago AS g ON g.codpag = e.codpag
+    LEFT JOIN venDocumentosSii AS r1 ON r1.codsii = e.tipref1
+    LEFT JOIN venDocumentosSii AS r2 ON r2.codsii = e.tipref2
+    LEFT JOIN venDocumentosSii AS r3 ON r3.codsii = e.tipref3
+WHERE e.grudoc = @grudoc AND e.coddoc = @coddoc AND e.numinv = @numdoc
 GO

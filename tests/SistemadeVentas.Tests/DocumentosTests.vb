@@ -6,7 +6,7 @@ Public Class DocumentosTests
 
     <Fact>
     Public Sub Factura_DosArticulos_TotalesConIvaGrabadaYEnLaGrillaDeDocumentos()
-        Using bd As New BaseDemo()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
             Campo(frm, "txtRutcte").Text = "77111222"
             frm.Consulta_Cte(False)
@@ -79,7 +79,7 @@ Public Class DocumentosTests
 
     <Fact>
     Public Sub GuiaDespacho_DesdeBtnGuias_GrabadaEnElGrupoDeGuias()
-        Using bd As New BaseDemo()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "2")
             Assert.Equal("50", Campo(frm, "Cmb_TipoDoctoGrupo").Text)
             Factura(frm, "2004")
@@ -126,8 +126,31 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub FacturaEnPapel_ImpresaConElInforme027SinDte()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 5
+            Factura(frm, "1")
+            Assert.False(frm.GenerarDTE(False, False, False, False))
+            Assert.True(frm.Imprimir(), String.Join(" | ", avisos.Textos))
+
+            Dim visor = Windows.Forms.Application.OpenForms("FrmVisorStimulsoft")
+            Dim textos As New List(Of String)
+            Dim visorControl As Object = visor.Controls.Find("StiViewerControl1", True)(0)
+            For Each pagina In visorControl.Report.RenderedPages
+                For Each componente In pagina.Components
+                    If componente.GetType().GetProperty("Text") IsNot Nothing Then textos.Add(Convert.ToString(componente.Text))
+                Next
+            Next
+            Assert.Contains(textos, Function(t) t.Contains("FERRETERIA LOS ANDES"))
+            Assert.Contains(textos, Function(t) t.Contains("MARTILLO CARPINTERO"))
+            Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 5 AND numinv = 1"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TipoDeDocumento_AgregadoYEditadoEnFrmMDocumentos_LoOfreceFrmDocumentos()
-        Using bd As New BaseDemo()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim cfg = bd.Formulario("FrmMDocumentos")
             cfg.Show()
             Campo(cfg, "TxtCoddoc").Text = "6"
@@ -208,7 +231,11 @@ Public NotInheritable Class Dialogos
         Next
     End Sub
 
+    ' Ends the timer and closes the windows the test left open.
     Public Sub Dispose() Implements IDisposable.Dispose
         Reloj.Dispose()
+        For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
+            f.Close()
+        Next
     End Sub
 End Class
