@@ -1,0 +1,241 @@
+''' <summary>
+''' FrmDocumentos as the ribbon opens it (Tag(0) 1 documents, 2 guides), driven through its own
+''' members on the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb).
+''' </summary>
+Public Class DocumentosTests
+
+    <Fact>
+    Public Sub Factura_DosArticulos_TotalesConIvaGrabadaYEnLaGrillaDeDocumentos()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            frm.AgregarArticulo("0101001", 2D)
+            frm.AgregarArticulo("0101002", 4D)
+            Assert.Equal("30000", Campo(frm, "TxtNeto").Text)
+            Assert.Equal("5700", Campo(frm, "TxtIva").Text)
+            Assert.Equal("35700", Campo(frm, "TxtTotal").Text)
+
+            Campo(frm, "txtNuminv").Text = "1004"
+            Assert.True(frm.Grabar())
+            frm.Close()
+
+            Dim filtro As New Dictionary(Of String, String) From {
+                {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"Filtro", "1"},
+                {"codloc", "0"}, {"FlgImp", "N"}, {"puntoventa", "0"}, {"codpag", "0"}, {"login", "*"},
+                {"vendedor", "0"}, {"cajero", "0"}, {"unineg", ""}, {"contab", "-1"}, {"numdoc", ""},
+                {"origen", "-1"}, {"muestraCompra", "0"}}
+            Dim fila = CType(bd.Nuevo("ClsEncabezado").Lista_DocumentoS(filtro), Data.DataSet).Tables(0).Select("numinv = 1004").Single()
+            Assert.Equal(35700D, Convert.ToDecimal(fila("total")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FacturaElectronica_DteEscritoFirmadoYGuardado()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Empresa(bd)
+            Factura(frm, "1004")
+            Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
+
+            Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
+            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND folio = 1004"))
+            Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
+            firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
+            Assert.True(firma.CheckSignature())
+            Assert.Equal("35700", xml.GetElementsByTagName("MntTotal")(0).InnerText)
+            Assert.Equal(2, xml.GetElementsByTagName("Detalle").Count)
+            Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NotaCredito_ReferenciaLaFacturaAcreditaUnaLineaYDejaSuSaldo()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Empresa(bd)
+            Factura(frm, "1004")
+            frm.NuevoDocumento()
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 3
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            Campo(frm, "DgvReferencias").Rows.Add("33", "1004", Date.Today.ToString("dd-MM-yyyy"))
+            Dim lineas = SaldoLineas(bd, "1004")
+            lineas.Rows(0)("cantidadNC") = 1D
+            frm.AgregarLineasNC(Ayuda(bd).InvokeMember("ConstruirLineasNC", Reflection.BindingFlags.InvokeMethod, Nothing, Nothing, {lineas}))
+            Assert.Equal("11900", Campo(frm, "TxtTotal").Text)
+            Campo(frm, "txtNuminv").Text = "1"
+            Assert.True(frm.Grabar())
+            Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
+
+            Dim xml As New Xml.XmlDocument
+            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 61 AND folio = 1"))
+            Assert.Equal("33", xml.GetElementsByTagName("TpoDocRef")(0).InnerText)
+            Assert.Equal("1004", xml.GetElementsByTagName("FolioRef")(0).InnerText)
+            Assert.Equal("11900", xml.GetElementsByTagName("MntTotal")(0).InnerText)
+            Assert.Equal(1D, Convert.ToDecimal(SaldoLineas(bd, "1004").Select("codbus = '0101001'").Single()("saldoCantidad")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GuiaDespacho_DesdeBtnGuias_GrabadaEnElGrupoDeGuias()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "2")
+            Assert.Equal("50", Campo(frm, "Cmb_TipoDoctoGrupo").Text)
+            Factura(frm, "2004")
+            Assert.Equal("52", Valor(bd, "SELECT codsii FROM venEncabezado WHERE grudoc = 50 AND coddoc = 1 AND numinv = 2004"))
+            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM venDetalle WHERE grudoc = 50 AND numinv = 2004"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DocumentoSinCliente_RechazadoSinGrabar()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            frm.AgregarArticulo("0101001", 1D)
+            Campo(frm, "txtNuminv").Text = "1004"
+            Assert.False(frm.Grabar())
+            Assert.Single(avisos.Textos)
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DteMasivo_DosDocumentosGrabados_EscribeSusDteYRechazaUnoSinGrabar()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Empresa(bd)
+            Factura(frm, "1004")
+            frm.Close()
+            ' As MP.21 GeneraDTEMasivo drives it: hidden, mode 1, no messages of its own.
+            Dim oculto = bd.Formulario("FrmDocumentos")
+            oculto.Opacity = 0
+            oculto.Tag = New String() {"1", Nothing, Nothing, Nothing, Nothing, Nothing}
+            oculto.visiblefrom = False
+            oculto.Show()
+            oculto.Hide()
+            Assert.True(oculto.DteMasivo(33, 1002), String.Join(" | ", avisos.Textos))
+            Assert.True(oculto.DteMasivo(33, 1004), String.Join(" | ", avisos.Textos))
+            Assert.False(oculto.DteMasivo(33, 1999))
+
+            Dim xml As New Xml.XmlDocument
+            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND folio = 1002"))
+            Assert.Equal("29750", xml.GetElementsByTagName("MntTotal")(0).InnerText)
+            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND folio IN (1002, 1004)"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FacturaEnPapel_ImpresaConElInforme027SinDte()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 5
+            Factura(frm, "1")
+            Assert.False(frm.GenerarDTE(False, False, False, False))
+            Assert.True(frm.Imprimir(), String.Join(" | ", avisos.Textos))
+
+            Dim visor = Windows.Forms.Application.OpenForms("FrmVisorStimulsoft")
+            Dim textos As New List(Of String)
+            Dim visorControl As Object = visor.Controls.Find("StiViewerControl1", True)(0)
+            For Each pagina In visorControl.Report.RenderedPages
+                For Each componente In pagina.Components
+                    If componente.GetType().GetProperty("Text") IsNot Nothing Then textos.Add(Convert.ToString(componente.Text))
+                Next
+            Next
+            Assert.Contains(textos, Function(t) t.Contains("FERRETERIA LOS ANDES"))
+            Assert.Contains(textos, Function(t) t.Contains("MARTILLO CARPINTERO"))
+            Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 5 AND numinv = 1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TipoDeDocumento_AgregadoYEditadoEnFrmMDocumentos_LoOfreceFrmDocumentos()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim cfg = bd.Formulario("FrmMDocumentos")
+            cfg.Show()
+            Campo(cfg, "TxtCoddoc").Text = "6"
+            Campo(cfg, "TxtNomdoc").Text = "Nota de debito"
+            Campo(cfg, "TxtCodsii").Text = "56"
+            Assert.True(cfg.Grabar())
+            Campo(cfg, "TxtNomdoc").Text = "Nota de debito electronica"
+            Assert.True(cfg.Grabar())
+            cfg.Close()
+
+            Dim frm = Abrir(bd, "1")
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 6
+            Assert.Equal("NOTA DE DEBITO ELECTRONICA", Campo(frm, "Cmb_TipoDocto").Text)
+            Assert.Equal("56", frm.Documentos.CodSII)
+        End Using
+    End Sub
+
+    ' The lines of invoice folio with what credit notes left of them, as AyuSeleccionLineasNC lists them.
+    Private Shared Function SaldoLineas(ByVal bd As BaseDemo, ByVal folio As String) As Data.DataTable
+        Dim acreditado = bd.Nuevo("ClsEncabezado").SaldosReferenciaNC(33L, folio).Tables(0)
+        Return Ayuda(bd).InvokeMember("ObtenerLineasConSaldo", Reflection.BindingFlags.InvokeMethod, Nothing, Nothing, {1, 10, CLng(folio), acreditado})
+    End Function
+
+    Private Shared Function Ayuda(ByVal bd As BaseDemo) As Type
+        Return bd.Nuevo("Registro").GetType().Assembly.GetType("Sistema_de_Ventas.AyuSeleccionLineasNC")
+    End Function
+
+    ' The demo invoice: client 77111222, two hammers and four screwdrivers, saved under folio.
+    Private Shared Sub Factura(ByVal frm As Object, ByVal folio As String)
+        Campo(frm, "txtRutcte").Text = "77111222"
+        frm.Consulta_Cte(False)
+        frm.AgregarArticulo("0101001", 2D)
+        frm.AgregarArticulo("0101002", 4D)
+        Campo(frm, "txtNuminv").Text = folio
+        Assert.True(frm.Grabar())
+    End Sub
+
+    ' The issuing company as the start-up loads it (My.DTE mdlEmpresa.Actualizar).
+    Private Shared Sub Empresa(ByVal bd As BaseDemo)
+        bd.Nuevo("Registro").GetType().Assembly _
+            .GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+    End Sub
+
+    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
+        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return Convert.ToString(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar())
+        End Using
+    End Function
+
+    ' The form as BtnIngresoDocumentos (modo "1") or BtnGuias ("2") opens it: shown, types loaded, a new document.
+    Private Shared Function Abrir(ByVal bd As BaseDemo, ByVal modo As String) As Object
+        Dim frm = bd.Formulario("FrmDocumentos")
+        frm.Tag = New String() {modo, Nothing, Nothing, Nothing}
+        frm.Show()
+        frm.Carga_tipo_doc(True)
+        frm.NuevoDocumento()
+        Return frm
+    End Function
+
+    Private Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
+        Return frm.Controls.Find(nombre, True)(0)
+    End Function
+
+End Class
+
+''' <summary>Closes the message boxes and dialogs the program opens while a test runs, keeping their texts.</summary>
+Public NotInheritable Class Dialogos
+    Implements IDisposable
+
+    Public ReadOnly Textos As New List(Of String)
+    Private WithEvents Reloj As New Windows.Forms.Timer With {.Interval = 300, .Enabled = True}
+
+    Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
+        For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(x) x.Modal).ToList()
+            Textos.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Windows.Forms.Control)().Select(Function(c) c.Text)))
+            f.Close()
+        Next
+    End Sub
+
+    ' Ends the timer and closes the windows the test left open.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Reloj.Dispose()
+        For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
+            f.Close()
+        Next
+    End Sub
+End Class
