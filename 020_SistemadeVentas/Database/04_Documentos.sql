@@ -73,7 +73,21 @@ INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag) V
 GO
 CREATE TABLE InvFamilia (
     codfam varchar(10) NOT NULL PRIMARY KEY,
-    nomfam varchar(100) NOT NULL
+    nomfam varchar(100) NOT NULL,
+    facturable int NOT NULL DEFAULT 1,
+    controlstock int NOT NULL DEFAULT 1,
+    validastock int NOT NULL DEFAULT 0,
+    validastockNP int NOT NULL DEFAULT 0,
+    exento int NOT NULL DEFAULT 0,
+    materiaprima int NULL,
+    productoterminado int NULL,
+    departamento int NULL,
+    Merma int NULL,
+    ctaproductoterminado varchar(20) NULL,
+    idcategoria_Jumpseller int NULL,
+    idcategoria_WooCommerce int NULL,
+    activaWooCommerce int NULL,
+    activaJumpSeller int NULL
 )
 INSERT INTO InvFamilia (codfam, nomfam) VALUES ('01', 'HERRAMIENTAS')
 GO
@@ -81,13 +95,20 @@ CREATE TABLE InvSubFamilia (
     codfam varchar(10) NOT NULL,
     codsub varchar(10) NOT NULL,
     nomsub varchar(100) NOT NULL,
+    ctacontable varchar(20) NULL,
+    codgrupo int NULL,
+    ctaproductoterminado varchar(20) NULL,
+    ctamateriaprima varchar(20) NULL,
+    idWooCommerce int NULL,
+    activaWooCommerce int NULL,
     PRIMARY KEY (codfam, codsub)
 )
 INSERT INTO InvSubFamilia (codfam, codsub, nomsub) VALUES ('01', '01', 'MANUALES')
 GO
--- Articles by search code (codbus); stogen is the general stock.
+-- Articles by search code (codbus); stogen is the general stock. Articulos.Grabar inserts by family,
+-- subfamily and code without codbus: the article master writes codbus right after (FrmMaestroArticulos).
 CREATE TABLE InvArticulos (
-    codbus varchar(30) NOT NULL PRIMARY KEY,
+    codbus varchar(30) NULL UNIQUE,
     codfam varchar(10) NOT NULL,
     codsub varchar(10) NOT NULL,
     codart varchar(20) NOT NULL,
@@ -96,7 +117,64 @@ CREATE TABLE InvArticulos (
     nomart varchar(200) NOT NULL,
     precio decimal(18,4) NOT NULL DEFAULT 0,
     costo decimal(18,4) NOT NULL DEFAULT 0,
-    stogen decimal(18,4) NOT NULL DEFAULT 0
+    stogen decimal(18,4) NOT NULL DEFAULT 0,
+    nomart2 varchar(200) NULL,
+    coment varchar(500) NULL,
+    monori int NOT NULL DEFAULT 0,
+    coduni int NOT NULL DEFAULT 1,
+    codunipro int NOT NULL DEFAULT 1,
+    comision decimal(18,2) NOT NULL DEFAULT 0,
+    medalt int NOT NULL DEFAULT 1,
+    faccon decimal(18,4) NOT NULL DEFAULT 1,
+    stomin decimal(18,4) NOT NULL DEFAULT 0,
+    stomax decimal(18,4) NOT NULL DEFAULT 0,
+    salini decimal(18,4) NOT NULL DEFAULT 0,
+    proced int NOT NULL DEFAULT 0,
+    ubiinv1 varchar(30) NULL,
+    ubiinv2 varchar(30) NULL,
+    ubiinv3 varchar(30) NULL,
+    ubiinv4 varchar(30) NULL,
+    ubiinv5 varchar(30) NULL,
+    ubiinv6 varchar(30) NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL,
+    imp_adi int NOT NULL DEFAULT 0,
+    preciovar int NOT NULL DEFAULT 0,
+    balanza int NOT NULL DEFAULT 0,
+    compuesto int NOT NULL DEFAULT 0,
+    activo int NOT NULL DEFAULT 1,
+    fechaing varchar(30) NULL,
+    editadesc int NOT NULL DEFAULT 0,
+    impvariable int NOT NULL DEFAULT 0,
+    impbase int NOT NULL DEFAULT 0,
+    idJumpSeller int NOT NULL DEFAULT 0,
+    peso decimal(18,4) NOT NULL DEFAULT 0,
+    ancho decimal(18,4) NOT NULL DEFAULT 0,
+    alto decimal(18,4) NOT NULL DEFAULT 0,
+    largo decimal(18,4) NOT NULL DEFAULT 0,
+    marca varchar(100) NULL,
+    sistema varchar(10) NOT NULL DEFAULT '0',
+    talla varchar(30) NULL,
+    color varchar(30) NULL,
+    restringido varchar(10) NULL,
+    preferente varchar(10) NULL,
+    estadorestringido varchar(10) NULL,
+    idWooCommerce int NOT NULL DEFAULT 0,
+    activaWooCommerce int NOT NULL DEFAULT 0,
+    activaJumpSeller int NOT NULL DEFAULT 0,
+    codbarType int NOT NULL DEFAULT 0,
+    exentoArt int NOT NULL DEFAULT 0,
+    selExento int NOT NULL DEFAULT 0,
+    unidadesEnvase decimal(18,4) NOT NULL DEFAULT 0,
+    pesoEnvase decimal(18,4) NOT NULL DEFAULT 0,
+    unidadesCaja decimal(18,4) NOT NULL DEFAULT 0,
+    pesoCaja decimal(18,4) NOT NULL DEFAULT 0,
+    ultimoPrecioCompra decimal(18,4) NOT NULL DEFAULT 0,
+    idZonaImpresion int NOT NULL DEFAULT 0,
+    caracteristica int NOT NULL DEFAULT 0,
+    PRIMARY KEY (codfam, codsub, codart)
 )
 INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101001', '01', '01', '001', '7800000000017', 'MART-16', 'MARTILLO CARPINTERO 16 OZ', 10000, 6000, 40)
 INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101002', '01', '01', '002', '7800000000024', 'DEST-6', 'DESTORNILLADOR PALETA 6 MM', 2500, 1200, 120)

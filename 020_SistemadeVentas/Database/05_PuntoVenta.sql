@@ -259,15 +259,46 @@ GO
 CREATE TABLE venListaEncabezadoRango (
     codlis int NOT NULL PRIMARY KEY,
     nomlis varchar(100) NOT NULL,
-    topepagoest decimal(18,2) NOT NULL DEFAULT 0
+    topepagoest decimal(18,2) NOT NULL DEFAULT 0,
+    fecini datetime NULL,
+    fecfin datetime NULL,
+    activa int NOT NULL DEFAULT 1,
+    tipo int NOT NULL DEFAULT 1,
+    tipomargen int NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
 )
 INSERT INTO venListaEncabezadoRango (codlis, nomlis) VALUES (1, 'LISTA GENERAL')
 GO
 CREATE TABLE venListaDetalleRango (
     codlis int NOT NULL,
     codbus varchar(30) NOT NULL,
+    rf1 decimal(18,4) NOT NULL DEFAULT 0,
     valor1 decimal(18,4) NOT NULL DEFAULT 0,
     valorBruto1 decimal(18,4) NOT NULL DEFAULT 0,
+    rf2 int NOT NULL DEFAULT 0,
+    valor2 decimal(18,4) NOT NULL DEFAULT 0,
+    valorBruto2 decimal(18,4) NOT NULL DEFAULT 0,
+    rf3 int NOT NULL DEFAULT 0,
+    valor3 decimal(18,4) NOT NULL DEFAULT 0,
+    valorBruto3 decimal(18,4) NOT NULL DEFAULT 0,
+    rf4 int NOT NULL DEFAULT 0,
+    valor4 decimal(18,4) NOT NULL DEFAULT 0,
+    valorBruto4 decimal(18,4) NOT NULL DEFAULT 0,
+    rf5 int NOT NULL DEFAULT 0,
+    valor5 decimal(18,4) NOT NULL DEFAULT 0,
+    valorBruto5 decimal(18,4) NOT NULL DEFAULT 0,
+    rf6 int NOT NULL DEFAULT 0,
+    valor6 decimal(18,4) NOT NULL DEFAULT 0,
+    valorBruto6 decimal(18,4) NOT NULL DEFAULT 0,
+    rf7 int NOT NULL DEFAULT 0,
+    valor7 decimal(18,4) NOT NULL DEFAULT 0,
+    valorBruto7 decimal(18,4) NOT NULL DEFAULT 0,
+    margen decimal(18,4) NOT NULL DEFAULT 0,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL,
     PRIMARY KEY (codlis, codbus)
 )
 INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (1, '0101001', 10000, 11900)

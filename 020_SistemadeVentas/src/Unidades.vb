@@ -119,7 +119,8 @@ Public Class Unidades
     ''' Carga unidades para ser usados en los combos
     ''' </summary>
     ''' <returns></returns>
-    Public Function CargaCombo() As Boolean
+    Public Function CargaCombo(Optional ByVal frm As FrmMaestroArticulos = Nothing) As Boolean
+        If frm Is Nothing Then frm = FrmMaestroArticulos
         Dim oConn As New ClsConexión
         Dim consulta As String
         Dim conex As New SqlClient.SqlConnection(StrCon)
@@ -131,7 +132,7 @@ Public Class Unidades
             Dim dt As New DataTable
             da.Fill(dt)
 
-            With FrmMaestroArticulos.CmbCodUni
+            With frm.CmbCodUni
                 ' Each combo gets its own copy of the table. Combos bound to one shared source in
                 ' the same form would share a current position, so choosing a unit in one would
                 ' change the others.
@@ -139,12 +140,12 @@ Public Class Unidades
                 .DisplayMember = "nomuni"
                 .ValueMember = "coduni"
             End With
-            With FrmMaestroArticulos.CmbMedAlt
+            With frm.CmbMedAlt
                 .DataSource = dt.Copy
                 .DisplayMember = "nomuni"
                 .ValueMember = "coduni"
             End With
-            With FrmMaestroArticulos.CmbMedPro
+            With frm.CmbMedPro
                 .DataSource = dt.Copy
                 .DisplayMember = "nomuni"
                 .ValueMember = "coduni"

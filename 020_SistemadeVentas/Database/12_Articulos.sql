@@ -1,0 +1,122 @@
+-- Articles and price lists (article master, equivalents, bulk load, labels, price lists with ranges): units
+-- of measure, equivalent articles and the procedures that Articulos and ClsListaPrecio call. The article,
+-- family, warehouse, stock and price-list tables are in 04_Documentos.sql and 05_PuntoVenta.sql.
+USE Prixus_76123456
+GO
+CREATE TABLE InvUnidadMedida (
+    coduni int NOT NULL PRIMARY KEY,
+    nomuni varchar(50) NOT NULL,
+    abruni varchar(10) NOT NULL,
+    [decimal] int NOT NULL DEFAULT 0
+)
+INSERT INTO InvUnidadMedida (coduni, nomuni, abruni, [decimal]) VALUES (1, 'UNIDAD', 'UN', 0)
+INSERT INTO InvUnidadMedida (coduni, nomuni, abruni, [decimal]) VALUES (2, 'KILOGRAMO', 'KG', 3)
+INSERT INTO InvUnidadMedida (coduni, nomuni, abruni, [decimal]) VALUES (3, 'CAJA', 'CJ', 0)
+GO
+-- Equivalent articles: codbus may replace codequivalente (AyuConsultaArtEquivalente lists them by codequivalente).
+CREATE TABLE invArticuloEquivalente (
+    numero int NOT NULL,
+    codbus varchar(30) NOT NULL,
+    codequivalente varchar(30) NOT NULL,
+    fecha datetime NULL,
+    codfam varchar(10) NULL,
+    codsub varchar(10) NULL,
+    codart varchar(20) NULL,
+    nomart varchar(200) NULL,
+    nomart2 varchar(200) NULL,
+    costo decimal(18,4) NOT NULL DEFAULT 0,
+    login varchar(100) NULL,
+    PRIMARY KEY (codequivalente, codbus)
+)
+GO
+CREATE PROCEDURE sp_invArticuloEquivalente_Ins @numero int, @codbus varchar(30), @codequivalente varchar(30),
+    @fecha varchar(30), @codfam varchar(10), @codsub varchar(10), @codart varchar(20), @nomart varchar(200),
+    @nomart2 varchar(200), @costo decimal(18,4), @login varchar(100)
+AS
+DELETE FROM invArticuloEquivalente WHERE codequivalente = @codequivalente AND codbus = @codbus
+INSERT INTO invArticuloEquivalente (numero, codbus, codequivalente, fecha, codfam, codsub, codart, nomart, nomart2, costo, login)
+VALUES (@numero, @codbus, @codequivalente, GETDATE(), @codfam, @codsub, @codart, @nomart, @nomart2, @costo, @login)
+GO
+-- One article (Articulos.Leer: @tipo 0 by codbus; LeerBus: @tipo 1 also by barcode or alternative code unless
+-- @nobusquedaalt is 1), with the unit abbreviation and the stock flags of its family.
+CREATE PROCEDURE sp_invArticulo_Leer @tipo int, @codigo varchar(30), @stock int, @bodega int = 0, @nobusquedaalt int = 0
+AS
+SELECT a.*, ISNULL(u.abruni, '') AS abruni, a.exentoArt AS exento, ISNULL(f.controlstock, 1) AS controlstock,
+    ISNULL(f.validastock, 0) AS validastock, ISNULL(f.validastockNP, 0) AS validastocknp, a.stogen AS saldo, NULL AS fechacosto
+FROM InvArticulos AS a
+    LEFT JOIN InvUnidadMedida AS u ON u.coduni = a.coduni
+    LEFT JOIN InvFamilia AS f ON f.codfam = a.codfam
+WHERE a.codbus = @codigo OR (@tipo = 1 AND @nobusquedaalt = 0 AND (a.codbar = @codigo OR a.codalt = @codigo))
+GO
+-- An article is in use (Articulos.ArtEnUso) when a sales document line names it or a warehouse holds stock of it.
+CREATE PROCEDURE sp_invBusca_Articulo @codbus varchar(30)
+AS
+SELECT codbus FROM venDetalle WHERE codbus = @codbus
+UNION
+SELECT codbus FROM InvStock WHERE codbus = @codbus AND saltot <> 0
+GO
+-- Price lists with ranges (ClsListaPrecio): header, lines (rfN = from quantity, valorN = net price of that
+-- range, valorBrutoN = gross), the single-price view of the lines, and the price of a quantity.
+CREATE PROCEDURE Sp_VenListaEncabezadoRango_Sel @codlis int
+AS
+SELECT * FROM venListaEncabezadoRango WHERE codlis = @codlis
+GO
+CREATE PROCEDURE Sp_VenListaEncabezado_Sel @codlis int
+AS
+SELECT * FROM venListaEncabezadoRango WHERE codlis = @codlis
+GO
+CREATE PROCEDURE Sp_venListaEncabezadoRango_Ins @codlis int, @nomlis varchar(100), @fecini datetime, @fecfin datetime,
+    @activa int, @tipo int, @tipomargen int, @login varchar(100)
+AS
+IF EXISTS (SELECT 1 FROM venListaEncabezadoRango WHERE codlis = @codlis)
+    UPDATE venListaEncabezadoRango SET nomlis = @nomlis, fecini = @fecini, fecfin = @fecfin, activa = @activa, tipo = @tipo,
+        tipomargen = @tipomargen, logmod = @login, fecmod = GETDATE() WHERE codlis = @codlis
+ELSE
+    INSERT INTO venListaEncabezadoRango (codlis, nomlis, fecini, fecfin, activa, tipo, tipomargen, loging, fecing, logmod, fecmod)
+    VALUES (@codlis, @nomlis, @fecini, @fecfin, @activa, @tipo, @tipomargen, @login, GETDATE(), @login, GETDATE())
+GO
+CREATE PROCEDURE Sp_VenListaDetalleRango_Ins @codlis int, @codbus varchar(30), @rf1 decimal(18,4), @valor1 decimal(18,4),
+    @rf2 int, @valor2 decimal(18,4), @rf3 int, @valor3 decimal(18,4), @rf4 int, @valor4 decimal(18,4), @rf5 int,
+    @valor5 decimal(18,4), @rf6 int, @valor6 decimal(18,4), @rf7 int, @valor7 decimal(18,4), @valorBruto1 decimal(18,4),
+    @valorBruto2 decimal(18,4), @valorBruto3 decimal(18,4), @valorBruto4 decimal(18,4), @valorBruto5 decimal(18,4),
+    @valorBruto6 decimal(18,4), @valorBruto7 decimal(18,4), @margen decimal(18,4), @login varchar(100)
+AS
+DELETE FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus
+INSERT INTO venListaDetalleRango (codlis, codbus, rf1, valor1, rf2, valor2, rf3, valor3, rf4, valor4, rf5, valor5, rf6, valor6,
+    rf7, valor7, valorBruto1, valorBruto2, valorBruto3, valorBruto4, valorBruto5, valorBruto6, valorBruto7, margen, logmod, fecmod)
+VALUES (@codlis, @codbus, @rf1, @valor1, @rf2, @valor2, @rf3, @valor3, @rf4, @valor4, @rf5, @valor5, @rf6, @valor6,
+    @rf7, @valor7, @valorBruto1, @valorBruto2, @valorBruto3, @valorBruto4, @valorBruto5, @valorBruto6, @valorBruto7, @margen, @login, GETDATE())
+GO
+CREATE PROCEDURE Sp_VenListaEncabezado_Del @codlis int
+AS
+DELETE FROM venListaDetalleRango WHERE codlis = @codlis
+DELETE FROM venListaEncabezadoRango WHERE codlis = @codlis
+GO
+CREATE PROCEDURE Sp_VenListaDetalle_Sel @codlis int, @codbus varchar(30)
+AS
+SELECT a.nomart, d.valor1 AS prelis FROM venListaDetalleRango AS d INNER JOIN InvArticulos AS a ON a.codbus = d.codbus
+WHERE d.codlis = @codlis AND d.codbus = @codbus
+GO
+CREATE PROCEDURE Sp_VenActualiza_Precio @codlis int, @codbus varchar(30), @precio decimal(18,4)
+AS
+IF EXISTS (SELECT 1 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus)
+    UPDATE venListaDetalleRango SET valor1 = @precio, valorBruto1 = ROUND(@precio * 1.19, 0) WHERE codlis = @codlis AND codbus = @codbus
+ELSE
+    INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (@codlis, @codbus, @precio, ROUND(@precio * 1.19, 0))
+GO
+-- The net price of @cantidad units: the range with the highest "from" quantity not above it (@desdeCero 1 = only
+-- the ranges from 0); @origen is the caller's screen.
+CREATE PROCEDURE sp_venPreciorango @codlis int, @codbus varchar(30), @cantidad decimal(18,4), @origen int, @desdeCero int
+AS
+SELECT TOP 1 p.Precio FROM (
+    SELECT rf1 AS rf, valor1 AS Precio FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus
+    UNION ALL SELECT rf2, valor2 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor2 <> 0
+    UNION ALL SELECT rf3, valor3 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor3 <> 0
+    UNION ALL SELECT rf4, valor4 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor4 <> 0
+    UNION ALL SELECT rf5, valor5 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor5 <> 0
+    UNION ALL SELECT rf6, valor6 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor6 <> 0
+    UNION ALL SELECT rf7, valor7 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor7 <> 0
+) AS p
+WHERE p.rf <= @cantidad AND (@desdeCero = 0 OR p.rf = 0)
+ORDER BY p.rf DESC
+GO

@@ -1,0 +1,90 @@
+Imports System.Windows.Forms
+''' <summary>
+''' The article and price-list screens of 020 on the demo database: each form is created and shown as its
+''' ribbon button does, driven through its own buttons, and the result read back from the database. The
+''' messages the screens show are answered by Mensajes.
+''' </summary>
+Public Class ArticulosTests
+
+    ''' <summary>Runs accion while every modal window it opens (the program's message boxes) is closed;
+    ''' returns how many were closed.</summary>
+    Private Shared Function Mensajes(ByVal accion As Action) As Integer
+        Dim cerrados = 0
+        Dim reloj As New Timer With {.Interval = 200}
+        AddHandler reloj.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                       f.Close()
+                                       cerrados += 1
+                                   Next
+                               End Sub
+        reloj.Start()
+        Try
+            accion()
+        Finally
+            reloj.Stop()
+        End Try
+        Return cerrados
+    End Function
+
+    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As Object
+        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub MaestroArticulos_CreaBuscaCambiaPrecioYElimina()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmMaestroArticulos")
+            frm.Show()
+            frm.Controls("TxtCodFam").Text = "01"
+            frm.Controls("TxtCodSub").Text = "01"
+            frm.Controls("BtnNuevo").PerformClick()
+            Assert.Equal("0101003", frm.Controls("TxtCodBus").Text)
+            frm.Controls("TxtNomArt").Text = "ALICATE UNIVERSAL 8"""
+            frm.Controls("CmbCodUni").SelectedValue = 3
+            frm.Controls("TxtCosto").Text = "4000"
+            frm.Controls("TxtPrecio").Text = "6500"
+            Assert.Equal(1, Mensajes(Sub() frm.Controls("BtnGrabar").PerformClick()))
+            Assert.Equal("ALICATE UNIVERSAL 8""", Valor(bd, "SELECT nomart FROM InvArticulos WHERE codbus = '0101003'"))
+            Assert.Equal(3L, Convert.ToInt64(Valor(bd, "SELECT coduni FROM InvArticulos WHERE codbus = '0101003'")))
+            Assert.Equal(6500D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101003'")))
+            frm.Close()
+
+            Dim busca = bd.Formulario("FrmMaestroArticulos")
+            busca.Show()
+            busca.Consulta("0101003", False)
+            Assert.Equal("ALICATE UNIVERSAL 8""", busca.Controls("TxtNomArt").Text)
+            Assert.Equal("6500", busca.Controls("TxtPrecio").Text)
+            Assert.Equal("HERRAMIENTAS", busca.Controls("LblNomFam").Text)
+            busca.Controls("TxtPrecio").Text = "7000"
+            Mensajes(Sub() busca.Controls("BtnGrabar").PerformClick())
+            Assert.Equal(7000D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101003'")))
+            Assert.Equal(1L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos WHERE codbus = '0101003'")))
+
+            Mensajes(Sub() busca.Controls("BtnBorrar").PerformClick())
+            Assert.Equal(0L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos WHERE codbus = '0101003'")))
+            busca.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MaestroArticulos_RechazaCodigoVacioYArticuloEnUso()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmMaestroArticulos")
+            frm.Show()
+            frm.Controls("TxtCodFam").Text = "01"
+            frm.Controls("TxtCodSub").Text = "01"
+            frm.Controls("TxtNomArt").Text = "SIN CODIGO"
+            Assert.Equal(1, Mensajes(Sub() frm.Controls("BtnGrabar").PerformClick()))
+            Assert.Equal(2L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos")))
+
+            frm.Consulta("0101001", False)
+            Assert.Equal(1, Mensajes(Sub() frm.Controls("BtnBorrar").PerformClick()))
+            Assert.Equal(1L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos WHERE codbus = '0101001'")))
+            frm.Close()
+        End Using
+    End Sub
+
+End Class
