@@ -6,15 +6,19 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Class ArticulosTests
 
-    ''' <summary>Runs accion while every modal window it opens (the program's message boxes) is closed;
-    ''' returns how many were closed.</summary>
-    Private Shared Function Mensajes(ByVal accion As Action) As Integer
+    ''' <summary>Runs accion while every modal window it opens is answered by responde (its dialogs) or
+    ''' closed (the program's message boxes); returns how many were closed.</summary>
+    Private Shared Function Mensajes(ByVal accion As Action, Optional ByVal responde As Action(Of Form) = Nothing) As Integer
         Dim cerrados = 0
         Dim reloj As New Timer With {.Interval = 200}
         AddHandler reloj.Tick, Sub()
                                    For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
-                                       f.Close()
-                                       cerrados += 1
+                                       If responde IsNot Nothing AndAlso f.GetType().Namespace = "Sistema_de_Ventas" Then
+                                           responde(f)
+                                       Else
+                                           f.Close()
+                                           cerrados += 1
+                                       End If
                                    Next
                                End Sub
         reloj.Start()
@@ -83,6 +87,63 @@ Public Class ArticulosTests
             frm.Consulta("0101001", False)
             Assert.Equal(1, Mensajes(Sub() frm.Controls("BtnBorrar").PerformClick()))
             Assert.Equal(1L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos WHERE codbus = '0101001'")))
+            frm.Close()
+        End Using
+    End Sub
+
+    Private Shared Function Precio(ByVal bd As BaseDemo, ByVal lista As Integer, ByVal codbus As String, ByVal cantidad As Decimal) As Decimal
+        Dim precios = bd.Nuevo("ClsListaPrecio")
+        precios.codigo = lista.ToString()
+        precios.CodBus = codbus
+        precios.cantidad = cantidad
+        precios.TraerPrecioRango(0, 0)
+        Return CDec(precios.PreLis)
+    End Function
+
+    <Fact>
+    Public Sub ListaPrecioRangos_NuevaListaConRangosPorCantidad()
+        Using bd As New BaseDemo()
+            bd.Variable("porcentaje_iva") = 19
+            Dim frm = bd.Formulario("FrmListaPrecioRangos")
+            frm.Show()
+            frm.Controls("TxtCodigo").Text = "2"
+            frm.Consulta()
+            frm.Controls("TxtNombre").Text = "MAYORISTA"
+            Dim grilla As DataGridView = frm.Controls("DgvDetalle")
+            Dim fila = grilla.Rows(grilla.Rows.Add())
+            fila.Cells("codbus").Value = "0101001"
+            fila.Cells("Valor1").Value = 9000
+            fila.Cells("Rf2").Value = 10
+            fila.Cells("Valor2").Value = 8000
+            grilla.Rows.Add()
+            Mensajes(Sub() frm.Controls("BtnGrabar").PerformClick())
+            Assert.Equal("MAYORISTA", Valor(bd, "SELECT nomlis FROM venListaEncabezadoRango WHERE codlis = 2"))
+            Assert.Equal(1L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM venListaDetalleRango WHERE codlis = 2")))
+            Assert.Equal(9000D, Precio(bd, 2, "0101001", 1))
+            Assert.Equal(8000D, Precio(bd, 2, "0101001", 12))
+            Assert.Equal("MARTILLO CARPINTERO 16 OZ", grilla.Rows(0).Cells("nomart").Value)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListaPrecioRangos_ReajusteDiezPorCiento()
+        Using bd As New BaseDemo()
+            bd.Variable("porcentaje_iva") = 19
+            Dim frm = bd.Formulario("FrmListaPrecioRangos")
+            frm.Show()
+            frm.Controls("TxtCodigo").Text = "1"
+            frm.Consulta()
+            Mensajes(Sub() frm.Controls("BtnReajuste").PerformClick(),
+                     Sub(f)
+                         CObj(f.Controls("TxtValor")).Value = 10
+                         CObj(f.Controls("CheckBoxX1")).Checked = True
+                         CType(f.Controls("ButtonX1"), Button).PerformClick()
+                     End Sub)
+            Mensajes(Sub() frm.Controls("BtnGrabar").PerformClick())
+            Assert.Equal(11000D, Precio(bd, 1, "0101001", 1))
+            Assert.Equal(2750D, Precio(bd, 1, "0101002", 1))
+            Assert.Equal(13090D, Convert.ToDecimal(Valor(bd, "SELECT valorBruto1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101001'")))
             frm.Close()
         End Using
     End Sub
