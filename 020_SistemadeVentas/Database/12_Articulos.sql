@@ -120,3 +120,18 @@ SELECT TOP 1 p.Precio FROM (
 WHERE p.rf <= @cantidad AND (@desdeCero = 0 OR p.rf = 0)
 ORDER BY p.rf DESC
 GO
+-- Labels (reports 015 VenEtiquetaArticulo and 014 VenEtiquetaArticuloQR): the articles named in @codigo
+-- (codes separated by commas) with their gross price in @codlis, @cantidad copies each (at most 10).
+CREATE PROCEDURE sp_venEtiquetaArticulo @codigo varchar(4000), @codlis int, @cantidad int
+AS
+SELECT a.codbus, a.codart, a.codbar, a.codalt, a.nomart, ISNULL(a.nomart2, '') AS descripcion, ISNULL(l.valorBruto1, 0) AS precio,
+    '$ ' + CAST(CAST(ISNULL(l.valorBruto1, 0) AS int) AS varchar(20)) AS precioTexto, ISNULL(u.nomuni, '') AS unidadTexto,
+    a.codbus AS qrTexto, n.copia
+FROM InvArticulos AS a
+    LEFT JOIN venListaDetalleRango AS l ON l.codlis = @codlis AND l.codbus = a.codbus
+    LEFT JOIN InvUnidadMedida AS u ON u.coduni = a.coduni
+    CROSS JOIN (SELECT 1 AS copia UNION ALL SELECT 2 UNION ALL SELECT 3 UNION ALL SELECT 4 UNION ALL SELECT 5 UNION ALL SELECT 6
+        UNION ALL SELECT 7 UNION ALL SELECT 8 UNION ALL SELECT 9 UNION ALL SELECT 10) AS n
+WHERE ',' + @codigo + ',' LIKE '%,' + a.codbus + ',%' AND n.copia <= @cantidad
+ORDER BY a.codbus, n.copia
+GO

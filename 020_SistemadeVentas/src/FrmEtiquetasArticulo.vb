@@ -1,4 +1,53 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+Imports System.IO
+Imports Stimulsoft.Report
+Imports Stimulsoft.Report.Dictionary
+''' <summary>
+''' Article labels: the chosen articles (codes separated by commas) with their price in the chosen list,
+''' Cantidad copies each, through report 015 VenEtiquetaArticulo or, with QR, 014 VenEtiquetaArticuloQR.
+''' </summary>
 Public Class FrmEtiquetasArticulo
+
+    Private Sub FrmEtiquetasArticulo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Using cn As New SqlClient.SqlConnection(StrCon)
+            Dim dt As New DataTable
+            Call New SqlClient.SqlDataAdapter("SELECT codlis, nomlis FROM venListaEncabezadoRango ORDER BY codlis", cn).Fill(dt)
+            CmbLista.DataSource = dt
+            CmbLista.DisplayMember = "nomlis"
+            CmbLista.ValueMember = "codlis"
+        End Using
+    End Sub
+
+    Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles BtnImprimir.Click
+        Dim codigos = String.Join(",", TxtCodigos.Text.Split(","c).Select(Function(x) x.Trim).Where(Function(x) x <> ""))
+        If codigos = "" OrElse CmbLista.SelectedValue Is Nothing Then
+            Alerta_Msgbox("Debe ingresar los artículos y la lista de precios")
+            Exit Sub
+        End If
+        Dim nombre = If(ChkQR.Checked, "VenEtiquetaArticuloQR", "VenEtiquetaArticulo")
+        Try
+            Dim rutaInforme = Path.Combine(My.Application.Info.DirectoryPath, "Informes", nombre & ".dll")
+            If Not File.Exists(rutaInforme) Then
+                Alerta_Msgbox("No se encontró el informe " + rutaInforme)
+                Exit Sub
+            End If
+            Dim report = StiReport.GetReportFromAssembly(rutaInforme, False)
+            CType(report.Dictionary.Databases(0), StiSqlDatabase).ConnectionString = "Data Source=" + mi_Servidor + ";Initial Catalog=" + bdempresa + ";Persist Security Info=True;User ID=" + usuario + ";Password=" + pass + ";Connect Timeout=100"
+            report("Codigo") = codigos
+            report("CodLis") = CInt(CmbLista.SelectedValue)
+            report("Cantidad") = CInt(NumCantidad.Value)
+            report.ReportName = "Etiquetas de Artículos"
+            report.RequestParameters = False
+            report.Render()
+            Dim visor As New FrmVisorStimulsoft
+            visor.Text = report.ReportName
+            visor.StiViewerControl1.Report = report
+            visor.Show()
+        Catch ex As Exception
+            Alerta_Msgbox(ex.Message, "Alerta")
+        End Try
+    End Sub
+
+    Private Sub BtnSalir_Click(sender As Object, e As EventArgs) Handles BtnSalir.Click
+        Me.Close()
+    End Sub
 End Class

@@ -157,17 +157,7 @@ Public Class FrmMaestroArticulos
         art.costo = TxtCosto.Text
         art.precio = TxtPrecio.Text
         art.Grabar()
-        If Not existe Then
-            Using cn As New SqlConnection(StrCon)
-                Dim cmd As New SqlCommand("UPDATE InvArticulos SET codbus = @codbus WHERE codfam = @codfam AND codsub = @codsub AND codart = @codart", cn)
-                cmd.Parameters.AddWithValue("@codbus", art.codbus)
-                cmd.Parameters.AddWithValue("@codfam", art.codfam)
-                cmd.Parameters.AddWithValue("@codsub", art.codsub)
-                cmd.Parameters.AddWithValue("@codart", art.codart)
-                cn.Open()
-                cmd.ExecuteNonQuery()
-            End Using
-        End If
+        If Not existe Then AsignaCodBus(art)
         If CmbLista.SelectedValue IsNot Nothing Then
             Dim lista As New ClsListaPrecio(StrCon)
             lista.codigo = CStr(CmbLista.SelectedValue)
@@ -177,6 +167,19 @@ Public Class FrmMaestroArticulos
         End If
         Return True
     End Function
+
+    ''' <summary>Articulos.Grabar inserts a new article without its search code: this writes it.</summary>
+    Friend Shared Sub AsignaCodBus(ByVal art As Articulos)
+        Using cn As New SqlConnection(StrCon)
+            Dim cmd As New SqlCommand("UPDATE InvArticulos SET codbus = @codbus WHERE codfam = @codfam AND codsub = @codsub AND codart = @codart", cn)
+            cmd.Parameters.AddWithValue("@codbus", art.codbus)
+            cmd.Parameters.AddWithValue("@codfam", art.codfam)
+            cmd.Parameters.AddWithValue("@codsub", art.codsub)
+            cmd.Parameters.AddWithValue("@codart", art.codart)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
 
     ''' <summary>Deletes the article shown, unless it is in use.</summary>
     Private Function Borrar() As Boolean

@@ -148,4 +148,75 @@ Public Class ArticulosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ArticulosEquivalentes_EnlazaYLista()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmArticulosEquivalentes")
+            frm.Show()
+            frm.Controls("TxtCodigo").Text = "0101001"
+            frm.Controls("TxtEquivalente").Text = "0101002"
+            Dim listados = -1
+            Mensajes(Sub() frm.Controls("BtnAgregar").PerformClick(),
+                     Sub(f)
+                         listados = CType(f.Controls.Find("dgvAyuda", True)(0), DataGridView).Rows.Count
+                         f.Close()
+                     End Sub)
+            Assert.Equal(1, listados)
+            Assert.Equal("0101002", Valor(bd, "SELECT codbus FROM invArticuloEquivalente WHERE codequivalente = '0101001'"))
+
+            frm.Controls("TxtEquivalente").Text = "0101001"
+            Assert.Equal(1, Mensajes(Sub() frm.Controls("BtnAgregar").PerformClick()))
+            Assert.Equal(1L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM invArticuloEquivalente")))
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CargaMasivaArticulos_CreaLosValidosYSenalaElResto()
+        Using bd As New BaseDemo()
+            Dim archivo = Path.GetTempFileName()
+            File.WriteAllLines(archivo, {"codfam;codsub;codart;nomart;codbar;coduni;costo;precio",
+                                         "01;01;010;LLAVE PUNTA 10 MM;7800000000100;1;1500;2990",
+                                         "01;01;011;LLAVE PUNTA 11 MM;;1;1600;3190",
+                                         "01;01;012;HUINCHA 5 M;;3;2000;4500",
+                                         "09;01;013;SIN FAMILIA;;1;100;200"})
+            Dim frm = bd.Formulario("FrmCargaMasivaArticulos")
+            frm.Show()
+            frm.Cargar(archivo)
+            File.Delete(archivo)
+            Dim grilla As DataGridView = frm.Controls("DgvResultado")
+            Assert.Equal({"Creado", "Creado", "Creado", "Error: familia o subfamilia no existe"},
+                         grilla.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("estado").Value)).ToArray())
+            Assert.Equal("HUINCHA 5 M", Valor(bd, "SELECT nomart FROM InvArticulos WHERE codbus = '0101012' AND coduni = 3"))
+            Assert.Equal(3190D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101011'")))
+            Assert.Equal(5L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos")))
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EtiquetasArticulo_DosArticulosConPrecioYCopias()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmEtiquetasArticulo")
+            frm.Show()
+            frm.Controls("TxtCodigos").Text = "0101001, 0101002"
+            CObj(frm.Controls("NumCantidad")).Value = 2
+            frm.Controls("BtnImprimir").PerformClick()
+            Dim visor = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft")
+            Dim report = CObj(visor.Controls.Find("StiViewerControl1", True)(0)).Report
+            Dim textos As New List(Of String)
+            For Each pagina In report.RenderedPages
+                For Each componente In pagina.Components
+                    If componente.GetType().GetProperty("Text") IsNot Nothing Then textos.Add(CStr(componente.Text))
+                Next
+            Next
+            Dim todo = String.Join("|", textos)
+            Assert.Equal(2, textos.Where(Function(t) t = "MARTILLO CARPINTERO 16 OZ").Count())
+            Assert.Equal(2, textos.Where(Function(t) t = "DESTORNILLADOR PALETA 6 MM").Count())
+            Assert.True(todo.Contains("11.900"), todo)
+            visor.Close()
+            frm.Close()
+        End Using
+    End Sub
+
 End Class
