@@ -135,3 +135,39 @@ FROM InvArticulos AS a
 WHERE ',' + @codigo + ',' LIKE '%,' + a.codbus + ',%' AND n.copia <= @cantidad
 ORDER BY a.codbus, n.copia
 GO
+-- Storage locations (Bodega.LeerUbicacion; an article names up to six in ubiinv1..6) and the series and lots
+-- moved by documents (tipo 1 = in, 2 = out), with their balance per series and lot (sp_invLotesSeries).
+CREATE TABLE invUbicaciones (
+    codigo varchar(30) NOT NULL PRIMARY KEY,
+    codbod int NOT NULL,
+    ubicacion varchar(30) NOT NULL,
+    descripcion varchar(100) NOT NULL
+)
+INSERT INTO invUbicaciones (codigo, codbod, ubicacion, descripcion) VALUES ('A-01', 1, 'A-01', 'PASILLO A ESTANTE 1')
+INSERT INTO invUbicaciones (codigo, codbod, ubicacion, descripcion) VALUES ('B-02', 1, 'B-02', 'PASILLO B ESTANTE 2')
+UPDATE InvArticulos SET ubiinv1 = 'A-01', ubiinv2 = 'B-02' WHERE codbus = '0101001'
+GO
+CREATE TABLE invDetalleLotes (
+    tipo int NOT NULL,
+    codbus varchar(30) NOT NULL,
+    serie varchar(50) NULL,
+    lote varchar(50) NULL,
+    fechaVencimiento datetime NULL,
+    idlinea varchar(50) NULL,
+    cantidad decimal(18,4) NOT NULL DEFAULT 0,
+    codDoc int NOT NULL,
+    numDoc bigint NOT NULL,
+    numlinDoc int NOT NULL DEFAULT 0,
+    codBod int NOT NULL DEFAULT 1
+)
+INSERT INTO invDetalleLotes (tipo, codbus, lote, fechaVencimiento, cantidad, codDoc, numDoc) VALUES (1, '0101002', 'L-2026-01', '2027-06-30', 100, 1, 1)
+INSERT INTO invDetalleLotes (tipo, codbus, lote, fechaVencimiento, cantidad, codDoc, numDoc) VALUES (2, '0101002', 'L-2026-01', '2027-06-30', 30, 1, 1001)
+GO
+CREATE PROCEDURE sp_invLotesSeries @codBus varchar(30)
+AS
+SELECT codbus, ISNULL(serie, '') AS serie, ISNULL(lote, '') AS lote, fechaVencimiento, codBod,
+    SUM(CASE WHEN tipo = 2 THEN -cantidad ELSE cantidad END) AS saldo
+FROM invDetalleLotes WHERE codbus = @codBus
+GROUP BY codbus, serie, lote, fechaVencimiento, codBod
+ORDER BY fechaVencimiento
+GO

@@ -22,18 +22,33 @@ Partial Class AyuUbicaciones
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.dgvAyuda = New System.Windows.Forms.DataGridView()
+        CType(Me.dgvAyuda, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
+        '
+        'dgvAyuda
+        '
+        Me.dgvAyuda.AllowUserToAddRows = False
+        Me.dgvAyuda.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvAyuda.ReadOnly = True
+        Me.dgvAyuda.Location = New System.Drawing.Point(0, 0)
+        Me.dgvAyuda.Name = "dgvAyuda"
+        Me.dgvAyuda.Size = New System.Drawing.Size(420, 220)
+        Me.dgvAyuda.TabIndex = 0
         '
         'AyuUbicaciones
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(420, 220)
+        Me.Controls.Add(Me.dgvAyuda)
         Me.Name = "AyuUbicaciones"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Ubicaciones"
+        CType(Me.dgvAyuda, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents dgvAyuda As System.Windows.Forms.DataGridView
 End Class

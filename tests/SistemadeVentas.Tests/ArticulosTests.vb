@@ -219,4 +219,29 @@ Public Class ArticulosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Ubicaciones_LasDelArticulo()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("AyuUbicaciones")
+            frm.Tag = "0101001"
+            frm.Show()
+            Dim grilla = CType(frm.Controls("dgvAyuda"), DataGridView)
+            Assert.Equal({"PASILLO A ESTANTE 1", "PASILLO B ESTANTE 2"}, grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("descripcion").Value)).ToArray())
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SeriesLotes_SaldoPorLote()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("AyuConsultaSeriesLotes")
+            frm.CODBUS = "0101002"
+            frm.Show()
+            Dim grilla = CType(frm.Controls("dgvAyuda"), DataGridView)
+            Assert.Equal(1, grilla.Rows.Count)
+            Assert.Equal(70D, Convert.ToDecimal(grilla.Rows(0).Cells("saldo").Value))
+            frm.Close()
+        End Using
+    End Sub
+
 End Class
