@@ -38,6 +38,19 @@ CREATE TABLE cotNotaPedido (
     totimpadi decimal(18,2) NOT NULL DEFAULT 0,
     precio decimal(18,2) NOT NULL DEFAULT 0,
     url varchar(300) NULL,
+    sucursal int NOT NULL DEFAULT 0,
+    contacto int NOT NULL DEFAULT 0,
+    dir_des varchar(200) NULL,
+    comentarios varchar(500) NULL,
+    listaprecio int NOT NULL DEFAULT 0,
+    forma_pago int NOT NULL DEFAULT 0,
+    poriva decimal(18,2) NOT NULL DEFAULT 19,
+    impreso varchar(1) NULL,
+    oportunidad int NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL,
     PRIMARY KEY (coddoc, numdoc)
 )
 INSERT INTO cotNotaPedido (coddoc, numdoc, fecha_ingreso, fecha_Validez, cliente, nomcte, vendedor, login, estado, plazo_entrega, subtotal, neto, mon_iva, precio)

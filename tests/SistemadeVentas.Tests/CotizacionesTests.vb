@@ -1,0 +1,156 @@
+''' <summary>
+''' Quotes (FrmCotizacion on ClsPedido coddoc 1) and the CRM screens, driven through their own controls
+''' on the seeded demo database; dialogs that the screens open are answered from a second thread.
+''' </summary>
+Public Class CotizacionesTests
+
+    ''' <summary>
+    ''' The program's .resx resources name the resource reader of System.Resources.Extensions 4.0.0.0,
+    ''' which the program's configuration redirects to the 8.0.0.0 beside it; the test host has no such
+    ''' redirect, so it is given that assembly here.
+    ''' </summary>
+    Shared Sub New()
+        AddHandler AppDomain.CurrentDomain.AssemblyResolve,
+            Function(s, e)
+                If Not e.Name.StartsWith("System.Resources.Extensions,") Then Return Nothing
+                Dim raiz = Path.GetDirectoryName(New Uri(GetType(CotizacionesTests).Assembly.CodeBase).LocalPath)
+                While Not Directory.Exists(Path.Combine(raiz, "020_SistemadeVentas"))
+                    raiz = Path.GetDirectoryName(raiz)
+                End While
+                Return Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "System.Resources.Extensions.dll"))
+            End Function
+    End Sub
+
+    Private Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+
+    ''' <summary>A control or field of a form by name (the designer's Friend WithEvents members).</summary>
+    Private Shared Function Miembro(formulario As Object, nombre As String) As Object
+        Dim p = formulario.GetType().GetProperty(nombre, Flags)
+        If p IsNot Nothing Then Return p.GetValue(formulario)
+        Return formulario.GetType().GetField(nombre, Flags).GetValue(formulario)
+    End Function
+
+    Private Shared Function Invocar(formulario As Object, metodo As String, ParamArray args As Object()) As Object
+        Return formulario.GetType().GetMethod(metodo, Flags).Invoke(formulario, args)
+    End Function
+
+    Private Shared Function Abiertas() As IEnumerable
+        Return CType(Type.GetType("System.Windows.Forms.Application, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089") _
+            .GetProperty("OpenForms").GetValue(Nothing), IEnumerable)
+    End Function
+
+    ''' <summary>
+    ''' When a window whose name or class is <paramref name="nombre"/> opens (within 30 s), runs
+    ''' <paramref name="accion"/> on it in its own thread of the window.
+    ''' </summary>
+    Private Shared Sub AlAbrirse(nombre As String, accion As Action(Of Object))
+        Dim hilo As New Threading.Thread(
+            Sub()
+                For i = 1 To 300
+                    Threading.Thread.Sleep(100)
+                    Dim ventana As Object = Nothing
+                    Try
+                        ventana = Abiertas().Cast(Of Object).FirstOrDefault(Function(f) f.Name = nombre OrElse f.GetType().Name = nombre)
+                    Catch ex As InvalidOperationException
+                    End Try
+                    If ventana IsNot Nothing AndAlso ventana.IsHandleCreated Then
+                        ventana.BeginInvoke(New Action(Sub() accion(ventana)))
+                        Return
+                    End If
+                Next
+            End Sub)
+        hilo.IsBackground = True
+        hilo.Start()
+    End Sub
+
+    Private Shared Function Escalar(bd As BaseDemo, sql As String) As Object
+        Using cn As New SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return New SqlClient.SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>A new quote for the demo customer with two articles, numbered by FrmNumeroDoctoCot.</summary>
+    Private Shared Function NuevaCotizacion(bd As BaseDemo) As Object
+        Dim frm = bd.Formulario("FrmCotizacion")
+        frm.Show()
+        Miembro(frm, "TxtRut").Text = "77111222"
+        Invocar(frm, "AgregaArticulo", "0101001")
+        Invocar(frm, "AgregaArticulo", "0101002")
+        AlAbrirse("FrmNumeroDoctoCot", Sub(f) Miembro(f, "BtnAceptar").PerformClick())
+        Miembro(frm, "BtnGrabar").PerformClick()
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub Cotizacion_SeGrabaConSusLineasYSeReabreDesdeLaGrilla()
+        Using bd As New BaseDemo()
+            Dim frm = NuevaCotizacion(bd)
+            ' the next number after the demo's 104; neto 12.500 + IVA 2.375
+            Assert.Equal("105", Miembro(frm, "txtNuminv").Text)
+            Assert.Equal(14875D, Convert.ToDecimal(Escalar(bd, "SELECT precio FROM cotNotaPedido WHERE coddoc = 1 AND numdoc = 105")))
+            Assert.Equal("FERRETERIA LOS ANDES LTDA", Escalar(bd, "SELECT nomcte FROM cotNotaPedido WHERE coddoc = 1 AND numdoc = 105"))
+            Assert.Equal(2, Convert.ToInt32(Escalar(bd, "SELECT COUNT(*) FROM cotNotaPedidoDetalle WHERE coddoc = 1 AND numdoc = 105")))
+            frm.Close()
+
+            ' the pending-quotes grid opens it through abrirdoc and folio
+            bd.Variable("abrirdoc") = True
+            bd.Variable("folio") = "105"
+            Dim otra = bd.Formulario("FrmCotizacion")
+            otra.Show()
+            Assert.Equal("FERRETERIA LOS ANDES LTDA", Miembro(otra, "LblNomcte").Text)
+            Dim grilla = Miembro(otra, "DgvDetalle")
+            Assert.Equal(2, grilla.Rows.Count)
+            grilla.Rows(1).Cells("cantidad").Value = 3D
+            otra.CalculaTotales(False, False, False)
+            Miembro(otra, "BtnGrabar").PerformClick()
+            Assert.Equal(3D, Convert.ToDecimal(Escalar(bd, "SELECT cantidad FROM cotNotaPedidoDetalle WHERE coddoc = 1 AND numdoc = 105 AND numlin = 2")))
+            Assert.Equal(20825D, Convert.ToDecimal(Escalar(bd, "SELECT precio FROM cotNotaPedido WHERE coddoc = 1 AND numdoc = 105")))
+            Assert.Equal(2, Convert.ToInt32(Escalar(bd, "SELECT COUNT(*) FROM cotNotaPedidoDetalle WHERE coddoc = 1 AND numdoc = 105")))
+            otra.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cotizacion_SinClienteNoSeGraba()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmCotizacion")
+            frm.Show()
+            Invocar(frm, "AgregaArticulo", "0101001")
+            Dim aviso As String = Nothing
+            AlAbrirse("MessageBoxForm", Sub(f)
+                                            aviso = f.Text
+                                            f.Close()
+                                        End Sub)
+            Miembro(frm, "BtnGrabar").PerformClick()
+            Assert.Equal(0, Convert.ToInt32(Escalar(bd, "SELECT COUNT(*) FROM cotNotaPedido WHERE coddoc = 1 AND numdoc > 104")))
+            Assert.Equal("Cotización", aviso)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cotizacion_SeImprimeConElInforme002()
+        Using bd As New BaseDemo()
+            Dim frm = NuevaCotizacion(bd)
+            Miembro(frm, "BtnImprimir").PerformClick()
+            Dim visor = Abiertas().Cast(Of Object).Single(Function(f) f.Name = "FrmVisorStimulsoft")
+            Dim reporte = Miembro(visor, "StiViewerControl1").Report
+            Dim textos As New List(Of String)
+            For Each pagina In reporte.RenderedPages
+                For Each componente In pagina.Components
+                    If componente.GetType().Name = "StiText" Then textos.Add(componente.Text)
+                Next
+            Next
+            Assert.Contains("COTIZACION 105", textos)
+            Assert.Contains("MARTILLO CARPINTERO 16 OZ", textos)
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", textos)
+            Assert.Contains("FERRETERIA LOS ANDES LTDA", textos)
+            ' the template's footer prints the subtotal
+            Assert.Contains("12500", textos)
+            visor.Close()
+            frm.Close()
+        End Using
+    End Sub
+
+End Class
