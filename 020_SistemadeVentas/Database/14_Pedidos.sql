@@ -1,0 +1,203 @@
+-- Orders (nota de pedido, cotNotaPedido coddoc 2): their lines, the documents that dispatch them
+-- (cotReferencias), the picking of their lines (CotNpPicking) and the procedures ClsPedido,
+-- ClsPicking and the order reports call, in the order of their arguments.
+USE Prixus_76123456
+GO
+-- shared with 13_Cotizaciones (lead merges)
+-- Lines of quotes (coddoc 1) and orders (coddoc 2); idlinea names one line for picking and dispatch.
+CREATE TABLE cotNotaPedidoDetalle (
+    coddoc int NOT NULL,
+    numdoc bigint NOT NULL,
+    numlin int NOT NULL,
+    cod_articulo varchar(30) NOT NULL,
+    nomart varchar(200) NULL,
+    cantidad decimal(18,4) NOT NULL DEFAULT 0,
+    precio decimal(18,4) NOT NULL DEFAULT 0,
+    porcdescuento decimal(18,4) NOT NULL DEFAULT 0,
+    descuento decimal(18,2) NOT NULL DEFAULT 0,
+    prelis decimal(18,4) NOT NULL DEFAULT 0,
+    glosa varchar(1000) NULL,
+    canalt decimal(18,4) NOT NULL DEFAULT 0,
+    porcadicional decimal(18,4) NOT NULL DEFAULT 0,
+    adicional decimal(18,2) NOT NULL DEFAULT 0,
+    codcen int NOT NULL DEFAULT 0,
+    codana int NOT NULL DEFAULT 0,
+    tip_impadi int NOT NULL DEFAULT 0,
+    fecha_entrega datetime NULL,
+    fecha_termino datetime NULL,
+    dirdes varchar(200) NULL,
+    preunibruto decimal(18,4) NOT NULL DEFAULT 0,
+    idlinea varchar(60) NOT NULL,
+    imp_base decimal(18,4) NOT NULL DEFAULT 0,
+    imp_variable decimal(18,4) NOT NULL DEFAULT 0,
+    listaprecio int NOT NULL DEFAULT 0,
+    preciovar decimal(18,4) NOT NULL DEFAULT 0,
+    tipoexento int NOT NULL DEFAULT 0,
+    descuentolinealneto decimal(18,2) NOT NULL DEFAULT 0,
+    descuentoglobal decimal(18,2) NOT NULL DEFAULT 0,
+    promocion int NOT NULL DEFAULT 0,
+    pos_item varchar(20) NULL,
+    codbod int NOT NULL DEFAULT 0,
+    total decimal(18,2) NOT NULL DEFAULT 0,
+    PRIMARY KEY (coddoc, numdoc, numlin)
+)
+INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega)
+VALUES (2, 201, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 5, 10000, '2-201-1', 50000, GETDATE())
+INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega)
+VALUES (2, 202, 1, '0101002', 'DESTORNILLADOR PALETA 6 MM', 6, 2500, '2-202-1', 15000, GETDATE())
+GO
+-- Documents that answer an order's lines: Num_NP the order, Tip_ref the document type (coddoc of
+-- VenDocumentos), Num_ref its number, Cantidad what it dispatched of Cod_bus.
+CREATE TABLE cotReferencias (
+    id int IDENTITY(1,1) PRIMARY KEY,
+    Num_NP bigint NOT NULL,
+    Cod_bus varchar(30) NOT NULL,
+    Tip_ref int NOT NULL,
+    Num_ref bigint NOT NULL,
+    Cantidad decimal(18,4) NOT NULL DEFAULT 0,
+    fecha_entrega datetime NULL,
+    dirdes varchar(200) NULL,
+    login varchar(100) NULL,
+    fecha datetime NULL
+)
+INSERT INTO cotReferencias (Num_NP, Cod_bus, Tip_ref, Num_ref, Cantidad, fecha_entrega, login, fecha)
+VALUES (202, '0101002', 3, 5001, 6, GETDATE(), 'DEMO', GETDATE())
+GO
+-- Texts printed on quotes and orders.
+CREATE TABLE CotParametros (
+    coment varchar(1000) NULL,
+    nombre_iso_cot varchar(100) NULL,
+    version_iso_cot varchar(20) NULL,
+    ultactualizacion varchar(20) NULL
+)
+INSERT INTO CotParametros (coment, nombre_iso_cot, version_iso_cot, ultactualizacion) VALUES ('', '', '', '')
+GO
+-- One quote or order with its lines (one row per line, the header's columns on each): what
+-- ClsPedido.Leer reads from the first row and the order form lists.
+CREATE PROCEDURE sp_CotNotaPedido_Sel @coddoc int, @numdoc bigint, @cliente int = 0, @p4 int = 0, @p5 int = 0,
+    @p6 varchar(50) = '', @modo int = 0, @estado int = 0
+AS
+SELECT n.cotizacion, n.fecha_ingreso, n.orden_compra, n.cliente, n.nomcte, n.sucursal, n.contacto, n.dir_des,
+    n.plazo_entrega, n.vendedor, n.analisis, n.comentarios, d.numlin, d.cod_articulo, d.nomart, d.cantidad,
+    d.precio AS preuni, d.porcdescuento, d.descuento AS det_descuento, d.porcadicional, d.adicional,
+    d.tip_impadi, d.imp_base, d.imp_variable, d.canalt, d.codcen, d.codana, d.fecha_entrega,
+    d.fecha_termino AS det_fecha_termino, d.dirdes, d.glosa, d.idlinea, d.tipoexento, d.total,
+    n.moneda, n.tasa, n.precio, n.costo, n.forma_pago, n.cantidad_dias, n.estado, n.impreso, n.listaprecio,
+    n.descuento, n.pordescuento, n.fecha_Validez, n.poriva, n.codloc, n.codbod, n.exento, n.mon_exento, n.mon_iva,
+    n.totimpadi, n.subtotal, n.neto, n.fecha_termino, n.motivo, n.tipoVenta, n.utm, n.desde_cotizacion,
+    n.login AS loging, n.fecha_ingreso AS fecing, n.logmod, n.fecmod, n.idjumpseller, n.coditem,
+    n.facturaAnticipada, n.numdocAnticipado, n.tipdocAnticipado, n.numTraspaso, n.oportunidad, n.destinoBoleta
+FROM cotNotaPedido AS n
+    LEFT JOIN cotNotaPedidoDetalle AS d ON d.coddoc = n.coddoc AND d.numdoc = n.numdoc
+WHERE n.coddoc = @coddoc AND n.numdoc = @numdoc AND (@estado = 0 OR n.estado = @estado)
+ORDER BY d.numlin
+GO
+-- The last number of a quote (1) or order (2).
+CREATE PROCEDURE sp_CotUltimo_Docto @coddoc int
+AS
+SELECT ISNULL(MAX(numdoc), 0) AS numdoc FROM cotNotaPedido WHERE coddoc = @coddoc
+GO
+-- Saves a header: @nuevo 1 inserts (a number in use fails on the key), 0 updates the one there.
+-- Either way its lines are dropped, for ClsPedido.Grabar_Detalle writes them all again.
+CREATE PROCEDURE sp_CotGraba_NotaPedido @coddoc int, @numdoc bigint, @cotizacion bigint, @fecha_ingreso datetime,
+    @orden_compra varchar(50), @cliente int, @sucursal int, @contacto int, @dir_des varchar(200),
+    @plazo_entrega varchar(50), @vendedor int, @analisis int, @comentarios varchar(500), @cod_articulo varchar(30),
+    @cantidad decimal(18,4), @moneda int, @tasa decimal(18,4), @precio decimal(18,2), @forma_pago int,
+    @cantidad_dias int, @listaprecio int, @descuento decimal(18,2), @poriva decimal(18,2), @estado int,
+    @fecha_validez datetime, @login varchar(100), @codloc int, @costo decimal(18,2), @codbod int,
+    @com_des varchar(100), @ciu_des varchar(100), @exento int, @mon_iva decimal(18,2), @mon_exento decimal(18,2),
+    @totimpadi decimal(18,2), @fecha_termino datetime, @tipoVenta int, @desde_cotizacion int, @origen int, @nuevo int,
+    @utm decimal(18,2), @pordescuento decimal(18,2), @idjumpseller bigint, @coditem int, @facturaAnticipada int,
+    @numdocAnticipado int, @tipdocAnticipado int, @idWoocommerce bigint, @oportunidad int, @url varchar(300),
+    @destinoBoleta int
+AS
+IF @nuevo = 1
+    INSERT INTO cotNotaPedido (coddoc, numdoc, fecha_ingreso, login)
+    VALUES (@coddoc, @numdoc, @fecha_ingreso, @login)
+UPDATE cotNotaPedido SET cotizacion = @cotizacion, fecha_ingreso = @fecha_ingreso, orden_compra = @orden_compra,
+    cliente = @cliente, nomcte = (SELECT c.nomcte FROM conCtacte AS c WHERE c.rutcte = @cliente),
+    sucursal = @sucursal, contacto = @contacto, dir_des = @dir_des, plazo_entrega = @plazo_entrega,
+    vendedor = @vendedor, analisis = @analisis, comentarios = @comentarios, moneda = @moneda, tasa = @tasa,
+    precio = @precio, forma_pago = @forma_pago, cantidad_dias = @cantidad_dias, listaprecio = @listaprecio,
+    descuento = @descuento, poriva = @poriva, estado = @estado, fecha_Validez = @fecha_validez, codloc = @codloc,
+    costo = @costo, codbod = @codbod, com_des = @com_des, ciu_des = @ciu_des, exento = @exento, mon_iva = @mon_iva,
+    mon_exento = @mon_exento, totimpadi = @totimpadi, fecha_termino = @fecha_termino, tipoVenta = @tipoVenta,
+    desde_cotizacion = @desde_cotizacion, origen = @origen, utm = @utm, pordescuento = @pordescuento,
+    neto = @precio - @mon_iva - @totimpadi - @mon_exento, subtotal = @precio - @mon_iva - @totimpadi + @descuento,
+    idjumpseller = @idjumpseller, coditem = @coditem, facturaAnticipada = @facturaAnticipada,
+    numdocAnticipado = @numdocAnticipado, tipdocAnticipado = @tipdocAnticipado, idWoocommerce = @idWoocommerce,
+    oportunidad = @oportunidad, url = @url, destinoBoleta = @destinoBoleta, logmod = @login, fecmod = GETDATE()
+WHERE coddoc = @coddoc AND numdoc = @numdoc
+DELETE FROM cotNotaPedidoDetalle WHERE coddoc = @coddoc AND numdoc = @numdoc
+GO
+-- One line; a line with no idlinea gets "coddoc-numdoc-numlin".
+CREATE PROCEDURE sp_CotGraba_NotaPedido_Detalle @coddoc int, @numdoc bigint, @numlin int, @cod_articulo varchar(30),
+    @cantidad decimal(18,4), @precio decimal(18,4), @porcdescuento decimal(18,4), @descuento decimal(18,2),
+    @prelis decimal(18,4), @glosa varchar(1000), @canalt decimal(18,4), @porcadicional decimal(18,4),
+    @adicional decimal(18,2), @codcen int, @codana int, @tip_impadi int, @fecha_entrega datetime,
+    @fecha_termino datetime, @dirdes varchar(200), @nomart varchar(200), @preunibruto decimal(18,4),
+    @idlinea varchar(60), @imp_base decimal(18,4), @imp_variable decimal(18,4), @listaprecio int,
+    @preciovar decimal(18,4), @tipoexento int, @descuentolinealneto decimal(18,2), @descuentoglobal decimal(18,2),
+    @promocion int, @pos_item varchar(20), @codbod int
+AS
+INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, porcdescuento,
+    descuento, prelis, glosa, canalt, porcadicional, adicional, codcen, codana, tip_impadi, fecha_entrega,
+    fecha_termino, dirdes, preunibruto, idlinea, imp_base, imp_variable, listaprecio, preciovar, tipoexento,
+    descuentolinealneto, descuentoglobal, promocion, pos_item, codbod, total)
+VALUES (@coddoc, @numdoc, @numlin, @cod_articulo, @nomart, @cantidad, @precio, @porcdescuento, @descuento, @prelis,
+    @glosa, @canalt, @porcadicional, @adicional, @codcen, @codana, @tip_impadi, @fecha_entrega, @fecha_termino,
+    @dirdes, @preunibruto,
+    CASE WHEN @idlinea = '' THEN CAST(@coddoc AS varchar(10)) + '-' + CAST(@numdoc AS varchar(20)) + '-' + CAST(@numlin AS varchar(10)) ELSE @idlinea END,
+    @imp_base, @imp_variable, @listaprecio, @preciovar, @tipoexento, @descuentolinealneto, @descuentoglobal,
+    @promocion, @pos_item, @codbod, @cantidad * @precio - @descuento)
+GO
+-- Deletes a quote or order with its lines and references.
+CREATE PROCEDURE sp_CotNotaPedido_Del @coddoc int, @numdoc bigint, @login varchar(100), @tipo_eliminacion int
+AS
+DELETE FROM cotNotaPedidoDetalle WHERE coddoc = @coddoc AND numdoc = @numdoc
+IF @coddoc = 2
+    DELETE FROM cotReferencias WHERE Num_NP = @numdoc
+DELETE FROM cotNotaPedido WHERE coddoc = @coddoc AND numdoc = @numdoc
+GO
+CREATE PROCEDURE sp_CotGraba_Estado @coddoc int, @numdoc bigint, @estado int
+AS
+UPDATE cotNotaPedido SET estado = @estado WHERE coddoc = @coddoc AND numdoc = @numdoc
+GO
+-- end of the block shared with 13_Cotizaciones
+-- A document that dispatches @cantidad of an order's article.
+CREATE PROCEDURE sp_cotGraba_Referencia @numnp bigint, @codbus varchar(30), @tip_ref int, @num_ref bigint,
+    @cantidad decimal(18,4), @fecha_entrega datetime, @dirdes varchar(200), @login varchar(100)
+AS
+INSERT INTO cotReferencias (Num_NP, Cod_bus, Tip_ref, Num_ref, Cantidad, fecha_entrega, dirdes, login, fecha)
+VALUES (@numnp, @codbus, @tip_ref, @num_ref, @cantidad, @fecha_entrega, @dirdes, @login, GETDATE())
+GO
+-- An order is delivered (estado 1) once its references cover every line; returns the state.
+CREATE PROCEDURE sp_cotActualiza_EstadoNP @numdoc bigint
+AS
+UPDATE cotNotaPedido SET estado = CASE WHEN EXISTS (SELECT 1 FROM cotNotaPedidoDetalle AS d
+        WHERE d.coddoc = 2 AND d.numdoc = @numdoc AND d.cantidad > ISNULL((SELECT SUM(r.Cantidad) FROM cotReferencias AS r
+            WHERE r.Num_NP = @numdoc AND r.Cod_bus = d.cod_articulo), 0)) THEN 0 ELSE 1 END
+WHERE coddoc = 2 AND numdoc = @numdoc AND estado IN (0, 1)
+SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = @numdoc
+GO
+-- Quantities picked from an order line for the next dispatch; despachado 1 once dispatched.
+CREATE TABLE CotNpPicking (
+    id int NOT NULL,
+    idlinea varchar(60) NOT NULL,
+    codbus varchar(30) NOT NULL,
+    cantidad decimal(18,4) NOT NULL DEFAULT 0,
+    fecha datetime NULL,
+    login varchar(100) NULL,
+    despachado int NOT NULL DEFAULT 0
+)
+GO
+CREATE PROCEDURE sp_cotPicking_Ins @id int, @idlinea varchar(60), @codbus varchar(30), @cantidad decimal(18,4),
+    @fecha datetime, @login varchar(100)
+AS
+INSERT INTO CotNpPicking (id, idlinea, codbus, cantidad, fecha, login) VALUES (@id, @idlinea, @codbus, @cantidad, @fecha, @login)
+GO
+-- The price of an article in a price list (venListaDetalleRango.valor1), as ClsListaPrecio.TraerPrecioRango reads it.
+CREATE PROCEDURE sp_venPreciorango @codlis int, @codbus varchar(30), @cantidad decimal(18,4), @origen int, @desdeCero int = 0
+AS
+SELECT valor1 AS Precio FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus
+GO

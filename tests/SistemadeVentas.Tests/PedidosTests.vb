@@ -1,0 +1,108 @@
+Imports System.Windows.Forms
+
+''' <summary>
+''' The order screens (FrmNotaPedido and the forms around it) in-process on the demo database, driven
+''' through their own controls and methods; a dialog they open is answered by a timer on the same thread.
+''' </summary>
+Public Class PedidosTests
+
+    ''' <summary>
+    ''' The dialogs' icons are pre-serialized resources read through System.Resources.Extensions, which the
+    ''' program's config redirects to the copy beside it; the test host has no such redirect.
+    ''' </summary>
+    Shared Sub New()
+        AddHandler AppDomain.CurrentDomain.AssemblyResolve,
+            Function(s, e)
+                If Not e.Name.StartsWith("System.Resources.Extensions,") Then Return Nothing
+                Dim programa = AppDomain.CurrentDomain.GetAssemblies().First(Function(a) a.GetName().Name = "Sistema de Ventas")
+                Return Reflection.Assembly.LoadFrom(Path.Combine(Path.GetDirectoryName(programa.Location), "System.Resources.Extensions.dll"))
+            End Function
+    End Sub
+
+    Private Shared Function Control(ByVal f As Form, ByVal nombre As String) As Object
+        Return f.Controls.Find(nombre, True)(0)
+    End Function
+
+    ''' <summary>When a form of type nombre opens, runs accion on it once.</summary>
+    Private Shared Sub Responder(ByVal nombre As String, ByVal accion As Action(Of Form))
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = nombre AndAlso f.Visible Then
+                                       t.Stop()
+                                       accion(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As Object
+        Using cn As New SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return New SqlClient.SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Adds a line as the user does: the code typed in the grid, then its quantity.</summary>
+    Private Shared Sub Linea(ByVal f As Form, ByVal codbus As String, ByVal cantidad As Decimal)
+        Dim dgv As DataGridView = Control(f, "DgvDetalle")
+        Dim dt As Data.DataTable = dgv.DataSource
+        Dim fila = dt.Rows.Add()
+        fila("codbus") = codbus
+        dgv.CurrentCell = dgv.Rows(dt.Rows.Count - 1).Cells("codbus")
+        Dim fin = f.GetType().GetMethod("DgvDetalle_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        fin.Invoke(f, {dgv, New DataGridViewCellEventArgs(dgv.Columns("codbus").Index, dt.Rows.Count - 1)})
+        fila("cantidad") = cantidad
+        fin.Invoke(f, {dgv, New DataGridViewCellEventArgs(dgv.Columns("cantidad").Index, dt.Rows.Count - 1)})
+    End Sub
+
+    <Fact>
+    Public Sub NotaPedido_GrabaConNumeroPropuestoYReabre()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmNotaPedido")
+            f.Show()
+            Control(f, "TxtRut").Text = "77111222"
+            Linea(f, "0101001", 2)
+            Linea(f, "0101002", 3)
+            Responder("FrmNumeroDoctoNP", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
+            Assert.True(f.GetType().GetMethod("Grabar").Invoke(f, Nothing))
+            f.Close()
+
+            ' 27500 net (2 x 10000 + 3 x 2500 from list 1) + 5225 IVA, under the next number (203)
+            Assert.Equal(32725D, CDec(Valor(bd, "SELECT precio FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 203")))
+            Assert.Equal("FERRETERIA LOS ANDES LTDA", Valor(bd, "SELECT nomcte FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 203"))
+            Assert.Equal(2, CInt(Valor(bd, "SELECT COUNT(*) FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = 203")))
+
+            bd.Variable("folio") = "203"
+            bd.Variable("abrirdoc") = True
+            Dim g As Form = bd.Formulario("FrmNotaPedido")
+            g.Show()
+            Assert.Equal("203", Control(g, "txtNuminv").Text)
+            Assert.Equal("FERRETERIA LOS ANDES LTDA", Control(g, "LblNomcte").Text)
+            Assert.Equal(2, CType(Control(g, "DgvDetalle"), DataGridView).DataSource.Rows.Count)
+            Assert.Equal(32725D, CDec(Control(g, "TxtTotal").Tag))
+            g.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NotaPedido_SinLineasNoSeGraba()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmNotaPedido")
+            f.Show()
+            Control(f, "TxtRut").Text = "77111222"
+            Dim aviso As String = Nothing
+            Responder("MessageBoxForm", Sub(m)
+                                             aviso = m.Text
+                                             m.Close()
+                                         End Sub)
+            Assert.False(f.GetType().GetMethod("Grabar").Invoke(f, Nothing))
+            f.Close()
+            Assert.Equal("Nota de Pedido", aviso)
+            Assert.Equal(2, CInt(Valor(bd, "SELECT COUNT(*) FROM cotNotaPedido WHERE coddoc = 2")))
+        End Using
+    End Sub
+
+End Class
