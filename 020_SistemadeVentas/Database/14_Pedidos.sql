@@ -201,3 +201,8 @@ CREATE PROCEDURE sp_venPreciorango @codlis int, @codbus varchar(30), @cantidad d
 AS
 SELECT valor1 AS Precio FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus
 GO
+-- The last number of a sales document type (group, code), as ClsEncabezado.UltimoDocto reads it.
+CREATE PROCEDURE sp_VenUltimo_Docto @coddoc int, @grudoc int, @codloc int = 0, @caja int = 0
+AS
+SELECT ISNULL(MAX(numinv), 0) AS numinv FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc
+GO

@@ -105,4 +105,74 @@ Public Class PedidosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CambioDestino_ElDestinoElegidoSeGrabaEnLosPedidos()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmCambioDestino")
+            Responder("FrmCambioDestino", Sub(d)
+                                                CType(Control(d, "CmbDestino"), ComboBox).SelectedIndex = 1
+                                                CType(Control(d, "BtnAceptar"), Button).PerformClick()
+                                            End Sub)
+            f.ShowDialog()
+            Assert.True(bd.Variable("cambioDestinoNP"))
+            Assert.Equal(1, bd.Variable("codigoDestinoNP"))
+            ' as the main window then saves it for each checked order
+            Dim ped = bd.Nuevo("ClsPedido")
+            ped.tipoVenta = bd.Variable("codigoDestinoNP")
+            ped.numdoc = "201"
+            Assert.True(ped.ActualizaDestinoNP())
+            Assert.Equal(1, CInt(Valor(bd, "SELECT tipoVenta FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201")))
+
+            Responder("FrmCambioDestino", Sub(d) CType(Control(d, "BtnCancelar"), Button).PerformClick())
+            f.ShowDialog()
+            Assert.False(bd.Variable("cambioDestinoNP"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CerrarNP_ElMotivoCierraElPedido()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmCerrarNP")
+            f.Tag = ""
+            Responder("FrmCerrarNP", Sub(d)
+                                           Control(d, "TextBoxX1").Text = "CLIENTE DESISTE"
+                                           CType(Control(d, "BtnAceptar"), Button).PerformClick()
+                                       End Sub)
+            f.ShowDialog()
+            Dim ped = bd.Nuevo("ClsPedido")
+            ped.coddoc = "2" : ped.numdoc = "201" : ped.estado = "4" : ped.motivo = f.Tag
+            Assert.True(ped.Cerrar())
+            Assert.Equal("CLIENTE DESISTE", Valor(bd, "SELECT motivo FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Consolidacion_ConsolidaYDespachaHastaEntregarElPedido()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmConsolidacionPedidos")
+            f.Show()
+            Dim dgv As DataGridView = Control(f, "DgvLineas")
+            Dim linea = dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("numdoc").Value = "201")
+            Assert.Equal(5D, linea.Cells("saldo").Value)
+            ' 3 and then the other 2 of the order's 5 hammers
+            linea.Cells("consolidar").Value = 3D
+            Assert.Equal(1, f.GetType().GetMethod("Consolidar").Invoke(f, Nothing))
+            f.GetType().GetMethod("Cargar").Invoke(f, Nothing)
+            Assert.Equal(1, f.GetType().GetMethod("Despachar").Invoke(f, {"1", "7001"}))
+            Assert.Equal(0, CInt(Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201")))
+
+            f.GetType().GetMethod("Cargar").Invoke(f, Nothing)
+            linea = dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("numdoc").Value = "201")
+            Assert.Equal(2D, linea.Cells("saldo").Value)
+            Assert.Equal(0D, linea.Cells("picking").Value)
+            linea.Cells("consolidar").Value = 2D
+            f.GetType().GetMethod("Consolidar").Invoke(f, Nothing)
+            f.GetType().GetMethod("Cargar").Invoke(f, Nothing)
+            Assert.Equal(1, f.GetType().GetMethod("Despachar").Invoke(f, {"1", "7002"}))
+            f.Close()
+            Assert.Equal(1, CInt(Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201")))
+            Assert.Equal(5D, CDec(Valor(bd, "SELECT SUM(Cantidad) FROM cotReferencias WHERE Num_NP = 201 AND Tip_ref = 1")))
+        End Using
+    End Sub
+
 End Class
