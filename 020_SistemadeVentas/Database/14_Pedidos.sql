@@ -45,6 +45,8 @@ INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, 
 VALUES (2, 201, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 5, 10000, '2-201-1', 50000, GETDATE())
 INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega)
 VALUES (2, 202, 1, '0101002', 'DESTORNILLADOR PALETA 6 MM', 6, 2500, '2-202-1', 15000, GETDATE())
+INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega)
+VALUES (1, 101, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 10, 10000, '1-101-1', 100000, GETDATE())
 GO
 -- Documents that answer an order's lines: Num_NP the order, Tip_ref the document type (coddoc of
 -- VenDocumentos), Num_ref its number, Cantidad what it dispatched of Cod_bus.
@@ -61,7 +63,7 @@ CREATE TABLE cotReferencias (
     fecha datetime NULL
 )
 INSERT INTO cotReferencias (Num_NP, Cod_bus, Tip_ref, Num_ref, Cantidad, fecha_entrega, login, fecha)
-VALUES (202, '0101002', 3, 5001, 6, GETDATE(), 'DEMO', GETDATE())
+VALUES (202, '0101002', 1, 5001, 6, GETDATE(), 'DEMO', GETDATE())
 GO
 -- Texts printed on quotes and orders.
 CREATE TABLE CotParametros (
@@ -205,4 +207,155 @@ GO
 CREATE PROCEDURE sp_VenUltimo_Docto @coddoc int, @grudoc int, @codloc int = 0, @caja int = 0
 AS
 SELECT ISNULL(MAX(numinv), 0) AS numinv FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc
+GO
+-- Sales analysis codes (tipoanalisis 1 = sales) that the order reports filter by and name.
+CREATE TABLE conAnalisis (
+    codigoAnalisis int NOT NULL PRIMARY KEY,
+    descripcion varchar(100) NOT NULL,
+    tipoanalisis int NOT NULL DEFAULT 1
+)
+INSERT INTO conAnalisis (codigoAnalisis, descripcion, tipoanalisis) VALUES (1, 'VENTA DIRECTA', 1)
+GO
+-- Pending order lines (report 018): what is left to dispatch of each line of the pending orders
+-- (estado 0) of a period; 0 means all for a number range end, the client, branch, seller and analysis.
+CREATE PROCEDURE sp_cotDespachosPendientes @npini bigint, @npfin bigint, @cliente int, @codsuc int, @fecini datetime,
+    @fecfin datetime, @vendedor int, @analisis int
+AS
+SELECT n.numdoc AS NP, n.fecha_ingreso, n.orden_compra AS Orden_de_Compra, CAST(n.cliente AS varchar(12)) AS RutCliente,
+    n.nomcte AS Cliente, v.nomven AS Vendedor, d.cod_articulo AS Articulo, d.nomart, d.fecha_entrega AS Fecha_Entrega,
+    d.precio AS Precio,
+    d.cantidad - ISNULL((SELECT SUM(r.Cantidad) FROM cotReferencias AS r WHERE r.Num_NP = n.numdoc AND r.Cod_bus = d.cod_articulo), 0) AS Saldo,
+    (d.cantidad - ISNULL((SELECT SUM(r.Cantidad) FROM cotReferencias AS r WHERE r.Num_NP = n.numdoc AND r.Cod_bus = d.cod_articulo), 0)) * d.precio AS Total
+FROM cotNotaPedido AS n
+    INNER JOIN cotNotaPedidoDetalle AS d ON d.coddoc = n.coddoc AND d.numdoc = n.numdoc
+    LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
+WHERE n.coddoc = 2 AND n.estado = 0
+    AND CONVERT(date, n.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND n.numdoc >= @npini AND (@npfin = 0 OR n.numdoc <= @npfin)
+    AND (@cliente = 0 OR n.cliente = @cliente) AND (@codsuc = 0 OR n.codloc = @codsuc)
+    AND (@vendedor = 0 OR n.vendedor = @vendedor) AND (@analisis = 0 OR n.analisis = @analisis)
+ORDER BY n.numdoc, d.numlin
+GO
+-- Order (@coddoc 2) or quote (1) lines by article (report 039) between two dates; '' or 0 means all.
+CREATE PROCEDURE sp_venPedidosporArticulo @fecini datetime, @fecfin datetime, @rutcte int, @codfam varchar(10),
+    @codsub varchar(10), @artini varchar(30), @artfin varchar(30), @codloc int, @coddoc int, @unineg int, @codana int,
+    @codven int, @totcodfam int, @Totcodsub int, @Totcodart int, @tipo int
+AS
+SELECT n.numdoc, n.cliente, c.digcte, n.nomcte, n.orden_compra, n.fecha_ingreso, d.cod_articulo, d.nomart, d.codcen,
+    d.codana AS analisis, d.fecha_entrega, d.cantidad, d.precio, d.porcdescuento AS pordescuento, d.descuento,
+    n.vendedor AS codven, v.nomven, d.total, n.unineg, a.descripcion AS nomana, n.codloc, s.nomsuc, i.codalt
+FROM cotNotaPedido AS n
+    INNER JOIN cotNotaPedidoDetalle AS d ON d.coddoc = n.coddoc AND d.numdoc = n.numdoc
+    LEFT JOIN conCtacte AS c ON c.rutcte = n.cliente
+    LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
+    LEFT JOIN conAnalisis AS a ON a.codigoAnalisis = d.codana
+    LEFT JOIN PriSucursales AS s ON s.codsuc = n.codloc
+    LEFT JOIN InvArticulos AS i ON i.codbus = d.cod_articulo
+WHERE n.coddoc = @coddoc AND CONVERT(date, n.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND (@rutcte = 0 OR n.cliente = @rutcte)
+    AND (@codfam = '' OR @codfam = '0' OR i.codfam = @codfam) AND (@codsub = '' OR @codsub = '0' OR i.codsub = @codsub)
+    AND (@artini = '' OR d.cod_articulo >= @artini) AND (@artfin = '' OR d.cod_articulo <= @artfin)
+    AND (@codloc = 0 OR n.codloc = @codloc) AND (@unineg = 0 OR n.unineg = @unineg)
+    AND (@codana = 0 OR d.codana = @codana) AND (@codven = 0 OR n.vendedor = @codven)
+ORDER BY d.cod_articulo, n.numdoc
+GO
+-- Yearly order summary (report 042): @tipo 1 the orders' net amount of each month ([1] to [12]) per year, 2 per seller,
+-- from @periodo (0 = every year) up to its month @mes (0 = all twelve).
+CREATE PROCEDURE sp_venVentasAcumuladas @tipo int, @periodo int, @mes int, @sucursal int, @unineg int, @analisis int,
+    @cliente int, @vendedorIni int, @vendedorFin int
+AS
+SELECT YEAR(n.fecha_ingreso) AS periodo, CASE WHEN @mes = 0 THEN 12 ELSE @mes END AS mes,
+    CASE WHEN @tipo = 2 THEN ISNULL(v.nomven, '') ELSE '' END AS nomven,
+    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 1 THEN n.neto ELSE 0 END) AS [1], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 2 THEN n.neto ELSE 0 END) AS [2],
+    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 3 THEN n.neto ELSE 0 END) AS [3], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 4 THEN n.neto ELSE 0 END) AS [4],
+    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 5 THEN n.neto ELSE 0 END) AS [5], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 6 THEN n.neto ELSE 0 END) AS [6],
+    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 7 THEN n.neto ELSE 0 END) AS [7], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 8 THEN n.neto ELSE 0 END) AS [8],
+    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 9 THEN n.neto ELSE 0 END) AS [9], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 10 THEN n.neto ELSE 0 END) AS [10],
+    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 11 THEN n.neto ELSE 0 END) AS [11], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 12 THEN n.neto ELSE 0 END) AS [12]
+FROM cotNotaPedido AS n
+    LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
+WHERE n.coddoc = 2 AND (@periodo = 0 OR YEAR(n.fecha_ingreso) = @periodo) AND (@mes = 0 OR MONTH(n.fecha_ingreso) <= @mes)
+    AND (@sucursal = 0 OR n.codloc = @sucursal) AND (@unineg = 0 OR n.unineg = @unineg)
+    AND (@analisis = 0 OR n.analisis = @analisis) AND (@cliente = 0 OR n.cliente = @cliente)
+    AND (@vendedorIni = 0 OR n.vendedor >= @vendedorIni) AND (@vendedorFin = 0 OR n.vendedor <= @vendedorFin)
+GROUP BY YEAR(n.fecha_ingreso), CASE WHEN @tipo = 2 THEN ISNULL(v.nomven, '') ELSE '' END
+ORDER BY 1, 3
+GO
+-- Order trace (report 003 and its Excel export): each line of the orders of a period with each document
+-- that dispatched it (cotReferencias) in a dispatch period; @cliente '' or 0 and @codsuc 0 mean all.
+CREATE PROCEDURE sp_venTrazaNP_Des_Detalle @fecini datetime, @fecfin datetime, @fecinides datetime, @fecfindes datetime,
+    @cliente varchar(12), @codsuc int
+AS
+SELECT n.numdoc, n.fecha_ingreso, n.cliente AS rutcte, c.digcte, n.nomcte, v.nomven, d.cod_articulo AS codbus, d.nomart,
+    d.cantidad, d.total AS pretot, d.fecha_entrega, ISNULL(doc.nomdoc, '') AS alias_doc, r.Num_ref AS numdocref,
+    r.fecha AS fecdocref, ISNULL(r.Cantidad, 0) AS cantidadref, ISNULL(n.motivo, '') AS motivodesc
+FROM cotNotaPedido AS n
+    INNER JOIN cotNotaPedidoDetalle AS d ON d.coddoc = n.coddoc AND d.numdoc = n.numdoc
+    LEFT JOIN cotReferencias AS r ON r.Num_NP = n.numdoc AND r.Cod_bus = d.cod_articulo
+        AND CONVERT(date, r.fecha) BETWEEN CONVERT(date, @fecinides) AND CONVERT(date, @fecfindes)
+    LEFT JOIN VenDocumentos AS doc ON doc.grudoc = 50 AND doc.coddoc = r.Tip_ref
+    LEFT JOIN conCtacte AS c ON c.rutcte = n.cliente
+    LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
+WHERE n.coddoc = 2 AND CONVERT(date, n.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND (@cliente = '' OR @cliente = '0' OR n.cliente = @cliente) AND (@codsuc = 0 OR n.codloc = @codsuc)
+ORDER BY n.numdoc, d.numlin
+GO
+-- Order lines by business unit and analysis (reports 036-041 and the orders report): @tipo 1 every order of
+-- the period, 2 only what is left to dispatch of the pending ones; 0 means all for the other filters.
+CREATE PROCEDURE sp_cotDespachosPendientesUniNegAnalisis @npini bigint, @npfin bigint, @cliente int, @codsuc int,
+    @fecini datetime, @fecfin datetime, @vendedor int, @analisis int, @unineg int, @tipo int
+AS
+SELECT n.numdoc AS NP, n.orden_compra AS Orden_de_Compra, v.nomven AS Vendedor, CAST(n.cliente AS varchar(12)) AS RutCliente,
+    n.nomcte AS Cliente, d.cod_articulo AS Articulo, ISNULL(a.descripcion, '') AS Analisis, d.fecha_entrega AS Fecha_Entrega,
+    n.fecha_ingreso, d.cantidad AS Cantidad_Solicitada,
+    ISNULL((SELECT SUM(r.Cantidad) FROM cotReferencias AS r WHERE r.Num_NP = n.numdoc AND r.Cod_bus = d.cod_articulo), 0) AS Cantidad_Despachada,
+    d.cantidad - ISNULL((SELECT SUM(r.Cantidad) FROM cotReferencias AS r WHERE r.Num_NP = n.numdoc AND r.Cod_bus = d.cod_articulo), 0) AS Saldo,
+    d.precio AS Precio, d.total AS Total, d.nomart, d.codana AS codanadetalle, ISNULL(a.descripcion, '') AS analisisdetalle,
+    d.codcen AS coduninegdetalle, ISNULL(u.descripcion, '') AS uninegdetalle
+FROM cotNotaPedido AS n
+    INNER JOIN cotNotaPedidoDetalle AS d ON d.coddoc = n.coddoc AND d.numdoc = n.numdoc
+    LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
+    LEFT JOIN conAnalisis AS a ON a.codigoAnalisis = d.codana
+    LEFT JOIN conUnidadNegocio AS u ON u.idUniNeg = d.codcen
+WHERE n.coddoc = 2 AND CONVERT(date, n.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND n.numdoc >= @npini AND (@npfin = 0 OR n.numdoc <= @npfin)
+    AND (@cliente = 0 OR n.cliente = @cliente) AND (@codsuc = 0 OR n.codloc = @codsuc)
+    AND (@vendedor = 0 OR n.vendedor = @vendedor) AND (@analisis = 0 OR d.codana = @analisis)
+    AND (@unineg = 0 OR d.codcen = @unineg) AND (@tipo <> 2 OR n.estado = 0)
+ORDER BY n.numdoc, d.numlin
+GO
+-- Quote lines by article (report 029) delivered between @entregai and @entregaf: what each quote asked, what
+-- its orders took (Cantidad_Despachada) and the rest; @tipo 1 every quote, 3 the pending ones; 0 or '' = all.
+CREATE PROCEDURE sp_cotCotizacionArticulos @numdoci bigint, @numdocf bigint, @cliente int, @codsuc int, @entregai datetime,
+    @entregaf datetime, @codven int, @codana int, @coduni int, @tipo int, @codfam varchar(10), @codsub varchar(10),
+    @codbusini varchar(30), @codbusfin varchar(30)
+AS
+SELECT n.numdoc AS N_Cotizacion, n.orden_compra AS Orden_de_Compra, v.nomven AS Vendedor, d.cod_articulo AS Articulo,
+    d.nomart AS Descripcion_Articulo, d.fecha_entrega AS Fecha_Entrega, n.fecha_ingreso, d.cantidad AS Cantidad_Solicitada,
+    ISNULL((SELECT SUM(p.cantidad) FROM cotNotaPedidoDetalle AS p INNER JOIN cotNotaPedido AS o ON o.coddoc = p.coddoc AND o.numdoc = p.numdoc
+        WHERE o.coddoc = 2 AND o.cotizacion = n.numdoc AND p.cod_articulo = d.cod_articulo), 0) AS Cantidad_Despachada,
+    d.cantidad - ISNULL((SELECT SUM(p.cantidad) FROM cotNotaPedidoDetalle AS p INNER JOIN cotNotaPedido AS o ON o.coddoc = p.coddoc AND o.numdoc = p.numdoc
+        WHERE o.coddoc = 2 AND o.cotizacion = n.numdoc AND p.cod_articulo = d.cod_articulo), 0) AS Saldo,
+    d.codana AS codanalisis, i.codfam AS CodFamilia, i.codsub AS CodsubFamilia, f.nomfam AS NombreFamilia, s.nomsub AS NombreSubFamilia,
+    d.precio, d.total, CAST(n.cliente AS varchar(12)) + '-' + ISNULL(c.digcte, '') AS RutDVCliente, n.nomcte AS Cliente,
+    CASE n.estado WHEN 0 THEN 'PENDIENTE' WHEN 1 THEN 'CON PEDIDO' ELSE 'CERRADA' END AS estado, n.fecha_Validez AS Fecha_Vencimiento,
+    ISNULL(u.descripcion, '') AS UNegocio, d.codcen AS idUniNeg, ISNULL(u.descripcion, '') AS descripcion,
+    ISNULL(a.descripcion, '') AS Analisis, n.vendedor AS codven
+FROM cotNotaPedido AS n
+    INNER JOIN cotNotaPedidoDetalle AS d ON d.coddoc = n.coddoc AND d.numdoc = n.numdoc
+    LEFT JOIN conCtacte AS c ON c.rutcte = n.cliente
+    LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
+    LEFT JOIN InvArticulos AS i ON i.codbus = d.cod_articulo
+    LEFT JOIN InvFamilia AS f ON f.codfam = i.codfam
+    LEFT JOIN InvSubFamilia AS s ON s.codfam = i.codfam AND s.codsub = i.codsub
+    LEFT JOIN conUnidadNegocio AS u ON u.idUniNeg = d.codcen
+    LEFT JOIN conAnalisis AS a ON a.codigoAnalisis = d.codana
+WHERE n.coddoc = 1 AND CONVERT(date, d.fecha_entrega) BETWEEN CONVERT(date, @entregai) AND CONVERT(date, @entregaf)
+    AND n.numdoc >= @numdoci AND (@numdocf = 0 OR n.numdoc <= @numdocf)
+    AND (@cliente = 0 OR n.cliente = @cliente) AND (@codsuc = 0 OR n.codloc = @codsuc)
+    AND (@codven = 0 OR n.vendedor = @codven) AND (@codana = 0 OR d.codana = @codana) AND (@coduni = 0 OR d.codcen = @coduni)
+    AND (@tipo <> 3 OR n.estado = 0)
+    AND (@codfam = '' OR @codfam = '0' OR i.codfam = @codfam) AND (@codsub = '' OR @codsub = '0' OR i.codsub = @codsub)
+    AND (@codbusini = '' OR d.cod_articulo >= @codbusini) AND (@codbusfin = '' OR d.cod_articulo <= @codbusfin)
+ORDER BY d.cod_articulo, n.numdoc
 GO

@@ -1,4 +1,68 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+''' <summary>
+''' Orders report: the lines of the orders issued in a period, or what is left to dispatch of the pending
+''' ones, by business unit (report VenPedidosUniNeg), filtered by client and seller. It also holds what the
+''' other order report forms share: the sellers' list and the opening of a compiled report in the viewer.
+''' </summary>
 Public Class FrmInformePedidos
+
+    Private Sub FrmInformePedidos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        DtpDesde.Value = New Date(Today.Year, Today.Month, 1)
+        DtpHasta.Value = Today
+        CargaVendedores(CmbVendedor)
+        CmbTipo.Items.AddRange({"Emitidos", "Pendientes"})
+        CmbTipo.SelectedIndex = 0
+    End Sub
+
+    Private Sub BtnInforme_Click(sender As Object, e As EventArgs) Handles BtnInforme.Click
+        Informe()
+    End Sub
+
+    Public Function Informe() As Stimulsoft.Report.StiReport
+        Return MostrarInforme("VenPedidosUniNeg", "Pedidos " & CmbTipo.Text & " por U.Negocio", New Dictionary(Of String, Object) From {
+            {"FecIni", DtpDesde.Value.Date}, {"FecFin", DtpHasta.Value.Date}, {"Cliente", CInt(Val(TxtCliente.Text))},
+            {"Vendedores", CInt(CmbVendedor.SelectedValue)}, {"tipo", CmbTipo.SelectedIndex + 1}})
+    End Function
+
+    ''' <summary>"(TODOS)" = 0 and the sellers, for the reports' seller filter.</summary>
+    Friend Shared Sub CargaVendedores(ByVal cmb As ComboBox)
+        Dim dt As New DataTable
+        Using cn As New SqlClient.SqlConnection(StrCon)
+            Call New SqlClient.SqlDataAdapter("SELECT 0 AS codven, '(TODOS)' AS nomven UNION SELECT codven, nomven FROM venVendedores ORDER BY codven", cn).Fill(dt)
+        End Using
+        cmb.DisplayMember = "nomven"
+        cmb.ValueMember = "codven"
+        cmb.DataSource = dt
+    End Sub
+
+    ''' <summary>
+    ''' Opens the compiled report archivo of the Informes folder with the values given and the company's
+    ''' database, renders it and shows it in FrmVisorStimulsoft; Nothing when the report is not there.
+    ''' </summary>
+    Friend Shared Function MostrarInforme(ByVal archivo As String, ByVal titulo As String, ByVal valores As Dictionary(Of String, Object)) As Stimulsoft.Report.StiReport
+        Dim ruta = IO.Path.Combine(My.Application.Info.DirectoryPath, "Informes", archivo & ".dll")
+        If Not IO.File.Exists(ruta) Then
+            Alerta_Msgbox("No se encontró el informe " & ruta, "Informes")
+            Return Nothing
+        End If
+        Dim report = Stimulsoft.Report.StiReport.GetReportFromAssembly(ruta, False)
+        For Each valor In valores
+            report(valor.Key) = valor.Value
+        Next
+        If TypeOf report("RutEmpresa") Is String Then
+            report("RutEmpresa") = rutempresa
+        Else
+            report("RutEmpresa") = CInt(rutempresa)
+        End If
+        For Each db In report.Dictionary.Databases.Cast(Of Stimulsoft.Report.Dictionary.StiDatabase).OfType(Of Stimulsoft.Report.Dictionary.StiSqlDatabase)
+            db.ConnectionString = "Data Source=" & mi_Servidor & ";Initial Catalog=" & bdempresa & ";Persist Security Info=True;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=100"
+        Next
+        report.RequestParameters = False
+        report.Render()
+        Dim visor As New FrmVisorStimulsoft
+        visor.Text = titulo
+        visor.StiViewerControl1.Zoom = 0.91
+        visor.StiViewerControl1.Report = report
+        visor.Show()
+        Return report
+    End Function
 End Class

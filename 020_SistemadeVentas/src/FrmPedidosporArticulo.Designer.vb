@@ -22,13 +22,140 @@ Partial Class FrmPedidosporArticulo
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
+        Me.DtpDesde = New System.Windows.Forms.DateTimePicker()
+        Me.LabelX2 = New DevComponents.DotNetBar.LabelX()
+        Me.DtpHasta = New System.Windows.Forms.DateTimePicker()
+        Me.LabelX3 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtCliente = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LabelX4 = New DevComponents.DotNetBar.LabelX()
+        Me.CmbVendedor = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.LabelX5 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtArtIni = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LabelX6 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtArtFin = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.BtnInforme = New DevComponents.DotNetBar.ButtonX()
         Me.SuspendLayout()
+        '
+        'LabelX1
+        '
+        Me.LabelX1.Location = New System.Drawing.Point(12, 12)
+        Me.LabelX1.Name = "LabelX1"
+        Me.LabelX1.Size = New System.Drawing.Size(110, 20)
+        Me.LabelX1.TabIndex = 0
+        Me.LabelX1.Text = "Desde"
+        '
+        'DtpDesde
+        '
+        Me.DtpDesde.Location = New System.Drawing.Point(128, 12)
+        Me.DtpDesde.Name = "DtpDesde"
+        Me.DtpDesde.Size = New System.Drawing.Size(110, 20)
+        Me.DtpDesde.TabIndex = 1
+        Me.DtpDesde.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        '
+        'LabelX2
+        '
+        Me.LabelX2.Location = New System.Drawing.Point(12, 38)
+        Me.LabelX2.Name = "LabelX2"
+        Me.LabelX2.Size = New System.Drawing.Size(110, 20)
+        Me.LabelX2.TabIndex = 2
+        Me.LabelX2.Text = "Hasta"
+        '
+        'DtpHasta
+        '
+        Me.DtpHasta.Location = New System.Drawing.Point(128, 38)
+        Me.DtpHasta.Name = "DtpHasta"
+        Me.DtpHasta.Size = New System.Drawing.Size(110, 20)
+        Me.DtpHasta.TabIndex = 3
+        Me.DtpHasta.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        '
+        'LabelX3
+        '
+        Me.LabelX3.Location = New System.Drawing.Point(12, 64)
+        Me.LabelX3.Name = "LabelX3"
+        Me.LabelX3.Size = New System.Drawing.Size(110, 20)
+        Me.LabelX3.TabIndex = 4
+        Me.LabelX3.Text = "Cliente (RUT)"
+        '
+        'TxtCliente
+        '
+        Me.TxtCliente.Location = New System.Drawing.Point(128, 64)
+        Me.TxtCliente.Name = "TxtCliente"
+        Me.TxtCliente.Size = New System.Drawing.Size(110, 20)
+        Me.TxtCliente.TabIndex = 5
+        '
+        'LabelX4
+        '
+        Me.LabelX4.Location = New System.Drawing.Point(12, 90)
+        Me.LabelX4.Name = "LabelX4"
+        Me.LabelX4.Size = New System.Drawing.Size(110, 20)
+        Me.LabelX4.TabIndex = 6
+        Me.LabelX4.Text = "Vendedor"
+        '
+        'CmbVendedor
+        '
+        Me.CmbVendedor.Location = New System.Drawing.Point(128, 90)
+        Me.CmbVendedor.Name = "CmbVendedor"
+        Me.CmbVendedor.Size = New System.Drawing.Size(180, 21)
+        Me.CmbVendedor.TabIndex = 7
+        Me.CmbVendedor.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        '
+        'LabelX5
+        '
+        Me.LabelX5.Location = New System.Drawing.Point(12, 116)
+        Me.LabelX5.Name = "LabelX5"
+        Me.LabelX5.Size = New System.Drawing.Size(110, 20)
+        Me.LabelX5.TabIndex = 8
+        Me.LabelX5.Text = "Artículo desde"
+        '
+        'TxtArtIni
+        '
+        Me.TxtArtIni.Location = New System.Drawing.Point(128, 116)
+        Me.TxtArtIni.Name = "TxtArtIni"
+        Me.TxtArtIni.Size = New System.Drawing.Size(110, 20)
+        Me.TxtArtIni.TabIndex = 9
+        '
+        'LabelX6
+        '
+        Me.LabelX6.Location = New System.Drawing.Point(12, 142)
+        Me.LabelX6.Name = "LabelX6"
+        Me.LabelX6.Size = New System.Drawing.Size(110, 20)
+        Me.LabelX6.TabIndex = 10
+        Me.LabelX6.Text = "Artículo hasta"
+        '
+        'TxtArtFin
+        '
+        Me.TxtArtFin.Location = New System.Drawing.Point(128, 142)
+        Me.TxtArtFin.Name = "TxtArtFin"
+        Me.TxtArtFin.Size = New System.Drawing.Size(110, 20)
+        Me.TxtArtFin.TabIndex = 11
+        '
+        'BtnInforme
+        '
+        Me.BtnInforme.Location = New System.Drawing.Point(128, 176)
+        Me.BtnInforme.Name = "BtnInforme"
+        Me.BtnInforme.Size = New System.Drawing.Size(110, 28)
+        Me.BtnInforme.TabIndex = 12
+        Me.BtnInforme.Text = "Ver Informe"
         '
         'FrmPedidosporArticulo
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(330, 215)
+        Me.Controls.Add(Me.LabelX1)
+        Me.Controls.Add(Me.DtpDesde)
+        Me.Controls.Add(Me.LabelX2)
+        Me.Controls.Add(Me.DtpHasta)
+        Me.Controls.Add(Me.LabelX3)
+        Me.Controls.Add(Me.TxtCliente)
+        Me.Controls.Add(Me.LabelX4)
+        Me.Controls.Add(Me.CmbVendedor)
+        Me.Controls.Add(Me.LabelX5)
+        Me.Controls.Add(Me.TxtArtIni)
+        Me.Controls.Add(Me.LabelX6)
+        Me.Controls.Add(Me.TxtArtFin)
+        Me.Controls.Add(Me.BtnInforme)
         Me.Name = "FrmPedidosporArticulo"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Pedidos por Artículo"
@@ -36,4 +163,17 @@ Partial Class FrmPedidosporArticulo
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents DtpDesde As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents DtpHasta As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtCliente As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbVendedor As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtArtIni As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX6 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtArtFin As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents BtnInforme As DevComponents.DotNetBar.ButtonX
 End Class

@@ -22,13 +22,81 @@ Partial Class FrmResumenAnualPedidos
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtPeriodo = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LabelX3 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtCliente = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LabelX4 = New DevComponents.DotNetBar.LabelX()
+        Me.CmbVendedor = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.BtnInforme = New DevComponents.DotNetBar.ButtonX()
         Me.SuspendLayout()
+        '
+        'LabelX1
+        '
+        Me.LabelX1.Location = New System.Drawing.Point(12, 12)
+        Me.LabelX1.Name = "LabelX1"
+        Me.LabelX1.Size = New System.Drawing.Size(110, 20)
+        Me.LabelX1.TabIndex = 0
+        Me.LabelX1.Text = "Año"
+        '
+        'TxtPeriodo
+        '
+        Me.TxtPeriodo.Location = New System.Drawing.Point(128, 12)
+        Me.TxtPeriodo.Name = "TxtPeriodo"
+        Me.TxtPeriodo.Size = New System.Drawing.Size(60, 20)
+        Me.TxtPeriodo.TabIndex = 1
+        '
+        'LabelX3
+        '
+        Me.LabelX3.Location = New System.Drawing.Point(12, 38)
+        Me.LabelX3.Name = "LabelX3"
+        Me.LabelX3.Size = New System.Drawing.Size(110, 20)
+        Me.LabelX3.TabIndex = 2
+        Me.LabelX3.Text = "Cliente (RUT)"
+        '
+        'TxtCliente
+        '
+        Me.TxtCliente.Location = New System.Drawing.Point(128, 38)
+        Me.TxtCliente.Name = "TxtCliente"
+        Me.TxtCliente.Size = New System.Drawing.Size(110, 20)
+        Me.TxtCliente.TabIndex = 3
+        '
+        'LabelX4
+        '
+        Me.LabelX4.Location = New System.Drawing.Point(12, 64)
+        Me.LabelX4.Name = "LabelX4"
+        Me.LabelX4.Size = New System.Drawing.Size(110, 20)
+        Me.LabelX4.TabIndex = 4
+        Me.LabelX4.Text = "Vendedor"
+        '
+        'CmbVendedor
+        '
+        Me.CmbVendedor.Location = New System.Drawing.Point(128, 64)
+        Me.CmbVendedor.Name = "CmbVendedor"
+        Me.CmbVendedor.Size = New System.Drawing.Size(180, 21)
+        Me.CmbVendedor.TabIndex = 5
+        Me.CmbVendedor.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        '
+        'BtnInforme
+        '
+        Me.BtnInforme.Location = New System.Drawing.Point(128, 98)
+        Me.BtnInforme.Name = "BtnInforme"
+        Me.BtnInforme.Size = New System.Drawing.Size(110, 28)
+        Me.BtnInforme.TabIndex = 6
+        Me.BtnInforme.Text = "Ver Informe"
         '
         'FrmResumenAnualPedidos
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(330, 140)
+        Me.Controls.Add(Me.LabelX1)
+        Me.Controls.Add(Me.TxtPeriodo)
+        Me.Controls.Add(Me.LabelX3)
+        Me.Controls.Add(Me.TxtCliente)
+        Me.Controls.Add(Me.LabelX4)
+        Me.Controls.Add(Me.CmbVendedor)
+        Me.Controls.Add(Me.BtnInforme)
         Me.Name = "FrmResumenAnualPedidos"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Resumen Anual de Pedidos"
@@ -36,4 +104,11 @@ Partial Class FrmResumenAnualPedidos
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtPeriodo As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtCliente As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbVendedor As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents BtnInforme As DevComponents.DotNetBar.ButtonX
 End Class

@@ -175,4 +175,72 @@ Public Class PedidosTests
         End Using
     End Sub
 
+    ''' <summary>The texts of every page of a rendered report.</summary>
+    Private Shared Function Textos(ByVal report As Object) As String
+        Dim s As New Text.StringBuilder
+        For Each pagina In report.RenderedPages
+            For Each c In pagina.Components
+                If c.GetType().Name = "StiText" Then s.AppendLine(c.Text)
+            Next
+        Next
+        Return s.ToString()
+    End Function
+
+    ''' <summary>Opens a report form, asks for its report and closes the viewer it opened.</summary>
+    Private Shared Function Informe(ByVal bd As BaseDemo, ByVal nombre As String, Optional ByVal tipo As Integer = 0) As String
+        Dim f As Form = bd.Formulario(nombre)
+        If tipo > 0 Then f.GetType().GetField("tipo").SetValue(f, tipo)
+        f.Show()
+        Dim report = f.GetType().GetMethod("Informe").Invoke(f, Nothing)
+        For Each visor In Application.OpenForms.Cast(Of Form).Where(Function(v) v.Name = "FrmVisorStimulsoft").ToList()
+            visor.Close()
+        Next
+        f.Close()
+        Return Textos(report)
+    End Function
+
+    <Fact>
+    Public Sub InformesDePedidos_MuestranLasLineasDeLosPedidos()
+        Using bd As New BaseDemo()
+            ' pending balances: order 201 (pending) and not 202 (delivered)
+            Dim pendientes = Informe(bd, "FrmInformeNPPendientes")
+            Assert.Contains("MARTILLO CARPINTERO 16 OZ", pendientes)
+            Assert.DoesNotContain("DESTORNILLADOR PALETA 6 MM", pendientes)
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmInformePedidos"))
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmPedidosporArticulo", 2))
+            ' by article from quotes: quote 101's hammers
+            Assert.Contains("MARTILLO CARPINTERO 16 OZ", Informe(bd, "FrmPedidosporArticulo", 1))
+            ' this year's orders: 50000 + 15000 net in this month
+            Assert.Contains("65.000", Informe(bd, "FrmResumenAnualPedidos"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TrazaPedidos_ExportaLasLineasYSusDespachosAExcel()
+        Using bd As New BaseDemo()
+            Dim archivo = Path.Combine(Path.GetTempPath(), "traza-" & Guid.NewGuid().ToString("N") & ".xlsx")
+            Dim f As Form = bd.Formulario("FrmTrazaPedidosExcel")
+            f.Show()
+            Responder("DialogForm", Sub(d)
+                                         Dim nombre = d.Controls.OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".xlsx"))
+                                         nombre.Text = archivo
+                                         d.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                     End Sub)
+            CType(Control(f, "BtnExcel"), Button).PerformClick()
+            f.Close()
+            Dim xml As New Text.StringBuilder
+            Using zip = IO.Compression.ZipFile.OpenRead(archivo)
+                For Each parte In zip.Entries.Where(Function(z) z.FullName.EndsWith(".xml"))
+                    Using r As New StreamReader(parte.Open())
+                        xml.Append(r.ReadToEnd())
+                    End Using
+                Next
+            End Using
+            File.Delete(archivo)
+            ' order 202's screwdrivers with the guide 5001 that dispatched them
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", xml.ToString())
+            Assert.Contains("5001", xml.ToString())
+        End Using
+    End Sub
+
 End Class

@@ -52,6 +52,17 @@ namespace SqlServer.Tests
         }
 
         [Fact]
+        public void Select_KeepsANumericAliasAndLeavesAnExpressionUnnamed()
+        {
+            using (var c = Open())
+            using (var r = new SqlCommand("SELECT 5 AS [1], 7", c).ExecuteReader())
+            {
+                Assert.Equal("1", r.GetName(0));
+                Assert.Equal("", r.GetName(1));
+            }
+        }
+
+        [Fact]
         public void Batch_InsertsAndReturnsIdentity()
         {
             using (var c = Open())
