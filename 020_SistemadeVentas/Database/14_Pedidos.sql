@@ -165,6 +165,19 @@ CREATE PROCEDURE sp_CotGraba_Estado @coddoc int, @numdoc bigint, @estado int
 AS
 UPDATE cotNotaPedido SET estado = @estado WHERE coddoc = @coddoc AND numdoc = @numdoc
 GO
+-- The pending quotes (coddoc 1) of a client for ayuDoctosCliente with Tag 1, whatever document the first
+-- argument names: number, date, client, name, the order that took it and the purchase order; 0 or '' = all.
+CREATE PROCEDURE sp_cotNotaPedido_Sel_All_Cot @coddoc int, @numdoc bigint, @cliente int, @cotizacion bigint,
+    @orden_compra varchar(50), @nomcte varchar(100), @modo int = 0
+AS
+SELECT n.numdoc, n.fecha_ingreso, n.cliente, n.nomcte,
+    ISNULL((SELECT MAX(p.numdoc) FROM cotNotaPedido AS p WHERE p.coddoc = 2 AND p.cotizacion = n.numdoc), 0) AS cotizacion, n.orden_compra
+FROM cotNotaPedido AS n
+WHERE n.coddoc = 1 AND n.estado = 0 AND (@numdoc = 0 OR n.numdoc = @numdoc) AND (@cliente = 0 OR n.cliente = @cliente)
+    AND (@orden_compra = '' OR @orden_compra = '0' OR n.orden_compra = @orden_compra)
+    AND (@nomcte = '' OR n.nomcte LIKE @nomcte)
+ORDER BY n.numdoc DESC
+GO
 -- end of the block shared with 13_Cotizaciones
 -- A document that dispatches @cantidad of an order's article.
 CREATE PROCEDURE sp_cotGraba_Referencia @numnp bigint, @codbus varchar(30), @tip_ref int, @num_ref bigint,

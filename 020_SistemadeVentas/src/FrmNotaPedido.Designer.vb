@@ -28,6 +28,7 @@ Partial Class FrmNotaPedido
         Me.BtnArticulos = New DevComponents.DotNetBar.ButtonX()
         Me.BtnAdicional = New DevComponents.DotNetBar.ButtonX()
         Me.BtnFechas = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnCotizacion = New DevComponents.DotNetBar.ButtonX()
         Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
         Me.txtNuminv = New System.Windows.Forms.TextBox()
         Me.LabelX2 = New DevComponents.DotNetBar.LabelX()
@@ -113,6 +114,14 @@ Partial Class FrmNotaPedido
         Me.BtnFechas.Size = New System.Drawing.Size(110, 26)
         Me.BtnFechas.TabIndex = 5
         Me.BtnFechas.Text = "Despacho Línea"
+        '
+        'BtnCotizacion
+        '
+        Me.BtnCotizacion.Location = New System.Drawing.Point(628, 8)
+        Me.BtnCotizacion.Name = "BtnCotizacion"
+        Me.BtnCotizacion.Size = New System.Drawing.Size(120, 26)
+        Me.BtnCotizacion.TabIndex = 42
+        Me.BtnCotizacion.Text = "Desde Cotización"
         '
         'LabelX1
         '
@@ -415,6 +424,7 @@ Partial Class FrmNotaPedido
         Me.Controls.Add(Me.BtnArticulos)
         Me.Controls.Add(Me.BtnAdicional)
         Me.Controls.Add(Me.BtnFechas)
+        Me.Controls.Add(Me.BtnCotizacion)
         Me.Controls.Add(Me.LabelX1)
         Me.Controls.Add(Me.txtNuminv)
         Me.Controls.Add(Me.LabelX2)
@@ -464,6 +474,7 @@ Partial Class FrmNotaPedido
     Friend WithEvents BtnArticulos As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnAdicional As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnFechas As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnCotizacion As DevComponents.DotNetBar.ButtonX
     Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
     Friend WithEvents txtNuminv As System.Windows.Forms.TextBox
     Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX

@@ -88,6 +88,22 @@ Public Class PedidosTests
     End Sub
 
     <Fact>
+    Public Sub NotaPedido_DesdeCotizacionTomaSusLineasYLaAcepta()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmNotaPedido")
+            f.Show()
+            Control(f, "TxtRut").Text = "77111222"
+            Assert.True(f.GetType().GetMethod("DesdeCotizacion").Invoke(f, {"101"}))
+            Responder("FrmNumeroDoctoNP", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
+            Assert.True(f.GetType().GetMethod("Grabar").Invoke(f, Nothing))
+            f.Close()
+            Assert.Equal(101, CInt(Valor(bd, "SELECT cotizacion FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 203")))
+            Assert.Equal(10D, CDec(Valor(bd, "SELECT cantidad FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = 203")))
+            Assert.Equal(1, CInt(Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 1 AND numdoc = 101")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NotaPedido_SinLineasNoSeGraba()
         Using bd As New BaseDemo()
             Dim f As Form = bd.Formulario("FrmNotaPedido")
