@@ -191,6 +191,32 @@ Public Class PedidosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ImportarPedidos_UnPedidoPorOrdenDeCompraYRechazaLaYaUsada()
+        Using bd As New BaseDemo()
+            Dim archivo = Path.GetTempFileName()
+            File.WriteAllLines(archivo, {"rut;orden_compra;codbus;cantidad;precio",
+                                         "77111222;OC-9;0101001;2;10000", "77111222;OC-9;0101002;4;2500",
+                                         "96555444;OC-1;0101002;1;2500", "96555444;OC-1;NOEXISTE;1;100"})
+            bd.Ejecutar("UPDATE cotNotaPedido SET cliente = 77111222, orden_compra = 'OC-7' WHERE coddoc = 2 AND numdoc = 201")
+            File.AppendAllLines(archivo, {"77111222;OC-7;0101001;1;10000"})
+            Dim f As Form = bd.Formulario("FrmImportarPedidos")
+            f.Show()
+            f.GetType().GetMethod("Leer").Invoke(f, {archivo})
+            Assert.Equal(1, f.GetType().GetMethod("Importar").Invoke(f, Nothing))
+            Dim resultado = CType(Control(f, "DgvImportar"), DataGridView).DataSource.Rows
+            f.Close()
+            File.Delete(archivo)
+            ' OC-9 is order 203 with both lines and its totals; the unknown article and the used purchase order stay out
+            Assert.Equal("Pedido 203", resultado(0)("resultado"))
+            Assert.StartsWith("Línea inválida", resultado(2)("resultado"))
+            Assert.Equal("O.C. en uso en pedido 201", resultado(4)("resultado"))
+            Assert.Equal(2, CInt(Valor(bd, "SELECT COUNT(*) FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = 203")))
+            Assert.Equal(35700D, CDec(Valor(bd, "SELECT precio FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 203")))
+            Assert.Equal(3, CInt(Valor(bd, "SELECT COUNT(*) FROM cotNotaPedido WHERE coddoc = 2")))
+        End Using
+    End Sub
+
     ''' <summary>The texts of every page of a rendered report.</summary>
     Private Shared Function Textos(ByVal report As Object) As String
         Dim s As New Text.StringBuilder
