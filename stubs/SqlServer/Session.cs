@@ -675,8 +675,8 @@ namespace SqlServer
                 for (int c = 0; c < cols; c++)
                 {
                     string name = raw.sqlite3_column_name(stmt, c).utf8_to_string();
-                    // an expression without an alias has no name in SQL Server
-                    if (Regex.IsMatch(name, @"[(')*+/]|^-?\d")) name = "";
+                    // an expression without an alias has no name in SQL Server (a number given as an alias keeps it)
+                    if (Regex.IsMatch(name, @"[(')*+/]|^-?\d") && !Regex.IsMatch(sql, @"(?i)\bAS\s*[""\[]" + Regex.Escape(name) + @"[""\]]")) name = "";
                     var decl = typed ? raw.sqlite3_column_decltype(stmt, c).utf8_to_string() : null;
                     rs.Columns.Add(typed ? Type(name, decl, rows, c) : new Column { Name = name });
                 }

@@ -160,6 +160,17 @@ namespace SqlServer.Tests
         }
 
         [Fact]
+        public void Select_NamesANumberAliasButNotANumber()
+        {
+            using (var c = Open())
+            {
+                var dt = Fill(new SqlCommand("SELECT 5 AS [1], 6", c));
+                Assert.Equal("1", dt.Columns[0].ColumnName);
+                Assert.Equal("Column1", dt.Columns[1].ColumnName);
+            }
+        }
+
+        [Fact]
         public void Batch_ReturnsSeveralResultSets()
         {
             using (var c = Open())

@@ -1,0 +1,171 @@
+-- Sales reports (demo company 76123456): the procedures the report screens' compiled reports
+-- (Informes folder) and the Informe options read, over the sales documents of 04 (venEncabezado /
+-- venDetalle, group 10 = sales documents, estado 9 = void) and the orders of 03.
+USE Prixus_76123456
+GO
+-- The demo invoices' sellers, so the reports by seller have rows.
+UPDATE venEncabezado SET codven = 1 WHERE grudoc = 10 AND numinv IN (1001, 1002)
+UPDATE venEncabezado SET codven = 2 WHERE grudoc = 10 AND numinv = 501
+GO
+-- The analysis codes (clsAnalisis) whose names the reports' filter headings read; created here only when
+-- no other script has.
+IF OBJECT_ID('conAnalisis') IS NULL
+    CREATE TABLE conAnalisis (
+        tipoAnalisis int NOT NULL,
+        codigoAnalisis int NOT NULL,
+        descripcion varchar(100) NOT NULL,
+        ctacontable varchar(20) NULL,
+        PRIMARY KEY (tipoAnalisis, codigoAnalisis)
+    )
+GO
+-- Matriz de ventas (report 043): @tipo 1 = one row per year from @periodo on, 2 = one row per seller
+-- of year @periodo; columns 1..12 = net sales of each month, months after @mes left at 0 (0 = the whole year).
+-- 0 means any branch, business unit, customer; the seller range bounds codven.
+CREATE PROCEDURE sp_venVentasAcumuladas @tipo int, @periodo int, @mes int, @sucursal int, @unineg int,
+    @analisis int, @cliente int, @vendedorIni int, @vendedorFin int
+AS
+SELECT CASE WHEN @tipo = 1 THEN CONVERT(varchar, YEAR(e.fecdoc)) ELSE CONVERT(varchar, @periodo) END AS periodo,
+    CONVERT(varchar, @mes) AS mes,
+    CASE WHEN @tipo = 1 THEN '' ELSE CONVERT(varchar, e.codven) + ' - ' + ISNULL(v.nomven, 'SIN VENDEDOR') END AS nomven,
+    SUM(CASE WHEN MONTH(e.fecdoc) = 1 THEN e.neto + e.exento ELSE 0 END) AS [1],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 2 THEN e.neto + e.exento ELSE 0 END) AS [2],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 3 THEN e.neto + e.exento ELSE 0 END) AS [3],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 4 THEN e.neto + e.exento ELSE 0 END) AS [4],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 5 THEN e.neto + e.exento ELSE 0 END) AS [5],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 6 THEN e.neto + e.exento ELSE 0 END) AS [6],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 7 THEN e.neto + e.exento ELSE 0 END) AS [7],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 8 THEN e.neto + e.exento ELSE 0 END) AS [8],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 9 THEN e.neto + e.exento ELSE 0 END) AS [9],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 10 THEN e.neto + e.exento ELSE 0 END) AS [10],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 11 THEN e.neto + e.exento ELSE 0 END) AS [11],
+    SUM(CASE WHEN MONTH(e.fecdoc) = 12 THEN e.neto + e.exento ELSE 0 END) AS [12]
+FROM venEncabezado e
+    LEFT JOIN venVendedores v ON v.codven = e.codven
+WHERE e.grudoc = 10 AND e.estado <> 9
+    AND ((@tipo = 1 AND YEAR(e.fecdoc) >= @periodo) OR (@tipo <> 1 AND YEAR(e.fecdoc) = @periodo))
+    AND (@mes = 0 OR MONTH(e.fecdoc) <= @mes)
+    AND (@sucursal = 0 OR e.codsuc = @sucursal)
+    AND (@unineg = 0 OR e.unineg = @unineg)
+    AND (@cliente = 0 OR e.rutcte = @cliente)
+    AND e.codven BETWEEN @vendedorIni AND @vendedorFin
+GROUP BY CASE WHEN @tipo = 1 THEN CONVERT(varchar, YEAR(e.fecdoc)) ELSE CONVERT(varchar, @periodo) END,
+    CASE WHEN @tipo = 1 THEN '' ELSE CONVERT(varchar, e.codven) + ' - ' + ISNULL(v.nomven, 'SIN VENDEDOR') END
+ORDER BY 1, 3
+GO
+-- Ventas por vendedor / artículo (reports 048, 049, 050): one row per sales document line between two
+-- dates, for the sellers codvenini..codvenfin and customers ctaini..ctafin; 0 or '' means any branch,
+-- family, subfamily, article. No article carries a commission, so @incluirComisionesCero 0 leaves none.
+CREATE PROCEDURE sp_venVentasPorVendedorArticulos @fecini datetime, @fecfin datetime, @codvenini int, @codvenfin int,
+    @codsuc int, @ctaini int, @ctafin int, @codfam varchar(10), @codsub varchar(10), @codbus varchar(30),
+    @incluirComisionesCero bit
+AS
+SELECT e.codven, ISNULL(v.nomven, 'SIN VENDEDOR') AS nomven, CONVERT(varchar, e.rutcte) + '-' + c.digcte AS rutcliente,
+    c.nomcte, CONVERT(varchar, e.numinv) AS numinv, e.numinv AS numinvini, e.fecdoc, e.fecven, e.grudoc, e.coddoc, e.codsii,
+    s.alias_doc, e.neto, e.iva, e.exento, e.total, e.subtotal, e.codloc, e.codsuc, d.numlin AS Identificador,
+    d.cantidad AS DetallesCantidad, a.codfam AS DetallesCodFam, a.codsub AS DetallesCodSub, d.codbus AS DetallesCodbus,
+    d.nomart AS DetallesNombArt, f.nomfam AS DetallesNombFam, sf.nomsub AS DetallesNombSub,
+    d.pretot AS DetallePrecioTotal, d.pretot AS DetallesSubTotal, d.pretot AS DetallesNeto, 0 AS DetallesDescuentoGlobal,
+    0 AS DetallesComisionArticulo, 0 AS DetallesTotalComision
+FROM venEncabezado e
+    INNER JOIN venDetalle d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv
+    LEFT JOIN InvArticulos a ON a.codbus = d.codbus
+    LEFT JOIN InvFamilia f ON f.codfam = a.codfam
+    LEFT JOIN InvSubFamilia sf ON sf.codfam = a.codfam AND sf.codsub = a.codsub
+    LEFT JOIN venVendedores v ON v.codven = e.codven
+    LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
+    LEFT JOIN venDocumentosSii s ON s.codsii = e.codsii
+WHERE e.grudoc = 10 AND e.estado <> 9
+    AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND e.codven BETWEEN @codvenini AND @codvenfin
+    AND (@codsuc = 0 OR e.codsuc = @codsuc)
+    AND e.rutcte BETWEEN @ctaini AND @ctafin
+    AND (ISNULL(@codfam, '') IN ('', '0') OR a.codfam = @codfam)
+    AND (ISNULL(@codsub, '') IN ('', '0') OR a.codsub = @codsub)
+    AND (ISNULL(@codbus, '') IN ('', '0') OR d.codbus = @codbus)
+    AND @incluirComisionesCero = 1
+ORDER BY e.codven, e.fecdoc, e.numinv, d.numlin
+GO
+-- Márgenes de venta (report 032): each sales document line between two dates with its sale, cost and
+-- margin, within the branch, seller, article, family, subfamily and customer ranges.
+CREATE PROCEDURE sp_venMargenVentas @fecini datetime, @fecfin datetime, @codloci int, @codlocf int, @codveni int,
+    @codvenf int, @codbusi varchar(30), @codbusf varchar(30), @famini varchar(10), @famfin varchar(10),
+    @subini varchar(10), @subfin varchar(10), @ctaini int, @ctafin int
+AS
+SELECT e.coddoc, e.grudoc, e.numinv, e.fecdoc, d.numlin, a.codfam, a.codsub, a.codart, d.codbus, d.nomart, d.cantidad,
+    d.preuni, d.pretot, d.costo, e.codloc, f.nomfam, sf.nomsub, s.nomsii AS nomdoc, s.alias_doc, a.codbar,
+    CONVERT(varchar, e.codven) AS codven, v.nomven, d.pretot AS precioventa, d.cantidad * d.costo AS totalcosto,
+    d.pretot - d.cantidad * d.costo AS MARGEN,
+    CASE WHEN d.pretot = 0 THEN 0 ELSE (d.pretot - d.cantidad * d.costo) * 100 / d.pretot END AS porcMargen1,
+    CASE WHEN d.costo = 0 THEN 0 ELSE (d.pretot - d.cantidad * d.costo) * 100 / (d.cantidad * d.costo) END AS porcMargen2
+FROM venEncabezado e
+    INNER JOIN venDetalle d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv
+    LEFT JOIN InvArticulos a ON a.codbus = d.codbus
+    LEFT JOIN InvFamilia f ON f.codfam = a.codfam
+    LEFT JOIN InvSubFamilia sf ON sf.codfam = a.codfam AND sf.codsub = a.codsub
+    LEFT JOIN venVendedores v ON v.codven = e.codven
+    LEFT JOIN venDocumentosSii s ON s.codsii = e.codsii
+WHERE e.grudoc = 10 AND e.estado <> 9
+    AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND e.codloc BETWEEN @codloci AND @codlocf
+    AND e.codven BETWEEN @codveni AND @codvenf
+    AND d.codbus BETWEEN @codbusi AND @codbusf
+    AND a.codfam BETWEEN @famini AND @famfin
+    AND a.codsub BETWEEN @subini AND @subfin
+    AND e.rutcte BETWEEN @ctaini AND @ctafin
+ORDER BY a.codfam, a.codsub, d.codbus, e.fecdoc
+GO
+-- Lista de precios (report 026): the articles of price list @Lista with their net and gross price;
+-- '0' (or 'Todas') means every list, family and subfamily.
+CREATE PROCEDURE sp_venInformeListaPrecios @Lista varchar(20), @Familia varchar(10), @SubFamilia varchar(10)
+AS
+SELECT a.codbus, a.codbar, a.nomart, l.codlis AS rf1, l.valor1, l.valorBruto1, l.valorBruto1 - l.valor1 AS IVA
+FROM venListaDetalleRango l
+    INNER JOIN InvArticulos a ON a.codbus = l.codbus
+WHERE (@Lista IN ('', '0', 'Todas') OR CONVERT(varchar, l.codlis) = @Lista)
+    AND (@Familia IN ('', '0') OR a.codfam = @Familia)
+    AND (@SubFamilia IN ('', '0') OR a.codsub = @SubFamilia)
+ORDER BY a.codbus, l.codlis
+GO
+-- Ranking de clientes (report 025): the @cantidad customers with the most sales between two dates
+-- (@tipo 1 by amount, 0 by units), 0 = any branch, business unit.
+CREATE PROCEDURE sp_venRankClientes @codsuc int, @fecini datetime, @fecfin datetime, @cantidad int, @tipo bit,
+    @unineg int = 0, @analisis int = 0
+AS
+SELECT TOP (@cantidad) e.rutcte, c.nomcte, c.digcte, COUNT(DISTINCT CONVERT(varchar, e.coddoc) + '-' + CONVERT(varchar, e.numinv)) AS totDoctos,
+    (SELECT SUM(x.neto + x.exento) FROM venEncabezado x WHERE x.grudoc = 10 AND x.estado <> 9 AND x.rutcte = e.rutcte
+        AND CONVERT(date, x.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+        AND (@codsuc = 0 OR x.codsuc = @codsuc) AND (@unineg = 0 OR x.unineg = @unineg)) AS ventaTotal,
+    SUM(d.cantidad) AS unidadestotal, ISNULL((SELECT nomsuc FROM PriSucursales WHERE codsuc = @codsuc), 'TODAS') AS nomsuc
+FROM venEncabezado e
+    INNER JOIN venDetalle d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv
+    LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
+WHERE e.grudoc = 10 AND e.estado <> 9
+    AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND (@codsuc = 0 OR e.codsuc = @codsuc)
+    AND (@unineg = 0 OR e.unineg = @unineg)
+GROUP BY e.rutcte, c.nomcte, c.digcte
+ORDER BY CASE WHEN @tipo = 1 THEN ventaTotal ELSE unidadestotal END DESC
+GO
+-- Ventas por forma de pago (report 047, "Ventas del Día"): the sales documents between two dates with
+-- their payment condition, what is paid and the balance; 0 means any customer, SII type, condition,
+-- seller.
+CREATE PROCEDURE sp_venInformeVentasFPago @rut int, @tipodoc int, @formaPagDoc int, @condPag int, @vendedor int,
+    @fecini datetime, @fecfin datetime, @condicion int
+AS
+SELECT e.rutcte, CONVERT(varchar, e.rutcte) + '-' + c.digcte AS RutCliente, c.nomcte, e.coddoc, e.codsii, s.alias_doc,
+    e.numinv, e.fecdoc, e.fecven, e.total, p.nompag AS codpagFact, e.total - e.saldodocumento AS montoPagado,
+    e.saldodocumento AS saldo, e.codpag, p.nompag, CASE WHEN e.saldodocumento = 0 THEN 'PAGADO' ELSE 'PENDIENTE' END AS estado,
+    e.origen
+FROM venEncabezado e
+    LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
+    LEFT JOIN venDocumentosSii s ON s.codsii = e.codsii
+    LEFT JOIN venCondicionPago p ON p.codpag = e.codpag
+WHERE e.grudoc = 10 AND e.estado <> 9
+    AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND (@rut = 0 OR e.rutcte = @rut)
+    AND (@tipodoc = 0 OR e.codsii = @tipodoc)
+    AND (@formaPagDoc = 0 OR e.codpag = @formaPagDoc)
+    AND (@condPag = 0 OR e.codpag = @condPag)
+    AND (@vendedor = 0 OR e.codven = @vendedor)
+ORDER BY e.fecdoc, e.numinv
+GO
