@@ -126,8 +126,8 @@ WHERE (@Lista IN ('', '0', 'Todas') OR CONVERT(varchar, l.codlis) = @Lista)
     AND (@SubFamilia IN ('', '0') OR a.codsub = @SubFamilia)
 ORDER BY a.codbus, l.codlis
 GO
--- Ranking de clientes (report 025): the @cantidad customers with the most sales between two dates
--- (@tipo 1 by amount, 0 by units), 0 = any branch, business unit.
+-- Ranking de clientes (report 025): the first @cantidad customers by net sales between two dates
+-- (@tipo 1 = the last ones), 0 = any branch, business unit.
 CREATE PROCEDURE sp_venRankClientes @codsuc int, @fecini datetime, @fecfin datetime, @cantidad int, @tipo bit,
     @unineg int = 0, @analisis int = 0
 AS
@@ -144,7 +144,7 @@ WHERE e.grudoc = 10 AND e.estado <> 9
     AND (@codsuc = 0 OR e.codsuc = @codsuc)
     AND (@unineg = 0 OR e.unineg = @unineg)
 GROUP BY e.rutcte, c.nomcte, c.digcte
-ORDER BY CASE WHEN @tipo = 1 THEN ventaTotal ELSE unidadestotal END DESC
+ORDER BY CASE WHEN @tipo = 1 THEN ventaTotal ELSE -ventaTotal END
 GO
 -- Ventas por forma de pago (report 047, "Ventas del Día"): the sales documents between two dates with
 -- their payment condition, what is paid and the balance; 0 means any customer, SII type, condition,

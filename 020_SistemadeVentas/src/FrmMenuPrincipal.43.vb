@@ -36,20 +36,21 @@ Partial Public Class FrmMenuPrincipal
         Dim estado As String = If(subtipo = 1, "Emitidos", "Pendientes")
 
         Select Case tipo
+            Case 1 ' BtnInfRankingClientes
+                archivo = "RankClientes" : titulo = "Ranking de Clientes"
+                pedir = {"FECINI", "FECFIN", "SUCURSALES", "Canti"}
             Case 2 ' cotNotaPedido.coddoc 1 = cotizaciones
                 archivo = "CotInformePorUnidad" : titulo = "Cotizaciones por Unidad de Negocio"
                 fijos("Coddoc") = 1 : pedir = {"FECINI", "FECFIN", "Sucursales", "Unidad"}
-            Case 4
-                archivo = "ReportEstadistjicaPorVendedor" : titulo = "Gráfico de Cotizaciones"
+            Case 4, 5
+                archivo = "ReportEstadistjicaPorVendedor" : titulo = If(tipo = 4, "Gráfico de Cotizaciones", "Pedidos por Vendedor")
                 pedir = {"FECINI", "FECFIN", "Sucursales", "Vendedores", "MostrarRotulo"}
             Case 6 ' cotNotaPedido.coddoc 2 = notas de pedido
                 archivo = "CotInformePorUnidad" : titulo = "Pedidos por Unidad de Negocio"
                 fijos("Coddoc") = 2 : pedir = {"FECINI", "FECFIN", "Sucursales", "Unidad"}
             Case 14
-                If subtipo = 1 Then
-                    archivo = "VenLibro_VentaExtendido" : titulo = "Libro de Ventas (Extendido)"
-                    pedir = {"FECINI", "FECFIN", "Sucursales"}
-                End If
+                archivo = "VenLibro_VentaExtendido" : titulo = If(subtipo = 1, "Libro de Ventas (Extendido)", "Libro de Ventas")
+                pedir = {"FECINI", "FECFIN", "Sucursales"}
             Case 17
                 archivo = "VenPedidosUniNeg" : titulo = "Pedidos " & estado & " por U.Negocio"
                 fijos("tipo") = subtipo : pedir = filtrosPedidos
@@ -69,6 +70,12 @@ Partial Public Class FrmMenuPrincipal
             Case 22
                 archivo = "VenDespachosPendientesUniNeg_Analisis" : titulo = "Pedidos " & estado & " por Análisis/U.Negocio"
                 fijos("tipo") = subtipo : pedir = filtrosPedidos
+            Case 28 ' the cash closing of one closing number (pvtMovCajaEnc.correlativocierre)
+                archivo = "pvtcierrecaja300" : titulo = "Informe de Caja"
+                pedir = {"correlativo"}
+            Case 37
+                archivo = "VenVentasPorFormaPago" : titulo = "Ventas del Día"
+                pedir = {"FecIni", "FecFin", "Vendedor"}
         End Select
 
         If archivo = "" Then
@@ -77,49 +84,79 @@ Partial Public Class FrmMenuPrincipal
         End If
 
         Try
-            Dim dirInformes = IO.Path.Combine(My.Application.Info.DirectoryPath, "Informes")
-            Dim rutaInforme = IO.Path.Combine(dirInformes, archivo & ".dll")
-            If Not IO.File.Exists(rutaInforme) Then rutaInforme = IO.Path.Combine(dirInformes, archivo & ".mrt")
-            If Not IO.File.Exists(rutaInforme) Then
-                Alerta_Msgbox("No se encontró el informe " & archivo & " en " & dirInformes, "Informes")
-                Exit Sub
-            End If
-
-            Dim report As New Stimulsoft.Report.StiReport
-            If rutaInforme.ToLower.EndsWith(".dll") Then
-                report = Stimulsoft.Report.StiReport.GetReportFromAssembly(rutaInforme, False)
-            Else
-                report.Load(rutaInforme)
-                report.Compile()
-            End If
-
+            Dim report = CargarInforme(archivo)
+            If report Is Nothing Then Exit Sub
             Using parametros As New FrmParametrosInforme(report, titulo, pedir)
                 If parametros.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
             End Using
             For Each fijo In fijos
                 report(fijo.Key) = fijo.Value
             Next
-
-            Dim conexion As Stimulsoft.Report.Dictionary.StiSqlDatabase = CType(report.Dictionary.Databases(0), Stimulsoft.Report.Dictionary.StiSqlDatabase)
-            conexion.ConnectionString = "Data Source=" & mi_Servidor & ";Initial Catalog=" & bdempresa & ";Persist Security Info=True;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=100"
-            If TypeOf report("RutEmpresa") Is String Then
-                report("RutEmpresa") = rutempresa
-            Else
-                report("RutEmpresa") = CInt(rutempresa)
-            End If
-            ' Every value is set above, so the viewer must not prompt for parameters.
-            report.RequestParameters = False
-            report.Render()
-
-            Dim visor As New FrmVisorStimulsoft
-            visor.StiViewerControl1.Localize()
-            visor.Text = titulo
-            visor.StiViewerControl1.Zoom = 0.91
-            visor.StiViewerControl1.Report = report
-            visor.Show()
+            MostrarInforme(report, titulo)
         Catch ex As Exception
             Alerta_Msgbox(ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The report archivo of the Informes folder beside the program (archivo.dll, or archivo.mrt
+    ''' compiled instead), reading the company database, with RutEmpresa set; Nothing, after saying
+    ''' so, when the folder lacks it. The report screens open their reports through it too.
+    ''' </summary>
+    Public Shared Function CargarInforme(ByVal archivo As String) As Stimulsoft.Report.StiReport
+        Dim dirInformes = IO.Path.Combine(My.Application.Info.DirectoryPath, "Informes")
+        Dim rutaInforme = IO.Path.Combine(dirInformes, archivo & ".dll")
+        If Not IO.File.Exists(rutaInforme) Then rutaInforme = IO.Path.Combine(dirInformes, archivo & ".mrt")
+        If Not IO.File.Exists(rutaInforme) Then
+            Alerta_Msgbox("No se encontró el informe " & archivo & " en " & dirInformes, "Informes")
+            Return Nothing
+        End If
+
+        Dim report As New Stimulsoft.Report.StiReport
+        If rutaInforme.ToLower.EndsWith(".dll") Then
+            report = Stimulsoft.Report.StiReport.GetReportFromAssembly(rutaInforme, False)
+        Else
+            report.Load(rutaInforme)
+            report.Compile()
+        End If
+
+        Dim conexion As Stimulsoft.Report.Dictionary.StiSqlDatabase = CType(report.Dictionary.Databases(0), Stimulsoft.Report.Dictionary.StiSqlDatabase)
+        conexion.ConnectionString = "Data Source=" & mi_Servidor & ";Initial Catalog=" & bdempresa & ";Persist Security Info=True;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=100"
+        If TypeOf report("RutEmpresa") Is String Then
+            report("RutEmpresa") = rutempresa
+        Else
+            report("RutEmpresa") = CInt(rutempresa)
+        End If
+        Return report
+    End Function
+
+    ''' <summary>Renders report, its values all set, in a new viewer titled titulo.</summary>
+    Public Shared Sub MostrarInforme(ByVal report As Stimulsoft.Report.StiReport, ByVal titulo As String)
+        ' Every value is set, so the viewer must not prompt for parameters.
+        report.RequestParameters = False
+        report.Render()
+
+        Dim visor As New FrmVisorStimulsoft
+        visor.StiViewerControl1.Localize()
+        visor.Text = titulo
+        visor.StiViewerControl1.Zoom = 0.91
+        visor.StiViewerControl1.Report = report
+        visor.Show()
+    End Sub
+
+    ''' <summary>
+    ''' F4 in a seller box of a report screen: the code of the seller picked in ayuVenVendedores
+    ''' goes into the box.
+    ''' </summary>
+    Public Shared Sub BuscarVendedor(ByVal caja As Control, ByVal e As KeyEventArgs)
+        If e.KeyCode <> Keys.F4 Then Exit Sub
+        codigoven = 0
+        ayuVenVendedores.ShowDialog()
+        If codigoven <> 0 Then caja.Text = codigoven
+    End Sub
+
+    Private Sub BtnInfRankingClientes_Click(sender As Object, e As EventArgs) Handles BtnInfRankingClientes.Click
+        Informe(1, 0)
     End Sub
 
     ''' <summary>Writes a downloaded PDF to ruta.</summary>

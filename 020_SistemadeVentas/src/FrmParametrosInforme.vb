@@ -81,6 +81,8 @@ Public Class FrmParametrosInforme
             Case "npini" : Return "N° NP desde"
             Case "npfin" : Return "N° NP hasta"
             Case "mostrarrotulo" : Return "Mostrar rótulos"
+            Case "canti" : Return "Cantidad"
+            Case "correlativo" : Return "N° Cierre"
             Case Else : Return campo
         End Select
     End Function

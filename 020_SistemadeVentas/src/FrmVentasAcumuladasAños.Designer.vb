@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmVentasAcumuladasAños
-    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+    Inherits DevComponents.DotNetBar.Office2007Form
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,18 +22,100 @@ Partial Class FrmVentasAcumuladasAños
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.GrpParametros = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.LblPeriodo = New DevComponents.DotNetBar.LabelX()
+        Me.IntPeriodo = New DevComponents.Editors.IntegerInput()
+        Me.LblMes = New DevComponents.DotNetBar.LabelX()
+        Me.CmbMes = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.BtnImprimir = New DevComponents.DotNetBar.ButtonX()
+        Me.GrpParametros.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'GrpParametros
+        '
+        Me.GrpParametros.CanvasColor = System.Drawing.SystemColors.Control
+        Me.GrpParametros.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.GrpParametros.Controls.Add(Me.LblPeriodo)
+        Me.GrpParametros.Controls.Add(Me.IntPeriodo)
+        Me.GrpParametros.Controls.Add(Me.LblMes)
+        Me.GrpParametros.Controls.Add(Me.CmbMes)
+        Me.GrpParametros.Location = New System.Drawing.Point(12, 12)
+        Me.GrpParametros.Name = "GrpParametros"
+        Me.GrpParametros.Size = New System.Drawing.Size(316, 100)
+        Me.GrpParametros.TabIndex = 0
+        Me.GrpParametros.Text = "Parametros del Informe"
+        '
+        'LblPeriodo
+        '
+        Me.LblPeriodo.BackColor = System.Drawing.Color.Transparent
+        Me.LblPeriodo.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LblPeriodo.Location = New System.Drawing.Point(15, 10)
+        Me.LblPeriodo.Name = "LblPeriodo"
+        Me.LblPeriodo.Size = New System.Drawing.Size(100, 23)
+        Me.LblPeriodo.TabIndex = 0
+        Me.LblPeriodo.Text = "Desde el año"
+        '
+        'IntPeriodo
+        '
+        Me.IntPeriodo.ShowUpDown = True
+        Me.IntPeriodo.Location = New System.Drawing.Point(120, 12)
+        Me.IntPeriodo.Name = "IntPeriodo"
+        Me.IntPeriodo.Size = New System.Drawing.Size(80, 20)
+        Me.IntPeriodo.TabIndex = 1
+        Me.IntPeriodo.MinValue = 2000
+        Me.IntPeriodo.MaxValue = 2100
+        '
+        'LblMes
+        '
+        Me.LblMes.BackColor = System.Drawing.Color.Transparent
+        Me.LblMes.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LblMes.Location = New System.Drawing.Point(15, 40)
+        Me.LblMes.Name = "LblMes"
+        Me.LblMes.Size = New System.Drawing.Size(100, 23)
+        Me.LblMes.TabIndex = 2
+        Me.LblMes.Text = "Hasta el mes"
+        '
+        'CmbMes
+        '
+        Me.CmbMes.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbMes.Location = New System.Drawing.Point(120, 42)
+        Me.CmbMes.Name = "CmbMes"
+        Me.CmbMes.Size = New System.Drawing.Size(150, 21)
+        Me.CmbMes.TabIndex = 3
+        '
+        'BtnImprimir
+        '
+        Me.BtnImprimir.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnImprimir.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
+        Me.BtnImprimir.Location = New System.Drawing.Point(232, 118)
+        Me.BtnImprimir.Name = "BtnImprimir"
+        Me.BtnImprimir.Size = New System.Drawing.Size(96, 56)
+        Me.BtnImprimir.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.BtnImprimir.TabIndex = 1
+        Me.BtnImprimir.Text = "Imprimir"
         '
         'FrmVentasAcumuladasAños
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.AcceptButton = Me.BtnImprimir
+        Me.ClientSize = New System.Drawing.Size(340, 186)
+        Me.Controls.Add(Me.BtnImprimir)
+        Me.Controls.Add(Me.GrpParametros)
+        Me.DoubleBuffered = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
         Me.Name = "FrmVentasAcumuladasAños"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Ventas Acumuladas por Año"
+        Me.GrpParametros.ResumeLayout(False)
         Me.ResumeLayout(False)
-        Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents GrpParametros As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LblPeriodo As DevComponents.DotNetBar.LabelX
+    Friend WithEvents IntPeriodo As DevComponents.Editors.IntegerInput
+    Friend WithEvents LblMes As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbMes As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents BtnImprimir As DevComponents.DotNetBar.ButtonX
 End Class
