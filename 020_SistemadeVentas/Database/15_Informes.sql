@@ -53,7 +53,7 @@ GROUP BY CASE WHEN @tipo = 1 THEN CONVERT(varchar, YEAR(e.fecdoc)) ELSE CONVERT(
 ORDER BY 1, 3
 GO
 -- Ventas por vendedor / artículo (reports 048, 049, 050): one row per sales document line between two
--- dates, for the sellers codvenini..codvenfin and customers ctaini..ctafin; 0 or '' means any branch,
+-- dates, for the sellers codvenini..codvenfin (0..0 = all) and customers ctaini..ctafin; 0 or '' means any branch,
 -- family, subfamily, article. No article carries a commission, so @incluirComisionesCero 0 leaves none.
 CREATE PROCEDURE sp_venVentasPorVendedorArticulos @fecini datetime, @fecfin datetime, @codvenini int, @codvenfin int,
     @codsuc int, @ctaini int, @ctafin int, @codfam varchar(10), @codsub varchar(10), @codbus varchar(30),
@@ -76,7 +76,7 @@ FROM venEncabezado e
     LEFT JOIN venDocumentosSii s ON s.codsii = e.codsii
 WHERE e.grudoc = 10 AND e.estado <> 9
     AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
-    AND e.codven BETWEEN @codvenini AND @codvenfin
+    AND (@codvenfin = 0 OR e.codven BETWEEN @codvenini AND @codvenfin)
     AND (@codsuc = 0 OR e.codsuc = @codsuc)
     AND e.rutcte BETWEEN @ctaini AND @ctafin
     AND (ISNULL(@codfam, '') IN ('', '0') OR a.codfam = @codfam)

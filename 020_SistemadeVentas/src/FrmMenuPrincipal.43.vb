@@ -155,6 +155,26 @@ Partial Public Class FrmMenuPrincipal
         If codigoven <> 0 Then caja.Text = codigoven
     End Sub
 
+    ''' <summary>F4 in the family or subfamily box of a report screen: the pick of ayuSubFamilias2 fills both.</summary>
+    Public Shared Sub BuscarSubFamilia(ByVal familia As Control, ByVal subFamilia As Control, ByVal e As KeyEventArgs)
+        If e.KeyCode <> Keys.F4 Then Exit Sub
+        codigofam = ""
+        codigosub = ""
+        ayuSubFamilias2.ShowDialog()
+        If codigofam <> "" Then
+            familia.Text = codigofam
+            subFamilia.Text = codigosub
+        End If
+    End Sub
+
+    ''' <summary>F4 in an article box of a report screen: the code of the article picked in AyuConsultaArticulos.</summary>
+    Public Shared Sub BuscarArticulo(ByVal caja As Control, ByVal e As KeyEventArgs)
+        If e.KeyCode <> Keys.F4 Then Exit Sub
+        codigobus = ""
+        AyuConsultaArticulos.ShowDialog()
+        If codigobus <> "" Then caja.Text = codigobus
+    End Sub
+
     Private Sub BtnInfRankingClientes_Click(sender As Object, e As EventArgs) Handles BtnInfRankingClientes.Click
         Informe(1, 0)
     End Sub

@@ -61,4 +61,30 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub VentasPorVendedor_TotalizaCadaVendedorPorArticulo()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmVentasPorVendedor")
+            f.Show()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("Vendedor: 1 - ANA ROJAS", texto)
+            Assert.Contains("Vendedor: 2 - PEDRO SOTO", texto)
+            Assert.Contains("TOTAL FINAL", texto)
+            Assert.Contains("175.000", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VentasPorArticulo_MuestraSoloLasLineasDelArticulo()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmVentasporArticulo")
+            f.Show()
+            Control(f, "TxtArticulo").Text = "0101002"
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
+            Assert.DoesNotContain("MARTILLO", texto)
+            Assert.Contains("1002", texto)
+        End Using
+    End Sub
+
 End Class
