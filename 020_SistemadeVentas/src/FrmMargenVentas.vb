@@ -1,4 +1,28 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+''' <summary>
+''' Sales margins: report 032 VenMargenesVenta, each sales document line between two dates with its
+''' sale, cost and margin by family, subfamily and seller; the margin percentage is taken over the
+''' cost or over the sales (the report's Calculo 0 or 1).
+''' </summary>
 Public Class FrmMargenVentas
+
+    Private Sub FrmMargenVentas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        DtpDesde.Value = New Date(Today.Year, Today.Month, 1)
+        DtpHasta.Value = Today
+        CmbCalculo.Items.AddRange({"Costo", "Ventas"})
+        CmbCalculo.SelectedIndex = 1
+    End Sub
+
+    Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles BtnImprimir.Click
+        Try
+            Dim report = FrmMenuPrincipal.CargarInforme("VenMargenesVenta")
+            If report Is Nothing Then Exit Sub
+            report("FecIni") = DtpDesde.Value.Date
+            report("FecFin") = DtpHasta.Value.Date
+            report("Calculo") = CmbCalculo.SelectedIndex
+            FrmMenuPrincipal.MostrarInforme(report, Text)
+        Catch ex As Exception
+            Alerta_Msgbox(ex.Message, "Alerta")
+        End Try
+    End Sub
+
 End Class

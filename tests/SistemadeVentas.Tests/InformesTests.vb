@@ -87,4 +87,30 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MargenVentas_MuestraVentaCostoYMargenDelPeriodo()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmMargenVentas")
+            f.Show()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("TOTAL INFORME", texto)
+            ' sales 175.000, cost 99.600: margin 75.400
+            Assert.Contains("175.000", texto)
+            Assert.Contains("75.400", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListaDePrecios_MuestraLosPreciosDeLaLista()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("AyuListaPreciosInf")
+            f.Show()
+            Control(f, "CmbLista").SelectedValue = 1
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("Informe Lista de Precios", texto)
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
+            Assert.Contains("11.900,00", texto)
+        End Using
+    End Sub
+
 End Class
