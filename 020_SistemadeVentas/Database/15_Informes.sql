@@ -169,3 +169,23 @@ WHERE e.grudoc = 10 AND e.estado <> 9
     AND (@vendedor = 0 OR e.codven = @vendedor)
 ORDER BY e.fecdoc, e.numinv
 GO
+-- Estadística por vendedor (report 001): per seller, the quotes (cotNotaPedido coddoc 1), orders (coddoc 2)
+-- and sales documents between two dates, counted (tot*) and summed net (sum*); branch 0 = all.
+CREATE PROCEDURE sp_venEstadisticasPorVendedor @codsuc int, @fecini datetime, @fecfin datetime
+AS
+SELECT v.codven, v.nomven,
+    (SELECT COUNT(*) FROM cotNotaPedido c WHERE c.coddoc = 1 AND c.vendedor = v.codven AND (@codsuc = 0 OR c.codloc = @codsuc)
+        AND CONVERT(date, c.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS totcot,
+    (SELECT ISNULL(SUM(c.neto), 0) FROM cotNotaPedido c WHERE c.coddoc = 1 AND c.vendedor = v.codven AND (@codsuc = 0 OR c.codloc = @codsuc)
+        AND CONVERT(date, c.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS sumcot,
+    (SELECT COUNT(*) FROM cotNotaPedido c WHERE c.coddoc = 2 AND c.vendedor = v.codven AND (@codsuc = 0 OR c.codloc = @codsuc)
+        AND CONVERT(date, c.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS totped,
+    (SELECT ISNULL(SUM(c.neto), 0) FROM cotNotaPedido c WHERE c.coddoc = 2 AND c.vendedor = v.codven AND (@codsuc = 0 OR c.codloc = @codsuc)
+        AND CONVERT(date, c.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS sumped,
+    (SELECT COUNT(*) FROM venEncabezado e WHERE e.grudoc = 10 AND e.estado <> 9 AND e.codven = v.codven AND (@codsuc = 0 OR e.codsuc = @codsuc)
+        AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS totven,
+    (SELECT ISNULL(SUM(e.neto + e.exento), 0) FROM venEncabezado e WHERE e.grudoc = 10 AND e.estado <> 9 AND e.codven = v.codven AND (@codsuc = 0 OR e.codsuc = @codsuc)
+        AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS sumven
+FROM venVendedores v
+ORDER BY v.codven
+GO

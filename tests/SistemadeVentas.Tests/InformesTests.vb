@@ -113,4 +113,16 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EstadisticaPorVendedor_CuentaYSumaCotizacionesPedidosYVentas()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmEstPorVendedor")
+            f.Show()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            ' PEDRO SOTO: quotes 102 and 104 (70.000), order 201 (50.000), sales 501 and 1003 (70.000)
+            Assert.Contains("PEDRO SOTO" & vbLf & "50000" & vbLf & "2" & vbLf & "70000" & vbLf & "2" & vbLf & "70000" & vbLf & "1", texto)
+            Assert.Contains("Totales", texto)
+        End Using
+    End Sub
+
 End Class
