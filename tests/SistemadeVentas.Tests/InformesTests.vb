@@ -36,6 +36,56 @@ Public Class InformesTests
         Return String.Join(vbLf, textos)
     End Function
 
+    ''' <summary>
+    ''' Runs Informe(tipo, subtipo) of the main window as its ribbon button does; the values its
+    ''' FrmParametrosInforme asks start at today, and valores changes some (label text = value)
+    ''' before Aceptar is clicked, from a timer of the dialog's message loop.
+    ''' </summary>
+    Private Shared Function Informe(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal subtipo As Integer, ParamArray valores() As String) As String
+        Dim texto As String = Nothing
+        Dim fallo As Exception = Nothing
+        ' The main window wants a single-threaded apartment, which the test thread is not.
+        Dim hilo As New Threading.Thread(
+            Sub()
+                Try
+                    texto = InformeEnHilo(bd, tipo, subtipo, valores)
+                Catch ex As Exception
+                    fallo = ex
+                End Try
+            End Sub)
+        hilo.SetApartmentState(Threading.ApartmentState.STA)
+        hilo.Start()
+        hilo.Join()
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return texto
+    End Function
+
+    Private Shared Function InformeEnHilo(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal subtipo As Integer, ByVal valores() As String) As String
+        Dim principal = bd.Formulario("FrmMenuPrincipal")
+        Dim formularios = AppDomain.CurrentDomain.GetAssemblies().First(Function(a) a.GetName().Name = "System.Windows.Forms")
+        Dim reloj = Activator.CreateInstance(formularios.GetType("System.Windows.Forms.Timer"))
+        reloj.Interval = 200
+        reloj.GetType().GetEvent("Tick").AddEventHandler(reloj, New EventHandler(
+            Sub()
+                Dim dialogo = Abiertas().FirstOrDefault(Function(f) f.GetType().Name = "FrmParametrosInforme")
+                If dialogo Is Nothing Then Exit Sub
+                reloj.Stop()
+                Dim controles = CType(dialogo.Controls, IEnumerable).Cast(Of Object).ToList()
+                For i = 0 To valores.Length - 2 Step 2
+                    Dim etiqueta = controles.IndexOf(controles.First(Function(c) c.Text = valores(i)))
+                    controles(etiqueta + 1).Text = valores(i + 1)
+                Next
+                controles.First(Function(c) c.Text = "Aceptar").PerformClick()
+            End Sub))
+        reloj.Start()
+        Try
+            Return Visor(Nothing, Sub() principal.Informe(tipo, subtipo))
+        Finally
+            reloj.Dispose()
+            principal.Dispose()
+        End Try
+    End Function
+
     <Fact>
     Public Sub VentasAcumuladasPorVendedor_MuestraLasVentasDelAñoDeCadaVendedor()
         Using bd As New BaseDemo()
@@ -122,6 +172,36 @@ Public Class InformesTests
             ' PEDRO SOTO: quotes 102 and 104 (70.000), order 201 (50.000), sales 501 and 1003 (70.000)
             Assert.Contains("PEDRO SOTO" & vbLf & "50000" & vbLf & "2" & vbLf & "70000" & vbLf & "2" & vbLf & "70000" & vbLf & "1", texto)
             Assert.Contains("Totales", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InformePedidosPorVendedor_AbreLaEstadisticaPorVendedor()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 5, 0)
+            Assert.StartsWith("Pedidos por Vendedor" & vbLf, texto)
+            Assert.Contains("ANA ROJAS" & vbLf & "15000" & vbLf & "2" & vbLf & "130000" & vbLf & "4" & vbLf & "140000", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InformeVentasDelDia_MuestraLosDocumentosDelVendedorConSuPago()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 37, 0, "Vendedor", "2")
+            Assert.StartsWith("Ventas del Día" & vbLf, texto)
+            Assert.Contains("FEE-501", texto)
+            Assert.Contains("PENDIENTE", texto)
+            Assert.DoesNotContain("FE-1001", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RankingDeClientes_OrdenaLosClientesPorVentaNeta()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 1, 0)
+            Assert.StartsWith("Ranking de Clientes" & vbLf, texto)
+            Dim primero = texto.IndexOf("FERRETERIA LOS ANDES LTDA")
+            Assert.InRange(primero, 0, texto.IndexOf("DISTRIBUIDORA SUR S.A.") - 1)
         End Using
     End Sub
 
