@@ -189,3 +189,87 @@ SELECT v.codven, v.nomven,
 FROM venVendedores v
 ORDER BY v.codven
 GO
+-- Commission brackets (ClsComisiones): venTramos = order amount brackets with their commission %,
+-- venTramosPorc = discount % brackets, venTramosFact = the factor applied to a bracket's commission for
+-- a discount bracket (factor1).
+CREATE TABLE venTramos (
+    idtramos int IDENTITY(1,1) PRIMARY KEY,
+    idtramosporc int NOT NULL DEFAULT 0,
+    tipotramo varchar(20) NOT NULL,
+    valortramoini decimal(18,2) NOT NULL DEFAULT 0,
+    valortramofin decimal(18,2) NOT NULL DEFAULT 0,
+    comision decimal(18,4) NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
+)
+INSERT INTO venTramos (tipotramo, valortramoini, valortramofin, comision, loging, fecing) VALUES ('TRAMO A', 0, 29999, 1, 'DEMO', GETDATE())
+INSERT INTO venTramos (tipotramo, valortramoini, valortramofin, comision, loging, fecing) VALUES ('TRAMO B', 30000, 999999999, 2, 'DEMO', GETDATE())
+GO
+CREATE TABLE venTramosPorc (
+    idtramosporc int IDENTITY(1,1) PRIMARY KEY,
+    porcini decimal(18,2) NOT NULL DEFAULT 0,
+    porcfin decimal(18,2) NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
+)
+INSERT INTO venTramosPorc (porcini, porcfin, loging, fecing) VALUES (0, 5, 'DEMO', GETDATE())
+INSERT INTO venTramosPorc (porcini, porcfin, loging, fecing) VALUES (5.01, 100, 'DEMO', GETDATE())
+GO
+CREATE TABLE venTramosFact (
+    idtramosfact int IDENTITY(1,1) PRIMARY KEY,
+    idtramos int NOT NULL DEFAULT 0,
+    tipotramo varchar(20) NULL,
+    idtramosporc int NOT NULL DEFAULT 0,
+    factor1 decimal(18,4) NOT NULL DEFAULT 1,
+    factor2 decimal(18,4) NOT NULL DEFAULT 0,
+    factor3 decimal(18,4) NOT NULL DEFAULT 0,
+    factor4 decimal(18,4) NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
+)
+INSERT INTO venTramosFact (idtramos, tipotramo, idtramosporc, factor1, loging, fecing) VALUES (2, 'TRAMO B', 2, 0.5, 'DEMO', GETDATE())
+GO
+-- The commissions worked out on one PC (idpc) for report 028, one row per order.
+CREATE TABLE venComisionesPaso (
+    id int IDENTITY(1,1) PRIMARY KEY,
+    idpc varchar(200) NOT NULL,
+    vendedor int NOT NULL,
+    numdoc int NOT NULL,
+    fecha_ingreso datetime NULL,
+    cod_articulo varchar(30) NULL,
+    nomart varchar(200) NULL,
+    cantventas int NOT NULL DEFAULT 0,
+    totneto decimal(18,2) NOT NULL DEFAULT 0,
+    totdescto decimal(18,2) NOT NULL DEFAULT 0,
+    tramo varchar(20) NULL,
+    comision decimal(18,4) NOT NULL DEFAULT 0,
+    descto decimal(18,4) NOT NULL DEFAULT 0,
+    factcom decimal(18,6) NOT NULL DEFAULT 0,
+    totcom decimal(18,2) NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
+)
+GO
+-- Comisiones por vendedor (report 028): the commissions worked out on PC @hostname, of one seller (0 = all)
+-- between two dates, of one order (0 = all).
+CREATE PROCEDURE sp_venComisionesVendedor @vendedor int, @hostname varchar(200), @fechaini datetime, @fechafin datetime,
+    @documento int
+AS
+SELECT p.id, p.idpc, p.vendedor, v.nomven, p.numdoc, p.fecha_ingreso, p.cod_articulo, p.nomart, p.cantventas, p.totneto,
+    p.totdescto, p.tramo, p.comision, p.descto, p.factcom, p.totcom, CONVERT(varchar, p.vendedor) + ' - ' + v.nomven AS codvennombre
+FROM venComisionesPaso p
+    LEFT JOIN venVendedores v ON v.codven = p.vendedor
+WHERE p.idpc = @hostname
+    AND (@vendedor = 0 OR p.vendedor = @vendedor)
+    AND CONVERT(date, p.fecha_ingreso) BETWEEN CONVERT(date, @fechaini) AND CONVERT(date, @fechafin)
+    AND (@documento = 0 OR p.numdoc = @documento)
+ORDER BY p.vendedor, p.numdoc
+GO

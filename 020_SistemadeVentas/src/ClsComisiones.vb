@@ -531,8 +531,8 @@ Public Class ClsComisiones
         sql = sql + " (tipotramo,valortramoini ,valortramofin, comision, loging, fecing, logmod, fecmod) "
         sql = sql + " VALUES ( "
         sql = sql + " '" & Replace(_tipotramo, "'", "''") & "' "
-        sql = sql + ", " & _valortramoini
-        sql = sql + ", " & _valortramofin
+        sql = sql + ", " & _valortramoini.ToString.Replace(",", ".")
+        sql = sql + ", " & _valortramofin.ToString.Replace(",", ".")
         sql = sql + ", " & _comision.ToString.Trim.Replace(",", ".")
         sql = sql + ", '" & Replace(login_id, "'", "''") & "' "
         sql = sql + ", '" & _fecing & "' "
@@ -553,8 +553,8 @@ Public Class ClsComisiones
         Dim sql As String = " UPDATE   venTramos"
         sql = sql + " SET     idtramosporc= " & _idtramosporc
         sql = sql + " ,tipotramo = '" & Replace(_tipotramo, "'", "''") & "' "
-        sql = sql + " ,valortramoini = " & _valortramoini
-        sql = sql + " ,valortramofin = " & _valortramofin
+        sql = sql + " ,valortramoini = " & _valortramoini.ToString.Replace(",", ".")
+        sql = sql + " ,valortramofin = " & _valortramofin.ToString.Replace(",", ".")
         sql = sql + " ,comision = " & _comision.ToString.Trim.Replace(",", ".")
         sql = sql + " ,logmod = '" & Replace(login_id, "'", "''") & "' "
         sql = sql + " ,fecmod = '" & DateTime.Now & "' "

@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmTramosFiltro
-    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+    Inherits DevComponents.DotNetBar.Office2007Form
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -22,18 +22,144 @@ Partial Class FrmTramosFiltro
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.GrpParametros = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.LblDesde = New DevComponents.DotNetBar.LabelX()
+        Me.DtpDesde = New System.Windows.Forms.DateTimePicker()
+        Me.LblHasta = New DevComponents.DotNetBar.LabelX()
+        Me.DtpHasta = New System.Windows.Forms.DateTimePicker()
+        Me.LblVendedor = New DevComponents.DotNetBar.LabelX()
+        Me.TxtVendedor = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblDocumento = New DevComponents.DotNetBar.LabelX()
+        Me.TxtDocumento = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.BtnImprimir = New DevComponents.DotNetBar.ButtonX()
+        Me.GrpParametros.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'GrpParametros
+        '
+        Me.GrpParametros.CanvasColor = System.Drawing.SystemColors.Control
+        Me.GrpParametros.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.GrpParametros.Controls.Add(Me.LblDesde)
+        Me.GrpParametros.Controls.Add(Me.DtpDesde)
+        Me.GrpParametros.Controls.Add(Me.LblHasta)
+        Me.GrpParametros.Controls.Add(Me.DtpHasta)
+        Me.GrpParametros.Controls.Add(Me.LblVendedor)
+        Me.GrpParametros.Controls.Add(Me.TxtVendedor)
+        Me.GrpParametros.Controls.Add(Me.LblDocumento)
+        Me.GrpParametros.Controls.Add(Me.TxtDocumento)
+        Me.GrpParametros.Location = New System.Drawing.Point(12, 12)
+        Me.GrpParametros.Name = "GrpParametros"
+        Me.GrpParametros.Size = New System.Drawing.Size(336, 140)
+        Me.GrpParametros.TabIndex = 0
+        Me.GrpParametros.Text = "Parametros del Informe"
+        '
+        'LblDesde
+        '
+        Me.LblDesde.BackColor = System.Drawing.Color.Transparent
+        Me.LblDesde.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LblDesde.Location = New System.Drawing.Point(15, 10)
+        Me.LblDesde.Name = "LblDesde"
+        Me.LblDesde.Size = New System.Drawing.Size(100, 23)
+        Me.LblDesde.TabIndex = 0
+        Me.LblDesde.Text = "Desde"
+        '
+        'DtpDesde
+        '
+        Me.DtpDesde.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DtpDesde.Location = New System.Drawing.Point(130, 12)
+        Me.DtpDesde.Name = "DtpDesde"
+        Me.DtpDesde.Size = New System.Drawing.Size(110, 20)
+        Me.DtpDesde.TabIndex = 1
+        '
+        'LblHasta
+        '
+        Me.LblHasta.BackColor = System.Drawing.Color.Transparent
+        Me.LblHasta.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LblHasta.Location = New System.Drawing.Point(15, 40)
+        Me.LblHasta.Name = "LblHasta"
+        Me.LblHasta.Size = New System.Drawing.Size(100, 23)
+        Me.LblHasta.TabIndex = 2
+        Me.LblHasta.Text = "Hasta"
+        '
+        'DtpHasta
+        '
+        Me.DtpHasta.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DtpHasta.Location = New System.Drawing.Point(130, 42)
+        Me.DtpHasta.Name = "DtpHasta"
+        Me.DtpHasta.Size = New System.Drawing.Size(110, 20)
+        Me.DtpHasta.TabIndex = 3
+        '
+        'LblVendedor
+        '
+        Me.LblVendedor.BackColor = System.Drawing.Color.Transparent
+        Me.LblVendedor.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LblVendedor.Location = New System.Drawing.Point(15, 70)
+        Me.LblVendedor.Name = "LblVendedor"
+        Me.LblVendedor.Size = New System.Drawing.Size(110, 23)
+        Me.LblVendedor.TabIndex = 4
+        Me.LblVendedor.Text = "Vendedor (F4)"
+        '
+        'TxtVendedor
+        '
+        Me.TxtVendedor.Location = New System.Drawing.Point(130, 72)
+        Me.TxtVendedor.Name = "TxtVendedor"
+        Me.TxtVendedor.Size = New System.Drawing.Size(60, 20)
+        Me.TxtVendedor.TabIndex = 5
+        '
+        'LblDocumento
+        '
+        Me.LblDocumento.BackColor = System.Drawing.Color.Transparent
+        Me.LblDocumento.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LblDocumento.Location = New System.Drawing.Point(15, 100)
+        Me.LblDocumento.Name = "LblDocumento"
+        Me.LblDocumento.Size = New System.Drawing.Size(110, 23)
+        Me.LblDocumento.TabIndex = 6
+        Me.LblDocumento.Text = "N° Pedido"
+        '
+        'TxtDocumento
+        '
+        Me.TxtDocumento.Location = New System.Drawing.Point(130, 102)
+        Me.TxtDocumento.Name = "TxtDocumento"
+        Me.TxtDocumento.Size = New System.Drawing.Size(90, 20)
+        Me.TxtDocumento.TabIndex = 7
+        '
+        'BtnImprimir
+        '
+        Me.BtnImprimir.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnImprimir.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
+        Me.BtnImprimir.Location = New System.Drawing.Point(252, 158)
+        Me.BtnImprimir.Name = "BtnImprimir"
+        Me.BtnImprimir.Size = New System.Drawing.Size(96, 30)
+        Me.BtnImprimir.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.BtnImprimir.TabIndex = 1
+        Me.BtnImprimir.Text = "Imprimir"
         '
         'FrmTramosFiltro
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.AcceptButton = Me.BtnImprimir
+        Me.ClientSize = New System.Drawing.Size(360, 226)
+        Me.Controls.Add(Me.BtnImprimir)
+        Me.Controls.Add(Me.GrpParametros)
+        Me.DoubleBuffered = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
         Me.Name = "FrmTramosFiltro"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Ventas por Tramos con Filtro"
+        Me.GrpParametros.ResumeLayout(False)
         Me.ResumeLayout(False)
-        Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents GrpParametros As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LblDesde As DevComponents.DotNetBar.LabelX
+    Friend WithEvents DtpDesde As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LblHasta As DevComponents.DotNetBar.LabelX
+    Friend WithEvents DtpHasta As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LblVendedor As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtVendedor As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblDocumento As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtDocumento As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents BtnImprimir As DevComponents.DotNetBar.ButtonX
 End Class

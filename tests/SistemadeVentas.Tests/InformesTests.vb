@@ -205,4 +205,47 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Tramos_GrabaLosTramosYCalculaLaComisionDeCadaPedido()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmTramos")
+            f.Show()
+            Dim tramos As Data.DataTable = Control(f, "DgvTramos").DataSource
+            tramos.Rows(0)("comision") = 3
+            Control(f, "BtnGrabar").PerformClick()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("TRAMO A", texto)
+            ' order 202 of ANA ROJAS: 15.000 at 3%; order 201 of PEDRO SOTO: 50.000 at 2%
+            Assert.Contains("15000,00" & vbLf & "TRAMO A" & vbLf & "0,0000" & vbLf & "3,000000" & vbLf & "450,00", texto)
+            Assert.Contains("50000,00" & vbLf & "TRAMO B" & vbLf & "0,0000" & vbLf & "2,000000" & vbLf & "1000,00", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TramosConFiltro_MuestraSoloLosPedidosDelVendedor()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmTramosFiltro")
+            f.Show()
+            Control(f, "TxtVendedor").Text = "2"
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("2 - PEDRO SOTO", texto)
+            Assert.Contains("TRAMO B", texto)
+            Assert.DoesNotContain("ANA ROJAS", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Tramos_UnDescuentoAltoAplicaElFactorDeSuTramo()
+        Using bd As New BaseDemo()
+            ' TRAMO B with a discount over 5% takes factor 0,5 of venTramosFact: 2% becomes 1%.
+            bd.Ejecutar("UPDATE cotNotaPedido SET pordescuento = 10 WHERE coddoc = 2 AND numdoc = 201")
+            Dim f = bd.Formulario("FrmTramosFiltro")
+            f.Show()
+            Control(f, "TxtDocumento").Text = "201"
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("50000,00" & vbLf & "TRAMO B" & vbLf & "10,0000" & vbLf & "1,000000" & vbLf & "500,00", texto)
+            Assert.DoesNotContain("TRAMO A", texto)
+        End Using
+    End Sub
+
 End Class
