@@ -273,3 +273,41 @@ WHERE p.idpc = @hostname
     AND (@documento = 0 OR p.numdoc = @documento)
 ORDER BY p.vendedor, p.numdoc
 GO
+-- The point-of-sale vouchers (ClsPedido.Grabar_vALE, FrmRescateVales): one row per voucher of an order
+-- (np); created here only when no other script has.
+IF OBJECT_ID('PvtVales') IS NULL
+    CREATE TABLE PvtVales (
+        vale bigint NOT NULL,
+        dtvale datetime NOT NULL,
+        local int NOT NULL DEFAULT 1,
+        np bigint NOT NULL,
+        monto decimal(18,2) NOT NULL DEFAULT 0,
+        idbalanza varchar(20) NULL,
+        xml varchar(max) NULL,
+        host varchar(200) NULL,
+        codigobarras varchar(50) NULL,
+        loging varchar(100) NULL,
+        fecing datetime NULL DEFAULT GETDATE()
+    )
+GO
+UPDATE cotNotaPedido SET vale = 7001, fechavale = GETDATE() WHERE coddoc = 2 AND numdoc = 201
+UPDATE cotNotaPedido SET vale = 7002, fechavale = GETDATE() WHERE coddoc = 2 AND numdoc = 202
+INSERT INTO PvtVales (vale, dtvale, local, np, monto, idbalanza, host, codigobarras, loging) VALUES (7001, GETDATE(), 1, 201, 59500, '1', 'CAJA1', '2000000070011', 'DEMO')
+INSERT INTO PvtVales (vale, dtvale, local, np, monto, idbalanza, host, codigobarras, loging) VALUES (7002, GETDATE(), 1, 202, 17850, '1', 'CAJA1', '2000000070028', 'DEMO')
+GO
+-- Vouchers (ClsPedido.Lista_Vales) of the orders of type @coddoc between two dates with the order's
+-- seller and state (estado of cotNotaPedido: 0 pending, 1 invoiced); -1 or '' means any state, 0 any
+-- seller. @pago is not read.
+CREATE PROCEDURE sp_venListadoVales @estado varchar(5), @coddoc varchar(5), @fecini datetime, @fecfin datetime,
+    @vendedor varchar(10), @pago varchar(5)
+AS
+SELECT v.vale, v.dtvale, v.np, c.vendedor, ven.nomven, c.cliente, c.nomcte, v.monto, v.local, v.host,
+    CASE WHEN c.estado = 1 THEN 'FACTURADO' ELSE 'PENDIENTE' END AS estado
+FROM PvtVales v
+    INNER JOIN cotNotaPedido c ON c.coddoc = @coddoc AND c.numdoc = v.np
+    LEFT JOIN venVendedores ven ON ven.codven = c.vendedor
+WHERE CONVERT(date, v.dtvale) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND (@estado IN ('', '-1') OR c.estado = @estado)
+    AND (@vendedor IN ('', '0') OR c.vendedor = @vendedor)
+ORDER BY c.vendedor, v.dtvale, v.vale
+GO

@@ -248,4 +248,20 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ValesPorVendedor_ListaLosValesDelVendedor()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmPvtValesVendedor")
+            f.Show()
+            Control(f, "TxtVendedor").Text = "2"
+            Control(f, "BtnBuscar").PerformClick()
+            Dim vales As Data.DataTable = Control(f, "DgvVales").DataSource
+            Dim vale = vales.Rows.Cast(Of Data.DataRow).Single()
+            Assert.Equal(7001L, Convert.ToInt64(vale("vale")))
+            Assert.Equal("PEDRO SOTO", vale("nomven"))
+            Assert.Equal("PENDIENTE", vale("estado"))
+            f.Close()
+        End Using
+    End Sub
+
 End Class
