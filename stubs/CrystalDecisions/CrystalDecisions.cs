@@ -1,5 +1,5 @@
 // Stand-in for Crystal Reports (a report engine that cannot be had): the types that 020's
-// CrpListadoControl.vb uses. A report's sections and parameter fields come from its .rpt
+// CrpListadoControl.vb and FrmListadoControl use. A report's sections and parameter fields come from its .rpt
 // definition, which this stand-in does not read, so both lists start empty.
 using System;
 using System.Collections.Generic;
@@ -33,6 +33,11 @@ namespace CrystalDecisions.CrystalReports.Engine
         public virtual bool NewGenerator { get; set; }
 
         public virtual string FullResourceName { get; set; }
+
+        private readonly Dictionary<string, object> parameterValues = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
+
+        /// <summary>Keeps the value given to a parameter of the report; the engine that fills the report with it is not rebuilt.</summary>
+        public void SetParameterValue(string name, object val) { parameterValues[name] = val; }
     }
 
     /// <summary>A report compiled into its assembly (a strongly typed report).</summary>
@@ -88,5 +93,19 @@ namespace CrystalDecisions.ReportSource
     public static class CachedReportConstants
     {
         public static readonly TimeSpan DEFAULT_TIMEOUT = TimeSpan.FromHours(6);
+    }
+}
+
+namespace CrystalDecisions.Windows.Forms
+{
+    using System.Windows.Forms;
+
+    /// <summary>
+    /// Stand-in for the Crystal report viewer: it holds the report to show; the engine that would draw
+    /// its pages is not rebuilt, so the viewer stays blank.
+    /// </summary>
+    public class CrystalReportViewer : UserControl
+    {
+        public object ReportSource { get; set; }
     }
 }

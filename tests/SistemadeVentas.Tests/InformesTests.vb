@@ -264,4 +264,15 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ListadoDeControl_MuestraElInformeCrystalEnSuVisor()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmListadoControl")
+            f.Show()
+            Control(f, "BtnImprimir").PerformClick()
+            Assert.Equal("CrpListadoControl", Control(f, "CrvListado").ReportSource.GetType().Name)
+            f.Close()
+        End Using
+    End Sub
+
 End Class
