@@ -1,0 +1,278 @@
+''' <summary>
+''' The report screens and the Informe options: each opens its compiled report of the program's
+''' Informes folder in FrmVisorStimulsoft, rendered from the screen's values over the demo sales
+''' documents (dated the day the scripts load).
+''' </summary>
+Public Class InformesTests
+
+    ''' <summary>The windows the program has open (System.Windows.Forms.Application.OpenForms).</summary>
+    Private Shared Function Abiertas() As List(Of Object)
+        Dim formularios = AppDomain.CurrentDomain.GetAssemblies().First(Function(a) a.GetName().Name = "System.Windows.Forms")
+        Dim lista = formularios.GetType("System.Windows.Forms.Application").GetProperty("OpenForms").GetValue(Nothing)
+        Return CType(lista, IEnumerable).Cast(Of Object).ToList()
+    End Function
+
+    ''' <summary>A control of a screen (a Friend WithEvents member) by name.</summary>
+    Private Shared Function Control(ByVal pantalla As Object, ByVal nombre As String) As Object
+        Return pantalla.GetType().GetProperty(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(pantalla)
+    End Function
+
+    ''' <summary>
+    ''' Runs accion (a click that opens a report) and gives the viewer it opened: its title and the texts
+    ''' of the report's rendered pages, one line each. The viewer and the screen are closed after.
+    ''' </summary>
+    Private Shared Function Visor(ByVal pantalla As Object, ByVal accion As Action) As String
+        Dim antes = Abiertas()
+        accion()
+        Dim nuevo = Abiertas().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft" AndAlso Not antes.Contains(f))
+        Dim textos As New List(Of String) From {CStr(nuevo.Text)}
+        For Each pagina In Control(nuevo, "StiViewerControl1").Report.RenderedPages
+            For Each componente In pagina.Components
+                If componente.GetType().Name = "StiText" Then textos.Add(CStr(componente.Text))
+            Next
+        Next
+        nuevo.Close()
+        If pantalla IsNot Nothing Then pantalla.Close()
+        Return String.Join(vbLf, textos)
+    End Function
+
+    ''' <summary>
+    ''' Runs Informe(tipo, subtipo) of the main window as its ribbon button does; the values its
+    ''' FrmParametrosInforme asks start at today, and valores changes some (label text = value)
+    ''' before Aceptar is clicked, from a timer of the dialog's message loop.
+    ''' </summary>
+    Private Shared Function Informe(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal subtipo As Integer, ParamArray valores() As String) As String
+        Dim texto As String = Nothing
+        Dim fallo As Exception = Nothing
+        ' The main window wants a single-threaded apartment, which the test thread is not.
+        Dim hilo As New Threading.Thread(
+            Sub()
+                Try
+                    texto = InformeEnHilo(bd, tipo, subtipo, valores)
+                Catch ex As Exception
+                    fallo = ex
+                End Try
+            End Sub)
+        hilo.SetApartmentState(Threading.ApartmentState.STA)
+        hilo.Start()
+        hilo.Join()
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return texto
+    End Function
+
+    Private Shared Function InformeEnHilo(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal subtipo As Integer, ByVal valores() As String) As String
+        Dim principal = bd.Formulario("FrmMenuPrincipal")
+        Dim formularios = AppDomain.CurrentDomain.GetAssemblies().First(Function(a) a.GetName().Name = "System.Windows.Forms")
+        Dim reloj = Activator.CreateInstance(formularios.GetType("System.Windows.Forms.Timer"))
+        reloj.Interval = 200
+        reloj.GetType().GetEvent("Tick").AddEventHandler(reloj, New EventHandler(
+            Sub()
+                Dim dialogo = Abiertas().FirstOrDefault(Function(f) f.GetType().Name = "FrmParametrosInforme")
+                If dialogo Is Nothing Then Exit Sub
+                reloj.Stop()
+                Dim controles = CType(dialogo.Controls, IEnumerable).Cast(Of Object).ToList()
+                For i = 0 To valores.Length - 2 Step 2
+                    Dim etiqueta = controles.IndexOf(controles.First(Function(c) c.Text = valores(i)))
+                    controles(etiqueta + 1).Text = valores(i + 1)
+                Next
+                controles.First(Function(c) c.Text = "Aceptar").PerformClick()
+            End Sub))
+        reloj.Start()
+        Try
+            Return Visor(Nothing, Sub() principal.Informe(tipo, subtipo))
+        Finally
+            reloj.Dispose()
+            principal.Dispose()
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub VentasAcumuladasPorVendedor_MuestraLasVentasDelAñoDeCadaVendedor()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmVentasAcumulasVendedor")
+            f.Show()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("MATRIZ DE VENTAS POR VENDEDOR", texto)
+            Assert.Contains("1 - ANA ROJAS", texto)
+            Assert.Contains("2 - PEDRO SOTO", texto)
+            Assert.Contains("140.000", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VentasAcumuladasPorAño_MuestraUnaFilaPorAñoConSuTotal()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmVentasAcumuladasAños")
+            f.Show()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("MATRIZ DE VENTAS ANUALES", texto)
+            Assert.Contains(vbLf & Today.Year & vbLf, texto)
+            Assert.Contains("210.000", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VentasPorVendedor_TotalizaCadaVendedorPorArticulo()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmVentasPorVendedor")
+            f.Show()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("Vendedor: 1 - ANA ROJAS", texto)
+            Assert.Contains("Vendedor: 2 - PEDRO SOTO", texto)
+            Assert.Contains("TOTAL FINAL", texto)
+            Assert.Contains("175.000", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VentasPorArticulo_MuestraSoloLasLineasDelArticulo()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmVentasporArticulo")
+            f.Show()
+            Control(f, "TxtArticulo").Text = "0101002"
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
+            Assert.DoesNotContain("MARTILLO", texto)
+            Assert.Contains("1002", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MargenVentas_MuestraVentaCostoYMargenDelPeriodo()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmMargenVentas")
+            f.Show()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("TOTAL INFORME", texto)
+            ' sales 175.000, cost 99.600: margin 75.400
+            Assert.Contains("175.000", texto)
+            Assert.Contains("75.400", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListaDePrecios_MuestraLosPreciosDeLaLista()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("AyuListaPreciosInf")
+            f.Show()
+            Control(f, "CmbLista").SelectedValue = 1
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("Informe Lista de Precios", texto)
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
+            Assert.Contains("11.900,00", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EstadisticaPorVendedor_CuentaYSumaCotizacionesPedidosYVentas()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmEstPorVendedor")
+            f.Show()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            ' PEDRO SOTO: quotes 102 and 104 (70.000), order 201 (50.000), sales 501 and 1003 (70.000)
+            Assert.Contains("PEDRO SOTO" & vbLf & "50000" & vbLf & "2" & vbLf & "70000" & vbLf & "2" & vbLf & "70000" & vbLf & "1", texto)
+            Assert.Contains("Totales", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InformePedidosPorVendedor_AbreLaEstadisticaPorVendedor()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 5, 0)
+            Assert.StartsWith("Pedidos por Vendedor" & vbLf, texto)
+            Assert.Contains("ANA ROJAS" & vbLf & "15000" & vbLf & "2" & vbLf & "130000" & vbLf & "4" & vbLf & "140000", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InformeVentasDelDia_MuestraLosDocumentosDelVendedorConSuPago()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 37, 0, "Vendedor", "2")
+            Assert.StartsWith("Ventas del Día" & vbLf, texto)
+            Assert.Contains("FEE-501", texto)
+            Assert.Contains("PENDIENTE", texto)
+            Assert.DoesNotContain("FE-1001", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RankingDeClientes_OrdenaLosClientesPorVentaNeta()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 1, 0)
+            Assert.StartsWith("Ranking de Clientes" & vbLf, texto)
+            Dim primero = texto.IndexOf("FERRETERIA LOS ANDES LTDA")
+            Assert.InRange(primero, 0, texto.IndexOf("DISTRIBUIDORA SUR S.A.") - 1)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Tramos_GrabaLosTramosYCalculaLaComisionDeCadaPedido()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmTramos")
+            f.Show()
+            Dim tramos As Data.DataTable = Control(f, "DgvTramos").DataSource
+            tramos.Rows(0)("comision") = 3
+            Control(f, "BtnGrabar").PerformClick()
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("TRAMO A", texto)
+            ' order 202 of ANA ROJAS: 15.000 at 3%; order 201 of PEDRO SOTO: 50.000 at 2%
+            Assert.Contains("15000,00" & vbLf & "TRAMO A" & vbLf & "0,0000" & vbLf & "3,000000" & vbLf & "450,00", texto)
+            Assert.Contains("50000,00" & vbLf & "TRAMO B" & vbLf & "0,0000" & vbLf & "2,000000" & vbLf & "1000,00", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TramosConFiltro_MuestraSoloLosPedidosDelVendedor()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmTramosFiltro")
+            f.Show()
+            Control(f, "TxtVendedor").Text = "2"
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("2 - PEDRO SOTO", texto)
+            Assert.Contains("TRAMO B", texto)
+            Assert.DoesNotContain("ANA ROJAS", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Tramos_UnDescuentoAltoAplicaElFactorDeSuTramo()
+        Using bd As New BaseDemo()
+            ' TRAMO B with a discount over 5% takes factor 0,5 of venTramosFact: 2% becomes 1%.
+            bd.Ejecutar("UPDATE cotNotaPedido SET pordescuento = 10 WHERE coddoc = 2 AND numdoc = 201")
+            Dim f = bd.Formulario("FrmTramosFiltro")
+            f.Show()
+            Control(f, "TxtDocumento").Text = "201"
+            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Assert.Contains("50000,00" & vbLf & "TRAMO B" & vbLf & "10,0000" & vbLf & "1,000000" & vbLf & "500,00", texto)
+            Assert.DoesNotContain("TRAMO A", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ValesPorVendedor_ListaLosValesDelVendedor()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmPvtValesVendedor")
+            f.Show()
+            Control(f, "TxtVendedor").Text = "2"
+            Control(f, "BtnBuscar").PerformClick()
+            Dim vales As Data.DataTable = Control(f, "DgvVales").DataSource
+            Dim vale = vales.Rows.Cast(Of Data.DataRow).Single()
+            Assert.Equal(7001L, Convert.ToInt64(vale("vale")))
+            Assert.Equal("PEDRO SOTO", vale("nomven"))
+            Assert.Equal("PENDIENTE", vale("estado"))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListadoDeControl_MuestraElInformeCrystalEnSuVisor()
+        Using bd As New BaseDemo()
+            Dim f = bd.Formulario("FrmListadoControl")
+            f.Show()
+            Control(f, "BtnImprimir").PerformClick()
+            Assert.Equal("CrpListadoControl", Control(f, "CrvListado").ReportSource.GetType().Name)
+            f.Close()
+        End Using
+    End Sub
+
+End Class
