@@ -22,18 +22,324 @@ Partial Class FrmParametros
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.GrpVentas = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.LblIva = New DevComponents.DotNetBar.LabelX()
+        Me.TxtIva = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ChkFechaFija = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.LblFecha = New DevComponents.DotNetBar.LabelX()
+        Me.TxtFecha = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblDescGlobal = New DevComponents.DotNetBar.LabelX()
+        Me.TxtDescGlobal = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblDescLineal = New DevComponents.DotNetBar.LabelX()
+        Me.TxtDescLineal = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblComent = New DevComponents.DotNetBar.LabelX()
+        Me.TxtComent = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.GrpInventario = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.LblLarFam = New DevComponents.DotNetBar.LabelX()
+        Me.TxtLarFam = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblLarSub = New DevComponents.DotNetBar.LabelX()
+        Me.TxtLarSub = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblLarArt = New DevComponents.DotNetBar.LabelX()
+        Me.TxtLarArt = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ChkManejaSerie = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.GrpCotizaciones = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.LblDiasVal = New DevComponents.DotNetBar.LabelX()
+        Me.TxtDiasVal = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblMaxDescuento = New DevComponents.DotNetBar.LabelX()
+        Me.TxtMaxDescuento = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ChkCotObligatoria = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.BtnGrabar = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnSalir = New DevComponents.DotNetBar.ButtonX()
+        Me.GrpVentas.SuspendLayout()
+        Me.GrpInventario.SuspendLayout()
+        Me.GrpCotizaciones.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'GrpVentas
+        '
+        Me.GrpVentas.Controls.Add(Me.LblIva)
+        Me.GrpVentas.Controls.Add(Me.TxtIva)
+        Me.GrpVentas.Controls.Add(Me.ChkFechaFija)
+        Me.GrpVentas.Controls.Add(Me.LblFecha)
+        Me.GrpVentas.Controls.Add(Me.TxtFecha)
+        Me.GrpVentas.Controls.Add(Me.LblDescGlobal)
+        Me.GrpVentas.Controls.Add(Me.TxtDescGlobal)
+        Me.GrpVentas.Controls.Add(Me.LblDescLineal)
+        Me.GrpVentas.Controls.Add(Me.TxtDescLineal)
+        Me.GrpVentas.Controls.Add(Me.LblComent)
+        Me.GrpVentas.Controls.Add(Me.TxtComent)
+        Me.GrpVentas.Location = New System.Drawing.Point(12, 12)
+        Me.GrpVentas.Name = "GrpVentas"
+        Me.GrpVentas.Size = New System.Drawing.Size(300, 230)
+        Me.GrpVentas.TabIndex = 0
+        Me.GrpVentas.Text = "Ventas"
+        '
+        'LblIva
+        '
+        Me.LblIva.Location = New System.Drawing.Point(10, 10)
+        Me.LblIva.Name = "LblIva"
+        Me.LblIva.Size = New System.Drawing.Size(140, 20)
+        Me.LblIva.TabIndex = 1
+        Me.LblIva.Text = "I.V.A. %"
+        '
+        'TxtIva
+        '
+        Me.TxtIva.Location = New System.Drawing.Point(160, 10)
+        Me.TxtIva.Name = "TxtIva"
+        Me.TxtIva.Size = New System.Drawing.Size(120, 20)
+        Me.TxtIva.TabIndex = 2
+        '
+        'ChkFechaFija
+        '
+        Me.ChkFechaFija.Location = New System.Drawing.Point(10, 40)
+        Me.ChkFechaFija.Name = "ChkFechaFija"
+        Me.ChkFechaFija.Size = New System.Drawing.Size(270, 20)
+        Me.ChkFechaFija.TabIndex = 3
+        Me.ChkFechaFija.Text = "Fecha fija"
+        '
+        'LblFecha
+        '
+        Me.LblFecha.Location = New System.Drawing.Point(10, 70)
+        Me.LblFecha.Name = "LblFecha"
+        Me.LblFecha.Size = New System.Drawing.Size(140, 20)
+        Me.LblFecha.TabIndex = 4
+        Me.LblFecha.Text = "Fecha"
+        '
+        'TxtFecha
+        '
+        Me.TxtFecha.Location = New System.Drawing.Point(160, 70)
+        Me.TxtFecha.Name = "TxtFecha"
+        Me.TxtFecha.Size = New System.Drawing.Size(120, 20)
+        Me.TxtFecha.TabIndex = 5
+        '
+        'LblDescGlobal
+        '
+        Me.LblDescGlobal.Location = New System.Drawing.Point(10, 100)
+        Me.LblDescGlobal.Name = "LblDescGlobal"
+        Me.LblDescGlobal.Size = New System.Drawing.Size(140, 20)
+        Me.LblDescGlobal.TabIndex = 6
+        Me.LblDescGlobal.Text = "Desc. máx. global %"
+        '
+        'TxtDescGlobal
+        '
+        Me.TxtDescGlobal.Location = New System.Drawing.Point(160, 100)
+        Me.TxtDescGlobal.Name = "TxtDescGlobal"
+        Me.TxtDescGlobal.Size = New System.Drawing.Size(120, 20)
+        Me.TxtDescGlobal.TabIndex = 7
+        '
+        'LblDescLineal
+        '
+        Me.LblDescLineal.Location = New System.Drawing.Point(10, 130)
+        Me.LblDescLineal.Name = "LblDescLineal"
+        Me.LblDescLineal.Size = New System.Drawing.Size(140, 20)
+        Me.LblDescLineal.TabIndex = 8
+        Me.LblDescLineal.Text = "Desc. máx. por línea %"
+        '
+        'TxtDescLineal
+        '
+        Me.TxtDescLineal.Location = New System.Drawing.Point(160, 130)
+        Me.TxtDescLineal.Name = "TxtDescLineal"
+        Me.TxtDescLineal.Size = New System.Drawing.Size(120, 20)
+        Me.TxtDescLineal.TabIndex = 9
+        '
+        'LblComent
+        '
+        Me.LblComent.Location = New System.Drawing.Point(10, 160)
+        Me.LblComent.Name = "LblComent"
+        Me.LblComent.Size = New System.Drawing.Size(140, 20)
+        Me.LblComent.TabIndex = 10
+        Me.LblComent.Text = "Comentario"
+        '
+        'TxtComent
+        '
+        Me.TxtComent.Location = New System.Drawing.Point(160, 160)
+        Me.TxtComent.Name = "TxtComent"
+        Me.TxtComent.Size = New System.Drawing.Size(120, 20)
+        Me.TxtComent.TabIndex = 11
+        '
+        'GrpInventario
+        '
+        Me.GrpInventario.Controls.Add(Me.LblLarFam)
+        Me.GrpInventario.Controls.Add(Me.TxtLarFam)
+        Me.GrpInventario.Controls.Add(Me.LblLarSub)
+        Me.GrpInventario.Controls.Add(Me.TxtLarSub)
+        Me.GrpInventario.Controls.Add(Me.LblLarArt)
+        Me.GrpInventario.Controls.Add(Me.TxtLarArt)
+        Me.GrpInventario.Controls.Add(Me.ChkManejaSerie)
+        Me.GrpInventario.Location = New System.Drawing.Point(324, 12)
+        Me.GrpInventario.Name = "GrpInventario"
+        Me.GrpInventario.Size = New System.Drawing.Size(250, 230)
+        Me.GrpInventario.TabIndex = 12
+        Me.GrpInventario.Text = "Inventario"
+        '
+        'LblLarFam
+        '
+        Me.LblLarFam.Location = New System.Drawing.Point(10, 10)
+        Me.LblLarFam.Name = "LblLarFam"
+        Me.LblLarFam.Size = New System.Drawing.Size(130, 20)
+        Me.LblLarFam.TabIndex = 13
+        Me.LblLarFam.Text = "Largo familia"
+        '
+        'TxtLarFam
+        '
+        Me.TxtLarFam.Location = New System.Drawing.Point(150, 10)
+        Me.TxtLarFam.Name = "TxtLarFam"
+        Me.TxtLarFam.Size = New System.Drawing.Size(80, 20)
+        Me.TxtLarFam.TabIndex = 14
+        '
+        'LblLarSub
+        '
+        Me.LblLarSub.Location = New System.Drawing.Point(10, 40)
+        Me.LblLarSub.Name = "LblLarSub"
+        Me.LblLarSub.Size = New System.Drawing.Size(130, 20)
+        Me.LblLarSub.TabIndex = 15
+        Me.LblLarSub.Text = "Largo subfamilia"
+        '
+        'TxtLarSub
+        '
+        Me.TxtLarSub.Location = New System.Drawing.Point(150, 40)
+        Me.TxtLarSub.Name = "TxtLarSub"
+        Me.TxtLarSub.Size = New System.Drawing.Size(80, 20)
+        Me.TxtLarSub.TabIndex = 16
+        '
+        'LblLarArt
+        '
+        Me.LblLarArt.Location = New System.Drawing.Point(10, 70)
+        Me.LblLarArt.Name = "LblLarArt"
+        Me.LblLarArt.Size = New System.Drawing.Size(130, 20)
+        Me.LblLarArt.TabIndex = 17
+        Me.LblLarArt.Text = "Largo artículo"
+        '
+        'TxtLarArt
+        '
+        Me.TxtLarArt.Location = New System.Drawing.Point(150, 70)
+        Me.TxtLarArt.Name = "TxtLarArt"
+        Me.TxtLarArt.Size = New System.Drawing.Size(80, 20)
+        Me.TxtLarArt.TabIndex = 18
+        '
+        'ChkManejaSerie
+        '
+        Me.ChkManejaSerie.Location = New System.Drawing.Point(10, 100)
+        Me.ChkManejaSerie.Name = "ChkManejaSerie"
+        Me.ChkManejaSerie.Size = New System.Drawing.Size(220, 20)
+        Me.ChkManejaSerie.TabIndex = 19
+        Me.ChkManejaSerie.Text = "Maneja series"
+        '
+        'GrpCotizaciones
+        '
+        Me.GrpCotizaciones.Controls.Add(Me.LblDiasVal)
+        Me.GrpCotizaciones.Controls.Add(Me.TxtDiasVal)
+        Me.GrpCotizaciones.Controls.Add(Me.LblMaxDescuento)
+        Me.GrpCotizaciones.Controls.Add(Me.TxtMaxDescuento)
+        Me.GrpCotizaciones.Controls.Add(Me.ChkCotObligatoria)
+        Me.GrpCotizaciones.Location = New System.Drawing.Point(586, 12)
+        Me.GrpCotizaciones.Name = "GrpCotizaciones"
+        Me.GrpCotizaciones.Size = New System.Drawing.Size(250, 230)
+        Me.GrpCotizaciones.TabIndex = 20
+        Me.GrpCotizaciones.Text = "Cotizaciones"
+        '
+        'LblDiasVal
+        '
+        Me.LblDiasVal.Location = New System.Drawing.Point(10, 10)
+        Me.LblDiasVal.Name = "LblDiasVal"
+        Me.LblDiasVal.Size = New System.Drawing.Size(130, 20)
+        Me.LblDiasVal.TabIndex = 21
+        Me.LblDiasVal.Text = "Días de validez"
+        '
+        'TxtDiasVal
+        '
+        Me.TxtDiasVal.Location = New System.Drawing.Point(150, 10)
+        Me.TxtDiasVal.Name = "TxtDiasVal"
+        Me.TxtDiasVal.Size = New System.Drawing.Size(80, 20)
+        Me.TxtDiasVal.TabIndex = 22
+        '
+        'LblMaxDescuento
+        '
+        Me.LblMaxDescuento.Location = New System.Drawing.Point(10, 40)
+        Me.LblMaxDescuento.Name = "LblMaxDescuento"
+        Me.LblMaxDescuento.Size = New System.Drawing.Size(130, 20)
+        Me.LblMaxDescuento.TabIndex = 23
+        Me.LblMaxDescuento.Text = "Desc. máx. %"
+        '
+        'TxtMaxDescuento
+        '
+        Me.TxtMaxDescuento.Location = New System.Drawing.Point(150, 40)
+        Me.TxtMaxDescuento.Name = "TxtMaxDescuento"
+        Me.TxtMaxDescuento.Size = New System.Drawing.Size(80, 20)
+        Me.TxtMaxDescuento.TabIndex = 24
+        '
+        'ChkCotObligatoria
+        '
+        Me.ChkCotObligatoria.Location = New System.Drawing.Point(10, 70)
+        Me.ChkCotObligatoria.Name = "ChkCotObligatoria"
+        Me.ChkCotObligatoria.Size = New System.Drawing.Size(220, 20)
+        Me.ChkCotObligatoria.TabIndex = 25
+        Me.ChkCotObligatoria.Text = "Cotización obligatoria"
+        '
+        'BtnGrabar
+        '
+        Me.BtnGrabar.Location = New System.Drawing.Point(650, 255)
+        Me.BtnGrabar.Name = "BtnGrabar"
+        Me.BtnGrabar.Size = New System.Drawing.Size(90, 30)
+        Me.BtnGrabar.TabIndex = 26
+        Me.BtnGrabar.Text = "Grabar"
+        '
+        'BtnSalir
+        '
+        Me.BtnSalir.Location = New System.Drawing.Point(746, 255)
+        Me.BtnSalir.Name = "BtnSalir"
+        Me.BtnSalir.Size = New System.Drawing.Size(90, 30)
+        Me.BtnSalir.TabIndex = 27
+        Me.BtnSalir.Text = "Salir"
         '
         'FrmParametros
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(850, 300)
+        Me.Controls.Add(Me.GrpVentas)
+        Me.Controls.Add(Me.GrpInventario)
+        Me.Controls.Add(Me.GrpCotizaciones)
+        Me.Controls.Add(Me.BtnGrabar)
+        Me.Controls.Add(Me.BtnSalir)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
         Me.Name = "FrmParametros"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Parámetros"
+        Me.GrpVentas.ResumeLayout(False)
+        Me.GrpInventario.ResumeLayout(False)
+        Me.GrpCotizaciones.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents GrpVentas As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LblIva As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtIva As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ChkFechaFija As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents LblFecha As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtFecha As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblDescGlobal As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtDescGlobal As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblDescLineal As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtDescLineal As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblComent As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtComent As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents GrpInventario As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LblLarFam As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtLarFam As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblLarSub As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtLarSub As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblLarArt As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtLarArt As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ChkManejaSerie As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents GrpCotizaciones As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LblDiasVal As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtDiasVal As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblMaxDescuento As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtMaxDescuento As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ChkCotObligatoria As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents BtnGrabar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnSalir As DevComponents.DotNetBar.ButtonX
 End Class

@@ -1,0 +1,146 @@
+-- Tools and security of the sales program (issue 26): the inventory and quote parameters that
+-- FrmParametros keeps beside VenParametros, the months that FrmAbreCierraMes opens and closes
+-- (mesNN = 1: month closed) and the procedures of profiles, options and permissions
+-- (ClsPerfilesModulos) that FrmPerfiles calls.
+USE Prixus_76123456
+GO
+-- The demo row of VenParametros gets the values that ParametrosVen.Grabar writes unquoted.
+UPDATE VenParametros SET año = YEAR(GETDATE()), conconta = 0, coninven = 0, conventa = 0, cenxdetalle = 0,
+    modfecha = 0, validaoc = 0, doctoelectronico = 1, ctaclientes = 0, ctaiva = 0, ctadescuentos = 0,
+    ctaimpadic = 0, ctaexento = 0, ctaafecto = 0, default_docto = 1, periodo = YEAR(GETDATE()), folio_suc = 0,
+    a_tiempo = 0, a_uso = 0, a_formato = 0, despmayorsaldo = 0, ctaclientesexport = 0, ctaexentoexport = 0,
+    ctaivaretenido = 0, ctaafectoBoleta = 0, ctaClientesBoleta = 0, preciocosto = 0, cuentacosto = 0,
+    cuentaexistencia = 0, venderbajocosto = 0
+GO
+-- Inventory parameters (ParametrosInv): lengths of the family, subfamily and article codes.
+CREATE TABLE InvParametros (
+    larfam varchar(10) NULL,
+    larsub varchar(10) NULL,
+    larart varchar(10) NULL,
+    manejaItem varchar(10) NULL,
+    coninven varchar(10) NULL,
+    conpedido varchar(10) NULL,
+    conventa varchar(10) NULL,
+    moniva int NULL,
+    cenxdetalle varchar(10) NULL,
+    modfecha varchar(10) NULL,
+    validaoc varchar(10) NULL,
+    año varchar(10) NULL,
+    fecha varchar(20) NULL,
+    coment varchar(200) NULL,
+    version varchar(20) NULL,
+    manejaSerie int NOT NULL DEFAULT 0
+)
+GO
+INSERT INTO InvParametros (larfam, larsub, larart, manejaItem, coninven, conpedido, conventa, moniva, cenxdetalle,
+    modfecha, validaoc, año, fecha, coment)
+VALUES ('2', '2', '10', '0', '0', '0', '0', 19, '0', '0', '0', '', '', '')
+GO
+-- Quote and order parameters (ClsParamCot), one row.
+CREATE TABLE CotParametros (
+    mes int NOT NULL DEFAULT 0,
+    año int NOT NULL DEFAULT 0,
+    coninven int NOT NULL DEFAULT 0,
+    conventa int NOT NULL DEFAULT 0,
+    acero int NOT NULL DEFAULT 0,
+    zincado int NOT NULL DEFAULT 0,
+    galvanizado int NOT NULL DEFAULT 0,
+    manoobra int NOT NULL DEFAULT 0,
+    margen decimal(18,2) NOT NULL DEFAULT 0,
+    maxdesclin decimal(18,2) NOT NULL DEFAULT 0,
+    cambiaprecio decimal(18,2) NOT NULL DEFAULT 0,
+    maxdescuento decimal(18,2) NOT NULL DEFAULT 0,
+    cot_obli int NOT NULL DEFAULT 0,
+    mod_nven int NOT NULL DEFAULT 0,
+    diasEntrega int NOT NULL DEFAULT 0,
+    chkActivo int NOT NULL DEFAULT 0,
+    conceptoFecha int NOT NULL DEFAULT 0,
+    destinodefecto int NOT NULL DEFAULT 0,
+    stocknp int NOT NULL DEFAULT 0,
+    canaltNotaPedido int NOT NULL DEFAULT 0,
+    series_lotes int NOT NULL DEFAULT 0,
+    version varchar(200) NOT NULL DEFAULT '',
+    coment varchar(200) NOT NULL DEFAULT '',
+    ultactualizacion varchar(200) NOT NULL DEFAULT '',
+    dias_val varchar(200) NOT NULL DEFAULT '',
+    nombre_iso_cot varchar(200) NOT NULL DEFAULT '',
+    version_iso_cot varchar(200) NOT NULL DEFAULT '',
+    emailfaltaexistencia varchar(200) NOT NULL DEFAULT '',
+    emailfaltaexistenciaactivo varchar(200) NOT NULL DEFAULT '',
+    cambiafechaemisionped varchar(200) NOT NULL DEFAULT '',
+    cambiacorrelativoped varchar(200) NOT NULL DEFAULT '',
+    largodescripcioncot varchar(200) NOT NULL DEFAULT '',
+    largoglosacot varchar(200) NOT NULL DEFAULT '',
+    lineasglosacot varchar(200) NOT NULL DEFAULT '',
+    largoglosadetcot varchar(200) NOT NULL DEFAULT '',
+    lineasglosadetcot varchar(200) NOT NULL DEFAULT '',
+    largodescripcionped varchar(200) NOT NULL DEFAULT '',
+    largoglosaped varchar(200) NOT NULL DEFAULT '',
+    lineasglosaped varchar(200) NOT NULL DEFAULT '',
+    largoglosadetped varchar(200) NOT NULL DEFAULT '',
+    lineasglosadetped varchar(200) NOT NULL DEFAULT ''
+)
+GO
+INSERT INTO CotParametros (dias_val, largodescripcioncot, largoglosacot, lineasglosacot) VALUES ('15', '60', '200', '5')
+GO
+-- Months of sales (ParametrosVen), inventory (ParametrosInv) and accounting (ClsParametrosCon).
+CREATE TABLE VenPeriodos (
+    año int NOT NULL PRIMARY KEY,
+    mes01 int NOT NULL DEFAULT 0,
+    mes02 int NOT NULL DEFAULT 0,
+    mes03 int NOT NULL DEFAULT 0,
+    mes04 int NOT NULL DEFAULT 0,
+    mes05 int NOT NULL DEFAULT 0,
+    mes06 int NOT NULL DEFAULT 0,
+    mes07 int NOT NULL DEFAULT 0,
+    mes08 int NOT NULL DEFAULT 0,
+    mes09 int NOT NULL DEFAULT 0,
+    mes10 int NOT NULL DEFAULT 0,
+    mes11 int NOT NULL DEFAULT 0,
+    mes12 int NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing varchar(20) NULL,
+    logmod varchar(100) NULL,
+    fecmod varchar(20) NULL
+)
+GO
+CREATE TABLE InvPeriodos (
+    año varchar(10) NOT NULL PRIMARY KEY,
+    mes01 int NOT NULL DEFAULT 0,
+    mes02 int NOT NULL DEFAULT 0,
+    mes03 int NOT NULL DEFAULT 0,
+    mes04 int NOT NULL DEFAULT 0,
+    mes05 int NOT NULL DEFAULT 0,
+    mes06 int NOT NULL DEFAULT 0,
+    mes07 int NOT NULL DEFAULT 0,
+    mes08 int NOT NULL DEFAULT 0,
+    mes09 int NOT NULL DEFAULT 0,
+    mes10 int NOT NULL DEFAULT 0,
+    mes11 int NOT NULL DEFAULT 0,
+    mes12 int NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing varchar(20) NULL,
+    logmod varchar(100) NULL,
+    fecmod varchar(20) NULL
+)
+GO
+CREATE TABLE ConPeriodos (
+    año varchar(10) NOT NULL PRIMARY KEY,
+    mes01 int NOT NULL DEFAULT 0,
+    mes02 int NOT NULL DEFAULT 0,
+    mes03 int NOT NULL DEFAULT 0,
+    mes04 int NOT NULL DEFAULT 0,
+    mes05 int NOT NULL DEFAULT 0,
+    mes06 int NOT NULL DEFAULT 0,
+    mes07 int NOT NULL DEFAULT 0,
+    mes08 int NOT NULL DEFAULT 0,
+    mes09 int NOT NULL DEFAULT 0,
+    mes10 int NOT NULL DEFAULT 0,
+    mes11 int NOT NULL DEFAULT 0,
+    mes12 int NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing varchar(20) NULL,
+    logmod varchar(100) NULL,
+    fecmod varchar(20) NULL
+)
+GO
