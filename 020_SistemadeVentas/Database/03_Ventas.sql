@@ -52,7 +52,6 @@ CREATE TABLE cotNotaPedido (
     fecing datetime NULL,
     com_des varchar(100) NULL,
     ciu_des varchar(100) NULL,
-    analisis int NOT NULL DEFAULT 0,
     moneda int NOT NULL DEFAULT 0,
     tasa decimal(18,4) NOT NULL DEFAULT 0,
     costo decimal(18,2) NOT NULL DEFAULT 0,

@@ -3,16 +3,6 @@
 -- family, warehouse, stock and price-list tables are in 04_Documentos.sql and 05_PuntoVenta.sql.
 USE Prixus_76123456
 GO
-CREATE TABLE InvUnidadMedida (
-    coduni int NOT NULL PRIMARY KEY,
-    nomuni varchar(50) NOT NULL,
-    abruni varchar(10) NOT NULL,
-    [decimal] int NOT NULL DEFAULT 0
-)
-INSERT INTO InvUnidadMedida (coduni, nomuni, abruni, [decimal]) VALUES (1, 'UNIDAD', 'UN', 0)
-INSERT INTO InvUnidadMedida (coduni, nomuni, abruni, [decimal]) VALUES (2, 'KILOGRAMO', 'KG', 3)
-INSERT INTO InvUnidadMedida (coduni, nomuni, abruni, [decimal]) VALUES (3, 'CAJA', 'CJ', 0)
-GO
 -- Equivalent articles: codbus may replace codequivalente (AyuConsultaArtEquivalente lists them by codequivalente).
 CREATE TABLE invArticuloEquivalente (
     numero int NOT NULL,

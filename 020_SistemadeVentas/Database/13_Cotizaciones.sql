@@ -37,6 +37,10 @@ CREATE TABLE cotNotaPedidoDetalle (
     promocion int NOT NULL DEFAULT 0,
     pos_item varchar(50) NULL,
     codbod int NOT NULL DEFAULT 0,
+    tip_impadi int NOT NULL DEFAULT 0,
+    fecha_entrega datetime NULL,
+    fecha_termino datetime NULL,
+    total decimal(18,2) NOT NULL DEFAULT 0,
     PRIMARY KEY (coddoc, numdoc, numlin)
 )
 INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, cantidad, precio, prelis, nomart)
@@ -44,6 +48,7 @@ VALUES (1, 101, 1, '0101001', 10, 10000, 10000, 'MARTILLO CARPINTERO 16 OZ')
 GO
 -- The order lines that serve a document (Num_NP = order, Tip_ref/Num_ref = the document).
 CREATE TABLE cotReferencias (
+    id int IDENTITY(1,1) PRIMARY KEY,
     Num_NP bigint NOT NULL,
     Cod_bus varchar(30) NOT NULL,
     Tip_ref int NOT NULL,
@@ -51,7 +56,11 @@ CREATE TABLE cotReferencias (
     Cant_des decimal(18,4) NOT NULL DEFAULT 0,
     Fec_ent datetime NULL,
     Dir_des varchar(200) NULL,
-    login varchar(100) NULL
+    login varchar(100) NULL,
+    Cantidad decimal(18,4) NOT NULL DEFAULT 0,
+    fecha_entrega datetime NULL,
+    dirdes varchar(200) NULL,
+    fecha datetime NULL
 )
 GO
 -- One row: the quote and order settings (ClsParamCot.Leer/Grabar) and the texts of the printed quote.

@@ -3,76 +3,14 @@
 -- ClsPicking and the order reports call, in the order of their arguments.
 USE Prixus_76123456
 GO
--- shared with 13_Cotizaciones (lead merges)
--- Lines of quotes (coddoc 1) and orders (coddoc 2); idlinea names one line for picking and dispatch.
-CREATE TABLE cotNotaPedidoDetalle (
-    coddoc int NOT NULL,
-    numdoc bigint NOT NULL,
-    numlin int NOT NULL,
-    cod_articulo varchar(30) NOT NULL,
-    nomart varchar(200) NULL,
-    cantidad decimal(18,4) NOT NULL DEFAULT 0,
-    precio decimal(18,4) NOT NULL DEFAULT 0,
-    porcdescuento decimal(18,4) NOT NULL DEFAULT 0,
-    descuento decimal(18,2) NOT NULL DEFAULT 0,
-    prelis decimal(18,4) NOT NULL DEFAULT 0,
-    glosa varchar(1000) NULL,
-    canalt decimal(18,4) NOT NULL DEFAULT 0,
-    porcadicional decimal(18,4) NOT NULL DEFAULT 0,
-    adicional decimal(18,2) NOT NULL DEFAULT 0,
-    codcen int NOT NULL DEFAULT 0,
-    codana int NOT NULL DEFAULT 0,
-    tip_impadi int NOT NULL DEFAULT 0,
-    fecha_entrega datetime NULL,
-    fecha_termino datetime NULL,
-    dirdes varchar(200) NULL,
-    preunibruto decimal(18,4) NOT NULL DEFAULT 0,
-    idlinea varchar(60) NOT NULL,
-    imp_base decimal(18,4) NOT NULL DEFAULT 0,
-    imp_variable decimal(18,4) NOT NULL DEFAULT 0,
-    listaprecio int NOT NULL DEFAULT 0,
-    preciovar decimal(18,4) NOT NULL DEFAULT 0,
-    tipoexento int NOT NULL DEFAULT 0,
-    descuentolinealneto decimal(18,2) NOT NULL DEFAULT 0,
-    descuentoglobal decimal(18,2) NOT NULL DEFAULT 0,
-    promocion int NOT NULL DEFAULT 0,
-    pos_item varchar(20) NULL,
-    codbod int NOT NULL DEFAULT 0,
-    total decimal(18,2) NOT NULL DEFAULT 0,
-    PRIMARY KEY (coddoc, numdoc, numlin)
-)
+-- The order lines and references of the demo orders (tables in 13_Cotizaciones.sql).
 INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega)
 VALUES (2, 201, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 5, 10000, '2-201-1', 50000, GETDATE())
 INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega)
 VALUES (2, 202, 1, '0101002', 'DESTORNILLADOR PALETA 6 MM', 6, 2500, '2-202-1', 15000, GETDATE())
-INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega)
-VALUES (1, 101, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 10, 10000, '1-101-1', 100000, GETDATE())
-GO
--- Documents that answer an order's lines: Num_NP the order, Tip_ref the document type (coddoc of
--- VenDocumentos), Num_ref its number, Cantidad what it dispatched of Cod_bus.
-CREATE TABLE cotReferencias (
-    id int IDENTITY(1,1) PRIMARY KEY,
-    Num_NP bigint NOT NULL,
-    Cod_bus varchar(30) NOT NULL,
-    Tip_ref int NOT NULL,
-    Num_ref bigint NOT NULL,
-    Cantidad decimal(18,4) NOT NULL DEFAULT 0,
-    fecha_entrega datetime NULL,
-    dirdes varchar(200) NULL,
-    login varchar(100) NULL,
-    fecha datetime NULL
-)
+UPDATE cotNotaPedidoDetalle SET idlinea = '1-101-1', total = 100000, fecha_entrega = GETDATE() WHERE coddoc = 1 AND numdoc = 101 AND numlin = 1
 INSERT INTO cotReferencias (Num_NP, Cod_bus, Tip_ref, Num_ref, Cantidad, fecha_entrega, login, fecha)
 VALUES (202, '0101002', 1, 5001, 6, GETDATE(), 'DEMO', GETDATE())
-GO
--- Texts printed on quotes and orders.
-CREATE TABLE CotParametros (
-    coment varchar(1000) NULL,
-    nombre_iso_cot varchar(100) NULL,
-    version_iso_cot varchar(20) NULL,
-    ultactualizacion varchar(20) NULL
-)
-INSERT INTO CotParametros (coment, nombre_iso_cot, version_iso_cot, ultactualizacion) VALUES ('', '', '', '')
 GO
 -- One quote or order with its lines (one row per line, the header's columns on each): what
 -- ClsPedido.Leer reads from the first row and the order form lists.
@@ -222,13 +160,6 @@ AS
 SELECT ISNULL(MAX(numinv), 0) AS numinv FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc
 GO
 -- Sales analysis codes (tipoanalisis 1 = sales) that the order reports filter by and name.
-CREATE TABLE conAnalisis (
-    codigoAnalisis int NOT NULL PRIMARY KEY,
-    descripcion varchar(100) NOT NULL,
-    tipoanalisis int NOT NULL DEFAULT 1
-)
-INSERT INTO conAnalisis (codigoAnalisis, descripcion, tipoanalisis) VALUES (1, 'VENTA DIRECTA', 1)
-GO
 -- Pending order lines (report 018): what is left to dispatch of each line of the pending orders
 -- (estado 0) of a period; 0 means all for a number range end, the client, branch, seller and analysis.
 CREATE PROCEDURE sp_cotDespachosPendientes @npini bigint, @npfin bigint, @cliente int, @codsuc int, @fecini datetime,

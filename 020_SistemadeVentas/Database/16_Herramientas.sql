@@ -36,52 +36,8 @@ INSERT INTO InvParametros (larfam, larsub, larart, manejaItem, coninven, conpedi
     modfecha, validaoc, año, fecha, coment)
 VALUES ('2', '2', '10', '0', '0', '0', '0', 19, '0', '0', '0', '', '', '')
 GO
--- Quote and order parameters (ClsParamCot), one row.
-CREATE TABLE CotParametros (
-    mes int NOT NULL DEFAULT 0,
-    año int NOT NULL DEFAULT 0,
-    coninven int NOT NULL DEFAULT 0,
-    conventa int NOT NULL DEFAULT 0,
-    acero int NOT NULL DEFAULT 0,
-    zincado int NOT NULL DEFAULT 0,
-    galvanizado int NOT NULL DEFAULT 0,
-    manoobra int NOT NULL DEFAULT 0,
-    margen decimal(18,2) NOT NULL DEFAULT 0,
-    maxdesclin decimal(18,2) NOT NULL DEFAULT 0,
-    cambiaprecio decimal(18,2) NOT NULL DEFAULT 0,
-    maxdescuento decimal(18,2) NOT NULL DEFAULT 0,
-    cot_obli int NOT NULL DEFAULT 0,
-    mod_nven int NOT NULL DEFAULT 0,
-    diasEntrega int NOT NULL DEFAULT 0,
-    chkActivo int NOT NULL DEFAULT 0,
-    conceptoFecha int NOT NULL DEFAULT 0,
-    destinodefecto int NOT NULL DEFAULT 0,
-    stocknp int NOT NULL DEFAULT 0,
-    canaltNotaPedido int NOT NULL DEFAULT 0,
-    series_lotes int NOT NULL DEFAULT 0,
-    version varchar(200) NOT NULL DEFAULT '',
-    coment varchar(200) NOT NULL DEFAULT '',
-    ultactualizacion varchar(200) NOT NULL DEFAULT '',
-    dias_val varchar(200) NOT NULL DEFAULT '',
-    nombre_iso_cot varchar(200) NOT NULL DEFAULT '',
-    version_iso_cot varchar(200) NOT NULL DEFAULT '',
-    emailfaltaexistencia varchar(200) NOT NULL DEFAULT '',
-    emailfaltaexistenciaactivo varchar(200) NOT NULL DEFAULT '',
-    cambiafechaemisionped varchar(200) NOT NULL DEFAULT '',
-    cambiacorrelativoped varchar(200) NOT NULL DEFAULT '',
-    largodescripcioncot varchar(200) NOT NULL DEFAULT '',
-    largoglosacot varchar(200) NOT NULL DEFAULT '',
-    lineasglosacot varchar(200) NOT NULL DEFAULT '',
-    largoglosadetcot varchar(200) NOT NULL DEFAULT '',
-    lineasglosadetcot varchar(200) NOT NULL DEFAULT '',
-    largodescripcionped varchar(200) NOT NULL DEFAULT '',
-    largoglosaped varchar(200) NOT NULL DEFAULT '',
-    lineasglosaped varchar(200) NOT NULL DEFAULT '',
-    largoglosadetped varchar(200) NOT NULL DEFAULT '',
-    lineasglosadetped varchar(200) NOT NULL DEFAULT ''
-)
-GO
-INSERT INTO CotParametros (dias_val, largodescripcioncot, largoglosacot, lineasglosacot) VALUES ('15', '60', '200', '5')
+-- Quote and order parameters (ClsParamCot, CotParametros of 13_Cotizaciones.sql).
+UPDATE CotParametros SET dias_val = '15', largodescripcioncot = '60', largoglosacot = '200', lineasglosacot = '5'
 GO
 -- Months of sales (ParametrosVen), inventory (ParametrosInv) and accounting (ClsParametrosCon).
 CREATE TABLE VenPeriodos (
