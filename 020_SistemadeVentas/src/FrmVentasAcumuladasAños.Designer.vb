@@ -89,7 +89,7 @@ Partial Class FrmVentasAcumuladasAños
         Me.BtnImprimir.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
         Me.BtnImprimir.Location = New System.Drawing.Point(232, 118)
         Me.BtnImprimir.Name = "BtnImprimir"
-        Me.BtnImprimir.Size = New System.Drawing.Size(96, 56)
+        Me.BtnImprimir.Size = New System.Drawing.Size(96, 30)
         Me.BtnImprimir.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
         Me.BtnImprimir.TabIndex = 1
         Me.BtnImprimir.Text = "Imprimir"

@@ -133,7 +133,7 @@ Partial Class FrmVentasAcumulasVendedor
         Me.BtnImprimir.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
         Me.BtnImprimir.Location = New System.Drawing.Point(232, 148)
         Me.BtnImprimir.Name = "BtnImprimir"
-        Me.BtnImprimir.Size = New System.Drawing.Size(96, 56)
+        Me.BtnImprimir.Size = New System.Drawing.Size(96, 30)
         Me.BtnImprimir.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
         Me.BtnImprimir.TabIndex = 1
         Me.BtnImprimir.Text = "Imprimir"
