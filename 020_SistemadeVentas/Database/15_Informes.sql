@@ -173,20 +173,19 @@ GO
 -- and sales documents between two dates, counted (tot*) and summed net (sum*); branch 0 = all.
 CREATE PROCEDURE sp_venEstadisticasPorVendedor @codsuc int, @fecini datetime, @fecfin datetime
 AS
-SELECT v.codven, v.nomven,
-    (SELECT COUNT(*) FROM cotNotaPedido c WHERE c.coddoc = 1 AND c.vendedor = v.codven AND (@codsuc = 0 OR c.codloc = @codsuc)
-        AND CONVERT(date, c.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS totcot,
-    (SELECT ISNULL(SUM(c.neto), 0) FROM cotNotaPedido c WHERE c.coddoc = 1 AND c.vendedor = v.codven AND (@codsuc = 0 OR c.codloc = @codsuc)
-        AND CONVERT(date, c.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS sumcot,
-    (SELECT COUNT(*) FROM cotNotaPedido c WHERE c.coddoc = 2 AND c.vendedor = v.codven AND (@codsuc = 0 OR c.codloc = @codsuc)
-        AND CONVERT(date, c.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS totped,
-    (SELECT ISNULL(SUM(c.neto), 0) FROM cotNotaPedido c WHERE c.coddoc = 2 AND c.vendedor = v.codven AND (@codsuc = 0 OR c.codloc = @codsuc)
-        AND CONVERT(date, c.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS sumped,
-    (SELECT COUNT(*) FROM venEncabezado e WHERE e.grudoc = 10 AND e.estado <> 9 AND e.codven = v.codven AND (@codsuc = 0 OR e.codsuc = @codsuc)
-        AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS totven,
-    (SELECT ISNULL(SUM(e.neto + e.exento), 0) FROM venEncabezado e WHERE e.grudoc = 10 AND e.estado <> 9 AND e.codven = v.codven AND (@codsuc = 0 OR e.codsuc = @codsuc)
-        AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)) AS sumven
+SELECT v.codven, v.nomven, ISNULL(n.totcot, 0) AS totcot, ISNULL(n.sumcot, 0) AS sumcot, ISNULL(n.totped, 0) AS totped,
+    ISNULL(n.sumped, 0) AS sumped, ISNULL(d.totven, 0) AS totven, ISNULL(d.sumven, 0) AS sumven
 FROM venVendedores v
+    LEFT JOIN (SELECT vendedor, SUM(CASE WHEN coddoc = 1 THEN 1 ELSE 0 END) AS totcot, SUM(CASE WHEN coddoc = 1 THEN neto ELSE 0 END) AS sumcot,
+            SUM(CASE WHEN coddoc = 2 THEN 1 ELSE 0 END) AS totped, SUM(CASE WHEN coddoc = 2 THEN neto ELSE 0 END) AS sumped
+        FROM cotNotaPedido
+        WHERE (@codsuc = 0 OR codloc = @codsuc) AND CONVERT(date, fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+        GROUP BY vendedor) n ON n.vendedor = v.codven
+    LEFT JOIN (SELECT codven, COUNT(*) AS totven, SUM(neto + exento) AS sumven
+        FROM venEncabezado
+        WHERE grudoc = 10 AND estado <> 9 AND (@codsuc = 0 OR codsuc = @codsuc)
+            AND CONVERT(date, fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+        GROUP BY codven) d ON d.codven = v.codven
 ORDER BY v.codven
 GO
 -- Commission brackets (ClsComisiones): venTramos = order amount brackets with their commission %,

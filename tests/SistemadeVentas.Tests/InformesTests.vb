@@ -37,6 +37,19 @@ Public Class InformesTests
     End Function
 
     ''' <summary>
+    ''' Opens the report screen pantalla, fills its boxes (control name, text), clicks its BtnImprimir
+    ''' and gives the viewer's text (Visor).
+    ''' </summary>
+    Private Shared Function Imprimir(ByVal bd As BaseDemo, ByVal pantalla As String, ParamArray campos() As String) As String
+        Dim f = bd.Formulario(pantalla)
+        f.Show()
+        For i = 0 To campos.Length - 2 Step 2
+            Control(f, campos(i)).Text = campos(i + 1)
+        Next
+        Return Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+    End Function
+
+    ''' <summary>
     ''' Runs Informe(tipo, subtipo) of the main window as its ribbon button does; the values its
     ''' FrmParametrosInforme asks start at today, and valores changes some (label text = value)
     ''' before Aceptar is clicked, from a timer of the dialog's message loop.
@@ -89,9 +102,7 @@ Public Class InformesTests
     <Fact>
     Public Sub VentasAcumuladasPorVendedor_MuestraLasVentasDelAñoDeCadaVendedor()
         Using bd As New BaseDemo()
-            Dim f = bd.Formulario("FrmVentasAcumulasVendedor")
-            f.Show()
-            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Dim texto = Imprimir(bd, "FrmVentasAcumulasVendedor")
             Assert.Contains("MATRIZ DE VENTAS POR VENDEDOR", texto)
             Assert.Contains("1 - ANA ROJAS", texto)
             Assert.Contains("2 - PEDRO SOTO", texto)
@@ -102,9 +113,7 @@ Public Class InformesTests
     <Fact>
     Public Sub VentasAcumuladasPorAño_MuestraUnaFilaPorAñoConSuTotal()
         Using bd As New BaseDemo()
-            Dim f = bd.Formulario("FrmVentasAcumuladasAños")
-            f.Show()
-            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Dim texto = Imprimir(bd, "FrmVentasAcumuladasAños")
             Assert.Contains("MATRIZ DE VENTAS ANUALES", texto)
             Assert.Contains(vbLf & Today.Year & vbLf, texto)
             Assert.Contains("210.000", texto)
@@ -114,9 +123,7 @@ Public Class InformesTests
     <Fact>
     Public Sub VentasPorVendedor_TotalizaCadaVendedorPorArticulo()
         Using bd As New BaseDemo()
-            Dim f = bd.Formulario("FrmVentasPorVendedor")
-            f.Show()
-            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Dim texto = Imprimir(bd, "FrmVentasPorVendedor")
             Assert.Contains("Vendedor: 1 - ANA ROJAS", texto)
             Assert.Contains("Vendedor: 2 - PEDRO SOTO", texto)
             Assert.Contains("TOTAL FINAL", texto)
@@ -127,10 +134,7 @@ Public Class InformesTests
     <Fact>
     Public Sub VentasPorArticulo_MuestraSoloLasLineasDelArticulo()
         Using bd As New BaseDemo()
-            Dim f = bd.Formulario("FrmVentasporArticulo")
-            f.Show()
-            Control(f, "TxtArticulo").Text = "0101002"
-            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Dim texto = Imprimir(bd, "FrmVentasporArticulo", "TxtArticulo", "0101002")
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
             Assert.DoesNotContain("MARTILLO", texto)
             Assert.Contains("1002", texto)
@@ -140,9 +144,7 @@ Public Class InformesTests
     <Fact>
     Public Sub MargenVentas_MuestraVentaCostoYMargenDelPeriodo()
         Using bd As New BaseDemo()
-            Dim f = bd.Formulario("FrmMargenVentas")
-            f.Show()
-            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Dim texto = Imprimir(bd, "FrmMargenVentas")
             Assert.Contains("TOTAL INFORME", texto)
             ' sales 175.000, cost 99.600: margin 75.400
             Assert.Contains("175.000", texto)
@@ -166,9 +168,7 @@ Public Class InformesTests
     <Fact>
     Public Sub EstadisticaPorVendedor_CuentaYSumaCotizacionesPedidosYVentas()
         Using bd As New BaseDemo()
-            Dim f = bd.Formulario("FrmEstPorVendedor")
-            f.Show()
-            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Dim texto = Imprimir(bd, "FrmEstPorVendedor")
             ' PEDRO SOTO: quotes 102 and 104 (70.000), order 201 (50.000), sales 501 and 1003 (70.000)
             Assert.Contains("PEDRO SOTO" & vbLf & "50000" & vbLf & "2" & vbLf & "70000" & vbLf & "2" & vbLf & "70000" & vbLf & "1", texto)
             Assert.Contains("Totales", texto)
@@ -224,10 +224,7 @@ Public Class InformesTests
     <Fact>
     Public Sub TramosConFiltro_MuestraSoloLosPedidosDelVendedor()
         Using bd As New BaseDemo()
-            Dim f = bd.Formulario("FrmTramosFiltro")
-            f.Show()
-            Control(f, "TxtVendedor").Text = "2"
-            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Dim texto = Imprimir(bd, "FrmTramosFiltro", "TxtVendedor", "2")
             Assert.Contains("2 - PEDRO SOTO", texto)
             Assert.Contains("TRAMO B", texto)
             Assert.DoesNotContain("ANA ROJAS", texto)
@@ -239,10 +236,7 @@ Public Class InformesTests
         Using bd As New BaseDemo()
             ' TRAMO B with a discount over 5% takes factor 0,5 of venTramosFact: 2% becomes 1%.
             bd.Ejecutar("UPDATE cotNotaPedido SET pordescuento = 10 WHERE coddoc = 2 AND numdoc = 201")
-            Dim f = bd.Formulario("FrmTramosFiltro")
-            f.Show()
-            Control(f, "TxtDocumento").Text = "201"
-            Dim texto = Visor(f, Sub() Control(f, "BtnImprimir").PerformClick())
+            Dim texto = Imprimir(bd, "FrmTramosFiltro", "TxtDocumento", "201")
             Assert.Contains("50000,00" & vbLf & "TRAMO B" & vbLf & "10,0000" & vbLf & "1,000000" & vbLf & "500,00", texto)
             Assert.DoesNotContain("TRAMO A", texto)
         End Using
