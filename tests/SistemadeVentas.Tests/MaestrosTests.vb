@@ -8,10 +8,14 @@ Imports System.Windows.Forms
 Public Class MaestrosTests
 
     ''' <summary>
-    ''' Runs the form's handler of the button named, answering every message box it opens with the box's
-    ''' first button (Sí / Aceptar); returns the texts of the boxes, one a line.
+    ''' Types the "Control=text" pairs given into the form's text boxes, then runs the form's handler of
+    ''' the button named, answering every message box it opens with the box's first button (Sí /
+    ''' Aceptar); returns the texts of the boxes, one a line.
     ''' </summary>
-    Private Shared Function Pulsar(ByVal form As Form, ByVal boton As String) As String
+    Private Shared Function Pulsar(ByVal form As Form, ByVal boton As String, ByVal ParamArray campos() As String) As String
+        For Each campo In campos
+            form.Controls(campo.Split("="c)(0)).Text = campo.Substring(campo.IndexOf("="c) + 1)
+        Next
         Dim textos As New Text.StringBuilder()
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick, Sub()
@@ -35,13 +39,6 @@ Public Class MaestrosTests
         Return form
     End Function
 
-    ''' <summary>Types "Control=text" pairs into the form's text boxes.</summary>
-    Private Shared Sub Llenar(ByVal form As Form, ByVal ParamArray campos() As String)
-        For Each campo In campos
-            form.Controls(campo.Split("="c)(0)).Text = campo.Substring(campo.IndexOf("="c) + 1)
-        Next
-    End Sub
-
     <Fact>
     Public Sub Familias_AltaEdicionBajaYEnUso()
         Using bd As New BaseDemo()
@@ -50,21 +47,17 @@ Public Class MaestrosTests
             Dim registro = Path.Combine(Path.GetTempPath(), "maestros-log-" & Guid.NewGuid().ToString("N"))
             bd.Variable("dirdellog") = registro
             Assert.Contains("código y nombre", Pulsar(form, "BtnGrabar"))
-            form.Controls("TxtCodigo").Text = "02" : form.Controls("TxtNombre").Text = "PINTURAS"
-            Pulsar(form, "BtnGrabar")
-            form.Controls("TxtCodigo").Text = "02" : form.Controls("TxtNombre").Text = "PINTURAS Y BARNICES"
+            Pulsar(form, "BtnGrabar", "TxtCodigo=02", "TxtNombre=PINTURAS")
             CType(form.Controls("ChkExento"), CheckBox).Checked = True
-            Pulsar(form, "BtnGrabar")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=02", "TxtNombre=PINTURAS Y BARNICES")
             familia.codfam = "02"
             Assert.True(familia.Leer())
             Assert.Equal("PINTURAS Y BARNICES", familia.nomfam)
             Assert.Equal(1L, familia.exento)
             ' The sync service has no address or token here: its own log line, and the save stands.
             Assert.Contains("[SYNC] URL o token no configurados; se omite la notificacion de familia", File.ReadAllText(Directory.GetFiles(registro).Single()))
-            form.Controls("TxtCodigo").Text = "01"
-            Assert.Contains("no se puede eliminar", Pulsar(form, "BtnEliminar"))
-            form.Controls("TxtCodigo").Text = "02"
-            Pulsar(form, "BtnEliminar")
+            Assert.Contains("no se puede eliminar", Pulsar(form, "BtnEliminar", "TxtCodigo=01"))
+            Pulsar(form, "BtnEliminar", "TxtCodigo=02")
             Assert.False(familia.Leer())
             familia.codfam = "01"
             Assert.True(familia.Leer())
@@ -77,19 +70,14 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmSubFamilia")
             Dim subfamilia = bd.Nuevo("SubFamilias")
-            Llenar(form, "TxtFamilia=09", "TxtCodigo=02", "TxtNombre=ELECTRICAS")
-            Assert.Contains("La familia no existe", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtFamilia=01", "TxtCodigo=02", "TxtNombre=ELECTRICAS")
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtFamilia=01", "TxtCodigo=02", "TxtNombre=HERRAMIENTAS ELECTRICAS")
-            Pulsar(form, "BtnGrabar")
+            Assert.Contains("La familia no existe", Pulsar(form, "BtnGrabar", "TxtFamilia=09", "TxtCodigo=02", "TxtNombre=ELECTRICAS"))
+            Pulsar(form, "BtnGrabar", "TxtFamilia=01", "TxtCodigo=02", "TxtNombre=ELECTRICAS")
+            Pulsar(form, "BtnGrabar", "TxtFamilia=01", "TxtCodigo=02", "TxtNombre=HERRAMIENTAS ELECTRICAS")
             subfamilia.codfam = "01" : subfamilia.codsub = "02"
             Assert.True(subfamilia.Leer())
             Assert.Equal("HERRAMIENTAS ELECTRICAS", subfamilia.nomsub)
-            Llenar(form, "TxtFamilia=01", "TxtCodigo=01")
-            Assert.Contains("no se puede eliminar", Pulsar(form, "BtnEliminar"))
-            Llenar(form, "TxtFamilia=01", "TxtCodigo=02")
-            Pulsar(form, "BtnEliminar")
+            Assert.Contains("no se puede eliminar", Pulsar(form, "BtnEliminar", "TxtFamilia=01", "TxtCodigo=01"))
+            Pulsar(form, "BtnEliminar", "TxtFamilia=01", "TxtCodigo=02")
             Assert.False(subfamilia.Leer())
         End Using
     End Sub
@@ -99,19 +87,14 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmUniMedida")
             Dim unidad = bd.Nuevo("Unidades")
-            Llenar(form, "TxtCodigo=CJ", "TxtNombre=CAJA")
-            Assert.Contains("código numérico", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=3", "TxtNombre=CAJA", "TxtAbreviatura=CJ")
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=CAJA 12", "TxtAbreviatura=CJ")
-            Pulsar(form, "BtnGrabar")
+            Assert.Contains("código numérico", Pulsar(form, "BtnGrabar", "TxtCodigo=CJ", "TxtNombre=CAJA"))
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=CAJA", "TxtAbreviatura=CJ")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=CAJA 12", "TxtAbreviatura=CJ")
             unidad.coduni = "3"
             Assert.True(unidad.Leer())
             Assert.Equal("CAJA 12", unidad.nomuni)
-            Llenar(form, "TxtCodigo=1")
-            Assert.Contains("Sistema de Inventario", Pulsar(form, "BtnEliminar"))
-            Llenar(form, "TxtCodigo=3")
-            Pulsar(form, "BtnEliminar")
+            Assert.Contains("Sistema de Inventario", Pulsar(form, "BtnEliminar", "TxtCodigo=1"))
+            Pulsar(form, "BtnEliminar", "TxtCodigo=3")
             Assert.False(unidad.Leer())
         End Using
     End Sub
@@ -121,21 +104,16 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmCentroCosto")
             Dim unidad = bd.Nuevo("UniNeg")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=")
-            Assert.Contains("nombre de la unidad", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=3", "TxtNombre=ARRIENDOS")
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=ARRIENDOS Y LEASING", "TxtComentario=SUR")
-            Pulsar(form, "BtnGrabar")
+            Assert.Contains("nombre de la unidad", Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre="))
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=ARRIENDOS")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=ARRIENDOS Y LEASING", "TxtComentario=SUR")
             unidad.codcen = "3"
             Assert.True(unidad.Leer())
             Assert.Equal("ARRIENDOS Y LEASING", unidad.nomcen)
             Assert.Equal("SUR", unidad.coment)
             bd.Ejecutar("UPDATE cotNotaPedido SET unineg = 1")
-            Llenar(form, "TxtCodigo=1")
-            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar"))
-            Llenar(form, "TxtCodigo=3")
-            Pulsar(form, "BtnEliminar")
+            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar", "TxtCodigo=1"))
+            Pulsar(form, "BtnEliminar", "TxtCodigo=3")
             Assert.False(unidad.Leer())
         End Using
     End Sub
@@ -145,17 +123,13 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmMotivos")
             Dim motivo = bd.Nuevo("ClsMotivo")
-            Llenar(form, "TxtCodigo=", "TxtNombre=STOCK")
-            Assert.Contains("código numérico", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=3", "TxtNombre=STOCK")
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=SIN STOCK")
-            Pulsar(form, "BtnGrabar")
+            Assert.Contains("código numérico", Pulsar(form, "BtnGrabar", "TxtCodigo=", "TxtNombre=STOCK"))
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=STOCK")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=SIN STOCK")
             motivo.codmotivo = "3"
             Assert.True(motivo.Leer())
             Assert.Equal("SIN STOCK", motivo.descripcion)
-            Llenar(form, "TxtCodigo=3")
-            Pulsar(form, "BtnEliminar")
+            Pulsar(form, "BtnEliminar", "TxtCodigo=3")
             Assert.False(motivo.Leer())
         End Using
     End Sub
@@ -165,19 +139,15 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmZonas")
             Dim zona = bd.Nuevo("Zona")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=")
-            Assert.Contains("nombre de la zona", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=3", "TxtNombre=BARRA")
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=BARRA ALTA")
+            Assert.Contains("nombre de la zona", Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre="))
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=BARRA")
             CType(form.Controls("ChkActivo"), CheckBox).Checked = False
-            Pulsar(form, "BtnGrabar")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=BARRA ALTA")
             zona.id = 3
             Assert.True(zona.Leer())
             Assert.Equal("BARRA ALTA", zona.nombre)
             Assert.Equal(0, zona.Activo)
-            Llenar(form, "TxtCodigo=3")
-            Pulsar(form, "BtnEliminar")
+            Pulsar(form, "BtnEliminar", "TxtCodigo=3")
             Assert.False(zona.Leer())
         End Using
     End Sub
@@ -187,17 +157,13 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmCobradores")
             Dim cobrador = bd.Nuevo("Cobradores")
-            Llenar(form, "TxtCodigo=2", "TxtNombre=")
-            Assert.Contains("nombre del cobrador", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=2", "TxtNombre=LUIS DIAZ")
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtCodigo=2", "TxtNombre=LUIS DIAZ MORA")
-            Pulsar(form, "BtnGrabar")
+            Assert.Contains("nombre del cobrador", Pulsar(form, "BtnGrabar", "TxtCodigo=2", "TxtNombre="))
+            Pulsar(form, "BtnGrabar", "TxtCodigo=2", "TxtNombre=LUIS DIAZ")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=2", "TxtNombre=LUIS DIAZ MORA")
             cobrador.codcob = "2"
             Assert.True(cobrador.Leer())
             Assert.Equal("LUIS DIAZ MORA", cobrador.nomcob)
-            Llenar(form, "TxtCodigo=2")
-            Pulsar(form, "BtnEliminar")
+            Pulsar(form, "BtnEliminar", "TxtCodigo=2")
             Assert.False(cobrador.Leer())
         End Using
     End Sub
@@ -209,18 +175,14 @@ Public Class MaestrosTests
             Dim impuesto = bd.Nuevo("ClsImpuestos")
             Dim lista = CType(form.Controls("DgvImpuestos"), DataGridView)
             Assert.Equal(2, lista.Rows.Count)
-            Llenar(form, "TxtCodigo=25", "TxtNombre=VINOS", "TxtValor=")
-            Assert.Contains("valor del impuesto", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=25", "TxtNombre=VINOS", "TxtValor=20.5")
-            Pulsar(form, "BtnGrabar")
+            Assert.Contains("valor del impuesto", Pulsar(form, "BtnGrabar", "TxtCodigo=25", "TxtNombre=VINOS", "TxtValor="))
+            Pulsar(form, "BtnGrabar", "TxtCodigo=25", "TxtNombre=VINOS", "TxtValor=20.5")
             Assert.Equal(3, lista.Rows.Count)
-            Llenar(form, "TxtCodigo=25", "TxtNombre=VINOS Y CHICHAS", "TxtValor=20.5")
-            Pulsar(form, "BtnGrabar")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=25", "TxtNombre=VINOS Y CHICHAS", "TxtValor=20.5")
             impuesto.codigo = "25"
             Assert.True(impuesto.Leer())
             Assert.Equal("VINOS Y CHICHAS", impuesto.descripcion)
-            Llenar(form, "TxtCodigo=25")
-            Pulsar(form, "BtnEliminar")
+            Pulsar(form, "BtnEliminar", "TxtCodigo=25")
             Assert.False(impuesto.Leer())
             Assert.Equal(2, lista.Rows.Count)
         End Using
@@ -232,21 +194,16 @@ Public Class MaestrosTests
             Dim form = Abrir(bd, "FrmBodegas")
             Dim bodega = bd.Nuevo("Bodega")
             Dim lista = CType(form.Controls("DgvBodegas"), DataGridView)
-            Llenar(form, "TxtCodigo=2", "TxtNombre=")
-            Assert.Contains("nombre y sucursal", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=2", "TxtNombre=BODEGA SUR")
-            Pulsar(form, "BtnGrabar")
+            Assert.Contains("nombre y sucursal", Pulsar(form, "BtnGrabar", "TxtCodigo=2", "TxtNombre="))
+            Pulsar(form, "BtnGrabar", "TxtCodigo=2", "TxtNombre=BODEGA SUR")
             Assert.Equal(2, lista.Rows.Count)
-            Llenar(form, "TxtCodigo=2", "TxtNombre=BODEGA SUR 2")
-            Pulsar(form, "BtnGrabar")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=2", "TxtNombre=BODEGA SUR 2")
             bodega.codbod = "2"
             Assert.True(bodega.Leer())
             Assert.Equal("BODEGA SUR 2", bodega.nombod)
             Assert.Equal(1, bodega.CodSuc)
-            Llenar(form, "TxtCodigo=1")
-            Assert.Contains("Sistema de Inventario", Pulsar(form, "BtnEliminar"))
-            Llenar(form, "TxtCodigo=2")
-            Pulsar(form, "BtnEliminar")
+            Assert.Contains("Sistema de Inventario", Pulsar(form, "BtnEliminar", "TxtCodigo=1"))
+            Pulsar(form, "BtnEliminar", "TxtCodigo=2")
             Assert.False(bodega.Leer())
             Assert.Equal(1, lista.Rows.Count)
         End Using
@@ -257,26 +214,19 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmAnalisis")
             Dim analisis = bd.Nuevo("Analisis")
-            Llenar(form, "TxtTipo=2", "TxtNomTipo=COMPRAS")
-            Pulsar(form, "BtnGrabarTipo")
-            Llenar(form, "TxtTipo=9", "TxtCodigo=3", "TxtNombre=WEB")
-            Assert.Contains("El tipo de análisis no existe", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtTipo=2", "TxtCodigo=3", "TxtNombre=WEB")
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtTipo=2", "TxtCodigo=3", "TxtNombre=TIENDA WEB")
-            Pulsar(form, "BtnGrabar")
+            Pulsar(form, "BtnGrabarTipo", "TxtTipo=2", "TxtNomTipo=COMPRAS")
+            Assert.Contains("El tipo de análisis no existe", Pulsar(form, "BtnGrabar", "TxtTipo=9", "TxtCodigo=3", "TxtNombre=WEB"))
+            Pulsar(form, "BtnGrabar", "TxtTipo=2", "TxtCodigo=3", "TxtNombre=WEB")
+            Pulsar(form, "BtnGrabar", "TxtTipo=2", "TxtCodigo=3", "TxtNombre=TIENDA WEB")
             analisis.tipo = "2" : analisis.codana = "3"
             Assert.True(analisis.Leer())
             Assert.Equal("TIENDA WEB", analisis.nomana)
             Assert.Equal(3, CType(form.Controls("DgvAnalisis"), DataGridView).Rows.Count)
             bd.Ejecutar("UPDATE cotNotaPedido SET analisis = 1")
-            Llenar(form, "TxtTipo=1", "TxtCodigo=1")
-            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar"))
-            Llenar(form, "TxtTipo=2", "TxtCodigo=3")
-            Pulsar(form, "BtnEliminar")
+            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar", "TxtTipo=1", "TxtCodigo=1"))
+            Pulsar(form, "BtnEliminar", "TxtTipo=2", "TxtCodigo=3")
             Assert.False(analisis.Leer())
-            Llenar(form, "TxtTipo=2")
-            Pulsar(form, "BtnEliminarTipo")
+            Pulsar(form, "BtnEliminarTipo", "TxtTipo=2")
             Assert.False(analisis.LeerTipo())
             analisis.tipo = "1"
             Assert.True(analisis.LeerTipo())
@@ -289,19 +239,15 @@ Public Class MaestrosTests
             Dim form = Abrir(bd, "FrmCondicionesDePago")
             Dim condicion = bd.Nuevo("ClsCondicionPago")
             Dim lista = CType(form.Controls("DgvCondiciones"), DataGridView)
-            Llenar(form, "TxtCodigo=3", "TxtNombre=", "TxtDias=60")
-            Assert.Contains("nombre y días", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=3", "TxtNombre=CREDITO 60", "TxtDias=60")
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=CREDITO 60 DIAS", "TxtDias=60")
-            Pulsar(form, "BtnGrabar")
+            Assert.Contains("nombre y días", Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=", "TxtDias=60"))
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=CREDITO 60", "TxtDias=60")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=CREDITO 60 DIAS", "TxtDias=60")
             Assert.Equal(3, lista.Rows.Count)
             condicion.codpag = "3"
             Assert.True(condicion.Leer())
             Assert.Equal("CREDITO 60 DIAS", condicion.nompag)
             Assert.Equal("60", condicion.candia)
-            Llenar(form, "TxtCodigo=3")
-            Pulsar(form, "BtnEliminar")
+            Pulsar(form, "BtnEliminar", "TxtCodigo=3")
             Assert.False(condicion.Leer())
             Assert.Equal(2, lista.Rows.Count)
         End Using
@@ -312,20 +258,15 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmMonedas")
             Dim moneda = bd.Nuevo("Monedas")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=")
-            Assert.Contains("nombre de la moneda", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=3", "TxtNombre=DOLAR")
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=DOLAR USA", "TxtParidad=950,25")
-            Pulsar(form, "BtnGrabar")
+            Assert.Contains("nombre de la moneda", Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre="))
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=DOLAR")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=DOLAR USA", "TxtParidad=950,25")
             Pulsar(form, "BtnGrabarParidad")
             moneda.codmon = 3 : moneda.fecpar = Date.Today
             Assert.True(moneda.LeerParidad())
             Assert.Equal(950.25D, Decimal.Parse(moneda.monpar, Globalization.CultureInfo.InvariantCulture))
-            Llenar(form, "TxtCodigo=9", "TxtParidad=1")
-            Assert.Contains("moneda existente", Pulsar(form, "BtnGrabarParidad"))
-            Llenar(form, "TxtCodigo=3")
-            Pulsar(form, "BtnEliminar")
+            Assert.Contains("moneda existente", Pulsar(form, "BtnGrabarParidad", "TxtCodigo=9", "TxtParidad=1"))
+            Pulsar(form, "BtnEliminar", "TxtCodigo=3")
             Assert.Contains("La moneda no existe", Pulsar(form, "BtnEliminar"))
         End Using
     End Sub
@@ -335,20 +276,16 @@ Public Class MaestrosTests
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmVendedores")
             Dim vendedor = bd.Nuevo("ClsVendedores")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=")
-            Assert.Contains("nombre del vendedor", Pulsar(form, "BtnGrabar"))
-            Llenar(form, "TxtCodigo=3", "TxtNombre=maria lopez", "TxtComision=2")
+            Assert.Contains("nombre del vendedor", Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre="))
             CType(form.Controls("ChkCajero"), CheckBox).Checked = True
-            Pulsar(form, "BtnGrabar")
-            Llenar(form, "TxtCodigo=3", "TxtNombre=MARIA LOPEZ", "TxtComision=2")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=maria lopez", "TxtComision=2")
             CType(form.Controls("ChkSupervisor"), CheckBox).Checked = True
-            Pulsar(form, "BtnGrabar")
+            Pulsar(form, "BtnGrabar", "TxtCodigo=3", "TxtNombre=MARIA LOPEZ", "TxtComision=2")
             vendedor.codigo = "3"
             Assert.True(vendedor.Leer())
             Assert.Equal("MARIA LOPEZ", vendedor.nombre)
             Assert.Equal("1", vendedor.supervisor)
-            Llenar(form, "TxtCodigo=3")
-            Pulsar(form, "BtnTarjeta")
+            Pulsar(form, "BtnTarjeta", "TxtCodigo=3")
             Dim visor = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft")
             Dim informe = visor.GetType().GetProperty("StiViewerControl1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(visor).Report
             Dim textos As New List(Of String)
@@ -361,10 +298,8 @@ Public Class MaestrosTests
             Assert.Contains("MARIA LOPEZ", textos)
             Assert.Contains("CODIGO: 3", textos)
             visor.Close()
-            Llenar(form, "TxtCodigo=1")
-            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar"))
-            Llenar(form, "TxtCodigo=3")
-            Pulsar(form, "BtnEliminar")
+            Assert.Contains("Cotizaciones", Pulsar(form, "BtnEliminar", "TxtCodigo=1"))
+            Pulsar(form, "BtnEliminar", "TxtCodigo=3")
             Assert.False(vendedor.Leer())
         End Using
     End Sub
