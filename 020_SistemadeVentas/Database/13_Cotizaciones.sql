@@ -69,10 +69,10 @@ CREATE TABLE CotParametros (
     mes int NOT NULL DEFAULT 0,
     coninven int NOT NULL DEFAULT 0,
     conventa int NOT NULL DEFAULT 0,
-    acero decimal(18,4) NOT NULL DEFAULT 0,
-    zincado decimal(18,4) NOT NULL DEFAULT 0,
-    galvanizado decimal(18,4) NOT NULL DEFAULT 0,
-    manoobra decimal(18,4) NOT NULL DEFAULT 0,
+    acero int NOT NULL DEFAULT 0,
+    zincado int NOT NULL DEFAULT 0,
+    galvanizado int NOT NULL DEFAULT 0,
+    manoobra int NOT NULL DEFAULT 0,
     margen decimal(18,4) NOT NULL DEFAULT 0,
     maxdesclin decimal(18,4) NOT NULL DEFAULT 100,
     version varchar(20) NULL,
@@ -110,88 +110,9 @@ CREATE TABLE CotParametros (
 INSERT INTO CotParametros (año, mes, coment, ultactualizacion, nombre_iso_cot, version_iso_cot)
 VALUES (2026, 1, 'PRECIOS NETOS, VALIDOS SEGUN FECHA DE VALIDEZ', '01-01-2026', 'COTIZACION', '1')
 GO
--- A quote or order by number (@cliente > 0: of that customer; @estado > 0: in that state), with the
--- columns that ClsPedido.Leer reads.
-CREATE PROCEDURE sp_CotNotaPedido_Sel @coddoc int, @numdoc bigint, @cliente int, @cotizacion bigint, @orden bigint,
-    @texto varchar(100), @modo int, @estado int = 0
-AS
-SELECT n.*, 0 AS analisis, '' AS cod_articulo, 0 AS cantidad, 0 AS moneda, 0 AS tasa, 0 AS costo, 0 AS cantidad_dias,
-    0 AS codbod, 0 AS exento, NULL AS fecha_termino, 0 AS utm, n.cotizacion AS desde_Cotizacion, NULL AS idjumpseller,
-    0 AS coditem, 0 AS facturaAnticipada, 0 AS numdocAnticipado, 0 AS tipdocAnticipado, 0 AS numTraspaso, 0 AS destinoBoleta
-FROM cotNotaPedido AS n
-WHERE n.coddoc = @coddoc AND n.numdoc = @numdoc
-    AND (@cliente = 0 OR n.cliente = @cliente)
-    AND (@estado = 0 OR n.estado = @estado)
-GO
--- Writes the header (@nuevo = 1: a new number, which fails when it is taken) and clears its lines,
--- which Grabar_Detalle then writes one by one. A quote made from an opportunity converts it.
-CREATE PROCEDURE sp_CotGraba_NotaPedido @coddoc int, @numdoc bigint, @cotizacion bigint, @fecha_ingreso datetime,
-    @orden_compra varchar(50), @cliente int, @sucursal int, @contacto int, @dir_des varchar(200), @plazo_entrega varchar(50),
-    @vendedor int, @analisis int, @comentarios varchar(500), @cod_articulo varchar(30), @cantidad decimal(18,4),
-    @moneda int, @tasa decimal(18,4), @precio decimal(18,2), @forma_pago int, @cantidad_dias int, @listaprecio int,
-    @descuento decimal(18,2), @poriva decimal(18,2), @estado int, @fecha_validez datetime, @login varchar(100),
-    @codloc int, @costo decimal(18,4), @codbod int, @com_des varchar(100), @ciu_des varchar(100), @exento int,
-    @mon_iva decimal(18,2), @mon_exento decimal(18,2), @totimpadi decimal(18,2), @fecha_termino varchar(30),
-    @tipoVenta int, @desde_cotizacion bigint, @origen int, @nuevo int, @utm decimal(18,2), @pordescuento decimal(18,2),
-    @idjumpseller bigint, @coditem int, @facturaAnticipada int, @numdocAnticipado int, @tipdocAnticipado int,
-    @idwoocommerce bigint, @oportunidad int, @url varchar(300), @destinoBoleta int
-AS
-IF @nuevo = 1 OR NOT EXISTS (SELECT 1 FROM cotNotaPedido WHERE coddoc = @coddoc AND numdoc = @numdoc)
-    INSERT INTO cotNotaPedido (coddoc, numdoc, fecha_ingreso, loging, fecing)
-    VALUES (@coddoc, @numdoc, @fecha_ingreso, @login, GETDATE())
-ELSE
-    UPDATE cotNotaPedido SET logmod = @login, fecmod = GETDATE() WHERE coddoc = @coddoc AND numdoc = @numdoc
-UPDATE cotNotaPedido SET fecha_ingreso = @fecha_ingreso, fecha_Validez = @fecha_validez, cliente = @cliente,
-    nomcte = (SELECT c.nomcte FROM conCtacte AS c WHERE c.rutcte = @cliente), vendedor = @vendedor, codloc = @codloc,
-    login = @login, estado = @estado, cotizacion = @cotizacion, orden_compra = @orden_compra, plazo_entrega = @plazo_entrega,
-    tipoVenta = @tipoVenta, sucursal = @sucursal, contacto = @contacto, dir_des = @dir_des, comentarios = @comentarios,
-    listaprecio = @listaprecio, forma_pago = @forma_pago, poriva = @poriva, oportunidad = @oportunidad, url = @url,
-    pordescuento = @pordescuento, descuento = @descuento, mon_exento = @mon_exento, mon_iva = @mon_iva,
-    totimpadi = @totimpadi, precio = @precio, neto = @precio - @mon_iva - @mon_exento - @totimpadi,
-    subtotal = @precio - @mon_iva - @totimpadi + @descuento
-WHERE coddoc = @coddoc AND numdoc = @numdoc
-DELETE FROM cotNotaPedidoDetalle WHERE coddoc = @coddoc AND numdoc = @numdoc
-IF @coddoc = 1 AND @oportunidad > 0
-    UPDATE crmOportunidad SET idCotizacion = @numdoc WHERE id = @oportunidad
-GO
-CREATE PROCEDURE sp_CotGraba_NotaPedido_Detalle @coddoc int, @numdoc bigint, @numlin int, @cod_articulo varchar(30),
-    @cantidad decimal(18,4), @precio decimal(18,4), @porcdescuento decimal(18,4), @descuento decimal(18,4),
-    @prelis decimal(18,4), @glosa varchar(500), @canalt decimal(18,4), @porcadicional decimal(18,4),
-    @adicional decimal(18,4), @codcen int, @codana int, @tip_adicional int, @fechaentrega varchar(30),
-    @fechatermino varchar(30), @dirdes varchar(200), @nomart varchar(200), @preunibruto decimal(18,4), @idlinea varchar(50),
-    @imp_base decimal(18,4), @imp_variable decimal(18,4), @listaprecio int, @preciovar decimal(18,4), @tipoexento int,
-    @descuentolinealneto decimal(18,4), @descuentoglobal decimal(18,4), @promocion int, @pos_item varchar(50), @codbod int
-AS
-INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, cantidad, precio, porcdescuento, descuento, prelis,
-    glosa, canalt, porcadicional, adicional, codcen, codana, tip_adicional, fechaentrega, fechatermino, dirdes, nomart,
-    preunibruto, idlinea, imp_base, imp_variable, listaprecio, preciovar, tipoexento, descuentolinealneto, descuentoglobal,
-    promocion, pos_item, codbod)
-VALUES (@coddoc, @numdoc, @numlin, @cod_articulo, @cantidad, @precio, @porcdescuento, @descuento, @prelis, @glosa, @canalt,
-    @porcadicional, @adicional, @codcen, @codana, @tip_adicional, NULLIF(@fechaentrega, ''), NULLIF(@fechatermino, ''),
-    @dirdes, @nomart, @preunibruto, @idlinea, @imp_base, @imp_variable, @listaprecio, @preciovar, @tipoexento,
-    @descuentolinealneto, @descuentoglobal, @promocion, @pos_item, @codbod)
-GO
-CREATE PROCEDURE sp_CotNotaPedido_Del @coddoc int, @numdoc bigint, @login varchar(100), @tipo int
-AS
-DELETE FROM cotNotaPedidoDetalle WHERE coddoc = @coddoc AND numdoc = @numdoc
-DELETE FROM cotNotaPedido WHERE coddoc = @coddoc AND numdoc = @numdoc
-GO
-CREATE PROCEDURE sp_CotUltimo_Docto @coddoc int
-AS
-SELECT ISNULL(MAX(numdoc), 0) AS numdoc FROM cotNotaPedido WHERE coddoc = @coddoc
-GO
-CREATE PROCEDURE sp_CotGraba_Estado @coddoc int, @numdoc bigint, @estado int
-AS
-UPDATE cotNotaPedido SET estado = @estado WHERE coddoc = @coddoc AND numdoc = @numdoc
-GO
 CREATE PROCEDURE sp_CotMarca_Impreso @coddoc int, @numdoc bigint, @impreso varchar(1)
 AS
 UPDATE cotNotaPedido SET impreso = @impreso WHERE coddoc = @coddoc AND numdoc = @numdoc
-GO
--- The price of an article in a price list (ClsListaPrecio.TraerPrecioRango).
-CREATE PROCEDURE sp_venPreciorango @codlis int, @codbus varchar(30), @cantidad decimal(18,4), @origen int, @desdeCero int
-AS
-SELECT valor1 AS Precio FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus
 GO
 -- The issuing company of a printed quote (Ds_Plantilla, table Empresa).
 CREATE PROCEDURE sp_cotPlantilla_Empresa @rut int

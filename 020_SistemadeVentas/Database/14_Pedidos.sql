@@ -116,7 +116,6 @@ WHERE n.coddoc = 1 AND n.estado = 0 AND (@numdoc = 0 OR n.numdoc = @numdoc) AND 
     AND (@nomcte = '' OR n.nomcte LIKE @nomcte)
 ORDER BY n.numdoc DESC
 GO
--- end of the block shared with 13_Cotizaciones
 -- A document that dispatches @cantidad of an order's article.
 CREATE PROCEDURE sp_cotGraba_Referencia @numnp bigint, @codbus varchar(30), @tip_ref int, @num_ref bigint,
     @cantidad decimal(18,4), @fecha_entrega datetime, @dirdes varchar(200), @login varchar(100)
@@ -202,28 +201,6 @@ WHERE n.coddoc = @coddoc AND CONVERT(date, n.fecha_ingreso) BETWEEN CONVERT(date
     AND (@codloc = 0 OR n.codloc = @codloc) AND (@unineg = 0 OR n.unineg = @unineg)
     AND (@codana = 0 OR d.codana = @codana) AND (@codven = 0 OR n.vendedor = @codven)
 ORDER BY d.cod_articulo, n.numdoc
-GO
--- Yearly order summary (report 042): @tipo 1 the orders' net amount of each month ([1] to [12]) per year, 2 per seller,
--- from @periodo (0 = every year) up to its month @mes (0 = all twelve).
-CREATE PROCEDURE sp_venVentasAcumuladas @tipo int, @periodo int, @mes int, @sucursal int, @unineg int, @analisis int,
-    @cliente int, @vendedorIni int, @vendedorFin int
-AS
-SELECT YEAR(n.fecha_ingreso) AS periodo, CASE WHEN @mes = 0 THEN 12 ELSE @mes END AS mes,
-    CASE WHEN @tipo = 2 THEN ISNULL(v.nomven, '') ELSE '' END AS nomven,
-    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 1 THEN n.neto ELSE 0 END) AS [1], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 2 THEN n.neto ELSE 0 END) AS [2],
-    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 3 THEN n.neto ELSE 0 END) AS [3], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 4 THEN n.neto ELSE 0 END) AS [4],
-    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 5 THEN n.neto ELSE 0 END) AS [5], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 6 THEN n.neto ELSE 0 END) AS [6],
-    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 7 THEN n.neto ELSE 0 END) AS [7], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 8 THEN n.neto ELSE 0 END) AS [8],
-    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 9 THEN n.neto ELSE 0 END) AS [9], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 10 THEN n.neto ELSE 0 END) AS [10],
-    SUM(CASE WHEN MONTH(n.fecha_ingreso) = 11 THEN n.neto ELSE 0 END) AS [11], SUM(CASE WHEN MONTH(n.fecha_ingreso) = 12 THEN n.neto ELSE 0 END) AS [12]
-FROM cotNotaPedido AS n
-    LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
-WHERE n.coddoc = 2 AND (@periodo = 0 OR YEAR(n.fecha_ingreso) = @periodo) AND (@mes = 0 OR MONTH(n.fecha_ingreso) <= @mes)
-    AND (@sucursal = 0 OR n.codloc = @sucursal) AND (@unineg = 0 OR n.unineg = @unineg)
-    AND (@analisis = 0 OR n.analisis = @analisis) AND (@cliente = 0 OR n.cliente = @cliente)
-    AND (@vendedorIni = 0 OR n.vendedor >= @vendedorIni) AND (@vendedorFin = 0 OR n.vendedor <= @vendedorFin)
-GROUP BY YEAR(n.fecha_ingreso), CASE WHEN @tipo = 2 THEN ISNULL(v.nomven, '') ELSE '' END
-ORDER BY 1, 3
 GO
 -- Order trace (report 003 and its Excel export): each line of the orders of a period with each document
 -- that dispatched it (cotReferencias) in a dispatch period; @cliente '' or 0 and @codsuc 0 mean all.

@@ -54,7 +54,9 @@ Public NotInheritable Class ProgramaDemo
     Private ReadOnly puerto As Integer
     Public ReadOnly Programa As Process
 
-    Public Sub New()
+    ''' <param name="empresa">T-SQL run on the company database before the start (settings of a test).</param>
+    ''' <param name="entorno">Environment variables of the program's process.</param>
+    Public Sub New(Optional ByVal empresa As String = "", Optional ByVal entorno As Collections.Generic.Dictionary(Of String, String) = Nothing)
         Dim carpeta = Path.GetDirectoryName(New Uri(GetType(ProgramaDemo).Assembly.CodeBase).LocalPath)
         Dim raiz = carpeta
         While Not Directory.Exists(Path.Combine(raiz, "020_SistemadeVentas"))
@@ -73,7 +75,8 @@ Public NotInheritable Class ProgramaDemo
         Process.Start("ln", "-s prixus_76123456.db """ & Path.Combine(datos, "peldarex_76123456.db") & """").WaitForExit()
         Dim sesion = Path.Combine(datos, "sesion.sql")
         File.WriteAllText(sesion, "USE PELDAREX" & vbLf & "GO" & vbLf &
-            "INSERT INTO ObusToken (contrato, usuario, token, host) VALUES (1, 'DEMO', 'demo', '" & Environment.MachineName & "')" & vbLf & "GO" & vbLf)
+            "INSERT INTO ObusToken (contrato, usuario, token, host) VALUES (1, 'DEMO', 'demo', '" & Environment.MachineName & "')" & vbLf & "GO" & vbLf &
+            "USE Prixus_76123456" & vbLf & "GO" & vbLf & empresa & vbLf & "GO" & vbLf)
         Dim scripts = String.Join(" ", Directory.GetFiles(Path.Combine(raiz, "020_SistemadeVentas", "Database"), "*.sql").OrderBy(Function(f) f).Select(Function(f) """" & f & """"))
         Dim inicio As New ProcessStartInfo("dotnet", """" & Path.Combine(raiz, "stubs", "SqlServer", "bin", "Debug", "SqlServer.dll") & """ --port " & puerto &
                                            " --data """ & datos & """ " & scripts & " """ & sesion & """") With {
@@ -91,6 +94,9 @@ Public NotInheritable Class ProgramaDemo
             .UseShellExecute = False, .WorkingDirectory = Path.GetDirectoryName(exe)}
         programa.EnvironmentVariables("MONO_IOMAP") = "all"
         programa.EnvironmentVariables("DISPLAY") = pantalla
+        For Each variable In If(entorno, New Collections.Generic.Dictionary(Of String, String))
+            programa.EnvironmentVariables(variable.Key) = variable.Value
+        Next
         Me.Programa = Process.Start(programa)
     End Sub
 
@@ -117,6 +123,20 @@ Public NotInheritable Class ProgramaDemo
         Using p = Process.Start(xwininfo)
             Return p.StandardOutput.ReadToEnd().Split(ChrW(10)).Where(Function(l) l.Contains("""") AndAlso Not l.Contains("""mono""")).ToArray()
         End Using
+    End Function
+
+    ''' <summary>The rows of a query on the central database, each row's values joined by "|".</summary>
+    Public Function Consultar(ByVal sql As String) As Collections.Generic.List(Of String)
+        Dim filas As New Collections.Generic.List(Of String)
+        Using cn As New SqlClient.SqlConnection("Data Source=127.0.0.1," & puerto & ";Initial Catalog=PELDAREX;User ID=sa;Password=x")
+            cn.Open()
+            Using lector = New SqlClient.SqlCommand(sql, cn).ExecuteReader()
+                While lector.Read()
+                    filas.Add(String.Join("|", Enumerable.Range(0, lector.FieldCount).Select(Function(i) lector(i).ToString())))
+                End While
+            End Using
+        End Using
+        Return filas
     End Function
 
     Public Sub Ejecutar(ByVal sql As String)

@@ -252,8 +252,8 @@ Public Class PedidosTests
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmPedidosporArticulo", 2))
             ' by article from quotes: quote 101's hammers
             Assert.Contains("MARTILLO CARPINTERO 16 OZ", Informe(bd, "FrmPedidosporArticulo", 1))
-            ' this year's orders: 50000 + 15000 net in this month
-            Assert.Contains("65.000", Informe(bd, "FrmResumenAnualPedidos"))
+            ' the year's accumulated sales (sp_venVentasAcumuladas, the procedure of report 043 too)
+            Assert.Contains("210.000", Informe(bd, "FrmResumenAnualPedidos"))
         End Using
     End Sub
 

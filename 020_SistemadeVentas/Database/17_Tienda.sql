@@ -1,0 +1,24 @@
+-- Web-shop orders (FrmMenuPrincipal.28 Jumpseller, .36 WooCommerce): the look-ups of an order already
+-- imported under its shop id, and of the article a shop line names (InvArticulos.idJumpSeller, which both
+-- shops' lines are matched on). The shops are off in the demo; README says how to turn them on.
+USE Prixus_76123456
+GO
+-- The order stored under a Jumpseller id (ClsPedido.LeerPedidoJumpseller).
+CREATE PROCEDURE sp_cotNotaPedidoJumpseller_Sel @coddoc int, @idjumpseller bigint
+AS
+SELECT n.*, '' AS cod_articulo, 0 AS cantidad FROM cotNotaPedido AS n WHERE n.coddoc = @coddoc AND n.idjumpseller = @idjumpseller
+GO
+-- The order stored under a WooCommerce id (ClsPedido.LeerPedidoWooCommerce).
+CREATE PROCEDURE sp_cotNotaPedidoWoocommerce_Sel @coddoc int, @idwoocommerce bigint
+AS
+SELECT n.*, '' AS cod_articulo, 0 AS cantidad FROM cotNotaPedido AS n WHERE n.coddoc = @coddoc AND n.idWoocommerce = @idwoocommerce
+GO
+-- The article of a shop line (Articulos.LeerJumpseller); saldo is its general stock.
+CREATE PROCEDURE sp_invArticulo_LeerJumpseller @idjumpseller varchar(30), @stock int
+AS
+SELECT a.*, a.stogen AS saldo FROM InvArticulos AS a WHERE a.idJumpSeller = @idjumpseller
+GO
+-- The shops' ids of two demo articles.
+UPDATE InvArticulos SET idJumpSeller = 1001 WHERE codbus = '0101001'
+UPDATE InvArticulos SET idJumpSeller = 1002 WHERE codbus = '0101002'
+GO
