@@ -70,7 +70,9 @@ CREATE TABLE Usuarios (
     perfilVen varchar(20) NULL,
     cargo varchar(100) NOT NULL DEFAULT '',
     cajeropvt int NOT NULL DEFAULT 0,
-    idContrato int NOT NULL DEFAULT 1
+    idContrato int NOT NULL DEFAULT 1,
+    codcen int NULL,
+    clave varchar(100) NULL
 )
 GO
 INSERT INTO Usuarios (login, nombre, rutCliente, ADMIN, superADM, perfilVen) VALUES ('DEMO', 'Usuario Demo', 76123456, 1, 0, 'ADMIN')

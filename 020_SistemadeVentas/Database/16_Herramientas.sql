@@ -144,3 +144,36 @@ CREATE TABLE ConPeriodos (
     fecmod varchar(20) NULL
 )
 GO
+-- Profiles, options and permissions (ClsPerfilesModulos). A profile's permissions are written
+-- again whole: sp_venPermisos_Del drops them, sp_venPermisos_Ins adds one option.
+CREATE PROCEDURE sp_venPerfiles_Sel @codigo varchar(20)
+AS
+SELECT Codigo, Nombre FROM venPerfiles WHERE Codigo = @codigo
+GO
+CREATE PROCEDURE sp_venPerfiles_Ins @codigo varchar(20), @nombre varchar(100)
+AS
+INSERT INTO venPerfiles (Codigo, Nombre) VALUES (@codigo, @nombre)
+GO
+CREATE PROCEDURE sp_venPerfiles_Up @codigo varchar(20), @nombre varchar(100)
+AS
+UPDATE venPerfiles SET Nombre = @nombre WHERE Codigo = @codigo
+GO
+CREATE PROCEDURE sp_venPerfiles_Del @codigo varchar(20)
+AS
+DELETE FROM venPermisos WHERE CodPerfil = @codigo
+DELETE FROM venPerfiles WHERE Codigo = @codigo
+GO
+CREATE PROCEDURE sp_venPermisos_Sel @codperfil varchar(20)
+AS
+SELECT CodPerfil, CodModulo, Lectura, Graba, Elimina FROM venPermisos WHERE CodPerfil = @codperfil ORDER BY CodModulo
+GO
+CREATE PROCEDURE sp_venPermisos_Ins @codperfil varchar(20), @codmodulo varchar(20), @lectura varchar(1), @graba varchar(1),
+    @elimina varchar(1)
+AS
+DELETE FROM venPermisos WHERE CodPerfil = @codperfil AND CodModulo = @codmodulo
+INSERT INTO venPermisos (CodPerfil, CodModulo, Lectura, Graba, Elimina) VALUES (@codperfil, @codmodulo, @lectura, @graba, @elimina)
+GO
+CREATE PROCEDURE sp_venPermisos_Del @codperfil varchar(20)
+AS
+DELETE FROM venPermisos WHERE CodPerfil = @codperfil
+GO

@@ -2744,31 +2744,33 @@ Public Class Usuarios
 
         If _isondatabase Then 'update
 
-            strSql = " UPDATE usuarios "
-            strSql = strSql & " SET    nomusu      = '" & EscaparTexto(_nomusu) & "'"
+            strSql = " UPDATE Prixus.dbo.Usuarios "
+            strSql = strSql & " SET    nombre      = '" & EscaparTexto(_nomusu) & "'"
             strSql = strSql & "        ,cargo      = '" & EscaparTexto(_cargo) & "'"
             strSql = strSql & "        ,codcen     = " & ValorNumerico("0" & _codcen)
-            strSql = strSql & "        ,perfil     = " & ValorNumerico(_perfil)
+            strSql = strSql & "        ,perfilVen  = '" & EscaparTexto(_perfil) & "'"
             strSql = strSql & "        ,clave      = '" & EscaparTexto(_clave) & "'"
             strSql = strSql & " WHERE  login = '" & EscaparTexto(_login) & "'"
 
 
         Else 'insert
 
-            strSql = " INSERT INTO Usuarios ("
+            strSql = " INSERT INTO Prixus.dbo.Usuarios ("
             strSql = strSql & "  login "
-            strSql = strSql & ", nomusu"
+            strSql = strSql & ", nombre"
             strSql = strSql & ", cargo"
             strSql = strSql & ", codcen"
-            strSql = strSql & ", perfil"
+            strSql = strSql & ", perfilVen"
             strSql = strSql & ", clave"
+            strSql = strSql & ", rutCliente, idContrato"
             strSql = strSql & ")"
             strSql = strSql & " VALUES ( '" & EscaparTexto(_login) & "'"
             strSql = strSql & "         ,'" & EscaparTexto(_nomusu) & "'"
             strSql = strSql & "         ,'" & EscaparTexto(_cargo) & "'"
             strSql = strSql & "         ," & ValorNumerico("0" & _codcen)
-            strSql = strSql & "         ," & ValorNumerico(_perfil)
+            strSql = strSql & "         ,'" & EscaparTexto(_perfil) & "'"
             strSql = strSql & "         ,'" & EscaparTexto(_clave) & "'"
+            strSql = strSql & "         ," & ValorNumerico(rutempresa) & "," & idContrato
             strSql = strSql & " )"
 
 
@@ -3401,7 +3403,7 @@ Public Class Usuarios
         Dim strSql As String
         Borrar = False
         If _isondatabase Then
-            strSql = " DELETE Usuarios "
+            strSql = " DELETE Prixus.dbo.Usuarios "
             strSql = strSql & " WHERE  login = '" & EscaparTexto(_login) & "'"
             _bd.EjecutarSQL(strSql, False, True)
             Borrar = True

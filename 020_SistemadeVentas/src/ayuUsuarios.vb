@@ -67,7 +67,7 @@ Public Class ayuUsuarios
         Dim sConexion As New SqlConnection(StrCon)
         Try
             sConexion.Open()
-            StrSql = "select login as 'Login', nomusu as 'Nombre' from Usuarios"
+            StrSql = "select login as 'Login', nombre as 'Nombre' from Prixus.dbo.Usuarios"
             ComSql = New SqlCommand(StrSql, sConexion)
             DaSql = New SqlDataAdapter()
             DaSql.SelectCommand = ComSql

@@ -8,6 +8,25 @@ Public Class HerramientasTests
         Return frm.Controls.Find(nombre, True)(0)
     End Function
 
+    Private Shared Sub Invocar(ByVal frm As Object, ByVal metodo As String)
+        frm.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Answers Yes to the next message box (ClsPerfilesModulos.Grabar_Perfil asks before it saves).</summary>
+    Private Shared Sub ResponderSi()
+        Dim t As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms
+                                   If f.Modal Then
+                                       t.Stop()
+                                       f.DialogResult = Windows.Forms.DialogResult.Yes
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
     <Fact>
     Public Sub Parametros_LoGrabadoEsLoQueLeeElProximoInicio()
         Using bd As New BaseDemo()
@@ -31,6 +50,56 @@ Public Class HerramientasTests
             Dim cot = bd.Nuevo("ClsParamCot")
             cot.Leer()
             Assert.Equal("30", CStr(cot.dias_val))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PerfilSinCotizaciones_SuUsuarioNuevoNoVeLosBotonesDeCotizacion()
+        Using bd As New BaseDemo()
+            Dim perfiles = bd.Formulario("FrmPerfiles")
+            bd.Variable("idContrato") = 1
+            perfiles.Show()
+            Control(perfiles, "TxtCodigo").Text = "VENTAS"
+            Invocar(perfiles, "TxtCodigo_Validated")
+            Control(perfiles, "TxtNombre").Text = "Vendedor sin cotizaciones"
+            For Each fila As Data.DataRow In CType(Control(perfiles, "DgvPermisos").DataSource, Data.DataTable).Rows
+                fila("Lectura") = fila("CodModulo") <> "NODO001"
+            Next
+            ResponderSi()
+            Control(perfiles, "BtnGrabar").PerformClick()
+            Control(perfiles, "BtnUsuarios").PerformClick()
+            perfiles.Close()
+
+            Dim usuarios = Windows.Forms.Application.OpenForms("FrmUsuarios")
+            Control(usuarios, "txtLogin").Text = "VENDEDOR1"
+            Control(usuarios, "TxtNombre").Text = "Vendedor Uno"
+            Control(usuarios, "CmbPerfil").SelectedValue = "VENTAS"
+            Control(usuarios, "BtnGrabar").PerformClick()
+            usuarios.Close()
+
+            ' As the start does for the login of its session: the main window (which wants a thread of
+            ' its own apartment) reads the login's permissions and enables its ribbon.
+            Dim botones As Boolean() = Nothing
+            Dim fallo As Exception = Nothing
+            Dim hilo As New Threading.Thread(
+                Sub()
+                    Try
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    bd.Variable("login_id") = "VENDEDOR1"
+                    menu.GetType().GetField("IngModulos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(menu, bd.Nuevo("ClsIngModulos"))
+                    menu.Confirma_Menu()
+                    Dim item = Function(nombre As String) menu.GetType().GetProperty(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(menu)
+                    botones = {item("BtnCotAceptadas").Enabled, item("RibbonTabItemCot").Visible, item("BtnPedido").Enabled}
+                    menu.Dispose()
+                    Catch ex As Exception
+                        fallo = ex
+                    End Try
+                End Sub)
+            hilo.SetApartmentState(Threading.ApartmentState.STA)
+            hilo.Start()
+            hilo.Join()
+            Assert.Null(fallo)
+            Assert.Equal({False, False, True}, botones)
         End Using
     End Sub
 
