@@ -455,7 +455,7 @@ Public Class ParametrosInv
         Dim strSQL As String
         ' año must be set first. Only the first matching row is read, and a null month column
         ' leaves the previous value in the field.
-        strSQL = " SELECT * FROM Periodos WHERE año = '" & Replace(_año, "'", "''") & "'"
+        strSQL = " SELECT * FROM InvPeriodos WHERE año = '" & Replace(_año, "'", "''") & "'"
         Dim dtrPeriodos As SqlClient.SqlDataReader
         dtrPeriodos = _bd.obtenerDatos(strSQL, 180)
 

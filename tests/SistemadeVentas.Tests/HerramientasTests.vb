@@ -103,4 +103,30 @@ Public Class HerramientasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CierreDeMes_QuedaCerradoAlVolverAAbrirLaPantalla()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmAbreCierraMes")
+            frm.Show()
+            Control(frm, "ChkMes03").Checked = True
+            Control(frm, "BtnGrabar").PerformClick()
+            Control(frm, "CmbSistema").SelectedIndex = 1
+            Control(frm, "ChkMes07").Checked = True
+            Control(frm, "BtnGrabar").PerformClick()
+            frm.Close()
+
+            Dim ven = bd.Nuevo("ParametrosVen")
+            ven.año = Date.Now.Year
+            Assert.True(ven.Leer_Periodo())
+            Assert.True(ven.mes03)
+            Assert.False(ven.mes04)
+            frm = bd.Formulario("FrmAbreCierraMes")
+            frm.Show()
+            Control(frm, "CmbSistema").SelectedIndex = 1
+            Assert.True(Control(frm, "ChkMes07").Checked)
+            Assert.False(Control(frm, "ChkMes03").Checked)
+            frm.Close()
+        End Using
+    End Sub
+
 End Class
