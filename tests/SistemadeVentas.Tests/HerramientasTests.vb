@@ -129,4 +129,18 @@ Public Class HerramientasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Actualizacion_DiceQueVersionInstalarYSeCierra()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmActualizacion")
+            bd.Variable("version_Sistema") = "2.0.0.0"
+            frm.sistema = 4
+            frm.Show()
+            Assert.Contains("Versión requerida por la base de datos: 2.0.0.0", Control(frm, "LblVersiones").Text)
+            Assert.Contains("instalar la versión 2.0.0.0", Control(frm, "LblOrigen").Text)
+            Control(frm, "BtnCerrar").PerformClick()
+            Assert.True(frm.IsDisposed)
+        End Using
+    End Sub
+
 End Class
