@@ -10,6 +10,7 @@ Public Class Registro
     Public Property empresa As String = ""
     Public Property rutemp As String = ""
     Public Property digemp As String = ""
+    Public Property diremp As String = ""
     Public Property giremp As String = ""
     Public Property emaemp As String = ""
     Public Property comemp As Integer
@@ -49,6 +50,7 @@ Public Class Registro
                 empresa = Texto(dr("empresa"))
                 rutemp = Texto(dr("rutemp"))
                 digemp = Texto(dr("digemp"))
+                diremp = Texto(dr("diremp"))
                 giremp = Texto(dr("giremp"))
                 emaemp = Texto(dr("emaemp"))
                 comemp = Val(Texto(dr("idcomuna")))

@@ -38,6 +38,7 @@ Public Class HerramientasTests
             Control(frm, "TxtLarArt").Text = "12"
             Control(frm, "TxtDiasVal").Text = "30"
             Control(frm, "BtnGrabar").PerformClick()
+            Assert.Equal("Parámetros Grabados", Control(Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Last(Function(f) f.Name = "BalloonInfo"), "LblMensaje1").Text)
             frm.Close()
 
             Dim ven = bd.Nuevo("ParametrosVen")
@@ -140,6 +141,26 @@ Public Class HerramientasTests
             Assert.Contains("instalar la versión 2.0.0.0", Control(frm, "LblOrigen").Text)
             Control(frm, "BtnCerrar").PerformClick()
             Assert.True(frm.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Registro_EmpresaSinRegistroQuedaRegistrada()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("DELETE FROM Prixus.dbo.Empresas")
+            Dim frm = bd.Formulario("FrmRegistro")
+            bd.Variable("idContrato") = 1
+            frm.Show()
+            Assert.Equal("76123456", Control(frm, "TxtRut").Text)
+            Control(frm, "TxtDigito").Text = "0"
+            Control(frm, "TxtEmpresa").Text = "Comercial Nueva SpA"
+            Control(frm, "CmbComuna").SelectedValue = 13101
+            Control(frm, "BtnGrabar").PerformClick()
+
+            Dim registro = bd.Nuevo("Registro")
+            Assert.True(registro.Leer())
+            Assert.Equal("Comercial Nueva SpA", registro.empresa)
+            Assert.Equal("Santiago", registro.comuna)
         End Using
     End Sub
 
