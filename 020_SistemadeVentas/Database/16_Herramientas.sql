@@ -1,4 +1,4 @@
--- Tools and security of the sales program (issue 26): the inventory and quote parameters that
+-- Tools and security of the sales program (issue 26): the inventory, quote and accounting parameters that
 -- FrmParametros keeps beside VenParametros, the months that FrmAbreCierraMes opens and closes
 -- (mesNN = 1: month closed) and the procedures of profiles, options and permissions
 -- (ClsPerfilesModulos) that FrmPerfiles calls.
@@ -82,6 +82,44 @@ CREATE TABLE CotParametros (
 )
 GO
 INSERT INTO CotParametros (dias_val, largodescripcioncot, largoglosacot, lineasglosacot) VALUES ('15', '60', '200', '5')
+GO
+-- Accounting parameters (ClsParametrosCon): current period and month, account code lengths and
+-- the default accounts of purchases and sales.
+CREATE TABLE conParametros (
+    largo_Cla int NOT NULL DEFAULT 0,
+    largo_Sub int NOT NULL DEFAULT 0,
+    largo_Cta int NOT NULL DEFAULT 0,
+    largo_Cla_IFRS int NOT NULL DEFAULT 0,
+    largo_Sub_IFRS int NOT NULL DEFAULT 0,
+    largo_Cta_IFRS int NOT NULL DEFAULT 0,
+    foliacion int NOT NULL DEFAULT 0,
+    fechaFija int NOT NULL DEFAULT 0,
+    periodo int NOT NULL DEFAULT 0,
+    mes int NOT NULL DEFAULT 0,
+    fecha varchar(20) NULL,
+    version varchar(20) NULL,
+    Afedefcompra varchar(20) NULL,
+    exedefcompra varchar(20) NULL,
+    ivadefcompra varchar(20) NULL,
+    adidefcompra varchar(20) NULL,
+    espdefcompra varchar(20) NULL,
+    retdefcompra varchar(20) NULL,
+    recdefcompra varchar(20) NULL,
+    totdefcompra varchar(20) NULL,
+    Afedefventa varchar(20) NULL,
+    exedefventa varchar(20) NULL,
+    ivadefventa varchar(20) NULL,
+    adidefventa varchar(20) NULL,
+    espdefventa varchar(20) NULL,
+    retdefventa varchar(20) NULL,
+    recdefventa varchar(20) NULL,
+    totdefventa varchar(20) NULL,
+    cyvconiva varchar(20) NULL,
+    ctacentralizacion varchar(20) NULL,
+    cred_proporcional varchar(20) NULL
+)
+GO
+INSERT INTO conParametros (largo_Cla, largo_Sub, largo_Cta, periodo, mes) VALUES (1, 3, 7, YEAR(GETDATE()), MONTH(GETDATE()))
 GO
 -- Months of sales (ParametrosVen), inventory (ParametrosInv) and accounting (ClsParametrosCon).
 CREATE TABLE VenPeriodos (

@@ -48,11 +48,18 @@ Partial Class FrmParametros
         Me.LblMaxDescuento = New DevComponents.DotNetBar.LabelX()
         Me.TxtMaxDescuento = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.ChkCotObligatoria = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.GrpContabilidad = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.LblPeriodoCon = New DevComponents.DotNetBar.LabelX()
+        Me.TxtPeriodoCon = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblMesCon = New DevComponents.DotNetBar.LabelX()
+        Me.TxtMesCon = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ChkFechaFijaCon = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.BtnGrabar = New DevComponents.DotNetBar.ButtonX()
         Me.BtnSalir = New DevComponents.DotNetBar.ButtonX()
         Me.GrpVentas.SuspendLayout()
         Me.GrpInventario.SuspendLayout()
         Me.GrpCotizaciones.SuspendLayout()
+        Me.GrpContabilidad.SuspendLayout()
         Me.SuspendLayout()
         '
         'GrpVentas
@@ -276,30 +283,82 @@ Partial Class FrmParametros
         Me.ChkCotObligatoria.TabIndex = 25
         Me.ChkCotObligatoria.Text = "Cotización obligatoria"
         '
+        'GrpContabilidad
+        '
+        Me.GrpContabilidad.Controls.Add(Me.LblPeriodoCon)
+        Me.GrpContabilidad.Controls.Add(Me.TxtPeriodoCon)
+        Me.GrpContabilidad.Controls.Add(Me.LblMesCon)
+        Me.GrpContabilidad.Controls.Add(Me.TxtMesCon)
+        Me.GrpContabilidad.Controls.Add(Me.ChkFechaFijaCon)
+        Me.GrpContabilidad.Location = New System.Drawing.Point(848, 12)
+        Me.GrpContabilidad.Name = "GrpContabilidad"
+        Me.GrpContabilidad.Size = New System.Drawing.Size(250, 230)
+        Me.GrpContabilidad.TabIndex = 26
+        Me.GrpContabilidad.Text = "Contabilidad"
+        '
+        'LblPeriodoCon
+        '
+        Me.LblPeriodoCon.Location = New System.Drawing.Point(10, 10)
+        Me.LblPeriodoCon.Name = "LblPeriodoCon"
+        Me.LblPeriodoCon.Size = New System.Drawing.Size(130, 20)
+        Me.LblPeriodoCon.TabIndex = 27
+        Me.LblPeriodoCon.Text = "Período"
+        '
+        'TxtPeriodoCon
+        '
+        Me.TxtPeriodoCon.Location = New System.Drawing.Point(150, 10)
+        Me.TxtPeriodoCon.Name = "TxtPeriodoCon"
+        Me.TxtPeriodoCon.Size = New System.Drawing.Size(80, 20)
+        Me.TxtPeriodoCon.TabIndex = 28
+        '
+        'LblMesCon
+        '
+        Me.LblMesCon.Location = New System.Drawing.Point(10, 40)
+        Me.LblMesCon.Name = "LblMesCon"
+        Me.LblMesCon.Size = New System.Drawing.Size(130, 20)
+        Me.LblMesCon.TabIndex = 29
+        Me.LblMesCon.Text = "Mes"
+        '
+        'TxtMesCon
+        '
+        Me.TxtMesCon.Location = New System.Drawing.Point(150, 40)
+        Me.TxtMesCon.Name = "TxtMesCon"
+        Me.TxtMesCon.Size = New System.Drawing.Size(80, 20)
+        Me.TxtMesCon.TabIndex = 30
+        '
+        'ChkFechaFijaCon
+        '
+        Me.ChkFechaFijaCon.Location = New System.Drawing.Point(10, 70)
+        Me.ChkFechaFijaCon.Name = "ChkFechaFijaCon"
+        Me.ChkFechaFijaCon.Size = New System.Drawing.Size(220, 20)
+        Me.ChkFechaFijaCon.TabIndex = 31
+        Me.ChkFechaFijaCon.Text = "Fecha fija"
+        '
         'BtnGrabar
         '
-        Me.BtnGrabar.Location = New System.Drawing.Point(650, 255)
+        Me.BtnGrabar.Location = New System.Drawing.Point(912, 255)
         Me.BtnGrabar.Name = "BtnGrabar"
         Me.BtnGrabar.Size = New System.Drawing.Size(90, 30)
-        Me.BtnGrabar.TabIndex = 26
+        Me.BtnGrabar.TabIndex = 32
         Me.BtnGrabar.Text = "Grabar"
         '
         'BtnSalir
         '
-        Me.BtnSalir.Location = New System.Drawing.Point(746, 255)
+        Me.BtnSalir.Location = New System.Drawing.Point(1008, 255)
         Me.BtnSalir.Name = "BtnSalir"
         Me.BtnSalir.Size = New System.Drawing.Size(90, 30)
-        Me.BtnSalir.TabIndex = 27
+        Me.BtnSalir.TabIndex = 33
         Me.BtnSalir.Text = "Salir"
         '
         'FrmParametros
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(850, 300)
+        Me.ClientSize = New System.Drawing.Size(1112, 300)
         Me.Controls.Add(Me.GrpVentas)
         Me.Controls.Add(Me.GrpInventario)
         Me.Controls.Add(Me.GrpCotizaciones)
+        Me.Controls.Add(Me.GrpContabilidad)
         Me.Controls.Add(Me.BtnGrabar)
         Me.Controls.Add(Me.BtnSalir)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -310,6 +369,7 @@ Partial Class FrmParametros
         Me.GrpVentas.ResumeLayout(False)
         Me.GrpInventario.ResumeLayout(False)
         Me.GrpCotizaciones.ResumeLayout(False)
+        Me.GrpContabilidad.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -340,6 +400,12 @@ Partial Class FrmParametros
     Friend WithEvents LblMaxDescuento As DevComponents.DotNetBar.LabelX
     Friend WithEvents TxtMaxDescuento As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents ChkCotObligatoria As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents GrpContabilidad As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LblPeriodoCon As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtPeriodoCon As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblMesCon As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtMesCon As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ChkFechaFijaCon As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents BtnGrabar As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnSalir As DevComponents.DotNetBar.ButtonX
 End Class

@@ -37,6 +37,7 @@ Public Class HerramientasTests
             Control(frm, "ChkFechaFija").Checked = True
             Control(frm, "TxtLarArt").Text = "12"
             Control(frm, "TxtDiasVal").Text = "30"
+            Control(frm, "TxtMesCon").Text = "11"
             Control(frm, "BtnGrabar").PerformClick()
             Assert.Equal("Parámetros Grabados", Control(Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Last(Function(f) f.Name = "BalloonInfo"), "LblMensaje1").Text)
             frm.Close()
@@ -51,6 +52,9 @@ Public Class HerramientasTests
             Dim cot = bd.Nuevo("ClsParamCot")
             cot.Leer()
             Assert.Equal("30", CStr(cot.dias_val))
+            Dim con = bd.Nuevo("ClsParametrosCon")
+            con.Leer()
+            Assert.Equal(11, con.Mes)
         End Using
     End Sub
 
