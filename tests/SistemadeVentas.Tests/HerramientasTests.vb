@@ -168,4 +168,21 @@ Public Class HerramientasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Usuario_SinLoginNoSeGraba()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmUsuarios")
+            frm.Show()
+            Control(frm, "TxtNombre").Text = "Sin Login"
+            Control(frm, "CmbPerfil").SelectedValue = "ADMIN"
+            ResponderSi()
+            Control(frm, "BtnGrabar").PerformClick()
+            frm.Close()
+            Using cn As New SqlClient.SqlConnection(bd.StrCon)
+                cn.Open()
+                Assert.Equal(0, CInt(New SqlClient.SqlCommand("SELECT COUNT(*) FROM Prixus.dbo.Usuarios WHERE nombre = 'Sin Login'", cn).ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
 End Class
