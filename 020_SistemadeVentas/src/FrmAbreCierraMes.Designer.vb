@@ -97,7 +97,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes01
         '
-        Me.ChkMes01.Location = New System.Drawing.Point(10, 10)
+        Me.ChkMes01.Location = New System.Drawing.Point(10, 24)
         Me.ChkMes01.Name = "ChkMes01"
         Me.ChkMes01.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes01.TabIndex = 5
@@ -105,7 +105,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes02
         '
-        Me.ChkMes02.Location = New System.Drawing.Point(10, 38)
+        Me.ChkMes02.Location = New System.Drawing.Point(10, 52)
         Me.ChkMes02.Name = "ChkMes02"
         Me.ChkMes02.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes02.TabIndex = 6
@@ -113,7 +113,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes03
         '
-        Me.ChkMes03.Location = New System.Drawing.Point(10, 66)
+        Me.ChkMes03.Location = New System.Drawing.Point(10, 80)
         Me.ChkMes03.Name = "ChkMes03"
         Me.ChkMes03.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes03.TabIndex = 7
@@ -121,7 +121,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes04
         '
-        Me.ChkMes04.Location = New System.Drawing.Point(10, 94)
+        Me.ChkMes04.Location = New System.Drawing.Point(10, 108)
         Me.ChkMes04.Name = "ChkMes04"
         Me.ChkMes04.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes04.TabIndex = 8
@@ -129,7 +129,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes05
         '
-        Me.ChkMes05.Location = New System.Drawing.Point(10, 122)
+        Me.ChkMes05.Location = New System.Drawing.Point(10, 136)
         Me.ChkMes05.Name = "ChkMes05"
         Me.ChkMes05.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes05.TabIndex = 9
@@ -137,7 +137,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes06
         '
-        Me.ChkMes06.Location = New System.Drawing.Point(10, 150)
+        Me.ChkMes06.Location = New System.Drawing.Point(10, 164)
         Me.ChkMes06.Name = "ChkMes06"
         Me.ChkMes06.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes06.TabIndex = 10
@@ -145,7 +145,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes07
         '
-        Me.ChkMes07.Location = New System.Drawing.Point(150, 10)
+        Me.ChkMes07.Location = New System.Drawing.Point(150, 24)
         Me.ChkMes07.Name = "ChkMes07"
         Me.ChkMes07.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes07.TabIndex = 11
@@ -153,7 +153,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes08
         '
-        Me.ChkMes08.Location = New System.Drawing.Point(150, 38)
+        Me.ChkMes08.Location = New System.Drawing.Point(150, 52)
         Me.ChkMes08.Name = "ChkMes08"
         Me.ChkMes08.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes08.TabIndex = 12
@@ -161,7 +161,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes09
         '
-        Me.ChkMes09.Location = New System.Drawing.Point(150, 66)
+        Me.ChkMes09.Location = New System.Drawing.Point(150, 80)
         Me.ChkMes09.Name = "ChkMes09"
         Me.ChkMes09.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes09.TabIndex = 13
@@ -169,7 +169,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes10
         '
-        Me.ChkMes10.Location = New System.Drawing.Point(150, 94)
+        Me.ChkMes10.Location = New System.Drawing.Point(150, 108)
         Me.ChkMes10.Name = "ChkMes10"
         Me.ChkMes10.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes10.TabIndex = 14
@@ -177,7 +177,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes11
         '
-        Me.ChkMes11.Location = New System.Drawing.Point(150, 122)
+        Me.ChkMes11.Location = New System.Drawing.Point(150, 136)
         Me.ChkMes11.Name = "ChkMes11"
         Me.ChkMes11.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes11.TabIndex = 15
@@ -185,7 +185,7 @@ Partial Class FrmAbreCierraMes
         '
         'ChkMes12
         '
-        Me.ChkMes12.Location = New System.Drawing.Point(150, 150)
+        Me.ChkMes12.Location = New System.Drawing.Point(150, 164)
         Me.ChkMes12.Name = "ChkMes12"
         Me.ChkMes12.Size = New System.Drawing.Size(130, 22)
         Me.ChkMes12.TabIndex = 16

@@ -242,7 +242,8 @@ Partial Public Class FrmMenuPrincipal
             'Cargamos la data
             Dim cosasv = Not ParametrosVen Is Nothing
             Dim cosasr = Not unRegistro Is Nothing
-            If Not cosasv Then ParametrosVen = New ParametrosVen(StrCon)
+            ' Read here, because the user label below shows the fixed date (fechafija) before the version check reads them.
+            If Not cosasv Then ParametrosVen = New ParametrosVen(StrCon) : ParametrosVen.Leer()
             If Not cosasr Then unRegistro = New Registro(StrCon)
             unusuario = New Usuarios(StrCon)
             IngModulos = New ClsIngModulos(StrCon)

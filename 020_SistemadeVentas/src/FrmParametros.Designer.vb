@@ -83,7 +83,7 @@ Partial Class FrmParametros
         '
         'LblIva
         '
-        Me.LblIva.Location = New System.Drawing.Point(10, 10)
+        Me.LblIva.Location = New System.Drawing.Point(10, 24)
         Me.LblIva.Name = "LblIva"
         Me.LblIva.Size = New System.Drawing.Size(140, 20)
         Me.LblIva.TabIndex = 1
@@ -91,14 +91,14 @@ Partial Class FrmParametros
         '
         'TxtIva
         '
-        Me.TxtIva.Location = New System.Drawing.Point(160, 10)
+        Me.TxtIva.Location = New System.Drawing.Point(160, 24)
         Me.TxtIva.Name = "TxtIva"
         Me.TxtIva.Size = New System.Drawing.Size(120, 20)
         Me.TxtIva.TabIndex = 2
         '
         'ChkFechaFija
         '
-        Me.ChkFechaFija.Location = New System.Drawing.Point(10, 40)
+        Me.ChkFechaFija.Location = New System.Drawing.Point(10, 54)
         Me.ChkFechaFija.Name = "ChkFechaFija"
         Me.ChkFechaFija.Size = New System.Drawing.Size(270, 20)
         Me.ChkFechaFija.TabIndex = 3
@@ -106,7 +106,7 @@ Partial Class FrmParametros
         '
         'LblFecha
         '
-        Me.LblFecha.Location = New System.Drawing.Point(10, 70)
+        Me.LblFecha.Location = New System.Drawing.Point(10, 84)
         Me.LblFecha.Name = "LblFecha"
         Me.LblFecha.Size = New System.Drawing.Size(140, 20)
         Me.LblFecha.TabIndex = 4
@@ -114,14 +114,14 @@ Partial Class FrmParametros
         '
         'TxtFecha
         '
-        Me.TxtFecha.Location = New System.Drawing.Point(160, 70)
+        Me.TxtFecha.Location = New System.Drawing.Point(160, 84)
         Me.TxtFecha.Name = "TxtFecha"
         Me.TxtFecha.Size = New System.Drawing.Size(120, 20)
         Me.TxtFecha.TabIndex = 5
         '
         'LblDescGlobal
         '
-        Me.LblDescGlobal.Location = New System.Drawing.Point(10, 100)
+        Me.LblDescGlobal.Location = New System.Drawing.Point(10, 114)
         Me.LblDescGlobal.Name = "LblDescGlobal"
         Me.LblDescGlobal.Size = New System.Drawing.Size(140, 20)
         Me.LblDescGlobal.TabIndex = 6
@@ -129,14 +129,14 @@ Partial Class FrmParametros
         '
         'TxtDescGlobal
         '
-        Me.TxtDescGlobal.Location = New System.Drawing.Point(160, 100)
+        Me.TxtDescGlobal.Location = New System.Drawing.Point(160, 114)
         Me.TxtDescGlobal.Name = "TxtDescGlobal"
         Me.TxtDescGlobal.Size = New System.Drawing.Size(120, 20)
         Me.TxtDescGlobal.TabIndex = 7
         '
         'LblDescLineal
         '
-        Me.LblDescLineal.Location = New System.Drawing.Point(10, 130)
+        Me.LblDescLineal.Location = New System.Drawing.Point(10, 144)
         Me.LblDescLineal.Name = "LblDescLineal"
         Me.LblDescLineal.Size = New System.Drawing.Size(140, 20)
         Me.LblDescLineal.TabIndex = 8
@@ -144,14 +144,14 @@ Partial Class FrmParametros
         '
         'TxtDescLineal
         '
-        Me.TxtDescLineal.Location = New System.Drawing.Point(160, 130)
+        Me.TxtDescLineal.Location = New System.Drawing.Point(160, 144)
         Me.TxtDescLineal.Name = "TxtDescLineal"
         Me.TxtDescLineal.Size = New System.Drawing.Size(120, 20)
         Me.TxtDescLineal.TabIndex = 9
         '
         'LblComent
         '
-        Me.LblComent.Location = New System.Drawing.Point(10, 160)
+        Me.LblComent.Location = New System.Drawing.Point(10, 174)
         Me.LblComent.Name = "LblComent"
         Me.LblComent.Size = New System.Drawing.Size(140, 20)
         Me.LblComent.TabIndex = 10
@@ -159,7 +159,7 @@ Partial Class FrmParametros
         '
         'TxtComent
         '
-        Me.TxtComent.Location = New System.Drawing.Point(160, 160)
+        Me.TxtComent.Location = New System.Drawing.Point(160, 174)
         Me.TxtComent.Name = "TxtComent"
         Me.TxtComent.Size = New System.Drawing.Size(120, 20)
         Me.TxtComent.TabIndex = 11
@@ -181,7 +181,7 @@ Partial Class FrmParametros
         '
         'LblLarFam
         '
-        Me.LblLarFam.Location = New System.Drawing.Point(10, 10)
+        Me.LblLarFam.Location = New System.Drawing.Point(10, 24)
         Me.LblLarFam.Name = "LblLarFam"
         Me.LblLarFam.Size = New System.Drawing.Size(130, 20)
         Me.LblLarFam.TabIndex = 13
@@ -189,14 +189,14 @@ Partial Class FrmParametros
         '
         'TxtLarFam
         '
-        Me.TxtLarFam.Location = New System.Drawing.Point(150, 10)
+        Me.TxtLarFam.Location = New System.Drawing.Point(150, 24)
         Me.TxtLarFam.Name = "TxtLarFam"
         Me.TxtLarFam.Size = New System.Drawing.Size(80, 20)
         Me.TxtLarFam.TabIndex = 14
         '
         'LblLarSub
         '
-        Me.LblLarSub.Location = New System.Drawing.Point(10, 40)
+        Me.LblLarSub.Location = New System.Drawing.Point(10, 54)
         Me.LblLarSub.Name = "LblLarSub"
         Me.LblLarSub.Size = New System.Drawing.Size(130, 20)
         Me.LblLarSub.TabIndex = 15
@@ -204,14 +204,14 @@ Partial Class FrmParametros
         '
         'TxtLarSub
         '
-        Me.TxtLarSub.Location = New System.Drawing.Point(150, 40)
+        Me.TxtLarSub.Location = New System.Drawing.Point(150, 54)
         Me.TxtLarSub.Name = "TxtLarSub"
         Me.TxtLarSub.Size = New System.Drawing.Size(80, 20)
         Me.TxtLarSub.TabIndex = 16
         '
         'LblLarArt
         '
-        Me.LblLarArt.Location = New System.Drawing.Point(10, 70)
+        Me.LblLarArt.Location = New System.Drawing.Point(10, 84)
         Me.LblLarArt.Name = "LblLarArt"
         Me.LblLarArt.Size = New System.Drawing.Size(130, 20)
         Me.LblLarArt.TabIndex = 17
@@ -219,14 +219,14 @@ Partial Class FrmParametros
         '
         'TxtLarArt
         '
-        Me.TxtLarArt.Location = New System.Drawing.Point(150, 70)
+        Me.TxtLarArt.Location = New System.Drawing.Point(150, 84)
         Me.TxtLarArt.Name = "TxtLarArt"
         Me.TxtLarArt.Size = New System.Drawing.Size(80, 20)
         Me.TxtLarArt.TabIndex = 18
         '
         'ChkManejaSerie
         '
-        Me.ChkManejaSerie.Location = New System.Drawing.Point(10, 100)
+        Me.ChkManejaSerie.Location = New System.Drawing.Point(10, 114)
         Me.ChkManejaSerie.Name = "ChkManejaSerie"
         Me.ChkManejaSerie.Size = New System.Drawing.Size(220, 20)
         Me.ChkManejaSerie.TabIndex = 19
@@ -247,7 +247,7 @@ Partial Class FrmParametros
         '
         'LblDiasVal
         '
-        Me.LblDiasVal.Location = New System.Drawing.Point(10, 10)
+        Me.LblDiasVal.Location = New System.Drawing.Point(10, 24)
         Me.LblDiasVal.Name = "LblDiasVal"
         Me.LblDiasVal.Size = New System.Drawing.Size(130, 20)
         Me.LblDiasVal.TabIndex = 21
@@ -255,14 +255,14 @@ Partial Class FrmParametros
         '
         'TxtDiasVal
         '
-        Me.TxtDiasVal.Location = New System.Drawing.Point(150, 10)
+        Me.TxtDiasVal.Location = New System.Drawing.Point(150, 24)
         Me.TxtDiasVal.Name = "TxtDiasVal"
         Me.TxtDiasVal.Size = New System.Drawing.Size(80, 20)
         Me.TxtDiasVal.TabIndex = 22
         '
         'LblMaxDescuento
         '
-        Me.LblMaxDescuento.Location = New System.Drawing.Point(10, 40)
+        Me.LblMaxDescuento.Location = New System.Drawing.Point(10, 54)
         Me.LblMaxDescuento.Name = "LblMaxDescuento"
         Me.LblMaxDescuento.Size = New System.Drawing.Size(130, 20)
         Me.LblMaxDescuento.TabIndex = 23
@@ -270,14 +270,14 @@ Partial Class FrmParametros
         '
         'TxtMaxDescuento
         '
-        Me.TxtMaxDescuento.Location = New System.Drawing.Point(150, 40)
+        Me.TxtMaxDescuento.Location = New System.Drawing.Point(150, 54)
         Me.TxtMaxDescuento.Name = "TxtMaxDescuento"
         Me.TxtMaxDescuento.Size = New System.Drawing.Size(80, 20)
         Me.TxtMaxDescuento.TabIndex = 24
         '
         'ChkCotObligatoria
         '
-        Me.ChkCotObligatoria.Location = New System.Drawing.Point(10, 70)
+        Me.ChkCotObligatoria.Location = New System.Drawing.Point(10, 84)
         Me.ChkCotObligatoria.Name = "ChkCotObligatoria"
         Me.ChkCotObligatoria.Size = New System.Drawing.Size(220, 20)
         Me.ChkCotObligatoria.TabIndex = 25
@@ -298,7 +298,7 @@ Partial Class FrmParametros
         '
         'LblPeriodoCon
         '
-        Me.LblPeriodoCon.Location = New System.Drawing.Point(10, 10)
+        Me.LblPeriodoCon.Location = New System.Drawing.Point(10, 24)
         Me.LblPeriodoCon.Name = "LblPeriodoCon"
         Me.LblPeriodoCon.Size = New System.Drawing.Size(130, 20)
         Me.LblPeriodoCon.TabIndex = 27
@@ -306,14 +306,14 @@ Partial Class FrmParametros
         '
         'TxtPeriodoCon
         '
-        Me.TxtPeriodoCon.Location = New System.Drawing.Point(150, 10)
+        Me.TxtPeriodoCon.Location = New System.Drawing.Point(150, 24)
         Me.TxtPeriodoCon.Name = "TxtPeriodoCon"
         Me.TxtPeriodoCon.Size = New System.Drawing.Size(80, 20)
         Me.TxtPeriodoCon.TabIndex = 28
         '
         'LblMesCon
         '
-        Me.LblMesCon.Location = New System.Drawing.Point(10, 40)
+        Me.LblMesCon.Location = New System.Drawing.Point(10, 54)
         Me.LblMesCon.Name = "LblMesCon"
         Me.LblMesCon.Size = New System.Drawing.Size(130, 20)
         Me.LblMesCon.TabIndex = 29
@@ -321,14 +321,14 @@ Partial Class FrmParametros
         '
         'TxtMesCon
         '
-        Me.TxtMesCon.Location = New System.Drawing.Point(150, 40)
+        Me.TxtMesCon.Location = New System.Drawing.Point(150, 54)
         Me.TxtMesCon.Name = "TxtMesCon"
         Me.TxtMesCon.Size = New System.Drawing.Size(80, 20)
         Me.TxtMesCon.TabIndex = 30
         '
         'ChkFechaFijaCon
         '
-        Me.ChkFechaFijaCon.Location = New System.Drawing.Point(10, 70)
+        Me.ChkFechaFijaCon.Location = New System.Drawing.Point(10, 84)
         Me.ChkFechaFijaCon.Name = "ChkFechaFijaCon"
         Me.ChkFechaFijaCon.Size = New System.Drawing.Size(220, 20)
         Me.ChkFechaFijaCon.TabIndex = 31
