@@ -48,11 +48,18 @@ Partial Class FrmParametros
         Me.LblMaxDescuento = New DevComponents.DotNetBar.LabelX()
         Me.TxtMaxDescuento = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.ChkCotObligatoria = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.GrpContabilidad = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.LblPeriodoCon = New DevComponents.DotNetBar.LabelX()
+        Me.TxtPeriodoCon = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblMesCon = New DevComponents.DotNetBar.LabelX()
+        Me.TxtMesCon = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ChkFechaFijaCon = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.BtnGrabar = New DevComponents.DotNetBar.ButtonX()
         Me.BtnSalir = New DevComponents.DotNetBar.ButtonX()
         Me.GrpVentas.SuspendLayout()
         Me.GrpInventario.SuspendLayout()
         Me.GrpCotizaciones.SuspendLayout()
+        Me.GrpContabilidad.SuspendLayout()
         Me.SuspendLayout()
         '
         'GrpVentas
@@ -76,7 +83,7 @@ Partial Class FrmParametros
         '
         'LblIva
         '
-        Me.LblIva.Location = New System.Drawing.Point(10, 10)
+        Me.LblIva.Location = New System.Drawing.Point(10, 24)
         Me.LblIva.Name = "LblIva"
         Me.LblIva.Size = New System.Drawing.Size(140, 20)
         Me.LblIva.TabIndex = 1
@@ -84,14 +91,14 @@ Partial Class FrmParametros
         '
         'TxtIva
         '
-        Me.TxtIva.Location = New System.Drawing.Point(160, 10)
+        Me.TxtIva.Location = New System.Drawing.Point(160, 24)
         Me.TxtIva.Name = "TxtIva"
         Me.TxtIva.Size = New System.Drawing.Size(120, 20)
         Me.TxtIva.TabIndex = 2
         '
         'ChkFechaFija
         '
-        Me.ChkFechaFija.Location = New System.Drawing.Point(10, 40)
+        Me.ChkFechaFija.Location = New System.Drawing.Point(10, 54)
         Me.ChkFechaFija.Name = "ChkFechaFija"
         Me.ChkFechaFija.Size = New System.Drawing.Size(270, 20)
         Me.ChkFechaFija.TabIndex = 3
@@ -99,7 +106,7 @@ Partial Class FrmParametros
         '
         'LblFecha
         '
-        Me.LblFecha.Location = New System.Drawing.Point(10, 70)
+        Me.LblFecha.Location = New System.Drawing.Point(10, 84)
         Me.LblFecha.Name = "LblFecha"
         Me.LblFecha.Size = New System.Drawing.Size(140, 20)
         Me.LblFecha.TabIndex = 4
@@ -107,14 +114,14 @@ Partial Class FrmParametros
         '
         'TxtFecha
         '
-        Me.TxtFecha.Location = New System.Drawing.Point(160, 70)
+        Me.TxtFecha.Location = New System.Drawing.Point(160, 84)
         Me.TxtFecha.Name = "TxtFecha"
         Me.TxtFecha.Size = New System.Drawing.Size(120, 20)
         Me.TxtFecha.TabIndex = 5
         '
         'LblDescGlobal
         '
-        Me.LblDescGlobal.Location = New System.Drawing.Point(10, 100)
+        Me.LblDescGlobal.Location = New System.Drawing.Point(10, 114)
         Me.LblDescGlobal.Name = "LblDescGlobal"
         Me.LblDescGlobal.Size = New System.Drawing.Size(140, 20)
         Me.LblDescGlobal.TabIndex = 6
@@ -122,14 +129,14 @@ Partial Class FrmParametros
         '
         'TxtDescGlobal
         '
-        Me.TxtDescGlobal.Location = New System.Drawing.Point(160, 100)
+        Me.TxtDescGlobal.Location = New System.Drawing.Point(160, 114)
         Me.TxtDescGlobal.Name = "TxtDescGlobal"
         Me.TxtDescGlobal.Size = New System.Drawing.Size(120, 20)
         Me.TxtDescGlobal.TabIndex = 7
         '
         'LblDescLineal
         '
-        Me.LblDescLineal.Location = New System.Drawing.Point(10, 130)
+        Me.LblDescLineal.Location = New System.Drawing.Point(10, 144)
         Me.LblDescLineal.Name = "LblDescLineal"
         Me.LblDescLineal.Size = New System.Drawing.Size(140, 20)
         Me.LblDescLineal.TabIndex = 8
@@ -137,14 +144,14 @@ Partial Class FrmParametros
         '
         'TxtDescLineal
         '
-        Me.TxtDescLineal.Location = New System.Drawing.Point(160, 130)
+        Me.TxtDescLineal.Location = New System.Drawing.Point(160, 144)
         Me.TxtDescLineal.Name = "TxtDescLineal"
         Me.TxtDescLineal.Size = New System.Drawing.Size(120, 20)
         Me.TxtDescLineal.TabIndex = 9
         '
         'LblComent
         '
-        Me.LblComent.Location = New System.Drawing.Point(10, 160)
+        Me.LblComent.Location = New System.Drawing.Point(10, 174)
         Me.LblComent.Name = "LblComent"
         Me.LblComent.Size = New System.Drawing.Size(140, 20)
         Me.LblComent.TabIndex = 10
@@ -152,7 +159,7 @@ Partial Class FrmParametros
         '
         'TxtComent
         '
-        Me.TxtComent.Location = New System.Drawing.Point(160, 160)
+        Me.TxtComent.Location = New System.Drawing.Point(160, 174)
         Me.TxtComent.Name = "TxtComent"
         Me.TxtComent.Size = New System.Drawing.Size(120, 20)
         Me.TxtComent.TabIndex = 11
@@ -174,7 +181,7 @@ Partial Class FrmParametros
         '
         'LblLarFam
         '
-        Me.LblLarFam.Location = New System.Drawing.Point(10, 10)
+        Me.LblLarFam.Location = New System.Drawing.Point(10, 24)
         Me.LblLarFam.Name = "LblLarFam"
         Me.LblLarFam.Size = New System.Drawing.Size(130, 20)
         Me.LblLarFam.TabIndex = 13
@@ -182,14 +189,14 @@ Partial Class FrmParametros
         '
         'TxtLarFam
         '
-        Me.TxtLarFam.Location = New System.Drawing.Point(150, 10)
+        Me.TxtLarFam.Location = New System.Drawing.Point(150, 24)
         Me.TxtLarFam.Name = "TxtLarFam"
         Me.TxtLarFam.Size = New System.Drawing.Size(80, 20)
         Me.TxtLarFam.TabIndex = 14
         '
         'LblLarSub
         '
-        Me.LblLarSub.Location = New System.Drawing.Point(10, 40)
+        Me.LblLarSub.Location = New System.Drawing.Point(10, 54)
         Me.LblLarSub.Name = "LblLarSub"
         Me.LblLarSub.Size = New System.Drawing.Size(130, 20)
         Me.LblLarSub.TabIndex = 15
@@ -197,14 +204,14 @@ Partial Class FrmParametros
         '
         'TxtLarSub
         '
-        Me.TxtLarSub.Location = New System.Drawing.Point(150, 40)
+        Me.TxtLarSub.Location = New System.Drawing.Point(150, 54)
         Me.TxtLarSub.Name = "TxtLarSub"
         Me.TxtLarSub.Size = New System.Drawing.Size(80, 20)
         Me.TxtLarSub.TabIndex = 16
         '
         'LblLarArt
         '
-        Me.LblLarArt.Location = New System.Drawing.Point(10, 70)
+        Me.LblLarArt.Location = New System.Drawing.Point(10, 84)
         Me.LblLarArt.Name = "LblLarArt"
         Me.LblLarArt.Size = New System.Drawing.Size(130, 20)
         Me.LblLarArt.TabIndex = 17
@@ -212,14 +219,14 @@ Partial Class FrmParametros
         '
         'TxtLarArt
         '
-        Me.TxtLarArt.Location = New System.Drawing.Point(150, 70)
+        Me.TxtLarArt.Location = New System.Drawing.Point(150, 84)
         Me.TxtLarArt.Name = "TxtLarArt"
         Me.TxtLarArt.Size = New System.Drawing.Size(80, 20)
         Me.TxtLarArt.TabIndex = 18
         '
         'ChkManejaSerie
         '
-        Me.ChkManejaSerie.Location = New System.Drawing.Point(10, 100)
+        Me.ChkManejaSerie.Location = New System.Drawing.Point(10, 114)
         Me.ChkManejaSerie.Name = "ChkManejaSerie"
         Me.ChkManejaSerie.Size = New System.Drawing.Size(220, 20)
         Me.ChkManejaSerie.TabIndex = 19
@@ -240,7 +247,7 @@ Partial Class FrmParametros
         '
         'LblDiasVal
         '
-        Me.LblDiasVal.Location = New System.Drawing.Point(10, 10)
+        Me.LblDiasVal.Location = New System.Drawing.Point(10, 24)
         Me.LblDiasVal.Name = "LblDiasVal"
         Me.LblDiasVal.Size = New System.Drawing.Size(130, 20)
         Me.LblDiasVal.TabIndex = 21
@@ -248,14 +255,14 @@ Partial Class FrmParametros
         '
         'TxtDiasVal
         '
-        Me.TxtDiasVal.Location = New System.Drawing.Point(150, 10)
+        Me.TxtDiasVal.Location = New System.Drawing.Point(150, 24)
         Me.TxtDiasVal.Name = "TxtDiasVal"
         Me.TxtDiasVal.Size = New System.Drawing.Size(80, 20)
         Me.TxtDiasVal.TabIndex = 22
         '
         'LblMaxDescuento
         '
-        Me.LblMaxDescuento.Location = New System.Drawing.Point(10, 40)
+        Me.LblMaxDescuento.Location = New System.Drawing.Point(10, 54)
         Me.LblMaxDescuento.Name = "LblMaxDescuento"
         Me.LblMaxDescuento.Size = New System.Drawing.Size(130, 20)
         Me.LblMaxDescuento.TabIndex = 23
@@ -263,43 +270,95 @@ Partial Class FrmParametros
         '
         'TxtMaxDescuento
         '
-        Me.TxtMaxDescuento.Location = New System.Drawing.Point(150, 40)
+        Me.TxtMaxDescuento.Location = New System.Drawing.Point(150, 54)
         Me.TxtMaxDescuento.Name = "TxtMaxDescuento"
         Me.TxtMaxDescuento.Size = New System.Drawing.Size(80, 20)
         Me.TxtMaxDescuento.TabIndex = 24
         '
         'ChkCotObligatoria
         '
-        Me.ChkCotObligatoria.Location = New System.Drawing.Point(10, 70)
+        Me.ChkCotObligatoria.Location = New System.Drawing.Point(10, 84)
         Me.ChkCotObligatoria.Name = "ChkCotObligatoria"
         Me.ChkCotObligatoria.Size = New System.Drawing.Size(220, 20)
         Me.ChkCotObligatoria.TabIndex = 25
         Me.ChkCotObligatoria.Text = "Cotización obligatoria"
         '
+        'GrpContabilidad
+        '
+        Me.GrpContabilidad.Controls.Add(Me.LblPeriodoCon)
+        Me.GrpContabilidad.Controls.Add(Me.TxtPeriodoCon)
+        Me.GrpContabilidad.Controls.Add(Me.LblMesCon)
+        Me.GrpContabilidad.Controls.Add(Me.TxtMesCon)
+        Me.GrpContabilidad.Controls.Add(Me.ChkFechaFijaCon)
+        Me.GrpContabilidad.Location = New System.Drawing.Point(848, 12)
+        Me.GrpContabilidad.Name = "GrpContabilidad"
+        Me.GrpContabilidad.Size = New System.Drawing.Size(250, 230)
+        Me.GrpContabilidad.TabIndex = 26
+        Me.GrpContabilidad.Text = "Contabilidad"
+        '
+        'LblPeriodoCon
+        '
+        Me.LblPeriodoCon.Location = New System.Drawing.Point(10, 24)
+        Me.LblPeriodoCon.Name = "LblPeriodoCon"
+        Me.LblPeriodoCon.Size = New System.Drawing.Size(130, 20)
+        Me.LblPeriodoCon.TabIndex = 27
+        Me.LblPeriodoCon.Text = "Período"
+        '
+        'TxtPeriodoCon
+        '
+        Me.TxtPeriodoCon.Location = New System.Drawing.Point(150, 24)
+        Me.TxtPeriodoCon.Name = "TxtPeriodoCon"
+        Me.TxtPeriodoCon.Size = New System.Drawing.Size(80, 20)
+        Me.TxtPeriodoCon.TabIndex = 28
+        '
+        'LblMesCon
+        '
+        Me.LblMesCon.Location = New System.Drawing.Point(10, 54)
+        Me.LblMesCon.Name = "LblMesCon"
+        Me.LblMesCon.Size = New System.Drawing.Size(130, 20)
+        Me.LblMesCon.TabIndex = 29
+        Me.LblMesCon.Text = "Mes"
+        '
+        'TxtMesCon
+        '
+        Me.TxtMesCon.Location = New System.Drawing.Point(150, 54)
+        Me.TxtMesCon.Name = "TxtMesCon"
+        Me.TxtMesCon.Size = New System.Drawing.Size(80, 20)
+        Me.TxtMesCon.TabIndex = 30
+        '
+        'ChkFechaFijaCon
+        '
+        Me.ChkFechaFijaCon.Location = New System.Drawing.Point(10, 84)
+        Me.ChkFechaFijaCon.Name = "ChkFechaFijaCon"
+        Me.ChkFechaFijaCon.Size = New System.Drawing.Size(220, 20)
+        Me.ChkFechaFijaCon.TabIndex = 31
+        Me.ChkFechaFijaCon.Text = "Fecha fija"
+        '
         'BtnGrabar
         '
-        Me.BtnGrabar.Location = New System.Drawing.Point(650, 255)
+        Me.BtnGrabar.Location = New System.Drawing.Point(912, 255)
         Me.BtnGrabar.Name = "BtnGrabar"
         Me.BtnGrabar.Size = New System.Drawing.Size(90, 30)
-        Me.BtnGrabar.TabIndex = 26
+        Me.BtnGrabar.TabIndex = 32
         Me.BtnGrabar.Text = "Grabar"
         '
         'BtnSalir
         '
-        Me.BtnSalir.Location = New System.Drawing.Point(746, 255)
+        Me.BtnSalir.Location = New System.Drawing.Point(1008, 255)
         Me.BtnSalir.Name = "BtnSalir"
         Me.BtnSalir.Size = New System.Drawing.Size(90, 30)
-        Me.BtnSalir.TabIndex = 27
+        Me.BtnSalir.TabIndex = 33
         Me.BtnSalir.Text = "Salir"
         '
         'FrmParametros
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(850, 300)
+        Me.ClientSize = New System.Drawing.Size(1112, 300)
         Me.Controls.Add(Me.GrpVentas)
         Me.Controls.Add(Me.GrpInventario)
         Me.Controls.Add(Me.GrpCotizaciones)
+        Me.Controls.Add(Me.GrpContabilidad)
         Me.Controls.Add(Me.BtnGrabar)
         Me.Controls.Add(Me.BtnSalir)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -310,6 +369,7 @@ Partial Class FrmParametros
         Me.GrpVentas.ResumeLayout(False)
         Me.GrpInventario.ResumeLayout(False)
         Me.GrpCotizaciones.ResumeLayout(False)
+        Me.GrpContabilidad.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -340,6 +400,12 @@ Partial Class FrmParametros
     Friend WithEvents LblMaxDescuento As DevComponents.DotNetBar.LabelX
     Friend WithEvents TxtMaxDescuento As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents ChkCotObligatoria As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents GrpContabilidad As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LblPeriodoCon As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtPeriodoCon As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblMesCon As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtMesCon As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents ChkFechaFijaCon As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents BtnGrabar As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnSalir As DevComponents.DotNetBar.ButtonX
 End Class

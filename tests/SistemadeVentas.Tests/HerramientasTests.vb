@@ -8,6 +8,25 @@ Public Class HerramientasTests
         Return frm.Controls.Find(nombre, True)(0)
     End Function
 
+    Private Shared Sub Invocar(ByVal frm As Object, ByVal metodo As String)
+        frm.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Answers Yes to the next message box (ClsPerfilesModulos.Grabar_Perfil asks before it saves).</summary>
+    Private Shared Sub ResponderSi()
+        Dim t As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f As Windows.Forms.Form In Windows.Forms.Application.OpenForms
+                                   If f.Modal Then
+                                       t.Stop()
+                                       f.DialogResult = Windows.Forms.DialogResult.Yes
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
     <Fact>
     Public Sub Parametros_LoGrabadoEsLoQueLeeElProximoInicio()
         Using bd As New BaseDemo()
@@ -18,7 +37,9 @@ Public Class HerramientasTests
             Control(frm, "ChkFechaFija").Checked = True
             Control(frm, "TxtLarArt").Text = "12"
             Control(frm, "TxtDiasVal").Text = "30"
+            Control(frm, "TxtMesCon").Text = "11"
             Control(frm, "BtnGrabar").PerformClick()
+            Assert.Equal("Parámetros Grabados", Control(Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Last(Function(f) f.Name = "BalloonInfo"), "LblMensaje1").Text)
             frm.Close()
 
             Dim ven = bd.Nuevo("ParametrosVen")
@@ -31,6 +52,136 @@ Public Class HerramientasTests
             Dim cot = bd.Nuevo("ClsParamCot")
             cot.Leer()
             Assert.Equal("30", CStr(cot.dias_val))
+            Dim con = bd.Nuevo("ClsParametrosCon")
+            con.Leer()
+            Assert.Equal(11, con.Mes)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PerfilSinCotizaciones_SuUsuarioNuevoNoVeLosBotonesDeCotizacion()
+        Using bd As New BaseDemo()
+            Dim perfiles = bd.Formulario("FrmPerfiles")
+            bd.Variable("idContrato") = 1
+            perfiles.Show()
+            Control(perfiles, "TxtCodigo").Text = "VENTAS"
+            Invocar(perfiles, "TxtCodigo_Validated")
+            Control(perfiles, "TxtNombre").Text = "Vendedor sin cotizaciones"
+            For Each fila As Data.DataRow In CType(Control(perfiles, "DgvPermisos").DataSource, Data.DataTable).Rows
+                fila("Lectura") = fila("CodModulo") <> "NODO001"
+            Next
+            ResponderSi()
+            Control(perfiles, "BtnGrabar").PerformClick()
+            Control(perfiles, "BtnUsuarios").PerformClick()
+            perfiles.Close()
+
+            Dim usuarios = Windows.Forms.Application.OpenForms("FrmUsuarios")
+            Control(usuarios, "txtLogin").Text = "VENDEDOR1"
+            Control(usuarios, "TxtNombre").Text = "Vendedor Uno"
+            Control(usuarios, "CmbPerfil").SelectedValue = "VENTAS"
+            Control(usuarios, "BtnGrabar").PerformClick()
+            usuarios.Close()
+
+            ' As the start does for the login of its session: the main window (which wants a thread of
+            ' its own apartment) reads the login's permissions and enables its ribbon.
+            Dim botones As Boolean() = Nothing
+            Dim fallo As Exception = Nothing
+            Dim hilo As New Threading.Thread(
+                Sub()
+                    Try
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    bd.Variable("login_id") = "VENDEDOR1"
+                    menu.GetType().GetField("IngModulos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(menu, bd.Nuevo("ClsIngModulos"))
+                    menu.Confirma_Menu()
+                    Dim item = Function(nombre As String) menu.GetType().GetProperty(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(menu)
+                    botones = {item("BtnCotAceptadas").Enabled, item("RibbonTabItemCot").Visible, item("BtnPedido").Enabled}
+                    menu.Dispose()
+                    Catch ex As Exception
+                        fallo = ex
+                    End Try
+                End Sub)
+            hilo.SetApartmentState(Threading.ApartmentState.STA)
+            hilo.Start()
+            hilo.Join()
+            Assert.Null(fallo)
+            Assert.Equal({False, False, True}, botones)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CierreDeMes_QuedaCerradoAlVolverAAbrirLaPantalla()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmAbreCierraMes")
+            frm.Show()
+            Control(frm, "ChkMes03").Checked = True
+            Control(frm, "BtnGrabar").PerformClick()
+            Control(frm, "CmbSistema").SelectedIndex = 1
+            Control(frm, "ChkMes07").Checked = True
+            Control(frm, "BtnGrabar").PerformClick()
+            frm.Close()
+
+            Dim ven = bd.Nuevo("ParametrosVen")
+            ven.año = Date.Now.Year
+            Assert.True(ven.Leer_Periodo())
+            Assert.True(ven.mes03)
+            Assert.False(ven.mes04)
+            frm = bd.Formulario("FrmAbreCierraMes")
+            frm.Show()
+            Control(frm, "CmbSistema").SelectedIndex = 1
+            Assert.True(Control(frm, "ChkMes07").Checked)
+            Assert.False(Control(frm, "ChkMes03").Checked)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Actualizacion_DiceQueVersionInstalarYSeCierra()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmActualizacion")
+            bd.Variable("version_Sistema") = "2.0.0.0"
+            frm.sistema = 4
+            frm.Show()
+            Assert.Contains("Versión requerida por la base de datos: 2.0.0.0", Control(frm, "LblVersiones").Text)
+            Assert.Contains("instalar la versión 2.0.0.0", Control(frm, "LblOrigen").Text)
+            Control(frm, "BtnCerrar").PerformClick()
+            Assert.True(frm.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Registro_EmpresaSinRegistroQuedaRegistrada()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("DELETE FROM Prixus.dbo.Empresas")
+            Dim frm = bd.Formulario("FrmRegistro")
+            bd.Variable("idContrato") = 1
+            frm.Show()
+            Assert.Equal("76123456", Control(frm, "TxtRut").Text)
+            Control(frm, "TxtDigito").Text = "0"
+            Control(frm, "TxtEmpresa").Text = "Comercial Nueva SpA"
+            Control(frm, "CmbComuna").SelectedValue = 13101
+            Control(frm, "BtnGrabar").PerformClick()
+
+            Dim registro = bd.Nuevo("Registro")
+            Assert.True(registro.Leer())
+            Assert.Equal("Comercial Nueva SpA", registro.empresa)
+            Assert.Equal("Santiago", registro.comuna)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Usuario_SinLoginNoSeGraba()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmUsuarios")
+            frm.Show()
+            Control(frm, "TxtNombre").Text = "Sin Login"
+            Control(frm, "CmbPerfil").SelectedValue = "ADMIN"
+            ResponderSi()
+            Control(frm, "BtnGrabar").PerformClick()
+            frm.Close()
+            Using cn As New SqlClient.SqlConnection(bd.StrCon)
+                cn.Open()
+                Assert.Equal(0, CInt(New SqlClient.SqlCommand("SELECT COUNT(*) FROM Prixus.dbo.Usuarios WHERE nombre = 'Sin Login'", cn).ExecuteScalar()))
+            End Using
         End Using
     End Sub
 
