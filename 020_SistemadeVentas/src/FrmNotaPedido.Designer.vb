@@ -29,6 +29,8 @@ Partial Class FrmNotaPedido
         Me.BtnAdicional = New DevComponents.DotNetBar.ButtonX()
         Me.BtnFechas = New DevComponents.DotNetBar.ButtonX()
         Me.BtnCotizacion = New DevComponents.DotNetBar.ButtonX()
+        Me.LabelX17 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtCodigo = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
         Me.txtNuminv = New System.Windows.Forms.TextBox()
         Me.LabelX2 = New DevComponents.DotNetBar.LabelX()
@@ -122,6 +124,21 @@ Partial Class FrmNotaPedido
         Me.BtnCotizacion.Size = New System.Drawing.Size(120, 26)
         Me.BtnCotizacion.TabIndex = 42
         Me.BtnCotizacion.Text = "Desde Cotización"
+        '
+        'LabelX17
+        '
+        Me.LabelX17.Location = New System.Drawing.Point(500, 148)
+        Me.LabelX17.Name = "LabelX17"
+        Me.LabelX17.Size = New System.Drawing.Size(50, 20)
+        Me.LabelX17.TabIndex = 43
+        Me.LabelX17.Text = "Código"
+        '
+        'TxtCodigo
+        '
+        Me.TxtCodigo.Location = New System.Drawing.Point(556, 148)
+        Me.TxtCodigo.Name = "TxtCodigo"
+        Me.TxtCodigo.Size = New System.Drawing.Size(120, 20)
+        Me.TxtCodigo.TabIndex = 44
         '
         'LabelX1
         '
@@ -301,6 +318,7 @@ Partial Class FrmNotaPedido
         Me.DgvDetalle.Name = "DgvDetalle"
         Me.DgvDetalle.Size = New System.Drawing.Size(760, 240)
         Me.DgvDetalle.TabIndex = 28
+        Me.DgvDetalle.AllowUserToAddRows = False
         '
         'LabelX11
         '
@@ -425,6 +443,8 @@ Partial Class FrmNotaPedido
         Me.Controls.Add(Me.BtnAdicional)
         Me.Controls.Add(Me.BtnFechas)
         Me.Controls.Add(Me.BtnCotizacion)
+        Me.Controls.Add(Me.LabelX17)
+        Me.Controls.Add(Me.TxtCodigo)
         Me.Controls.Add(Me.LabelX1)
         Me.Controls.Add(Me.txtNuminv)
         Me.Controls.Add(Me.LabelX2)
@@ -475,6 +495,8 @@ Partial Class FrmNotaPedido
     Friend WithEvents BtnAdicional As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnFechas As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnCotizacion As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LabelX17 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtCodigo As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
     Friend WithEvents txtNuminv As System.Windows.Forms.TextBox
     Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX

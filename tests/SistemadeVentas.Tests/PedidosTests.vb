@@ -45,17 +45,16 @@ Public Class PedidosTests
         End Using
     End Function
 
-    ''' <summary>Adds a line as the user does: the code typed in the grid, then its quantity.</summary>
+    ''' <summary>Adds a line as the user does: the code typed and Enter, then its quantity in the grid.</summary>
     Private Shared Sub Linea(ByVal f As Form, ByVal codbus As String, ByVal cantidad As Decimal)
+        Dim codigo As TextBox = Control(f, "TxtCodigo")
+        codigo.Text = codbus
+        f.GetType().GetMethod("TxtCodigo_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {codigo, New KeyEventArgs(Keys.Enter)})
         Dim dgv As DataGridView = Control(f, "DgvDetalle")
-        Dim dt As Data.DataTable = dgv.DataSource
-        Dim fila = dt.Rows.Add()
-        fila("codbus") = codbus
-        dgv.CurrentCell = dgv.Rows(dt.Rows.Count - 1).Cells("codbus")
-        Dim fin = f.GetType().GetMethod("DgvDetalle_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        fin.Invoke(f, {dgv, New DataGridViewCellEventArgs(dgv.Columns("codbus").Index, dt.Rows.Count - 1)})
-        fila("cantidad") = cantidad
-        fin.Invoke(f, {dgv, New DataGridViewCellEventArgs(dgv.Columns("cantidad").Index, dt.Rows.Count - 1)})
+        Dim fila As Integer = dgv.Rows.Count - 1
+        dgv.Rows(fila).Cells("cantidad").Value = cantidad
+        f.GetType().GetMethod("DgvDetalle_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(f, {dgv, New DataGridViewCellEventArgs(dgv.Columns("cantidad").Index, fila)})
     End Sub
 
     <Fact>
