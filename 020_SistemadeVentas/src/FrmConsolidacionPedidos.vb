@@ -59,6 +59,7 @@ Public Class FrmConsolidacionPedidos
         DgvLineas.Columns("nomcte").HeaderText = "Cliente"
         DgvLineas.Columns("cod_articulo").HeaderText = "Código"
         DgvLineas.Columns("nomart").HeaderText = "Descripción"
+        DgvLineas.Columns("cantidad").HeaderText = "Cantidad"
         DgvLineas.Columns("saldo").HeaderText = "Por Consolidar"
         DgvLineas.Columns("picking").HeaderText = "Consolidado"
         DgvLineas.Columns("consolidar").HeaderText = "Consolidar"

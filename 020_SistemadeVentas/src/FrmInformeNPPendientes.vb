@@ -2,9 +2,7 @@
 Public Class FrmInformeNPPendientes
 
     Private Sub FrmInformeNPPendientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        DtpDesde.Value = New Date(Today.Year, Today.Month, 1)
-        DtpHasta.Value = Today
-        FrmInformePedidos.CargaVendedores(CmbVendedor)
+        FrmInformePedidos.CargaFiltros(DtpDesde, DtpHasta, CmbVendedor)
     End Sub
 
     Private Sub BtnInforme_Click(sender As Object, e As EventArgs) Handles BtnInforme.Click

@@ -6,9 +6,7 @@
 Public Class FrmInformePedidos
 
     Private Sub FrmInformePedidos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        DtpDesde.Value = New Date(Today.Year, Today.Month, 1)
-        DtpHasta.Value = Today
-        CargaVendedores(CmbVendedor)
+        CargaFiltros(DtpDesde, DtpHasta, CmbVendedor)
         CmbTipo.Items.AddRange({"Emitidos", "Pendientes"})
         CmbTipo.SelectedIndex = 0
     End Sub
@@ -23,8 +21,12 @@ Public Class FrmInformePedidos
             {"Vendedores", CInt(CmbVendedor.SelectedValue)}, {"tipo", CmbTipo.SelectedIndex + 1}})
     End Function
 
-    ''' <summary>"(TODOS)" = 0 and the sellers, for the reports' seller filter.</summary>
-    Friend Shared Sub CargaVendedores(ByVal cmb As ComboBox)
+    ''' <summary>The reports' filters: this month as the period, when there is one, and "(TODOS)" = 0 and the sellers.</summary>
+    Friend Shared Sub CargaFiltros(ByVal desde As DateTimePicker, ByVal hasta As DateTimePicker, ByVal cmb As ComboBox)
+        If desde IsNot Nothing Then
+            desde.Value = New Date(Today.Year, Today.Month, 1)
+            hasta.Value = Today
+        End If
         Dim dt As New DataTable
         Using cn As New SqlClient.SqlConnection(StrCon)
             Call New SqlClient.SqlDataAdapter("SELECT 0 AS codven, '(TODOS)' AS nomven UNION SELECT codven, nomven FROM venVendedores ORDER BY codven", cn).Fill(dt)

@@ -8,9 +8,7 @@ Public Class FrmPedidosporArticulo
 
     Private Sub FrmPedidosporArticulo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Text = If(tipo = 1, "Cotizaciones", "Pedidos") & " por Artículo"
-        DtpDesde.Value = New Date(Today.Year, Today.Month, 1)
-        DtpHasta.Value = Today
-        FrmInformePedidos.CargaVendedores(CmbVendedor)
+        FrmInformePedidos.CargaFiltros(DtpDesde, DtpHasta, CmbVendedor)
     End Sub
 
     Private Sub BtnInforme_Click(sender As Object, e As EventArgs) Handles BtnInforme.Click

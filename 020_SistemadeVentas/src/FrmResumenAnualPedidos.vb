@@ -3,7 +3,7 @@ Public Class FrmResumenAnualPedidos
 
     Private Sub FrmResumenAnualPedidos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TxtPeriodo.Text = Today.Year.ToString
-        FrmInformePedidos.CargaVendedores(CmbVendedor)
+        FrmInformePedidos.CargaFiltros(Nothing, Nothing, CmbVendedor)
     End Sub
 
     Private Sub BtnInforme_Click(sender As Object, e As EventArgs) Handles BtnInforme.Click
