@@ -225,9 +225,18 @@ GO
 CREATE TABLE conAnalisis (
     codigoAnalisis int NOT NULL PRIMARY KEY,
     descripcion varchar(100) NOT NULL,
-    tipoanalisis int NOT NULL DEFAULT 1
+    tipoanalisis int NOT NULL DEFAULT 1,
+    ctacontable varchar(30) NULL,
+    item int NOT NULL DEFAULT 0
 )
 INSERT INTO conAnalisis (codigoAnalisis, descripcion, tipoanalisis) VALUES (1, 'VENTA DIRECTA', 1)
+GO
+-- Additional taxes (ClsImpuestos) that an order line may carry: code (tip_impadi), name and rate in percent.
+CREATE TABLE VenImpuestos (
+    codigo int NOT NULL PRIMARY KEY,
+    descripcion varchar(100) NOT NULL,
+    valor decimal(18,4) NOT NULL DEFAULT 0
+)
 GO
 -- Pending order lines (report 018): what is left to dispatch of each line of the pending orders
 -- (estado 0) of a period; 0 means all for a number range end, the client, branch, seller and analysis.
@@ -371,4 +380,16 @@ WHERE n.coddoc = 1 AND CONVERT(date, d.fecha_entrega) BETWEEN CONVERT(date, @ent
     AND (@codfam = '' OR @codfam = '0' OR i.codfam = @codfam) AND (@codsub = '' OR @codsub = '0' OR i.codsub = @codsub)
     AND (@codbusini = '' OR d.cod_articulo >= @codbusini) AND (@codbusfin = '' OR d.cod_articulo <= @codbusfin)
 ORDER BY d.cod_articulo, n.numdoc
+GO
+-- A client's dispatch addresses (Clientes.LeerDespacho/GrabarDespacho, FrmDirDespacho), which an order
+-- line may be sent to (FrmAdicional_LineaDetallePro).
+CREATE TABLE conDirecciones (
+    coddes int IDENTITY(1,1) PRIMARY KEY,
+    rutcte int NOT NULL,
+    dirdes varchar(200) NOT NULL,
+    comdes varchar(100) NULL,
+    ciudes varchar(100) NULL,
+    regdes varchar(100) NULL
+)
+INSERT INTO conDirecciones (rutcte, dirdes, comdes, ciudes, regdes) VALUES (77111222, 'Bodega Quilicura, Av. Lo Echevers 550', 'QUILICURA', 'SANTIAGO', 'METROPOLITANA')
 GO

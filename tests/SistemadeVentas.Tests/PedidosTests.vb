@@ -216,6 +216,29 @@ Public Class PedidosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DirDespacho_AgregaYEliminaDireccionesDelCliente()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmDirDespacho")
+            bd.Variable("txtrutCliente_G") = "77111222"
+            f.Show()
+            Dim dgv As DataGridView = Control(f, "DgvDirecciones")
+            Assert.Equal(1, dgv.Rows.Count)
+            Control(f, "TxtDirdes").Text = "Los Aromos 120"
+            Control(f, "TxtComdes").Text = "MAIPU"
+            CType(Control(f, "BtnGrabar"), Button).PerformClick()
+            Assert.Equal("MAIPU", Valor(bd, "SELECT comdes FROM conDirecciones WHERE rutcte = 77111222 AND dirdes = 'Los Aromos 120'"))
+            ' listed by address: the new one comes after the demo warehouse; chosen and deleted
+            f.GetType().GetMethod("DgvDirecciones_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(f, {dgv, New DataGridViewCellEventArgs(1, 1)})
+            Assert.Equal("Los Aromos 120", Control(f, "TxtDirdes").Text)
+            CType(Control(f, "BtnEliminar"), Button).PerformClick()
+            f.Close()
+            Assert.Equal(1, CInt(Valor(bd, "SELECT COUNT(*) FROM conDirecciones WHERE rutcte = 77111222")))
+            Assert.Equal(0, CInt(Valor(bd, "SELECT COUNT(*) FROM conDirecciones WHERE dirdes = 'Los Aromos 120'")))
+        End Using
+    End Sub
+
     ''' <summary>The texts of every page of a rendered report.</summary>
     Private Shared Function Textos(ByVal report As Object) As String
         Dim s As New Text.StringBuilder
