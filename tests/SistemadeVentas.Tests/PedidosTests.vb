@@ -103,6 +103,32 @@ Public Class PedidosTests
     End Sub
 
     <Fact>
+    Public Sub NotaPedido_TotalesConDescuentoDeLineaExentoEImpuestoAdicional()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmNotaPedido")
+            f.Show()
+            Linea(f, "0101001", 2)
+            Linea(f, "0101002", 4)
+            Dim dgv As DataGridView = Control(f, "DgvDetalle")
+            Dim dt As Data.DataTable = dgv.DataSource
+            dt.Rows(0)("tip_impadi") = 27 : dt.Rows(0)("porcadicional") = 10D
+            dt.Rows(1)("Exento") = 1
+            ' 10 % off the hammers, as the line dialog hands it back
+            dgv.CurrentCell = dgv.Rows(0).Cells("codbus")
+            bd.Variable("adicional_detalle") = New Collections.Generic.Dictionary(Of String, String) From {{"porcdescuento", "10"}, {"descuento", "0"}}
+            f.GetType().GetMethod("actualiza_linea").Invoke(f, {True})
+            ' 20000 - 2000 net with 1800 of tax 27, 10000 exempt, 19 % IVA on the net only
+            Assert.Equal(18000D, CDec(Control(f, "TxtNeto").Tag))
+            Assert.Equal(10000D, CDec(Control(f, "TxtExento").Tag))
+            Assert.Equal(3420D, CDec(Control(f, "TxtIva").Tag))
+            Assert.Equal(33220D, CDec(Control(f, "TxtTotal").Tag))
+            Dim impuestos As Data.DataTable = f.GetType().GetField("Imp_adicionales").GetValue(f)
+            Assert.Equal(1800D, CDec(impuestos.Rows.Find(27)("monto")))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NotaPedido_SinLineasNoSeGraba()
         Using bd As New BaseDemo()
             Dim f As Form = bd.Formulario("FrmNotaPedido")
