@@ -393,3 +393,14 @@ CREATE TABLE conDirecciones (
 )
 INSERT INTO conDirecciones (rutcte, dirdes, comdes, ciudes, regdes) VALUES (77111222, 'Bodega Quilicura, Av. Lo Echevers 550', 'QUILICURA', 'SANTIAGO', 'METROPOLITANA')
 GO
+-- The documents that answer an order (FrmReferencias): each document of cotReferencias for order @numdoc
+-- (its type, number and date) with the order's voucher; @tipo only chooses the columns the form shows.
+CREATE PROCEDURE sp_venReferencias @tipo int, @coddoc int, @numdoc bigint
+AS
+SELECT DISTINCT ISNULL(d.nomdoc, '') AS nomdoc, r.Num_ref AS numdocref, r.fecha AS fecdocref, n.vale, n.fechavale
+FROM cotReferencias AS r
+    INNER JOIN cotNotaPedido AS n ON n.coddoc = @coddoc AND n.numdoc = r.Num_NP
+    LEFT JOIN VenDocumentos AS d ON d.grudoc = 50 AND d.coddoc = r.Tip_ref
+WHERE r.Num_NP = @numdoc
+ORDER BY r.Num_ref
+GO

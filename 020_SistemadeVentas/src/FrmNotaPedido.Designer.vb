@@ -31,6 +31,7 @@ Partial Class FrmNotaPedido
         Me.BtnCotizacion = New DevComponents.DotNetBar.ButtonX()
         Me.LabelX17 = New DevComponents.DotNetBar.LabelX()
         Me.TxtCodigo = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.BtnReferencias = New DevComponents.DotNetBar.ButtonX()
         Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
         Me.txtNuminv = New System.Windows.Forms.TextBox()
         Me.LabelX2 = New DevComponents.DotNetBar.LabelX()
@@ -139,6 +140,14 @@ Partial Class FrmNotaPedido
         Me.TxtCodigo.Name = "TxtCodigo"
         Me.TxtCodigo.Size = New System.Drawing.Size(120, 20)
         Me.TxtCodigo.TabIndex = 44
+        '
+        'BtnReferencias
+        '
+        Me.BtnReferencias.Location = New System.Drawing.Point(682, 145)
+        Me.BtnReferencias.Name = "BtnReferencias"
+        Me.BtnReferencias.Size = New System.Drawing.Size(90, 24)
+        Me.BtnReferencias.TabIndex = 45
+        Me.BtnReferencias.Text = "Referencias"
         '
         'LabelX1
         '
@@ -445,6 +454,7 @@ Partial Class FrmNotaPedido
         Me.Controls.Add(Me.BtnCotizacion)
         Me.Controls.Add(Me.LabelX17)
         Me.Controls.Add(Me.TxtCodigo)
+        Me.Controls.Add(Me.BtnReferencias)
         Me.Controls.Add(Me.LabelX1)
         Me.Controls.Add(Me.txtNuminv)
         Me.Controls.Add(Me.LabelX2)
@@ -497,6 +507,7 @@ Partial Class FrmNotaPedido
     Friend WithEvents BtnCotizacion As DevComponents.DotNetBar.ButtonX
     Friend WithEvents LabelX17 As DevComponents.DotNetBar.LabelX
     Friend WithEvents TxtCodigo As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents BtnReferencias As DevComponents.DotNetBar.ButtonX
     Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
     Friend WithEvents txtNuminv As System.Windows.Forms.TextBox
     Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX

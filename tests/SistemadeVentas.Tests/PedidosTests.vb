@@ -129,6 +129,26 @@ Public Class PedidosTests
     End Sub
 
     <Fact>
+    Public Sub NotaPedido_ReferenciasMuestraLosDocumentosDelPedido()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmNotaPedido")
+            bd.Variable("folio") = "202"
+            bd.Variable("abrirdoc") = True
+            f.Show()
+            Dim documentos As New List(Of String)
+            Responder("FrmReferencias", Sub(d)
+                                              For Each r As DataGridViewRow In CType(Control(d, "DGVReferencias"), DataGridView).Rows
+                                                  documentos.Add(r.Cells(4).Value & " " & r.Cells(5).Value)
+                                              Next
+                                              d.Close()
+                                          End Sub)
+            CType(Control(f, "BtnReferencias"), Button).PerformClick()
+            f.Close()
+            Assert.Equal({"GUIA DE DESPACHO ELECTRONICA 5001"}, documentos)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NotaPedido_SinLineasNoSeGraba()
         Using bd As New BaseDemo()
             Dim f As Form = bd.Formulario("FrmNotaPedido")
