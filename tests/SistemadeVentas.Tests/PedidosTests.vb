@@ -23,6 +23,19 @@ Public Class PedidosTests
         Return f.Controls.Find(nombre, True)(0)
     End Function
 
+    ''' <summary>Creates the program's form nombre as its start leaves the session, and shows it.</summary>
+    Private Shared Function Abrir(ByVal bd As BaseDemo, ByVal nombre As String) As Form
+        Dim f As Form = bd.Formulario(nombre)
+        f.Show()
+        Return f
+    End Function
+
+    ''' <summary>Saves the order on f under the number FrmNumeroDoctoNP proposes.</summary>
+    Private Shared Function GrabarPedido(ByVal f As Form) As Boolean
+        Responder("FrmNumeroDoctoNP", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
+        Return f.GetType().GetMethod("Grabar").Invoke(f, Nothing)
+    End Function
+
     ''' <summary>When a form of type nombre opens, runs accion on it once.</summary>
     Private Shared Sub Responder(ByVal nombre As String, ByVal accion As Action(Of Form))
         Dim t As New Timer With {.Interval = 200}
@@ -60,13 +73,11 @@ Public Class PedidosTests
     <Fact>
     Public Sub NotaPedido_GrabaConNumeroPropuestoYReabre()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmNotaPedido")
-            f.Show()
+            Dim f = Abrir(bd, "FrmNotaPedido")
             Control(f, "TxtRut").Text = "77111222"
             Linea(f, "0101001", 2)
             Linea(f, "0101002", 3)
-            Responder("FrmNumeroDoctoNP", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
-            Assert.True(f.GetType().GetMethod("Grabar").Invoke(f, Nothing))
+            Assert.True(GrabarPedido(f))
             f.Close()
 
             ' 27500 net (2 x 10000 + 3 x 2500 from list 1) + 5225 IVA, under the next number (203)
@@ -76,8 +87,7 @@ Public Class PedidosTests
 
             bd.Variable("folio") = "203"
             bd.Variable("abrirdoc") = True
-            Dim g As Form = bd.Formulario("FrmNotaPedido")
-            g.Show()
+            Dim g = Abrir(bd, "FrmNotaPedido")
             Assert.Equal("203", Control(g, "txtNuminv").Text)
             Assert.Equal("FERRETERIA LOS ANDES LTDA", Control(g, "LblNomcte").Text)
             Assert.Equal(2, CType(Control(g, "DgvDetalle"), DataGridView).DataSource.Rows.Count)
@@ -89,12 +99,10 @@ Public Class PedidosTests
     <Fact>
     Public Sub NotaPedido_DesdeCotizacionTomaSusLineasYLaAcepta()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmNotaPedido")
-            f.Show()
+            Dim f = Abrir(bd, "FrmNotaPedido")
             Control(f, "TxtRut").Text = "77111222"
             Assert.True(f.GetType().GetMethod("DesdeCotizacion").Invoke(f, {"101"}))
-            Responder("FrmNumeroDoctoNP", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
-            Assert.True(f.GetType().GetMethod("Grabar").Invoke(f, Nothing))
+            Assert.True(GrabarPedido(f))
             f.Close()
             Assert.Equal(101, CInt(Valor(bd, "SELECT cotizacion FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 203")))
             Assert.Equal(10D, CDec(Valor(bd, "SELECT cantidad FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = 203")))
@@ -105,8 +113,7 @@ Public Class PedidosTests
     <Fact>
     Public Sub NotaPedido_TotalesConDescuentoDeLineaExentoEImpuestoAdicional()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmNotaPedido")
-            f.Show()
+            Dim f = Abrir(bd, "FrmNotaPedido")
             Linea(f, "0101001", 2)
             Linea(f, "0101002", 4)
             Dim dgv As DataGridView = Control(f, "DgvDetalle")
@@ -131,10 +138,9 @@ Public Class PedidosTests
     <Fact>
     Public Sub NotaPedido_ReferenciasMuestraLosDocumentosDelPedido()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmNotaPedido")
             bd.Variable("folio") = "202"
             bd.Variable("abrirdoc") = True
-            f.Show()
+            Dim f = Abrir(bd, "FrmNotaPedido")
             Dim documentos As New List(Of String)
             Responder("FrmReferencias", Sub(d)
                                               For Each r As DataGridViewRow In CType(Control(d, "DGVReferencias"), DataGridView).Rows
@@ -151,8 +157,7 @@ Public Class PedidosTests
     <Fact>
     Public Sub NotaPedido_SinLineasNoSeGraba()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmNotaPedido")
-            f.Show()
+            Dim f = Abrir(bd, "FrmNotaPedido")
             Control(f, "TxtRut").Text = "77111222"
             Dim aviso As String = Nothing
             Responder("MessageBoxForm", Sub(m)
@@ -210,8 +215,7 @@ Public Class PedidosTests
     <Fact>
     Public Sub Consolidacion_ConsolidaYDespachaHastaEntregarElPedido()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmConsolidacionPedidos")
-            f.Show()
+            Dim f = Abrir(bd, "FrmConsolidacionPedidos")
             Dim dgv As DataGridView = Control(f, "DgvLineas")
             Dim linea = dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("numdoc").Value = "201")
             Assert.Equal(5D, linea.Cells("saldo").Value)
@@ -245,8 +249,7 @@ Public Class PedidosTests
                                          "96555444;OC-1;0101002;1;2500", "96555444;OC-1;NOEXISTE;1;100"})
             bd.Ejecutar("UPDATE cotNotaPedido SET cliente = 77111222, orden_compra = 'OC-7' WHERE coddoc = 2 AND numdoc = 201")
             File.AppendAllLines(archivo, {"77111222;OC-7;0101001;1;10000"})
-            Dim f As Form = bd.Formulario("FrmImportarPedidos")
-            f.Show()
+            Dim f = Abrir(bd, "FrmImportarPedidos")
             f.GetType().GetMethod("Leer").Invoke(f, {archivo})
             Assert.Equal(1, f.GetType().GetMethod("Importar").Invoke(f, Nothing))
             Dim resultado = CType(Control(f, "DgvImportar"), DataGridView).DataSource.Rows
@@ -265,9 +268,8 @@ Public Class PedidosTests
     <Fact>
     Public Sub DirDespacho_AgregaYEliminaDireccionesDelCliente()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmDirDespacho")
             bd.Variable("txtrutCliente_G") = "77111222"
-            f.Show()
+            Dim f = Abrir(bd, "FrmDirDespacho")
             Dim dgv As DataGridView = Control(f, "DgvDirecciones")
             Assert.Equal(1, dgv.Rows.Count)
             Control(f, "TxtDirdes").Text = "Los Aromos 120"
@@ -329,8 +331,7 @@ Public Class PedidosTests
     Public Sub TrazaPedidos_ExportaLasLineasYSusDespachosAExcel()
         Using bd As New BaseDemo()
             Dim archivo = Path.Combine(Path.GetTempPath(), "traza-" & Guid.NewGuid().ToString("N") & ".xlsx")
-            Dim f As Form = bd.Formulario("FrmTrazaPedidosExcel")
-            f.Show()
+            Dim f = Abrir(bd, "FrmTrazaPedidosExcel")
             Responder("DialogForm", Sub(d)
                                          Dim nombre = d.Controls.OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".xlsx"))
                                          nombre.Text = archivo
