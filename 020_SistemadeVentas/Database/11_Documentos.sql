@@ -135,16 +135,6 @@ FROM venEncabezado AS e
 WHERE e.codsii = 61 AND e.estado <> 9 AND e.tipref1 = @codsiiref AND e.docref1 = @numinvref
 GROUP BY d.codbus
 GO
--- The documents that reference one (FrmReferencias): type name, number and date.
-CREATE PROCEDURE sp_venReferencias @tipo int, @coddoc int, @numdoc bigint
-AS
-SELECT t.nomdoc, e.numinv AS numdocref, e.fecdoc AS fecdocref, '' AS vale, NULL AS fechavale
-FROM venEncabezado AS e
-    INNER JOIN VenDocumentos AS t ON t.grudoc = e.grudoc AND t.coddoc = e.coddoc
-WHERE (e.tipref1 = @tipo AND e.docref1 = CAST(@numdoc AS varchar(20))) OR (e.tipref2 = @tipo AND e.docref2 = CAST(@numdoc AS varchar(20)))
-    OR (e.tipref3 = @tipo AND e.docref3 = CAST(@numdoc AS varchar(20)))
-ORDER BY e.fecdoc
-GO
 -- A document's header for its printed form (report 027 VenImpresion_Doctos_1_6): client, terms, references.
 CREATE PROCEDURE sp_venImpresion_Doctos_1_6 @coddoc int, @grudoc int, @numdoc bigint
 AS

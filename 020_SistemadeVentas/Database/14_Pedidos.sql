@@ -158,7 +158,6 @@ CREATE PROCEDURE sp_VenUltimo_Docto @coddoc int, @grudoc int, @codloc int = 0, @
 AS
 SELECT ISNULL(MAX(numinv), 0) AS numinv FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc
 GO
--- Sales analysis codes (tipoanalisis 1 = sales) that the order reports filter by and name.
 -- Pending order lines (report 018): what is left to dispatch of each line of the pending orders
 -- (estado 0) of a period; 0 means all for a number range end, the client, branch, seller and analysis.
 CREATE PROCEDURE sp_cotDespachosPendientes @npini bigint, @npfin bigint, @cliente int, @codsuc int, @fecini datetime,
@@ -279,4 +278,27 @@ WHERE n.coddoc = 1 AND CONVERT(date, d.fecha_entrega) BETWEEN CONVERT(date, @ent
     AND (@codfam = '' OR @codfam = '0' OR i.codfam = @codfam) AND (@codsub = '' OR @codsub = '0' OR i.codsub = @codsub)
     AND (@codbusini = '' OR d.cod_articulo >= @codbusini) AND (@codbusfin = '' OR d.cod_articulo <= @codbusfin)
 ORDER BY d.cod_articulo, n.numdoc
+GO
+-- A client's dispatch addresses (Clientes.LeerDespacho/GrabarDespacho, FrmDirDespacho), which an order
+-- line may be sent to (FrmAdicional_LineaDetallePro).
+CREATE TABLE conDirecciones (
+    coddes int IDENTITY(1,1) PRIMARY KEY,
+    rutcte int NOT NULL,
+    dirdes varchar(200) NOT NULL,
+    comdes varchar(100) NULL,
+    ciudes varchar(100) NULL,
+    regdes varchar(100) NULL
+)
+INSERT INTO conDirecciones (rutcte, dirdes, comdes, ciudes, regdes) VALUES (77111222, 'Bodega Quilicura, Av. Lo Echevers 550', 'QUILICURA', 'SANTIAGO', 'METROPOLITANA')
+GO
+-- The documents that answer an order (FrmReferencias): each document of cotReferencias for order @numdoc
+-- (its type, number and date) with the order's voucher; @tipo only chooses the columns the form shows.
+CREATE PROCEDURE sp_venReferencias @tipo int, @coddoc int, @numdoc bigint
+AS
+SELECT DISTINCT ISNULL(d.nomdoc, '') AS nomdoc, r.Num_ref AS numdocref, r.fecha AS fecdocref, n.vale, n.fechavale
+FROM cotReferencias AS r
+    INNER JOIN cotNotaPedido AS n ON n.coddoc = @coddoc AND n.numdoc = r.Num_NP
+    LEFT JOIN VenDocumentos AS d ON d.grudoc = 50 AND d.coddoc = r.Tip_ref
+WHERE r.Num_NP = @numdoc
+ORDER BY r.Num_ref
 GO

@@ -7,17 +7,6 @@ GO
 UPDATE venEncabezado SET codven = 1 WHERE grudoc = 10 AND numinv IN (1001, 1002)
 UPDATE venEncabezado SET codven = 2 WHERE grudoc = 10 AND numinv = 501
 GO
--- The analysis codes (clsAnalisis) whose names the reports' filter headings read; created here only when
--- no other script has.
-IF OBJECT_ID('conAnalisis') IS NULL
-    CREATE TABLE conAnalisis (
-        tipoAnalisis int NOT NULL,
-        codigoAnalisis int NOT NULL,
-        descripcion varchar(100) NOT NULL,
-        ctacontable varchar(20) NULL,
-        PRIMARY KEY (tipoAnalisis, codigoAnalisis)
-    )
-GO
 -- Matriz de ventas (report 043): @tipo 1 = one row per year from @periodo on, 2 = one row per seller
 -- of year @periodo; columns 1..12 = net sales of each month, months after @mes left at 0 (0 = the whole year).
 -- 0 means any branch, business unit, customer; the seller range bounds codven.

@@ -23,6 +23,19 @@ Public Class PedidosTests
         Return f.Controls.Find(nombre, True)(0)
     End Function
 
+    ''' <summary>Creates the program's form nombre as its start leaves the session, and shows it.</summary>
+    Private Shared Function Abrir(ByVal bd As BaseDemo, ByVal nombre As String) As Form
+        Dim f As Form = bd.Formulario(nombre)
+        f.Show()
+        Return f
+    End Function
+
+    ''' <summary>Saves the order on f under the number FrmNumeroDoctoNP proposes.</summary>
+    Private Shared Function GrabarPedido(ByVal f As Form) As Boolean
+        Responder("FrmNumeroDoctoNP", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
+        Return f.GetType().GetMethod("Grabar").Invoke(f, Nothing)
+    End Function
+
     ''' <summary>When a form of type nombre opens, runs accion on it once.</summary>
     Private Shared Sub Responder(ByVal nombre As String, ByVal accion As Action(Of Form))
         Dim t As New Timer With {.Interval = 200}
@@ -45,29 +58,26 @@ Public Class PedidosTests
         End Using
     End Function
 
-    ''' <summary>Adds a line as the user does: the code typed in the grid, then its quantity.</summary>
+    ''' <summary>Adds a line as the user does: the code typed and Enter, then its quantity in the grid.</summary>
     Private Shared Sub Linea(ByVal f As Form, ByVal codbus As String, ByVal cantidad As Decimal)
+        Dim codigo As TextBox = Control(f, "TxtCodigo")
+        codigo.Text = codbus
+        f.GetType().GetMethod("TxtCodigo_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {codigo, New KeyEventArgs(Keys.Enter)})
         Dim dgv As DataGridView = Control(f, "DgvDetalle")
-        Dim dt As Data.DataTable = dgv.DataSource
-        Dim fila = dt.Rows.Add()
-        fila("codbus") = codbus
-        dgv.CurrentCell = dgv.Rows(dt.Rows.Count - 1).Cells("codbus")
-        Dim fin = f.GetType().GetMethod("DgvDetalle_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        fin.Invoke(f, {dgv, New DataGridViewCellEventArgs(dgv.Columns("codbus").Index, dt.Rows.Count - 1)})
-        fila("cantidad") = cantidad
-        fin.Invoke(f, {dgv, New DataGridViewCellEventArgs(dgv.Columns("cantidad").Index, dt.Rows.Count - 1)})
+        Dim fila As Integer = dgv.Rows.Count - 1
+        dgv.Rows(fila).Cells("cantidad").Value = cantidad
+        f.GetType().GetMethod("DgvDetalle_CellEndEdit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(f, {dgv, New DataGridViewCellEventArgs(dgv.Columns("cantidad").Index, fila)})
     End Sub
 
     <Fact>
     Public Sub NotaPedido_GrabaConNumeroPropuestoYReabre()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmNotaPedido")
-            f.Show()
+            Dim f = Abrir(bd, "FrmNotaPedido")
             Control(f, "TxtRut").Text = "77111222"
             Linea(f, "0101001", 2)
             Linea(f, "0101002", 3)
-            Responder("FrmNumeroDoctoNP", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
-            Assert.True(f.GetType().GetMethod("Grabar").Invoke(f, Nothing))
+            Assert.True(GrabarPedido(f))
             f.Close()
 
             ' 27500 net (2 x 10000 + 3 x 2500 from list 1) + 5225 IVA, under the next number (203)
@@ -77,8 +87,7 @@ Public Class PedidosTests
 
             bd.Variable("folio") = "203"
             bd.Variable("abrirdoc") = True
-            Dim g As Form = bd.Formulario("FrmNotaPedido")
-            g.Show()
+            Dim g = Abrir(bd, "FrmNotaPedido")
             Assert.Equal("203", Control(g, "txtNuminv").Text)
             Assert.Equal("FERRETERIA LOS ANDES LTDA", Control(g, "LblNomcte").Text)
             Assert.Equal(2, CType(Control(g, "DgvDetalle"), DataGridView).DataSource.Rows.Count)
@@ -90,12 +99,10 @@ Public Class PedidosTests
     <Fact>
     Public Sub NotaPedido_DesdeCotizacionTomaSusLineasYLaAcepta()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmNotaPedido")
-            f.Show()
+            Dim f = Abrir(bd, "FrmNotaPedido")
             Control(f, "TxtRut").Text = "77111222"
             Assert.True(f.GetType().GetMethod("DesdeCotizacion").Invoke(f, {"101"}))
-            Responder("FrmNumeroDoctoNP", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
-            Assert.True(f.GetType().GetMethod("Grabar").Invoke(f, Nothing))
+            Assert.True(GrabarPedido(f))
             f.Close()
             Assert.Equal(101, CInt(Valor(bd, "SELECT cotizacion FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 203")))
             Assert.Equal(10D, CDec(Valor(bd, "SELECT cantidad FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = 203")))
@@ -104,10 +111,53 @@ Public Class PedidosTests
     End Sub
 
     <Fact>
+    Public Sub NotaPedido_TotalesConDescuentoDeLineaExentoEImpuestoAdicional()
+        Using bd As New BaseDemo()
+            Dim f = Abrir(bd, "FrmNotaPedido")
+            Linea(f, "0101001", 2)
+            Linea(f, "0101002", 4)
+            Dim dgv As DataGridView = Control(f, "DgvDetalle")
+            Dim dt As Data.DataTable = dgv.DataSource
+            dt.Rows(0)("tip_impadi") = 27 : dt.Rows(0)("porcadicional") = 10D
+            dt.Rows(1)("Exento") = 1
+            ' 10 % off the hammers, as the line dialog hands it back
+            dgv.CurrentCell = dgv.Rows(0).Cells("codbus")
+            bd.Variable("adicional_detalle") = New Collections.Generic.Dictionary(Of String, String) From {{"porcdescuento", "10"}, {"descuento", "0"}}
+            f.GetType().GetMethod("actualiza_linea").Invoke(f, {True})
+            ' 20000 - 2000 net with 1800 of tax 27, 10000 exempt, 19 % IVA on the net only
+            Assert.Equal(18000D, CDec(Control(f, "TxtNeto").Tag))
+            Assert.Equal(10000D, CDec(Control(f, "TxtExento").Tag))
+            Assert.Equal(3420D, CDec(Control(f, "TxtIva").Tag))
+            Assert.Equal(33220D, CDec(Control(f, "TxtTotal").Tag))
+            Dim impuestos As Data.DataTable = f.GetType().GetField("Imp_adicionales").GetValue(f)
+            Assert.Equal(1800D, CDec(impuestos.Rows.Find(27)("monto")))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NotaPedido_ReferenciasMuestraLosDocumentosDelPedido()
+        Using bd As New BaseDemo()
+            bd.Variable("folio") = "202"
+            bd.Variable("abrirdoc") = True
+            Dim f = Abrir(bd, "FrmNotaPedido")
+            Dim documentos As New List(Of String)
+            Responder("FrmReferencias", Sub(d)
+                                              For Each r As DataGridViewRow In CType(Control(d, "DGVReferencias"), DataGridView).Rows
+                                                  documentos.Add(r.Cells(4).Value & " " & r.Cells(5).Value)
+                                              Next
+                                              d.Close()
+                                          End Sub)
+            CType(Control(f, "BtnReferencias"), Button).PerformClick()
+            f.Close()
+            Assert.Equal({"GUIA DE DESPACHO ELECTRONICA 5001"}, documentos)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NotaPedido_SinLineasNoSeGraba()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmNotaPedido")
-            f.Show()
+            Dim f = Abrir(bd, "FrmNotaPedido")
             Control(f, "TxtRut").Text = "77111222"
             Dim aviso As String = Nothing
             Responder("MessageBoxForm", Sub(m)
@@ -165,8 +215,7 @@ Public Class PedidosTests
     <Fact>
     Public Sub Consolidacion_ConsolidaYDespachaHastaEntregarElPedido()
         Using bd As New BaseDemo()
-            Dim f As Form = bd.Formulario("FrmConsolidacionPedidos")
-            f.Show()
+            Dim f = Abrir(bd, "FrmConsolidacionPedidos")
             Dim dgv As DataGridView = Control(f, "DgvLineas")
             Dim linea = dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("numdoc").Value = "201")
             Assert.Equal(5D, linea.Cells("saldo").Value)
@@ -200,8 +249,7 @@ Public Class PedidosTests
                                          "96555444;OC-1;0101002;1;2500", "96555444;OC-1;NOEXISTE;1;100"})
             bd.Ejecutar("UPDATE cotNotaPedido SET cliente = 77111222, orden_compra = 'OC-7' WHERE coddoc = 2 AND numdoc = 201")
             File.AppendAllLines(archivo, {"77111222;OC-7;0101001;1;10000"})
-            Dim f As Form = bd.Formulario("FrmImportarPedidos")
-            f.Show()
+            Dim f = Abrir(bd, "FrmImportarPedidos")
             f.GetType().GetMethod("Leer").Invoke(f, {archivo})
             Assert.Equal(1, f.GetType().GetMethod("Importar").Invoke(f, Nothing))
             Dim resultado = CType(Control(f, "DgvImportar"), DataGridView).DataSource.Rows
@@ -214,6 +262,28 @@ Public Class PedidosTests
             Assert.Equal(2, CInt(Valor(bd, "SELECT COUNT(*) FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = 203")))
             Assert.Equal(35700D, CDec(Valor(bd, "SELECT precio FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 203")))
             Assert.Equal(3, CInt(Valor(bd, "SELECT COUNT(*) FROM cotNotaPedido WHERE coddoc = 2")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DirDespacho_AgregaYEliminaDireccionesDelCliente()
+        Using bd As New BaseDemo()
+            bd.Variable("txtrutCliente_G") = "77111222"
+            Dim f = Abrir(bd, "FrmDirDespacho")
+            Dim dgv As DataGridView = Control(f, "DgvDirecciones")
+            Assert.Equal(1, dgv.Rows.Count)
+            Control(f, "TxtDirdes").Text = "Los Aromos 120"
+            Control(f, "TxtComdes").Text = "MAIPU"
+            CType(Control(f, "BtnGrabar"), Button).PerformClick()
+            Assert.Equal("MAIPU", Valor(bd, "SELECT comdes FROM conDirecciones WHERE rutcte = 77111222 AND dirdes = 'Los Aromos 120'"))
+            ' listed by address: the new one comes after the demo warehouse; chosen and deleted
+            f.GetType().GetMethod("DgvDirecciones_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(f, {dgv, New DataGridViewCellEventArgs(1, 1)})
+            Assert.Equal("Los Aromos 120", Control(f, "TxtDirdes").Text)
+            CType(Control(f, "BtnEliminar"), Button).PerformClick()
+            f.Close()
+            Assert.Equal(1, CInt(Valor(bd, "SELECT COUNT(*) FROM conDirecciones WHERE rutcte = 77111222")))
+            Assert.Equal(0, CInt(Valor(bd, "SELECT COUNT(*) FROM conDirecciones WHERE dirdes = 'Los Aromos 120'")))
         End Using
     End Sub
 
@@ -261,8 +331,7 @@ Public Class PedidosTests
     Public Sub TrazaPedidos_ExportaLasLineasYSusDespachosAExcel()
         Using bd As New BaseDemo()
             Dim archivo = Path.Combine(Path.GetTempPath(), "traza-" & Guid.NewGuid().ToString("N") & ".xlsx")
-            Dim f As Form = bd.Formulario("FrmTrazaPedidosExcel")
-            f.Show()
+            Dim f = Abrir(bd, "FrmTrazaPedidosExcel")
             Responder("DialogForm", Sub(d)
                                          Dim nombre = d.Controls.OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".xlsx"))
                                          nombre.Text = archivo
