@@ -47,12 +47,12 @@ Public Class ArticulosTests
             frm.Controls("BtnNuevo").PerformClick()
             Assert.Equal("0101003", frm.Controls("TxtCodBus").Text)
             frm.Controls("TxtNomArt").Text = "ALICATE UNIVERSAL 8"""
-            frm.Controls("CmbCodUni").SelectedValue = 3
+            frm.Controls("CmbCodUni").SelectedValue = 2
             frm.Controls("TxtCosto").Text = "4000"
             frm.Controls("TxtPrecio").Text = "6500"
             Assert.Equal(1, Mensajes(Sub() frm.Controls("BtnGrabar").PerformClick()))
             Assert.Equal("ALICATE UNIVERSAL 8""", Valor(bd, "SELECT nomart FROM InvArticulos WHERE codbus = '0101003'"))
-            Assert.Equal(3L, Convert.ToInt64(Valor(bd, "SELECT coduni FROM InvArticulos WHERE codbus = '0101003'")))
+            Assert.Equal(2L, Convert.ToInt64(Valor(bd, "SELECT coduni FROM InvArticulos WHERE codbus = '0101003'")))
             Assert.Equal(6500D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101003'")))
             frm.Close()
 

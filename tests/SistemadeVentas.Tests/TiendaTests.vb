@@ -6,19 +6,19 @@
 Public Class TiendaTests
 
     Private Const Pedidos As String = "{ ""woocommerce"": [" &
-        "{ ""id"": 501, ""status"": ""completed"", ""date_created"": ""2026-12-01T10:15:00"", ""discount_total"": ""0.00"", ""total"": ""23800.00""," &
+        "{ ""id"": 501, ""status"": ""completed"", ""date_created"": ""2026-12-01T10:15:00"", ""discount_total"": ""0"", ""total"": ""23800.00""," &
         "  ""meta_data"": [ { ""id"": 1, ""key"": ""_billing_giro"", ""value"": ""Comercio"" }, { ""id"": 2, ""key"": ""_billing_rut"", ""value"": ""12345678"" } ]," &
         "  ""shipping"": { ""address_1"": ""Av. Grecia 123"", ""city"": ""Nunoa"" }, ""line_items"": [ { ""id"": 1001, ""product_id"": 9, ""quantity"": 2, ""price"": 11900 } ] }," &
-        "{ ""id"": 502, ""status"": ""on-hold"", ""date_created"": ""2026-12-02T09:00:00"", ""discount_total"": ""0.00"", ""total"": ""2975.00""," &
+        "{ ""id"": 502, ""status"": ""on-hold"", ""date_created"": ""2026-12-02T09:00:00"", ""discount_total"": ""0"", ""total"": ""2975.00""," &
         "  ""meta_data"": [ { ""id"": 1, ""key"": ""_billing_giro"", ""value"": ""Comercio"" }, { ""id"": 2, ""key"": ""_billing_rut"", ""value"": ""12345678"" } ]," &
         "  ""shipping"": { ""address_1"": ""Los Leones 9"", ""city"": ""Providencia"" }, ""line_items"": [ { ""id"": 1002, ""product_id"": 8, ""quantity"": 1, ""price"": 2975 } ] }," &
-        "{ ""id"": 503, ""status"": ""completed"", ""date_created"": ""2026-12-03T11:00:00"", ""discount_total"": ""0.00"", ""total"": ""2975.00""," &
+        "{ ""id"": 503, ""status"": ""completed"", ""date_created"": ""2026-12-03T11:00:00"", ""discount_total"": ""0"", ""total"": ""2975.00""," &
         "  ""meta_data"": [ { ""id"": 1, ""key"": ""_billing_giro"", ""value"": ""Comercio"" }, { ""id"": 2, ""key"": ""_billing_rut"", ""value"": ""12345678"" } ]," &
         "  ""shipping"": { ""address_1"": ""Matta 55"", ""city"": ""Santiago"" }, ""line_items"": [ { ""id"": 1002, ""product_id"": 8, ""quantity"": 1, ""price"": 2975 } ] } ]," &
         """jumpseller"": [" &
-        "{ ""id"": 31, ""status"": ""Paid"", ""completed_at"": ""2026-12-03 12:00:00 -0300"", ""discount"": ""0.0"", ""total"": 11900.0," &
+        "{ ""id"": 31, ""status"": ""Paid"", ""completed_at"": ""2026-12-03 12:00:00 -0300"", ""discount"": ""0"", ""total"": 11900.0," &
         "  ""shipping_address"": { ""address"": ""Matta 55"", ""municipality"": ""Santiago"", ""city"": ""Santiago"" }, ""products"": [ { ""id"": 1001, ""qty"": 1, ""price"": 11900.0 } ] }," &
-        "{ ""id"": 32, ""status"": ""Paid"", ""completed_at"": ""2026-12-04 12:00:00 -0300"", ""discount"": ""0.0"", ""total"": 5950.0," &
+        "{ ""id"": 32, ""status"": ""Paid"", ""completed_at"": ""2026-12-04 12:00:00 -0300"", ""discount"": ""0"", ""total"": 5950.0," &
         "  ""shipping_address"": { ""address"": ""Prat 1"", ""municipality"": ""Santiago"", ""city"": ""Santiago"" }, ""products"": [ { ""id"": 1002, ""qty"": 2, ""price"": 2975.0 } ] } ] }"
 
     <Fact>
