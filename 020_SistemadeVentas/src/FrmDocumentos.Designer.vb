@@ -64,6 +64,26 @@ Partial Class FrmDocumentos
         Me.BtnReferencias = New DevComponents.DotNetBar.ButtonX()
         Me.BtnLineasNC = New DevComponents.DotNetBar.ButtonX()
         Me.LblEstado = New DevComponents.DotNetBar.LabelX()
+        Me.LblGrupo = New DevComponents.DotNetBar.LabelX()
+        Me.LblTipo = New DevComponents.DotNetBar.LabelX()
+        Me.LblNumero = New DevComponents.DotNetBar.LabelX()
+        Me.LblRut = New DevComponents.DotNetBar.LabelX()
+        Me.LblDigito = New DevComponents.DotNetBar.LabelX()
+        Me.LblNombre = New DevComponents.DotNetBar.LabelX()
+        Me.LblSucursal = New DevComponents.DotNetBar.LabelX()
+        Me.LblLocal = New DevComponents.DotNetBar.LabelX()
+        Me.LblLista = New DevComponents.DotNetBar.LabelX()
+        Me.LblFecha = New DevComponents.DotNetBar.LabelX()
+        Me.LblPago = New DevComponents.DotNetBar.LabelX()
+        Me.LblVendedor = New DevComponents.DotNetBar.LabelX()
+        Me.LblSubtotal = New DevComponents.DotNetBar.LabelX()
+        Me.LblDescuento = New DevComponents.DotNetBar.LabelX()
+        Me.LblNeto = New DevComponents.DotNetBar.LabelX()
+        Me.LblPoriva = New DevComponents.DotNetBar.LabelX()
+        Me.LblIva = New DevComponents.DotNetBar.LabelX()
+        Me.LblTotal = New DevComponents.DotNetBar.LabelX()
+        Me.LblExento = New DevComponents.DotNetBar.LabelX()
+        Me.LblImpAdi = New DevComponents.DotNetBar.LabelX()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage2.SuspendLayout()
@@ -101,6 +121,18 @@ Partial Class FrmDocumentos
         Me.TabPage1.Controls.Add(Me.CmbCodpag)
         Me.TabPage1.Controls.Add(Me.CmbCodven)
         Me.TabPage1.Controls.Add(Me.BtnCliente)
+        Me.TabPage1.Controls.Add(Me.LblGrupo)
+        Me.TabPage1.Controls.Add(Me.LblTipo)
+        Me.TabPage1.Controls.Add(Me.LblNumero)
+        Me.TabPage1.Controls.Add(Me.LblRut)
+        Me.TabPage1.Controls.Add(Me.LblDigito)
+        Me.TabPage1.Controls.Add(Me.LblNombre)
+        Me.TabPage1.Controls.Add(Me.LblSucursal)
+        Me.TabPage1.Controls.Add(Me.LblLocal)
+        Me.TabPage1.Controls.Add(Me.LblLista)
+        Me.TabPage1.Controls.Add(Me.LblFecha)
+        Me.TabPage1.Controls.Add(Me.LblPago)
+        Me.TabPage1.Controls.Add(Me.LblVendedor)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Text = "Documento"
         '
@@ -122,6 +154,14 @@ Partial Class FrmDocumentos
         Me.TabPage3.Controls.Add(Me.TxtTotal)
         Me.TabPage3.Controls.Add(Me.TxtExento)
         Me.TabPage3.Controls.Add(Me.TxtImpAdi)
+        Me.TabPage3.Controls.Add(Me.LblSubtotal)
+        Me.TabPage3.Controls.Add(Me.LblDescuento)
+        Me.TabPage3.Controls.Add(Me.LblNeto)
+        Me.TabPage3.Controls.Add(Me.LblPoriva)
+        Me.TabPage3.Controls.Add(Me.LblIva)
+        Me.TabPage3.Controls.Add(Me.LblTotal)
+        Me.TabPage3.Controls.Add(Me.LblExento)
+        Me.TabPage3.Controls.Add(Me.LblImpAdi)
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.Text = "Totales"
         '
@@ -138,63 +178,63 @@ Partial Class FrmDocumentos
         '
         'Cmb_TipoDoctoGrupo
         '
-        Me.Cmb_TipoDoctoGrupo.Location = New System.Drawing.Point(12, 12)
+        Me.Cmb_TipoDoctoGrupo.Location = New System.Drawing.Point(110, 12)
         Me.Cmb_TipoDoctoGrupo.Name = "Cmb_TipoDoctoGrupo"
         Me.Cmb_TipoDoctoGrupo.Size = New System.Drawing.Size(200, 21)
         Me.Cmb_TipoDoctoGrupo.TabIndex = 6
         '
         'Cmb_TipoDocto
         '
-        Me.Cmb_TipoDocto.Location = New System.Drawing.Point(12, 41)
+        Me.Cmb_TipoDocto.Location = New System.Drawing.Point(110, 41)
         Me.Cmb_TipoDocto.Name = "Cmb_TipoDocto"
         Me.Cmb_TipoDocto.Size = New System.Drawing.Size(200, 21)
         Me.Cmb_TipoDocto.TabIndex = 7
         '
         'txtNuminv
         '
-        Me.txtNuminv.Location = New System.Drawing.Point(12, 70)
+        Me.txtNuminv.Location = New System.Drawing.Point(110, 70)
         Me.txtNuminv.Name = "txtNuminv"
         Me.txtNuminv.Size = New System.Drawing.Size(200, 20)
         Me.txtNuminv.TabIndex = 8
         '
         'txtRutcte
         '
-        Me.txtRutcte.Location = New System.Drawing.Point(12, 98)
+        Me.txtRutcte.Location = New System.Drawing.Point(110, 98)
         Me.txtRutcte.Name = "txtRutcte"
         Me.txtRutcte.Size = New System.Drawing.Size(200, 20)
         Me.txtRutcte.TabIndex = 9
         '
         'txtDigver
         '
-        Me.txtDigver.Location = New System.Drawing.Point(12, 126)
+        Me.txtDigver.Location = New System.Drawing.Point(110, 126)
         Me.txtDigver.Name = "txtDigver"
         Me.txtDigver.Size = New System.Drawing.Size(200, 20)
         Me.txtDigver.TabIndex = 10
         '
         'txtNomcte
         '
-        Me.txtNomcte.Location = New System.Drawing.Point(12, 154)
+        Me.txtNomcte.Location = New System.Drawing.Point(110, 154)
         Me.txtNomcte.Name = "txtNomcte"
         Me.txtNomcte.Size = New System.Drawing.Size(200, 20)
         Me.txtNomcte.TabIndex = 11
         '
         'CmbCodSucCliente
         '
-        Me.CmbCodSucCliente.Location = New System.Drawing.Point(12, 182)
+        Me.CmbCodSucCliente.Location = New System.Drawing.Point(110, 182)
         Me.CmbCodSucCliente.Name = "CmbCodSucCliente"
         Me.CmbCodSucCliente.Size = New System.Drawing.Size(200, 21)
         Me.CmbCodSucCliente.TabIndex = 12
         '
         'CmbCodlocEmpresa
         '
-        Me.CmbCodlocEmpresa.Location = New System.Drawing.Point(12, 211)
+        Me.CmbCodlocEmpresa.Location = New System.Drawing.Point(110, 211)
         Me.CmbCodlocEmpresa.Name = "CmbCodlocEmpresa"
         Me.CmbCodlocEmpresa.Size = New System.Drawing.Size(200, 21)
         Me.CmbCodlocEmpresa.TabIndex = 13
         '
         'CmbCodlis
         '
-        Me.CmbCodlis.Location = New System.Drawing.Point(12, 240)
+        Me.CmbCodlis.Location = New System.Drawing.Point(110, 240)
         Me.CmbCodlis.Name = "CmbCodlis"
         Me.CmbCodlis.Size = New System.Drawing.Size(200, 21)
         Me.CmbCodlis.TabIndex = 14
@@ -225,42 +265,42 @@ Partial Class FrmDocumentos
         '
         'TxtSubtotal
         '
-        Me.TxtSubtotal.Location = New System.Drawing.Point(12, 12)
+        Me.TxtSubtotal.Location = New System.Drawing.Point(110, 12)
         Me.TxtSubtotal.Name = "TxtSubtotal"
         Me.TxtSubtotal.Size = New System.Drawing.Size(200, 20)
         Me.TxtSubtotal.TabIndex = 19
         '
         'TxtMontoDescuentoGlobal
         '
-        Me.TxtMontoDescuentoGlobal.Location = New System.Drawing.Point(12, 40)
+        Me.TxtMontoDescuentoGlobal.Location = New System.Drawing.Point(110, 40)
         Me.TxtMontoDescuentoGlobal.Name = "TxtMontoDescuentoGlobal"
         Me.TxtMontoDescuentoGlobal.Size = New System.Drawing.Size(200, 20)
         Me.TxtMontoDescuentoGlobal.TabIndex = 20
         '
         'TxtNeto
         '
-        Me.TxtNeto.Location = New System.Drawing.Point(12, 68)
+        Me.TxtNeto.Location = New System.Drawing.Point(110, 68)
         Me.TxtNeto.Name = "TxtNeto"
         Me.TxtNeto.Size = New System.Drawing.Size(200, 20)
         Me.TxtNeto.TabIndex = 21
         '
         'TxtPoriva
         '
-        Me.TxtPoriva.Location = New System.Drawing.Point(12, 96)
+        Me.TxtPoriva.Location = New System.Drawing.Point(110, 96)
         Me.TxtPoriva.Name = "TxtPoriva"
         Me.TxtPoriva.Size = New System.Drawing.Size(200, 20)
         Me.TxtPoriva.TabIndex = 22
         '
         'TxtIva
         '
-        Me.TxtIva.Location = New System.Drawing.Point(12, 124)
+        Me.TxtIva.Location = New System.Drawing.Point(110, 124)
         Me.TxtIva.Name = "TxtIva"
         Me.TxtIva.Size = New System.Drawing.Size(200, 20)
         Me.TxtIva.TabIndex = 23
         '
         'TxtTotal
         '
-        Me.TxtTotal.Location = New System.Drawing.Point(12, 152)
+        Me.TxtTotal.Location = New System.Drawing.Point(110, 152)
         Me.TxtTotal.Name = "TxtTotal"
         Me.TxtTotal.Size = New System.Drawing.Size(200, 20)
         Me.TxtTotal.TabIndex = 24
@@ -274,15 +314,15 @@ Partial Class FrmDocumentos
         '
         'DtpFecdoc
         '
-        Me.DtpFecdoc.Location = New System.Drawing.Point(230, 12)
+        Me.DtpFecdoc.Location = New System.Drawing.Point(430, 12)
         Me.DtpFecdoc.Name = "DtpFecdoc"
         Me.DtpFecdoc.Size = New System.Drawing.Size(200, 20)
         Me.DtpFecdoc.TabIndex = 30
-        Me.DtpFecdoc.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.DtpFecdoc.Format = DevComponents.Editors.eDateTimePickerFormat.[Short]
         '
         'CmbCodpag
         '
-        Me.CmbCodpag.Location = New System.Drawing.Point(230, 41)
+        Me.CmbCodpag.Location = New System.Drawing.Point(430, 41)
         Me.CmbCodpag.Name = "CmbCodpag"
         Me.CmbCodpag.Size = New System.Drawing.Size(200, 21)
         Me.CmbCodpag.TabIndex = 31
@@ -290,7 +330,7 @@ Partial Class FrmDocumentos
         '
         'CmbCodven
         '
-        Me.CmbCodven.Location = New System.Drawing.Point(230, 70)
+        Me.CmbCodven.Location = New System.Drawing.Point(430, 70)
         Me.CmbCodven.Name = "CmbCodven"
         Me.CmbCodven.Size = New System.Drawing.Size(200, 21)
         Me.CmbCodven.TabIndex = 32
@@ -298,7 +338,7 @@ Partial Class FrmDocumentos
         '
         'BtnCliente
         '
-        Me.BtnCliente.Location = New System.Drawing.Point(230, 96)
+        Me.BtnCliente.Location = New System.Drawing.Point(430, 96)
         Me.BtnCliente.Name = "BtnCliente"
         Me.BtnCliente.Size = New System.Drawing.Size(90, 26)
         Me.BtnCliente.TabIndex = 33
@@ -322,7 +362,7 @@ Partial Class FrmDocumentos
         '
         'TxtExento
         '
-        Me.TxtExento.Location = New System.Drawing.Point(230, 12)
+        Me.TxtExento.Location = New System.Drawing.Point(430, 12)
         Me.TxtExento.Name = "TxtExento"
         Me.TxtExento.Size = New System.Drawing.Size(200, 20)
         Me.TxtExento.TabIndex = 35
@@ -330,7 +370,7 @@ Partial Class FrmDocumentos
         '
         'TxtImpAdi
         '
-        Me.TxtImpAdi.Location = New System.Drawing.Point(230, 40)
+        Me.TxtImpAdi.Location = New System.Drawing.Point(430, 40)
         Me.TxtImpAdi.Name = "TxtImpAdi"
         Me.TxtImpAdi.Size = New System.Drawing.Size(200, 20)
         Me.TxtImpAdi.TabIndex = 36
@@ -399,6 +439,146 @@ Partial Class FrmDocumentos
         Me.LblEstado.Name = "LblEstado"
         Me.LblEstado.Size = New System.Drawing.Size(170, 26)
         Me.LblEstado.TabIndex = 47
+        '
+        'LblGrupo
+        '
+        Me.LblGrupo.Location = New System.Drawing.Point(12, 12)
+        Me.LblGrupo.Name = "LblGrupo"
+        Me.LblGrupo.Size = New System.Drawing.Size(95, 20)
+        Me.LblGrupo.Text = "Grupo"
+        '
+        'LblTipo
+        '
+        Me.LblTipo.Location = New System.Drawing.Point(12, 41)
+        Me.LblTipo.Name = "LblTipo"
+        Me.LblTipo.Size = New System.Drawing.Size(95, 20)
+        Me.LblTipo.Text = "Tipo"
+        '
+        'LblNumero
+        '
+        Me.LblNumero.Location = New System.Drawing.Point(12, 70)
+        Me.LblNumero.Name = "LblNumero"
+        Me.LblNumero.Size = New System.Drawing.Size(95, 20)
+        Me.LblNumero.Text = "Número"
+        '
+        'LblRut
+        '
+        Me.LblRut.Location = New System.Drawing.Point(12, 98)
+        Me.LblRut.Name = "LblRut"
+        Me.LblRut.Size = New System.Drawing.Size(95, 20)
+        Me.LblRut.Text = "RUT cliente"
+        '
+        'LblDigito
+        '
+        Me.LblDigito.Location = New System.Drawing.Point(12, 126)
+        Me.LblDigito.Name = "LblDigito"
+        Me.LblDigito.Size = New System.Drawing.Size(95, 20)
+        Me.LblDigito.Text = "Dígito"
+        '
+        'LblNombre
+        '
+        Me.LblNombre.Location = New System.Drawing.Point(12, 154)
+        Me.LblNombre.Name = "LblNombre"
+        Me.LblNombre.Size = New System.Drawing.Size(95, 20)
+        Me.LblNombre.Text = "Nombre"
+        '
+        'LblSucursal
+        '
+        Me.LblSucursal.Location = New System.Drawing.Point(12, 182)
+        Me.LblSucursal.Name = "LblSucursal"
+        Me.LblSucursal.Size = New System.Drawing.Size(95, 20)
+        Me.LblSucursal.Text = "Sucursal cliente"
+        '
+        'LblLocal
+        '
+        Me.LblLocal.Location = New System.Drawing.Point(12, 211)
+        Me.LblLocal.Name = "LblLocal"
+        Me.LblLocal.Size = New System.Drawing.Size(95, 20)
+        Me.LblLocal.Text = "Local"
+        '
+        'LblLista
+        '
+        Me.LblLista.Location = New System.Drawing.Point(12, 240)
+        Me.LblLista.Name = "LblLista"
+        Me.LblLista.Size = New System.Drawing.Size(95, 20)
+        Me.LblLista.Text = "Lista precios"
+        '
+        'LblFecha
+        '
+        Me.LblFecha.Location = New System.Drawing.Point(330, 12)
+        Me.LblFecha.Name = "LblFecha"
+        Me.LblFecha.Size = New System.Drawing.Size(95, 20)
+        Me.LblFecha.Text = "Fecha"
+        '
+        'LblPago
+        '
+        Me.LblPago.Location = New System.Drawing.Point(330, 41)
+        Me.LblPago.Name = "LblPago"
+        Me.LblPago.Size = New System.Drawing.Size(95, 20)
+        Me.LblPago.Text = "Cond. pago"
+        '
+        'LblVendedor
+        '
+        Me.LblVendedor.Location = New System.Drawing.Point(330, 70)
+        Me.LblVendedor.Name = "LblVendedor"
+        Me.LblVendedor.Size = New System.Drawing.Size(95, 20)
+        Me.LblVendedor.Text = "Vendedor"
+        '
+        'LblSubtotal
+        '
+        Me.LblSubtotal.Location = New System.Drawing.Point(12, 12)
+        Me.LblSubtotal.Name = "LblSubtotal"
+        Me.LblSubtotal.Size = New System.Drawing.Size(95, 20)
+        Me.LblSubtotal.Text = "Subtotal"
+        '
+        'LblDescuento
+        '
+        Me.LblDescuento.Location = New System.Drawing.Point(12, 40)
+        Me.LblDescuento.Name = "LblDescuento"
+        Me.LblDescuento.Size = New System.Drawing.Size(95, 20)
+        Me.LblDescuento.Text = "Descuento"
+        '
+        'LblNeto
+        '
+        Me.LblNeto.Location = New System.Drawing.Point(12, 68)
+        Me.LblNeto.Name = "LblNeto"
+        Me.LblNeto.Size = New System.Drawing.Size(95, 20)
+        Me.LblNeto.Text = "Neto"
+        '
+        'LblPoriva
+        '
+        Me.LblPoriva.Location = New System.Drawing.Point(12, 96)
+        Me.LblPoriva.Name = "LblPoriva"
+        Me.LblPoriva.Size = New System.Drawing.Size(95, 20)
+        Me.LblPoriva.Text = "% IVA"
+        '
+        'LblIva
+        '
+        Me.LblIva.Location = New System.Drawing.Point(12, 124)
+        Me.LblIva.Name = "LblIva"
+        Me.LblIva.Size = New System.Drawing.Size(95, 20)
+        Me.LblIva.Text = "IVA"
+        '
+        'LblTotal
+        '
+        Me.LblTotal.Location = New System.Drawing.Point(12, 152)
+        Me.LblTotal.Name = "LblTotal"
+        Me.LblTotal.Size = New System.Drawing.Size(95, 20)
+        Me.LblTotal.Text = "Total"
+        '
+        'LblExento
+        '
+        Me.LblExento.Location = New System.Drawing.Point(330, 12)
+        Me.LblExento.Name = "LblExento"
+        Me.LblExento.Size = New System.Drawing.Size(95, 20)
+        Me.LblExento.Text = "Exento"
+        '
+        'LblImpAdi
+        '
+        Me.LblImpAdi.Location = New System.Drawing.Point(330, 40)
+        Me.LblImpAdi.Name = "LblImpAdi"
+        Me.LblImpAdi.Size = New System.Drawing.Size(95, 20)
+        Me.LblImpAdi.Text = "Imp. adicional"
         '
         'FrmDocumentos
         '
@@ -471,4 +651,24 @@ Partial Class FrmDocumentos
     Friend WithEvents BtnReferencias As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnLineasNC As DevComponents.DotNetBar.ButtonX
     Friend WithEvents LblEstado As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblGrupo As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblTipo As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblNumero As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblRut As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblDigito As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblNombre As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblSucursal As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblLocal As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblLista As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblFecha As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblPago As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblVendedor As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblSubtotal As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblDescuento As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblNeto As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblPoriva As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblIva As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblTotal As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblExento As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LblImpAdi As DevComponents.DotNetBar.LabelX
 End Class
