@@ -31,6 +31,20 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub DocumentoAbiertoDesdeLaGrilla_MuestraClienteLineasYTotales()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' As MP.16 abrirDocumento opens it: Tag (group type, coddoc, folio) and the group.
+            Dim frm = bd.Formulario("FrmDocumentos")
+            frm.grupodocto = 10
+            frm.Tag = New String() {"1", "1", "1002", Nothing, Nothing}
+            frm.Show()
+            Assert.Equal("DISTRIBUIDORA SUR S.A.", Campo(frm, "txtNomcte").Text)
+            Assert.Equal(1, Campo(frm, "DgvDetalle").Rows.Count)
+            Assert.Equal("29750", Campo(frm, "TxtTotal").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FacturaElectronica_DteEscritoFirmadoYGuardado()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
@@ -38,8 +52,7 @@ Public Class DocumentosTests
             Factura(frm, "1004")
             Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
 
-            Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
-            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND folio = 1004"))
+            Dim xml = Dte(bd, 33, 1004)
             Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
             firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
             Assert.True(firma.CheckSignature())
@@ -68,8 +81,7 @@ Public Class DocumentosTests
             Assert.True(frm.Grabar())
             Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
 
-            Dim xml As New Xml.XmlDocument
-            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 61 AND folio = 1"))
+            Dim xml = Dte(bd, 61, 1)
             Assert.Equal("33", xml.GetElementsByTagName("TpoDocRef")(0).InnerText)
             Assert.Equal("1004", xml.GetElementsByTagName("FolioRef")(0).InnerText)
             Assert.Equal("11900", xml.GetElementsByTagName("MntTotal")(0).InnerText)
@@ -118,8 +130,7 @@ Public Class DocumentosTests
             Assert.True(oculto.DteMasivo(33, 1004), String.Join(" | ", avisos.Textos))
             Assert.False(oculto.DteMasivo(33, 1999))
 
-            Dim xml As New Xml.XmlDocument
-            xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND folio = 1002"))
+            Dim xml = Dte(bd, 33, 1002)
             Assert.Equal("29750", xml.GetElementsByTagName("MntTotal")(0).InnerText)
             Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND folio IN (1002, 1004)"))
         End Using
@@ -193,6 +204,13 @@ Public Class DocumentosTests
         bd.Nuevo("Registro").GetType().Assembly _
             .GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
     End Sub
+
+    ' The DTE stored for codsii and folio (VenDte), as signed.
+    Private Shared Function Dte(ByVal bd As BaseDemo, ByVal codsii As Integer, ByVal folio As Long) As Xml.XmlDocument
+        Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
+        xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = " & codsii & " AND folio = " & folio))
+        Return xml
+    End Function
 
     Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
