@@ -134,7 +134,7 @@ SELECT a.*, '' AS nomart2, '' AS coment, 0 AS monori, 0 AS comision, 'UN' AS abr
     0 AS medalt, 0 AS peso, 0 AS pesoCaja, 0 AS pesoEnvase, 0 AS preciovar, 0 AS preferente, '' AS proced, 0 AS restringido,
     a.stogen AS saldo, 0 AS salini, 0 AS selExento, 0 AS sistema, 0 AS stomax, 0 AS stomin, '' AS talla, '' AS ubiinv1,
     '' AS ubiinv2, '' AS ubiinv3, '' AS ubiinv4, '' AS ubiinv5, '' AS ubiinv6, a.costo AS ultimoPrecioCompra, 1 AS unidadesCaja,
-    1 AS unidadesEnvase, 0 AS compuesto, 0 AS controlstock, 0 AS validastock, 0 AS validastocknp
+    1 AS unidadesEnvase, 0 AS compuesto, 0 AS controlstock, 0 AS validastock, 0 AS validastocknp, 0 AS caracteristica
 FROM InvArticulos AS a
 WHERE a.codbus = @codbus
 GO
