@@ -94,6 +94,25 @@ IF EXISTS (SELECT 1 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus 
 ELSE
     INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (@codlis, @codbus, @precio, ROUND(@precio * 1.19, 0))
 GO
+-- The net price of @cantidad units: the range with the highest "from" quantity not above it (@desdeCero 1 = only
+-- the ranges from 0); @origen is the caller's screen.
+CREATE PROCEDURE sp_venPreciorango @codlis int, @codbus varchar(30), @cantidad decimal(18,4), @origen int, @desdeCero int
+AS
+SELECT TOP 1 p.Precio FROM (
+    SELECT rf1 AS rf, valor1 AS Precio FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus
+    UNION ALL SELECT rf2, valor2 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor2 <> 0
+    UNION ALL SELECT rf3, valor3 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor3 <> 0
+    UNION ALL SELECT rf4, valor4 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor4 <> 0
+    UNION ALL SELECT rf5, valor5 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor5 <> 0
+    UNION ALL SELECT rf6, valor6 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor6 <> 0
+    UNION ALL SELECT rf7, valor7 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor7 <> 0
+) AS p
+WHERE p.rf <= @cantidad AND (@desdeCero = 0 OR p.rf = 0)
+ORDER BY p.rf DESC
+GO
+-- Labels (reports 015 VenEtiquetaArticulo and 014 VenEtiquetaArticuloQR): the articles named in @codigo
+-- (codes separated by commas) with their gross price in @codlis, @cantidad copies each (at most 10).
+CREATE PROCEDURE sp_venEtiquetaArticulo @codigo varchar(4000), @codlis int, @cantidad int
 -- Labels (reports 015 VenEtiquetaArticulo and 014 VenEtiquetaArticuloQR): the articles named in @codigo
 -- (codes separated by commas) with their gross price in @codlis, @cantidad copies each (at most 10).
 CREATE PROCEDURE sp_venEtiquetaArticulo @codigo varchar(4000), @codlis int, @cantidad int

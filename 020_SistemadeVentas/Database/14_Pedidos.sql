@@ -46,7 +46,7 @@ CREATE PROCEDURE sp_CotGraba_NotaPedido @coddoc int, @numdoc bigint, @cotizacion
     @cantidad_dias int, @listaprecio int, @descuento decimal(18,2), @poriva decimal(18,2), @estado int,
     @fecha_validez datetime, @login varchar(100), @codloc int, @costo decimal(18,2), @codbod int,
     @com_des varchar(100), @ciu_des varchar(100), @exento int, @mon_iva decimal(18,2), @mon_exento decimal(18,2),
-    @totimpadi decimal(18,2), @fecha_termino datetime, @tipoVenta int, @desde_cotizacion int, @origen int, @nuevo int,
+    @totimpadi decimal(18,2), @fecha_termino varchar(30), @tipoVenta int, @desde_cotizacion int, @origen int, @nuevo int,
     @utm decimal(18,2), @pordescuento decimal(18,2), @idjumpseller bigint, @coditem int, @facturaAnticipada int,
     @numdocAnticipado int, @tipdocAnticipado int, @idWoocommerce bigint, @oportunidad int, @url varchar(300),
     @destinoBoleta int
@@ -61,7 +61,7 @@ UPDATE cotNotaPedido SET cotizacion = @cotizacion, fecha_ingreso = @fecha_ingres
     precio = @precio, forma_pago = @forma_pago, cantidad_dias = @cantidad_dias, listaprecio = @listaprecio,
     descuento = @descuento, poriva = @poriva, estado = @estado, fecha_Validez = @fecha_validez, codloc = @codloc,
     costo = @costo, codbod = @codbod, com_des = @com_des, ciu_des = @ciu_des, exento = @exento, mon_iva = @mon_iva,
-    mon_exento = @mon_exento, totimpadi = @totimpadi, fecha_termino = @fecha_termino, tipoVenta = @tipoVenta,
+    mon_exento = @mon_exento, totimpadi = @totimpadi, fecha_termino = CONVERT(datetime, NULLIF(@fecha_termino, '')), tipoVenta = @tipoVenta,
     desde_cotizacion = @desde_cotizacion, origen = @origen, utm = @utm, pordescuento = @pordescuento,
     neto = @precio - @mon_iva - @totimpadi - @mon_exento, subtotal = @precio - @mon_iva - @totimpadi + @descuento,
     idjumpseller = @idjumpseller, coditem = @coditem, facturaAnticipada = @facturaAnticipada,
@@ -74,8 +74,8 @@ GO
 CREATE PROCEDURE sp_CotGraba_NotaPedido_Detalle @coddoc int, @numdoc bigint, @numlin int, @cod_articulo varchar(30),
     @cantidad decimal(18,4), @precio decimal(18,4), @porcdescuento decimal(18,4), @descuento decimal(18,2),
     @prelis decimal(18,4), @glosa varchar(1000), @canalt decimal(18,4), @porcadicional decimal(18,4),
-    @adicional decimal(18,2), @codcen int, @codana int, @tip_impadi int, @fecha_entrega datetime,
-    @fecha_termino datetime, @dirdes varchar(200), @nomart varchar(200), @preunibruto decimal(18,4),
+    @adicional decimal(18,2), @codcen int, @codana int, @tip_impadi int, @fecha_entrega varchar(30),
+    @fecha_termino varchar(30), @dirdes varchar(200), @nomart varchar(200), @preunibruto decimal(18,4),
     @idlinea varchar(60), @imp_base decimal(18,4), @imp_variable decimal(18,4), @listaprecio int,
     @preciovar decimal(18,4), @tipoexento int, @descuentolinealneto decimal(18,2), @descuentoglobal decimal(18,2),
     @promocion int, @pos_item varchar(20), @codbod int
@@ -85,7 +85,7 @@ INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, 
     fecha_termino, dirdes, preunibruto, idlinea, imp_base, imp_variable, listaprecio, preciovar, tipoexento,
     descuentolinealneto, descuentoglobal, promocion, pos_item, codbod, total)
 VALUES (@coddoc, @numdoc, @numlin, @cod_articulo, @nomart, @cantidad, @precio, @porcdescuento, @descuento, @prelis,
-    @glosa, @canalt, @porcadicional, @adicional, @codcen, @codana, @tip_impadi, @fecha_entrega, @fecha_termino,
+    @glosa, @canalt, @porcadicional, @adicional, @codcen, @codana, @tip_impadi, CONVERT(datetime, NULLIF(@fecha_entrega, '')), CONVERT(datetime, NULLIF(@fecha_termino, '')),
     @dirdes, @preunibruto,
     CASE WHEN @idlinea = '' THEN CAST(@coddoc AS varchar(10)) + '-' + CAST(@numdoc AS varchar(20)) + '-' + CAST(@numlin AS varchar(10)) ELSE @idlinea END,
     @imp_base, @imp_variable, @listaprecio, @preciovar, @tipoexento, @descuentolinealneto, @descuentoglobal,
@@ -147,11 +147,6 @@ CREATE PROCEDURE sp_cotPicking_Ins @id int, @idlinea varchar(60), @codbus varcha
     @fecha datetime, @login varchar(100)
 AS
 INSERT INTO CotNpPicking (id, idlinea, codbus, cantidad, fecha, login) VALUES (@id, @idlinea, @codbus, @cantidad, @fecha, @login)
-GO
--- The price of an article in a price list (venListaDetalleRango.valor1), as ClsListaPrecio.TraerPrecioRango reads it.
-CREATE PROCEDURE sp_venPreciorango @codlis int, @codbus varchar(30), @cantidad decimal(18,4), @origen int, @desdeCero int = 0
-AS
-SELECT valor1 AS Precio FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus
 GO
 -- The last number of a sales document type (group, code), as ClsEncabezado.UltimoDocto reads it.
 CREATE PROCEDURE sp_VenUltimo_Docto @coddoc int, @grudoc int, @codloc int = 0, @caja int = 0

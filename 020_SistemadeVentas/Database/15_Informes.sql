@@ -9,7 +9,7 @@ UPDATE venEncabezado SET codven = 2 WHERE grudoc = 10 AND numinv = 501
 GO
 -- Matriz de ventas (report 043): @tipo 1 = one row per year from @periodo on, 2 = one row per seller
 -- of year @periodo; columns 1..12 = net sales of each month, months after @mes left at 0 (0 = the whole year).
--- 0 means any branch, business unit, customer; the seller range bounds codven.
+-- 0 means any branch, business unit, customer and (as the end of the range) any seller.
 CREATE PROCEDURE sp_venVentasAcumuladas @tipo int, @periodo int, @mes int, @sucursal int, @unineg int,
     @analisis int, @cliente int, @vendedorIni int, @vendedorFin int
 AS
@@ -36,7 +36,7 @@ WHERE e.grudoc = 10 AND e.estado <> 9
     AND (@sucursal = 0 OR e.codsuc = @sucursal)
     AND (@unineg = 0 OR e.unineg = @unineg)
     AND (@cliente = 0 OR e.rutcte = @cliente)
-    AND e.codven BETWEEN @vendedorIni AND @vendedorFin
+    AND (@vendedorFin = 0 OR e.codven BETWEEN @vendedorIni AND @vendedorFin)
 GROUP BY CASE WHEN @tipo = 1 THEN CONVERT(varchar, YEAR(e.fecdoc)) ELSE CONVERT(varchar, @periodo) END,
     CASE WHEN @tipo = 1 THEN '' ELSE CONVERT(varchar, e.codven) + ' - ' + ISNULL(v.nomven, 'SIN VENDEDOR') END
 ORDER BY 1, 3
