@@ -56,7 +56,21 @@ UNION
 SELECT codbus FROM InvStock WHERE codbus = @codbus AND saltot <> 0
 GO
 -- Price lists with ranges (ClsListaPrecio): header, lines (rfN = from quantity, valorN = net price of that
--- range, valorBrutoN = gross), the single-price view of the lines, and the price of a quantity.
+-- range, valorBrutoN = gross), the single-price view of the lines, and the price of a quantity. Each price
+-- written is also kept in venListaPrecioHistorico with its date and user (FrmListaPrecioHistorico).
+CREATE TABLE venListaPrecioHistorico (
+    id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    codlis int NOT NULL,
+    codbus varchar(30) NOT NULL,
+    valor1 decimal(18,4) NOT NULL,
+    valorBruto1 decimal(18,4) NOT NULL,
+    fecha datetime NOT NULL,
+    login varchar(100) NULL
+)
+INSERT INTO venListaPrecioHistorico (codlis, codbus, valor1, valorBruto1, fecha, login)
+SELECT codlis, codbus, valor1, valorBruto1, DATEADD(month, -1, GETDATE()), 'DEMO' FROM venListaDetalleRango
+UPDATE venListaEncabezadoRango SET fecini = '2026-01-01', fecfin = '2026-12-31' WHERE codlis = 1
+GO
 CREATE PROCEDURE Sp_VenListaEncabezadoRango_Sel @codlis int
 AS
 SELECT * FROM venListaEncabezadoRango WHERE codlis = @codlis
@@ -86,6 +100,7 @@ INSERT INTO venListaDetalleRango (codlis, codbus, rf1, valor1, rf2, valor2, rf3,
     rf7, valor7, valorBruto1, valorBruto2, valorBruto3, valorBruto4, valorBruto5, valorBruto6, valorBruto7, margen, logmod, fecmod)
 VALUES (@codlis, @codbus, @rf1, @valor1, @rf2, @valor2, @rf3, @valor3, @rf4, @valor4, @rf5, @valor5, @rf6, @valor6,
     @rf7, @valor7, @valorBruto1, @valorBruto2, @valorBruto3, @valorBruto4, @valorBruto5, @valorBruto6, @valorBruto7, @margen, @login, GETDATE())
+INSERT INTO venListaPrecioHistorico (codlis, codbus, valor1, valorBruto1, fecha, login) VALUES (@codlis, @codbus, @valor1, @valorBruto1, GETDATE(), @login)
 GO
 CREATE PROCEDURE Sp_VenListaEncabezado_Del @codlis int
 AS
@@ -100,9 +115,14 @@ GO
 CREATE PROCEDURE Sp_VenActualiza_Precio @codlis int, @codbus varchar(30), @precio decimal(18,4)
 AS
 IF EXISTS (SELECT 1 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus)
+BEGIN
     UPDATE venListaDetalleRango SET valor1 = @precio, valorBruto1 = ROUND(@precio * 1.19, 0) WHERE codlis = @codlis AND codbus = @codbus
+END
 ELSE
+BEGIN
     INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (@codlis, @codbus, @precio, ROUND(@precio * 1.19, 0))
+END
+INSERT INTO venListaPrecioHistorico (codlis, codbus, valor1, valorBruto1, fecha) VALUES (@codlis, @codbus, @precio, ROUND(@precio * 1.19, 0), GETDATE())
 GO
 -- The net price of @cantidad units: the range with the highest "from" quantity not above it (@desdeCero 1 = only
 -- the ranges from 0); @origen is the caller's screen.

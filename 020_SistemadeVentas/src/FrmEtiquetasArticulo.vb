@@ -8,13 +8,7 @@ Imports Stimulsoft.Report.Dictionary
 Public Class FrmEtiquetasArticulo
 
     Private Sub FrmEtiquetasArticulo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Using cn As New SqlClient.SqlConnection(StrCon)
-            Dim dt As New DataTable
-            Call New SqlClient.SqlDataAdapter("SELECT codlis, nomlis FROM venListaEncabezadoRango ORDER BY codlis", cn).Fill(dt)
-            CmbLista.DataSource = dt
-            CmbLista.DisplayMember = "nomlis"
-            CmbLista.ValueMember = "codlis"
-        End Using
+        FrmListaPrecioRangos.CargaListas(CmbLista)
     End Sub
 
     Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles BtnImprimir.Click

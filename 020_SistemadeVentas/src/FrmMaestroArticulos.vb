@@ -9,13 +9,7 @@ Public Class FrmMaestroArticulos
     Private Sub FrmMaestroArticulos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim unidades As New Unidades(StrCon)
         unidades.CargaCombo(Me)
-        Using cn As New SqlConnection(StrCon)
-            Dim dt As New DataTable
-            Call New SqlDataAdapter("SELECT codlis, nomlis FROM venListaEncabezadoRango ORDER BY codlis", cn).Fill(dt)
-            CmbLista.DataSource = dt
-            CmbLista.DisplayMember = "nomlis"
-            CmbLista.ValueMember = "codlis"
-        End Using
+        FrmListaPrecioRangos.CargaListas(CmbLista)
     End Sub
 
     Public Sub ConsultaFam()

@@ -244,4 +244,50 @@ Public Class ArticulosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ListaPrecioHistorico_PrecioAnteriorYActual()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmListaPrecioHistorico")
+            Dim precios = bd.Nuevo("ClsListaPrecio")
+            precios.codigo = "1"
+            precios.CodBus = "0101001"
+            precios.PreLis = "12000"
+            precios.ActualizaPrecio()
+            frm.Show()
+            frm.Controls("TxtCodBus").Text = "0101001"
+            frm.Consulta()
+            Dim grilla = CType(frm.Controls("DgvHistorico"), DataGridView)
+            Assert.Equal({12000D, 10000D}, grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToDecimal(r.Cells("neto").Value)).ToArray())
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListaPrecioResumen_VigenciaYLineas()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("UPDATE venListaDetalleRango SET rf2 = 10, valor2 = 9000 WHERE codlis = 1 AND codbus = '0101001'")
+            Dim frm = bd.Formulario("FrmListaPrecioResumen")
+            frm.Show()
+            frm.Consulta()
+            Assert.Equal("Vigencia: 01-01-2026 - 31-12-2026", frm.Controls("LblVigencia").Text)
+            Dim grilla = CType(frm.Controls("DgvResumen"), DataGridView)
+            Assert.Equal({"0101002:1", "0101001:2"}, grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("codbus").Value & ":" & r.Cells("rangos").Value).ToArray())
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DigiExportaArticulos_ArchivoParaLaBalanza()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmDigiExportaArticulos")
+            frm.Show()
+            Dim archivo = Path.GetTempFileName()
+            frm.Controls("TxtArchivo").Text = archivo
+            Assert.Equal(2, frm.Exportar())
+            Assert.Equal({"0101002;DESTORNILLADOR PALETA 6 MM;2975", "0101001;MARTILLO CARPINTERO 16 OZ;11900"}, File.ReadAllLines(archivo))
+            File.Delete(archivo)
+            frm.Close()
+        End Using
+    End Sub
+
 End Class
