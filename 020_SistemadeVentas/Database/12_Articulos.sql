@@ -191,3 +191,55 @@ FROM invDetalleLotes WHERE codbus = @codBus
 GROUP BY codbus, serie, lote, fechaVencimiento, codBod
 ORDER BY fechaVencimiento
 GO
+-- An article's pictures for the shop (invArticulosIMG: address of each stored picture) and, in the company's
+-- file database <company>_ARCHIVOS, its pictures (FormImagenesArticulo; principal 1 = the one the article
+-- master shows) and documents (FormDocumentosArticulo).
+CREATE TABLE invArticulosIMG (
+    id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    codbus varchar(30) NOT NULL,
+    idorden int NOT NULL,
+    ruta_aws varchar(500) NULL,
+    url varchar(1000) NULL,
+    fecexpiracion_url datetime NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
+)
+GO
+CREATE DATABASE Prixus_76123456_ARCHIVOS
+GO
+USE Prixus_76123456_ARCHIVOS
+GO
+CREATE TABLE invImagenesArticulo (
+    id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    codbus varchar(30) NOT NULL,
+    idorden int NOT NULL,
+    principal int NOT NULL DEFAULT 0,
+    nombre_archivo varchar(260) NULL,
+    tipo_archivo varchar(100) NULL,
+    fecha_creacion datetime NULL,
+    size bigint NULL,
+    archivo varbinary(max) NULL,
+    descripcion varchar(260) NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
+)
+GO
+CREATE TABLE invArchivosArticulos (
+    id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    codigo varchar(30) NOT NULL,
+    nombre_archivo varchar(260) NULL,
+    tipo_archivo varchar(100) NULL,
+    fecha_creacion datetime NULL,
+    size bigint NULL,
+    archivo varbinary(max) NULL,
+    glosa varchar(500) NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
+)
+GO

@@ -62,6 +62,15 @@ Public Class ArticulosTests
             Assert.Equal("ALICATE UNIVERSAL 8""", busca.Controls("TxtNomArt").Text)
             Assert.Equal("6500", busca.Controls("TxtPrecio").Text)
             Assert.Equal("HERRAMIENTAS", busca.Controls("LblNomFam").Text)
+            Assert.Null(CType(busca.Controls("PictureBox1"), PictureBox).Image)
+            Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+                cn.Open()
+                Dim cmd As New Data.SqlClient.SqlCommand("INSERT INTO Prixus_76123456_ARCHIVOS.dbo.invImagenesArticulo (codbus, idorden, principal, archivo) VALUES ('0101003', 1, 1, @png)", cn)
+                cmd.Parameters.AddWithValue("@png", Convert.FromBase64String("iVBORw0KGgoAAAANSUhEUgAAAAEAAAABCAYAAAAfFcSJAAAADUlEQVR42mP8z8BQDwAEhQGAhKmMIQAAAABJRU5ErkJggg=="))
+                cmd.ExecuteNonQuery()
+            End Using
+            busca.CArgaImagen()
+            Assert.NotNull(CType(busca.Controls("PictureBox1"), PictureBox).Image)
             busca.Controls("TxtPrecio").Text = "7000"
             Mensajes(Sub() busca.Controls("BtnGrabar").PerformClick())
             Assert.Equal(7000D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101003'")))
