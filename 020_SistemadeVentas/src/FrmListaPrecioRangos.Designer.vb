@@ -80,6 +80,7 @@ Partial Class FrmListaPrecioRangos
         '
         'DtpInicio
         '
+        Me.DtpInicio.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.DtpInicio.Location = New System.Drawing.Point(85, 40)
         Me.DtpInicio.Name = "DtpInicio"
         Me.DtpInicio.Size = New System.Drawing.Size(120, 20)
@@ -95,6 +96,7 @@ Partial Class FrmListaPrecioRangos
         '
         'DtpTermino
         '
+        Me.DtpTermino.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.DtpTermino.Location = New System.Drawing.Point(270, 40)
         Me.DtpTermino.Name = "DtpTermino"
         Me.DtpTermino.Size = New System.Drawing.Size(120, 20)

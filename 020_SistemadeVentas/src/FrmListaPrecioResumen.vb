@@ -1,7 +1,4 @@
 Imports System.Data.SqlClient
-Imports System.IO
-Imports Stimulsoft.Report
-Imports Stimulsoft.Report.Dictionary
 ''' <summary>
 ''' Summary of a price list: its header (ClsListaPrecio.Leer_Encabezado), its lines with the first-range
 ''' net and gross prices and the number of ranges, and the printed list (report 026 ReportListaDePrecios).
@@ -36,30 +33,13 @@ Public Class FrmListaPrecioResumen
 
     Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles BtnImprimir.Click
         If CmbLista.SelectedValue Is Nothing Then Exit Sub
-        Try
-            Dim rutaInforme = Path.Combine(My.Application.Info.DirectoryPath, "Informes", "ReportListaDePrecios.dll")
-            If Not File.Exists(rutaInforme) Then
-                Alerta_Msgbox("No se encontró el informe " + rutaInforme)
-                Exit Sub
-            End If
-            Dim report = StiReport.GetReportFromAssembly(rutaInforme, False)
-            For Each base As StiSqlDatabase In report.Dictionary.Databases
-                base.ConnectionString = "Data Source=" + mi_Servidor + ";Initial Catalog=" + bdempresa + ";Persist Security Info=True;User ID=" + usuario + ";Password=" + pass + ";Connect Timeout=100"
-            Next
-            report("Lista") = CStr(CmbLista.SelectedValue)
-            report("Familia") = "0"
-            report("SubFamilia") = "0"
-            report("RutEmpresa") = rutempresa
-            report.ReportName = "Lista de Precios " & CmbLista.Text
-            report.RequestParameters = False
-            report.Render()
-            Dim visor As New FrmVisorStimulsoft
-            visor.Text = report.ReportName
-            visor.StiViewerControl1.Report = report
-            visor.Show()
-        Catch ex As Exception
-            Alerta_Msgbox(ex.Message, "Alerta")
-        End Try
+        Dim report = FrmEtiquetasArticulo.Informe("ReportListaDePrecios")
+        If report Is Nothing Then Exit Sub
+        report("Lista") = CStr(CmbLista.SelectedValue)
+        report("Familia") = "0"
+        report("SubFamilia") = "0"
+        report("RutEmpresa") = rutempresa
+        FrmEtiquetasArticulo.Muestra(report, "Lista de Precios " & CmbLista.Text)
     End Sub
 
     Private Sub BtnSalir_Click(sender As Object, e As EventArgs) Handles BtnSalir.Click

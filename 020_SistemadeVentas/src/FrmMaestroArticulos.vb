@@ -26,8 +26,8 @@ Public Class FrmMaestroArticulos
     End Sub
 
     ''' <summary>
-    ''' Shows the article codbus (with "" the one in codigobus). nuevo clears the screen for a new article of
-    ''' the family and subfamily shown, with the next free code.
+    ''' Shows the article of that code, barcode or alternative code (with "" the one in codigobus). nuevo clears
+    ''' the screen for a new article of the family and subfamily shown, with the next free code.
     ''' </summary>
     Public Sub Consulta(ByVal codbus As String, ByVal nuevo As Boolean)
         Dim art As New Articulos(StrCon)
@@ -44,7 +44,7 @@ Public Class FrmMaestroArticulos
             Exit Sub
         End If
         art.codbus = If(codbus = "", codigobus, codbus)
-        If Not art.Leer() Then
+        If art.codbus = "" OrElse Not art.LeerBus(art.codbus) Then
             Limpiar()
             TxtCodBus.Text = art.codbus
             Exit Sub
