@@ -47,12 +47,12 @@ Public Class ArticulosTests
             frm.Controls("BtnNuevo").PerformClick()
             Assert.Equal("0101003", frm.Controls("TxtCodBus").Text)
             frm.Controls("TxtNomArt").Text = "ALICATE UNIVERSAL 8"""
-            frm.Controls("CmbCodUni").SelectedValue = 3
+            frm.Controls("CmbCodUni").SelectedValue = 2
             frm.Controls("TxtCosto").Text = "4000"
             frm.Controls("TxtPrecio").Text = "6500"
             Assert.Equal(1, Mensajes(Sub() frm.Controls("BtnGrabar").PerformClick()))
             Assert.Equal("ALICATE UNIVERSAL 8""", Valor(bd, "SELECT nomart FROM InvArticulos WHERE codbus = '0101003'"))
-            Assert.Equal(3L, Convert.ToInt64(Valor(bd, "SELECT coduni FROM InvArticulos WHERE codbus = '0101003'")))
+            Assert.Equal(2L, Convert.ToInt64(Valor(bd, "SELECT coduni FROM InvArticulos WHERE codbus = '0101003'")))
             Assert.Equal(6500D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101003'")))
             frm.Close()
 
@@ -187,7 +187,7 @@ Public Class ArticulosTests
             File.WriteAllLines(archivo, {"codfam;codsub;codart;nomart;codbar;coduni;costo;precio",
                                          "01;01;010;LLAVE PUNTA 10 MM;7800000000100;1;1500;2990",
                                          "01;01;011;LLAVE PUNTA 11 MM;;1;1600;3190",
-                                         "01;01;012;HUINCHA 5 M;;3;2000;4500",
+                                         "01;01;012;HUINCHA 5 M;;2;2000;4500",
                                          "09;01;013;SIN FAMILIA;;1;100;200"})
             Dim frm = bd.Formulario("FrmCargaMasivaArticulos")
             frm.Show()
@@ -196,7 +196,7 @@ Public Class ArticulosTests
             Dim grilla As DataGridView = frm.Controls("DgvResultado")
             Assert.Equal({"Creado", "Creado", "Creado", "Error: familia o subfamilia no existe"},
                          grilla.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("estado").Value)).ToArray())
-            Assert.Equal("HUINCHA 5 M", Valor(bd, "SELECT nomart FROM InvArticulos WHERE codbus = '0101012' AND coduni = 3"))
+            Assert.Equal("HUINCHA 5 M", Valor(bd, "SELECT nomart FROM InvArticulos WHERE codbus = '0101012' AND coduni = 2"))
             Assert.Equal(3190D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101011'")))
             Assert.Equal(5L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos")))
             frm.Close()
