@@ -9,13 +9,7 @@ Public Class FrmMaestroArticulos
     Private Sub FrmMaestroArticulos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim unidades As New Unidades(StrCon)
         unidades.CargaCombo(Me)
-        Using cn As New SqlConnection(StrCon)
-            Dim dt As New DataTable
-            Call New SqlDataAdapter("SELECT codlis, nomlis FROM venListaEncabezadoRango ORDER BY codlis", cn).Fill(dt)
-            CmbLista.DataSource = dt
-            CmbLista.DisplayMember = "nomlis"
-            CmbLista.ValueMember = "codlis"
-        End Using
+        FrmListaPrecioRangos.CargaListas(CmbLista)
     End Sub
 
     Public Sub ConsultaFam()
@@ -32,8 +26,8 @@ Public Class FrmMaestroArticulos
     End Sub
 
     ''' <summary>
-    ''' Shows the article codbus (with "" the one in codigobus). nuevo clears the screen for a new article of
-    ''' the family and subfamily shown, with the next free code.
+    ''' Shows the article of that code, barcode or alternative code (with "" the one in codigobus). nuevo clears
+    ''' the screen for a new article of the family and subfamily shown, with the next free code.
     ''' </summary>
     Public Sub Consulta(ByVal codbus As String, ByVal nuevo As Boolean)
         Dim art As New Articulos(StrCon)
@@ -50,7 +44,7 @@ Public Class FrmMaestroArticulos
             Exit Sub
         End If
         art.codbus = If(codbus = "", codigobus, codbus)
-        If Not art.Leer() Then
+        If art.codbus = "" OrElse Not art.LeerBus(art.codbus) Then
             Limpiar()
             TxtCodBus.Text = art.codbus
             Exit Sub

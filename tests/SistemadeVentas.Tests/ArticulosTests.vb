@@ -62,6 +62,15 @@ Public Class ArticulosTests
             Assert.Equal("ALICATE UNIVERSAL 8""", busca.Controls("TxtNomArt").Text)
             Assert.Equal("6500", busca.Controls("TxtPrecio").Text)
             Assert.Equal("HERRAMIENTAS", busca.Controls("LblNomFam").Text)
+            Assert.Null(CType(busca.Controls("PictureBox1"), PictureBox).Image)
+            Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+                cn.Open()
+                Dim cmd As New Data.SqlClient.SqlCommand("INSERT INTO Prixus_76123456_ARCHIVOS.dbo.invImagenesArticulo (codbus, idorden, principal, archivo) VALUES ('0101003', 1, 1, @png)", cn)
+                cmd.Parameters.AddWithValue("@png", Convert.FromBase64String("iVBORw0KGgoAAAANSUhEUgAAAAEAAAABCAYAAAAfFcSJAAAADUlEQVR42mP8z8BQDwAEhQGAhKmMIQAAAABJRU5ErkJggg=="))
+                cmd.ExecuteNonQuery()
+            End Using
+            busca.CArgaImagen()
+            Assert.NotNull(CType(busca.Controls("PictureBox1"), PictureBox).Image)
             busca.Controls("TxtPrecio").Text = "7000"
             Mensajes(Sub() busca.Controls("BtnGrabar").PerformClick())
             Assert.Equal(7000D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101003'")))
@@ -178,7 +187,7 @@ Public Class ArticulosTests
             File.WriteAllLines(archivo, {"codfam;codsub;codart;nomart;codbar;coduni;costo;precio",
                                          "01;01;010;LLAVE PUNTA 10 MM;7800000000100;1;1500;2990",
                                          "01;01;011;LLAVE PUNTA 11 MM;;1;1600;3190",
-                                         "01;01;012;HUINCHA 5 M;;3;2000;4500",
+                                         "01;01;012;HUINCHA 5 M;;2;2000;4500",
                                          "09;01;013;SIN FAMILIA;;1;100;200"})
             Dim frm = bd.Formulario("FrmCargaMasivaArticulos")
             frm.Show()
@@ -187,7 +196,7 @@ Public Class ArticulosTests
             Dim grilla As DataGridView = frm.Controls("DgvResultado")
             Assert.Equal({"Creado", "Creado", "Creado", "Error: familia o subfamilia no existe"},
                          grilla.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("estado").Value)).ToArray())
-            Assert.Equal("HUINCHA 5 M", Valor(bd, "SELECT nomart FROM InvArticulos WHERE codbus = '0101012' AND coduni = 3"))
+            Assert.Equal("HUINCHA 5 M", Valor(bd, "SELECT nomart FROM InvArticulos WHERE codbus = '0101012' AND coduni = 2"))
             Assert.Equal(3190D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101011'")))
             Assert.Equal(5L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos")))
             frm.Close()
@@ -240,6 +249,52 @@ Public Class ArticulosTests
             Dim grilla = CType(frm.Controls("dgvAyuda"), DataGridView)
             Assert.Equal(1, grilla.Rows.Count)
             Assert.Equal(70D, Convert.ToDecimal(grilla.Rows(0).Cells("saldo").Value))
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListaPrecioHistorico_PrecioAnteriorYActual()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmListaPrecioHistorico")
+            Dim precios = bd.Nuevo("ClsListaPrecio")
+            precios.codigo = "1"
+            precios.CodBus = "0101001"
+            precios.PreLis = "12000"
+            precios.ActualizaPrecio()
+            frm.Show()
+            frm.Controls("TxtCodBus").Text = "0101001"
+            frm.Consulta()
+            Dim grilla = CType(frm.Controls("DgvHistorico"), DataGridView)
+            Assert.Equal({12000D, 10000D}, grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToDecimal(r.Cells("neto").Value)).ToArray())
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListaPrecioResumen_VigenciaYLineas()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("UPDATE venListaDetalleRango SET rf2 = 10, valor2 = 9000 WHERE codlis = 1 AND codbus = '0101001'")
+            Dim frm = bd.Formulario("FrmListaPrecioResumen")
+            frm.Show()
+            frm.Consulta()
+            Assert.Equal("Vigencia: 01-01-2026 - 31-12-2026", frm.Controls("LblVigencia").Text)
+            Dim grilla = CType(frm.Controls("DgvResumen"), DataGridView)
+            Assert.Equal({"0101002:1", "0101001:2"}, grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("codbus").Value & ":" & r.Cells("rangos").Value).ToArray())
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DigiExportaArticulos_ArchivoParaLaBalanza()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmDigiExportaArticulos")
+            frm.Show()
+            Dim archivo = Path.GetTempFileName()
+            frm.Controls("TxtArchivo").Text = archivo
+            Assert.Equal(2, frm.Exportar())
+            Assert.Equal({"0101002;DESTORNILLADOR PALETA 6 MM;2975", "0101001;MARTILLO CARPINTERO 16 OZ;11900"}, File.ReadAllLines(archivo))
+            File.Delete(archivo)
             frm.Close()
         End Using
     End Sub
