@@ -133,9 +133,6 @@ GO
 -- Labels (reports 015 VenEtiquetaArticulo and 014 VenEtiquetaArticuloQR): the articles named in @codigo
 -- (codes separated by commas) with their gross price in @codlis, @cantidad copies each (at most 10).
 CREATE PROCEDURE sp_venEtiquetaArticulo @codigo varchar(4000), @codlis int, @cantidad int
--- Labels (reports 015 VenEtiquetaArticulo and 014 VenEtiquetaArticuloQR): the articles named in @codigo
--- (codes separated by commas) with their gross price in @codlis, @cantidad copies each (at most 10).
-CREATE PROCEDURE sp_venEtiquetaArticulo @codigo varchar(4000), @codlis int, @cantidad int
 AS
 SELECT a.codbus, a.codart, a.codbar, a.codalt, a.nomart, ISNULL(a.nomart2, '') AS descripcion, ISNULL(l.valorBruto1, 0) AS precio,
     '$ ' + CAST(CAST(ISNULL(l.valorBruto1, 0) AS int) AS varchar(20)) AS precioTexto, ISNULL(u.nomuni, '') AS unidadTexto,
