@@ -70,7 +70,8 @@ CREATE TABLE Usuarios (
     perfilVen varchar(20) NULL,
     cargo varchar(100) NOT NULL DEFAULT '',
     cajeropvt int NOT NULL DEFAULT 0,
-    idContrato int NOT NULL DEFAULT 1
+    idContrato int NOT NULL DEFAULT 1,
+    perfilPostventa int NOT NULL DEFAULT 0
 )
 GO
 INSERT INTO Usuarios (login, nombre, rutCliente, ADMIN, superADM, perfilVen) VALUES ('DEMO', 'Usuario Demo', 76123456, 1, 0, 'ADMIN')

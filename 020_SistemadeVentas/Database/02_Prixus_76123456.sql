@@ -177,7 +177,9 @@ CREATE TABLE priParametrosUsuario (
     unineg int NULL,
     vendedor int NULL,
     bodega int NULL,
-    sucursal int NULL
+    sucursal int NULL,
+    analisisventa int NOT NULL DEFAULT 0,
+    cobrador int NOT NULL DEFAULT 0
 )
 GO
 INSERT INTO priParametrosUsuario (login, unineg, vendedor, bodega, sucursal) VALUES ('DEMO', 0, 0, 1, 1)

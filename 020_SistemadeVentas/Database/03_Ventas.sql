@@ -394,3 +394,70 @@ SELECT DAY(fecpar) AS dia, codmon, YEAR(fecpar) AS [año], monpar AS valor
 FROM ConParidades
 WHERE MONTH(fecpar) = @mes AND YEAR(fecpar) = @anio
 GO
+-- Lines of the quotes and orders (cotNotaPedido): article, quantity, price, business unit (codcen)
+-- and analysis (codana) of the line, delivery date.
+CREATE TABLE cotNotaPedidoDetalle (
+    coddoc int NOT NULL,
+    numdoc bigint NOT NULL,
+    numlin int NOT NULL,
+    cod_articulo varchar(30) NOT NULL,
+    nomart varchar(200) NULL,
+    cantidad decimal(18,4) NOT NULL DEFAULT 0,
+    precio decimal(18,4) NOT NULL DEFAULT 0,
+    descuento decimal(18,2) NOT NULL DEFAULT 0,
+    codcen int NOT NULL DEFAULT 0,
+    codana int NOT NULL DEFAULT 0,
+    fechaentrega datetime NULL,
+    idlinea varchar(50) NULL,
+    PRIMARY KEY (coddoc, numdoc, numlin)
+)
+INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, codcen, codana, fechaentrega)
+VALUES (2, 201, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 5, 10000, 1, 1, DATEADD(day, 5, GETDATE()))
+INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, codcen, codana, fechaentrega)
+VALUES (2, 202, 1, '0101002', 'DESTORNILLADOR PALETA 6 MM', 6, 2500, 2, 1, DATEADD(day, 2, GETDATE()))
+GO
+-- Analyses of sales (tipoAnalisis 1), given to order lines (cotNotaPedidoDetalle.codana).
+CREATE TABLE conAnalisis (
+    tipoAnalisis int NOT NULL,
+    codigoAnalisis int NOT NULL,
+    descripcion varchar(100) NOT NULL,
+    ctacontable varchar(30) NULL,
+    PRIMARY KEY (tipoAnalisis, codigoAnalisis)
+)
+INSERT INTO conAnalisis (tipoAnalisis, codigoAnalisis, descripcion) VALUES (1, 1, 'FERRETERIA')
+GO
+-- The order lines (coddoc 2) of the order reports (Informe 17 to 20 and 22): tipo 1 every line of the
+-- orders issued between the dates, tipo 2 only the lines still to deliver. A delivered order
+-- (estado 1) has dispatched all its lines. 0 means any order number, client, branch, seller,
+-- analysis and business unit.
+CREATE PROCEDURE sp_cotDespachosPendientesUniNegAnalisis @npini bigint, @npfin bigint, @cliente int, @codsuc int,
+    @fecini datetime, @fecfin datetime, @vendedor int, @analisis int, @unineg int, @tipo int
+AS
+SELECT p.numdoc AS NP, p.orden_compra AS Orden_de_Compra, v.nomven AS Vendedor,
+    CAST(p.cliente AS varchar(12)) + '-' + c.digcte AS RutCliente, p.nomcte AS Cliente, c.digcte, c.nomcte,
+    d.cod_articulo AS Articulo, d.nomart, a.codfam, a.codsub, a.codalt,
+    d.fechaentrega AS Fecha_Entrega, p.fecha_ingreso, d.cantidad AS Cantidad_Solicitada,
+    CASE WHEN p.estado = 1 THEN d.cantidad ELSE 0 END AS Cantidad_Despachada,
+    CASE WHEN p.estado = 1 THEN 0 ELSE d.cantidad END AS Saldo,
+    d.precio AS Precio, d.descuento, d.cantidad * d.precio - d.descuento AS Total,
+    d.codana AS codanadetalle, an.descripcion AS analisisdetalle, an.descripcion AS Analisis,
+    d.codcen AS coduninegdetalle, u.descripcion AS uninegdetalle,
+    p.vendedor AS codven, v.nomven, p.codloc AS codsuc, s.nomsuc, co.descripcion AS Comuna, c.ciudad
+FROM cotNotaPedido p
+INNER JOIN cotNotaPedidoDetalle d ON d.coddoc = p.coddoc AND d.numdoc = p.numdoc
+LEFT JOIN conCtacte c ON c.rutcte = p.cliente
+LEFT JOIN venVendedores v ON v.codven = p.vendedor
+LEFT JOIN InvArticulos a ON a.codbus = d.cod_articulo
+LEFT JOIN conAnalisis an ON an.tipoAnalisis = 1 AND an.codigoAnalisis = d.codana
+LEFT JOIN conUnidadNegocio u ON u.idUniNeg = d.codcen
+LEFT JOIN PriSucursales s ON s.codsuc = p.codloc
+LEFT JOIN PriComuna co ON co.idComuna = c.comcte
+WHERE p.coddoc = 2
+    AND p.fecha_ingreso >= @fecini AND p.fecha_ingreso < DATEADD(day, 1, @fecfin)
+    AND (@npini = 0 OR p.numdoc >= @npini) AND (@npfin = 0 OR p.numdoc <= @npfin)
+    AND (@cliente = 0 OR p.cliente = @cliente) AND (@codsuc = 0 OR p.codloc = @codsuc)
+    AND (@vendedor = 0 OR p.vendedor = @vendedor) AND (@analisis = 0 OR d.codana = @analisis)
+    AND (@unineg = 0 OR d.codcen = @unineg)
+    AND (@tipo <> 2 OR p.estado <> 1)
+ORDER BY p.numdoc, d.numlin
+GO

@@ -66,10 +66,46 @@ CREATE TABLE conCtacte (
     codpag int NULL,
     tipo int NOT NULL DEFAULT 1,
     status int NOT NULL DEFAULT 0,
-    exento int NOT NULL DEFAULT 0
+    exento int NOT NULL DEFAULT 0,
+    ciucte int NULL,
+    regcte int NULL,
+    foncte1 varchar(30) NULL,
+    foncte2 varchar(30) NULL,
+    faxcte1 varchar(30) NULL,
+    coment varchar(500) NULL,
+    plapag int NULL,
+    cuentapago varchar(30) NULL,
+    cuentaclientes bigint NULL,
+    fecsta varchar(30) NULL,
+    motivo varchar(100) NULL,
+    maxcred decimal(18,2) NULL,
+    uticred decimal(18,2) NULL,
+    discred decimal(18,2) NULL,
+    ingcte varchar(30) NULL,
+    codlis int NULL,
+    codcen int NULL,
+    codven int NULL,
+    cobrador int NULL,
+    medpag int NULL,
+    ciudad varchar(100) NULL,
+    fantasia varchar(100) NULL,
+    retenedor int NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL,
+    logmodestado varchar(100) NULL,
+    fecmodestado varchar(30) NULL,
+    pais int NOT NULL DEFAULT 1,
+    postResponsable varchar(100) NOT NULL DEFAULT '',
+    porcentajedcto decimal(18,2) NULL,
+    tipoPersona int NULL
 )
 INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag) VALUES (77111222, 'C001', 'FERRETERIA LOS ANDES LTDA', '6', 'Av. Matta 456', 13101, 2)
 INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag) VALUES (96555444, 'C002', 'DISTRIBUIDORA SUR S.A.', '0', 'Los Leones 789', 13123, 1)
+-- The clients of the demo quotes, orders, contracts and opportunities (03_Ventas.sql).
+INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, ciudad, pais, codven) VALUES (12345678, 'C003', 'CLIENTE UNO LTDA', '5', 'Huerfanos 1010', 13101, 1, 'SANTIAGO', 1, 1)
+INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, ciudad, pais, codven, emacte) VALUES (11111111, 'C004', 'FERRETERIA DOS SPA', '1', 'Providencia 2020', 13123, 2, 'SANTIAGO', 1, 2, 'ventas@dos.cl')
 GO
 CREATE TABLE InvFamilia (
     codfam varchar(10) NOT NULL PRIMARY KEY,

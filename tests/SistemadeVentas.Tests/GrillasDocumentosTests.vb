@@ -3,6 +3,7 @@
 ''' the guide filters as Filtrar_Guias hands them to the program's own ClsEncabezado (Lista_Guias), on
 ''' the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb).
 ''' </summary>
+<Collection("Ventanas del programa")>
 Public Class GrillasDocumentosTests
 
     <Fact>
@@ -46,7 +47,7 @@ Public Class GrillasDocumentosTests
                                          End Sub)
         hilo.SetApartmentState(Threading.ApartmentState.STA)
         hilo.Start()
-        hilo.Join()
+        Assert.True(hilo.Join(120000), "the form waits on a window (a message box?)")
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
     End Sub
 

@@ -1,0 +1,121 @@
+-- The client master of the demo company (FrmClientes, Clientes, ClsContactos): countries, collectors,
+-- a client's branches, dispatch addresses and contacts, what a client's use counts, and the client
+-- lists that FrmClientes exports to Excel.
+USE Prixus_76123456
+GO
+-- Countries (conCtacte.pais); orden puts the usual ones first, codaduana is the customs code.
+CREATE TABLE PriPaises (
+    id int NOT NULL PRIMARY KEY,
+    iso varchar(3) NOT NULL,
+    descripcion varchar(100) NOT NULL,
+    orden int NOT NULL DEFAULT 0,
+    codaduana int NULL
+)
+INSERT INTO PriPaises (id, iso, descripcion, orden, codaduana) VALUES (1, 'CL', 'Chile', 1, 997)
+INSERT INTO PriPaises (id, iso, descripcion, orden, codaduana) VALUES (2, 'AR', 'Argentina', 0, 224)
+INSERT INTO PriPaises (id, iso, descripcion, orden, codaduana) VALUES (3, 'PE', 'Peru', 0, 219)
+GO
+-- Collectors (conCtacte.cobrador).
+CREATE TABLE CobCobradores (
+    codcob int NOT NULL PRIMARY KEY,
+    nomcob varchar(100) NOT NULL
+)
+INSERT INTO CobCobradores (codcob, nomcob) VALUES (1, 'COBRANZA OFICINA')
+GO
+-- A client's branches; codsuc 1 is the head office (CASA MATRIZ) that FrmClientes writes.
+CREATE TABLE ConSucursales (
+    rutcte int NOT NULL,
+    codsuc int NOT NULL,
+    nomsuc varchar(100) NOT NULL,
+    dirdes varchar(100) NULL,
+    dirsuc varchar(100) NULL,
+    comsuc int NULL,
+    ciusuc int NULL,
+    regsuc int NULL,
+    fonsuc varchar(30) NULL,
+    faxsuc varchar(30) NULL,
+    ciudad varchar(100) NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL,
+    PRIMARY KEY (rutcte, codsuc)
+)
+INSERT INTO ConSucursales (rutcte, codsuc, nomsuc, dirdes, dirsuc, comsuc, ciusuc, regsuc, ciudad) VALUES (77111222, 2, 'SUCURSAL CENTRO', 'Av. Matta 456', 'San Diego 120', 13101, 0, 13, 'SANTIAGO')
+GO
+-- A client's dispatch addresses, numbered by coddes.
+CREATE TABLE conDirecciones (
+    coddes int IDENTITY(1,1) PRIMARY KEY,
+    rutcte int NOT NULL,
+    dirdes varchar(100) NOT NULL,
+    comdes varchar(100) NULL,
+    ciudes varchar(100) NULL,
+    regdes varchar(100) NULL
+)
+INSERT INTO conDirecciones (rutcte, dirdes, comdes, ciudes, regdes) VALUES (77111222, 'Bodega Lo Espejo 55', '13101', 'SANTIAGO', '13')
+GO
+-- Contacts of a client's branch; correodte receives the branch's DTE.
+CREATE TABLE conContactos (
+    rutcte int NOT NULL,
+    codsuc int NOT NULL DEFAULT 0,
+    codcon int NOT NULL,
+    nomcon varchar(100) NOT NULL,
+    dircon varchar(100) NULL,
+    carcon varchar(100) NULL,
+    emacon varchar(100) NULL,
+    foncon1 varchar(30) NULL,
+    foncon2 varchar(30) NULL,
+    faxcon1 varchar(30) NULL,
+    coment varchar(500) NULL,
+    correodte varchar(100) NULL,
+    tipocontacto varchar(30) NULL,
+    loging varchar(100) NULL,
+    fecing varchar(30) NULL,
+    logmod varchar(100) NULL,
+    fecmod varchar(30) NULL,
+    PRIMARY KEY (rutcte, codsuc, codcon)
+)
+INSERT INTO conContactos (rutcte, codsuc, codcon, nomcon, carcon, emacon, correodte) VALUES (77111222, 2, 1, 'MARIA PAZ', 'COMPRAS', 'compras@losandes.cl', 'dte@losandes.cl')
+GO
+-- Where a client is used: documents, quotes and orders, inventory documents (Clientes.Cliente_Uso).
+CREATE PROCEDURE sp_conCuentaCorriente_Uso @rutcte int
+AS
+SELECT (SELECT COUNT(*) FROM venEncabezado WHERE rutcte = @rutcte) AS TOTVEN,
+       (SELECT COUNT(*) FROM cotNotaPedido WHERE cliente = @rutcte) AS TOTCOT,
+       0 AS TOTINV
+GO
+-- Where a client's branch is used (Clientes.Sucursal_Uso).
+CREATE PROCEDURE sp_conSucursal_uso @rutcte int, @codsuc int
+AS
+SELECT (SELECT COUNT(*) FROM venEncabezado WHERE rutcte = @rutcte AND codsuc = @codsuc) AS TOTVEN,
+       0 AS TOTCOT,
+       0 AS TOTINV
+GO
+-- The region of a comuna (Clientes.Region_PorComuna).
+CREATE PROCEDURE sp_SolRegion_Sel_Por_Comuna @idcomuna int
+AS
+SELECT r.descripcion AS Region FROM PriComuna c INNER JOIN priRegion r ON r.idRegion = c.idRegion WHERE c.idComuna = @idcomuna
+GO
+-- Files attached to a client (FrmClientes, Documentación), in the company's own files database.
+CREATE DATABASE Prixus_76123456_ARCHIVOS
+GO
+USE Prixus_76123456_ARCHIVOS
+GO
+CREATE TABLE VenClientesArchivos (
+    id int IDENTITY(1,1) PRIMARY KEY,
+    codigo varchar(20) NOT NULL,
+    tipo int NULL,
+    nombre_archivo varchar(200) NOT NULL,
+    tipo_archivo varchar(20) NULL,
+    fecha_creacion datetime NULL,
+    size bigint NULL,
+    archivo varbinary(max) NULL,
+    glosa varchar(200) NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
+)
+GO
+USE Prixus_76123456
+GO

@@ -1,0 +1,89 @@
+''' <summary>
+''' The client master FrmClientes on the seeded demo database (BaseDemo): the form's own Load, RUT
+''' look-up and save, read back from conCtacte and its head-office branch. The program's windows and
+''' reports are made one test at a time: Mono's WinForms and drawing are not safe across threads.
+''' </summary>
+<Collection("Ventanas del programa")>
+Public Class ClientesTests
+
+    Private Const Miembros = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+
+    Private Shared Function Control(ByVal frm As Object, ByVal nombre As String) As Object
+        Return frm.GetType().GetProperty(nombre, Miembros).GetValue(frm)
+    End Function
+
+    Private Shared Sub Llamar(ByVal frm As Object, ByVal metodo As String, ParamArray argumentos() As Object)
+        frm.GetType().GetMethod(metodo, Miembros).Invoke(frm, argumentos)
+    End Sub
+
+    ' The form shows the company's name that the main window's Load read (its default instance).
+    Private Shared Function Abrir(ByVal bd As BaseDemo) As Object
+        Dim frm = bd.Formulario("FrmClientes")
+        ' The session's permissions and parameters that the form keeps for the program's life.
+        For Each campo In {"permisosSesion", "parametrosSesion"}
+            frm.GetType().GetField(campo, Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).SetValue(Nothing, Nothing)
+        Next
+        Dim registro = bd.Nuevo("Registro")
+        registro.Leer()
+        Dim formularios = registro.GetType().Assembly.GetType("Sistema_de_Ventas.My.MyProject").GetProperty("Forms", Miembros Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        formularios.GetType().GetProperty("FrmMenuPrincipal", Miembros).GetValue(formularios).unRegistro = registro
+        Llamar(frm, "OnLoad", EventArgs.Empty)
+        Return frm
+    End Function
+
+    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As Object
+        Using cn As New SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return New SqlClient.SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub UnClienteDeLaBase_SeLeePorSuRutYSeGrabaEditado()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim frm = Abrir(bd)
+                    Control(frm, "txtRutcte").Text = "77111222"
+                    Llamar(frm, "txtRutcte_Leave", frm, EventArgs.Empty)
+                    Assert.Equal("FERRETERIA LOS ANDES LTDA", Control(frm, "txtNomcte").Text)
+                    Assert.Equal("6", Control(frm, "txtDigcte").Text)
+
+                    Control(frm, "txtNomcte").Text = "FERRETERIA LOS ANDES SPA"
+                    Control(frm, "TxtGircte").Text = "FERRETERIA"
+                    Control(frm, "TxtCiudad").Text = "SANTIAGO"
+                    Llamar(frm, "Grabar", False)
+                End Sub)
+            Assert.Equal("FERRETERIA LOS ANDES SPA", Valor(bd, "SELECT nomcte FROM conCtacte WHERE rutcte = 77111222"))
+            Assert.Equal("CASA MATRIZ", Valor(bd, "SELECT nomsuc FROM ConSucursales WHERE rutcte = 77111222 AND codsuc = 1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnClienteNuevo_PasaLaValidacionYSeGrabaConSuCasaMatrizContactoYDespacho()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim frm = Abrir(bd)
+                    Control(frm, "txtRutcte").Text = "15555555"
+                    Llamar(frm, "txtRutcte_Leave", frm, EventArgs.Empty)
+                    Control(frm, "txtDigcte").Text = "6"
+                    Llamar(frm, "txtDigcte_Leave", frm, EventArgs.Empty)
+                    Control(frm, "txtNomcte").Text = "COMERCIAL TRES LTDA"
+                    Control(frm, "TxtGircte").Text = "COMERCIO"
+                    Control(frm, "txtDircte").Text = "Estado 33"
+                    Control(frm, "TxtCiudad").Text = "SANTIAGO"
+                    Control(frm, "CmbComcte").SelectedValue = 13101
+                    Control(frm, "txtEmacte").Text = "tres@demo.cl"
+                    Assert.Equal("15555555", Control(frm, "txtCodcte").Text)
+                    Assert.True(frm.GetType().GetMethod("Validaciones", Miembros).Invoke(frm, Nothing))
+                    Llamar(frm, "Grabar", False)
+                End Sub)
+            Assert.Equal("COMERCIAL TRES LTDA", Valor(bd, "SELECT nomcte FROM conCtacte WHERE rutcte = 15555555 AND digcte = '6'"))
+            Assert.Equal("CASA MATRIZ", Valor(bd, "SELECT nomsuc FROM ConSucursales WHERE rutcte = 15555555 AND codsuc = 1"))
+            Assert.Equal("tres@demo.cl", Valor(bd, "SELECT emacon FROM conContactos WHERE rutcte = 15555555 AND codsuc = 1 AND codcon = 1"))
+            Assert.Equal("Estado 33", Valor(bd, "SELECT dirdes FROM conDirecciones WHERE rutcte = 15555555"))
+        End Using
+    End Sub
+
+End Class
