@@ -429,9 +429,10 @@ GO
 -- The order lines (coddoc 2) of the order reports (Informe 17 to 20 and 22): tipo 1 every line of the
 -- orders issued between the dates, tipo 2 only the lines still to deliver. A delivered order
 -- (estado 1) has dispatched all its lines. 0 means any order number, client, branch, seller,
--- analysis and business unit.
+-- analysis and business unit; an empty family, subfamily or article bound (Informe 19) means any.
 CREATE PROCEDURE sp_cotDespachosPendientesUniNegAnalisis @npini bigint, @npfin bigint, @cliente int, @codsuc int,
-    @fecini datetime, @fecfin datetime, @vendedor int, @analisis int, @unineg int, @tipo int
+    @fecini datetime, @fecfin datetime, @vendedor int, @analisis int, @unineg int, @tipo int,
+    @codfam varchar(10) = '', @codsub varchar(10) = '', @codbusini varchar(30) = '', @codbusfin varchar(30) = ''
 AS
 SELECT p.numdoc AS NP, p.orden_compra AS Orden_de_Compra, v.nomven AS Vendedor,
     CAST(p.cliente AS varchar(12)) + '-' + c.digcte AS RutCliente, p.nomcte AS Cliente, c.digcte, c.nomcte,
@@ -459,5 +460,71 @@ WHERE p.coddoc = 2
     AND (@vendedor = 0 OR p.vendedor = @vendedor) AND (@analisis = 0 OR d.codana = @analisis)
     AND (@unineg = 0 OR d.codcen = @unineg)
     AND (@tipo <> 2 OR p.estado <> 1)
+    AND (@codfam = '' OR a.codfam = @codfam) AND (@codsub = '' OR a.codsub = @codsub)
+    AND (@codbusini = '' OR d.cod_articulo >= @codbusini) AND (@codbusfin = '' OR d.cod_articulo <= @codbusfin)
 ORDER BY p.numdoc, d.numlin
+GO
+-- Quotes, orders and sales documents of each seller between two dates (Informe 4, the quotes chart):
+-- how many and their totals. Branch 0 means every branch.
+CREATE PROCEDURE sp_venEstadisticasPorVendedor @codsuc int, @fecini datetime, @fecfin datetime
+AS
+SELECT v.codven, v.nomven,
+    (SELECT COUNT(*) FROM cotNotaPedido p WHERE p.coddoc = 1 AND p.vendedor = v.codven AND (@codsuc = 0 OR p.codloc = @codsuc)
+        AND p.fecha_ingreso >= @fecini AND p.fecha_ingreso < DATEADD(day, 1, @fecfin)) AS totcot,
+    (SELECT COALESCE(SUM(p.precio), 0) FROM cotNotaPedido p WHERE p.coddoc = 1 AND p.vendedor = v.codven AND (@codsuc = 0 OR p.codloc = @codsuc)
+        AND p.fecha_ingreso >= @fecini AND p.fecha_ingreso < DATEADD(day, 1, @fecfin)) AS sumcot,
+    (SELECT COUNT(*) FROM cotNotaPedido p WHERE p.coddoc = 2 AND p.vendedor = v.codven AND (@codsuc = 0 OR p.codloc = @codsuc)
+        AND p.fecha_ingreso >= @fecini AND p.fecha_ingreso < DATEADD(day, 1, @fecfin)) AS totped,
+    (SELECT COALESCE(SUM(p.precio), 0) FROM cotNotaPedido p WHERE p.coddoc = 2 AND p.vendedor = v.codven AND (@codsuc = 0 OR p.codloc = @codsuc)
+        AND p.fecha_ingreso >= @fecini AND p.fecha_ingreso < DATEADD(day, 1, @fecfin)) AS sumped,
+    (SELECT COUNT(*) FROM venEncabezado e WHERE e.grudoc = 10 AND e.codven = v.codven AND (@codsuc = 0 OR e.codsuc = @codsuc)
+        AND e.fecdoc >= @fecini AND e.fecdoc < DATEADD(day, 1, @fecfin)) AS totven,
+    (SELECT COALESCE(SUM(e.total), 0) FROM venEncabezado e WHERE e.grudoc = 10 AND e.codven = v.codven AND (@codsuc = 0 OR e.codsuc = @codsuc)
+        AND e.fecdoc >= @fecini AND e.fecdoc < DATEADD(day, 1, @fecfin)) AS sumven
+FROM venVendedores v
+ORDER BY v.nomven
+GO
+-- Quotes (tipo 1) or orders (tipo 2) of one business unit (0: all) between two dates (Informe 2 and 6).
+CREATE PROCEDURE sp_cotInformeporUnidad @fecini datetime, @fecfin datetime, @codigo int, @tipo int
+AS
+SELECT p.numdoc, p.fecha_ingreso, p.unineg AS idUniNeg, u.descripcion, p.subtotal, p.descuento, p.mon_exento,
+    p.mon_exento AS exento, p.mon_iva, p.totimpadi, p.precio
+FROM cotNotaPedido p
+LEFT JOIN conUnidadNegocio u ON u.idUniNeg = p.unineg
+WHERE p.coddoc = @tipo AND (@codigo = 0 OR p.unineg = @codigo)
+    AND p.fecha_ingreso >= @fecini AND p.fecha_ingreso < DATEADD(day, 1, @fecfin)
+ORDER BY p.unineg, p.numdoc
+GO
+-- The sales book (Informe 14, 1): the sales documents between two dates of one branch (0: all), with
+-- their document type. Called with impuestos 1 it lists the additional taxes, of which the demo has
+-- none.
+CREATE PROCEDURE sp_venLibro_Venta @fechai datetime, @fechaf datetime, @sucursal int, @check_seg int,
+    @periodo varchar(10), @mes varchar(10), @impuestos int = 0
+AS
+SELECT e.fecdoc, e.coddoc, e.codsii, d.nomdoc, d.nomdoc AS alias_doc, e.numinv, e.numinv AS numdoc,
+    e.rutcte, c.digcte, c.nomcte, e.exento, e.neto, e.iva, e.totimpadi, e.descuentos, e.total, 'VENTAS' AS libro,
+    1 AS cantidaddoc
+FROM venEncabezado e
+INNER JOIN VenDocumentos d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc
+LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
+WHERE e.grudoc = 10 AND @impuestos = 0 AND (@sucursal = 0 OR e.codsuc = @sucursal)
+    AND e.fecdoc >= @fechai AND e.fecdoc < DATEADD(day, 1, @fechaf)
+ORDER BY e.codsii, e.numinv
+GO
+-- Sales lines by analysis and business unit (Informe 21): the lines of the sales documents between two
+-- dates with their client; analysis, business unit, branch and client 0 mean all.
+CREATE PROCEDURE sp_venEstadisticas @analisis int, @unineg int, @codsuc int, @fecini datetime, @fecfin datetime, @cliente int,
+    @codloc int = 0, @codfam varchar(10) = '', @codsub varchar(10) = '', @codbus varchar(30) = ''
+AS
+SELECT e.fecdoc, e.coddoc, d.nomdoc AS alias_doc, e.numinv, e.rutcte, CAST(e.rutcte AS varchar(12)) + '-' + c.digcte AS rut,
+    c.nomcte, l.codbus, l.nomart, l.cantidad, l.preuni, l.pretot, 'VENTAS' AS libro,
+    0 AS codanalisisdet, '' AS analisisdet, e.unineg AS coduninegdet, u.descripcion AS uninegdet
+FROM venEncabezado e
+INNER JOIN venDetalle l ON l.grudoc = e.grudoc AND l.coddoc = e.coddoc AND l.numinv = e.numinv
+INNER JOIN VenDocumentos d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc
+LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
+LEFT JOIN conUnidadNegocio u ON u.idUniNeg = e.unineg
+WHERE e.grudoc = 10 AND (@unineg = 0 OR e.unineg = @unineg) AND (@codsuc = 0 OR e.codsuc = @codsuc)
+    AND (@cliente = 0 OR e.rutcte = @cliente) AND e.fecdoc >= @fecini AND e.fecdoc < DATEADD(day, 1, @fecfin)
+ORDER BY e.rutcte, e.numinv, l.numlin
 GO

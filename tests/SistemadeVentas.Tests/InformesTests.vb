@@ -6,18 +6,23 @@
 <Collection("Ventanas del programa")>
 Public Class InformesTests
 
-    Private Shared Function Paginas(ByVal bd As BaseDemo, ByVal tipo As Integer) As String
+    ' Informe's fixed fields (tipo or Coddoc) and the dialog's (today, every branch, client, seller ...),
+    ' each where the report has it.
+    Private Shared Function Paginas(ByVal bd As BaseDemo, ByVal archivo As String, ByVal tipo As Integer) As String
         Dim exe = bd.Nuevo("Registro").GetType().Assembly.Location
-        Dim ruta = Path.Combine(Path.GetDirectoryName(exe), "Informes", "VenPedidosUniNeg.dll")
+        Dim ruta = Path.Combine(Path.GetDirectoryName(exe), "Informes", archivo & ".dll")
         Dim motor = Reflection.Assembly.LoadFrom(Path.Combine(Path.GetDirectoryName(exe), "Stimulsoft.dll")).GetType("Stimulsoft.Report.StiReport")
         Dim informe = motor.GetMethod("GetReportFromAssembly", {GetType(String), GetType(Boolean)}).Invoke(Nothing, {ruta, False})
-        For Each campo In {"codsuc", "Cliente", "Vendedores", "Npini", "Npfin", "unineg", "analisis"}
-            informe(campo) = 0
+        Dim valores As New Dictionary(Of String, Object) From {{"FecIni", Date.Today}, {"FecFin", Date.Today}, {"tipo", tipo}, {"Coddoc", tipo}}
+        For Each campo In {"codsuc", "Sucursales", "Cliente", "Vendedores", "Npini", "Npfin", "unineg", "Unidad", "analisis", "MostrarRotulo"}
+            valores(campo) = 0
         Next
-        informe("FecIni") = Date.Today
-        informe("FecFin") = Date.Today
-        informe("tipo") = tipo
-        informe("RutEmpresa") = "76123456"
+        For Each valor In valores
+            For Each nombre In {valor.Key, valor.Key.ToUpper()}
+                If informe.GetType().GetField(nombre) IsNot Nothing Then informe(nombre) = valor.Value
+            Next
+        Next
+        informe("RutEmpresa") = If(TypeOf informe("RutEmpresa") Is String, CObj("76123456"), CObj(76123456))
         informe.Dictionary.Databases(0).ConnectionString = bd.StrCon
         informe.RequestParameters = False
         informe.Render()
@@ -30,13 +35,27 @@ Public Class InformesTests
         Return String.Join("|", textos)
     End Function
 
+    <Theory>
+    <InlineData("CotInformePorUnidad", 1, "101")>
+    <InlineData("ReportEstadistjicaPorVendedor", 0, "ANA ROJAS")>
+    <InlineData("VenLibro_VentaExtendido", 0, "FERRETERIA LOS ANDES LTDA")>
+    <InlineData("VenDespachosPendientesCliente", 1, "FERRETERIA DOS SPA")>
+    <InlineData("VenDespachosPendientesArticulo", 1, "DESTORNILLADOR PALETA 6 MM")>
+    <InlineData("VenDespachosPendientesUniNeg_Analisis", 1, "DESTORNILLADOR PALETA 6 MM")>
+    <InlineData("ventasAnalisis", 1, "MARTILLO CARPINTERO 16 OZ")>
+    Public Sub CadaInformeDelMenu_MuestraLasFilasDeLaBase(ByVal archivo As String, ByVal tipo As Integer, ByVal texto As String)
+        Using bd As New BaseDemo()
+            Assert.Contains(texto, Paginas(bd, archivo, tipo))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Informe17_PedidosEmitidosYPendientesPorUNegocio_ConLasLineasDeLaBase()
         Using bd As New BaseDemo()
-            Dim emitidos = Paginas(bd, 1)
+            Dim emitidos = Paginas(bd, "VenPedidosUniNeg", 1)
             Assert.Contains("MARTILLO CARPINTERO 16 OZ", emitidos)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", emitidos)
-            Dim pendientes = Paginas(bd, 2)
+            Dim pendientes = Paginas(bd, "VenPedidosUniNeg", 2)
             Assert.Contains("MARTILLO CARPINTERO 16 OZ", pendientes)
             Assert.DoesNotContain("DESTORNILLADOR PALETA 6 MM", pendientes)
         End Using
