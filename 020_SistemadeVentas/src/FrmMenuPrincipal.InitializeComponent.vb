@@ -1703,7 +1703,7 @@ Partial Class FrmMenuPrincipal
         'BtnCotInfporVendedor
         '
         Me.BtnCotInfporVendedor.Name = "BtnCotInfporVendedor"
-        Me.BtnCotInfporVendedor.Text = "Cotizaciones por Artículo"
+        Me.BtnCotInfporVendedor.Text = "Cotizaciones por Vendedor"
         '
         'BtnCotInfporUniNeg
         '
