@@ -101,11 +101,11 @@ CREATE TABLE conCtacte (
     porcentajedcto decimal(18,2) NULL,
     tipoPersona int NULL
 )
-INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag) VALUES (77111222, 'C001', 'FERRETERIA LOS ANDES LTDA', '6', 'Av. Matta 456', 13101, 2)
-INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag) VALUES (96555444, 'C002', 'DISTRIBUIDORA SUR S.A.', '0', 'Los Leones 789', 13123, 1)
+INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, gircte, ciudad) VALUES (77111222, 'C001', 'FERRETERIA LOS ANDES LTDA', '6', 'Av. Matta 456', 13101, 2, 'FERRETERIA', 'SANTIAGO')
+INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, gircte, ciudad) VALUES (96555444, 'C002', 'DISTRIBUIDORA SUR S.A.', '0', 'Los Leones 789', 13123, 1, 'DISTRIBUCION', 'SANTIAGO')
 -- The clients of the demo quotes, orders, contracts and opportunities (03_Ventas.sql).
-INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, ciudad, pais, codven) VALUES (12345678, 'C003', 'CLIENTE UNO LTDA', '5', 'Huerfanos 1010', 13101, 1, 'SANTIAGO', 1, 1)
-INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, ciudad, pais, codven, emacte) VALUES (11111111, 'C004', 'FERRETERIA DOS SPA', '1', 'Providencia 2020', 13123, 2, 'SANTIAGO', 1, 2, 'ventas@dos.cl')
+INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, ciudad, pais, codven, gircte) VALUES (12345678, 'C003', 'CLIENTE UNO LTDA', '5', 'Huerfanos 1010', 13101, 1, 'SANTIAGO', 1, 1, 'SERVICIOS')
+INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, ciudad, pais, codven, emacte, gircte) VALUES (11111111, 'C004', 'FERRETERIA DOS SPA', '1', 'Providencia 2020', 13123, 2, 'SANTIAGO', 1, 2, 'ventas@dos.cl', 'FERRETERIA')
 GO
 CREATE TABLE InvFamilia (
     codfam varchar(10) NOT NULL PRIMARY KEY,

@@ -52,7 +52,7 @@ CREATE TABLE conDirecciones (
     ciudes varchar(100) NULL,
     regdes varchar(100) NULL
 )
-INSERT INTO conDirecciones (rutcte, dirdes, comdes, ciudes, regdes) VALUES (77111222, 'Bodega Lo Espejo 55', '13101', 'SANTIAGO', '13')
+INSERT INTO conDirecciones (rutcte, dirdes, comdes, ciudes, regdes) VALUES (77111222, 'Bodega Lo Espejo 55', 'SANTIAGO', 'SANTIAGO', 'Metropolitana de Santiago')
 GO
 -- Contacts of a client's branch; correodte receives the branch's DTE.
 CREATE TABLE conContactos (

@@ -86,4 +86,56 @@ Public Class ClientesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnaSucursalNuevaConSuContacto_DaLosCorreosDteDeLaSucursal()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    bd.Variable("txtrutCliente_G") = "96555444"
+                    bd.Variable("txtdircte_G") = "Los Leones 789"
+                    bd.Variable("cmbcomcte_G") = 13123
+                    Dim frm = bd.Formulario("FrmSucursalesCliente")
+                    Llamar(frm, "OnLoad", EventArgs.Empty)
+                    Assert.Equal("1", Control(frm, "TxtCodsuc").Text)
+                    Assert.Equal("Los Leones 789", Control(frm, "TxtDirsuc").Text)
+                    Control(frm, "TxtNomsuc").Text = "BODEGA SUR"
+                    Llamar(frm, "BtnGrabar_Click", frm, EventArgs.Empty)
+                    Control(frm, "TxtNomcon").Text = "JUAN SOTO"
+                    Control(frm, "TxtCorreoDte").Text = "dte@sur.cl"
+                    Llamar(frm, "BtnGrabarContacto_Click", frm, EventArgs.Empty)
+                    Control(frm, "TxtNomcon").Text = "ANA DIAZ"
+                    Control(frm, "TxtCorreoDte").Text = "facturas@sur.cl"
+                    Llamar(frm, "BtnGrabarContacto_Click", frm, EventArgs.Empty)
+                    Assert.Equal(2, Control(frm, "DgvContactos").Rows.Count)
+                    Assert.Equal("dte@sur.cl;facturas@sur.cl", frm.GetType().GetMethod("CorreosDte").Invoke(Nothing, {"96555444", "1", ";", True}))
+                End Sub)
+            Assert.Equal("BODEGA SUR", Valor(bd, "SELECT nomsuc FROM ConSucursales WHERE rutcte = 96555444 AND codsuc = 1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LasDireccionesDeDespacho_SeAgreganEditanYBorran()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    bd.Variable("txtrutCliente_G") = "77111222"
+                    Dim frm = bd.Formulario("FrmDirDespacho")
+                    Llamar(frm, "OnLoad", EventArgs.Empty)
+                    Control(frm, "TxtDirdes").Text = "Camino Lo Boza 100"
+                    Control(frm, "CmbComdes").SelectedValue = 13123
+                    Llamar(frm, "BtnGrabar_Click", frm, EventArgs.Empty)
+                    Assert.Equal(2, Control(frm, "DgvDespachos").Rows.Count)
+
+                    Llamar(frm, "DgvDespachos_CellClick", frm, New Windows.Forms.DataGridViewCellEventArgs(0, 0))
+                    Assert.Equal("Bodega Lo Espejo 55", Control(frm, "TxtDirdes").Text)
+                    Control(frm, "TxtDirdes").Text = "Bodega Lo Espejo 57"
+                    Llamar(frm, "BtnGrabar_Click", frm, EventArgs.Empty)
+                    Llamar(frm, "DgvDespachos_CellClick", frm, New Windows.Forms.DataGridViewCellEventArgs(0, 1))
+                    Llamar(frm, "BtnEliminar_Click", frm, EventArgs.Empty)
+                End Sub)
+            Assert.Equal("Bodega Lo Espejo 57", Valor(bd, "SELECT dirdes FROM conDirecciones WHERE rutcte = 77111222"))
+            Assert.Equal(1, CInt(Valor(bd, "SELECT COUNT(*) FROM conDirecciones WHERE rutcte = 77111222")))
+        End Using
+    End Sub
+
 End Class
