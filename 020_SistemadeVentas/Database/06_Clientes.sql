@@ -96,6 +96,39 @@ CREATE PROCEDURE sp_SolRegion_Sel_Por_Comuna @idcomuna int
 AS
 SELECT r.descripcion AS Region FROM PriComuna c INNER JOIN priRegion r ON r.idRegion = c.idRegion WHERE c.idComuna = @idcomuna
 GO
+-- The client lists of FrmClientes' "Generar Archivo" menu, for the RUTs desde..hasta: the clients with
+-- their data (tipo 0: every account type; bloqueado 1: only the blocked ones, status 1), and the
+-- contacts and dispatch addresses of the clients of account type tipo.
+CREATE PROCEDURE sp_ConCuentaCorriente_Extendido @desde int, @hasta int, @tipo int, @bloqueado int
+AS
+SELECT c.rutcte AS rut, c.digcte AS dv, c.codcte AS codigo, c.nomcte AS razon_social, c.fantasia AS nombre_fantasia,
+    c.gircte AS giro, c.dircte AS direccion, co.descripcion AS comuna, c.ciudad, c.foncte1 AS telefono, c.emacte AS email,
+    p.nompag AS forma_pago, v.nomven AS vendedor, c.maxcred AS credito_maximo, c.status AS estado
+FROM conCtacte c
+LEFT JOIN PriComuna co ON co.idComuna = c.comcte
+LEFT JOIN venCondicionPago p ON p.codpag = c.codpag
+LEFT JOIN venVendedores v ON v.codven = c.codven
+WHERE c.rutcte BETWEEN @desde AND @hasta AND (@tipo = 0 OR c.tipo = @tipo) AND (@bloqueado = 0 OR c.status = 1)
+ORDER BY c.nomcte
+GO
+CREATE PROCEDURE sp_ConCuentaCorriente_Contactos @desde int, @hasta int, @tipo int
+AS
+SELECT c.rutcte AS rut, c.nomcte AS cliente, k.codsuc AS sucursal, k.codcon AS codigo, k.nomcon AS nombre, k.carcon AS cargo,
+    k.emacon AS email, k.foncon1 AS telefono, k.correodte AS correo_dte
+FROM conContactos k
+INNER JOIN conCtacte c ON c.rutcte = k.rutcte
+WHERE c.rutcte BETWEEN @desde AND @hasta AND c.tipo = @tipo
+ORDER BY c.nomcte, k.codsuc, k.codcon
+GO
+CREATE PROCEDURE sp_ConCuentaCorriente_Despachos @desde int, @hasta int, @tipo int
+AS
+SELECT c.rutcte AS rut, c.nomcte AS cliente, d.coddes AS codigo, d.dirdes AS direccion, d.comdes AS comuna, d.ciudes AS ciudad,
+    d.regdes AS region
+FROM conDirecciones d
+INNER JOIN conCtacte c ON c.rutcte = d.rutcte
+WHERE c.rutcte BETWEEN @desde AND @hasta AND c.tipo = @tipo
+ORDER BY c.nomcte, d.coddes
+GO
 -- Files attached to a client (FrmClientes, Documentación), in the company's own files database.
 CREATE DATABASE Prixus_76123456_ARCHIVOS
 GO

@@ -138,4 +138,23 @@ Public Class ClientesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElMenuGenerarArchivo_ListaClientesBloqueadosContactosYDespachos()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("UPDATE conCtacte SET status = 1 WHERE rutcte = 96555444")
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim frm = Abrir(bd)
+                    Dim filas = Function(metodo As String, argumentos() As Object)
+                                    Llamar(frm, metodo, argumentos)
+                                    Return CType(Control(frm, "dgvdetalle").Rows, IEnumerable).Cast(Of Object)().Where(Function(f) Not f.IsNewRow).Select(Function(f) f.Cells(0).Value.ToString()).ToArray()
+                                End Function
+                    Assert.Equal(4, filas("Genera_Grid_Extendido", {0}).Length)
+                    Assert.Equal({"96555444"}, filas("Genera_Grid_Extendido", {1}))
+                    Assert.Equal({"77111222"}, filas("Genera_Grid_Contactos", {}))
+                    Assert.Equal({"77111222"}, filas("Genera_Grid_Despachos", {}))
+                End Sub)
+        End Using
+    End Sub
+
 End Class
