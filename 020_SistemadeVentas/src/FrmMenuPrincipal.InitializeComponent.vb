@@ -8632,7 +8632,6 @@ Partial Class FrmMenuPrincipal
         '
         Me.GroupPanel22.Controls.Add(Me.txtEstVales)
         Me.GroupPanel22.Controls.Add(Me.BtnCobrarEst)
-        Me.GroupPanel22.Controls.Add(Me.rbEstValesDeuda)
         Me.GroupPanel22.Controls.Add(Me.BtnGenerarDeuda)
         Me.GroupPanel22.Controls.Add(Me.BtnEmitirBoleta)
         Me.GroupPanel22.Controls.Add(Me.BtnAbrirVale)
@@ -8640,7 +8639,6 @@ Partial Class FrmMenuPrincipal
         Me.GroupPanel22.Controls.Add(Me.Panel3)
         Me.GroupPanel22.Controls.Add(Me.Panel1)
         Me.GroupPanel22.Controls.Add(Me.btnEstImprimirVale)
-        Me.GroupPanel22.Controls.Add(Me.rbEstAyer)
         Me.GroupPanel22.Controls.Add(Me.txtEstPatente)
         Me.GroupPanel22.Controls.Add(Me.btnEstCerrar)
         Me.GroupPanel22.Controls.Add(Me.btnEstExportar)
@@ -8695,6 +8693,7 @@ Partial Class FrmMenuPrincipal
         '
         'GroupBox7
         '
+        Me.GroupBox7.Controls.Add(Me.rbEstValesDeuda)
         Me.GroupBox7.Controls.Add(Me.rbEstValesCerrados)
         Me.GroupBox7.Controls.Add(Me.rbEstValesTodos)
         Me.GroupBox7.Controls.Add(Me.rbEstValesPendientes)
@@ -8710,25 +8709,25 @@ Partial Class FrmMenuPrincipal
         Me.rbEstValesPendientes.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
         Me.rbEstValesPendientes.Location = New System.Drawing.Point(6, 20)
         Me.rbEstValesPendientes.Name = "rbEstValesPendientes"
-        Me.rbEstValesPendientes.Size = New System.Drawing.Size(105, 23)
+        Me.rbEstValesPendientes.Size = New System.Drawing.Size(80, 23)
         Me.rbEstValesPendientes.TabIndex = 0
         Me.rbEstValesPendientes.Text = "Pendientes"
         '
         'rbEstValesTodos
         '
         Me.rbEstValesTodos.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.rbEstValesTodos.Location = New System.Drawing.Point(117, 20)
+        Me.rbEstValesTodos.Location = New System.Drawing.Point(90, 20)
         Me.rbEstValesTodos.Name = "rbEstValesTodos"
-        Me.rbEstValesTodos.Size = New System.Drawing.Size(105, 23)
+        Me.rbEstValesTodos.Size = New System.Drawing.Size(80, 23)
         Me.rbEstValesTodos.TabIndex = 1
         Me.rbEstValesTodos.Text = "Todos"
         '
         'rbEstValesCerrados
         '
         Me.rbEstValesCerrados.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.rbEstValesCerrados.Location = New System.Drawing.Point(228, 20)
+        Me.rbEstValesCerrados.Location = New System.Drawing.Point(174, 20)
         Me.rbEstValesCerrados.Name = "rbEstValesCerrados"
-        Me.rbEstValesCerrados.Size = New System.Drawing.Size(105, 23)
+        Me.rbEstValesCerrados.Size = New System.Drawing.Size(80, 23)
         Me.rbEstValesCerrados.TabIndex = 2
         Me.rbEstValesCerrados.Text = "Cerrados"
         '
@@ -8791,6 +8790,7 @@ Partial Class FrmMenuPrincipal
         '
         'GroupBox9
         '
+        Me.GroupBox9.Controls.Add(Me.rbEstAyer)
         Me.GroupBox9.Controls.Add(Me.rbHoy)
         Me.GroupBox9.Controls.Add(Me.rbMesAnterior)
         Me.GroupBox9.Controls.Add(Me.rbFecTodas)
@@ -8875,7 +8875,7 @@ Partial Class FrmMenuPrincipal
         'rbEstAyer
         '
         Me.rbEstAyer.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.rbEstAyer.Location = New System.Drawing.Point(761, 73)
+        Me.rbEstAyer.Location = New System.Drawing.Point(117, 47)
         Me.rbEstAyer.Name = "rbEstAyer"
         Me.rbEstAyer.Size = New System.Drawing.Size(105, 23)
         Me.rbEstAyer.TabIndex = 11
@@ -8952,9 +8952,9 @@ Partial Class FrmMenuPrincipal
         'rbEstValesDeuda
         '
         Me.rbEstValesDeuda.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.rbEstValesDeuda.Location = New System.Drawing.Point(668, 155)
+        Me.rbEstValesDeuda.Location = New System.Drawing.Point(258, 20)
         Me.rbEstValesDeuda.Name = "rbEstValesDeuda"
-        Me.rbEstValesDeuda.Size = New System.Drawing.Size(105, 23)
+        Me.rbEstValesDeuda.Size = New System.Drawing.Size(80, 23)
         Me.rbEstValesDeuda.TabIndex = 19
         Me.rbEstValesDeuda.Text = "Con Deuda"
         '
@@ -11485,8 +11485,6 @@ Partial Class FrmMenuPrincipal
         '
         'GroupPanel33
         '
-        Me.GroupPanel33.Controls.Add(Me.chbAñoAntOpor)
-        Me.GroupPanel33.Controls.Add(Me.chbAñoActualOpor)
         Me.GroupPanel33.Controls.Add(Me.CmbVendedorOportunidad)
         Me.GroupPanel33.Controls.Add(Me.LabelX173)
         Me.GroupPanel33.Controls.Add(Me.CmbActividadOpor)
@@ -11574,7 +11572,7 @@ Partial Class FrmMenuPrincipal
         'chbAñoActualOpor
         '
         Me.chbAñoActualOpor.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.chbAñoActualOpor.Location = New System.Drawing.Point(904, 18)
+        Me.chbAñoActualOpor.Location = New System.Drawing.Point(117, 72)
         Me.chbAñoActualOpor.Name = "chbAñoActualOpor"
         Me.chbAñoActualOpor.Size = New System.Drawing.Size(105, 23)
         Me.chbAñoActualOpor.TabIndex = 8
@@ -11583,7 +11581,7 @@ Partial Class FrmMenuPrincipal
         'chbAñoAntOpor
         '
         Me.chbAñoAntOpor.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.chbAñoAntOpor.Location = New System.Drawing.Point(6, 45)
+        Me.chbAñoAntOpor.Location = New System.Drawing.Point(228, 72)
         Me.chbAñoAntOpor.Name = "chbAñoAntOpor"
         Me.chbAñoAntOpor.Size = New System.Drawing.Size(105, 23)
         Me.chbAñoAntOpor.TabIndex = 9
@@ -11592,6 +11590,8 @@ Partial Class FrmMenuPrincipal
         '
         'GroupPanel32
         '
+        Me.GroupPanel32.Controls.Add(Me.chbAñoAntOpor)
+        Me.GroupPanel32.Controls.Add(Me.chbAñoActualOpor)
         Me.GroupPanel32.Controls.Add(Me.chbMesAntOpor)
         Me.GroupPanel32.Controls.Add(Me.chbHoyOpor)
         Me.GroupPanel32.Controls.Add(Me.chbMesActualOpor)
