@@ -18,6 +18,8 @@ Public Class ClientesTests
 
     ' The form shows the company's name that the main window's Load read (its default instance).
     Private Shared Function Abrir(ByVal bd As BaseDemo) As Object
+        ' A pooled connection may point at an earlier test's stand-in, stopped, whose port this one reuses.
+        SqlClient.SqlConnection.ClearAllPools()
         Dim frm = bd.Formulario("FrmClientes")
         ' The session's permissions and parameters that the form keeps for the program's life.
         For Each campo In {"permisosSesion", "parametrosSesion"}

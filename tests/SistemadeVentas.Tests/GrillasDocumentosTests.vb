@@ -35,19 +35,35 @@ Public Class GrillasDocumentosTests
     End Sub
 
     ' The main window asks for a single-threaded apartment on the thread that creates it, as the
-    ' program's own start thread is.
+    ' program's own start thread is. Mono's WinForms keeps to one such thread: every test's windows
+    ' are made on the same one.
+    Private Shared ReadOnly trabajos As New Concurrent.BlockingCollection(Of Action)
+    Private Shared hiloVentanas As Threading.Thread
+
     Friend Shared Sub EnHiloSta(ByVal cuerpo As Action)
+        SyncLock trabajos
+            If hiloVentanas Is Nothing Then
+                hiloVentanas = New Threading.Thread(Sub()
+                                                        For Each trabajo In trabajos.GetConsumingEnumerable()
+                                                            trabajo()
+                                                        Next
+                                                    End Sub) With {.IsBackground = True}
+                hiloVentanas.SetApartmentState(Threading.ApartmentState.STA)
+                hiloVentanas.Start()
+            End If
+        End SyncLock
         Dim fallo As Exception = Nothing
-        Dim hilo As New Threading.Thread(Sub()
-                                             Try
-                                                 cuerpo()
-                                             Catch ex As Exception
-                                                 fallo = ex
-                                             End Try
-                                         End Sub)
-        hilo.SetApartmentState(Threading.ApartmentState.STA)
-        hilo.Start()
-        Assert.True(hilo.Join(120000), "the form waits on a window (a message box?)")
+        Dim hecho As New Threading.ManualResetEventSlim()
+        trabajos.Add(Sub()
+                         Try
+                             cuerpo()
+                         Catch ex As Exception
+                             fallo = ex
+                         Finally
+                             hecho.Set()
+                         End Try
+                     End Sub)
+        Assert.True(hecho.Wait(120000), "the form waits on a window (a message box?)")
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
     End Sub
 

@@ -9,6 +9,8 @@ Public Class InformesTests
     ' Informe's fixed fields (tipo or Coddoc) and the dialog's (today, every branch, client, seller ...),
     ' each where the report has it.
     Private Shared Function Paginas(ByVal bd As BaseDemo, ByVal archivo As String, ByVal tipo As Integer) As String
+        ' A pooled connection may point at an earlier test's stand-in, stopped, whose port this one reuses.
+        SqlClient.SqlConnection.ClearAllPools()
         Dim exe = bd.Nuevo("Registro").GetType().Assembly.Location
         Dim ruta = Path.Combine(Path.GetDirectoryName(exe), "Informes", archivo & ".dll")
         Dim motor = Reflection.Assembly.LoadFrom(Path.Combine(Path.GetDirectoryName(exe), "Stimulsoft.dll")).GetType("Stimulsoft.Report.StiReport")
