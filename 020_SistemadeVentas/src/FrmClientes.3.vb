@@ -375,7 +375,7 @@ Partial Public Class FrmClientes
                 ' Fields left at zero or Nothing keep the default selection from Limpiar instead
                 ' of clearing it.
                 If unCliente.comcte <> 0 Then CmbComcte.SelectedValue = unCliente.comcte
-                If unCliente.codpag <> Nothing Then CmbCodPag.SelectedValue = unCliente.codpag
+                If unCliente.codpag <> Nothing Then CmbCodPag.SelectedValue = CInt(unCliente.codpag)
                 txtFoncte1.Text = unCliente.foncte1
                 txtFoncte2.Text = unCliente.foncte2
                 txtFaxcte1.Text = unCliente.faxcte1
@@ -400,11 +400,11 @@ Partial Public Class FrmClientes
                 TxtMotivo.Text = unCliente.motivo
                 ' codigocte now holds the RUT of the loaded record for later edits.
                 codigocte = unCliente.rutcte
-                If unCliente.cobrador <> Nothing Then CmbCobrador.SelectedValue = unCliente.cobrador
-                If unCliente.codven <> Nothing Then CmbCodven.SelectedValue = unCliente.codven
-                If unCliente.codpag <> Nothing Then CmbCodPag.SelectedValue = unCliente.codpag
-                If unCliente.codlis <> Nothing Then CmbCodlis.SelectedValue = unCliente.codlis
-                If unCliente.codcen <> Nothing Then CmbCodcen.SelectedValue = unCliente.codcen
+                If unCliente.cobrador <> Nothing Then CmbCobrador.SelectedValue = CInt(unCliente.cobrador)
+                If unCliente.codven <> Nothing Then CmbCodven.SelectedValue = CInt(unCliente.codven)
+                If unCliente.codpag <> Nothing Then CmbCodPag.SelectedValue = CInt(unCliente.codpag)
+                If unCliente.codlis <> Nothing Then CmbCodlis.SelectedValue = CInt(unCliente.codlis)
+                If unCliente.codcen <> Nothing Then CmbCodcen.SelectedValue = CInt(unCliente.codcen)
                 If pais.Contains("Panama") Then
                     If unCliente.comcte <> 0 Then CmbComcte.SelectedValue = unCliente.comcte
                     If CmbCorregimiento.Items.Count > 0 Then CmbCorregimiento.SelectedValue = ObtenerComuna(unCliente.ciudad)

@@ -57,6 +57,7 @@ Public Class ClientesTests
                     Llamar(frm, "Grabar", False)
                 End Sub)
             Assert.Equal("FERRETERIA LOS ANDES SPA", Valor(bd, "SELECT nomcte FROM conCtacte WHERE rutcte = 77111222"))
+            Assert.Equal(2, CInt(Valor(bd, "SELECT codpag FROM conCtacte WHERE rutcte = 77111222")))
             Assert.Equal("CASA MATRIZ", Valor(bd, "SELECT nomsuc FROM ConSucursales WHERE rutcte = 77111222 AND codsuc = 1"))
         End Using
     End Sub
