@@ -1,9 +1,11 @@
+' The program's classes set up WinForms and drawing when first used, which under Mono aborted the test
+' host now and then when two test classes did so at once: the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The client master FrmClientes on the seeded demo database (BaseDemo): the form's own Load, RUT
-''' look-up and save, read back from conCtacte and its head-office branch. The program's windows and
-''' reports are made one test at a time: Mono's WinForms and drawing are not safe across threads.
+''' look-up and save, read back from conCtacte and its head-office branch.
 ''' </summary>
-<Collection("Ventanas del programa")>
 Public Class ClientesTests
 
     Private Const Miembros = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public

@@ -3,7 +3,6 @@
 ''' the guide filters as Filtrar_Guias hands them to the program's own ClsEncabezado (Lista_Guias), on
 ''' the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb).
 ''' </summary>
-<Collection("Ventanas del programa")>
 Public Class GrillasDocumentosTests
 
     <Fact>

@@ -3,7 +3,6 @@
 ''' folder over the seeded demo database (BaseDemo), with the fields that Informe and its parameter
 ''' dialog set: the issued orders of today and the pending ones.
 ''' </summary>
-<Collection("Ventanas del programa")>
 Public Class InformesTests
 
     ' Informe's fixed fields (tipo or Coddoc) and the dialog's (today, every branch, client, seller ...),
