@@ -152,3 +152,23 @@ CREATE TABLE VenClientesArchivos (
 GO
 USE Prixus_76123456
 GO
+-- The taxpayer registry that FrmClientes looks a new RUT up in (Clientes.Leer 1 to 3), in the central
+-- database facturas: three tables of the same data, the RUT written with its check digit.
+USE facturas
+GO
+CREATE TABLE contribuyentes (
+    rut varchar(12) NOT NULL PRIMARY KEY,
+    razon varchar(200) NOT NULL
+)
+INSERT INTO contribuyentes (rut, razon) VALUES ('15555555-6', 'COMERCIAL TRES LTDA')
+GO
+CREATE TABLE contribuyentes1 (
+    rut varchar(12) NOT NULL PRIMARY KEY,
+    [RAZON SOCIAL] varchar(200) NOT NULL
+)
+GO
+CREATE TABLE contribuyentes2 (
+    rut varchar(12) NOT NULL PRIMARY KEY,
+    [RAZON SOCIAL] varchar(200) NOT NULL
+)
+GO
