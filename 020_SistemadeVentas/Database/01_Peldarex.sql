@@ -72,7 +72,8 @@ CREATE TABLE Usuarios (
     cajeropvt int NOT NULL DEFAULT 0,
     idContrato int NOT NULL DEFAULT 1,
     codcen int NULL,
-    clave varchar(100) NULL
+    clave varchar(100) NULL,
+    perfilPostventa int NOT NULL DEFAULT 0
 )
 GO
 INSERT INTO Usuarios (login, nombre, rutCliente, ADMIN, superADM, perfilVen) VALUES ('DEMO', 'Usuario Demo', 76123456, 1, 0, 'ADMIN')

@@ -428,3 +428,47 @@ SELECT DAY(fecpar) AS dia, codmon, YEAR(fecpar) AS [año], monpar AS valor
 FROM ConParidades
 WHERE MONTH(fecpar) = @mes AND YEAR(fecpar) = @anio
 GO
+-- Quotes (tipo 1) or orders (tipo 2) of one business unit (0: all) between two dates (Informe 2 and 6).
+CREATE PROCEDURE sp_cotInformeporUnidad @fecini datetime, @fecfin datetime, @codigo int, @tipo int
+AS
+SELECT p.numdoc, p.fecha_ingreso, p.unineg AS idUniNeg, u.descripcion, p.subtotal, p.descuento, p.mon_exento,
+    p.mon_exento AS exento, p.mon_iva, p.totimpadi, p.precio
+FROM cotNotaPedido p
+LEFT JOIN conUnidadNegocio u ON u.idUniNeg = p.unineg
+WHERE p.coddoc = @tipo AND (@codigo = 0 OR p.unineg = @codigo)
+    AND p.fecha_ingreso >= @fecini AND p.fecha_ingreso < DATEADD(day, 1, @fecfin)
+ORDER BY p.unineg, p.numdoc
+GO
+-- The sales book (Informe 14, 1): the sales documents between two dates of one branch (0: all), with
+-- their document type. Called with impuestos 1 it lists the additional taxes, of which the demo has
+-- none.
+CREATE PROCEDURE sp_venLibro_Venta @fechai datetime, @fechaf datetime, @sucursal int, @check_seg int,
+    @periodo varchar(10), @mes varchar(10), @impuestos int = 0
+AS
+SELECT e.fecdoc, e.coddoc, e.codsii, d.nomdoc, d.nomdoc AS alias_doc, e.numinv, e.numinv AS numdoc,
+    e.rutcte, c.digcte, c.nomcte, e.exento, e.neto, e.iva, e.totimpadi, e.descuentos, e.total, 'VENTAS' AS libro,
+    1 AS cantidaddoc
+FROM venEncabezado e
+INNER JOIN VenDocumentos d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc
+LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
+WHERE e.grudoc = 10 AND @impuestos = 0 AND (@sucursal = 0 OR e.codsuc = @sucursal)
+    AND e.fecdoc >= @fechai AND e.fecdoc < DATEADD(day, 1, @fechaf)
+ORDER BY e.codsii, e.numinv
+GO
+-- Sales lines by analysis and business unit (Informe 21): the lines of the sales documents between two
+-- dates with their client; analysis, business unit, branch and client 0 mean all.
+CREATE PROCEDURE sp_venEstadisticas @analisis int, @unineg int, @codsuc int, @fecini datetime, @fecfin datetime, @cliente int,
+    @codloc int = 0, @codfam varchar(10) = '', @codsub varchar(10) = '', @codbus varchar(30) = ''
+AS
+SELECT e.fecdoc, e.coddoc, d.nomdoc AS alias_doc, e.numinv, e.rutcte, CAST(e.rutcte AS varchar(12)) + '-' + c.digcte AS rut,
+    c.nomcte, l.codbus, l.nomart, l.cantidad, l.preuni, l.pretot, 'VENTAS' AS libro,
+    0 AS codanalisisdet, '' AS analisisdet, e.unineg AS coduninegdet, u.descripcion AS uninegdet
+FROM venEncabezado e
+INNER JOIN venDetalle l ON l.grudoc = e.grudoc AND l.coddoc = e.coddoc AND l.numinv = e.numinv
+INNER JOIN VenDocumentos d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc
+LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
+LEFT JOIN conUnidadNegocio u ON u.idUniNeg = e.unineg
+WHERE e.grudoc = 10 AND (@unineg = 0 OR e.unineg = @unineg) AND (@codsuc = 0 OR e.codsuc = @codsuc)
+    AND (@cliente = 0 OR e.rutcte = @cliente) AND e.fecdoc >= @fecini AND e.fecdoc < DATEADD(day, 1, @fecfin)
+ORDER BY e.rutcte, e.numinv, l.numlin
+GO

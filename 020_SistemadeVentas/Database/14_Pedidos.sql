@@ -4,10 +4,10 @@
 USE Prixus_76123456
 GO
 -- The order lines and references of the demo orders (tables in 13_Cotizaciones.sql).
-INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega)
-VALUES (2, 201, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 5, 10000, '2-201-1', 50000, GETDATE())
-INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega)
-VALUES (2, 202, 1, '0101002', 'DESTORNILLADOR PALETA 6 MM', 6, 2500, '2-202-1', 15000, GETDATE())
+INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega, codcen, codana)
+VALUES (2, 201, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 5, 10000, '2-201-1', 50000, GETDATE(), 1, 1)
+INSERT INTO cotNotaPedidoDetalle (coddoc, numdoc, numlin, cod_articulo, nomart, cantidad, precio, idlinea, total, fecha_entrega, codcen, codana)
+VALUES (2, 202, 1, '0101002', 'DESTORNILLADOR PALETA 6 MM', 6, 2500, '2-202-1', 15000, GETDATE(), 2, 1)
 UPDATE cotNotaPedidoDetalle SET idlinea = '1-101-1', total = 100000, fecha_entrega = GETDATE() WHERE coddoc = 1 AND numdoc = 101 AND numlin = 1
 INSERT INTO cotReferencias (Num_NP, Cod_bus, Tip_ref, Num_ref, Cantidad, fecha_entrega, login, fecha)
 VALUES (202, '0101002', 1, 5001, 6, GETDATE(), 'DEMO', GETDATE())
@@ -273,18 +273,6 @@ WHERE n.coddoc = 1 AND CONVERT(date, d.fecha_entrega) BETWEEN CONVERT(date, @ent
     AND (@codfam = '' OR @codfam = '0' OR i.codfam = @codfam) AND (@codsub = '' OR @codsub = '0' OR i.codsub = @codsub)
     AND (@codbusini = '' OR d.cod_articulo >= @codbusini) AND (@codbusfin = '' OR d.cod_articulo <= @codbusfin)
 ORDER BY d.cod_articulo, n.numdoc
-GO
--- A client's dispatch addresses (Clientes.LeerDespacho/GrabarDespacho, FrmDirDespacho), which an order
--- line may be sent to (FrmAdicional_LineaDetallePro).
-CREATE TABLE conDirecciones (
-    coddes int IDENTITY(1,1) PRIMARY KEY,
-    rutcte int NOT NULL,
-    dirdes varchar(200) NOT NULL,
-    comdes varchar(100) NULL,
-    ciudes varchar(100) NULL,
-    regdes varchar(100) NULL
-)
-INSERT INTO conDirecciones (rutcte, dirdes, comdes, ciudes, regdes) VALUES (77111222, 'Bodega Quilicura, Av. Lo Echevers 550', 'QUILICURA', 'SANTIAGO', 'METROPOLITANA')
 GO
 -- The documents that answer an order (FrmReferencias): each document of cotReferencias for order @numdoc
 -- (its type, number and date) with the order's voucher; @tipo only chooses the columns the form shows.

@@ -22,128 +22,140 @@ Partial Class FrmDirDespacho
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.DgvDirecciones = New DevComponents.DotNetBar.Controls.DataGridViewX()
-        Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
-        Me.TxtDirdes = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.LabelX2 = New DevComponents.DotNetBar.LabelX()
-        Me.TxtComdes = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.LabelX3 = New DevComponents.DotNetBar.LabelX()
-        Me.TxtCiudes = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.LabelX4 = New DevComponents.DotNetBar.LabelX()
-        Me.TxtRegdes = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LabelXCoddes = New DevComponents.DotNetBar.LabelX()
+        Me.TxtCoddes = New System.Windows.Forms.TextBox()
+        Me.LabelXDirdes = New DevComponents.DotNetBar.LabelX()
+        Me.TxtDirdes = New System.Windows.Forms.TextBox()
+        Me.LabelXComdes = New DevComponents.DotNetBar.LabelX()
+        Me.CmbComdes = New System.Windows.Forms.ComboBox()
+        Me.LabelXCiudes = New DevComponents.DotNetBar.LabelX()
+        Me.TxtCiudes = New System.Windows.Forms.TextBox()
+        Me.LabelXRegdes = New DevComponents.DotNetBar.LabelX()
+        Me.TxtRegdes = New System.Windows.Forms.TextBox()
+        Me.DgvDespachos = New System.Windows.Forms.DataGridView()
         Me.BtnNuevo = New DevComponents.DotNetBar.ButtonX()
         Me.BtnGrabar = New DevComponents.DotNetBar.ButtonX()
         Me.BtnEliminar = New DevComponents.DotNetBar.ButtonX()
         Me.SuspendLayout()
         '
-        'DgvDirecciones
+        'LabelXCoddes
         '
-        Me.DgvDirecciones.Location = New System.Drawing.Point(12, 12)
-        Me.DgvDirecciones.Name = "DgvDirecciones"
-        Me.DgvDirecciones.Size = New System.Drawing.Size(560, 180)
-        Me.DgvDirecciones.TabIndex = 0
-        Me.DgvDirecciones.ReadOnly = True
-        Me.DgvDirecciones.AllowUserToAddRows = False
-        Me.DgvDirecciones.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.LabelXCoddes.Location = New System.Drawing.Point(10, 12)
+        Me.LabelXCoddes.Name = "LabelXCoddes"
+        Me.LabelXCoddes.Size = New System.Drawing.Size(90, 20)
+        Me.LabelXCoddes.Text = "Código"
         '
-        'LabelX1
+        'TxtCoddes
         '
-        Me.LabelX1.Location = New System.Drawing.Point(12, 202)
-        Me.LabelX1.Name = "LabelX1"
-        Me.LabelX1.Size = New System.Drawing.Size(80, 20)
-        Me.LabelX1.TabIndex = 1
-        Me.LabelX1.Text = "Dirección"
+        Me.TxtCoddes.Location = New System.Drawing.Point(105, 12)
+        Me.TxtCoddes.Name = "TxtCoddes"
+        Me.TxtCoddes.Size = New System.Drawing.Size(60, 20)
+        Me.TxtCoddes.ReadOnly = True
+        '
+        'LabelXDirdes
+        '
+        Me.LabelXDirdes.Location = New System.Drawing.Point(10, 37)
+        Me.LabelXDirdes.Name = "LabelXDirdes"
+        Me.LabelXDirdes.Size = New System.Drawing.Size(90, 20)
+        Me.LabelXDirdes.Text = "Dirección"
         '
         'TxtDirdes
         '
-        Me.TxtDirdes.Location = New System.Drawing.Point(96, 202)
+        Me.TxtDirdes.Location = New System.Drawing.Point(105, 37)
         Me.TxtDirdes.Name = "TxtDirdes"
-        Me.TxtDirdes.Size = New System.Drawing.Size(476, 20)
-        Me.TxtDirdes.TabIndex = 2
+        Me.TxtDirdes.Size = New System.Drawing.Size(230, 20)
         '
-        'LabelX2
+        'LabelXComdes
         '
-        Me.LabelX2.Location = New System.Drawing.Point(12, 228)
-        Me.LabelX2.Name = "LabelX2"
-        Me.LabelX2.Size = New System.Drawing.Size(80, 20)
-        Me.LabelX2.TabIndex = 3
-        Me.LabelX2.Text = "Comuna"
+        Me.LabelXComdes.Location = New System.Drawing.Point(10, 62)
+        Me.LabelXComdes.Name = "LabelXComdes"
+        Me.LabelXComdes.Size = New System.Drawing.Size(90, 20)
+        Me.LabelXComdes.Text = "Comuna"
         '
-        'TxtComdes
+        'CmbComdes
         '
-        Me.TxtComdes.Location = New System.Drawing.Point(96, 228)
-        Me.TxtComdes.Name = "TxtComdes"
-        Me.TxtComdes.Size = New System.Drawing.Size(180, 20)
-        Me.TxtComdes.TabIndex = 4
+        Me.CmbComdes.Location = New System.Drawing.Point(105, 62)
+        Me.CmbComdes.Name = "CmbComdes"
+        Me.CmbComdes.Size = New System.Drawing.Size(230, 20)
+        Me.CmbComdes.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
-        'LabelX3
+        'LabelXCiudes
         '
-        Me.LabelX3.Location = New System.Drawing.Point(292, 228)
-        Me.LabelX3.Name = "LabelX3"
-        Me.LabelX3.Size = New System.Drawing.Size(70, 20)
-        Me.LabelX3.TabIndex = 5
-        Me.LabelX3.Text = "Ciudad"
+        Me.LabelXCiudes.Location = New System.Drawing.Point(10, 87)
+        Me.LabelXCiudes.Name = "LabelXCiudes"
+        Me.LabelXCiudes.Size = New System.Drawing.Size(90, 20)
+        Me.LabelXCiudes.Text = "Ciudad"
         '
         'TxtCiudes
         '
-        Me.TxtCiudes.Location = New System.Drawing.Point(366, 228)
+        Me.TxtCiudes.Location = New System.Drawing.Point(105, 87)
         Me.TxtCiudes.Name = "TxtCiudes"
-        Me.TxtCiudes.Size = New System.Drawing.Size(206, 20)
-        Me.TxtCiudes.TabIndex = 6
+        Me.TxtCiudes.Size = New System.Drawing.Size(230, 20)
         '
-        'LabelX4
+        'LabelXRegdes
         '
-        Me.LabelX4.Location = New System.Drawing.Point(12, 254)
-        Me.LabelX4.Name = "LabelX4"
-        Me.LabelX4.Size = New System.Drawing.Size(80, 20)
-        Me.LabelX4.TabIndex = 7
-        Me.LabelX4.Text = "Región"
+        Me.LabelXRegdes.Location = New System.Drawing.Point(10, 112)
+        Me.LabelXRegdes.Name = "LabelXRegdes"
+        Me.LabelXRegdes.Size = New System.Drawing.Size(90, 20)
+        Me.LabelXRegdes.Text = "Región"
         '
         'TxtRegdes
         '
-        Me.TxtRegdes.Location = New System.Drawing.Point(96, 254)
+        Me.TxtRegdes.Location = New System.Drawing.Point(105, 112)
         Me.TxtRegdes.Name = "TxtRegdes"
-        Me.TxtRegdes.Size = New System.Drawing.Size(180, 20)
-        Me.TxtRegdes.TabIndex = 8
+        Me.TxtRegdes.Size = New System.Drawing.Size(230, 20)
+        '
+        'DgvDespachos
+        '
+        Me.DgvDespachos.AllowUserToAddRows = False
+        Me.DgvDespachos.AllowUserToDeleteRows = False
+        Me.DgvDespachos.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DgvDespachos.BackgroundColor = System.Drawing.Color.White
+        Me.DgvDespachos.Location = New System.Drawing.Point(350, 12)
+        Me.DgvDespachos.MultiSelect = False
+        Me.DgvDespachos.Name = "DgvDespachos"
+        Me.DgvDespachos.ReadOnly = True
+        Me.DgvDespachos.RowHeadersVisible = False
+        Me.DgvDespachos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DgvDespachos.Size = New System.Drawing.Size(338, 306)
         '
         'BtnNuevo
         '
-        Me.BtnNuevo.Location = New System.Drawing.Point(294, 290)
+        Me.BtnNuevo.Location = New System.Drawing.Point(10, 150)
         Me.BtnNuevo.Name = "BtnNuevo"
-        Me.BtnNuevo.Size = New System.Drawing.Size(90, 26)
-        Me.BtnNuevo.TabIndex = 9
-        Me.BtnNuevo.Text = "Nuevo"
+        Me.BtnNuevo.Size = New System.Drawing.Size(110, 25)
+        Me.BtnNuevo.Text = "Nueva"
         '
         'BtnGrabar
         '
-        Me.BtnGrabar.Location = New System.Drawing.Point(388, 290)
+        Me.BtnGrabar.Location = New System.Drawing.Point(125, 150)
         Me.BtnGrabar.Name = "BtnGrabar"
-        Me.BtnGrabar.Size = New System.Drawing.Size(90, 26)
-        Me.BtnGrabar.TabIndex = 10
+        Me.BtnGrabar.Size = New System.Drawing.Size(110, 25)
         Me.BtnGrabar.Text = "Grabar"
         '
         'BtnEliminar
         '
-        Me.BtnEliminar.Location = New System.Drawing.Point(482, 290)
+        Me.BtnEliminar.Location = New System.Drawing.Point(240, 150)
         Me.BtnEliminar.Name = "BtnEliminar"
-        Me.BtnEliminar.Size = New System.Drawing.Size(90, 26)
-        Me.BtnEliminar.TabIndex = 11
+        Me.BtnEliminar.Size = New System.Drawing.Size(110, 25)
         Me.BtnEliminar.Text = "Eliminar"
         '
         'FrmDirDespacho
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(584, 328)
-        Me.Controls.Add(Me.DgvDirecciones)
-        Me.Controls.Add(Me.LabelX1)
+        Me.ClientSize = New System.Drawing.Size(700, 330)
+        Me.Controls.Add(Me.LabelXCoddes)
+        Me.Controls.Add(Me.TxtCoddes)
+        Me.Controls.Add(Me.LabelXDirdes)
         Me.Controls.Add(Me.TxtDirdes)
-        Me.Controls.Add(Me.LabelX2)
-        Me.Controls.Add(Me.TxtComdes)
-        Me.Controls.Add(Me.LabelX3)
+        Me.Controls.Add(Me.LabelXComdes)
+        Me.Controls.Add(Me.CmbComdes)
+        Me.Controls.Add(Me.LabelXCiudes)
         Me.Controls.Add(Me.TxtCiudes)
-        Me.Controls.Add(Me.LabelX4)
+        Me.Controls.Add(Me.LabelXRegdes)
         Me.Controls.Add(Me.TxtRegdes)
+        Me.Controls.Add(Me.DgvDespachos)
         Me.Controls.Add(Me.BtnNuevo)
         Me.Controls.Add(Me.BtnGrabar)
         Me.Controls.Add(Me.BtnEliminar)
@@ -154,15 +166,17 @@ Partial Class FrmDirDespacho
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents DgvDirecciones As DevComponents.DotNetBar.Controls.DataGridViewX
-    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
-    Friend WithEvents TxtDirdes As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
-    Friend WithEvents TxtComdes As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
-    Friend WithEvents TxtCiudes As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
-    Friend WithEvents TxtRegdes As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelXCoddes As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtCoddes As System.Windows.Forms.TextBox
+    Friend WithEvents LabelXDirdes As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtDirdes As System.Windows.Forms.TextBox
+    Friend WithEvents LabelXComdes As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbComdes As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelXCiudes As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtCiudes As System.Windows.Forms.TextBox
+    Friend WithEvents LabelXRegdes As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtRegdes As System.Windows.Forms.TextBox
+    Friend WithEvents DgvDespachos As System.Windows.Forms.DataGridView
     Friend WithEvents BtnNuevo As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnGrabar As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnEliminar As DevComponents.DotNetBar.ButtonX

@@ -129,7 +129,7 @@ Partial Public Class FrmMenuPrincipal
                                         ' Lines are written only after the header has been saved.
                                         ' If the header save fails, the order has no lines and is
                                         ' not retried here.
-                                        If NewPedido.Grabar(True) Then
+                                        If NewPedido.Grabar(True, jumpseller:=True) Then
                                             For Each detalle As Ecommerce.ProductOrders In row.Order.Products
                                                 NewPedido.numlin = NumLin
                                                 NewArticulo.idJumpSeller = detalle.Id
