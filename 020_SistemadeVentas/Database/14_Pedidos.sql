@@ -216,9 +216,11 @@ WHERE n.coddoc = 2 AND CONVERT(date, n.fecha_ingreso) BETWEEN CONVERT(date, @fec
 ORDER BY n.numdoc, d.numlin
 GO
 -- Order lines by business unit and analysis (reports 036-041 and the orders report): @tipo 1 every order of
--- the period, 2 only what is left to dispatch of the pending ones; 0 means all for the other filters.
+-- the period, 2 only what is left to dispatch of the pending ones; 0 means all for the other filters, and an
+-- empty family, subfamily or article bound (Informe 19) any.
 CREATE PROCEDURE sp_cotDespachosPendientesUniNegAnalisis @npini bigint, @npfin bigint, @cliente int, @codsuc int,
-    @fecini datetime, @fecfin datetime, @vendedor int, @analisis int, @unineg int, @tipo int
+    @fecini datetime, @fecfin datetime, @vendedor int, @analisis int, @unineg int, @tipo int,
+    @codfam varchar(10) = '', @codsub varchar(10) = '', @codbusini varchar(30) = '', @codbusfin varchar(30) = ''
 AS
 SELECT n.numdoc AS NP, n.orden_compra AS Orden_de_Compra, v.nomven AS Vendedor, CAST(n.cliente AS varchar(12)) AS RutCliente,
     n.nomcte AS Cliente, d.cod_articulo AS Articulo, ISNULL(a.descripcion, '') AS Analisis, d.fecha_entrega AS Fecha_Entrega,
@@ -232,7 +234,10 @@ FROM cotNotaPedido AS n
     LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
     LEFT JOIN conAnalisis AS a ON a.codigoAnalisis = d.codana
     LEFT JOIN conUnidadNegocio AS u ON u.idUniNeg = d.codcen
+    LEFT JOIN InvArticulos AS i ON i.codbus = d.cod_articulo
 WHERE n.coddoc = 2 AND CONVERT(date, n.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND (@codfam = '' OR i.codfam = @codfam) AND (@codsub = '' OR i.codsub = @codsub)
+    AND (@codbusini = '' OR d.cod_articulo >= @codbusini) AND (@codbusfin = '' OR d.cod_articulo <= @codbusfin)
     AND n.numdoc >= @npini AND (@npfin = 0 OR n.numdoc <= @npfin)
     AND (@cliente = 0 OR n.cliente = @cliente) AND (@codsuc = 0 OR n.codloc = @codsuc)
     AND (@vendedor = 0 OR n.vendedor = @vendedor) AND (@analisis = 0 OR d.codana = @analisis)

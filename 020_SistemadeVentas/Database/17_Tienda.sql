@@ -13,10 +13,15 @@ CREATE PROCEDURE sp_cotNotaPedidoWoocommerce_Sel @coddoc int, @idwoocommerce big
 AS
 SELECT n.*, '' AS cod_articulo, 0 AS cantidad FROM cotNotaPedido AS n WHERE n.coddoc = @coddoc AND n.idWoocommerce = @idwoocommerce
 GO
--- The article of a shop line (Articulos.LeerJumpseller); saldo is its general stock.
+-- The article of a shop line (Articulos.LeerJumpseller), with the columns sp_invArticulo_Leer adds.
 CREATE PROCEDURE sp_invArticulo_LeerJumpseller @idjumpseller varchar(30), @stock int
 AS
-SELECT a.*, a.stogen AS saldo FROM InvArticulos AS a WHERE a.idJumpSeller = @idjumpseller
+SELECT a.*, ISNULL(u.abruni, '') AS abruni, a.exentoArt AS exento, ISNULL(f.controlstock, 1) AS controlstock,
+    ISNULL(f.validastock, 0) AS validastock, ISNULL(f.validastockNP, 0) AS validastocknp, a.stogen AS saldo, NULL AS fechacosto
+FROM InvArticulos AS a
+    LEFT JOIN InvUnidadMedida AS u ON u.coduni = a.coduni
+    LEFT JOIN InvFamilia AS f ON f.codfam = a.codfam
+WHERE a.idJumpSeller = @idjumpseller
 GO
 -- The shops' ids of two demo articles.
 UPDATE InvArticulos SET idJumpSeller = 1001 WHERE codbus = '0101001'

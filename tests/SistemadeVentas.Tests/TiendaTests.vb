@@ -39,16 +39,23 @@ Public Class TiendaTests
             While Not tienda.StandardOutput.ReadLine().Contains("listening")
             End While
             Dim url = "http://127.0.0.1:" & puerto
-            Dim ajustes = "UPDATE VenParametros SET ecomhabilitar = 1, ecomlogin = 'tienda', ecomclave = 'token', ecomdelay = 1000, " &
+            ' Both polls page through the orders with the program's one page counter (MdlVariables.page), so the
+            ' WooCommerce orders are taken first and the Jumpseller poll is turned on once they are in.
+            Dim ajustes = "UPDATE VenParametros SET ecomhabilitar = 0, ecomlogin = 'tienda', ecomclave = 'token', ecomdelay = 1000, " &
                           "woocomhabilitar = 1, woocom_consumerKey = 'ck', woocom_consumerSecret = 'cs', woocom_dominio = '" & url & "', woocom_delay = 1000"
             Using demo As New ProgramaDemo(ajustes, New Collections.Generic.Dictionary(Of String, String) From {{"JUMPSELLER_API_URL", url & "/"}})
                 Assert.True(demo.EsperarVentana("COMERCIAL DEMO SPA"), "la ventana principal no se abrió")
                 Dim importados = Function() demo.Consultar("SELECT idjumpseller, idWoocommerce FROM Prixus_76123456.dbo.cotNotaPedido " &
                                                            "WHERE coddoc = 2 AND (idjumpseller > 0 OR idWoocommerce > 0) ORDER BY idjumpseller, idWoocommerce")
-                Dim limite = Date.Now.AddSeconds(90)
-                While importados().Count < 4 AndAlso Date.Now < limite
-                    Threading.Thread.Sleep(2000)
-                End While
+                Dim esperar = Sub(cuantos As Integer)
+                                  Dim limite = Date.Now.AddSeconds(90)
+                                  While importados().Count < cuantos AndAlso Date.Now < limite
+                                      Threading.Thread.Sleep(2000)
+                                  End While
+                              End Sub
+                esperar(2)
+                demo.Ejecutar("UPDATE Prixus_76123456.dbo.VenParametros SET ecomhabilitar = 1")
+                esperar(4)
                 Threading.Thread.Sleep(5000)   ' more passes over the same orders
                 Assert.Equal({"0|501", "0|503", "31|0", "32|0"}, importados().ToArray())
                 Assert.Equal("1", demo.Consultar("SELECT COUNT(*) FROM Prixus_76123456.dbo.cotNotaPedidoDetalle d INNER JOIN Prixus_76123456.dbo.cotNotaPedido n " &
