@@ -22,18 +22,45 @@ Partial Class FrmControlFolio
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.DgvFolios = New DevComponents.DotNetBar.Controls.DataGridViewX()
+        Me.BtnCargarCaf = New DevComponents.DotNetBar.ButtonX()
         Me.SuspendLayout()
+        '
+        'DgvFolios
+        '
+        Me.DgvFolios.AllowUserToAddRows = False
+        Me.DgvFolios.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DgvFolios.Location = New System.Drawing.Point(12, 12)
+        Me.DgvFolios.Name = "DgvFolios"
+        Me.DgvFolios.ReadOnly = True
+        Me.DgvFolios.Size = New System.Drawing.Size(660, 300)
+        Me.DgvFolios.TabIndex = 0
+        '
+        'BtnCargarCaf
+        '
+        Me.BtnCargarCaf.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnCargarCaf.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
+        Me.BtnCargarCaf.Location = New System.Drawing.Point(552, 320)
+        Me.BtnCargarCaf.Name = "BtnCargarCaf"
+        Me.BtnCargarCaf.Size = New System.Drawing.Size(120, 30)
+        Me.BtnCargarCaf.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.BtnCargarCaf.TabIndex = 1
+        Me.BtnCargarCaf.Text = "Cargar CAF"
         '
         'FrmControlFolio
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(684, 362)
+        Me.Controls.Add(Me.BtnCargarCaf)
+        Me.Controls.Add(Me.DgvFolios)
         Me.Name = "FrmControlFolio"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Control de Folios"
         Me.ResumeLayout(False)
-        Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents DgvFolios As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents BtnCargarCaf As DevComponents.DotNetBar.ButtonX
 End Class
