@@ -22,18 +22,31 @@ Partial Class AyuDteHistorialDocumentoSii
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.DgvHistorial = New DevComponents.DotNetBar.Controls.DataGridViewX()
         Me.SuspendLayout()
+        '
+        'DgvHistorial
+        '
+        Me.DgvHistorial.AllowUserToAddRows = False
+        Me.DgvHistorial.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DgvHistorial.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DgvHistorial.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DgvHistorial.Name = "DgvHistorial"
+        Me.DgvHistorial.ReadOnly = True
+        Me.DgvHistorial.TabIndex = 0
         '
         'AyuDteHistorialDocumentoSii
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(520, 240)
+        Me.Controls.Add(Me.DgvHistorial)
         Me.Name = "AyuDteHistorialDocumentoSii"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Historial del Documento en el SII"
         Me.ResumeLayout(False)
-        Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents DgvHistorial As DevComponents.DotNetBar.Controls.DataGridViewX
 End Class

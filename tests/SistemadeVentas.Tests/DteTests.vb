@@ -9,7 +9,7 @@ Public Class DteTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmControlFolio")
             frm.CargarCaf(Caf(bd, 39, 1, 50))
-            Boleta(bd, "1") : Boleta(bd, "2")
+            Emitir(bd, 4, "1") : Emitir(bd, 4, "2")
             frm.Listar()
             Dim fila = CType(Campo(frm, "DgvFolios").DataSource, Data.DataTable).Select("Tipo = 39").Single()
             Assert.Equal({"1", "50", "2", "2", "48"}, {"Desde", "Hasta", "Usados", "Ultimo", "Disponibles"}.Select(Function(c) fila(c).ToString()).ToArray())
@@ -26,6 +26,23 @@ Public Class DteTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EstadoEHistorialSii_FacturaEmitidaYAceptada_MuestraEstadoYEventos()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Emitir(bd, 1, "1004")
+            bd.Ejecutar("UPDATE venEncabezado SET estado_sii = 3, fecmod = GETDATE() WHERE codsii = 33 AND numinv = 1004")
+            Dim estado = bd.Formulario("AyuDTE")
+            estado.Cargar("33", "1004")
+            Dim filas = CType(Campo(estado, "DgvEstado").DataSource, Data.DataTable).Rows.Cast(Of Data.DataRow)().ToDictionary(Function(f) f(0).ToString(), Function(f) f(1).ToString())
+            Assert.Equal("Aceptado", filas("Estado SII"))
+            Assert.NotEqual("No generado", filas("DTE firmado"))
+            Dim historial = bd.Formulario("AyuDteHistorialDocumentoSii")
+            historial.Cargar("33", "1004")
+            Dim eventos = CType(Campo(historial, "DgvHistorial").DataSource, Data.DataTable).Rows.Cast(Of Data.DataRow)().Select(Function(f) f("Evento") & ":" & f("Detalle")).ToList()
+            Assert.Equal({"Documento grabado:", "DTE generado y firmado:", "Estado SII:Aceptado"}, eventos.OrderBy(Function(x) x).ToArray())
+        End Using
+    End Sub
+
     ' A CAF file of type tipo, folios desde to hasta: the demo invoice CAF with its type and range changed.
     Private Shared Function Caf(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal desde As Long, ByVal hasta As Long) As String
         Dim texto As String
@@ -39,16 +56,15 @@ Public Class DteTests
         Return ruta
     End Function
 
-    ' An electronic receipt (coddoc 4, SII 39) of one hammer, saved and issued through FrmDocumentos.
-    Friend Shared Sub Boleta(ByVal bd As BaseDemo, ByVal folio As String)
-        bd.Nuevo("Registro").GetType().Assembly _
-            .GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+    ' A document of type coddoc (1 invoice, 4 receipt) of one hammer, saved and issued through FrmDocumentos.
+    Friend Shared Sub Emitir(ByVal bd As BaseDemo, ByVal coddoc As Integer, ByVal folio As String)
         Dim frm = bd.Formulario("FrmDocumentos")
+        frm.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
         frm.Tag = New String() {"1", Nothing, Nothing, Nothing}
         frm.Show()
         frm.Carga_tipo_doc(True)
         frm.NuevoDocumento()
-        Campo(frm, "Cmb_TipoDocto").SelectedValue = 4
+        Campo(frm, "Cmb_TipoDocto").SelectedValue = coddoc
         Campo(frm, "txtRutcte").Text = "77111222"
         frm.Consulta_Cte(False)
         frm.AgregarArticulo("0101001", 1D)
