@@ -1106,7 +1106,7 @@ Module MdlVariables
 
             Dim sql As String = "SELECT dteCertificado FROM venParametros"
             Dim certdte As String = BD.obtenerObjeto(sql).ToString()
-            certificado = New SIMPLE_API.CertificadoX509.X509(SIMPLE_API.CertificadoX509.X509Handler.ObtenerX509(certdte, "<certificate-password>"))
+            certificado = New SIMPLE_API.CertificadoX509.X509(SIMPLE_API.CertificadoX509.X509Handler.ObtenerX509(certdte, "<CERTIFICATE_PASSWORD>"))
         Catch ex As Exception
             Throw New Exception("Error al cargar certificado.")
         End Try

@@ -43,6 +43,67 @@ Public Class DteTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Rcof_DosBoletasDelDia_FirmadoYListadoConSusCantidades()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      FacturasGlobales(bd)
+                      bd.Formulario("FrmControlFolio").CargarCaf(Caf(bd, 39, 1, 50))
+                      Emitir(bd, 4, "1") : Emitir(bd, 4, "2")
+                      Dim frm = bd.Formulario("FrmGeneradorRcof")
+                      Dim secuencia As Integer = frm.Generar(Today)
+
+                      Dim lista As New Data.DataTable
+                      Using cn As New Data.SqlClient.SqlConnection(bd.Variable("cnxGlobalCertificacion"))
+                          Call New Data.SqlClient.SqlDataAdapter(String.Format("EXECUTE spListarRcof '{0}','{1}','1','xmlrcof_76123456'", Today, Today.AddDays(1).AddSeconds(-1)), cn).Fill(lista)
+                      End Using
+                      Dim fila = lista.Select("secuencia = " & secuencia).Single()
+                      ' The two receipts beside the two the demo issues today (05_PuntoVenta.sql, 3001 and 3002).
+                      Assert.Equal({"4", "1 - 2, 3001 - 3002", "0"}, {fila("cant39").ToString(), fila("totalrango39").ToString(), fila("cant61").ToString()})
+                      Dim xml = Firmado(bd, "cnxGlobalCertificacion", "SELECT rcof_xml FROM xmlrcof_76123456 WHERE secuencia_envio = " & secuencia & " ")
+                      Assert.Equal("4", xml.GetElementsByTagName("FoliosEmitidos")(0).InnerText)
+                  End Using
+              End Sub)
+    End Sub
+
+    ' The invoicing databases (MdlVariables) on this stand-in, certification chosen as the demo's parameters
+    ' choose it (ConexionFacturaGlobal reads the main window's ParametrosVen).
+    Private Shared Sub FacturasGlobales(ByVal bd As BaseDemo)
+        bd.Variable("cnxGlobalCertificacion") = bd.StrCon.Replace("Prixus_76123456", "facturasCert")
+        bd.Variable("cnxGlobalProducion") = bd.StrCon.Replace("Prixus_76123456", "facturas")
+        Dim formas = bd.Nuevo("Registro").GetType().Assembly.GetType("Sistema_de_Ventas.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        formas.FrmMenuPrincipal.ParametrosVen = bd.Nuevo("ParametrosVen")
+    End Sub
+
+    ' The signed XML stored in the column sql reads from the database of global conexion; its signature checked.
+    Private Shared Function Firmado(ByVal bd As BaseDemo, ByVal conexion As String, ByVal sql As String) As Xml.XmlDocument
+        Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
+        Using cn As New Data.SqlClient.SqlConnection(bd.Variable(conexion))
+            cn.Open()
+            xml.Load(New IO.MemoryStream(CType(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar(), Byte())))
+        End Using
+        Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
+        firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
+        Assert.True(firma.CheckSignature())
+        Return xml
+    End Function
+
+    ' Runs accion on a single-threaded apartment, which the main window wants.
+    Private Shared Sub EnSta(ByVal accion As Action)
+        Dim fallo As Exception = Nothing
+        Dim hilo As New Threading.Thread(Sub()
+                                             Try
+                                                 accion()
+                                             Catch ex As Exception
+                                                 fallo = ex
+                                             End Try
+                                         End Sub)
+        hilo.SetApartmentState(Threading.ApartmentState.STA)
+        hilo.Start()
+        hilo.Join()
+        If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
+    End Sub
+
     ' A CAF file of type tipo, folios desde to hasta: the demo invoice CAF with its type and range changed.
     Private Shared Function Caf(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal desde As Long, ByVal hasta As Long) As String
         Dim texto As String
