@@ -22,18 +22,33 @@ Partial Class AyuDteEstadoCesion
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.DgvEstado = New DevComponents.DotNetBar.Controls.DataGridViewX()
         Me.SuspendLayout()
+        '
+        'DgvEstado
+        '
+        Me.DgvEstado.AllowUserToAddRows = False
+        Me.DgvEstado.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DgvEstado.ReadOnly = True
+        Me.DgvEstado.Location = New System.Drawing.Point(0, 0)
+        Me.DgvEstado.Name = "DgvEstado"
+        Me.DgvEstado.Size = New System.Drawing.Size(520, 200)
+        Me.DgvEstado.TabIndex = 0
+        Me.DgvEstado.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DgvEstado.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         '
         'AyuDteEstadoCesion
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(520, 200)
+        Me.Controls.Add(Me.DgvEstado)
         Me.Name = "AyuDteEstadoCesion"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Estado de Cesión del DTE"
         Me.ResumeLayout(False)
-        Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents DgvEstado As DevComponents.DotNetBar.Controls.DataGridViewX
 End Class

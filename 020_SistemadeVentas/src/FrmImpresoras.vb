@@ -1,5 +1,3 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
 Public Class FrmImpresoras
     ' The caller prints on the printer named in Tag; Tag stays Nothing when none is chosen.
     Private Sub FrmImpresoras_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -66,6 +66,57 @@ Public Class DteTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Cesion_DosFacturas_AecFirmadoEnLaGrillaYSuEstado()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("cnxGlobalProducion") = bd.StrCon.Replace("Prixus_76123456", "facturas")
+            Emitir(bd, 1, "1004") : Emitir(bd, 1, "1005")
+            Dim frm = Cesion(bd, "1004", "1005")
+            Campo(frm, "TxtRutCesionario").Text = "76555444-3"
+            Campo(frm, "TxtNombreCesionario").Text = "FACTORING SUR S.A."
+            frm.Generar()
+
+            Dim lista As New Data.DataTable
+            Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+                Call New Data.SqlClient.SqlDataAdapter(String.Format("EXECUTE [sp_venListarFacturasConCesion] @rut = '76123456', @fecini='{0}', @fecfin='{1}', @rutdeudor = 0, @codsii = 0, @numdoc = 0", Today, Today.AddDays(1).AddSeconds(-1)), cn).Fill(lista)
+            End Using
+            Assert.Equal({"1004:FACTORING SUR S.A.:1", "1005:FACTORING SUR S.A.:1"}, lista.Rows.Cast(Of Data.DataRow)().Where(Function(f) CLng(f("numinv")) >= 1004).Select(Function(f) f("numinv") & ":" & f("cesionario") & ":" & f("estadocesion")).OrderBy(Function(x) x).ToArray())
+            Dim aec = Firmado(bd, "cnxGlobalProducion", "SELECT aec_xml FROM xmlcesion_76123456 WHERE tipo_sii = 33 AND numdoc = 1005")
+            Assert.Equal(4, aec.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#").Count)
+            Assert.Equal("1005", aec.GetElementsByTagName("Folio")(0).InnerText)
+
+            Dim estado = bd.Formulario("AyuDteEstadoCesion")
+            estado.Cargar("33", "1005")
+            Dim filas = CType(Campo(estado, "DgvEstado").DataSource, Data.DataTable).Rows.Cast(Of Data.DataRow)().ToDictionary(Function(f) f(0).ToString(), Function(f) f(1).ToString())
+            Assert.Equal("FACTORING SUR S.A.", filas("Cesionario"))
+            Assert.Equal("En espera", filas("Estado de la cesión"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cesion_FacturaSinDte_NoSeCede()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("cnxGlobalProducion") = bd.StrCon.Replace("Prixus_76123456", "facturas")
+            Dim frm = Cesion(bd, "1001")
+            Campo(frm, "TxtRutCesionario").Text = "76555444-3"
+            Campo(frm, "TxtNombreCesionario").Text = "FACTORING SUR S.A."
+            Assert.ThrowsAny(Of Exception)(Sub() frm.Generar())
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM facturas.dbo.xmlcesion_76123456 WHERE numdoc = 1001"))
+        End Using
+    End Sub
+
+    ' FrmGeneradorCesion as btnCesionGenerar_Click creates it, for the invoices (SII 33) of these folios.
+    Private Shared Function Cesion(ByVal bd As BaseDemo, ParamArray folios() As String) As Object
+        Dim formulario = bd.Formulario("FrmGeneradorCesion+IdentificacionDte").GetType()
+        Dim lista = Activator.CreateInstance(GetType(List(Of )).MakeGenericType(formulario))
+        For Each folio In folios
+            Dim documento = Activator.CreateInstance(formulario)
+            documento.Codsii = "33" : documento.Numdoc = folio
+            lista.Add(documento)
+        Next
+        Return Activator.CreateInstance(formulario.DeclaringType, {lista})
+    End Function
+
     ' The invoicing databases (MdlVariables) on this stand-in, certification chosen as the demo's parameters
     ' choose it (ConexionFacturaGlobal reads the main window's ParametrosVen).
     Private Shared Sub FacturasGlobales(ByVal bd As BaseDemo)
