@@ -63,9 +63,9 @@ Partial Public Class FrmMenuPrincipal
             End If
 
             If dgvFacturasPagadas IsNot Nothing AndAlso dgvFacturasPagadas.Rows.Count > 0 Then
-                .btnDocumEmitDescarPdf.Text = "Cancelar PDF"
+                .btnSaldoDocDescarPdf.Text = "Cancelar PDF"
                 ' Grid rows are copied into a DataTable so the background loop never reads grid
-                ' cells. The id column holds the grid row index, and the loop passes that index to
+                ' cells. The id column holds the document's folio, which the loop looks up with
                 ' ObtenerDte.
                 Dim GrillaDocumemitidos As New DataTable
                 GrillaDocumemitidos.Columns.Add("id")
@@ -73,11 +73,11 @@ Partial Public Class FrmMenuPrincipal
                 GrillaDocumemitidos.Columns.Add("numinv")
                 GrillaDocumemitidos.Columns.Add("origen")
                 For Each row As DataGridViewRow In dgvFacturasPagadas.Rows
-                    GrillaDocumemitidos.Rows.Add(row.Index, row.Cells("codsii").Value, row.Cells("numinv").Value, row.Cells("origen").Value)
+                    GrillaDocumemitidos.Rows.Add(row.Cells("numinv").Value, row.Cells("codsii").Value, row.Cells("numinv").Value, row.Cells("origen").Value)
                 Next
                 ' The folder name combines the company Rut with today's date as yyyyMMdd, so every
                 ' download made on the same day for the same company shares one folder.
-                Dim carpYear = $"C:\\PrixusDTE\\DteSaldosPdfBackup_{Estructuras.Empresa.mdlEmpresa.Rut}_{Now.ToString("yyyyMMdd")}"
+                Dim carpYear = IO.Path.Combine(carpetaDte, $"DteSaldosPdfBackup_{Estructuras.Empresa.mdlEmpresa.Rut}_{Now.ToString("yyyyMMdd")}")
                 ' CreateDirectory does nothing when the folder already exists, so repeated runs on
                 ' the same day reuse it.
                 IO.Directory.CreateDirectory(carpYear)
@@ -99,7 +99,7 @@ Partial Public Class FrmMenuPrincipal
                                    For Each dr As DataRow In GrillaDocumemitidos.Rows
                                        ' The loop goes on only while this caption reads "Cancelar
                                        ' PDF". Any other caption ends it before the next document.
-                                       Select Case .btnDocumEmitDescarPdf.Text
+                                       Select Case .btnSaldoDocDescarPdf.Text
                                            Case "Cancelar PDF"
                                                Dim IdDte As Integer = DataServiceDTE.Deserialize(Of Dte)(moServiceDTE.ObtenerDte(dr.Item("Id").ToString, "fact", infoToken:=MdlVariables.token).Items.FirstOrDefault()).Id
                                                Dim DataDte = moServiceDTE.GenerarPdfDteAsync(IdDte, "fact", infoToken:=MdlVariables.token)

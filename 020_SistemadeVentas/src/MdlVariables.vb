@@ -304,7 +304,9 @@ Module MdlVariables
     Public idContrato As Integer
     Public idEmpresa As Integer
     Public token As String
-    Public urlApiSync As String = "https://api.example"
+    Public urlApiSync As String = If(Environment.GetEnvironmentVariable("VENTAS_API_SYNC"), "https://api.example")
+    ''' <summary>The folder of the DTE bulk downloads (FrmMenuPrincipal.40).</summary>
+    Public carpetaDte As String = If(Environment.GetEnvironmentVariable("VENTAS_CARPETA_DTE"), "C:\PrixusDTE")
     Public DesdeApiFac As Boolean = False
 
     Public cantidadExedeMax As Boolean

@@ -105,6 +105,62 @@ Public Class DteTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DescargaMasivaPdf_DosFacturasDeLaGrilla_DosPdfDesdeElServicio()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      Emitir(bd, 1, "1004") : Emitir(bd, 1, "1005")
+                      Dim raiz = IO.Path.GetDirectoryName(New Uri(GetType(DteTests).Assembly.CodeBase).LocalPath)
+                      While Not IO.Directory.Exists(IO.Path.Combine(raiz, "stubs"))
+                          raiz = IO.Path.GetDirectoryName(raiz)
+                      End While
+                      Dim datos = CStr(GetType(BaseDemo).GetField("datos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(bd))
+                      Dim sonda As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                      sonda.Start()
+                      Dim puerto = CType(sonda.LocalEndpoint, Net.IPEndPoint).Port
+                      sonda.Stop()
+                      Using servicio = Process.Start(New ProcessStartInfo("dotnet", """" & IO.Path.Combine(raiz, "stubs", "ApiSync", "bin", "Debug", "ApiSync.dll") & """ --port " & puerto &
+                                                                   " --db """ & IO.Path.Combine(datos, "prixus_76123456.db") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                          Try
+                              Assert.StartsWith("listening on", servicio.StandardOutput.ReadLine())
+                              ' ExecuteCommand opens the folder through cmd, which the win32 stand-in gives.
+                              Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(raiz, "stubs", "win32") & ":" & Environment.GetEnvironmentVariable("PATH"))
+                              bd.Variable("urlApiSync") = "http://127.0.0.1:" & puerto
+                              bd.Variable("token") = "demo"
+                              bd.Variable("carpetaDte") = IO.Path.Combine(datos, "PrixusDTE")
+                              Dim principal = bd.Formulario("FrmMenuPrincipal")
+                              principal.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+                              Dim grilla As New Data.DataTable
+                              grilla.Columns.Add("codsii") : grilla.Columns.Add("numinv") : grilla.Columns.Add("origen")
+                              grilla.Rows.Add("33", "1004", "") : grilla.Rows.Add("33", "1005", "")
+                              Campo(principal, "dgvFacturasPagadas").DataSource = grilla
+                              ' The click's continuations run here, on this thread, as the window's message loop runs them.
+                              Dim cola As New ColaDeMensajes()
+                              Threading.SynchronizationContext.SetSynchronizationContext(cola)
+                              principal.GetType().GetMethod("btnSaldoDocDescarPdf_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, {Nothing, EventArgs.Empty})
+                              ' The button reads "Cancelar PDF" while the download runs and again "Descargar PDF" once its message is closed.
+                              Dim boton = principal.GetType().GetField("_btnSaldoDocDescarPdf", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(principal)
+                              Assert.Equal("Cancelar PDF", boton.Text)
+                              Dim limite = Now.AddSeconds(20)
+                              While boton.Text <> "Descargar PDF" AndAlso Now < limite
+                                  Dim pendiente As Action = Nothing
+                                  If cola.Pendientes.TryDequeue(pendiente) Then pendiente() Else Threading.Thread.Sleep(50)
+                                  Windows.Forms.Application.DoEvents()
+                              End While
+                              Dim carpeta = IO.Path.Combine(datos, "PrixusDTE", "DteSaldosPdfBackup_76123456_" & Now.ToString("yyyyMMdd"))
+                              Assert.Equal("Descargar PDF", boton.Text)
+                              For Each folio In {"1004", "1005"}
+                                  Dim pdf = IO.File.ReadAllBytes(IO.Path.Combine(carpeta, "N°" & folio & "-33.pdf"))
+                                  Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(pdf, 0, 4))
+                              Next
+                          Finally
+                              servicio.Kill()
+                          End Try
+                      End Using
+                  End Using
+              End Sub)
+    End Sub
+
     ' FrmGeneradorCesion as btnCesionGenerar_Click creates it, for the invoices (SII 33) of these folios.
     Private Shared Function Cesion(ByVal bd As BaseDemo, ParamArray folios() As String) As Object
         Dim formulario = bd.Formulario("FrmGeneradorCesion+IdentificacionDte").GetType()
@@ -138,6 +194,15 @@ Public Class DteTests
         Assert.True(firma.CheckSignature())
         Return xml
     End Function
+
+    ' A synchronization context that keeps what is posted to it for the test's own loop to run.
+    Private NotInheritable Class ColaDeMensajes
+        Inherits Threading.SynchronizationContext
+        Public ReadOnly Pendientes As New Concurrent.ConcurrentQueue(Of Action)
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            Pendientes.Enqueue(Sub() d(state))
+        End Sub
+    End Class
 
     ' Runs accion on a single-threaded apartment, which the main window wants.
     Private Shared Sub EnSta(ByVal accion As Action)
