@@ -182,16 +182,18 @@ Public Class DteTests
         formas.FrmMenuPrincipal.ParametrosVen = bd.Nuevo("ParametrosVen")
     End Sub
 
-    ' The signed XML stored in the column sql reads from the database of global conexion; its signature checked.
+    ' The signed XML stored in the column sql reads from the database of global conexion; each of its signatures checked.
     Private Shared Function Firmado(ByVal bd As BaseDemo, ByVal conexion As String, ByVal sql As String) As Xml.XmlDocument
         Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
         Using cn As New Data.SqlClient.SqlConnection(bd.Variable(conexion))
             cn.Open()
             xml.Load(New IO.MemoryStream(CType(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar(), Byte())))
         End Using
-        Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
-        firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
-        Assert.True(firma.CheckSignature())
+        For Each elemento As Xml.XmlElement In xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")
+            Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
+            firma.LoadXml(elemento)
+            Assert.True(firma.CheckSignature())
+        Next
         Return xml
     End Function
 
