@@ -67,7 +67,7 @@ namespace ApiSync
             }
             else if (ctx.Request.HttpMethod == "POST" && partes.Length == 4 && string.Join("/", partes.Take(3)) == "peldarex/sync/maestros")
             {
-                if (!(ctx.Request.Headers["Authorization"] ?? "").StartsWith("Bearer ") ) { Responder(ctx, 401, "application/json", Encoding.UTF8.GetBytes("{\"message\":\"Sin token\"}")); return; }
+                if (!(ctx.Request.Headers["Authorization"] ?? "").StartsWith("Bearer ")) { Responder(ctx, 401, "application/json", Encoding.UTF8.GetBytes("{\"message\":\"Sin token\"}")); return; }
                 string cuerpo = new StreamReader(ctx.Request.InputStream, Encoding.UTF8).ReadToEnd();
                 string clave = ctx.Request.Headers["Idempotency-Key"] ?? Guid.NewGuid().ToString();
                 if (claves.Add(clave))
