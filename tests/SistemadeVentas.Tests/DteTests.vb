@@ -1,0 +1,267 @@
+''' <summary>
+''' The DTE screens (folio control, a DTE's SII state and history, RCOF, assignment) driven through
+''' their own members on the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb).
+''' </summary>
+Public Class DteTests
+
+    <Fact>
+    Public Sub ControlFolio_CafDeBoletasCargadoYDosBoletasEmitidas_MuestraUsadosYDisponibles()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmControlFolio")
+            frm.CargarCaf(Caf(bd, 39, 1, 50))
+            Emitir(bd, 4, "1") : Emitir(bd, 4, "2")
+            frm.Listar()
+            Dim fila = CType(Campo(frm, "DgvFolios").DataSource, Data.DataTable).Select("Tipo = 39").Single()
+            Assert.Equal({"1", "50", "2", "2", "48"}, {"Desde", "Hasta", "Usados", "Ultimo", "Disponibles"}.Select(Function(c) fila(c).ToString()).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ControlFolio_ArchivoSinRango_NoSeCarga()
+        Using bd As New BaseDemo()
+            Dim ruta = IO.Path.GetTempFileName()
+            IO.File.WriteAllText(ruta, "<AUTORIZACION><CAF><DA><TD>39</TD></DA></CAF></AUTORIZACION>")
+            Assert.ThrowsAny(Of Exception)(Sub() bd.Formulario("FrmControlFolio").CargarCaf(ruta))
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM VENcaf WHERE codsii = 39"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EstadoEHistorialSii_FacturaEmitidaYAceptada_MuestraEstadoYEventos()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Emitir(bd, 1, "1004")
+            bd.Ejecutar("UPDATE venEncabezado SET estado_sii = 3, fecmod = GETDATE() WHERE codsii = 33 AND numinv = 1004")
+            Dim estado = bd.Formulario("AyuDTE")
+            estado.Cargar("33", "1004")
+            Dim filas = CType(Campo(estado, "DgvEstado").DataSource, Data.DataTable).Rows.Cast(Of Data.DataRow)().ToDictionary(Function(f) f(0).ToString(), Function(f) f(1).ToString())
+            Assert.Equal("Aceptado", filas("Estado SII"))
+            Assert.NotEqual("No generado", filas("DTE firmado"))
+            Dim historial = bd.Formulario("AyuDteHistorialDocumentoSii")
+            historial.Cargar("33", "1004")
+            Dim eventos = CType(Campo(historial, "DgvHistorial").DataSource, Data.DataTable).Rows.Cast(Of Data.DataRow)().Select(Function(f) f("Evento") & ":" & f("Detalle")).ToList()
+            Assert.Equal({"Documento grabado:", "DTE generado y firmado:", "Estado SII:Aceptado"}, eventos.OrderBy(Function(x) x).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Rcof_DosBoletasDelDia_FirmadoYListadoConSusCantidades()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      FacturasGlobales(bd)
+                      bd.Formulario("FrmControlFolio").CargarCaf(Caf(bd, 39, 1, 50))
+                      Emitir(bd, 4, "1") : Emitir(bd, 4, "2")
+                      Dim frm = bd.Formulario("FrmGeneradorRcof")
+                      Dim secuencia As Integer = frm.Generar(Today)
+
+                      Dim lista As New Data.DataTable
+                      Using cn As New Data.SqlClient.SqlConnection(bd.Variable("cnxGlobalCertificacion"))
+                          Call New Data.SqlClient.SqlDataAdapter(String.Format("EXECUTE spListarRcof '{0}','{1}','1','xmlrcof_76123456'", Today, Today.AddDays(1).AddSeconds(-1)), cn).Fill(lista)
+                      End Using
+                      Dim fila = lista.Select("secuencia = " & secuencia).Single()
+                      ' The two receipts beside the two the demo issues today (05_PuntoVenta.sql, 3001 and 3002).
+                      Assert.Equal({"4", "1 - 2, 3001 - 3002", "0"}, {fila("cant39").ToString(), fila("totalrango39").ToString(), fila("cant61").ToString()})
+                      Dim xml = Firmado(bd, "cnxGlobalCertificacion", "SELECT rcof_xml FROM xmlrcof_76123456 WHERE secuencia_envio = " & secuencia & " ")
+                      Assert.Equal("4", xml.GetElementsByTagName("FoliosEmitidos")(0).InnerText)
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Cesion_DosFacturas_AecFirmadoEnLaGrillaYSuEstado()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("cnxGlobalProducion") = bd.StrCon.Replace("Prixus_76123456", "facturas")
+            Emitir(bd, 1, "1004") : Emitir(bd, 1, "1005")
+            Dim frm = Cesion(bd, "1004", "1005")
+            Campo(frm, "TxtRutCesionario").Text = "76555444-3"
+            Campo(frm, "TxtNombreCesionario").Text = "FACTORING SUR S.A."
+            frm.Generar()
+
+            Dim lista As New Data.DataTable
+            Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+                Call New Data.SqlClient.SqlDataAdapter(String.Format("EXECUTE [sp_venListarFacturasConCesion] @rut = '76123456', @fecini='{0}', @fecfin='{1}', @rutdeudor = 0, @codsii = 0, @numdoc = 0", Today, Today.AddDays(1).AddSeconds(-1)), cn).Fill(lista)
+            End Using
+            Assert.Equal({"1004:FACTORING SUR S.A.:1", "1005:FACTORING SUR S.A.:1"}, lista.Rows.Cast(Of Data.DataRow)().Where(Function(f) CLng(f("numinv")) >= 1004).Select(Function(f) f("numinv") & ":" & f("cesionario") & ":" & f("estadocesion")).OrderBy(Function(x) x).ToArray())
+            Dim aec = Firmado(bd, "cnxGlobalProducion", "SELECT aec_xml FROM xmlcesion_76123456 WHERE tipo_sii = 33 AND numdoc = 1005")
+            Assert.Equal(4, aec.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#").Count)
+            Assert.Equal("1005", aec.GetElementsByTagName("Folio")(0).InnerText)
+
+            Dim estado = bd.Formulario("AyuDteEstadoCesion")
+            estado.Cargar("33", "1005")
+            Dim filas = CType(Campo(estado, "DgvEstado").DataSource, Data.DataTable).Rows.Cast(Of Data.DataRow)().ToDictionary(Function(f) f(0).ToString(), Function(f) f(1).ToString())
+            Assert.Equal("FACTORING SUR S.A.", filas("Cesionario"))
+            Assert.Equal("En espera", filas("Estado de la cesión"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cesion_FacturaSinDte_NoSeCede()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("cnxGlobalProducion") = bd.StrCon.Replace("Prixus_76123456", "facturas")
+            Dim frm = Cesion(bd, "1001")
+            Campo(frm, "TxtRutCesionario").Text = "76555444-3"
+            Campo(frm, "TxtNombreCesionario").Text = "FACTORING SUR S.A."
+            Assert.ThrowsAny(Of Exception)(Sub() frm.Generar())
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM facturas.dbo.xmlcesion_76123456 WHERE numdoc = 1001"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DescargaMasivaPdf_DosFacturasDeLaGrilla_DosPdfDesdeElServicio()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      Emitir(bd, 1, "1004") : Emitir(bd, 1, "1005")
+                      Dim raiz = IO.Path.GetDirectoryName(New Uri(GetType(DteTests).Assembly.CodeBase).LocalPath)
+                      While Not IO.Directory.Exists(IO.Path.Combine(raiz, "stubs"))
+                          raiz = IO.Path.GetDirectoryName(raiz)
+                      End While
+                      Dim datos = CStr(GetType(BaseDemo).GetField("datos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(bd))
+                      Dim sonda As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                      sonda.Start()
+                      Dim puerto = CType(sonda.LocalEndpoint, Net.IPEndPoint).Port
+                      sonda.Stop()
+                      Using servicio = Process.Start(New ProcessStartInfo("dotnet", """" & IO.Path.Combine(raiz, "stubs", "ApiSync", "bin", "Debug", "ApiSync.dll") & """ --port " & puerto &
+                                                                   " --db """ & IO.Path.Combine(datos, "prixus_76123456.db") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                          Try
+                              Assert.StartsWith("listening on", servicio.StandardOutput.ReadLine())
+                              ' ExecuteCommand opens the folder through cmd, which the win32 stand-in gives.
+                              Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(raiz, "stubs", "win32") & ":" & Environment.GetEnvironmentVariable("PATH"))
+                              bd.Variable("urlApiSync") = "http://127.0.0.1:" & puerto
+                              bd.Variable("token") = "demo"
+                              bd.Variable("carpetaDte") = IO.Path.Combine(datos, "PrixusDTE")
+                              Dim principal = bd.Formulario("FrmMenuPrincipal")
+                              principal.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+                              Dim grilla As New Data.DataTable
+                              grilla.Columns.Add("codsii") : grilla.Columns.Add("numinv") : grilla.Columns.Add("origen")
+                              grilla.Rows.Add("33", "1004", "") : grilla.Rows.Add("33", "1005", "")
+                              Campo(principal, "dgvFacturasPagadas").DataSource = grilla
+                              ' The click's continuations run here, on this thread, as the window's message loop runs them.
+                              Dim cola As New ColaDeMensajes()
+                              Threading.SynchronizationContext.SetSynchronizationContext(cola)
+                              principal.GetType().GetMethod("btnSaldoDocDescarPdf_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, {Nothing, EventArgs.Empty})
+                              ' The button reads "Cancelar PDF" while the download runs and again "Descargar PDF" once its message is closed.
+                              Dim boton = principal.GetType().GetField("_btnSaldoDocDescarPdf", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(principal)
+                              Assert.Equal("Cancelar PDF", boton.Text)
+                              Dim limite = Now.AddSeconds(20)
+                              While boton.Text <> "Descargar PDF" AndAlso Now < limite
+                                  Dim pendiente As Action = Nothing
+                                  If cola.Pendientes.TryDequeue(pendiente) Then pendiente() Else Threading.Thread.Sleep(50)
+                                  Windows.Forms.Application.DoEvents()
+                              End While
+                              Dim carpeta = IO.Path.Combine(datos, "PrixusDTE", "DteSaldosPdfBackup_76123456_" & Now.ToString("yyyyMMdd"))
+                              Assert.Equal("Descargar PDF", boton.Text)
+                              For Each folio In {"1004", "1005"}
+                                  Dim pdf = IO.File.ReadAllBytes(IO.Path.Combine(carpeta, "N°" & folio & "-33.pdf"))
+                                  Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(pdf, 0, 4))
+                              Next
+                          Finally
+                              servicio.Kill()
+                          End Try
+                      End Using
+                  End Using
+              End Sub)
+    End Sub
+
+    ' FrmGeneradorCesion as btnCesionGenerar_Click creates it, for the invoices (SII 33) of these folios.
+    Private Shared Function Cesion(ByVal bd As BaseDemo, ParamArray folios() As String) As Object
+        Dim formulario = bd.Formulario("FrmGeneradorCesion+IdentificacionDte").GetType()
+        Dim lista = Activator.CreateInstance(GetType(List(Of )).MakeGenericType(formulario))
+        For Each folio In folios
+            Dim documento = Activator.CreateInstance(formulario)
+            documento.Codsii = "33" : documento.Numdoc = folio
+            lista.Add(documento)
+        Next
+        Return Activator.CreateInstance(formulario.DeclaringType, {lista})
+    End Function
+
+    ' The invoicing databases (MdlVariables) on this stand-in, certification chosen as the demo's parameters
+    ' choose it (ConexionFacturaGlobal reads the main window's ParametrosVen).
+    Private Shared Sub FacturasGlobales(ByVal bd As BaseDemo)
+        bd.Variable("cnxGlobalCertificacion") = bd.StrCon.Replace("Prixus_76123456", "facturasCert")
+        bd.Variable("cnxGlobalProducion") = bd.StrCon.Replace("Prixus_76123456", "facturas")
+        Dim formas = bd.Nuevo("Registro").GetType().Assembly.GetType("Sistema_de_Ventas.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        formas.FrmMenuPrincipal.ParametrosVen = bd.Nuevo("ParametrosVen")
+    End Sub
+
+    ' The signed XML stored in the column sql reads from the database of global conexion; each of its signatures checked.
+    Private Shared Function Firmado(ByVal bd As BaseDemo, ByVal conexion As String, ByVal sql As String) As Xml.XmlDocument
+        Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
+        Using cn As New Data.SqlClient.SqlConnection(bd.Variable(conexion))
+            cn.Open()
+            xml.Load(New IO.MemoryStream(CType(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar(), Byte())))
+        End Using
+        For Each elemento As Xml.XmlElement In xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")
+            Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
+            firma.LoadXml(elemento)
+            Assert.True(firma.CheckSignature())
+        Next
+        Return xml
+    End Function
+
+    ' A synchronization context that keeps what is posted to it for the test's own loop to run.
+    Private NotInheritable Class ColaDeMensajes
+        Inherits Threading.SynchronizationContext
+        Public ReadOnly Pendientes As New Concurrent.ConcurrentQueue(Of Action)
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            Pendientes.Enqueue(Sub() d(state))
+        End Sub
+    End Class
+
+    ' Runs accion on a single-threaded apartment, which the main window wants.
+    Private Shared Sub EnSta(ByVal accion As Action)
+        Dim fallo As Exception = Nothing
+        Dim hilo As New Threading.Thread(Sub()
+                                             Try
+                                                 accion()
+                                             Catch ex As Exception
+                                                 fallo = ex
+                                             End Try
+                                         End Sub)
+        hilo.SetApartmentState(Threading.ApartmentState.STA)
+        hilo.Start()
+        hilo.Join()
+        If fallo IsNot Nothing Then Throw New Exception(fallo.ToString(), fallo)
+    End Sub
+
+    ' A CAF file of type tipo, folios desde to hasta: the demo invoice CAF with its type and range changed.
+    Private Shared Function Caf(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal desde As Long, ByVal hasta As Long) As String
+        Dim texto As String
+        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            texto = Text.Encoding.GetEncoding("ISO-8859-1").GetString(CType(New Data.SqlClient.SqlCommand("SELECT caf FROM VENcaf WHERE codsii = 33", cn).ExecuteScalar(), Byte()))
+        End Using
+        texto = texto.Replace("<TD>33</TD>", "<TD>" & tipo & "</TD>").Replace("<D>1</D><H>99999</H>", "<D>" & desde & "</D><H>" & hasta & "</H>")
+        Dim ruta = IO.Path.Combine(IO.Path.GetTempPath(), "CAF_" & tipo & "_" & Guid.NewGuid().ToString("N") & ".xml")
+        IO.File.WriteAllText(ruta, texto, Text.Encoding.GetEncoding("ISO-8859-1"))
+        Return ruta
+    End Function
+
+    ' A document of type coddoc (1 invoice, 4 receipt) of one hammer, saved and issued through FrmDocumentos.
+    Friend Shared Sub Emitir(ByVal bd As BaseDemo, ByVal coddoc As Integer, ByVal folio As String)
+        Dim frm = bd.Formulario("FrmDocumentos")
+        frm.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+        frm.Tag = New String() {"1", Nothing, Nothing, Nothing}
+        frm.Show()
+        frm.Carga_tipo_doc(True)
+        frm.NuevoDocumento()
+        Campo(frm, "Cmb_TipoDocto").SelectedValue = coddoc
+        Campo(frm, "txtRutcte").Text = "77111222"
+        frm.Consulta_Cte(False)
+        frm.AgregarArticulo("0101001", 1D)
+        Campo(frm, "txtNuminv").Text = folio
+        Assert.True(frm.Grabar())
+        Assert.True(frm.GenerarDTE(False, False, False, False))
+        frm.Close()
+    End Sub
+
+    Friend Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
+        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return Convert.ToString(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar())
+        End Using
+    End Function
+
+    Private Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
+        Return frm.Controls.Find(nombre, True)(0)
+    End Function
+
+End Class
