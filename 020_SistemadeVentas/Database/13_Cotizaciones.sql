@@ -224,3 +224,13 @@ FROM cotNotaPedidoDetalle AS d
 WHERE d.coddoc = @tipo AND d.numdoc = @numcot AND d.tip_adicional > 0
 GROUP BY d.tip_adicional
 GO
+-- A CRM master (AyuMaestrosCRM, FrmMaestroCRM): 0 states, 1 channels, 2 activity types.
+CREATE PROCEDURE sp_crmListarMaestros @maestro int
+AS
+IF @maestro = 0
+    SELECT id, descripcion FROM crmEstado ORDER BY id
+ELSE IF @maestro = 1
+    SELECT id, descripcion FROM crmCanales ORDER BY id
+ELSE
+    SELECT id, descripcion FROM crmTipoActividad ORDER BY id
+GO

@@ -1,6 +1,35 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+''' <summary>
+''' Changes the follow-up state of opportunity id (ClsOportunidad.ActualizaEstadoSeguimiento); the
+''' state is picked in AyuMaestrosCRM (crmEstado).
+''' </summary>
 Public Class FrmCambioEstado
     ''' <summary>Id of the opportunity whose state is changed.</summary>
     Public id As Integer
+    Private oportunidad As ClsOportunidad
+
+    Private Sub FrmCambioEstado_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        oportunidad = New ClsOportunidad(StrCon)
+        oportunidad.id = id
+        If oportunidad.LeerEstadoSeguimiento() Then MuestraEstado(oportunidad.estadoSeguimiento)
+    End Sub
+
+    Private Sub MuestraEstado(estado As Integer)
+        TxtEstado.Text = estado.ToString
+        LblEstado.Text = FrmMaestroCRM.Descripcion(0, estado)
+    End Sub
+
+    Private Sub BtnEstado_Click(sender As Object, e As EventArgs) Handles BtnEstado.Click
+        Dim estado As Integer = FrmMaestroCRM.Elegir(0)
+        If estado > 0 Then MuestraEstado(estado)
+    End Sub
+
+    Private Sub BtnAceptar_Click(sender As Object, e As EventArgs) Handles BtnAceptar.Click
+        If Val(TxtEstado.Text) = 0 Then Return
+        oportunidad.estadoSeguimiento = CInt(TxtEstado.Text)
+        If oportunidad.ActualizaEstadoSeguimiento() Then Close()
+    End Sub
+
+    Private Sub BtnCancelar_Click(sender As Object, e As EventArgs) Handles BtnCancelar.Click
+        Close()
+    End Sub
 End Class

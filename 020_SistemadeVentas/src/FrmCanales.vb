@@ -1,4 +1,7 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+''' <summary>CRM channels (crmCanales): FrmMaestroCRM on maestro 1.</summary>
 Public Class FrmCanales
+    Public Sub New()
+        MyBase.New(1)
+        InitializeComponent()
+    End Sub
 End Class

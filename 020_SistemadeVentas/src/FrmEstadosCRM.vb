@@ -1,4 +1,7 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+''' <summary>CRM opportunity states (crmEstado): FrmMaestroCRM on maestro 0.</summary>
 Public Class FrmEstadosCRM
+    Public Sub New()
+        MyBase.New(0)
+        InitializeComponent()
+    End Sub
 End Class

@@ -1,4 +1,7 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+''' <summary>CRM activity types (crmTipoActividad): FrmMaestroCRM on maestro 2.</summary>
 Public Class FrmTipoActividad
+    Public Sub New()
+        MyBase.New(2)
+        InitializeComponent()
+    End Sub
 End Class

@@ -31,7 +31,11 @@ Public Class CotizacionesTests
     End Function
 
     Private Shared Function Invocar(formulario As Object, metodo As String, ParamArray args As Object()) As Object
-        Return formulario.GetType().GetMethod(metodo, Flags).Invoke(formulario, args)
+        Dim tipo As Type = formulario.GetType()
+        While tipo.GetMethod(metodo, Flags) Is Nothing
+            tipo = tipo.BaseType
+        End While
+        Return tipo.GetMethod(metodo, Flags).Invoke(formulario, args)
     End Function
 
     Private Shared Function Abiertas() As IEnumerable
@@ -149,6 +153,106 @@ Public Class CotizacionesTests
             ' the template's footer prints the subtotal
             Assert.Contains("12500", textos)
             visor.Close()
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CotizacionDesdeOportunidad_LaConvierte()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmCotizacion")
+            frm.idOportunidad = 1
+            frm.rutOportunidad = "77111222"
+            frm.Show()
+            Assert.Equal("FERRETERIA LOS ANDES LTDA", Miembro(frm, "LblNomcte").Text)
+            Invocar(frm, "AgregaArticulo", "0101002")
+            AlAbrirse("FrmNumeroDoctoCot", Sub(f) Miembro(f, "BtnAceptar").PerformClick())
+            Miembro(frm, "BtnGrabar").PerformClick()
+            Assert.Equal(105L, Convert.ToInt64(Escalar(bd, "SELECT idCotizacion FROM crmOportunidad WHERE id = 1")))
+            frm.Close()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Picks row <paramref name="fila"/> of AyuMaestrosCRM with a double click when it opens; its check of
+    ''' the connection needs the program's own process, which the start sets.
+    ''' </summary>
+    Private Shared Sub ElegirEnMaestro(bd As BaseDemo, fila As Integer)
+        bd.Variable("Miproceso") = Process.GetCurrentProcess()
+        AlAbrirse("AyuMaestrosCRM", Sub(f)
+                                        Dim grilla = Miembro(f, "dgvAyuda")
+                                        grilla.CurrentCell = grilla.Rows(fila).Cells(0)
+                                        Invocar(f, "dgvAyuda_CellDoubleClick", grilla, Nothing)
+                                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Oportunidad_SeCreaYSeReabrePorSuId()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmOportunidad")
+            frm.Show()
+            Miembro(frm, "TxtNombreContacto").Text = "MUEBLES CUATRO LTDA"
+            ElegirEnMaestro(bd, 1)
+            Miembro(frm, "BtnCanal").PerformClick()
+            Assert.Equal("SITIO WEB", Miembro(frm, "LblCanal").Text)
+            Miembro(frm, "BtnGrabar").PerformClick()
+            Assert.Equal("3", Miembro(frm, "TxtId").Text)
+            Assert.Equal(2, Convert.ToInt32(Escalar(bd, "SELECT canal FROM crmOportunidad WHERE id = 3 AND nombreContacto = 'MUEBLES CUATRO LTDA' AND estadoSeguimiento = 1")))
+
+            Dim otra = bd.Formulario("FrmOportunidad")
+            otra.Tag = New String() {"3"}
+            otra.Show()
+            Assert.Equal("MUEBLES CUATRO LTDA", Miembro(otra, "TxtNombreContacto").Text)
+            Assert.Equal("EN SEGUIMIENTO", Miembro(otra, "LblEstado").Text)
+            otra.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Actividad_SeAgregaALaOportunidad()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmActividad")
+            Miembro(frm, "TxtIdOportunidad").Text = "1"
+            frm.desdeOportunidad = True
+            frm.codven = 1
+            frm.Show()
+            ElegirEnMaestro(bd, 1)
+            Miembro(frm, "BtnTipo").PerformClick()
+            Miembro(frm, "TxtResumen").Text = "ENVIAR CATALOGO"
+            Miembro(frm, "BtnGrabar").PerformClick()
+            Assert.Equal(2, Convert.ToInt32(Escalar(bd, "SELECT tipo FROM crmActividad WHERE idOportunidad = 1 AND resumen = 'ENVIAR CATALOGO' AND estado = 1 AND codven = 1")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CambioEstado_VolverASeguimientoLiberaLaCotizacion()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmCambioEstado")
+            frm.id = 2
+            frm.Show()
+            Assert.Equal("GANADA", Miembro(frm, "LblEstado").Text)
+            ElegirEnMaestro(bd, 0)
+            Miembro(frm, "BtnEstado").PerformClick()
+            Miembro(frm, "BtnAceptar").PerformClick()
+            Assert.Equal("1|0", Escalar(bd, "SELECT CONVERT(varchar, estadoSeguimiento) + '|' + CONVERT(varchar, idCotizacion) FROM crmOportunidad WHERE id = 2"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Canales_SeAgregaYSeRenombra()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmCanales")
+            frm.Show()
+            Miembro(frm, "TxtDescripcion").Text = "feria"
+            Miembro(frm, "BtnGrabar").PerformClick()
+            Assert.Equal("FERIA", Escalar(bd, "SELECT descripcion FROM crmCanales WHERE id = 3"))
+            Dim grilla = Miembro(frm, "DgvMaestro")
+            Assert.Equal(3, grilla.Rows.Count)
+            Invocar(frm, "DgvMaestro_CellClick", grilla, Activator.CreateInstance(Type.GetType("System.Windows.Forms.DataGridViewCellEventArgs, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"), 1, 2))
+            Miembro(frm, "TxtDescripcion").Text = "Feria del hogar"
+            Miembro(frm, "BtnGrabar").PerformClick()
+            Assert.Equal("FERIA DEL HOGAR", Escalar(bd, "SELECT descripcion FROM crmCanales WHERE id = 3"))
+            Assert.Equal(3, Convert.ToInt32(Escalar(bd, "SELECT COUNT(*) FROM crmCanales")))
             frm.Close()
         End Using
     End Sub
