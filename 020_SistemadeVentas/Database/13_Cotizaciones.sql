@@ -234,3 +234,24 @@ ELSE IF @maestro = 1
 ELSE
     SELECT id, descripcion FROM crmTipoActividad ORDER BY id
 GO
+-- The article look-up (AyuConsultaArticulos.FILTRAR): code or alternative code, name, family and
+-- subfamily (code or name) contain the texts given; the price of list @codlis and the stock.
+CREATE PROCEDURE sp_invArticulos_5 @tipo int, @codbus varchar(30), @codalt varchar(30), @nomart varchar(200),
+    @nomfam varchar(100), @nomsub varchar(100), @codfam varchar(10), @codsub varchar(10), @codbod varchar(10) = '',
+    @exacta int, @compuestos int, @facturables int, @balanza int, @origen int, @sistema varchar(10), @activo int = 1,
+    @nomart2 varchar(200), @marca varchar(100), @codlis int
+AS
+SELECT a.codbus, a.codalt, a.nomart, '' AS nomart2, '' AS marca, f.nomfam, s.nomsub, 'N/A' AS sistema, 0 AS kit,
+    1 AS controlstock, a.costo, ISNULL(l.valor1, 0) AS precio,
+    ISNULL((SELECT SUM(k.saltot) FROM InvStock AS k WHERE k.codbus = a.codbus), 0) AS saltot, a.stogen,
+    a.codart, a.codfam, a.codsub, '' AS abruni, 0 AS exento, 0 AS coduni, 0 AS medalt
+FROM InvArticulos AS a
+    LEFT JOIN InvFamilia AS f ON f.codfam = a.codfam
+    LEFT JOIN InvSubFamilia AS s ON s.codfam = a.codfam AND s.codsub = a.codsub
+    LEFT JOIN venListaDetalleRango AS l ON l.codlis = @codlis AND l.codbus = a.codbus
+WHERE (a.codbus LIKE '%' + @codbus + '%' OR ISNULL(a.codalt, '') LIKE '%' + @codalt + '%')
+    AND a.nomart LIKE '%' + @nomart + '%'
+    AND (a.codfam LIKE '%' + @codfam + '%' OR f.nomfam LIKE '%' + @nomfam + '%')
+    AND (a.codsub LIKE '%' + @codsub + '%' OR s.nomsub LIKE '%' + @nomsub + '%')
+ORDER BY a.nomart
+GO

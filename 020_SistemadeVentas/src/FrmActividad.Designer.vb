@@ -114,7 +114,7 @@ Partial Class FrmActividad
         '
         'DtpVencimiento
         '
-        Me.DtpVencimiento.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.DtpVencimiento.Format = DevComponents.Editors.eDateTimePickerFormat.Short
         Me.DtpVencimiento.Location = New System.Drawing.Point(108, 68)
         Me.DtpVencimiento.Name = "DtpVencimiento"
         Me.DtpVencimiento.Size = New System.Drawing.Size(110, 20)

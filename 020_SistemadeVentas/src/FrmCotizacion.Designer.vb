@@ -117,7 +117,7 @@ Partial Class FrmCotizacion
         '
         'DtpFecha
         '
-        Me.DtpFecha.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.DtpFecha.Format = DevComponents.Editors.eDateTimePickerFormat.Short
         Me.DtpFecha.Location = New System.Drawing.Point(280, 52)
         Me.DtpFecha.Name = "DtpFecha"
         Me.DtpFecha.Size = New System.Drawing.Size(110, 20)
@@ -133,7 +133,7 @@ Partial Class FrmCotizacion
         '
         'DtpValidez
         '
-        Me.DtpValidez.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.DtpValidez.Format = DevComponents.Editors.eDateTimePickerFormat.Short
         Me.DtpValidez.Location = New System.Drawing.Point(486, 52)
         Me.DtpValidez.Name = "DtpValidez"
         Me.DtpValidez.Size = New System.Drawing.Size(110, 20)

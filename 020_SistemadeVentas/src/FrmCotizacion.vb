@@ -79,6 +79,10 @@ Public Class FrmCotizacion
         DgvDetalle.Columns("precio").HeaderText = "Precio"
         DgvDetalle.Columns("porcdescuento").HeaderText = "% Dcto."
         DgvDetalle.Columns("total").HeaderText = "Total"
+        DgvDetalle.Columns("cantidad").DefaultCellStyle.Format = "N2"
+        DgvDetalle.Columns("porcdescuento").DefaultCellStyle.Format = "N2"
+        DgvDetalle.Columns("precio").DefaultCellStyle.Format = "N0"
+        DgvDetalle.Columns("total").DefaultCellStyle.Format = "N0"
         CalculaTotales(False, False, False)
     End Sub
 
@@ -217,8 +221,6 @@ Public Class FrmCotizacion
         Dim ayuda As New AyuConsultaArticulos
         ayuda.frmorigen = Me
         ayuda.Grillaorigen = DgvDetalle
-        ayuda.masivo = 1
-        ayuda.listaPrecios = If(IsNothing(CmbCodlis.SelectedValue), 0, CmbCodlis.SelectedValue)
         codigobus = ""
         ayuda.ShowDialog()
         ' The bulk button hands its lines over through the grid (and a new table); a single pick
@@ -234,7 +236,7 @@ Public Class FrmCotizacion
         CalculaTotales(False, False, False)
     End Sub
 
-    Private Sub BtnAdicional_Click(sender As Object, e As EventArgs) Handles BtnAdicional.Click, DgvDetalle.CellDoubleClick
+    Private Sub BtnAdicional_Click(sender As Object, e As EventArgs) Handles BtnAdicional.Click
         If IsNothing(DgvDetalle.CurrentRow) Then Return
         Dim fila As DataRow = dtDetalle.Rows(DgvDetalle.CurrentRow.Index)
         adicional_detalle.Clear()
