@@ -67,6 +67,10 @@ Public Class CotizacionesTests
         hilo.Start()
     End Sub
 
+    Private Shared Function Celda(columna As Integer, fila As Integer) As Object
+        Return Activator.CreateInstance(Type.GetType("System.Windows.Forms.DataGridViewCellEventArgs, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"), columna, fila)
+    End Function
+
     Private Shared Function Escalar(bd As BaseDemo, sql As String) As Object
         Using cn As New SqlClient.SqlConnection(bd.StrCon)
             cn.Open()
@@ -112,6 +116,26 @@ Public Class CotizacionesTests
             Assert.Equal(20825D, Convert.ToDecimal(Escalar(bd, "SELECT precio FROM cotNotaPedido WHERE coddoc = 1 AND numdoc = 105")))
             Assert.Equal(2, Convert.ToInt32(Escalar(bd, "SELECT COUNT(*) FROM cotNotaPedidoDetalle WHERE coddoc = 1 AND numdoc = 105")))
             otra.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cotizacion_LineaDesdeLaConsultaDeArticulos()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmCotizacion")
+            frm.Show()
+            AlAbrirse("AyuConsultaArticulos", Sub(f)
+                                                  Miembro(f, "txtFiltroDescripcion").Text = "DESTORN"
+                                                  f.FILTRAR()
+                                                  Invocar(f, "dgvAyuda_CellDoubleClick", Nothing, Celda(1, 0))
+                                              End Sub)
+            Miembro(frm, "BtnArticulo").PerformClick()
+            Dim grilla = Miembro(frm, "DgvDetalle")
+            Assert.Equal(1, grilla.Rows.Count)
+            Assert.Equal("DESTORNILLADOR PALETA 6 MM", grilla.Rows(0).Cells("nomart").Value)
+            Assert.Equal(2500D, grilla.Rows(0).Cells("precio").Value)
+            Assert.Equal("2.975", Miembro(frm, "TxtTotal").Text)
+            frm.Close()
         End Using
     End Sub
 
@@ -248,7 +272,7 @@ Public Class CotizacionesTests
             Assert.Equal("FERIA", Escalar(bd, "SELECT descripcion FROM crmCanales WHERE id = 3"))
             Dim grilla = Miembro(frm, "DgvMaestro")
             Assert.Equal(3, grilla.Rows.Count)
-            Invocar(frm, "DgvMaestro_CellClick", grilla, Activator.CreateInstance(Type.GetType("System.Windows.Forms.DataGridViewCellEventArgs, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"), 1, 2))
+            Invocar(frm, "DgvMaestro_CellClick", grilla, Celda(1, 2))
             Miembro(frm, "TxtDescripcion").Text = "Feria del hogar"
             Miembro(frm, "BtnGrabar").PerformClick()
             Assert.Equal("FERIA DEL HOGAR", Escalar(bd, "SELECT descripcion FROM crmCanales WHERE id = 3"))
