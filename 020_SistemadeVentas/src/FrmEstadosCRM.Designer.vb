@@ -26,9 +26,6 @@ Partial Class FrmEstadosCRM
         '
         'FrmEstadosCRM
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 318)
         Me.Name = "FrmEstadosCRM"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Estados CRM"
