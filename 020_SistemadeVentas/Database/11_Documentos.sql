@@ -43,7 +43,8 @@ SELECT e.*, saldodocumento AS saldo, 0 AS subtotaladi, 0 AS descuentosadi, 0 AS 
 FROM venEncabezado AS e
 WHERE e.grudoc = @grudoc AND e.coddoc = @coddoc AND e.numinv = @numinv
 GO
--- ClsEncabezado.Grabar: inserts the header or replaces the one with that number (stock is not kept).
+-- ClsEncabezado.Grabar: inserts the header or replaces the one with that number (stock is not kept); one with a
+-- cash desk is of the point of sale.
 CREATE PROCEDURE sp_VenGrabar_Encabezado_R @grudoc int, @coddoc int, @codsii int, @numinv bigint, @numleg bigint,
     @fecdoc datetime, @fecven datetime, @rutcte int, @tipref1 int, @docref1 varchar(20), @tipref2 int, @docref2 varchar(20),
     @tipref3 int, @docref3 varchar(20), @tipref4 int, @docref4 varchar(20), @tipref5 int, @docref5 varchar(20),
@@ -63,11 +64,11 @@ BEGIN
     DELETE FROM venDetalle WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv
     DELETE FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv
     INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, fecdoc, fecven, rutcte, codloc, codsuc, codpag, item, login, codven,
-        cajero, subtotal, descuentos, exento, neto, iva, totimpadi, redondeo, total, saldodocumento, flgimp, origen, fecmod,
+        cajero, puntoventa, subtotal, descuentos, exento, neto, iva, totimpadi, redondeo, total, saldodocumento, flgimp, origen, fecmod,
         tipref1, docref1, fecref1, tipref2, docref2, fecref2, tipref3, docref3, fecref3, tipref4, docref4, fecref4,
         tipref5, docref5, fecref5, glosa, coment, codlis, codbod, boddes, plapag, motivo, poriva, codmon, monpar, loging, logmod, timestamp)
     VALUES (@grudoc, @coddoc, @codsii, @numinv, @fecdoc, ISNULL(@fecven, @fecdoc), @rutcte, @codloc, @codsuc, @codpag, @coditem,
-        @loging, @codven, @cajero, @subtotal, @descuentos, @exento, @neto, @iva, @totimpadi, @redondeo, @total, @total, @flgimp,
+        @loging, @codven, @cajero, CASE WHEN @caja > 0 THEN 1 ELSE 0 END, @subtotal, @descuentos, @exento, @neto, @iva, @totimpadi, @redondeo, @total, @total, @flgimp,
         @origen, GETDATE(), @tipref1, @docref1, @fecref1, @tipref2, @docref2, @fecref2, @tipref3, @docref3, @fecref3, @tipref4,
         @docref4, @fecref4, @tipref5, @docref5, @fecref5, @glosa, @coment, @codlis, @codbod, @boddes, @plapag, @motivo, @poriva,
         @codmon, @monpar, @loging, @logmod, GETDATE())

@@ -1,31 +1,319 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+Imports System.Data.SqlClient
+
+''' <summary>
+''' The point-of-sale receipt (NotaVenta False) of the cash desk that config.ini names ([PUNTO VENTA]
+''' CAJA_DEFAULT, LOCAL_DEFAULT) with its cashier (pvtCajas): lines by bar code (AgregaLinea2) at gross
+''' prices, client, seller, and the payment (cash with its change in FrmVuelto, card through FrmPtbk).
+''' EmitirBoleta saves it through ClsEncabezado / ClsDetalle with its payment in pvtPagos under the open
+''' cash session, issues its DTE through FrmDocumentos, prints the ticket on the receipt printer
+''' (ClsUtilpvt) and opens the drawer. MP.16 opens a saved one (Tag: type, code, folio, True).
+''' </summary>
 Public Class FrmIngresoBoleta
     ''' <summary>True when the window enters a voucher (vale) instead of a receipt.</summary>
     Public NotaVenta As Boolean
     Public idventa As Long
+    Private ReadOnly Lineas As New DataTable
+    Private ReadOnly losParam As New ParametrosVen(StrCon)
+    Private ReadOnly unCliente As New Clientes(StrCon)
+    Private sucursal As Integer = 1
+    Private caja As Integer = 1
+    Private cajero As Integer
+    Private tbkMonto As Long
 
-    Public Sub frmVale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Public Sub New()
+        InitializeComponent()
+        For Each c In "codbus nomart codfam codsub".Split(" "c)
+            Lineas.Columns.Add(c, GetType(String))
+        Next
+        For Each c In "cantidad preuni pretot".Split(" "c)
+            Lineas.Columns.Add(c, GetType(Decimal)).DefaultValue = 0D
+        Next
+        Lineas.Columns.Add("exento", GetType(Integer)).DefaultValue = 0
+        DgvDetalle.DataSource = Lineas
     End Sub
 
+    ''' <summary>Loads the types, sellers and payment forms, the cash desk and its session; a saved receipt when the Tag names one.</summary>
+    Public Sub frmVale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        losParam.Leer()
+        Dim ini As New CIniClass With {.Archivo = dirini}
+        caja = CInt(Val(ini.LeeIni("PUNTO VENTA", "CAJA_DEFAULT", "1")))
+        sucursal = Math.Max(1, CInt(Val(ini.LeeIni("PUNTO VENTA", "LOCAL_DEFAULT", "1"))))
+        Dim cajas As New ClsVendedores(StrCon)
+        cajas.leercajasucursal(sucursal, caja, cajero)
+        LblCaja.Text = "Caja: " & cajas.descripcioncaja & "   Cajero: " & cajero
+        Llenar(CmbTipoBoleta, "SELECT d.codsii, d.nomdoc, d.coddoc FROM VenDocumentos AS d INNER JOIN venDocumentosSii AS s ON s.codsii = d.codsii " &
+               "WHERE d.grudoc = 10 AND s.marcapvt = 1 ORDER BY d.codsii DESC")
+        Llenar(CmbVendedor, "SELECT codven, nomven FROM venVendedores WHERE deshabilitado = 0 ORDER BY codven")
+        Llenar(CmbFormaPago, "SELECT codpag, nompag, tippag FROM cobFormasPago WHERE activo = 1 ORDER BY codpag")
+        TxtRutCliente.Text = "66666666"
+        ConsultaCliente()
+        Dim datos = TryCast(Tag, String())
+        If datos IsNot Nothing AndAlso datos.Length > 2 AndAlso Not String.IsNullOrEmpty(datos(2)) Then LeerBoleta(datos(1), datos(2))
+        Text = If(NotaVenta, "Ingreso de Vales", "Ingreso de Boletas")
+    End Sub
+
+    ''' <summary>The client of TxtRutCliente, its name beside it (empty when it is not on file).</summary>
     Public Sub ConsultaCliente()
+        unCliente.rutcte = TxtRutCliente.Text.Trim
+        TxtNomCliente.Text = If(unCliente.rutcte <> "" AndAlso unCliente.Leer(0), unCliente.nomcte, "")
+    End Sub
+
+    Private Sub TxtRutCliente_Validated(sender As Object, e As EventArgs) Handles TxtRutCliente.Validated
+        ConsultaCliente()
     End Sub
 
     ''' <summary>Adds a line for the article; False when it was not added.</summary>
+    ''' <remarks>precio 0 takes the article's price with VAT (the receipt's prices are gross).</remarks>
     Public Function AgregaLinea2(ByVal codbus As String, ByVal cantidad As Decimal, ByVal precio As Decimal, ByVal codestacionamiento As String) As Boolean
-        Return False
+        Dim articulo As New Articulos(StrCon) With {.codbus = codbus}
+        If cantidad <= 0 OrElse Not articulo.Leer(False) Then Return False
+        Dim fila = Lineas.NewRow()
+        fila("codbus") = articulo.codbus
+        fila("nomart") = articulo.nomart
+        fila("codfam") = articulo.codfam
+        fila("codsub") = articulo.codsub
+        fila("exento") = CInt(Val(articulo.exento))
+        fila("cantidad") = cantidad
+        fila("preuni") = If(precio > 0, precio, Math.Round(CDec(Val(articulo.precio)) * (100 + If(fila("exento") = 1, 0, CDec(Val(losParam.moniva)))) / 100, 0))
+        Lineas.Rows.Add(fila)
+        CalculaTotales()
+        Return True
     End Function
 
+    ''' <summary>A bar code typed or read, with Enter: one unit of the article.</summary>
+    Private Sub TxtCodigo_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtCodigo.KeyDown
+        If e.KeyCode <> Keys.Enter OrElse TxtCodigo.Text.Trim = "" Then Exit Sub
+        If AgregaLinea2(TxtCodigo.Text.Trim, 1, 0, "") Then
+            Mensajes("(1) Articulos Agregados", 0)
+            FocoUltimaLinea()
+        Else
+            Mensajes("Artículo " & TxtCodigo.Text.Trim & " no existe", 1)
+        End If
+        TxtCodigo.Clear()
+    End Sub
+
+    ''' <summary>The message line: tipo 0 information, otherwise an alert.</summary>
     Public Sub Mensajes(ByVal mensaje As String, ByVal tipo As Integer)
+        LblMensaje.ForeColor = If(tipo = 0, Color.DarkGreen, Color.Red)
+        LblMensaje.Text = mensaje
     End Sub
 
     Public Sub FocoUltimaLinea()
+        If DgvDetalle.Rows.Count > 0 Then DgvDetalle.CurrentCell = DgvDetalle.Rows(DgvDetalle.Rows.Count - 1).Cells("nomart")
     End Sub
 
+    ''' <summary>Each line's total and the receipt's; the VAT is included in the prices.</summary>
+    Private Sub CalculaTotales()
+        For Each fila As DataRow In Lineas.Rows
+            fila("pretot") = Math.Round(CDec(fila("cantidad")) * CDec(fila("preuni")), 0)
+        Next
+        TxtTotal.Text = Total.ToString("0")
+    End Sub
+
+    Private ReadOnly Property Total As Decimal
+        Get
+            Return Lineas.Rows.Cast(Of DataRow)().Sum(Function(f) CDec(f("pretot")))
+        End Get
+    End Property
+
+    Private Sub BtnPagar_Click(sender As Object, e As EventArgs) Handles BtnPagar.Click
+        Pagar()
+    End Sub
+
+    Private Sub FrmIngresoBoleta_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.F5 Then Pagar()
+    End Sub
+
+    ''' <summary>
+    ''' Pays with the selected form: a card through the Transbank terminal (FrmPtbk, which hands the
+    ''' approval back through AgregarTbk), cash with the amount received (the total when empty) and its
+    ''' change shown in FrmVuelto; then the receipt is issued.
+    ''' </summary>
+    Public Sub Pagar()
+        If Lineas.Rows.Count = 0 Then
+            Mensajes("Debe ingresar artículos antes de pagar", 1)
+            Exit Sub
+        End If
+        Dim respuestaTbk = ""
+        If TipoPago() = "T" Then
+            tbkMonto = 0
+            Dim tbk As New FrmPtbk With {.formulariopadre = Me, .comando = FrmPtbk.EnvioReq.Venta, .tipopago = CInt(CmbFormaPago.SelectedValue),
+                .parametros = New Dictionary(Of String, String) From {{"Monto", Total.ToString("0")}}}
+            tbk.ShowDialog(Me)
+            tbk.Dispose()
+            If tbkMonto = 0 Then
+                Mensajes("Pago con tarjeta no aprobado", 1)
+                Exit Sub
+            End If
+            respuestaTbk = String.Join("|", tbk.respdatos)
+        ElseIf Val(TxtPago.Text) > 0 AndAlso Val(TxtPago.Text) < Total Then
+            Mensajes("El monto recibido es menor al total", 1)
+            Exit Sub
+        End If
+        Dim recibido = Math.Max(CDec(Val(TxtPago.Text)), Total)
+        Dim folio = ""
+        EmitirBoleta(folio, respuestaTbk)
+        If folio <> "" AndAlso respuestaTbk = "" Then
+            Dim vuelto As New FrmVuelto
+            vuelto.Label1.Text = "Vuelto"
+            vuelto.Label4.Text = FormatNumber(recibido - CDec(Val(TxtTotal.Tag)), 0)
+            vuelto.Show()
+        End If
+    End Sub
+
+    ''' <summary>The type (cobFormasPago.tippag) of the selected payment form: E cash, T card.</summary>
+    Private Function TipoPago() As String
+        Dim fila = TryCast(CmbFormaPago.SelectedItem, DataRowView)
+        Return If(fila Is Nothing, "E", fila("tippag").ToString.Trim)
+    End Function
+
+    ''' <summary>
+    ''' Saves the receipt with the next folio of its type (empty folio when it has no lines or was not
+    ''' saved): header and lines, its payment (the Transbank reply respuestaTbk when it was paid by card,
+    ''' else the selected form) in the open cash session, its DTE, the ticket and the drawer.
+    ''' </summary>
     Public Sub EmitirBoleta(ByRef folio As String, ByVal respuestaTbk As String)
+        folio = ""
+        If Lineas.Rows.Count = 0 Then
+            Mensajes("Debe ingresar artículos antes de emitir", 1)
+            Exit Sub
+        End If
+        CalculaTotales()
+        Dim tipo = CType(CmbTipoBoleta.SelectedItem, DataRowView)
+        codigodoc = tipo("coddoc").ToString
+        grupodoc = "10"
+        Dim enc As New ClsEncabezado(StrCon) With {.grudoc = "10", .coddoc = codigodoc}
+        enc.UltimoDocto()
+        folio = CStr(CLng(Val(enc.numinv)) + 1)
+        Dim exento = Lineas.Rows.Cast(Of DataRow)().Where(Function(f) CInt(f("exento")) = 1).Sum(Function(f) CDec(f("pretot")))
+        Dim neto = Math.Round((Total - exento) * 100 / (100 + CDec(Val(losParam.moniva))), 0)
+        Dim codpag = If(respuestaTbk = "", CStr(CmbFormaPago.SelectedValue), FormaPagoTarjeta())
+        Dim hoy = Date.Now
+        With enc
+            .numinv = folio : .codsii = tipo("codsii").ToString : .numleg = "" : .fecdoc = hoy : .fecven = hoy.ToString("dd-MM-yyyy")
+            .rutcte = CStr(Val(TxtRutCliente.Text)) : .codmon = "0" : .monpar = "0" : .codbod = "1" : .boddes = "0" : .codcen = "0"
+            .flgimp = "N" : .glosa = "" : .subtotal = CStr(Total) : .descuentos = "0" : .recargos = "0" : .neto = CStr(neto)
+            .iva = CStr(Total - exento - neto) : .total = CStr(Total) : .exento = CStr(exento) : .totimpadi = "0" : .codpag = codpag
+            .plapag = "0" : .codlis = "1" : .codloc = CStr(sucursal) : .codsuc = .codloc : .codven = CStr(Val(CmbVendedor.SelectedValue))
+            .codcon = "0" : .codana = "0" : .motivo = "0" : .coment = "" : .pattra = "" : .ruttra = "0" : .digtra = "" : .nomtra = ""
+            .dirdes = "" : .regdes = "" : .ciudes = "" : .comdes = "" : .tipret = "0" : .ivaret = "0" : .seguro = "0"
+            .poriva = losParam.moniva : .IndicadorServicio = 0 : .FormaPagoExportacion = 0 : .IdentificadorExportacion = "" : .redondeo = "0"
+            .origen = "2" : .utm = "0" : .caja = CStr(caja) : .cajero = CStr(cajero)
+            .tipref1 = "" : .docref1 = "" : .fecref1 = "" : .tipref2 = "" : .docref2 = "" : .fecref2 = "" : .tipref3 = "" : .docref3 = ""
+            .fecref3 = "" : .tipref4 = "" : .docref4 = "" : .fecref4 = "" : .tipref5 = "" : .docref5 = "" : .fecref5 = ""
+        End With
+        If Not enc.Grabar(0, True, False) Then
+            folio = ""
+            Exit Sub
+        End If
+        Dim numlin = 0
+        For Each fila As DataRow In Lineas.Rows
+            numlin += 1
+            Dim det As New ClsDetalle(StrCon) With {
+                .Grudoc = "10", .numinv = folio, .numlin = numlin, .numlinorden = 0, .fecdoc = hoy.ToString("dd-MM-yyyy"), .fecent = "",
+                .codfam = fila("codfam").ToString, .codsub = fila("codsub").ToString, .codart = "", .nomart = fila("nomart").ToString,
+                .codbus = fila("codbus").ToString, .coduni = "0", .cantidad = Num(fila("cantidad")), .salcan = Num(fila("cantidad")),
+                .unialt = "0", .canalt = "0", .preuni = Num(fila("preuni")), .pretot = Num(fila("pretot")), .codbod = "1", .boddes = "0",
+                .glolin = "", .costo = "0", .porcdescuento = "0", .descuento = "0", .porcadicional = "0", .adicional = "0", .codcen = "0",
+                .codana = "0", .tip_adicional = "0", .codloc = CStr(sucursal), .np = "0", .tipoexento = CInt(fila("exento"))}
+            det.Grabar_Detalle()
+        Next
+        Dim recibido = If(respuestaTbk = "", Math.Max(CDec(Val(TxtPago.Text)), Total), Total)
+        Ejecutar("INSERT INTO pvtPagos (tipdoc, numdoc, rut, linea, tipopago, monto, montopago, totalcancelado, vuelto, sucursal, caja, idcierre, tbk, loging, fecing) " &
+                 "VALUES (@tipdoc, @numdoc, @rut, 1, @tipopago, @monto, @montopago, @monto, @vuelto, @sucursal, @caja, @idcierre, @tbk, @login, GETDATE())",
+                 New SqlParameter("@tipdoc", CInt(enc.codsii)), New SqlParameter("@numdoc", CLng(folio)), New SqlParameter("@rut", CInt(Val(enc.rutcte))),
+                 New SqlParameter("@tipopago", CInt(codpag)), New SqlParameter("@monto", Total), New SqlParameter("@montopago", recibido),
+                 New SqlParameter("@vuelto", recibido - Total), New SqlParameter("@sucursal", sucursal), New SqlParameter("@caja", caja),
+                 New SqlParameter("@idcierre", SesionCaja()), New SqlParameter("@tbk", respuestaTbk), New SqlParameter("@login", login_id))
+        EmitirDte(enc.codsii, folio)
+        Imprimir(enc, recibido, respuestaTbk)
+        If respuestaTbk = "" Then AbrirCajonDirecto()
+        TxtTotal.Tag = Total
+        Lineas.Rows.Clear()
+        TxtTotal.Text = "0"
+        TxtPago.Clear()
+        txtNuminv.Text = folio
+        Mensajes(tipo("nomdoc").ToString & " N° " & folio & " emitida", 0)
     End Sub
 
+    ''' <summary>The payment form of card payments (the selected one when it is a card, else the first card form).</summary>
+    Private Function FormaPagoTarjeta() As String
+        If TipoPago() = "T" Then Return CStr(CmbFormaPago.SelectedValue)
+        Return CType(CmbFormaPago.DataSource, DataTable).Select("tippag = 'T'").Select(Function(f) f("codpag").ToString).DefaultIfEmpty("0").First
+    End Function
+
+    ''' <summary>The open session of this cash desk (pvtMovCajaEnc tipo 1); one is opened, with no amount, when there is none.</summary>
+    Private Function SesionCaja() As Long
+        Dim abierta = "SELECT MAX(correlativo) FROM pvtMovCajaEnc WHERE tipo = 1 AND estado = 0 AND caja = @caja AND sucursal = @sucursal"
+        Dim id = Valor(abierta, New SqlParameter("@caja", caja), New SqlParameter("@sucursal", sucursal))
+        If IsDBNull(id) OrElse id Is Nothing Then
+            Ejecutar("INSERT INTO pvtMovCajaEnc (tipo, caja, sucursal, cajero, fechainicio, monto, estado, login_id) VALUES (1, @caja, @sucursal, @cajero, GETDATE(), 0, 0, @login)",
+                     New SqlParameter("@caja", caja), New SqlParameter("@sucursal", sucursal), New SqlParameter("@cajero", cajero), New SqlParameter("@login", login_id))
+            id = Valor(abierta, New SqlParameter("@caja", caja), New SqlParameter("@sucursal", sucursal))
+        End If
+        Return CLng(id)
+    End Function
+
+    ''' <summary>The electronic document of the receipt, through FrmDocumentos' DTE path, as MP.21's bulk issue drives it.</summary>
+    Private Sub EmitirDte(ByVal codsii As String, ByVal folio As String)
+        Dim documentos As New FrmDocumentos With {.Opacity = 0, .Tag = New String() {"1", Nothing, Nothing, Nothing, Nothing, Nothing}, .visiblefrom = False}
+        Try
+            documentos.Show()
+            documentos.Hide()
+            documentos.DteMasivo(codsii, folio)
+        Catch ex As Exception
+            Elog("Error al emitir DTE de boleta " & folio & ": " & ex.Message)
+        Finally
+            documentos.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The ticket on the receipt printer ([DEFAULT] IMPRESORA_BOL_ELECT); the card voucher follows when there is one.</summary>
+    Private Sub Imprimir(ByVal enc As ClsEncabezado, ByVal recibido As Decimal, ByVal respuestaTbk As String)
+        Dim empresa As New Registro(StrCon)
+        empresa.Leer()
+        Dim t As New Text.StringBuilder
+        t.AppendLine(empresa.empresa).AppendLine("RUT " & empresa.rutemp & "-" & empresa.digemp)
+        t.AppendLine(CmbTipoBoleta.Text & " N° " & enc.numinv).AppendLine(enc.fecdoc.ToString("dd-MM-yyyy HH:mm"))
+        For Each fila As DataRow In Lineas.Rows
+            t.AppendLine(fila("nomart").ToString).AppendLine(CDec(fila("cantidad")).ToString("0.##") & " x " & CDec(fila("preuni")).ToString("0") & "  " & CDec(fila("pretot")).ToString("0"))
+        Next
+        t.AppendLine("TOTAL " & enc.total).AppendLine("IVA INCLUIDO " & enc.iva)
+        t.AppendLine(If(respuestaTbk = "", CmbFormaPago.Text, "TARJETA") & " " & recibido.ToString("0"))
+        If respuestaTbk = "" Then
+            t.AppendLine("VUELTO " & (recibido - CDec(enc.total)).ToString("0"))
+        Else
+            Dim campos = respuestaTbk.Split("|"c)
+            If campos.Length > 10 Then t.AppendLine(campos(10))
+        End If
+        t.Append(ChrW(&H1D) & "V" & ChrW(1))
+        If ClsUtilpvt.PrintRaw(imp_bol_elec, t.ToString) Then enc.MarcaImpreso()
+    End Sub
+
+    ''' <summary>Shows a saved receipt (MP.16 abrirBoleta) with its lines; it is not issued again.</summary>
+    Private Sub LeerBoleta(ByVal codigo As String, ByVal folio As String)
+        CmbTipoBoleta.SelectedValue = CInt(Val(codigo))
+        txtNuminv.Text = folio
+        Dim e = Tabla("SELECT rutcte, codven FROM venEncabezado WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv",
+                      New SqlParameter("@codsii", CInt(Val(codigo))), New SqlParameter("@numinv", CLng(Val(folio))))
+        If e.Rows.Count = 0 Then Exit Sub
+        TxtRutCliente.Text = e.Rows(0)("rutcte").ToString
+        ConsultaCliente()
+        CmbVendedor.SelectedValue = CInt(Val(e.Rows(0)("codven").ToString))
+        For Each f As DataRow In Tabla("SELECT d.codbus, d.nomart, d.codfam, d.codsub, d.cantidad, d.preuni, d.pretot, d.exento FROM venDetalle AS d " &
+                                       "INNER JOIN venEncabezado AS e ON e.grudoc = d.grudoc AND e.coddoc = d.coddoc AND e.numinv = d.numinv " &
+                                       "WHERE e.grudoc = 10 AND e.codsii = @codsii AND e.numinv = @numinv ORDER BY d.numlin",
+                                       New SqlParameter("@codsii", CInt(Val(codigo))), New SqlParameter("@numinv", CLng(Val(folio)))).Rows
+            Lineas.Rows.Add(f.ItemArray.Select(Function(v) If(IsDBNull(v), CObj(0), v)).ToArray)
+        Next
+        CalculaTotales()
+        BtnPagar.Enabled = False
+    End Sub
+
+    ''' <summary>The card approval FrmPtbk hands back (authorization code, amount).</summary>
     Public Sub AgregarTbk(ByVal codigo As String, ByVal monto As Long)
+        tbkMonto = monto
+        Mensajes("Tarjeta aprobada, código " & codigo, 0)
     End Sub
 
     Public Shared Sub Eliminar_Bloqueos()
@@ -41,4 +329,39 @@ Public Class FrmIngresoBoleta
     Public Shared Function CreateDefaultKeyboard() As DevComponents.DotNetBar.Keyboard.Keyboard
         Return AyuAnulaPrecioManual.CreateDefaultKeyboard()
     End Function
+
+    Private Shared Function Num(ByVal valor As Object) As String
+        Return CDec(valor).ToString(Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    Private Shared Function Tabla(ByVal sql As String, ParamArray parametros() As SqlParameter) As DataTable
+        Dim dt As New DataTable
+        Using cn As New SqlConnection(StrCon)
+            Dim cmd As New SqlCommand(sql, cn)
+            cmd.Parameters.AddRange(parametros)
+            Call New SqlDataAdapter(cmd).Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    Private Shared Function Valor(ByVal sql As String, ParamArray parametros() As SqlParameter) As Object
+        Dim dt = Tabla(sql, parametros)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+
+    Private Shared Sub Ejecutar(ByVal sql As String, ParamArray parametros() As SqlParameter)
+        Using cn As New SqlConnection(StrCon)
+            cn.Open()
+            Dim cmd As New SqlCommand(sql, cn)
+            cmd.Parameters.AddRange(parametros)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Sub Llenar(ByVal combo As ComboBox, ByVal sql As String)
+        Dim dt = Tabla(sql)
+        combo.DisplayMember = dt.Columns(1).ColumnName
+        combo.ValueMember = dt.Columns(0).ColumnName
+        combo.DataSource = dt
+    End Sub
 End Class

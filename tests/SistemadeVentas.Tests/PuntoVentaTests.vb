@@ -1,0 +1,74 @@
+''' <summary>
+''' The point of sale: FrmIngresoBoleta as MP.21 opens it (the demo cash desk 1 of branch 1, cashier 1),
+''' driven through its own members on the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb); the
+''' receipt printer is the stand-in's spool file.
+''' </summary>
+Public Class PuntoVentaTests
+
+    <Fact>
+    Public Sub BoletaEfectivo_DosArticulos_GrabadaConPagoYVueltoImpresaYEnLaGrilla()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim spool = Impresora(bd)
+            Dim frm = Abrir(bd)
+            Assert.True(frm.AgregaLinea2("0101001", 1D, 0D, ""))
+            Assert.True(frm.AgregaLinea2("0101002", 2D, 0D, ""))
+            Assert.Equal("17850", Campo(frm, "TxtTotal").Text)
+            Campo(frm, "TxtPago").Text = "20000"
+            frm.Pagar()
+
+            Assert.Equal("3003", Campo(frm, "txtNuminv").Text)
+            Assert.Equal("17850|15000|2850|S", Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) + '|' + flgimp FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
+            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM venDetalle WHERE grudoc = 10 AND coddoc = 4 AND numinv = 3003"))
+            Assert.Equal("1|20000|2150|2", Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) + '|' + CAST(idcierre AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Dim ticket = IO.File.ReadAllText(spool)
+            Assert.Contains("N° 3003", ticket)
+            Assert.Contains("VUELTO 2150", ticket)
+
+            Dim filtro As New Dictionary(Of String, String) From {
+                {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"codloc", "0"}, {"FlgImp", ""},
+                {"puntoventa", "1"}, {"codpag", "0"}, {"login", "*"}, {"vendedor", "0"}, {"cajero", "0"}, {"unineg", "0"}, {"contab", "-1"},
+                {"numdoc", ""}, {"origen", "-1"}, {"muestraCompra", "0"}}
+            Dim grilla As Data.DataTable = bd.Nuevo("ClsEncabezado").Lista_DocumentosPV(filtro).Tables(0)
+            Assert.Single(grilla.Select("numinv = 3003"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BoletaSinLineas_NoSeEmite()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd)
+            Dim folio As String = "x"
+            frm.EmitirBoleta(folio, "")
+            Assert.Equal("", folio)
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE numinv = 3003"))
+            Assert.Contains("artículos", CStr(Campo(frm, "LblMensaje").Text))
+        End Using
+    End Sub
+
+    ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
+    Private Shared Function Impresora(ByVal bd As BaseDemo) As String
+        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(carpeta)
+        Environment.SetEnvironmentVariable("PRINTER_SPOOL_DIR", carpeta)
+        bd.Variable("imp_bol_elec") = "BOLETAS"
+        Return IO.Path.Combine(carpeta, "BOLETAS.prn")
+    End Function
+
+    Private Shared Function Abrir(ByVal bd As BaseDemo) As Object
+        Dim frm = bd.Formulario("FrmIngresoBoleta")
+        frm.Show()
+        Return frm
+    End Function
+
+    Private Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
+        Return frm.Controls.Find(nombre, True)(0)
+    End Function
+
+    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
+        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return Convert.ToString(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar())
+        End Using
+    End Function
+
+End Class
