@@ -23,6 +23,7 @@ Public Class PuntoVentaTests
             Dim ticket = IO.File.ReadAllText(spool)
             Assert.Contains("N° 3003", ticket)
             Assert.Contains("VUELTO 2150", ticket)
+            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 39 AND folio = 3003"))
 
             Dim filtro As New Dictionary(Of String, String) From {
                 {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"codloc", "0"}, {"FlgImp", ""},
@@ -56,6 +57,7 @@ Public Class PuntoVentaTests
 
     Private Shared Function Abrir(ByVal bd As BaseDemo) As Object
         Dim frm = bd.Formulario("FrmIngresoBoleta")
+        frm.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
         frm.Show()
         Return frm
     End Function
