@@ -35,12 +35,7 @@ Public Class FrmIngresoBoleta
     ''' <summary>Loads the types, sellers and payment forms, the cash desk and its session; a saved receipt when the Tag names one.</summary>
     Public Sub frmVale_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         losParam.Leer()
-        Dim ini As New CIniClass With {.Archivo = dirini}
-        caja = CInt(Val(ini.LeeIni("PUNTO VENTA", "CAJA_DEFAULT", "1")))
-        sucursal = Math.Max(1, CInt(Val(ini.LeeIni("PUNTO VENTA", "LOCAL_DEFAULT", "1"))))
-        Dim cajas As New ClsVendedores(StrCon)
-        cajas.leercajasucursal(sucursal, caja, cajero)
-        LblCaja.Text = "Caja: " & cajas.descripcioncaja & "   Cajero: " & cajero
+        LblCaja.Text = "Caja: " & LeerCaja(caja, sucursal, cajero) & "   Cajero: " & cajero
         Llenar(CmbTipoBoleta, "SELECT d.codsii, d.nomdoc, d.coddoc FROM VenDocumentos AS d INNER JOIN venDocumentosSii AS s ON s.codsii = d.codsii " &
                "WHERE d.grudoc = 10 AND s.marcapvt = 1 ORDER BY d.codsii DESC")
         Llenar(CmbVendedor, "SELECT codven, nomven FROM venVendedores WHERE deshabilitado = 0 ORDER BY codven")
@@ -224,7 +219,7 @@ Public Class FrmIngresoBoleta
                  New SqlParameter("@tipdoc", CInt(enc.codsii)), New SqlParameter("@numdoc", CLng(folio)), New SqlParameter("@rut", CInt(Val(enc.rutcte))),
                  New SqlParameter("@tipopago", CInt(codpag)), New SqlParameter("@monto", Total), New SqlParameter("@montopago", recibido),
                  New SqlParameter("@vuelto", recibido - Total), New SqlParameter("@sucursal", sucursal), New SqlParameter("@caja", caja),
-                 New SqlParameter("@idcierre", SesionCaja()), New SqlParameter("@tbk", respuestaTbk), New SqlParameter("@login", login_id))
+                 New SqlParameter("@idcierre", SesionCaja(caja, sucursal, cajero)), New SqlParameter("@tbk", respuestaTbk), New SqlParameter("@login", login_id))
         EmitirDte(enc.codsii, folio)
         Imprimir(enc, recibido, respuestaTbk)
         If respuestaTbk = "" Then AbrirCajonDirecto()
@@ -242,16 +237,30 @@ Public Class FrmIngresoBoleta
         Return CType(CmbFormaPago.DataSource, DataTable).Select("tippag = 'T'").Select(Function(f) f("codpag").ToString).DefaultIfEmpty("0").First
     End Function
 
-    ''' <summary>The open session of this cash desk (pvtMovCajaEnc tipo 1); one is opened, with no amount, when there is none.</summary>
-    Private Function SesionCaja() As Long
+    ''' <summary>The cash desk of this machine (config.ini [PUNTO VENTA] CAJA_DEFAULT, LOCAL_DEFAULT), its cashier (pvtCajas) and its name.</summary>
+    Friend Shared Function LeerCaja(ByRef caja As Integer, ByRef sucursal As Integer, ByRef cajero As Integer) As String
+        Dim ini As New CIniClass With {.Archivo = dirini}
+        caja = CInt(Val(ini.LeeIni("PUNTO VENTA", "CAJA_DEFAULT", "1")))
+        sucursal = Math.Max(1, CInt(Val(ini.LeeIni("PUNTO VENTA", "LOCAL_DEFAULT", "1"))))
+        Dim cajas As New ClsVendedores(StrCon)
+        cajas.leercajasucursal(sucursal, caja, cajero)
+        Return cajas.descripcioncaja
+    End Function
+
+    ''' <summary>
+    ''' The open session of the cash desk (pvtMovCajaEnc tipo 1, its own correlativocierre); with abrir one
+    ''' is opened, with no amount, when there is none; else 0.
+    ''' </summary>
+    Friend Shared Function SesionCaja(ByVal caja As Integer, ByVal sucursal As Integer, ByVal cajero As Integer, Optional ByVal abrir As Boolean = True) As Long
         Dim abierta = "SELECT MAX(correlativo) FROM pvtMovCajaEnc WHERE tipo = 1 AND estado = 0 AND caja = @caja AND sucursal = @sucursal"
         Dim id = Valor(abierta, New SqlParameter("@caja", caja), New SqlParameter("@sucursal", sucursal))
-        If IsDBNull(id) OrElse id Is Nothing Then
+        If (IsDBNull(id) OrElse id Is Nothing) AndAlso abrir Then
             Ejecutar("INSERT INTO pvtMovCajaEnc (tipo, caja, sucursal, cajero, fechainicio, monto, estado, login_id) VALUES (1, @caja, @sucursal, @cajero, GETDATE(), 0, 0, @login)",
                      New SqlParameter("@caja", caja), New SqlParameter("@sucursal", sucursal), New SqlParameter("@cajero", cajero), New SqlParameter("@login", login_id))
+            Ejecutar("UPDATE pvtMovCajaEnc SET correlativocierre = correlativo WHERE tipo = 1 AND correlativocierre IS NULL")
             id = Valor(abierta, New SqlParameter("@caja", caja), New SqlParameter("@sucursal", sucursal))
         End If
-        Return CLng(id)
+        Return If(IsDBNull(id) OrElse id Is Nothing, 0L, CLng(id))
     End Function
 
     ''' <summary>The electronic document of the receipt, through FrmDocumentos' DTE path, as MP.21's bulk issue drives it.</summary>
@@ -334,7 +343,7 @@ Public Class FrmIngresoBoleta
         Return CDec(valor).ToString(Globalization.CultureInfo.InvariantCulture)
     End Function
 
-    Private Shared Function Tabla(ByVal sql As String, ParamArray parametros() As SqlParameter) As DataTable
+    Friend Shared Function Tabla(ByVal sql As String, ParamArray parametros() As SqlParameter) As DataTable
         Dim dt As New DataTable
         Using cn As New SqlConnection(StrCon)
             Dim cmd As New SqlCommand(sql, cn)
@@ -344,12 +353,12 @@ Public Class FrmIngresoBoleta
         Return dt
     End Function
 
-    Private Shared Function Valor(ByVal sql As String, ParamArray parametros() As SqlParameter) As Object
+    Friend Shared Function Valor(ByVal sql As String, ParamArray parametros() As SqlParameter) As Object
         Dim dt = Tabla(sql, parametros)
         Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
     End Function
 
-    Private Shared Sub Ejecutar(ByVal sql As String, ParamArray parametros() As SqlParameter)
+    Friend Shared Sub Ejecutar(ByVal sql As String, ParamArray parametros() As SqlParameter)
         Using cn As New SqlConnection(StrCon)
             cn.Open()
             Dim cmd As New SqlCommand(sql, cn)
@@ -358,7 +367,7 @@ Public Class FrmIngresoBoleta
         End Using
     End Sub
 
-    Private Shared Sub Llenar(ByVal combo As ComboBox, ByVal sql As String)
+    Friend Shared Sub Llenar(ByVal combo As ComboBox, ByVal sql As String)
         Dim dt = Tabla(sql)
         combo.DisplayMember = dt.Columns(1).ColumnName
         combo.ValueMember = dt.Columns(0).ColumnName

@@ -426,7 +426,7 @@ Public Class ayuConceptosCaja
     If Me.tipo = 2 Then
       If Not IsNothing(Me.dgvAyuda.CurrentRow.Cells(0).Value) Then
         ' The caller reads retornoInteger after the window closes.
-        retornoInteger = Me.dgvAyuda.CurrentRow.Cells(0).Value
+        retornoInteger = Me.dgvAyuda.CurrentRow.Cells("codigo").Value
         Me.Close()
       End If
     End If

@@ -46,6 +46,52 @@ Public Class PuntoVentaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Caja_SalidaConteoYCierre_DiferenciaYInforme013()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Impresora(bd)
+            Dim frm = Abrir(bd)
+            frm.AgregaLinea2("0101001", 1D, 0D, "")
+            frm.Pagar()
+            Dim mov = bd.Formulario("FrmMovimientosCaja")
+            mov.Show()
+            Campo(mov, "TxtConcepto").Text = "2"
+            Campo(mov, "TxtMonto").Text = "2000"
+            Assert.True(mov.Grabar())
+            Dim conteo = bd.Formulario("FrmIgresoefectivo")
+            conteo.Show()
+            Dim billetes As Data.DataTable = Campo(conteo, "DgvEfectivo").DataSource
+            billetes.Select("valor = 20000")(0)("cantidad") = 2
+            billetes.Select("valor = 10000")(0)("cantidad") = 1
+            billetes.Select("valor = 5000")(0)("cantidad") = 1
+            billetes.Select("valor = 2000")(0)("cantidad") = 2
+            billetes.Select("valor = 500")(0)("cantidad") = 1
+            billetes.Select("valor = 100")(0)("cantidad") = 3
+            Assert.Equal(2L, conteo.Grabar())
+
+            Dim cierre = bd.Formulario("FrmCerrarCaja")
+            cierre.Tag = 0
+            cierre.Show()
+            Assert.True(cierre.Cerrar())
+            Assert.Equal("1|17850|2000|59900|59800|-100", Valor(bd, "SELECT CAST(estado AS varchar) + '|' + CAST(CAST(totalventas AS int) AS varchar) + '|' + CAST(CAST(totalsalidas AS int) AS varchar) + '|' + CAST(CAST(efectivocaja AS int) AS varchar) + '|' + CAST(CAST(efectivo AS int) AS varchar) + '|' + CAST(CAST(diferencia AS int) AS varchar) FROM pvtMovCajaEnc WHERE correlativo = 2"))
+            Dim visor = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft")
+            Dim textos As New List(Of String)
+            For Each pagina In Campo(visor, "StiViewerControl1").Report.RenderedPages
+                For Each componente In pagina.Components
+                    If componente.GetType().Name = "StiText" Then textos.Add(CStr(componente.Text))
+                Next
+            Next
+            Dim informe = String.Join("|", textos)
+            Assert.Contains("CIERRE DE CAJA", informe)
+            Assert.Contains("EFECTIVO|11900|TARJETA DEBITO|5950", informe)
+            Assert.Contains("RETIRO DE EFECTIVO|2000,00", informe)
+            Assert.Contains("TOTAL EFECTIVO CAJA|59900,00", informe)
+            Assert.Contains("20000|2|40000,00", informe)
+            Assert.Contains("TOTAL EFECTIVO SISTEMA|59800,00", informe)
+            Assert.False(cierre.Cerrar())
+        End Using
+    End Sub
+
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
     Private Shared Function Impresora(ByVal bd As BaseDemo) As String
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
