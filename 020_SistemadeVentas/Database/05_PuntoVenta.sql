@@ -39,6 +39,7 @@ CREATE TABLE cobFormasPago (
     codpag int NOT NULL PRIMARY KEY,
     nompag varchar(100) NOT NULL,
     tippag varchar(10) NULL,
+    tipo int NOT NULL DEFAULT 0,
     ctacontable varchar(50) NULL,
     activo int NOT NULL DEFAULT 1,
     notaCredito int NOT NULL DEFAULT 0,

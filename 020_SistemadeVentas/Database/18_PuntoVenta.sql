@@ -75,3 +75,36 @@ FROM pvtPagos AS p
     LEFT JOIN venDocumentosSii AS s ON s.codsii = p.tipdoc
 WHERE p.idcierre = @correlativo
 GO
+-- Settings of the point of sale (ParamPuntoVenta; FrmParametrosPuntoVenta): one row.
+CREATE TABLE PvtParametros (
+    detallevale1 int NOT NULL DEFAULT 1,
+    detallevale2 int NOT NULL DEFAULT 0,
+    claveadmin varchar(50) NULL,
+    logoticket varchar(200) NULL,
+    version varchar(20) NULL,
+    conlogo int NOT NULL DEFAULT 0,
+    encabezado varchar(500) NULL,
+    maxdescuento decimal(18,2) NOT NULL DEFAULT 0,
+    pie varchar(500) NULL,
+    stock_real int NOT NULL DEFAULT 0,
+    apertura int NOT NULL DEFAULT 1,
+    tipoventa int NOT NULL DEFAULT 0,
+    autosuper int NOT NULL DEFAULT 1,
+    nobusquedaalt int NOT NULL DEFAULT 0,
+    preciosautomaticos int NOT NULL DEFAULT 0,
+    alertaprecio int NOT NULL DEFAULT 0,
+    alertaarticulo int NOT NULL DEFAULT 0,
+    busquedacompleta int NOT NULL DEFAULT 0,
+    cambioPrecioPromocion int NOT NULL DEFAULT 0,
+    ctadiferenciacaja varchar(50) NOT NULL DEFAULT '0',
+    multiBodegas int NOT NULL DEFAULT 0,
+    documentosNVPVT int NOT NULL DEFAULT 0,
+    soloBodAutorizadas int NOT NULL DEFAULT 0,
+    maxDescuentoLineal decimal(18,2) NOT NULL DEFAULT 0,
+    validaStockVale int NOT NULL DEFAULT 0,
+    permitirDevolucionDinero int NOT NULL DEFAULT 0,
+    ocultarFamilias int NOT NULL DEFAULT 0,
+    digitosValidaCantidad int NOT NULL DEFAULT 13
+)
+INSERT INTO PvtParametros (maxdescuento, maxDescuentoLineal) VALUES (10, 5)
+GO

@@ -92,6 +92,41 @@ Public Class PuntoVentaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FormaPago_NuevaGrabadaYLeida_SinNombreRechazada()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmFormaPago")
+            frm.Show()
+            Assert.Equal("3", Campo(frm, "TxtCodigo").Text)
+            Assert.False(frm.Grabar())
+            Campo(frm, "TxtNombre").Text = "cheque al dia"
+            Campo(frm, "CmbTipo").SelectedIndex = 2
+            Assert.True(frm.Grabar())
+            Assert.Equal("CHEQUE AL DIA|C|1", Valor(bd, "SELECT nompag + '|' + tippag + '|' + CAST(activo AS varchar) FROM cobFormasPago WHERE codpag = 3"))
+            frm.Nuevo()
+            Campo(frm, "TxtCodigo").Text = "2"
+            Assert.True(frm.Leer())
+            Assert.Equal("TARJETA DEBITO", Campo(frm, "TxtNombre").Text)
+            Assert.Equal(1, Campo(frm, "CmbTipo").SelectedIndex)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ParametrosPuntoVenta_GrabadosYLeidos()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmParametrosPuntoVenta")
+            frm.Show()
+            Assert.Equal("10", CStr(Campo(frm, "Txtmaxdescuento").Text).Split(","c)(0))
+            Campo(frm, "Txtmaxdescuento").Text = "15"
+            Campo(frm, "ChkMultiBodegas").Checked = True
+            Assert.True(frm.Grabar())
+            Dim leidos = bd.Nuevo("ParamPuntoVenta")
+            Assert.True(leidos.Leer())
+            Assert.Equal(15D, CDec(leidos.maxdescuento))
+            Assert.Equal(1, CInt(leidos.MultiBodegas))
+        End Using
+    End Sub
+
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
     Private Shared Function Impresora(ByVal bd As BaseDemo) As String
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
