@@ -1,0 +1,157 @@
+''' <summary>
+''' The point of sale: FrmIngresoBoleta as MP.21 opens it (the demo cash desk 1 of branch 1, cashier 1),
+''' driven through its own members on the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb); the
+''' receipt printer is the stand-in's spool file.
+''' </summary>
+Public Class PuntoVentaTests
+
+    <Fact>
+    Public Sub BoletaEfectivo_DosArticulos_GrabadaConPagoYVueltoImpresaYEnLaGrilla()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim spool = Impresora(bd)
+            Dim frm = Abrir(bd)
+            Assert.True(frm.AgregaLinea2("0101001", 1D, 0D, ""))
+            Assert.True(frm.AgregaLinea2("0101002", 2D, 0D, ""))
+            Assert.Equal("17850", Campo(frm, "TxtTotal").Text)
+            Campo(frm, "TxtPago").Text = "20000"
+            frm.Pagar()
+
+            Assert.Equal("3003", Campo(frm, "txtNuminv").Text)
+            Assert.Equal("17850|15000|2850|S", Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) + '|' + flgimp FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
+            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM venDetalle WHERE grudoc = 10 AND coddoc = 4 AND numinv = 3003"))
+            Assert.Equal("1|20000|2150|2", Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) + '|' + CAST(idcierre AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Dim ticket = IO.File.ReadAllText(spool)
+            Assert.Contains("N° 3003", ticket)
+            Assert.Contains("VUELTO 2150", ticket)
+            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 39 AND folio = 3003"))
+
+            Dim filtro As New Dictionary(Of String, String) From {
+                {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"codloc", "0"}, {"FlgImp", ""},
+                {"puntoventa", "1"}, {"codpag", "0"}, {"login", "*"}, {"vendedor", "0"}, {"cajero", "0"}, {"unineg", "0"}, {"contab", "-1"},
+                {"numdoc", ""}, {"origen", "-1"}, {"muestraCompra", "0"}}
+            Dim grilla As Data.DataTable = bd.Nuevo("ClsEncabezado").Lista_DocumentosPV(filtro).Tables(0)
+            Assert.Single(grilla.Select("numinv = 3003"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BoletaSinLineas_NoSeEmite()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd)
+            Dim folio As String = "x"
+            frm.EmitirBoleta(folio, "")
+            Assert.Equal("", folio)
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE numinv = 3003"))
+            Assert.Contains("artículos", CStr(Campo(frm, "LblMensaje").Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Caja_SalidaConteoYCierre_DiferenciaYInforme013()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Impresora(bd)
+            Dim frm = Abrir(bd)
+            frm.AgregaLinea2("0101001", 1D, 0D, "")
+            frm.Pagar()
+            Dim mov = bd.Formulario("FrmMovimientosCaja")
+            mov.Show()
+            Campo(mov, "TxtConcepto").Text = "2"
+            Campo(mov, "TxtMonto").Text = "2000"
+            Assert.True(mov.Grabar())
+            Dim conteo = bd.Formulario("FrmIgresoefectivo")
+            conteo.Show()
+            Dim billetes As Data.DataTable = Campo(conteo, "DgvEfectivo").DataSource
+            billetes.Select("valor = 20000")(0)("cantidad") = 2
+            billetes.Select("valor = 10000")(0)("cantidad") = 1
+            billetes.Select("valor = 5000")(0)("cantidad") = 1
+            billetes.Select("valor = 2000")(0)("cantidad") = 2
+            billetes.Select("valor = 500")(0)("cantidad") = 1
+            billetes.Select("valor = 100")(0)("cantidad") = 3
+            Assert.Equal(2L, conteo.Grabar())
+
+            Dim cierre = bd.Formulario("FrmCerrarCaja")
+            cierre.Tag = 0
+            cierre.Show()
+            Assert.True(cierre.Cerrar())
+            Assert.Equal("1|17850|2000|59900|59800|-100", Valor(bd, "SELECT CAST(estado AS varchar) + '|' + CAST(CAST(totalventas AS int) AS varchar) + '|' + CAST(CAST(totalsalidas AS int) AS varchar) + '|' + CAST(CAST(efectivocaja AS int) AS varchar) + '|' + CAST(CAST(efectivo AS int) AS varchar) + '|' + CAST(CAST(diferencia AS int) AS varchar) FROM pvtMovCajaEnc WHERE correlativo = 2"))
+            Dim visor = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft")
+            Dim textos As New List(Of String)
+            For Each pagina In Campo(visor, "StiViewerControl1").Report.RenderedPages
+                For Each componente In pagina.Components
+                    If componente.GetType().Name = "StiText" Then textos.Add(CStr(componente.Text))
+                Next
+            Next
+            Dim informe = String.Join("|", textos)
+            Assert.Contains("CIERRE DE CAJA", informe)
+            Assert.Contains("EFECTIVO|11900|TARJETA DEBITO|5950", informe)
+            Assert.Contains("RETIRO DE EFECTIVO|2000,00", informe)
+            Assert.Contains("TOTAL EFECTIVO CAJA|59900,00", informe)
+            Assert.Contains("20000|2|40000,00", informe)
+            Assert.Contains("TOTAL EFECTIVO SISTEMA|59800,00", informe)
+            Assert.False(cierre.Cerrar())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FormaPago_NuevaGrabadaYLeida_SinNombreRechazada()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmFormaPago")
+            frm.Show()
+            Assert.Equal("3", Campo(frm, "TxtCodigo").Text)
+            Assert.False(frm.Grabar())
+            Campo(frm, "TxtNombre").Text = "cheque al dia"
+            Campo(frm, "CmbTipo").SelectedIndex = 2
+            Assert.True(frm.Grabar())
+            Assert.Equal("CHEQUE AL DIA|C|1", Valor(bd, "SELECT nompag + '|' + tippag + '|' + CAST(activo AS varchar) FROM cobFormasPago WHERE codpag = 3"))
+            frm.Nuevo()
+            Campo(frm, "TxtCodigo").Text = "2"
+            Assert.True(frm.Leer())
+            Assert.Equal("TARJETA DEBITO", Campo(frm, "TxtNombre").Text)
+            Assert.Equal(1, Campo(frm, "CmbTipo").SelectedIndex)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ParametrosPuntoVenta_GrabadosYLeidos()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmParametrosPuntoVenta")
+            frm.Show()
+            Assert.Equal("10", CStr(Campo(frm, "Txtmaxdescuento").Text).Split(","c)(0))
+            Campo(frm, "Txtmaxdescuento").Text = "15"
+            Campo(frm, "ChkMultiBodegas").Checked = True
+            Assert.True(frm.Grabar())
+            Dim leidos = bd.Nuevo("ParamPuntoVenta")
+            Assert.True(leidos.Leer())
+            Assert.Equal(15D, CDec(leidos.maxdescuento))
+            Assert.Equal(1, CInt(leidos.MultiBodegas))
+        End Using
+    End Sub
+
+    ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
+    Private Shared Function Impresora(ByVal bd As BaseDemo) As String
+        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(carpeta)
+        Environment.SetEnvironmentVariable("PRINTER_SPOOL_DIR", carpeta)
+        bd.Variable("imp_bol_elec") = "BOLETAS"
+        Return IO.Path.Combine(carpeta, "BOLETAS.prn")
+    End Function
+
+    Private Shared Function Abrir(ByVal bd As BaseDemo) As Object
+        Dim frm = bd.Formulario("FrmIngresoBoleta")
+        frm.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+        frm.Show()
+        Return frm
+    End Function
+
+    Private Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
+        Return frm.Controls.Find(nombre, True)(0)
+    End Function
+
+    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
+        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return Convert.ToString(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar())
+        End Using
+    End Function
+
+End Class
