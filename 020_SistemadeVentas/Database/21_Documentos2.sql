@@ -1,0 +1,47 @@
+USE Prixus_76123456
+GO
+-- Other sales-document screens: guide invoicing, (de)centralization, receipts register, ledger file,
+-- balances and payments; the tables and procedures their classes (ClsEncabezado, Clscancelaciones,
+-- Clscentralizacion, ClsLibroVenta) call.
+-- The documents each document references (its tipref/docref columns), as sp_venActualiza_Referencias
+-- writes them: codsii/numinv the document, codsiiref/numinvref the one referenced.
+CREATE TABLE venReferencias (
+    grudoc int NOT NULL,
+    coddoc int NOT NULL,
+    codsii int NOT NULL,
+    numinv bigint NOT NULL,
+    codsiiref int NOT NULL,
+    numinvref varchar(20) NOT NULL,
+    fecref varchar(30) NULL,
+    tiprefOrigen int NOT NULL DEFAULT 0,
+    numrefOrigen bigint NOT NULL DEFAULT 0,
+    login varchar(100) NULL
+)
+GO
+-- ClsEncabezado.ActualizaReferencias: the document's references (tipref1..5) rewritten in venReferencias.
+CREATE PROCEDURE sp_venActualiza_Referencias @grudoc int, @coddoc int, @codsii int, @numinv bigint,
+    @tiprefOrigen int, @numrefOrigen bigint, @login varchar(100)
+AS
+BEGIN
+    DELETE FROM venReferencias WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv
+    INSERT INTO venReferencias (grudoc, coddoc, codsii, numinv, codsiiref, numinvref, fecref, tiprefOrigen, numrefOrigen, login)
+    SELECT grudoc, coddoc, codsii, numinv, tipref1, docref1, fecref1, @tiprefOrigen, @numrefOrigen, @login FROM venEncabezado
+    WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv AND tipref1 <> 0
+    UNION ALL SELECT grudoc, coddoc, codsii, numinv, tipref2, docref2, fecref2, @tiprefOrigen, @numrefOrigen, @login FROM venEncabezado
+    WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv AND tipref2 <> 0
+    UNION ALL SELECT grudoc, coddoc, codsii, numinv, tipref3, docref3, fecref3, @tiprefOrigen, @numrefOrigen, @login FROM venEncabezado
+    WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv AND tipref3 <> 0
+    UNION ALL SELECT grudoc, coddoc, codsii, numinv, tipref4, docref4, fecref4, @tiprefOrigen, @numrefOrigen, @login FROM venEncabezado
+    WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv AND tipref4 <> 0
+    UNION ALL SELECT grudoc, coddoc, codsii, numinv, tipref5, docref5, fecref5, @tiprefOrigen, @numrefOrigen, @login FROM venEncabezado
+    WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv AND tipref5 <> 0
+END
+GO
+-- ClsEncabezado.VenActualizaGuiasRef: the guides the document references are marked invoiced by it
+-- (tip_con/doc_con, which sp_venListadoGuias reads).
+CREATE PROCEDURE sp_venActualizaGuiasRef @grudoc int, @coddoc int, @codsii int, @numinv bigint
+AS
+UPDATE venEncabezado SET tip_con = @coddoc, doc_con = @numinv
+WHERE grudoc = 50 AND EXISTS (SELECT 1 FROM venReferencias r WHERE r.grudoc = @grudoc AND r.coddoc = @coddoc
+    AND r.numinv = @numinv AND r.codsiiref = venEncabezado.codsii AND r.numinvref = venEncabezado.numinv)
+GO
