@@ -261,6 +261,7 @@ CREATE TABLE venEncabezado (
     item int NOT NULL DEFAULT 0,
     login varchar(100) NULL,
     codven int NOT NULL DEFAULT 0,
+    codcen int NOT NULL DEFAULT 0,
     cajero int NOT NULL DEFAULT 0,
     puntoventa int NOT NULL DEFAULT 0,
     subtotal decimal(18,2) NOT NULL DEFAULT 0,

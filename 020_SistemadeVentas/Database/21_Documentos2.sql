@@ -45,3 +45,31 @@ UPDATE venEncabezado SET tip_con = @coddoc, doc_con = @numinv
 WHERE grudoc = 50 AND EXISTS (SELECT 1 FROM venReferencias r WHERE r.grudoc = @grudoc AND r.coddoc = @coddoc
     AND r.numinv = @numinv AND r.codsiiref = venEncabezado.codsii AND r.numinvref = venEncabezado.numinv)
 GO
+-- Paper receipts, registered by day as ranges of folios (FrmRegistroBoletas).
+INSERT INTO VenDocumentos (grudoc, coddoc, nomdoc, codsii) VALUES (10, 7, 'BOLETA', 35)
+GO
+-- ClsEncabezado.Grabar_Registro_Boletas: one header for folios @numinv to @numinvfin (a range saved again
+-- is replaced).
+CREATE PROCEDURE sp_VenGrabar_Registro_Boletas @grudoc int, @coddoc int, @codsii int, @numinv bigint, @numleg bigint,
+    @fecdoc datetime, @fecven varchar(30), @rutcte int, @tipref1 int, @docref1 varchar(20), @tipref2 int, @docref2 varchar(20),
+    @tipref3 int, @docref3 varchar(20), @codmon int, @monpar decimal(18,4), @codbod int, @boddes int, @codcen int,
+    @flgimp varchar(1), @glosa varchar(200), @gloser varchar(200), @subtotal decimal(18,2), @descuentos decimal(18,2),
+    @recargos decimal(18,2), @neto decimal(18,2), @iva decimal(18,2), @total decimal(18,2), @codpag int, @plapag int,
+    @codlis int, @codloc int, @codcon int, @codsuc int, @exento decimal(18,2), @codven int, @pattra varchar(20), @ruttra int,
+    @digtra varchar(1), @nomtra varchar(100), @dirdes varchar(100), @regdes varchar(100), @ciudes varchar(100),
+    @comdes varchar(100), @coment varchar(500), @motivo int, @codana int, @loging varchar(100), @fecing varchar(30),
+    @logmod varchar(100), @fecmod varchar(30), @fecref1 varchar(30), @fecref2 varchar(30), @fecref3 varchar(30),
+    @reservado int, @numinvfin bigint
+AS
+BEGIN
+    DELETE FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv
+    INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, numinvfin, fecdoc, fecven, rutcte, codloc, codsuc, codcen,
+        subtotal, descuentos, exento, neto, iva, total, saldodocumento, flgimp, glosa, coment, login, loging, logmod, timestamp)
+    VALUES (@grudoc, @coddoc, @codsii, @numinv, @numinvfin, @fecdoc, @fecdoc, @rutcte, @codloc, @codsuc, @codcen,
+        @subtotal, @descuentos, @exento, @neto, @iva, @total, 0, @flgimp, @glosa, @coment, @loging, @loging, @logmod, GETDATE())
+END
+GO
+CREATE PROCEDURE sp_VenBorrar_Registro_Boletas @grudoc int, @coddoc int, @numinv bigint
+AS
+DELETE FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv
+GO

@@ -51,6 +51,36 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RegistroBoletas_Folios100a120_GrabadosLeidosYSinSolaparOtroRango()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmRegistroBoletas")
+            frm.Show()
+            Campo(frm, "CmbCoddoc").SelectedValue = 7
+            Campo(frm, "TxtNumIni").Value = 100
+            Campo(frm, "TxtNumFin").Value = 120
+            Campo(frm, "TxtTotal").Value = 119000
+            Assert.True(frm.Grabar(), String.Join(" | ", avisos.Textos))
+            Assert.Equal("120|100000|19000", Valor(bd, "SELECT CAST(numinvfin AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 7 AND numinv = 100"))
+
+            ' Folios 110-130 overlap the saved range: refused.
+            Campo(frm, "TxtNumIni").Value = 110
+            Campo(frm, "TxtNumFin").Value = 130
+            Assert.False(frm.Grabar())
+            Assert.Single(avisos.Textos)
+            frm.Close()
+
+            ' As MP.17 opens a row of the receipts grid: the range by its first folio.
+            Dim abierto = bd.Formulario("FrmRegistroBoletas")
+            abierto.Tag = New String() {"7", "100", "120"}
+            abierto.Show()
+            Assert.Equal(120, Campo(abierto, "TxtNumFin").Value)
+            Assert.Equal(119000, Campo(abierto, "TxtTotal").Value)
+            Assert.True(abierto.Eliminar())
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 7"))
+        End Using
+    End Sub
+
     Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
             cn.Open()
