@@ -73,3 +73,37 @@ CREATE PROCEDURE sp_VenBorrar_Registro_Boletas @grudoc int, @coddoc int, @numinv
 AS
 DELETE FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv
 GO
+-- The electronic sales ledger of month @Mes of year @Anio (ClsLibroVenta): the month's documents, the
+-- totals by type, the additional taxes by document and by type, in that order.
+CREATE PROCEDURE sp_VenLibro_Electronico @Mes int, @Anio int
+AS
+BEGIN
+    SELECT e.codsii, e.numinv, e.poriva, e.fecdoc, e.rutcte, c.digcte, c.nomcte, e.motivo, e.tipref1, e.docref1,
+        e.subtotal, e.exento, e.neto, e.iva, e.total, 0 AS ivaret
+    FROM venEncabezado e LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
+    WHERE e.grudoc = 10 AND MONTH(e.fecdoc) = @Mes AND YEAR(e.fecdoc) = @Anio
+    ORDER BY e.codsii, e.numinv
+    SELECT codsii, COUNT(*) AS cantidad, SUM(exento) AS exento, SUM(neto) AS neto, SUM(iva) AS iva, SUM(total) AS total, 0 AS ivaret
+    FROM venEncabezado WHERE grudoc = 10 AND MONTH(fecdoc) = @Mes AND YEAR(fecdoc) = @Anio
+    GROUP BY codsii ORDER BY codsii
+    SELECT e.codsii, e.numinv, d.tip_impadi AS codigo, d.porcadicional, SUM(d.adicional) AS adicional
+    FROM venEncabezado e INNER JOIN venDetalle d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv
+    WHERE e.grudoc = 10 AND MONTH(e.fecdoc) = @Mes AND YEAR(e.fecdoc) = @Anio AND d.tip_impadi <> 0
+    GROUP BY e.codsii, e.numinv, d.tip_impadi, d.porcadicional
+    SELECT e.codsii, d.tip_impadi AS codigo, SUM(d.adicional) AS adicional
+    FROM venEncabezado e INNER JOIN venDetalle d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv
+    WHERE e.grudoc = 10 AND MONTH(e.fecdoc) = @Mes AND YEAR(e.fecdoc) = @Anio AND d.tip_impadi <> 0
+    GROUP BY e.codsii, d.tip_impadi
+END
+GO
+-- The ledger's totals by type, with how many documents of each are exempt.
+CREATE PROCEDURE sp_VenLibro_Electronico_Resumen @Mes int, @Anio int
+AS
+SELECT codsii, COUNT(*) AS cantidad, SUM(CASE WHEN exento <> 0 THEN 1 ELSE 0 END) AS cantidadexe, SUM(exento) AS exento,
+    SUM(neto) AS neto, SUM(iva) AS iva, SUM(total) AS total
+FROM venEncabezado WHERE grudoc = 10 AND MONTH(fecdoc) = @Mes AND YEAR(fecdoc) = @Anio
+GROUP BY codsii ORDER BY codsii
+GO
+-- The folder the ledger files are written to (beside the program).
+UPDATE VenParametros SET directorio3 = 'LibroVentas'
+GO

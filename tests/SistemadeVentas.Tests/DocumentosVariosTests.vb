@@ -81,6 +81,25 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LibroVentasElectronico_ArchivoDelMes_UnaLineaPorDocumentoYElResumen()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "libro" & Guid.NewGuid().ToString("N"))
+            bd.Ejecutar("UPDATE VenParametros SET directorio3 = '" & carpeta & "'")
+            Dim frm = bd.Formulario("FrmLibroVentasElectronico")
+            frm.Show()
+            frm.Generar()
+
+            Dim lineas = IO.File.ReadAllLines(IO.Path.Combine(carpeta, "LVENTA" & Date.Today.ToString("MM") & Date.Today.Year & ".TXT"))
+            ' A line per document of the month, then the header, then the totals by type (three invoices).
+            Dim detalle = lineas.TakeWhile(Function(l) l <> "~").ToList()
+            Assert.Equal(Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10"), CStr(detalle.Count))
+            Assert.Contains(detalle, Function(l) l.StartsWith("33|1001|") AndAlso l.Contains("|0119000"))
+            Assert.Contains(lineas, Function(l) l.StartsWith("33|3||0|145000|27550||172550|"))
+            IO.Directory.Delete(carpeta, True)
+        End Using
+    End Sub
+
     Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
             cn.Open()
