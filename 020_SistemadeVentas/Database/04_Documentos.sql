@@ -483,7 +483,7 @@ CREATE PROCEDURE sp_venListadoFacturasPagadas @rut int, @tipodoc int, @codpag in
 AS
 SELECT CONVERT(varchar, e.rutcte) + '-' + c.digcte AS RutCliente, c.nomcte, e.codsii, s.alias_doc, e.numinv, e.fecdoc,
     e.fecven, e.total, e.total - e.saldodocumento AS montoPagado, e.saldodocumento AS saldo,
-    CASE WHEN e.saldodocumento = 0 THEN 'PAGADA' ELSE 'PAGO PARCIAL' END AS estado, e.coddoc, e.origen,
+    CASE WHEN e.saldodocumento = 0 THEN 'PAGADA' ELSE 'PAGO PARCIAL' END AS estado, e.grudoc, e.coddoc, e.origen,
     e.comprobante AS codcen
 FROM venEncabezado e
     INNER JOIN venCondicionPago p ON p.codpag = e.codpag

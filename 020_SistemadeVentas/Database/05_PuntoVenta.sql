@@ -40,6 +40,7 @@ CREATE TABLE cobFormasPago (
     nompag varchar(100) NOT NULL,
     tippag varchar(10) NULL,
     ctacontable varchar(50) NULL,
+    tipo int NOT NULL DEFAULT 0,
     activo int NOT NULL DEFAULT 1,
     notaCredito int NOT NULL DEFAULT 0,
     loging varchar(100) NULL,

@@ -107,3 +107,86 @@ GO
 -- The folder the ledger files are written to (beside the program).
 UPDATE VenParametros SET directorio3 = 'LibroVentas'
 GO
+-- Payments of documents (Clscancelaciones): one row per document paid (ndcto of SII type tipondcto), its
+-- form of payment, deposit and the accounting vouchers it went to (c, cexcedente, cdeposito: 's' once
+-- centralized).
+CREATE TABLE pagodocumentos (
+    id int NOT NULL,
+    ndcto bigint NOT NULL,
+    fpago int NOT NULL DEFAULT 0,
+    monto decimal(18,2) NOT NULL DEFAULT 0,
+    serie varchar(50) NULL,
+    fecha datetime NULL,
+    rut int NOT NULL DEFAULT 0,
+    dv varchar(1) NULL,
+    tippag int NOT NULL DEFAULT 1,
+    banco varchar(20) NULL,
+    tipondcto int NOT NULL DEFAULT 0,
+    fechamov datetime NULL,
+    fechapago datetime NULL,
+    totpag decimal(18,2) NOT NULL DEFAULT 0,
+    bancodep int NOT NULL DEFAULT 0,
+    numerodep varchar(50) NULL,
+    fechadep datetime NULL,
+    cdeposito varchar(1) NOT NULL DEFAULT 'n',
+    foliodep int NOT NULL DEFAULT 0,
+    fechavenc datetime NULL,
+    c varchar(1) NOT NULL DEFAULT 'n',
+    cexcedente varchar(1) NOT NULL DEFAULT 'n',
+    tipocontable int NOT NULL DEFAULT 0,
+    comprocontable int NOT NULL DEFAULT 0,
+    fechacontable datetime NULL,
+    tipocontable2 int NOT NULL DEFAULT 0,
+    comprocontable2 int NOT NULL DEFAULT 0,
+    fechacontable2 datetime NULL,
+    tipocontable3 int NOT NULL DEFAULT 0,
+    comprocontable3 int NOT NULL DEFAULT 0,
+    fechacontable3 datetime NULL
+)
+GO
+-- The payments themselves (id as ObtenerUltimoId counts them), with their voucher once centralized.
+CREATE TABLE cobPagoDocumentos (
+    id int NOT NULL PRIMARY KEY,
+    idPago int NOT NULL DEFAULT 0,
+    fpago int NOT NULL DEFAULT 0,
+    monto decimal(18,2) NOT NULL DEFAULT 0,
+    rut int NOT NULL DEFAULT 0,
+    fecha datetime NULL,
+    tipocontable int NOT NULL DEFAULT 0,
+    comprocontable int NOT NULL DEFAULT 0,
+    fechacontable datetime NULL,
+    depositado varchar(1) NOT NULL DEFAULT 'n'
+)
+GO
+CREATE PROCEDURE sp_Venpagodocumentos_ins @id int, @ndcto bigint, @fpago int, @monto decimal(18,2), @serie varchar(50),
+    @fecha datetime, @rut int, @dv varchar(1), @tippag int, @banco varchar(20), @tipondcto int, @fechamov datetime,
+    @totpag decimal(18,2), @bancodep int, @numerodep varchar(50), @fechadep datetime, @cdeposito varchar(1), @foliodep int,
+    @fechavenc datetime
+AS
+BEGIN
+    INSERT INTO pagodocumentos (id, ndcto, fpago, monto, serie, fecha, rut, dv, tippag, banco, tipondcto, fechamov, fechapago,
+        totpag, bancodep, numerodep, fechadep, cdeposito, foliodep, fechavenc)
+    VALUES (@id, @ndcto, @fpago, @monto, @serie, @fecha, @rut, @dv, @tippag, @banco, @tipondcto, @fechamov, @fechamov,
+        @totpag, @bancodep, @numerodep, @fechadep, @cdeposito, @foliodep, @fechavenc)
+    IF NOT EXISTS (SELECT 1 FROM cobPagoDocumentos WHERE id = @id)
+        INSERT INTO cobPagoDocumentos (id, idPago, fpago, monto, rut, fecha) VALUES (@id, @id, @fpago, @totpag, @rut, @fecha)
+END
+GO
+CREATE PROCEDURE sp_Venpagodocumentos_del @id int, @banco varchar(20), @rut int, @fecha datetime
+AS
+BEGIN
+    DELETE FROM pagodocumentos WHERE id = @id AND rut = @rut
+    DELETE FROM cobPagoDocumentos WHERE id = @id AND rut = @rut
+END
+GO
+-- ClsEncabezado.Grabar_saldo_documentos: the document's balance after a payment of @saldodoc.
+CREATE PROCEDURE sp_venSaldoDocumentos_ins @codsii int, @numinv bigint, @saldodoc decimal(18,2), @nuevosaldo decimal(18,2),
+    @origen int, @tipopago int
+AS
+UPDATE venEncabezado SET saldodocumento = @nuevosaldo WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv
+GO
+-- ClsEncabezado.Elimina_saldoDocumento: the document owes its total again.
+CREATE PROCEDURE sp_venSaldoDocumentos_Del @codsii int, @numinv bigint
+AS
+UPDATE venEncabezado SET saldodocumento = total WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv
+GO

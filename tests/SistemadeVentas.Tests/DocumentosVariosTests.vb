@@ -100,6 +100,31 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Cancelaciones_PagoDeLaMitad_SaldoBajaYUnPagoMayorLoDejaNegativo()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' As the payments grid opens it on exempt invoice 501 (total 50000, balance 20000).
+            Dim frm = bd.Formulario("FrmCancelaciones")
+            bd.Variable("numerodoc") = "501"
+            bd.Variable("codigodoc") = "34"
+            bd.Variable("rut") = 96555444
+            bd.Variable("dvrut") = "0"
+            frm.saldoDocumento = 20000D
+            frm.Show()
+            Assert.Equal(20000.0, Campo(frm, "TxtMonto").Value)
+            Campo(frm, "TxtMonto").Value = 10000.0
+            Assert.False(frm.Grabar())
+            Campo(frm, "TxtCodpag").Text = "1"
+            Assert.True(frm.Grabar(), String.Join(" | ", avisos.Textos))
+            Assert.Equal("10000", Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
+
+            Campo(frm, "TxtMonto").Value = 15000.0
+            Assert.True(frm.Grabar())
+            Assert.Equal("-5000", Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
+            Assert.Equal("25000|2", Valor(bd, "SELECT CAST(CAST(SUM(monto) AS int) AS varchar) + '|' + CAST(COUNT(*) AS varchar) FROM pagodocumentos WHERE ndcto = 501 AND tipondcto = 34 AND rut = 96555444"))
+        End Using
+    End Sub
+
     Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
             cn.Open()
