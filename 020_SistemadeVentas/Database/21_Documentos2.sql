@@ -190,3 +190,79 @@ CREATE PROCEDURE sp_venSaldoDocumentos_Del @codsii int, @numinv bigint
 AS
 UPDATE venEncabezado SET saldodocumento = total WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv
 GO
+-- Accounting vouchers, one row per line (ClsComprobante); sistema 'VEN' for those sales writes.
+CREATE TABLE conComprobantes (
+    periodo int NOT NULL DEFAULT 0,
+    mes int NOT NULL DEFAULT 0,
+    tipo int NOT NULL,
+    clasificacion int NOT NULL DEFAULT 0,
+    numero int NOT NULL,
+    fecha datetime NOT NULL,
+    glosa varchar(200) NULL,
+    linea int NOT NULL,
+    cuenta bigint NOT NULL DEFAULT 0,
+    debe decimal(18,2) NOT NULL DEFAULT 0,
+    haber decimal(18,2) NOT NULL DEFAULT 0,
+    glosa_linea varchar(200) NULL,
+    ctacte bigint NOT NULL DEFAULT 0,
+    item int NOT NULL DEFAULT 0,
+    tipo_docto int NOT NULL DEFAULT 0,
+    num_docto bigint NOT NULL DEFAULT 0,
+    vencimiento varchar(30) NULL,
+    analisis int NOT NULL DEFAULT 0,
+    uni_negocio int NOT NULL DEFAULT 0,
+    moneda int NOT NULL DEFAULT 0,
+    tasa_cambio decimal(18,4) NOT NULL DEFAULT 1,
+    grupo int NOT NULL DEFAULT 0,
+    flujo int NOT NULL DEFAULT 0,
+    sistema varchar(10) NULL,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
+    logmod varchar(100) NULL,
+    fecmod datetime NULL
+)
+GO
+-- ClsComprobante.GrabarComprobante / GrabarComprobanteCaja: one line of voucher @tipo/@numero.
+CREATE PROCEDURE sp_conComprobante_Ins @tipo int, @clasificacion int, @numero int, @fecha datetime, @glosa varchar(200),
+    @linea int, @cuenta bigint, @debe decimal(18,2), @haber decimal(18,2), @glosa_linea varchar(200), @ctacte bigint,
+    @item int, @tipo_docto int, @num_docto bigint, @vencimiento varchar(30), @analisis int, @uni_negocio int, @moneda int,
+    @tasa_cambio decimal(18,4), @grupo int, @flujo int, @login varchar(100), @loging varchar(100), @fecing varchar(30),
+    @sistema varchar(10), @nuevo int = 0, @encabezado int = 0, @idinsert varchar(50) = ''
+AS
+INSERT INTO conComprobantes (periodo, mes, tipo, clasificacion, numero, fecha, glosa, linea, cuenta, debe, haber, glosa_linea,
+    ctacte, item, tipo_docto, num_docto, vencimiento, analisis, uni_negocio, moneda, tasa_cambio, grupo, flujo, sistema,
+    loging, fecing)
+VALUES (YEAR(@fecha), MONTH(@fecha), @tipo, @clasificacion, @numero, @fecha, @glosa, @linea, @cuenta, @debe, @haber, @glosa_linea,
+    @ctacte, @item, @tipo_docto, @num_docto, @vencimiento, @analisis, @uni_negocio, @moneda, @tasa_cambio, @grupo, @flujo, @sistema,
+    @login, GETDATE())
+GO
+-- ClsComprobante.LeerComprobante: the lines of voucher @tipo/@numero of year @periodo.
+CREATE PROCEDURE sp_conComprobantes_Sel @tipo int, @numero int, @periodo int
+AS
+SELECT * FROM conComprobantes WHERE tipo = @tipo AND numero = @numero AND YEAR(fecha) = @periodo ORDER BY linea
+GO
+-- ClsComprobante.Borrar: voucher @tipo/@numero of @fecha's year, written by system @sistema.
+CREATE PROCEDURE sp_conComprobante_Del @tipo int, @numero int, @fecha datetime, @sistema varchar(10)
+AS
+DELETE FROM conComprobantes WHERE tipo = @tipo AND numero = @numero AND YEAR(fecha) = YEAR(@fecha) AND sistema = @sistema
+GO
+-- ClsEncabezado.MarcaCentralizacion: the period's documents that a sales voucher holds take its number.
+CREATE PROCEDURE sp_VenMarca_Centralizacion @fecini datetime, @fecfin datetime
+AS
+UPDATE venEncabezado SET comprobante = (SELECT MAX(c.numero) FROM conComprobantes c
+    WHERE c.sistema = 'VEN' AND c.tipo_docto = venEncabezado.codsii AND c.num_docto = venEncabezado.numinv)
+WHERE grudoc = 10 AND comprobante = 0 AND CONVERT(date, fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND EXISTS (SELECT 1 FROM conComprobantes c WHERE c.sistema = 'VEN' AND c.tipo_docto = venEncabezado.codsii
+        AND c.num_docto = venEncabezado.numinv)
+GO
+-- ClsEncabezado.MarcaDesCentralizacion: the period's documents no sales voucher holds any more.
+CREATE PROCEDURE sp_VenDesMarca_Centralizacion @fecini datetime, @fecfin datetime
+AS
+UPDATE venEncabezado SET comprobante = 0
+WHERE grudoc = 10 AND CONVERT(date, fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND NOT EXISTS (SELECT 1 FROM conComprobantes c WHERE c.sistema = 'VEN' AND c.tipo_docto = venEncabezado.codsii
+        AND c.num_docto = venEncabezado.numinv)
+GO
+-- Demo accounts of the sales vouchers: clients, taxed and exempt sales, VAT.
+UPDATE VenParametros SET ctaclientes = '1104001', ctaafecto = '3101001', ctaexento = '3101002', ctaiva = '2104001'
+GO

@@ -125,6 +125,36 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Centralizacion_DelDia_ComprobanteCuadradoYDescentralizarloDesmarca()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' The ribbon opens the default instances, whose dates the marking procedures read.
+            Dim frm = Predeterminado(bd, "FrmCentralizacion")
+            frm.Show()
+            Assert.True(frm.Centralizar(7), String.Join(" | ", avisos.Textos))
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND comprobante <> 7"))
+            ' One balanced voucher of type 3: debits equal credits.
+            Assert.Equal("3|0", Valor(bd, "SELECT CAST(MIN(tipo) AS varchar) + '|' + CAST(CAST(SUM(debe) - SUM(haber) AS int) AS varchar) FROM conComprobantes WHERE numero = 7 AND sistema = 'VEN' HAVING COUNT(*) > 0"))
+            ' Nothing left to centralize in the period.
+            Assert.False(frm.Centralizar(8))
+
+            Dim des = Predeterminado(bd, "FrmDescentralizacion")
+            des.Show()
+            Campo(des, "TxtNumero").Value = 7
+            Assert.True(des.Descentralizar())
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM conComprobantes"))
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND comprobante <> 0"))
+        End Using
+    End Sub
+
+    ' The form's default instance (My.Forms), with the program's globals set as its start sets them.
+    Private Shared Function Predeterminado(ByVal bd As BaseDemo, ByVal nombre As String) As Object
+        CType(bd.Formulario(nombre), IDisposable).Dispose()
+        Dim mio = bd.Nuevo("Registro").GetType().Assembly.GetType("Sistema_de_Ventas.My.MyProject")
+        Dim formularios = mio.GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+        Return formularios.GetType().GetProperty(nombre).GetValue(formularios)
+    End Function
+
     Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
             cn.Open()
