@@ -266,3 +266,30 @@ GO
 -- Demo accounts of the sales vouchers: clients, taxed and exempt sales, VAT.
 UPDATE VenParametros SET ctaclientes = '1104001', ctaafecto = '3101001', ctaexento = '3101002', ctaiva = '2104001'
 GO
+-- Report 031 (Informe 14, sales ledger): the documents issued from @fechai to @fechaf at branch @sucursal
+-- (0 all), credit notes subtracting (libro '-'); with @impuestos 1 their additional taxes.
+CREATE PROCEDURE sp_venLibro_Venta @fechai datetime, @fechaf datetime, @sucursal int, @check_seg bit, @periodo varchar(10),
+    @mes varchar(10), @impuestos int = 0
+AS
+IF @impuestos = 1
+    SELECT e.codsii, v.nomdoc, d.tip_impadi AS codigo, ISNULL(i.descripcion, '') AS descripcion, d.porcadicional,
+        SUM(d.adicional) AS adicional
+    FROM venEncabezado e
+        INNER JOIN venDetalle d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv
+        LEFT JOIN VenDocumentos v ON v.grudoc = e.grudoc AND v.coddoc = e.coddoc
+        LEFT JOIN venImpuestos i ON i.codigo = d.tip_impadi
+    WHERE e.grudoc = 10 AND d.tip_impadi <> 0 AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fechai) AND CONVERT(date, @fechaf)
+        AND (@sucursal = 0 OR e.codloc = @sucursal)
+    GROUP BY e.codsii, v.nomdoc, d.tip_impadi, i.descripcion, d.porcadicional
+ELSE
+    SELECT e.codsii, v.nomdoc, s.alias_doc, e.coddoc, e.numinv, e.numinv AS numdoc, e.fecdoc, e.rutcte, c.digcte, c.nomcte,
+        e.exento, e.neto, e.iva, e.totimpadi, e.descuentos, e.total, 1 AS cantidaddoc,
+        CASE WHEN e.codsii = 61 THEN '-' ELSE '+' END AS libro
+    FROM venEncabezado e
+        LEFT JOIN VenDocumentos v ON v.grudoc = e.grudoc AND v.coddoc = e.coddoc
+        LEFT JOIN venDocumentosSii s ON s.codsii = e.codsii
+        LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
+    WHERE e.grudoc = 10 AND e.estado <> 9 AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fechai) AND CONVERT(date, @fechaf)
+        AND (@sucursal = 0 OR e.codloc = @sucursal)
+    ORDER BY e.codsii, e.numinv
+GO

@@ -84,19 +84,19 @@ Public Class DocumentosVariosTests
     <Fact>
     Public Sub LibroVentasElectronico_ArchivoDelMes_UnaLineaPorDocumentoYElResumen()
         Using bd As New BaseDemo(), avisos As New Dialogos()
-            Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "libro" & Guid.NewGuid().ToString("N"))
-            bd.Ejecutar("UPDATE VenParametros SET directorio3 = '" & carpeta & "'")
             Dim frm = bd.Formulario("FrmLibroVentasElectronico")
             frm.Show()
             frm.Generar()
 
-            Dim lineas = IO.File.ReadAllLines(IO.Path.Combine(carpeta, "LVENTA" & Date.Today.ToString("MM") & Date.Today.Year & ".TXT"))
+            ' In the demo's ledger folder (VenParametros.directorio3) beside the program.
+            Dim archivo = IO.Path.Combine("LibroVentas", "LVENTA" & Date.Today.ToString("MM") & Date.Today.Year & ".TXT")
+            Dim lineas = IO.File.ReadAllLines(archivo)
+            IO.File.Delete(archivo)
             ' A line per document of the month, then the header, then the totals by type (three invoices).
             Dim detalle = lineas.TakeWhile(Function(l) l <> "~").ToList()
             Assert.Equal(Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10"), CStr(detalle.Count))
             Assert.Contains(detalle, Function(l) l.StartsWith("33|1001|") AndAlso l.Contains("|0119000"))
             Assert.Contains(lineas, Function(l) l.StartsWith("33|3||0|145000|27550||172550|"))
-            IO.Directory.Delete(carpeta, True)
         End Using
     End Sub
 
@@ -154,6 +154,16 @@ Public Class DocumentosVariosTests
         Dim formularios = mio.GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
         Return formularios.GetType().GetProperty(nombre).GetValue(formularios)
     End Function
+
+    <Fact>
+    Public Sub ValesFacturados_SoloLosValesDePedidosFacturados()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmValesFacturados")
+            frm.Show()
+            Dim vales As Data.DataTable = Campo(frm, "DgvVales").DataSource
+            Assert.Equal("7002", vales.Rows.Cast(Of Data.DataRow)().Single()("vale").ToString)
+        End Using
+    End Sub
 
     Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)

@@ -185,6 +185,16 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub LibroDeVentas_ListaLosDocumentosDelPeriodoConSuTitulo()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 14, 0)
+            Assert.StartsWith("Libro de Ventas" & vbLf, texto)
+            Assert.Contains("FERRETERIA LOS ANDES LTDA" & vbLf & "0" & vbLf & "100000", texto)
+            Assert.Contains("119000", texto)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub InformeVentasDelDia_MuestraLosDocumentosDelVendedorConSuPago()
         Using bd As New BaseDemo()
             Dim texto = Informe(bd, 37, 0, "Vendedor", "2")
