@@ -31,7 +31,7 @@ GO
 CREATE PROCEDURE sp_VenEncabezado_Sel @coddoc int, @grudoc int, @numinv bigint
 AS
 SELECT e.*, saldodocumento AS saldo, 0 AS subtotaladi, 0 AS descuentosadi, 0 AS recargosadi, 0 AS netoadi, 0 AS ivaadi,
-    0 AS totaladi, 0 AS codcen, 0 AS codcon, 0 AS codana, '' AS pattra, 0 AS ruttra, '' AS digtra, '' AS nomtra, '' AS dirdes,
+    0 AS totaladi, 0 AS codcon, 0 AS codana, '' AS pattra, 0 AS ruttra, '' AS digtra, '' AS nomtra, '' AS dirdes,
     '' AS regdes, '' AS ciudes, '' AS comdes, GETDATE() AS fecing, 0 AS tipcom, 0 AS numcom, 0 AS ivaret, 0 AS tipret, 0 AS seguro,
     0 AS caja, 0 AS pordescuento, 0 AS utm, 0 AS indicadorServicio, 0 AS formapagoexportacion, '' AS identificadorexportacion,
     0 AS facturaAnticipada, 0 AS desdeguia, 0 AS avaluofiscal, 0 AS recargos

@@ -165,6 +165,25 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SaldoDocumentos_LeeYGrabaElSaldoDeUnaFactura()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmSaldoDocumentos")
+            frm.Show()
+            Campo(frm, "CmbCoddoc").SelectedValue = 2
+            Campo(frm, "TxtNumero").Value = 501
+            Assert.True(frm.Consulta())
+            Assert.Equal(20000.0, Campo(frm, "TxtSaldo").Value)
+            Campo(frm, "TxtSaldo").Value = 5000.0
+            Assert.True(frm.Grabar())
+            Assert.Equal("5000", Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
+
+            Campo(frm, "TxtNumero").Value = 999
+            Assert.False(frm.Consulta())
+            Assert.False(frm.Grabar())
+        End Using
+    End Sub
+
     Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
             cn.Open()
