@@ -12,29 +12,29 @@ Public Class DocumentosVariosTests
             guia.Tag = New String() {"2", Nothing, Nothing, Nothing}
             guia.Show()
             guia.NuevoDocumento()
-            Campo(guia, "txtRutcte").Text = "96555444"
+            DocumentosTests.Campo(guia, "txtRutcte").Text = "96555444"
             guia.Consulta_Cte(False)
             guia.AgregarArticulo("0101001", 3D)
-            Campo(guia, "txtNuminv").Text = "2004"
+            DocumentosTests.Campo(guia, "txtNuminv").Text = "2004"
             Assert.True(guia.Grabar())
             guia.Close()
 
             Dim frm = bd.Formulario("FrmFacturarGuiasDespacho")
             frm.Show()
-            Campo(frm, "TxtRutcte").Text = "96555444"
+            DocumentosTests.Campo(frm, "TxtRutcte").Text = "96555444"
             frm.CargarGuias()
-            Dim guias As Data.DataTable = Campo(frm, "DgvGuias").DataSource
+            Dim guias As Data.DataTable = DocumentosTests.Campo(frm, "DgvGuias").DataSource
             Assert.Equal(2, guias.Rows.Count)
             For Each fila As Data.DataRow In guias.Rows
                 fila("Sel") = True
             Next
             Assert.True(frm.Facturar(1, "1005"), String.Join(" | ", avisos.Textos))
 
-            Assert.Equal(0, CType(Campo(frm, "DgvGuias").DataSource, Data.DataTable).Rows.Count)
+            Assert.Equal(0, CType(DocumentosTests.Campo(frm, "DgvGuias").DataSource, Data.DataTable).Rows.Count)
             ' 8 screwdrivers of 2002 and 3 hammers of 2004: 50000 net.
-            Assert.Equal("59500", Valor(bd, "SELECT CAST(total AS int) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1005"))
-            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 50 AND numinv IN (2002, 2004) AND tip_con = 1 AND doc_con = 1005"))
-            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM venReferencias WHERE codsii = 33 AND numinv = 1005 AND codsiiref = 52"))
+            Assert.Equal("59500", DocumentosTests.Valor(bd, "SELECT CAST(total AS int) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1005"))
+            Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 50 AND numinv IN (2002, 2004) AND tip_con = 1 AND doc_con = 1005"))
+            Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venReferencias WHERE codsii = 33 AND numinv = 1005 AND codsiiref = 52"))
         End Using
     End Sub
 
@@ -43,11 +43,11 @@ Public Class DocumentosVariosTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmFacturarGuiasDespacho")
             frm.Show()
-            Campo(frm, "TxtRutcte").Text = "96555444"
+            DocumentosTests.Campo(frm, "TxtRutcte").Text = "96555444"
             frm.CargarGuias()
             Assert.False(frm.Facturar(1, "1005"))
             Assert.Single(avisos.Textos)
-            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND numinv = 1005"))
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND numinv = 1005"))
         End Using
     End Sub
 
@@ -56,16 +56,16 @@ Public Class DocumentosVariosTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmRegistroBoletas")
             frm.Show()
-            Campo(frm, "CmbCoddoc").SelectedValue = 7
-            Campo(frm, "TxtNumIni").Value = 100
-            Campo(frm, "TxtNumFin").Value = 120
-            Campo(frm, "TxtTotal").Value = 119000
+            DocumentosTests.Campo(frm, "CmbCoddoc").SelectedValue = 7
+            DocumentosTests.Campo(frm, "TxtNumIni").Value = 100
+            DocumentosTests.Campo(frm, "TxtNumFin").Value = 120
+            DocumentosTests.Campo(frm, "TxtTotal").Value = 119000
             Assert.True(frm.Grabar(), String.Join(" | ", avisos.Textos))
-            Assert.Equal("120|100000|19000", Valor(bd, "SELECT CAST(numinvfin AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 7 AND numinv = 100"))
+            Assert.Equal("120|100000|19000", DocumentosTests.Valor(bd, "SELECT CAST(numinvfin AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 7 AND numinv = 100"))
 
             ' Folios 110-130 overlap the saved range: refused.
-            Campo(frm, "TxtNumIni").Value = 110
-            Campo(frm, "TxtNumFin").Value = 130
+            DocumentosTests.Campo(frm, "TxtNumIni").Value = 110
+            DocumentosTests.Campo(frm, "TxtNumFin").Value = 130
             Assert.False(frm.Grabar())
             Assert.Single(avisos.Textos)
             frm.Close()
@@ -74,10 +74,10 @@ Public Class DocumentosVariosTests
             Dim abierto = bd.Formulario("FrmRegistroBoletas")
             abierto.Tag = New String() {"7", "100", "120"}
             abierto.Show()
-            Assert.Equal(120, Campo(abierto, "TxtNumFin").Value)
-            Assert.Equal(119000, Campo(abierto, "TxtTotal").Value)
+            Assert.Equal(120, DocumentosTests.Campo(abierto, "TxtNumFin").Value)
+            Assert.Equal(119000, DocumentosTests.Campo(abierto, "TxtTotal").Value)
             Assert.True(abierto.Eliminar())
-            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 7"))
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 7"))
         End Using
     End Sub
 
@@ -94,7 +94,7 @@ Public Class DocumentosVariosTests
             IO.File.Delete(archivo)
             ' A line per document of the month, then the header, then the totals by type (three invoices).
             Dim detalle = lineas.TakeWhile(Function(l) l <> "~").ToList()
-            Assert.Equal(Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10"), CStr(detalle.Count))
+            Assert.Equal(DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10"), CStr(detalle.Count))
             Assert.Contains(detalle, Function(l) l.StartsWith("33|1001|") AndAlso l.Contains("|0119000"))
             Assert.Contains(lineas, Function(l) l.StartsWith("33|3||0|145000|27550||172550|"))
         End Using
@@ -111,17 +111,17 @@ Public Class DocumentosVariosTests
             bd.Variable("dvrut") = "0"
             frm.saldoDocumento = 20000D
             frm.Show()
-            Assert.Equal(20000.0, Campo(frm, "TxtMonto").Value)
-            Campo(frm, "TxtMonto").Value = 10000.0
+            Assert.Equal(20000.0, DocumentosTests.Campo(frm, "TxtMonto").Value)
+            DocumentosTests.Campo(frm, "TxtMonto").Value = 10000.0
             Assert.False(frm.Grabar())
-            Campo(frm, "TxtCodpag").Text = "1"
+            DocumentosTests.Campo(frm, "TxtCodpag").Text = "1"
             Assert.True(frm.Grabar(), String.Join(" | ", avisos.Textos))
-            Assert.Equal("10000", Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
+            Assert.Equal("10000", DocumentosTests.Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
 
-            Campo(frm, "TxtMonto").Value = 15000.0
+            DocumentosTests.Campo(frm, "TxtMonto").Value = 15000.0
             Assert.True(frm.Grabar())
-            Assert.Equal("-5000", Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
-            Assert.Equal("25000|2", Valor(bd, "SELECT CAST(CAST(SUM(monto) AS int) AS varchar) + '|' + CAST(COUNT(*) AS varchar) FROM pagodocumentos WHERE ndcto = 501 AND tipondcto = 34 AND rut = 96555444"))
+            Assert.Equal("-5000", DocumentosTests.Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
+            Assert.Equal("25000|2", DocumentosTests.Valor(bd, "SELECT CAST(CAST(SUM(monto) AS int) AS varchar) + '|' + CAST(COUNT(*) AS varchar) FROM pagodocumentos WHERE ndcto = 501 AND tipondcto = 34 AND rut = 96555444"))
         End Using
     End Sub
 
@@ -132,18 +132,18 @@ Public Class DocumentosVariosTests
             Dim frm = Predeterminado(bd, "FrmCentralizacion")
             frm.Show()
             Assert.True(frm.Centralizar(7), String.Join(" | ", avisos.Textos))
-            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND comprobante <> 7"))
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND comprobante <> 7"))
             ' One balanced voucher of type 3: debits equal credits.
-            Assert.Equal("3|0", Valor(bd, "SELECT CAST(MIN(tipo) AS varchar) + '|' + CAST(CAST(SUM(debe) - SUM(haber) AS int) AS varchar) FROM conComprobantes WHERE numero = 7 AND sistema = 'VEN' HAVING COUNT(*) > 0"))
+            Assert.Equal("3|0", DocumentosTests.Valor(bd, "SELECT CAST(MIN(tipo) AS varchar) + '|' + CAST(CAST(SUM(debe) - SUM(haber) AS int) AS varchar) FROM conComprobantes WHERE numero = 7 AND sistema = 'VEN' HAVING COUNT(*) > 0"))
             ' Nothing left to centralize in the period.
             Assert.False(frm.Centralizar(8))
 
             Dim des = Predeterminado(bd, "FrmDescentralizacion")
             des.Show()
-            Campo(des, "TxtNumero").Value = 7
+            DocumentosTests.Campo(des, "TxtNumero").Value = 7
             Assert.True(des.Descentralizar())
-            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM conComprobantes"))
-            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND comprobante <> 0"))
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM conComprobantes"))
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND comprobante <> 0"))
         End Using
     End Sub
 
@@ -160,7 +160,7 @@ Public Class DocumentosVariosTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmValesFacturados")
             frm.Show()
-            Dim vales As Data.DataTable = Campo(frm, "DgvVales").DataSource
+            Dim vales As Data.DataTable = DocumentosTests.Campo(frm, "DgvVales").DataSource
             Assert.Equal("7002", vales.Rows.Cast(Of Data.DataRow)().Single()("vale").ToString)
         End Using
     End Sub
@@ -170,29 +170,18 @@ Public Class DocumentosVariosTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmSaldoDocumentos")
             frm.Show()
-            Campo(frm, "CmbCoddoc").SelectedValue = 2
-            Campo(frm, "TxtNumero").Value = 501
+            DocumentosTests.Campo(frm, "CmbCoddoc").SelectedValue = 2
+            DocumentosTests.Campo(frm, "TxtNumero").Value = 501
             Assert.True(frm.Consulta())
-            Assert.Equal(20000.0, Campo(frm, "TxtSaldo").Value)
-            Campo(frm, "TxtSaldo").Value = 5000.0
+            Assert.Equal(20000.0, DocumentosTests.Campo(frm, "TxtSaldo").Value)
+            DocumentosTests.Campo(frm, "TxtSaldo").Value = 5000.0
             Assert.True(frm.Grabar())
-            Assert.Equal("5000", Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
+            Assert.Equal("5000", DocumentosTests.Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
 
-            Campo(frm, "TxtNumero").Value = 999
+            DocumentosTests.Campo(frm, "TxtNumero").Value = 999
             Assert.False(frm.Consulta())
             Assert.False(frm.Grabar())
         End Using
     End Sub
-
-    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
-        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
-            cn.Open()
-            Return Convert.ToString(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar())
-        End Using
-    End Function
-
-    Private Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
-        Return frm.Controls.Find(nombre, True)(0)
-    End Function
 
 End Class
