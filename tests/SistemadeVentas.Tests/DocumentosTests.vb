@@ -212,7 +212,7 @@ Public Class DocumentosTests
         Return xml
     End Function
 
-    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
+    Friend Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
             cn.Open()
             Return Convert.ToString(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar())
@@ -229,7 +229,7 @@ Public Class DocumentosTests
         Return frm
     End Function
 
-    Private Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
+    Friend Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
         Return frm.Controls.Find(nombre, True)(0)
     End Function
 

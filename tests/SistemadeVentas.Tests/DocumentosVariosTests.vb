@@ -1,0 +1,187 @@
+''' <summary>
+''' The other sales-document screens (guide invoicing, receipts register, ledger file, payments ...) driven
+''' through their own members on the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb).
+''' </summary>
+Public Class DocumentosVariosTests
+
+    <Fact>
+    Public Sub FacturarGuias_DosGuiasEnUnaFactura_GuiasMarcadasYReferenciadas()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' A second pending guide of client 96555444 beside the demo's 2002, made as BtnGuias makes it.
+            Dim guia = bd.Formulario("FrmDocumentos")
+            guia.Tag = New String() {"2", Nothing, Nothing, Nothing}
+            guia.Show()
+            guia.NuevoDocumento()
+            DocumentosTests.Campo(guia, "txtRutcte").Text = "96555444"
+            guia.Consulta_Cte(False)
+            guia.AgregarArticulo("0101001", 3D)
+            DocumentosTests.Campo(guia, "txtNuminv").Text = "2004"
+            Assert.True(guia.Grabar())
+            guia.Close()
+
+            Dim frm = bd.Formulario("FrmFacturarGuiasDespacho")
+            frm.Show()
+            DocumentosTests.Campo(frm, "TxtRutcte").Text = "96555444"
+            frm.CargarGuias()
+            Dim guias As Data.DataTable = DocumentosTests.Campo(frm, "DgvGuias").DataSource
+            Assert.Equal(2, guias.Rows.Count)
+            For Each fila As Data.DataRow In guias.Rows
+                fila("Sel") = True
+            Next
+            Assert.True(frm.Facturar(1, "1005"), String.Join(" | ", avisos.Textos))
+
+            Assert.Equal(0, CType(DocumentosTests.Campo(frm, "DgvGuias").DataSource, Data.DataTable).Rows.Count)
+            ' 8 screwdrivers of 2002 and 3 hammers of 2004: 50000 net.
+            Assert.Equal("59500", DocumentosTests.Valor(bd, "SELECT CAST(total AS int) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1005"))
+            Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 50 AND numinv IN (2002, 2004) AND tip_con = 1 AND doc_con = 1005"))
+            Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venReferencias WHERE codsii = 33 AND numinv = 1005 AND codsiiref = 52"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FacturarGuias_SinGuiaElegida_NoGraba()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmFacturarGuiasDespacho")
+            frm.Show()
+            DocumentosTests.Campo(frm, "TxtRutcte").Text = "96555444"
+            frm.CargarGuias()
+            Assert.False(frm.Facturar(1, "1005"))
+            Assert.Single(avisos.Textos)
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND numinv = 1005"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RegistroBoletas_Folios100a120_GrabadosLeidosYSinSolaparOtroRango()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmRegistroBoletas")
+            frm.Show()
+            DocumentosTests.Campo(frm, "CmbCoddoc").SelectedValue = 7
+            DocumentosTests.Campo(frm, "TxtNumIni").Value = 100
+            DocumentosTests.Campo(frm, "TxtNumFin").Value = 120
+            DocumentosTests.Campo(frm, "TxtTotal").Value = 119000
+            Assert.True(frm.Grabar(), String.Join(" | ", avisos.Textos))
+            Assert.Equal("120|100000|19000", DocumentosTests.Valor(bd, "SELECT CAST(numinvfin AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 7 AND numinv = 100"))
+
+            ' Folios 110-130 overlap the saved range: refused.
+            DocumentosTests.Campo(frm, "TxtNumIni").Value = 110
+            DocumentosTests.Campo(frm, "TxtNumFin").Value = 130
+            Assert.False(frm.Grabar())
+            Assert.Single(avisos.Textos)
+            frm.Close()
+
+            ' As MP.17 opens a row of the receipts grid: the range by its first folio.
+            Dim abierto = bd.Formulario("FrmRegistroBoletas")
+            abierto.Tag = New String() {"7", "100", "120"}
+            abierto.Show()
+            Assert.Equal(120, DocumentosTests.Campo(abierto, "TxtNumFin").Value)
+            Assert.Equal(119000, DocumentosTests.Campo(abierto, "TxtTotal").Value)
+            Assert.True(abierto.Eliminar())
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 7"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LibroVentasElectronico_ArchivoDelMes_UnaLineaPorDocumentoYElResumen()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmLibroVentasElectronico")
+            frm.Show()
+            frm.Generar()
+
+            ' In the demo's ledger folder (VenParametros.directorio3) beside the program.
+            Dim archivo = IO.Path.Combine("LibroVentas", "LVENTA" & Date.Today.ToString("MM") & Date.Today.Year & ".TXT")
+            Dim lineas = IO.File.ReadAllLines(archivo)
+            IO.File.Delete(archivo)
+            ' A line per document of the month, then the header, then the totals by type (three invoices).
+            Dim detalle = lineas.TakeWhile(Function(l) l <> "~").ToList()
+            Assert.Equal(DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10"), CStr(detalle.Count))
+            Assert.Contains(detalle, Function(l) l.StartsWith("33|1001|") AndAlso l.Contains("|0119000"))
+            Assert.Contains(lineas, Function(l) l.StartsWith("33|3||0|145000|27550||172550|"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cancelaciones_PagoDeLaMitad_SaldoBajaYUnPagoMayorLoDejaNegativo()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' As the payments grid opens it on exempt invoice 501 (total 50000, balance 20000).
+            Dim frm = bd.Formulario("FrmCancelaciones")
+            bd.Variable("numerodoc") = "501"
+            bd.Variable("codigodoc") = "34"
+            bd.Variable("rut") = 96555444
+            bd.Variable("dvrut") = "0"
+            frm.saldoDocumento = 20000D
+            frm.Show()
+            Assert.Equal(20000.0, DocumentosTests.Campo(frm, "TxtMonto").Value)
+            DocumentosTests.Campo(frm, "TxtMonto").Value = 10000.0
+            Assert.False(frm.Grabar())
+            DocumentosTests.Campo(frm, "TxtCodpag").Text = "1"
+            Assert.True(frm.Grabar(), String.Join(" | ", avisos.Textos))
+            Assert.Equal("10000", DocumentosTests.Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
+
+            DocumentosTests.Campo(frm, "TxtMonto").Value = 15000.0
+            Assert.True(frm.Grabar())
+            Assert.Equal("-5000", DocumentosTests.Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
+            Assert.Equal("25000|2", DocumentosTests.Valor(bd, "SELECT CAST(CAST(SUM(monto) AS int) AS varchar) + '|' + CAST(COUNT(*) AS varchar) FROM pagodocumentos WHERE ndcto = 501 AND tipondcto = 34 AND rut = 96555444"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Centralizacion_DelDia_ComprobanteCuadradoYDescentralizarloDesmarca()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' The ribbon opens the default instances, whose dates the marking procedures read.
+            Dim frm = Predeterminado(bd, "FrmCentralizacion")
+            frm.Show()
+            Assert.True(frm.Centralizar(7), String.Join(" | ", avisos.Textos))
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND comprobante <> 7"))
+            ' One balanced voucher of type 3: debits equal credits.
+            Assert.Equal("3|0", DocumentosTests.Valor(bd, "SELECT CAST(MIN(tipo) AS varchar) + '|' + CAST(CAST(SUM(debe) - SUM(haber) AS int) AS varchar) FROM conComprobantes WHERE numero = 7 AND sistema = 'VEN' HAVING COUNT(*) > 0"))
+            ' Nothing left to centralize in the period.
+            Assert.False(frm.Centralizar(8))
+
+            Dim des = Predeterminado(bd, "FrmDescentralizacion")
+            des.Show()
+            DocumentosTests.Campo(des, "TxtNumero").Value = 7
+            Assert.True(des.Descentralizar())
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM conComprobantes"))
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND comprobante <> 0"))
+        End Using
+    End Sub
+
+    ' The form's default instance (My.Forms), with the program's globals set as its start sets them.
+    Private Shared Function Predeterminado(ByVal bd As BaseDemo, ByVal nombre As String) As Object
+        CType(bd.Formulario(nombre), IDisposable).Dispose()
+        Dim mio = bd.Nuevo("Registro").GetType().Assembly.GetType("Sistema_de_Ventas.My.MyProject")
+        Dim formularios = mio.GetProperty("Forms", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing)
+        Return formularios.GetType().GetProperty(nombre).GetValue(formularios)
+    End Function
+
+    <Fact>
+    Public Sub ValesFacturados_SoloLosValesDePedidosFacturados()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmValesFacturados")
+            frm.Show()
+            Dim vales As Data.DataTable = DocumentosTests.Campo(frm, "DgvVales").DataSource
+            Assert.Equal("7002", vales.Rows.Cast(Of Data.DataRow)().Single()("vale").ToString)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaldoDocumentos_LeeYGrabaElSaldoDeUnaFactura()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmSaldoDocumentos")
+            frm.Show()
+            DocumentosTests.Campo(frm, "CmbCoddoc").SelectedValue = 2
+            DocumentosTests.Campo(frm, "TxtNumero").Value = 501
+            Assert.True(frm.Consulta())
+            Assert.Equal(20000.0, DocumentosTests.Campo(frm, "TxtSaldo").Value)
+            DocumentosTests.Campo(frm, "TxtSaldo").Value = 5000.0
+            Assert.True(frm.Grabar())
+            Assert.Equal("5000", DocumentosTests.Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
+
+            DocumentosTests.Campo(frm, "TxtNumero").Value = 999
+            Assert.False(frm.Consulta())
+            Assert.False(frm.Grabar())
+        End Using
+    End Sub
+
+End Class
