@@ -223,7 +223,10 @@ CREATE TABLE venEstacionamiento (
     tipo int NOT NULL DEFAULT 0,
     estadia int NULL,
     numBoleta bigint NULL,
-    monto decimal(18,2) NULL
+    monto decimal(18,2) NULL,
+    idDescuento bigint NULL,
+    codDocDescuento varchar(255) NULL,
+    montoDescuento decimal(18,2) NULL
 )
 INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt, salida, usuarioSal, salidaok, estadia, numBoleta, monto)
 VALUES ('000000000001', 'ABCD12', GETDATE(), 'DEMO', GETDATE(), 'DEMO', 1, 100, 3001, 2500)

@@ -24,6 +24,8 @@ Partial Class FrmEstacionamientoEntrada
     Private Sub InitializeComponent()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.txtPatente = New System.Windows.Forms.TextBox()
+        Me.BtnIngresar = New DevComponents.DotNetBar.ButtonX()
+        Me.LblMensaje = New DevComponents.DotNetBar.LabelX()
         Me.SuspendLayout()
         '
         'Label2
@@ -40,12 +42,36 @@ Partial Class FrmEstacionamientoEntrada
         Me.txtPatente.Name = "txtPatente"
         Me.txtPatente.Size = New System.Drawing.Size(200, 20)
         Me.txtPatente.TabIndex = 1
+        Me.txtPatente.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtPatente.MaxLength = 10
+        '
+        'BtnIngresar
+        '
+        Me.BtnIngresar.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.BtnIngresar.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
+        Me.BtnIngresar.Location = New System.Drawing.Point(228, 72)
+        Me.BtnIngresar.Name = "BtnIngresar"
+        Me.BtnIngresar.Size = New System.Drawing.Size(120, 30)
+        Me.BtnIngresar.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.BtnIngresar.TabIndex = 2
+        Me.BtnIngresar.Text = "Ingresar"
+        '
+        'LblMensaje
+        '
+        Me.LblMensaje.BackColor = System.Drawing.Color.Transparent
+        Me.LblMensaje.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LblMensaje.Location = New System.Drawing.Point(12, 106)
+        Me.LblMensaje.Name = "LblMensaje"
+        Me.LblMensaje.Size = New System.Drawing.Size(336, 23)
+        Me.LblMensaje.TabIndex = 3
         '
         'FrmEstacionamientoEntrada
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(384, 140)
+        Me.Controls.Add(Me.LblMensaje)
+        Me.Controls.Add(Me.BtnIngresar)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.txtPatente)
         Me.Name = "FrmEstacionamientoEntrada"
@@ -57,4 +83,6 @@ Partial Class FrmEstacionamientoEntrada
     End Sub
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents txtPatente As System.Windows.Forms.TextBox
+    Friend WithEvents BtnIngresar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LblMensaje As DevComponents.DotNetBar.LabelX
 End Class

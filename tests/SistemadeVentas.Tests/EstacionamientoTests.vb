@@ -1,0 +1,98 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' The parking screens on the demo database (BaseDemo): the entry by plate with its black and white lists and
+''' ticket, the exit priced from the parking price list and charged through the point-of-sale receipt.
+''' </summary>
+Public Class EstacionamientoTests
+
+    ''' <summary>
+    ''' Runs the form's method named, answering every message box it opens with its first button; returns the
+    ''' texts of the boxes, one a line.
+    ''' </summary>
+    Private Shared Function Ejecutar(ByVal form As Form, ByVal metodo As String, ByVal ParamArray args() As Object) As String
+        Dim textos As New Text.StringBuilder()
+        Dim reloj As New Timer With {.Interval = 50}
+        AddHandler reloj.Tick, Sub()
+                                   For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                       textos.AppendLine(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
+                                       caja.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).First().PerformClick()
+                                   Next
+                               End Sub
+        reloj.Start()
+        Try
+            form.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(form, If(args.Length = 0, {Nothing, EventArgs.Empty}, args))
+        Finally
+            reloj.Stop()
+        End Try
+        Return textos.ToString()
+    End Function
+
+    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As Object
+        Using cn As New SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return New SqlClient.SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Entrada_ListaNegraRechazadaListaBlancaYTicket()
+        Using bd As New BaseDemo()
+            Dim form = CType(bd.Formulario("FrmEstacionamientoEntrada"), Form)
+            Dim impresora = "estacionamiento-" & Guid.NewGuid().ToString("N")
+            bd.Variable("imp_Estacionamiento") = impresora
+            form.Show()
+            Dim patente = form.Controls("txtPatente")
+            Assert.Contains("Ingrese la patente", Ejecutar(form, "BtnIngresar_Click"))
+            patente.Text = "bbbb99"
+            Assert.Contains("lista negra", Ejecutar(form, "BtnIngresar_Click"))
+            Assert.Equal(0L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM venEstacionamiento WHERE patente = 'BBBB99'")))
+
+            bd.Ejecutar("INSERT INTO venEstacionamientoListaBlanca (patente, descripcion) VALUES ('CCCC11', 'SOCIO')")
+            patente.Text = "cccc11"
+            Assert.Equal("", Ejecutar(form, "BtnIngresar_Click"))
+            Dim cod = Convert.ToInt64(Valor(bd, "SELECT codEstacionamiento FROM venEstacionamiento WHERE patente = 'CCCC11' AND salida IS NULL AND tipo = 1"))
+            Assert.Equal(cod.ToString("000000000000"), Valor(bd, "SELECT codbar FROM venEstacionamiento WHERE patente = 'CCCC11'"))
+            Dim ticket = File.ReadAllText(Path.Combine(If(Environment.GetEnvironmentVariable("PRINTER_SPOOL_DIR"), "/tmp"), impresora & ".prn"))
+            Assert.Contains("Patente: CCCC11", ticket)
+            Assert.Contains(cod.ToString("000000000000"), ticket)
+
+            patente.Text = "CCCC11"
+            Assert.Contains("ya ingreso", Ejecutar(form, "BtnIngresar_Click"))
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Salida_PrecioDeLaListaDelaPatenteConTopeYCobro()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("UPDATE VenParametros SET estArticulo = 'EST'")
+            bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (1, 'EST', 25, 30)")
+            bd.Ejecutar("INSERT INTO venListaEncabezadoRango (codlis, nomlis) VALUES (2, 'CONVENIO')")
+            bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (2, 'EST', 17, 20)")
+            bd.Ejecutar("INSERT INTO venEstacionamientoListaPrecios (patente, descripcion, listaPrecios, topePago) VALUES ('DDDD22', 'CONVENIO', 2, 1000)")
+            bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt) VALUES ('X1', 'EEEE33', DATEADD(minute, -60, GETDATE()), 'DEMO')")
+            bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt) VALUES ('X2', 'DDDD22', DATEADD(minute, -60, GETDATE()), 'DEMO')")
+            Dim form = CType(bd.Formulario("FrmEstacionamientoSalida"), Form)
+            form.Show()
+            Assert.Contains("Ingrese la patente", Ejecutar(form, "ConsultarPatenteExterna", ""))
+            Assert.Contains("Consulte primero", Ejecutar(form, "BtnCobrar_Click"))
+
+            ' The general list: 60 minutes at 30; the placeholder receipt refuses the line (its message).
+            Ejecutar(form, "ConsultarPatenteExterna", "eeee33")
+            Assert.Contains("$1.800", form.Controls("LblTotal").Text)
+            Assert.Contains("FrmEstacionamientoSalida(136)", Ejecutar(form, "BtnCobrar_Click"))
+            Assert.Equal(1800D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE codbar = 'X1'")))
+            Assert.Equal(60L, Convert.ToInt64(Valor(bd, "SELECT estadia FROM venEstacionamiento WHERE codbar = 'X1' AND salida IS NOT NULL")))
+
+            ' The plate's own list: 60 minutes at 20, held to its cap of 1000; found by its ticket's bar code.
+            Ejecutar(form, "ConsultarPatenteExterna", "X2")
+            Assert.Contains("$1.000", form.Controls("LblTotal").Text)
+            Ejecutar(form, "BtnCobrar_Click")
+            Assert.Equal(1000D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE codbar = 'X2'")))
+            Assert.Contains("No existe un ingreso pendiente", Ejecutar(form, "ConsultarPatenteExterna", "DDDD22"))
+            form.Close()
+        End Using
+    End Sub
+End Class
