@@ -22,13 +22,43 @@ Partial Class FrmEstacionamientoGrillaSimple
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.DgvSumario = New DevComponents.DotNetBar.Controls.DataGridViewX()
+        Me.LblPendientes = New DevComponents.DotNetBar.LabelX()
+        Me.TmrRefrescar = New System.Windows.Forms.Timer(Me.components)
         Me.SuspendLayout()
+        '
+        'DgvSumario
+        '
+        Me.DgvSumario.AllowUserToAddRows = False
+        Me.DgvSumario.AllowUserToDeleteRows = False
+        Me.DgvSumario.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.DgvSumario.Location = New System.Drawing.Point(6, 30)
+        Me.DgvSumario.Name = "DgvSumario"
+        Me.DgvSumario.ReadOnly = True
+        Me.DgvSumario.Size = New System.Drawing.Size(368, 200)
+        Me.DgvSumario.TabIndex = 1
+        '
+        'LblPendientes
+        '
+        Me.LblPendientes.BackColor = System.Drawing.Color.Transparent
+        Me.LblPendientes.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LblPendientes.Location = New System.Drawing.Point(6, 4)
+        Me.LblPendientes.Name = "LblPendientes"
+        Me.LblPendientes.Size = New System.Drawing.Size(200, 23)
+        Me.LblPendientes.TabIndex = 0
+        '
+        'TmrRefrescar
+        '
+        Me.TmrRefrescar.Interval = 5000
         '
         'FrmEstacionamientoGrillaSimple
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(380, 236)
+        Me.Controls.Add(Me.DgvSumario)
+        Me.Controls.Add(Me.LblPendientes)
         Me.Name = "FrmEstacionamientoGrillaSimple"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Resumen Estacionamiento"
@@ -36,4 +66,7 @@ Partial Class FrmEstacionamientoGrillaSimple
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents DgvSumario As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents LblPendientes As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TmrRefrescar As System.Windows.Forms.Timer
 End Class

@@ -1,5 +1,3 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
 Public Class FrmFechaHoraDeuda
     ' The caller builds the debt date from fechaGenerarDeuda and horaGenerarDeuda after OK.
     Private Sub BtnAceptar_Click(sender As Object, e As EventArgs) Handles BtnAceptar.Click

@@ -95,4 +95,35 @@ Public Class EstacionamientoTests
             form.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Vistas_ListasBlancaNegraYPreciosAltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = CType(bd.Formulario("FrmEstacionamientoGrillas"), Form)
+            form.Show()
+            Dim lista = CType(form.Controls("CmbLista"), ComboBox)
+            Dim campo = Sub(nombre As String, texto As String) form.Controls(nombre).Text = texto
+            Assert.Contains("Ingrese la patente", Ejecutar(form, "BtnGuardar_Click"))
+            campo("TxtPatente", "ffff44") : campo("TxtDescripcion", "SOCIO")
+            Ejecutar(form, "BtnGuardar_Click")
+            campo("TxtDescripcion", "SOCIO ANUAL")
+            Ejecutar(form, "BtnGuardar_Click")
+            Assert.Equal("SOCIO ANUAL", Valor(bd, "SELECT descripcion FROM venEstacionamientoListaBlanca WHERE patente = 'FFFF44'"))
+            lista.SelectedIndex = 1
+            Ejecutar(form, "BtnGuardar_Click")
+            Assert.Equal(2L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM venEstacionamientoListaNegra")))
+            Ejecutar(form, "BtnEliminar_Click")
+            Assert.Equal(1L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM venEstacionamientoListaNegra")))
+            lista.SelectedIndex = 2
+            campo("TxtLista", "")
+            Assert.Contains("lista de precios", Ejecutar(form, "BtnGuardar_Click"))
+            campo("TxtLista", "1") : campo("TxtTope", "3000")
+            Ejecutar(form, "BtnGuardar_Click")
+            campo("TxtTope", "2500")
+            Ejecutar(form, "BtnGuardar_Click")
+            Assert.Equal(2500L, Convert.ToInt64(Valor(bd, "SELECT topePago FROM venEstacionamientoListaPrecios WHERE patente = 'FFFF44'")))
+            Assert.Equal(1, CType(form.Controls("DgvLista"), DataGridView).Rows.Count)
+            form.Close()
+        End Using
+    End Sub
 End Class
