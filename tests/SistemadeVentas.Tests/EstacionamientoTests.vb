@@ -126,4 +126,88 @@ Public Class EstacionamientoTests
             form.Close()
         End Using
     End Sub
+
+    ''' <summary>Answers the first visible form of the type named, once, from the thread's message loop.</summary>
+    Private Shared Sub Responder(ByVal nombre As String, ByVal accion As Action(Of Form))
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = nombre AndAlso x.Visible)
+                               If f Is Nothing Then Exit Sub
+                               t.Stop()
+                               accion(f)
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Sub Tarifa(ByVal bd As BaseDemo, ByVal ParamArray estadias() As String)
+        bd.Ejecutar("UPDATE VenParametros SET estArticulo = 'EST'")
+        bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (1, 'EST', 25, 30)")
+        For Each estadia In estadias
+            bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt) VALUES ('" & estadia.Split(":"c)(0) & "', '" &
+                        estadia.Split(":"c)(0) & "', DATEADD(minute, -" & estadia.Split(":"c)(1) & ", GETDATE()), 'DEMO')")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Salida_DescuentoPorBoletaDeCompraUnaSolaVez()
+        Using bd As New BaseDemo()
+            Tarifa(bd, "HHHH66:60", "JJJJ77:60")
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim form = CType(bd.Formulario("FrmEstacionamientoSalida"), Form)
+                    Dim formularios = form.GetType().Assembly.GetType("Sistema_de_Ventas.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+                    formularios.FrmMenuPrincipal.unRegistro = bd.Nuevo("Registro")
+                    form.Show()
+                    ' A purchase of $15.000 today (prefix 990, amount at 10, month, day, hour, minute) takes 30 free minutes.
+                    Dim codigo = "9900000000" & "0015000" & "000" & Date.Today.ToString("MMdd") & "1030"
+                    Dim escanear = Sub(f As Form)
+                                       Dim caja = f.Controls.Find("Label1", True).First()
+                                       caja.Text = codigo
+                                       f.GetType().GetMethod("Label1_KeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {caja, New KeyPressEventArgs(ChrW(13))})
+                                       Dim aceptar = f.Controls.Find("btnAceptar", True).First()
+                                       aceptar.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(aceptar, {EventArgs.Empty})
+                                       If f.Visible Then f.Close()
+                                   End Sub
+                    Ejecutar(form, "ConsultarPatenteExterna", "HHHH66")
+                    Responder("FrmEstacionamientoMensaje", escanear)
+                    Ejecutar(form, "BtnDescuento_Click")
+                    Assert.Contains("$900", form.Controls("LblDescuento").Text)
+                    Ejecutar(form, "BtnCobrar_Click")
+                    Assert.Equal(900D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE patente = 'HHHH66'")))
+                    Assert.Equal(codigo, Valor(bd, "SELECT codDocDescuento FROM venEstacionamiento WHERE patente = 'HHHH66'"))
+
+                    ' The same receipt again: refused as used, and the stay keeps its full price.
+                    Ejecutar(form, "ConsultarPatenteExterna", "JJJJ77")
+                    Responder("FrmEstacionamientoMensaje", escanear)
+                    Assert.Contains("Documento ya usado (patente HHHH66", Ejecutar(form, "BtnDescuento_Click"))
+                    Assert.Contains("$1.800", form.Controls("LblTotal").Text)
+                    form.Close()
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GenerarDeuda_CierraLosPendientesALaFechaYHoraElegidas()
+        Using bd As New BaseDemo()
+            Tarifa(bd, "KKKK88:100")
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    Dim miembro = Function(nombre As String) menu.GetType().GetProperty(nombre, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(menu)
+                    miembro("rbEstValesPendientes").Checked = True
+                    miembro("btnGrillaEstacionamiento").GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(miembro("btnGrillaEstacionamiento"), {EventArgs.Empty})
+                    Dim fin = Date.Now.AddMinutes(20)
+                    Responder("FrmFechaHoraDeuda", Sub(f)
+                                                       CType(f.Controls("DtpFecha"), DateTimePicker).Value = fin.Date
+                                                       CType(f.Controls("DtpHora"), DateTimePicker).Value = fin
+                                                       CType(f.Controls("BtnAceptar"), Button).PerformClick()
+                                                   End Sub)
+                    Assert.Contains("Deuda generada correctamente para 2 registros", Ejecutar(CType(menu, Form), "BtnGenerarDeuda_Click"))
+                    menu.Dispose()
+                End Sub)
+            Assert.Equal(120L, Convert.ToInt64(Valor(bd, "SELECT estadia FROM VenEstacionamientoDeuda WHERE patente = 'KKKK88'")))
+            Assert.Equal(3600D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM VenEstacionamientoDeuda WHERE patente = 'KKKK88'")))
+            Assert.Equal(0D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE patente = 'KKKK88' AND salida IS NOT NULL")))
+        End Using
+    End Sub
 End Class
