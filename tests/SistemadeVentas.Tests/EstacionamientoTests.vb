@@ -1,0 +1,213 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' The parking screens on the demo database (BaseDemo): the entry by plate with its black and white lists and
+''' ticket, the exit priced from the parking price list and charged through the point-of-sale receipt.
+''' </summary>
+Public Class EstacionamientoTests
+
+    ''' <summary>
+    ''' Runs the form's method named, answering every message box it opens with its first button; returns the
+    ''' texts of the boxes, one a line.
+    ''' </summary>
+    Private Shared Function Ejecutar(ByVal form As Form, ByVal metodo As String, ByVal ParamArray args() As Object) As String
+        Dim textos As New Text.StringBuilder()
+        Dim reloj As New Timer With {.Interval = 50}
+        AddHandler reloj.Tick, Sub()
+                                   For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                       textos.AppendLine(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
+                                       caja.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).First().PerformClick()
+                                   Next
+                               End Sub
+        reloj.Start()
+        Try
+            form.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(form, If(args.Length = 0, {Nothing, EventArgs.Empty}, args))
+        Finally
+            reloj.Stop()
+        End Try
+        Return textos.ToString()
+    End Function
+
+    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As Object
+        Using cn As New SqlClient.SqlConnection(bd.StrCon)
+            cn.Open()
+            Return New SqlClient.SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Entrada_ListaNegraRechazadaListaBlancaYTicket()
+        Using bd As New BaseDemo()
+            Dim form = CType(bd.Formulario("FrmEstacionamientoEntrada"), Form)
+            Dim impresora = "estacionamiento-" & Guid.NewGuid().ToString("N")
+            bd.Variable("imp_Estacionamiento") = impresora
+            form.Show()
+            Dim patente = form.Controls("txtPatente")
+            Assert.Contains("Ingrese la patente", Ejecutar(form, "BtnIngresar_Click"))
+            patente.Text = "bbbb99"
+            Assert.Contains("lista negra", Ejecutar(form, "BtnIngresar_Click"))
+            Assert.Equal(0L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM venEstacionamiento WHERE patente = 'BBBB99'")))
+
+            bd.Ejecutar("INSERT INTO venEstacionamientoListaBlanca (patente, descripcion) VALUES ('CCCC11', 'SOCIO')")
+            patente.Text = "cccc11"
+            Assert.Equal("", Ejecutar(form, "BtnIngresar_Click"))
+            Dim cod = Convert.ToInt64(Valor(bd, "SELECT codEstacionamiento FROM venEstacionamiento WHERE patente = 'CCCC11' AND salida IS NULL AND tipo = 1"))
+            Assert.Equal(cod.ToString("000000000000"), Valor(bd, "SELECT codbar FROM venEstacionamiento WHERE patente = 'CCCC11'"))
+            Dim ticket = File.ReadAllText(Path.Combine(If(Environment.GetEnvironmentVariable("PRINTER_SPOOL_DIR"), "/tmp"), impresora & ".prn"))
+            Assert.Contains("Patente: CCCC11", ticket)
+            Assert.Contains(cod.ToString("000000000000"), ticket)
+
+            patente.Text = "CCCC11"
+            Assert.Contains("ya ingreso", Ejecutar(form, "BtnIngresar_Click"))
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Salida_PrecioDeLaListaDelaPatenteConTopeYCobro()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("UPDATE VenParametros SET estArticulo = 'EST'")
+            bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (1, 'EST', 25, 30)")
+            bd.Ejecutar("INSERT INTO venListaEncabezadoRango (codlis, nomlis) VALUES (2, 'CONVENIO')")
+            bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (2, 'EST', 17, 20)")
+            bd.Ejecutar("INSERT INTO venEstacionamientoListaPrecios (patente, descripcion, listaPrecios, topePago) VALUES ('DDDD22', 'CONVENIO', 2, 1000)")
+            bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt) VALUES ('X1', 'EEEE33', DATEADD(minute, -60, GETDATE()), 'DEMO')")
+            bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt) VALUES ('X2', 'DDDD22', DATEADD(minute, -60, GETDATE()), 'DEMO')")
+            Dim form = CType(bd.Formulario("FrmEstacionamientoSalida"), Form)
+            form.Show()
+            Assert.Contains("Ingrese la patente", Ejecutar(form, "ConsultarPatenteExterna", ""))
+            Assert.Contains("Consulte primero", Ejecutar(form, "BtnCobrar_Click"))
+
+            ' The general list: 60 minutes at 30; the placeholder receipt refuses the line (its message).
+            Ejecutar(form, "ConsultarPatenteExterna", "eeee33")
+            Assert.Contains("$1.800", form.Controls("LblTotal").Text)
+            Assert.Contains("FrmEstacionamientoSalida(136)", Ejecutar(form, "BtnCobrar_Click"))
+            Assert.Equal(1800D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE codbar = 'X1'")))
+            Assert.Equal(60L, Convert.ToInt64(Valor(bd, "SELECT estadia FROM venEstacionamiento WHERE codbar = 'X1' AND salida IS NOT NULL")))
+
+            ' The plate's own list: 60 minutes at 20, held to its cap of 1000; found by its ticket's bar code.
+            Ejecutar(form, "ConsultarPatenteExterna", "X2")
+            Assert.Contains("$1.000", form.Controls("LblTotal").Text)
+            Ejecutar(form, "BtnCobrar_Click")
+            Assert.Equal(1000D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE codbar = 'X2'")))
+            Assert.Contains("No existe un ingreso pendiente", Ejecutar(form, "ConsultarPatenteExterna", "DDDD22"))
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Vistas_ListasBlancaNegraYPreciosAltaEdicionBaja()
+        Using bd As New BaseDemo()
+            Dim form = CType(bd.Formulario("FrmEstacionamientoGrillas"), Form)
+            form.Show()
+            Dim lista = CType(form.Controls("CmbLista"), ComboBox)
+            Dim campo = Sub(nombre As String, texto As String) form.Controls(nombre).Text = texto
+            Assert.Contains("Ingrese la patente", Ejecutar(form, "BtnGuardar_Click"))
+            campo("TxtPatente", "ffff44") : campo("TxtDescripcion", "SOCIO")
+            Ejecutar(form, "BtnGuardar_Click")
+            campo("TxtDescripcion", "SOCIO ANUAL")
+            Ejecutar(form, "BtnGuardar_Click")
+            Assert.Equal("SOCIO ANUAL", Valor(bd, "SELECT descripcion FROM venEstacionamientoListaBlanca WHERE patente = 'FFFF44'"))
+            lista.SelectedIndex = 1
+            Ejecutar(form, "BtnGuardar_Click")
+            Assert.Equal(2L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM venEstacionamientoListaNegra")))
+            Ejecutar(form, "BtnEliminar_Click")
+            Assert.Equal(1L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM venEstacionamientoListaNegra")))
+            lista.SelectedIndex = 2
+            campo("TxtLista", "")
+            Assert.Contains("lista de precios", Ejecutar(form, "BtnGuardar_Click"))
+            campo("TxtLista", "1") : campo("TxtTope", "3000")
+            Ejecutar(form, "BtnGuardar_Click")
+            campo("TxtTope", "2500")
+            Ejecutar(form, "BtnGuardar_Click")
+            Assert.Equal(2500L, Convert.ToInt64(Valor(bd, "SELECT topePago FROM venEstacionamientoListaPrecios WHERE patente = 'FFFF44'")))
+            Assert.Equal(1, CType(form.Controls("DgvLista"), DataGridView).Rows.Count)
+            form.Close()
+        End Using
+    End Sub
+
+    ''' <summary>Answers the first visible form of the type named, once, from the thread's message loop.</summary>
+    Private Shared Sub Responder(ByVal nombre As String, ByVal accion As Action(Of Form))
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = nombre AndAlso x.Visible)
+                               If f Is Nothing Then Exit Sub
+                               t.Stop()
+                               accion(f)
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Sub Tarifa(ByVal bd As BaseDemo, ByVal ParamArray estadias() As String)
+        bd.Ejecutar("UPDATE VenParametros SET estArticulo = 'EST'")
+        bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (1, 'EST', 25, 30)")
+        For Each estadia In estadias
+            bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt) VALUES ('" & estadia.Split(":"c)(0) & "', '" &
+                        estadia.Split(":"c)(0) & "', DATEADD(minute, -" & estadia.Split(":"c)(1) & ", GETDATE()), 'DEMO')")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Salida_DescuentoPorBoletaDeCompraUnaSolaVez()
+        Using bd As New BaseDemo()
+            Tarifa(bd, "HHHH66:60", "JJJJ77:60")
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim form = CType(bd.Formulario("FrmEstacionamientoSalida"), Form)
+                    Dim formularios = form.GetType().Assembly.GetType("Sistema_de_Ventas.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+                    formularios.FrmMenuPrincipal.unRegistro = bd.Nuevo("Registro")
+                    form.Show()
+                    ' A purchase of $15.000 today (prefix 990, amount at 10, month, day, hour, minute) takes 30 free minutes.
+                    Dim codigo = "9900000000" & "0015000" & "000" & Date.Today.ToString("MMdd") & "1030"
+                    Dim escanear = Sub(f As Form)
+                                       Dim caja = f.Controls.Find("Label1", True).First()
+                                       caja.Text = codigo
+                                       f.GetType().GetMethod("Label1_KeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {caja, New KeyPressEventArgs(ChrW(13))})
+                                       Dim aceptar = f.Controls.Find("btnAceptar", True).First()
+                                       aceptar.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(aceptar, {EventArgs.Empty})
+                                       If f.Visible Then f.Close()
+                                   End Sub
+                    Ejecutar(form, "ConsultarPatenteExterna", "HHHH66")
+                    Responder("FrmEstacionamientoMensaje", escanear)
+                    Ejecutar(form, "BtnDescuento_Click")
+                    Assert.Contains("$900", form.Controls("LblDescuento").Text)
+                    Ejecutar(form, "BtnCobrar_Click")
+                    Assert.Equal(900D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE patente = 'HHHH66'")))
+                    Assert.Equal(codigo, Valor(bd, "SELECT codDocDescuento FROM venEstacionamiento WHERE patente = 'HHHH66'"))
+
+                    ' The same receipt again: refused as used, and the stay keeps its full price.
+                    Ejecutar(form, "ConsultarPatenteExterna", "JJJJ77")
+                    Responder("FrmEstacionamientoMensaje", escanear)
+                    Assert.Contains("Documento ya usado (patente HHHH66", Ejecutar(form, "BtnDescuento_Click"))
+                    Assert.Contains("$1.800", form.Controls("LblTotal").Text)
+                    form.Close()
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GenerarDeuda_CierraLosPendientesALaFechaYHoraElegidas()
+        Using bd As New BaseDemo()
+            Tarifa(bd, "KKKK88:100")
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    Dim miembro = Function(nombre As String) menu.GetType().GetProperty(nombre, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(menu)
+                    miembro("rbEstValesPendientes").Checked = True
+                    miembro("btnGrillaEstacionamiento").GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(miembro("btnGrillaEstacionamiento"), {EventArgs.Empty})
+                    Dim fin = Date.Now.AddMinutes(20)
+                    Responder("FrmFechaHoraDeuda", Sub(f)
+                                                       CType(f.Controls("DtpFecha"), DateTimePicker).Value = fin.Date
+                                                       CType(f.Controls("DtpHora"), DateTimePicker).Value = fin
+                                                       CType(f.Controls("BtnAceptar"), Button).PerformClick()
+                                                   End Sub)
+                    Assert.Contains("Deuda generada correctamente para 2 registros", Ejecutar(CType(menu, Form), "BtnGenerarDeuda_Click"))
+                    menu.Dispose()
+                End Sub)
+            Assert.Equal(120L, Convert.ToInt64(Valor(bd, "SELECT estadia FROM VenEstacionamientoDeuda WHERE patente = 'KKKK88'")))
+            Assert.Equal(3600D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM VenEstacionamientoDeuda WHERE patente = 'KKKK88'")))
+            Assert.Equal(0D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE patente = 'KKKK88' AND salida IS NOT NULL")))
+        End Using
+    End Sub
+End Class
