@@ -439,22 +439,6 @@ WHERE p.coddoc = @tipo AND (@codigo = 0 OR p.unineg = @codigo)
     AND p.fecha_ingreso >= @fecini AND p.fecha_ingreso < DATEADD(day, 1, @fecfin)
 ORDER BY p.unineg, p.numdoc
 GO
--- The sales book (Informe 14, 1): the sales documents between two dates of one branch (0: all), with
--- their document type. Called with impuestos 1 it lists the additional taxes, of which the demo has
--- none.
-CREATE PROCEDURE sp_venLibro_Venta @fechai datetime, @fechaf datetime, @sucursal int, @check_seg int,
-    @periodo varchar(10), @mes varchar(10), @impuestos int = 0
-AS
-SELECT e.fecdoc, e.coddoc, e.codsii, d.nomdoc, d.nomdoc AS alias_doc, e.numinv, e.numinv AS numdoc,
-    e.rutcte, c.digcte, c.nomcte, e.exento, e.neto, e.iva, e.totimpadi, e.descuentos, e.total, 'VENTAS' AS libro,
-    1 AS cantidaddoc
-FROM venEncabezado e
-INNER JOIN VenDocumentos d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc
-LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
-WHERE e.grudoc = 10 AND @impuestos = 0 AND (@sucursal = 0 OR e.codsuc = @sucursal)
-    AND e.fecdoc >= @fechai AND e.fecdoc < DATEADD(day, 1, @fechaf)
-ORDER BY e.codsii, e.numinv
-GO
 -- Sales lines by analysis and business unit (Informe 21): the lines of the sales documents between two
 -- dates with their client; analysis, business unit, branch and client 0 mean all.
 CREATE PROCEDURE sp_venEstadisticas @analisis int, @unineg int, @codsuc int, @fecini datetime, @fecfin datetime, @cliente int,

@@ -153,20 +153,3 @@ FROM venEncabezado AS e
     LEFT JOIN venDocumentosSii AS r3 ON r3.codsii = e.tipref3
 WHERE e.grudoc = @grudoc AND e.coddoc = @coddoc AND e.numinv = @numdoc
 GO
--- The article look-up (AyuConsultaArticulos, tipo 1): articles whose code or alternative code starts with
--- @codbus, whose name holds @nomart and whose family / sub-family code or name match.
-CREATE PROCEDURE sp_invArticulos_5 @tipo int, @codbus varchar(30), @codalt varchar(30), @nomart varchar(200), @nomfam varchar(100),
-    @nomsub varchar(100), @codfam varchar(10), @codsub varchar(10), @codbod int = 0, @exacta int, @compuestos int = 0, @facturables int = 0,
-    @balanza int, @origen int, @sistema varchar(20), @activo int = 1, @nomart2 varchar(200), @marca varchar(100), @codlis int
-AS
-SELECT a.codbus, a.codart, a.codfam, a.codsub, a.nomart, '' AS nomart2, a.codalt, 'UN' AS abruni, a.precio, a.stogen, a.stogen AS saltot,
-    a.costo, 0 AS controlstock, 'N/A' AS sistema, 0 AS kit, '' AS marca, f.nomfam, s.nomsub
-FROM InvArticulos AS a
-    LEFT JOIN InvFamilia AS f ON f.codfam = a.codfam
-    LEFT JOIN InvSubFamilia AS s ON s.codfam = a.codfam AND s.codsub = a.codsub
-WHERE (a.codbus LIKE @codbus + '%' OR ISNULL(a.codalt, '') LIKE @codalt + '%')
-    AND a.nomart LIKE '%' + @nomart + '%'
-    AND (@codfam = '' OR a.codfam = @codfam OR f.nomfam LIKE '%' + @nomfam + '%')
-    AND (@codsub = '' OR a.codsub = @codsub OR s.nomsub LIKE '%' + @nomsub + '%')
-ORDER BY a.codbus
-GO

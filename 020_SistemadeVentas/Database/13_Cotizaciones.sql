@@ -172,7 +172,7 @@ CREATE PROCEDURE sp_invArticulos_5 @tipo int, @codbus varchar(30), @codalt varch
     @nomart2 varchar(200), @marca varchar(100), @codlis int
 AS
 SELECT a.codbus, a.codalt, a.nomart, '' AS nomart2, '' AS marca, f.nomfam, s.nomsub, 'N/A' AS sistema, 0 AS kit,
-    1 AS controlstock, a.costo, ISNULL(l.valor1, 0) AS precio,
+    0 AS controlstock, a.costo, ISNULL(l.valor1, 0) AS precio,
     ISNULL((SELECT SUM(k.saltot) FROM InvStock AS k WHERE k.codbus = a.codbus), 0) AS saltot, a.stogen,
     a.codart, a.codfam, a.codsub, '' AS abruni, 0 AS exento, 0 AS coduni, 0 AS medalt
 FROM InvArticulos AS a
