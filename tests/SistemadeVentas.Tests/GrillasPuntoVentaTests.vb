@@ -77,6 +77,8 @@ Public NotInheritable Class BaseDemo
             AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() xvfb.Kill()
         End If
         programa = Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "Sistema de Ventas.exe"))
+        ' ParametrosVen keeps the parameters read for 60 s (for any database): each test has a database of its own
+        programa.GetType("Sistema_de_Ventas.ParametrosVen").GetMethod("InvalidarCacheParametros").Invoke(Nothing, Nothing)
 
         Dim sonda As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         sonda.Start()
