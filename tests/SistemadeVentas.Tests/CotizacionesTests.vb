@@ -140,6 +140,24 @@ Public Class CotizacionesTests
     End Sub
 
     <Fact>
+    Public Sub Cotizacion_SeEliminaConSusLineas()
+        Using bd As New BaseDemo()
+            bd.Variable("abrirdoc") = True
+            bd.Variable("folio") = "101"
+            Dim frm = bd.Formulario("FrmCotizacion")
+            frm.Show()
+            Assert.Equal(1, Miembro(frm, "DgvDetalle").Rows.Count)
+            ' the question is answered Yes
+            AlAbrirse("MessageBoxForm", Sub(f) f.DialogResult = 6)
+            Miembro(frm, "BtnEliminar").PerformClick()
+            Assert.Equal(0, Convert.ToInt32(Escalar(bd, "SELECT COUNT(*) FROM cotNotaPedido WHERE coddoc = 1 AND numdoc = 101")))
+            Assert.Equal(0, Convert.ToInt32(Escalar(bd, "SELECT COUNT(*) FROM cotNotaPedidoDetalle WHERE coddoc = 1 AND numdoc = 101")))
+            Assert.Equal("", Miembro(frm, "txtNuminv").Text)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Cotizacion_SinClienteNoSeGraba()
         Using bd As New BaseDemo()
             Dim frm = bd.Formulario("FrmCotizacion")
