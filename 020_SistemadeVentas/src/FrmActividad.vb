@@ -17,7 +17,7 @@ Public Class FrmActividad
             Using dr = cmd.ExecuteReader()
                 If Not dr.Read() Then Return
                 TxtIdOportunidad.Text = dr("idOportunidad").ToString
-                MuestraTipo(CInt(dr("tipo")))
+                FrmMaestroCRM.Mostrar(2, CInt(dr("tipo")), TxtTipo, LblTipo)
                 DtpVencimiento.Value = CDate(dr("vencimiento"))
                 TxtResumen.Text = dr("resumen").ToString
                 TxtComentario.Text = dr("comentario").ToString
@@ -27,14 +27,8 @@ Public Class FrmActividad
         End Using
     End Sub
 
-    Private Sub MuestraTipo(tipo As Integer)
-        TxtTipo.Text = tipo.ToString
-        LblTipo.Text = FrmMaestroCRM.Descripcion(2, tipo)
-    End Sub
-
     Private Sub BtnTipo_Click(sender As Object, e As EventArgs) Handles BtnTipo.Click
-        Dim tipo As Integer = FrmMaestroCRM.Elegir(2)
-        If tipo > 0 Then MuestraTipo(tipo)
+        FrmMaestroCRM.Elegir(2, TxtTipo, LblTipo)
     End Sub
 
     ''' <summary>Saves the activity (estado 1 pending, 2 done); it needs a type.</summary>

@@ -10,17 +10,11 @@ Public Class FrmCambioEstado
     Private Sub FrmCambioEstado_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         oportunidad = New ClsOportunidad(StrCon)
         oportunidad.id = id
-        If oportunidad.LeerEstadoSeguimiento() Then MuestraEstado(oportunidad.estadoSeguimiento)
-    End Sub
-
-    Private Sub MuestraEstado(estado As Integer)
-        TxtEstado.Text = estado.ToString
-        LblEstado.Text = FrmMaestroCRM.Descripcion(0, estado)
+        If oportunidad.LeerEstadoSeguimiento() Then FrmMaestroCRM.Mostrar(0, oportunidad.estadoSeguimiento, TxtEstado, LblEstado)
     End Sub
 
     Private Sub BtnEstado_Click(sender As Object, e As EventArgs) Handles BtnEstado.Click
-        Dim estado As Integer = FrmMaestroCRM.Elegir(0)
-        If estado > 0 Then MuestraEstado(estado)
+        FrmMaestroCRM.Elegir(0, TxtEstado, LblEstado)
     End Sub
 
     Private Sub BtnAceptar_Click(sender As Object, e As EventArgs) Handles BtnAceptar.Click
