@@ -41,7 +41,6 @@ CREATE TABLE cobFormasPago (
     tippag varchar(10) NULL,
     tipo int NOT NULL DEFAULT 0,
     ctacontable varchar(50) NULL,
-    tipo int NOT NULL DEFAULT 0,
     activo int NOT NULL DEFAULT 1,
     notaCredito int NOT NULL DEFAULT 0,
     loging varchar(100) NULL,
