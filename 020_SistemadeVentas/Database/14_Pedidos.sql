@@ -69,6 +69,8 @@ UPDATE cotNotaPedido SET cotizacion = @cotizacion, fecha_ingreso = @fecha_ingres
     oportunidad = @oportunidad, url = @url, destinoBoleta = @destinoBoleta, logmod = @login, fecmod = GETDATE()
 WHERE coddoc = @coddoc AND numdoc = @numdoc
 DELETE FROM cotNotaPedidoDetalle WHERE coddoc = @coddoc AND numdoc = @numdoc
+IF @coddoc = 1 AND @oportunidad > 0
+    UPDATE crmOportunidad SET idCotizacion = @numdoc WHERE id = @oportunidad
 GO
 -- One line; a line with no idlinea gets "coddoc-numdoc-numlin".
 CREATE PROCEDURE sp_CotGraba_NotaPedido_Detalle @coddoc int, @numdoc bigint, @numlin int, @cod_articulo varchar(30),

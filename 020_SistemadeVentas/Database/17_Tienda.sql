@@ -1,4 +1,4 @@
--- Web-shop orders (FrmMenuPrincipal.28 Jumpseller, .36 WooCommerce): the look-ups of an order already
+-- Web-shop orders (FrmMenuPrincipal.28 Jumpseller, .36 WooCommerce) and the Klap terminal settings: the look-ups of an order already
 -- imported under its shop id, and of the article a shop line names (InvArticulos.idJumpSeller, which both
 -- shops' lines are matched on). The shops are off in the demo; README says how to turn them on.
 USE Prixus_76123456
@@ -26,4 +26,12 @@ GO
 -- The shops' ids of two demo articles.
 UPDATE InvArticulos SET idJumpSeller = 1001 WHERE codbus = '0101001'
 UPDATE InvArticulos SET idJumpSeller = 1002 WHERE codbus = '0101002'
+GO
+-- The Klap terminal settings that FrmKlapConf saves beside config.ini's [KLAP CONF] (KlapConf.Leer/Grabar).
+CREATE TABLE priKlapConf (
+    idTerminal varchar(50) NOT NULL PRIMARY KEY,
+    token varchar(500) NULL,
+    origen int NOT NULL DEFAULT 0,
+    supplierKey varchar(200) NULL
+)
 GO

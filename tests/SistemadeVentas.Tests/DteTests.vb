@@ -21,8 +21,9 @@ Public Class DteTests
         Using bd As New BaseDemo()
             Dim ruta = IO.Path.GetTempFileName()
             IO.File.WriteAllText(ruta, "<AUTORIZACION><CAF><DA><TD>39</TD></DA></CAF></AUTORIZACION>")
+            Dim antes = Valor(bd, "SELECT COUNT(*) FROM VENcaf WHERE codsii = 39")
             Assert.ThrowsAny(Of Exception)(Sub() bd.Formulario("FrmControlFolio").CargarCaf(ruta))
-            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM VENcaf WHERE codsii = 39"))
+            Assert.Equal(antes, Valor(bd, "SELECT COUNT(*) FROM VENcaf WHERE codsii = 39"))
         End Using
     End Sub
 
