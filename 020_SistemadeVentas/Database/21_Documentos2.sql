@@ -293,3 +293,14 @@ ELSE
         AND (@sucursal = 0 OR e.codloc = @sucursal)
     ORDER BY e.codsii, e.numinv
 GO
+-- Clscentralizacion.updatepagos: the period's payments (not advances or credit notes) take their voucher.
+CREATE PROCEDURE sp_Centralizacion_pagos_marca @fechaini datetime, @fechafin datetime, @tipo int, @ncompro int,
+    @fcompro datetime, @tcompro int
+AS
+UPDATE pagodocumentos SET c = 's', comprocontable = @ncompro, tipocontable = @tcompro, fechacontable = @fcompro
+WHERE c = 'n' AND tippag NOT IN (3, 4) AND CONVERT(date, fechamov) BETWEEN CONVERT(date, @fechaini) AND CONVERT(date, @fechafin)
+GO
+-- Demo accounts of the forms of payment (cash, debit card) for the payment vouchers.
+UPDATE cobFormasPago SET ctacontable = '1101001' WHERE codpag = 1
+UPDATE cobFormasPago SET ctacontable = '1101002' WHERE codpag = 2
+GO

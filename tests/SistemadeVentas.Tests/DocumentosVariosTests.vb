@@ -147,6 +147,21 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CentralizacionCaja_PagosDelDiaAUnComprobanteUnaVez()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Ejecutar("INSERT INTO pagodocumentos (id, ndcto, fpago, monto, fecha, rut, tippag, tipondcto, fechamov) VALUES (1, 501, 1, 10000, GETDATE(), 96555444, 1, 34, GETDATE())")
+            ' As BtnContabilizarCaja calls the default instance: check the module, then post the payments.
+            Dim frm = Predeterminado(bd, "FrmCentralizacionPrixus")
+            Assert.Equal(1, frm.Centralizar(True, ""))
+            Assert.Equal(1, frm.Centralizar(False, "VENPAGOS"))
+            Assert.Equal("1101001|10000|1104001|10000", DocumentosTests.Valor(bd, "SELECT CAST(d.cuenta AS varchar) + '|' + CAST(CAST(d.debe AS int) AS varchar) + '|' + CAST(h.cuenta AS varchar) + '|' + CAST(CAST(h.haber AS int) AS varchar) " &
+                "FROM conComprobantes d INNER JOIN conComprobantes h ON h.numero = d.numero AND h.linea = 2 WHERE d.linea = 1 AND d.sistema = 'VEN'"))
+            Assert.Equal("s|1", DocumentosTests.Valor(bd, "SELECT c + '|' + CAST(comprocontable AS varchar) FROM pagodocumentos WHERE id = 1"))
+            Assert.Equal(0, frm.Centralizar(False, "VENPAGOS"))
+        End Using
+    End Sub
+
     ' The form's default instance (My.Forms), with the program's globals set as its start sets them.
     Private Shared Function Predeterminado(ByVal bd As BaseDemo, ByVal nombre As String) As Object
         CType(bd.Formulario(nombre), IDisposable).Dispose()
