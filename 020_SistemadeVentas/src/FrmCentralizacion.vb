@@ -42,19 +42,28 @@ Public Class FrmCentralizacion
                                  New With {.cuenta = param.ctaiva, .monto = -signo * CDec(doc("iva"))}}
                 If asiento.monto = 0 Then Continue For
                 linea += 1
-                Dim compro As New ClsComprobante(StrCon) With {
-                    .tipo = CStr(TxtTipo.Value), .clasificacion = "0", .numero = CStr(numero), .fecha = DTFinal.Value.ToString("dd-MM-yyyy"),
-                    .glosa = "CENTRALIZACION VENTAS " & DTInicial.Value.ToString("dd/MM/yyyy") & " - " & DTFinal.Value.ToString("dd/MM/yyyy"),
-                    .linea = CStr(linea), .cuenta = CStr(Val(asiento.cuenta)), .debe = CStr(Math.Max(asiento.monto, 0)),
-                    .haber = CStr(Math.Max(-asiento.monto, 0)), .glosa_linea = "DOCTO " & doc("codsii").ToString & "-" & doc("numinv").ToString,
-                    .ctacte = doc("rutcte").ToString, .tipo_docto = doc("codsii").ToString, .num_docto = doc("numinv").ToString,
-                    .vencimiento = If(IsDBNull(doc("fecven")), "", CDate(doc("fecven")).ToString("dd-MM-yyyy")), .sistema = "VEN",
-                    .Loging = login_id, .Fecing = Now}
-                If Not compro.GrabarComprobante() Then Return False
+                If Not GrabarLinea(CInt(TxtTipo.Value), numero, "CENTRALIZACION VENTAS ", linea, asiento.cuenta, asiento.monto, "DOCTO ", doc("rutcte"),
+                                   doc("codsii"), doc("numinv"), If(IsDBNull(doc("fecven")), "", CDate(doc("fecven")).ToString("dd-MM-yyyy")), DTInicial.Value, DTFinal.Value) Then Return False
             Next
         Next
         Call New ClsEncabezado(StrCon).MarcaCentralizacion()
         Return True
+    End Function
+
+    ''' <summary>
+    ''' Line linea of sales voucher tipo/numero dated hasta: monto in the debit when positive, in the credit when
+    ''' negative, with the document (SII type, number) and client it comes from.
+    ''' </summary>
+    Friend Shared Function GrabarLinea(ByVal tipo As Integer, ByVal numero As Integer, ByVal glosa As String, ByVal linea As Integer,
+                                       ByVal cuenta As String, ByVal monto As Decimal, ByVal glosaLinea As String, ByVal rut As Object,
+                                       ByVal codsii As Object, ByVal numinv As Object, ByVal vencimiento As String, ByVal desde As Date, ByVal hasta As Date) As Boolean
+        Dim compro As New ClsComprobante(StrCon) With {
+            .tipo = CStr(tipo), .clasificacion = "0", .numero = CStr(numero), .fecha = hasta.ToString("dd-MM-yyyy"),
+            .glosa = glosa & desde.ToString("dd/MM/yyyy") & " - " & hasta.ToString("dd/MM/yyyy"), .linea = CStr(linea),
+            .cuenta = CStr(Val(cuenta)), .debe = CStr(Math.Max(monto, 0)), .haber = CStr(Math.Max(-monto, 0)),
+            .glosa_linea = glosaLinea & codsii.ToString & "-" & numinv.ToString, .ctacte = rut.ToString, .tipo_docto = codsii.ToString,
+            .num_docto = numinv.ToString, .vencimiento = vencimiento, .sistema = "VEN", .Loging = login_id, .Fecing = Now}
+        Return compro.GrabarComprobante()
     End Function
 
     Private Sub BtnSalir_Click(sender As Object, e As EventArgs) Handles BtnSalir.Click

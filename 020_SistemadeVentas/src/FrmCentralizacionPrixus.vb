@@ -51,14 +51,8 @@ Public Class FrmCentralizacionPrixus
             For Each asiento In {New With {.cuenta = forma.cuentacontable, .monto = CDec(pago("monto"))},
                                  New With {.cuenta = param.ctaclientes, .monto = -CDec(pago("monto"))}}
                 linea += 1
-                Dim lineaCompro As New ClsComprobante(StrCon) With {
-                    .tipo = CStr(TxtTipo.Value), .clasificacion = "0", .numero = CStr(numero), .fecha = DTFinal.Value.ToString("dd-MM-yyyy"),
-                    .glosa = "CENTRALIZACION PAGOS " & DTInicial.Value.ToString("dd/MM/yyyy") & " - " & DTFinal.Value.ToString("dd/MM/yyyy"),
-                    .linea = CStr(linea), .cuenta = CStr(Val(asiento.cuenta)), .debe = CStr(Math.Max(asiento.monto, 0)),
-                    .haber = CStr(Math.Max(-asiento.monto, 0)), .glosa_linea = "PAGO DOCTO " & pago("tipondcto").ToString & "-" & pago("ndcto").ToString,
-                    .ctacte = pago("rut").ToString, .tipo_docto = pago("tipondcto").ToString, .num_docto = pago("ndcto").ToString,
-                    .vencimiento = "", .sistema = "VEN", .Loging = login_id, .Fecing = Now}
-                If Not lineaCompro.GrabarComprobante() Then Return 0
+                If Not FrmCentralizacion.GrabarLinea(CInt(TxtTipo.Value), numero, "CENTRALIZACION PAGOS ", linea, asiento.cuenta, asiento.monto,
+                                                     "PAGO DOCTO ", pago("rut"), pago("tipondcto"), pago("ndcto"), "", DTInicial.Value, DTFinal.Value) Then Return 0
             Next
         Next
         Dim marca As New Clscentralizacion(StrCon) With {.fechaini = DTInicial.Value.Date, .fechafin = DTFinal.Value.Date, .tipo = 0,
