@@ -292,8 +292,12 @@ Public Class FrmIngresoBoleta
         If respuestaTbk = "" Then
             t.AppendLine("VUELTO " & (recibido - CDec(enc.total)).ToString("0"))
         Else
+            ' The terminal's voucher (reply field 15, after the payment type FrmPtbk puts first), in lines of 40.
             Dim campos = respuestaTbk.Split("|"c)
-            If campos.Length > 10 Then t.AppendLine(campos(10))
+            Dim voucher = If(campos.Length > 16, campos(16), "")
+            For i = 0 To voucher.Length - 1 Step 40
+                t.AppendLine(Mid(voucher, i + 1, 40).TrimEnd)
+            Next
         End If
         t.Append(ChrW(&H1D) & "V" & ChrW(1))
         If ClsUtilpvt.PrintRaw(imp_bol_elec, t.ToString) Then enc.MarcaImpreso()

@@ -887,7 +887,8 @@ Public Class FrmPtbk
 
     Private Sub FrmPtbk_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Disposing here makes the IsDisposed checks in both workers and in EnvioTR end their
-        ' loops.
-        Me.Dispose()
+        ' loops. A dialog is disposed by its caller once ShowDialog returns (Mono throws
+        ' ObjectDisposedException from ShowDialog when it is disposed inside it).
+        If Not Modal Then Me.Dispose()
     End Sub
 End Class

@@ -127,6 +127,23 @@ Public Class PuntoVentaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub BoletaTarjeta_TerminalTransbankAprueba_PagoYVoucherImpreso()
+        Using bd As New BaseDemo(), terminal As New TerminalTbk(), avisos As New Windows.Forms.Timer With {.Interval = 300, .Enabled = True}
+            ' The program's message boxes (the DTE's track number) are closed; the terminal's dialog is left to end by itself.
+            AddHandler avisos.Tick, Sub() Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.Modal AndAlso f.Name <> "FrmPtbk").ToList().ForEach(Sub(f) f.Close())
+            Dim spool = Impresora(bd)
+            bd.Variable("dirini") = terminal.ConfigIni
+            Dim frm = Abrir(bd)
+            frm.AgregaLinea2("0101002", 2D, 0D, "")
+            Campo(frm, "CmbFormaPago").SelectedValue = 2
+            frm.Pagar()
+            Assert.Equal("3003", Campo(frm, "txtNuminv").Text)
+            Assert.Equal("2|5950|0", Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Contains("COMPROBANTE DE VENTA", IO.File.ReadAllText(spool))
+        End Using
+    End Sub
+
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
     Private Shared Function Impresora(ByVal bd As BaseDemo) As String
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
@@ -154,4 +171,43 @@ Public Class PuntoVentaTests
         End Using
     End Function
 
+End Class
+
+''' <summary>
+''' The Transbank terminal stand-in (stubs/TbkTerminal) on one end of a pseudo-terminal pair, and a
+''' config.ini that points the program's [PUNTO VENTA] PUERTOTBK at the other; the program's serial
+''' events as its start registers them.
+''' </summary>
+Public NotInheritable Class TerminalTbk
+    Implements IDisposable
+
+    Private ReadOnly carpeta As String = Path.Combine(Path.GetTempPath(), "tbk-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly socat, terminal As Process
+    Public ReadOnly ConfigIni As String = Path.Combine(carpeta, "config.ini")
+
+    Public Sub New()
+        Directory.CreateDirectory(carpeta)
+        socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & carpeta & "/pos pty,raw,echo=0,link=" & carpeta & "/equipo") With {.UseShellExecute = False})
+        Dim limite = Date.Now.AddSeconds(10)
+        While Not (File.Exists(carpeta & "/pos") AndAlso File.Exists(carpeta & "/equipo")) AndAlso Date.Now < limite
+            Threading.Thread.Sleep(50)
+        End While
+        Dim raiz = Path.GetDirectoryName(New Uri(GetType(TerminalTbk).Assembly.CodeBase).LocalPath)
+        While Not Directory.Exists(Path.Combine(raiz, "stubs"))
+            raiz = Path.GetDirectoryName(raiz)
+        End While
+        terminal = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(raiz, "stubs", "TbkTerminal", "bin", "Debug", "TbkTerminal.exe") & """ " & carpeta & "/equipo") With {
+                                 .UseShellExecute = False, .RedirectStandardOutput = True})
+        terminal.StandardOutput.ReadLine()
+        File.WriteAllText(ConfigIni, "[PUNTO VENTA]" & vbLf & "PUERTOTBK=" & carpeta & "/pos" & vbLf)
+        Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
+            .GetType("MonoSerialEvents.SerialEvents").GetMethod("Register").Invoke(Nothing, Nothing)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        terminal.Kill()
+        socat.Kill()
+        socat.WaitForExit()
+        Directory.Delete(carpeta, True)
+    End Sub
 End Class
