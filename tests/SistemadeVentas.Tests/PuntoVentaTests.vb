@@ -144,6 +144,24 @@ Public Class PuntoVentaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ConceptoDeCaja_NuevoConElCodigoSiguiente_EdicionOK()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmClasificacionConceptos")
+            Dim datos As New Dictionary(Of String, String) From {{"Nuevo", "True"}, {"Edicion", "False"}, {"Id", ""}, {"Descripcion", ""}}
+            frm.tipoconcepto = "3"
+            frm.Tag = datos
+            frm.Show()
+            Assert.Equal("3", Campo(frm, "TxtCodigo").Text)
+            Assert.False(frm.Grabar())
+            Campo(frm, "TxtDescripcion").Text = "pago de flete"
+            Assert.True(frm.Grabar())
+            frm.Close()
+            Assert.Equal("True", datos("EdicionOK"))
+            Assert.Equal("PAGO DE FLETE", Valor(bd, "SELECT descripcion FROM pvtMovimientosCajas WHERE tipo = 3 AND codigo = 3"))
+        End Using
+    End Sub
+
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
     Private Shared Function Impresora(ByVal bd As BaseDemo) As String
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
