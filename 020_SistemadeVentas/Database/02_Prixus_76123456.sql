@@ -636,15 +636,23 @@ FROM Prixus.dbo.Usuarios AS u
 WHERE u.login = @login
 GROUP BY u.login, u.nombre, u.perfilVen, f.Nombre
 GO
--- Promotions (RevisarPromocionesPorVencer warns of the active ones ending within a week).
+-- Promotions (RevisarPromocionesPorVencer warns of the active ones ending within a week; FrmPromociones).
 CREATE TABLE pvtpromociones (
     tipo int NOT NULL,
-    idpromocion int NOT NULL,
+    idpromocion varchar(30) NOT NULL,
     descripcion varchar(200) NULL,
     tipodescuento int NULL,
     fecini datetime NULL,
     fecfin datetime NULL,
     activo int NOT NULL DEFAULT 0,
+    valida int NOT NULL DEFAULT 0,
+    cantidad decimal(18,2) NOT NULL DEFAULT 0,
+    monto decimal(18,2) NOT NULL DEFAULT 0,
+    porcentaje decimal(18,2) NOT NULL DEFAULT 0,
+    todo int NOT NULL DEFAULT 0,
+    listaprecio int NOT NULL DEFAULT 0,
+    loging varchar(100) NULL,
+    fecing datetime NULL,
     PRIMARY KEY (tipo, idpromocion)
 )
 GO

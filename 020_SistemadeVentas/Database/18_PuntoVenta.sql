@@ -108,3 +108,26 @@ CREATE TABLE PvtParametros (
 )
 INSERT INTO PvtParametros (maxdescuento, maxDescuentoLineal) VALUES (10, 5)
 GO
+-- A demo promotion (FrmPromociones, ayuPromociones; pvtPromociones is in 02): tipo 1 coupon, 2 discount, 6 pack,
+-- 7 pack of several; the articles, families or subfamilies they apply to (tipofiltro 3, 1, 2), and their use in sales.
+INSERT INTO pvtPromociones (tipo, idpromocion, descripcion, fecini, fecfin, activo, cantidad, porcentaje) VALUES (2, 'VERANO', 'DESCUENTO DE VERANO', GETDATE(), DATEADD(day, 30, GETDATE()), 1, 2, 10)
+GO
+CREATE TABLE pvtPromocionesFiltro (
+    tipo int NOT NULL,
+    idpromocion varchar(30) NOT NULL,
+    tipofiltro int NOT NULL,
+    codfam varchar(10) NULL,
+    codsub varchar(10) NULL,
+    codbus varchar(30) NULL,
+    cantidad decimal(18,2) NOT NULL DEFAULT 0
+)
+INSERT INTO pvtPromocionesFiltro (tipo, idpromocion, tipofiltro, codbus, cantidad) VALUES (2, 'VERANO', 3, '0101002', 2)
+GO
+CREATE TABLE pvtDetallePromociones (
+    tipopromocion int NOT NULL,
+    idpromocion varchar(30) NOT NULL,
+    tipdoc int NOT NULL,
+    numdoc bigint NOT NULL,
+    monto decimal(18,2) NOT NULL DEFAULT 0
+)
+GO

@@ -162,6 +162,34 @@ Public Class PuntoVentaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Promocion_NuevaGrabadaYLeidaPorCodigo_FechasAlRevesRechazada()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmPromociones")
+            frm.Show()
+            Campo(frm, "Cmbtipo").SelectedValue = 6
+            Campo(frm, "TxtCodBusRango").Text = "PACK3"
+            Campo(frm, "TxtDescripcion").Text = "lleve 3"
+            Campo(frm, "TxtCantidad").Text = "3"
+            Campo(frm, "TxtMonto").Text = "7000"
+            Campo(frm, "TxtCodbus").Text = "0101002"
+            Campo(frm, "DtpFecfin").Value = Date.Today.AddDays(-1)
+            Assert.False(frm.Grabar())
+            Campo(frm, "DtpFecfin").Value = Date.Today.AddDays(30)
+            Assert.True(frm.Grabar())
+            frm.Close()
+
+            Dim editar = bd.Formulario("FrmPromociones")
+            editar.CargaExterna(6)
+            editar.nuevo = False
+            Campo(editar, "TxtCodBusRango").Text = "PACK3"
+            editar.Show()
+            Assert.Equal("LLEVE 3", Campo(editar, "TxtDescripcion").Text)
+            Assert.Equal("7000", Campo(editar, "TxtMonto").Text)
+            Assert.Equal("0101002", Campo(editar, "TxtCodbus").Text)
+        End Using
+    End Sub
+
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
     Private Shared Function Impresora(ByVal bd As BaseDemo) As String
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
