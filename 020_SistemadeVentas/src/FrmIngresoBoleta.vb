@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 ''' <summary>
 ''' The point-of-sale receipt (NotaVenta False) of the cash desk that config.ini names ([PUNTO VENTA]
 ''' CAJA_DEFAULT, LOCAL_DEFAULT) with its cashier (pvtCajas): lines by bar code (AgregaLinea2) at gross
-''' prices, client, seller, and the payment (cash with its change in FrmVuelto, card through FrmPtbk).
+''' prices or vouchers (PvtVales) by their bar code, client, seller, and the payment (cash with its change in FrmVuelto, card through FrmPtbk).
 ''' EmitirBoleta saves it through ClsEncabezado / ClsDetalle with its payment in pvtPagos under the open
 ''' cash session, issues its DTE through FrmDocumentos, prints the ticket on the receipt printer
 ''' (ClsUtilpvt) and opens the drawer. MP.16 opens a saved one (Tag: type, code, folio, True).
@@ -19,6 +19,7 @@ Public Class FrmIngresoBoleta
     Private caja As Integer = 1
     Private cajero As Integer
     Private tbkMonto As Long
+    Private ReadOnly valesRescatados As New List(Of Long)
 
     Public Sub New()
         InitializeComponent()
@@ -75,10 +76,29 @@ Public Class FrmIngresoBoleta
         Return True
     End Function
 
-    ''' <summary>A bar code typed or read, with Enter: one unit of the article.</summary>
+    ''' <summary>
+    ''' A voucher read by its bar code (PvtVales.codigobarras) whose order (cotNotaPedido, coddoc 2) is still
+    ''' pending: the order's lines join the receipt at their prices with VAT, and the order is invoiced when
+    ''' the receipt is issued. False when the code is no pending voucher.
+    ''' </summary>
+    Public Function RescatarVale(ByVal codigobarras As String) As Boolean
+        Dim np = Valor("SELECT v.np FROM PvtVales AS v INNER JOIN cotNotaPedido AS c ON c.coddoc = 2 AND c.numdoc = v.np WHERE v.codigobarras = @codigo AND c.estado = 0",
+                       New SqlParameter("@codigo", codigobarras))
+        If np Is Nothing OrElse IsDBNull(np) OrElse valesRescatados.Contains(CLng(np)) Then Return False
+        For Each linea As DataRow In Tabla("SELECT cod_articulo, cantidad, precio FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np ORDER BY numlin",
+                                           New SqlParameter("@np", CLng(np))).Rows
+            AgregaLinea2(linea("cod_articulo").ToString, CDec(linea("cantidad")), Math.Round(CDec(linea("precio")) * (100 + CDec(Val(losParam.moniva))) / 100, 0), "")
+        Next
+        valesRescatados.Add(CLng(np))
+        Return True
+    End Function
+
+    ''' <summary>A bar code typed or read, with Enter: a voucher, or one unit of the article.</summary>
     Private Sub TxtCodigo_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtCodigo.KeyDown
         If e.KeyCode <> Keys.Enter OrElse TxtCodigo.Text.Trim = "" Then Exit Sub
-        If AgregaLinea2(TxtCodigo.Text.Trim, 1, 0, "") Then
+        If RescatarVale(TxtCodigo.Text.Trim) Then
+            Mensajes("Vale " & TxtCodigo.Text.Trim & " agregado", 0)
+        ElseIf AgregaLinea2(TxtCodigo.Text.Trim, 1, 0, "") Then
             Mensajes("(1) Articulos Agregados", 0)
             FocoUltimaLinea()
         Else
@@ -220,6 +240,10 @@ Public Class FrmIngresoBoleta
                  New SqlParameter("@tipopago", CInt(codpag)), New SqlParameter("@monto", Total), New SqlParameter("@montopago", recibido),
                  New SqlParameter("@vuelto", recibido - Total), New SqlParameter("@sucursal", sucursal), New SqlParameter("@caja", caja),
                  New SqlParameter("@idcierre", SesionCaja(caja, sucursal, cajero)), New SqlParameter("@tbk", respuestaTbk), New SqlParameter("@login", login_id))
+        For Each np In valesRescatados
+            Ejecutar("UPDATE cotNotaPedido SET estado = 1 WHERE coddoc = 2 AND numdoc = @np", New SqlParameter("@np", np))
+        Next
+        valesRescatados.Clear()
         EmitirDte(enc.codsii, folio)
         Imprimir(enc, recibido, respuestaTbk)
         If respuestaTbk = "" Then AbrirCajonDirecto()

@@ -190,6 +190,20 @@ Public Class PuntoVentaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Vale_RescatadoPorCodigoDeBarras_SusLineasEnLaBoletaYElPedidoFacturado()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Impresora(bd)
+            Dim frm = Abrir(bd)
+            Assert.True(frm.RescatarVale("2000000070011"))
+            Assert.Equal("59500", Campo(frm, "TxtTotal").Text)
+            frm.Pagar()
+            Assert.Equal("59500", Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
+            Assert.Equal("1", Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201"))
+            Assert.False(frm.RescatarVale("2000000070011"))
+        End Using
+    End Sub
+
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
     Private Shared Function Impresora(ByVal bd As BaseDemo) As String
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
