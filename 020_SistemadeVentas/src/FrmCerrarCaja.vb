@@ -23,7 +23,7 @@ Public Class FrmCerrarCaja
     ''' <summary>The session's totals into the form; the close is offered while the session is open.</summary>
     Public Sub Calcular()
         Dim id As New SqlParameter("@id", correlativogrilla)
-        Dim sesion = FrmIngresoBoleta.Tabla("SELECT m.monto, m.efectivo, m.estado, m.comentario, c.descripcion FROM pvtMovCajaEnc AS m " &
+        Dim sesion = FrmDocumentos.Tabla("SELECT m.monto, m.efectivo, m.estado, m.comentario, c.descripcion FROM pvtMovCajaEnc AS m " &
                                             "LEFT JOIN pvtCajas AS c ON c.sucursal = m.sucursal AND c.codigo = m.caja WHERE m.correlativo = @id AND m.tipo = 1", id)
         BtnCerrar.Enabled = sesion.Rows.Count > 0 AndAlso CInt(sesion.Rows(0)("estado")) = 0
         BtnImprimir.Enabled = sesion.Rows.Count > 0
@@ -33,12 +33,12 @@ Public Class FrmCerrarCaja
         End If
         Dim s = sesion.Rows(0)
         LblCaja.Text = s("descripcion").ToString & If(BtnCerrar.Enabled, "  (ABIERTA)", "  (CERRADA)")
-        Dim pagos = FrmIngresoBoleta.Tabla("SELECT f.nompag, f.tippag, SUM(p.monto) AS monto FROM pvtPagos AS p LEFT JOIN cobFormasPago AS f ON f.codpag = p.tipopago " &
+        Dim pagos = FrmDocumentos.Tabla("SELECT f.nompag, f.tippag, SUM(p.monto) AS monto FROM pvtPagos AS p LEFT JOIN cobFormasPago AS f ON f.codpag = p.tipopago " &
                                            "WHERE p.idcierre = @id GROUP BY f.nompag, f.tippag", New SqlParameter("@id", correlativogrilla))
         DgvPagos.DataSource = pagos
         ventas = pagos.Rows.Cast(Of DataRow)().Sum(Function(f) CDec(f("monto")))
         Dim efectivoVentas = pagos.Select("tippag = 'E'").Sum(Function(f) CDec(f("monto")))
-        Dim movimientos = FrmIngresoBoleta.Tabla("SELECT tipo, SUM(monto) AS monto FROM pvtMovCajaEnc WHERE correlativocierre = @id AND tipo IN (2, 3) GROUP BY tipo",
+        Dim movimientos = FrmDocumentos.Tabla("SELECT tipo, SUM(monto) AS monto FROM pvtMovCajaEnc WHERE correlativocierre = @id AND tipo IN (2, 3) GROUP BY tipo",
                                                  New SqlParameter("@id", correlativogrilla))
         entradas = movimientos.Select("tipo = 2").Sum(Function(f) CDec(f("monto")))
         salidas = movimientos.Select("tipo = 3").Sum(Function(f) CDec(f("monto")))

@@ -85,7 +85,7 @@ Public Class FrmIngresoBoleta
         Dim np = Valor("SELECT v.np FROM PvtVales AS v INNER JOIN cotNotaPedido AS c ON c.coddoc = 2 AND c.numdoc = v.np WHERE v.codigobarras = @codigo AND c.estado = 0",
                        New SqlParameter("@codigo", codigobarras))
         If np Is Nothing OrElse IsDBNull(np) OrElse valesRescatados.Contains(CLng(np)) Then Return False
-        For Each linea As DataRow In Tabla("SELECT cod_articulo, cantidad, precio FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np ORDER BY numlin",
+        For Each linea As DataRow In FrmDocumentos.Tabla("SELECT cod_articulo, cantidad, precio FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np ORDER BY numlin",
                                            New SqlParameter("@np", CLng(np))).Rows
             AgregaLinea2(linea("cod_articulo").ToString, CDec(linea("cantidad")), Math.Round(CDec(linea("precio")) * (100 + CDec(Val(losParam.moniva))) / 100, 0), "")
         Next
@@ -331,13 +331,13 @@ Public Class FrmIngresoBoleta
     Private Sub LeerBoleta(ByVal codigo As String, ByVal folio As String)
         CmbTipoBoleta.SelectedValue = CInt(Val(codigo))
         txtNuminv.Text = folio
-        Dim e = Tabla("SELECT rutcte, codven FROM venEncabezado WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv",
+        Dim e = FrmDocumentos.Tabla("SELECT rutcte, codven FROM venEncabezado WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv",
                       New SqlParameter("@codsii", CInt(Val(codigo))), New SqlParameter("@numinv", CLng(Val(folio))))
         If e.Rows.Count = 0 Then Exit Sub
         TxtRutCliente.Text = e.Rows(0)("rutcte").ToString
         ConsultaCliente()
         CmbVendedor.SelectedValue = CInt(Val(e.Rows(0)("codven").ToString))
-        For Each f As DataRow In Tabla("SELECT d.codbus, d.nomart, d.codfam, d.codsub, d.cantidad, d.preuni, d.pretot, d.exento FROM venDetalle AS d " &
+        For Each f As DataRow In FrmDocumentos.Tabla("SELECT d.codbus, d.nomart, d.codfam, d.codsub, d.cantidad, d.preuni, d.pretot, d.exento FROM venDetalle AS d " &
                                        "INNER JOIN venEncabezado AS e ON e.grudoc = d.grudoc AND e.coddoc = d.coddoc AND e.numinv = d.numinv " &
                                        "WHERE e.grudoc = 10 AND e.codsii = @codsii AND e.numinv = @numinv ORDER BY d.numlin",
                                        New SqlParameter("@codsii", CInt(Val(codigo))), New SqlParameter("@numinv", CLng(Val(folio)))).Rows
@@ -371,18 +371,8 @@ Public Class FrmIngresoBoleta
         Return CDec(valor).ToString(Globalization.CultureInfo.InvariantCulture)
     End Function
 
-    Friend Shared Function Tabla(ByVal sql As String, ParamArray parametros() As SqlParameter) As DataTable
-        Dim dt As New DataTable
-        Using cn As New SqlConnection(StrCon)
-            Dim cmd As New SqlCommand(sql, cn)
-            cmd.Parameters.AddRange(parametros)
-            Call New SqlDataAdapter(cmd).Fill(dt)
-        End Using
-        Return dt
-    End Function
-
     Friend Shared Function Valor(ByVal sql As String, ParamArray parametros() As SqlParameter) As Object
-        Dim dt = Tabla(sql, parametros)
+        Dim dt = FrmDocumentos.Tabla(sql, parametros)
         Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
     End Function
 
@@ -396,7 +386,7 @@ Public Class FrmIngresoBoleta
     End Sub
 
     Friend Shared Sub Llenar(ByVal combo As ComboBox, ByVal sql As String)
-        Dim dt = Tabla(sql)
+        Dim dt = FrmDocumentos.Tabla(sql)
         combo.DisplayMember = dt.Columns(1).ColumnName
         combo.ValueMember = dt.Columns(0).ColumnName
         combo.DataSource = dt

@@ -69,7 +69,7 @@ Public Class FrmMovimientosCaja
     End Function
 
     Private Sub Listar()
-        DgvMovimientos.DataSource = FrmIngresoBoleta.Tabla("SELECT m.correlativo, CASE m.tipo WHEN 2 THEN 'ENTRADA' ELSE 'SALIDA' END AS tipo, c.descripcion AS concepto, " &
+        DgvMovimientos.DataSource = FrmDocumentos.Tabla("SELECT m.correlativo, CASE m.tipo WHEN 2 THEN 'ENTRADA' ELSE 'SALIDA' END AS tipo, c.descripcion AS concepto, " &
             "m.monto, m.comentario, m.fechainicio AS fecha FROM pvtMovCajaEnc AS m LEFT JOIN pvtMovimientosCajas AS c ON c.tipo = m.tipo AND c.codigo = m.tipomovimiento " &
             "WHERE m.tipo IN (2, 3) AND m.correlativocierre = @sesion ORDER BY m.correlativo", New SqlParameter("@sesion", FrmIngresoBoleta.SesionCaja(caja, sucursal, cajero, False)))
     End Sub

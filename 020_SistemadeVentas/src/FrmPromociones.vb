@@ -43,7 +43,7 @@ Public Class FrmPromociones
     ''' <summary>The promotion of the type and code into the form; False when it is not saved.</summary>
     Public Function Leer() As Boolean
         Dim clave = {New SqlParameter("@tipo", CInt(Cmbtipo.SelectedValue)), New SqlParameter("@id", TxtCodBusRango.Text.Trim)}
-        Dim promocion = FrmIngresoBoleta.Tabla("SELECT p.descripcion, p.fecini, p.fecfin, p.activo, p.cantidad, p.porcentaje, p.monto, f.codbus FROM pvtPromociones AS p " &
+        Dim promocion = FrmDocumentos.Tabla("SELECT p.descripcion, p.fecini, p.fecfin, p.activo, p.cantidad, p.porcentaje, p.monto, f.codbus FROM pvtPromociones AS p " &
                                                "LEFT JOIN pvtPromocionesFiltro AS f ON f.tipo = p.tipo AND f.idpromocion = p.idpromocion AND f.tipofiltro = 3 " &
                                                "WHERE p.tipo = @tipo AND p.idpromocion = @id", clave)
         If promocion.Rows.Count = 0 Then Return False

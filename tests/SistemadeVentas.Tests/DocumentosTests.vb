@@ -194,7 +194,7 @@ Public Class DocumentosTests
             .GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
     End Sub
 
-    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
+    Friend Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
             cn.Open()
             Return Convert.ToString(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar())
@@ -211,7 +211,7 @@ Public Class DocumentosTests
         Return frm
     End Function
 
-    Private Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
+    Friend Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
         Return frm.Controls.Find(nombre, True)(0)
     End Function
 

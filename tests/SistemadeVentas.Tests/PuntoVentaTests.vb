@@ -12,18 +12,18 @@ Public Class PuntoVentaTests
             Dim frm = Abrir(bd)
             Assert.True(frm.AgregaLinea2("0101001", 1D, 0D, ""))
             Assert.True(frm.AgregaLinea2("0101002", 2D, 0D, ""))
-            Assert.Equal("17850", Campo(frm, "TxtTotal").Text)
-            Campo(frm, "TxtPago").Text = "20000"
+            Assert.Equal("17850", DocumentosTests.Campo(frm, "TxtTotal").Text)
+            DocumentosTests.Campo(frm, "TxtPago").Text = "20000"
             frm.Pagar()
 
-            Assert.Equal("3003", Campo(frm, "txtNuminv").Text)
-            Assert.Equal("17850|15000|2850|S", Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) + '|' + flgimp FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
-            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM venDetalle WHERE grudoc = 10 AND coddoc = 4 AND numinv = 3003"))
-            Assert.Equal("1|20000|2150|2", Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) + '|' + CAST(idcierre AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Equal("3003", DocumentosTests.Campo(frm, "txtNuminv").Text)
+            Assert.Equal("17850|15000|2850|S", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) + '|' + flgimp FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
+            Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venDetalle WHERE grudoc = 10 AND coddoc = 4 AND numinv = 3003"))
+            Assert.Equal("1|20000|2150|2", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) + '|' + CAST(idcierre AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
             Dim ticket = IO.File.ReadAllText(spool)
             Assert.Contains("N° 3003", ticket)
             Assert.Contains("VUELTO 2150", ticket)
-            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 39 AND folio = 3003"))
+            Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 39 AND folio = 3003"))
 
             Dim filtro As New Dictionary(Of String, String) From {
                 {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"codloc", "0"}, {"FlgImp", ""},
@@ -41,8 +41,8 @@ Public Class PuntoVentaTests
             Dim folio As String = "x"
             frm.EmitirBoleta(folio, "")
             Assert.Equal("", folio)
-            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE numinv = 3003"))
-            Assert.Contains("artículos", CStr(Campo(frm, "LblMensaje").Text))
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE numinv = 3003"))
+            Assert.Contains("artículos", CStr(DocumentosTests.Campo(frm, "LblMensaje").Text))
         End Using
     End Sub
 
@@ -55,12 +55,12 @@ Public Class PuntoVentaTests
             frm.Pagar()
             Dim mov = bd.Formulario("FrmMovimientosCaja")
             mov.Show()
-            Campo(mov, "TxtConcepto").Text = "2"
-            Campo(mov, "TxtMonto").Text = "2000"
+            DocumentosTests.Campo(mov, "TxtConcepto").Text = "2"
+            DocumentosTests.Campo(mov, "TxtMonto").Text = "2000"
             Assert.True(mov.Grabar())
             Dim conteo = bd.Formulario("FrmIgresoefectivo")
             conteo.Show()
-            Dim billetes As Data.DataTable = Campo(conteo, "DgvEfectivo").DataSource
+            Dim billetes As Data.DataTable = DocumentosTests.Campo(conteo, "DgvEfectivo").DataSource
             billetes.Select("valor = 20000")(0)("cantidad") = 2
             billetes.Select("valor = 10000")(0)("cantidad") = 1
             billetes.Select("valor = 5000")(0)("cantidad") = 1
@@ -73,10 +73,10 @@ Public Class PuntoVentaTests
             cierre.Tag = 0
             cierre.Show()
             Assert.True(cierre.Cerrar())
-            Assert.Equal("1|17850|2000|59900|59800|-100", Valor(bd, "SELECT CAST(estado AS varchar) + '|' + CAST(CAST(totalventas AS int) AS varchar) + '|' + CAST(CAST(totalsalidas AS int) AS varchar) + '|' + CAST(CAST(efectivocaja AS int) AS varchar) + '|' + CAST(CAST(efectivo AS int) AS varchar) + '|' + CAST(CAST(diferencia AS int) AS varchar) FROM pvtMovCajaEnc WHERE correlativo = 2"))
+            Assert.Equal("1|17850|2000|59900|59800|-100", DocumentosTests.Valor(bd, "SELECT CAST(estado AS varchar) + '|' + CAST(CAST(totalventas AS int) AS varchar) + '|' + CAST(CAST(totalsalidas AS int) AS varchar) + '|' + CAST(CAST(efectivocaja AS int) AS varchar) + '|' + CAST(CAST(efectivo AS int) AS varchar) + '|' + CAST(CAST(diferencia AS int) AS varchar) FROM pvtMovCajaEnc WHERE correlativo = 2"))
             Dim visor = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft")
             Dim textos As New List(Of String)
-            For Each pagina In Campo(visor, "StiViewerControl1").Report.RenderedPages
+            For Each pagina In DocumentosTests.Campo(visor, "StiViewerControl1").Report.RenderedPages
                 For Each componente In pagina.Components
                     If componente.GetType().Name = "StiText" Then textos.Add(CStr(componente.Text))
                 Next
@@ -97,17 +97,17 @@ Public Class PuntoVentaTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmFormaPago")
             frm.Show()
-            Assert.Equal("3", Campo(frm, "TxtCodigo").Text)
+            Assert.Equal("3", DocumentosTests.Campo(frm, "TxtCodigo").Text)
             Assert.False(frm.Grabar())
-            Campo(frm, "TxtNombre").Text = "cheque al dia"
-            Campo(frm, "CmbTipo").SelectedIndex = 2
+            DocumentosTests.Campo(frm, "TxtNombre").Text = "cheque al dia"
+            DocumentosTests.Campo(frm, "CmbTipo").SelectedIndex = 2
             Assert.True(frm.Grabar())
-            Assert.Equal("CHEQUE AL DIA|C|1", Valor(bd, "SELECT nompag + '|' + tippag + '|' + CAST(activo AS varchar) FROM cobFormasPago WHERE codpag = 3"))
+            Assert.Equal("CHEQUE AL DIA|C|1", DocumentosTests.Valor(bd, "SELECT nompag + '|' + tippag + '|' + CAST(activo AS varchar) FROM cobFormasPago WHERE codpag = 3"))
             frm.Nuevo()
-            Campo(frm, "TxtCodigo").Text = "2"
+            DocumentosTests.Campo(frm, "TxtCodigo").Text = "2"
             Assert.True(frm.Leer())
-            Assert.Equal("TARJETA DEBITO", Campo(frm, "TxtNombre").Text)
-            Assert.Equal(1, Campo(frm, "CmbTipo").SelectedIndex)
+            Assert.Equal("TARJETA DEBITO", DocumentosTests.Campo(frm, "TxtNombre").Text)
+            Assert.Equal(1, DocumentosTests.Campo(frm, "CmbTipo").SelectedIndex)
         End Using
     End Sub
 
@@ -116,9 +116,9 @@ Public Class PuntoVentaTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmParametrosPuntoVenta")
             frm.Show()
-            Assert.Equal("10", CStr(Campo(frm, "Txtmaxdescuento").Text).Split(","c)(0))
-            Campo(frm, "Txtmaxdescuento").Text = "15"
-            Campo(frm, "ChkMultiBodegas").Checked = True
+            Assert.Equal("10", CStr(DocumentosTests.Campo(frm, "Txtmaxdescuento").Text).Split(","c)(0))
+            DocumentosTests.Campo(frm, "Txtmaxdescuento").Text = "15"
+            DocumentosTests.Campo(frm, "ChkMultiBodegas").Checked = True
             Assert.True(frm.Grabar())
             Dim leidos = bd.Nuevo("ParamPuntoVenta")
             Assert.True(leidos.Leer())
@@ -136,10 +136,10 @@ Public Class PuntoVentaTests
             bd.Variable("dirini") = terminal.ConfigIni
             Dim frm = Abrir(bd)
             frm.AgregaLinea2("0101002", 2D, 0D, "")
-            Campo(frm, "CmbFormaPago").SelectedValue = 2
+            DocumentosTests.Campo(frm, "CmbFormaPago").SelectedValue = 2
             frm.Pagar()
-            Assert.Equal("3003", Campo(frm, "txtNuminv").Text)
-            Assert.Equal("2|5950|0", Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Equal("3003", DocumentosTests.Campo(frm, "txtNuminv").Text)
+            Assert.Equal("2|5950|0", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
             Assert.Contains("COMPROBANTE DE VENTA", IO.File.ReadAllText(spool))
         End Using
     End Sub
@@ -152,13 +152,13 @@ Public Class PuntoVentaTests
             frm.tipoconcepto = "3"
             frm.Tag = datos
             frm.Show()
-            Assert.Equal("3", Campo(frm, "TxtCodigo").Text)
+            Assert.Equal("3", DocumentosTests.Campo(frm, "TxtCodigo").Text)
             Assert.False(frm.Grabar())
-            Campo(frm, "TxtDescripcion").Text = "pago de flete"
+            DocumentosTests.Campo(frm, "TxtDescripcion").Text = "pago de flete"
             Assert.True(frm.Grabar())
             frm.Close()
             Assert.Equal("True", datos("EdicionOK"))
-            Assert.Equal("PAGO DE FLETE", Valor(bd, "SELECT descripcion FROM pvtMovimientosCajas WHERE tipo = 3 AND codigo = 3"))
+            Assert.Equal("PAGO DE FLETE", DocumentosTests.Valor(bd, "SELECT descripcion FROM pvtMovimientosCajas WHERE tipo = 3 AND codigo = 3"))
         End Using
     End Sub
 
@@ -167,26 +167,26 @@ Public Class PuntoVentaTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmPromociones")
             frm.Show()
-            Campo(frm, "Cmbtipo").SelectedValue = 6
-            Campo(frm, "TxtCodBusRango").Text = "PACK3"
-            Campo(frm, "TxtDescripcion").Text = "lleve 3"
-            Campo(frm, "TxtCantidad").Text = "3"
-            Campo(frm, "TxtMonto").Text = "7000"
-            Campo(frm, "TxtCodbus").Text = "0101002"
-            Campo(frm, "DtpFecfin").Value = Date.Today.AddDays(-1)
+            DocumentosTests.Campo(frm, "Cmbtipo").SelectedValue = 6
+            DocumentosTests.Campo(frm, "TxtCodBusRango").Text = "PACK3"
+            DocumentosTests.Campo(frm, "TxtDescripcion").Text = "lleve 3"
+            DocumentosTests.Campo(frm, "TxtCantidad").Text = "3"
+            DocumentosTests.Campo(frm, "TxtMonto").Text = "7000"
+            DocumentosTests.Campo(frm, "TxtCodbus").Text = "0101002"
+            DocumentosTests.Campo(frm, "DtpFecfin").Value = Date.Today.AddDays(-1)
             Assert.False(frm.Grabar())
-            Campo(frm, "DtpFecfin").Value = Date.Today.AddDays(30)
+            DocumentosTests.Campo(frm, "DtpFecfin").Value = Date.Today.AddDays(30)
             Assert.True(frm.Grabar())
             frm.Close()
 
             Dim editar = bd.Formulario("FrmPromociones")
             editar.CargaExterna(6)
             editar.nuevo = False
-            Campo(editar, "TxtCodBusRango").Text = "PACK3"
+            DocumentosTests.Campo(editar, "TxtCodBusRango").Text = "PACK3"
             editar.Show()
-            Assert.Equal("LLEVE 3", Campo(editar, "TxtDescripcion").Text)
-            Assert.Equal("7000", Campo(editar, "TxtMonto").Text)
-            Assert.Equal("0101002", Campo(editar, "TxtCodbus").Text)
+            Assert.Equal("LLEVE 3", DocumentosTests.Campo(editar, "TxtDescripcion").Text)
+            Assert.Equal("7000", DocumentosTests.Campo(editar, "TxtMonto").Text)
+            Assert.Equal("0101002", DocumentosTests.Campo(editar, "TxtCodbus").Text)
         End Using
     End Sub
 
@@ -196,10 +196,10 @@ Public Class PuntoVentaTests
             Impresora(bd)
             Dim frm = Abrir(bd)
             Assert.True(frm.RescatarVale("2000000070011"))
-            Assert.Equal("59500", Campo(frm, "TxtTotal").Text)
+            Assert.Equal("59500", DocumentosTests.Campo(frm, "TxtTotal").Text)
             frm.Pagar()
-            Assert.Equal("59500", Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
-            Assert.Equal("1", Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201"))
+            Assert.Equal("59500", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
+            Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201"))
             Assert.False(frm.RescatarVale("2000000070011"))
         End Using
     End Sub
@@ -218,17 +218,6 @@ Public Class PuntoVentaTests
         frm.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
         frm.Show()
         Return frm
-    End Function
-
-    Private Shared Function Campo(ByVal frm As Object, ByVal nombre As String) As Object
-        Return frm.Controls.Find(nombre, True)(0)
-    End Function
-
-    Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
-        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
-            cn.Open()
-            Return Convert.ToString(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar())
-        End Using
     End Function
 
 End Class
