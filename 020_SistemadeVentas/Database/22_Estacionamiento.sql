@@ -132,33 +132,33 @@ IF @tipo = 2
     SELECT 1 AS Orden, 'Tickets cobrados' AS Indicador, COUNT(*) AS Cantidad, ISNULL(SUM(monto), 0) AS Monto,
         '$' + CAST(CAST(ISNULL(SUM(monto), 0) AS int) AS varchar(20)) AS MontoTexto, CAST(0 AS bit) AS Destacado
     FROM venEstacionamiento
-    WHERE CONVERT(varchar(10), salida, 120) = CONVERT(varchar(10), @fecha, 120) AND monto > 0
+    WHERE salida >= @fecha AND salida < DATEADD(DAY, 1, @fecha) AND monto > 0
         AND (@operador = 'TODOS' OR usuarioSal = @operador)
     UNION ALL
     SELECT 2, 'Descuentos', COUNT(*), ISNULL(SUM(montoDescuento), 0),
         '$' + CAST(CAST(ISNULL(SUM(montoDescuento), 0) AS int) AS varchar(20)), CAST(0 AS bit)
     FROM venEstacionamiento
-    WHERE CONVERT(varchar(10), salida, 120) = CONVERT(varchar(10), @fecha, 120) AND montoDescuento > 0
+    WHERE salida >= @fecha AND salida < DATEADD(DAY, 1, @fecha) AND montoDescuento > 0
         AND (@operador = 'TODOS' OR usuarioSal = @operador)
     UNION ALL
     SELECT 3, 'Total recaudado', COUNT(*), ISNULL(SUM(monto), 0),
         '$' + CAST(CAST(ISNULL(SUM(monto), 0) AS int) AS varchar(20)), CAST(1 AS bit)
     FROM venEstacionamiento
-    WHERE CONVERT(varchar(10), salida, 120) = CONVERT(varchar(10), @fecha, 120)
+    WHERE salida >= @fecha AND salida < DATEADD(DAY, 1, @fecha)
         AND (@operador = 'TODOS' OR usuarioSal = @operador)
 ELSE IF @tipo = 3
     SELECT 1 AS Orden, 'Entradas' AS Indicador, COUNT(*) AS Cantidad FROM venEstacionamiento
-    WHERE CONVERT(varchar(10), entrada, 120) = CONVERT(varchar(10), @fecha, 120) AND (@operador = 'TODOS' OR usuarioEnt = @operador)
+    WHERE entrada >= @fecha AND entrada < DATEADD(DAY, 1, @fecha) AND (@operador = 'TODOS' OR usuarioEnt = @operador)
     UNION ALL
     SELECT 2, 'Salidas', COUNT(*) FROM venEstacionamiento
-    WHERE CONVERT(varchar(10), salida, 120) = CONVERT(varchar(10), @fecha, 120) AND (@operador = 'TODOS' OR usuarioSal = @operador)
+    WHERE salida >= @fecha AND salida < DATEADD(DAY, 1, @fecha) AND (@operador = 'TODOS' OR usuarioSal = @operador)
     UNION ALL
     SELECT 3, 'Deudas', COUNT(*) FROM VenEstacionamientoDeuda
-    WHERE CONVERT(varchar(10), salida, 120) = CONVERT(varchar(10), @fecha, 120) AND (@operador = 'TODOS' OR usuarioSal = @operador)
+    WHERE salida >= @fecha AND salida < DATEADD(DAY, 1, @fecha) AND (@operador = 'TODOS' OR usuarioSal = @operador)
 ELSE
     SELECT CONVERT(varchar(5), salida, 108) AS Hora, codbar AS Ticket, patente AS PatenteFmt, patente AS Patente,
         'Sin cobro' AS Motivo, ISNULL(monto, 0) AS Valor, '$' + CAST(CAST(ISNULL(monto, 0) AS int) AS varchar(20)) AS ValorTexto
     FROM venEstacionamiento
-    WHERE CONVERT(varchar(10), salida, 120) = CONVERT(varchar(10), @fecha, 120) AND ISNULL(monto, 0) = 0
+    WHERE salida >= @fecha AND salida < DATEADD(DAY, 1, @fecha) AND ISNULL(monto, 0) = 0
         AND (@operador = 'TODOS' OR usuarioSal = @operador)
 GO

@@ -210,4 +210,37 @@ Public Class EstacionamientoTests
             Assert.Equal(0D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE patente = 'KKKK88' AND salida IS NOT NULL")))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub CierreEstacionamiento_ResumeLosCobrosYDescuentosDelDia()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt, salida, usuarioSal, estadia, monto, montoDescuento) " &
+                        "VALUES ('000000000101', 'LLLL11', GETDATE(), 'DEMO', GETDATE(), 'DEMO', 60, 1800, 0)")
+            bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt, salida, usuarioSal, estadia, monto, montoDescuento) " &
+                        "VALUES ('000000000102', 'MMMM22', GETDATE(), 'DEMO', GETDATE(), 'DEMO', 60, 900, 900)")
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim form = CType(bd.Formulario("FrmCierreEstacionamiento"), Form)
+                    Dim formularios = form.GetType().Assembly.GetType("Sistema_de_Ventas.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+                    formularios.FrmMenuPrincipal.unRegistro = bd.Nuevo("Registro")
+                    form.Show()
+                    Dim antes = Application.OpenForms.Cast(Of Form)().ToList()
+                    Assert.Equal("", Ejecutar(form, "BtnImprimir_Click"))
+                    Dim visor = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft" AndAlso Not antes.Contains(f))
+                    Dim textos As New List(Of String)
+                    For Each pagina In visor.GetType().GetProperty("StiViewerControl1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(visor).Report.RenderedPages
+                        For Each componente In pagina.Components
+                            If componente.GetType().Name = "StiText" Then textos.Add(CStr(componente.Text))
+                        Next
+                    Next
+                    Dim informe = String.Join("|", textos)
+                    Assert.Contains("Operador|:|TODOS", informe)
+                    ' The demo's stay closed today ($2500) and the two above, one with its discount.
+                    Assert.Contains("Tickets cobrados|3|$5200|Descuentos|1|$900|Total recaudado|3|$5200", informe)
+                    Assert.Contains("Salidas|3", informe)
+                    visor.Close()
+                    form.Close()
+                End Sub)
+        End Using
+    End Sub
 End Class
