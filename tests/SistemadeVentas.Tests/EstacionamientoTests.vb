@@ -243,4 +243,27 @@ Public Class EstacionamientoTests
                 End Sub)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TresUno_EntradaSalidaYPendientesEnUnaVentana()
+        Using bd As New BaseDemo()
+            Tarifa(bd)
+            Dim form = CType(bd.Formulario("FrmTresUno"), Form)
+            form.Show()
+            Dim embebido = Function(panel As String) form.Controls.Find(panel, True).First().Controls.Cast(Of Form)().Single()
+            Dim entrada = embebido("paEntrada")
+            Dim sumario = embebido("paSumario")
+            entrada.Controls("txtPatente").Text = "NNNN33"
+            Ejecutar(entrada, "BtnIngresar_Click")
+            sumario.GetType().GetMethod("TmrRefrescar_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(sumario, {Nothing, EventArgs.Empty})
+            ' The demo's car still inside and the one just entered.
+            Assert.Equal("Pendientes: 2", sumario.Controls("LblPendientes").Text)
+            Dim salida = embebido("paSalida")
+            Ejecutar(salida, "ConsultarPatenteExterna", "NNNN33")
+            Assert.Contains("Ticket N°", salida.Controls("LblIngreso").Text)
+            ' Under the minimum stay of 14 minutes, charged as 14 at 30.
+            Assert.Equal("Total $420", salida.Controls("LblTotal").Text)
+            form.Close()
+        End Using
+    End Sub
 End Class
