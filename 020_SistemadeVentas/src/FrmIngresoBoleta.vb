@@ -31,6 +31,14 @@ Public Class FrmIngresoBoleta
         Next
         Lineas.Columns.Add("exento", GetType(Integer)).DefaultValue = 0
         DgvDetalle.DataSource = Lineas
+        For Each c In "codfam codsub exento".Split(" "c)
+            DgvDetalle.Columns(c).Visible = False
+        Next
+        Dim titulos = {"codbus", "Código", "nomart", "Descripción", "cantidad", "Cantidad", "preuni", "Precio", "pretot", "Total"}
+        For i = 0 To titulos.Length - 1 Step 2
+            DgvDetalle.Columns(titulos(i)).HeaderText = titulos(i + 1)
+        Next
+        DgvDetalle.Columns("nomart").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
     End Sub
 
     ''' <summary>Loads the types, sellers and payment forms, the cash desk and its session; a saved receipt when the Tag names one.</summary>
