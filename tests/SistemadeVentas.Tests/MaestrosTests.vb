@@ -46,6 +46,7 @@ Public Class MaestrosTests
             Dim familia = bd.Nuevo("Familias")
             Dim registro = Path.Combine(Path.GetTempPath(), "maestros-log-" & Guid.NewGuid().ToString("N"))
             bd.Variable("dirdellog") = registro
+            bd.Variable("token") = Nothing   ' no session token for the sync service (another test may have left one)
             Assert.Contains("código y nombre", Pulsar(form, "BtnGrabar"))
             Pulsar(form, "BtnGrabar", "TxtCodigo=02", "TxtNombre=PINTURAS")
             CType(form.Controls("ChkExento"), CheckBox).Checked = True
