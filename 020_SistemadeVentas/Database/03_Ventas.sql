@@ -322,15 +322,16 @@ CREATE TABLE cotContrato (
 )
 INSERT INTO cotContrato (numdoc, fecha, fecha_validez, fecha_termino, indefinido, rut, nomcte, tipocontrato, tipoemision, dia, unineg, grupo, login,
     mes01, mes02, mes03, mes04, mes05, mes06, mes07, mes08, mes09, mes10, mes11, mes12)
-VALUES (1, GETDATE(), GETDATE(), NULL, 1, 12345678, 'CLIENTE UNO LTDA', 1, 1, 5, 1, 'MANTENCION', 'DEMO', 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
+VALUES (1, GETDATE(), GETDATE(), NULL, 1, 96555444, 'DISTRIBUIDORA SUR S.A.', 1, 1, 5, 1, 'MANTENCION', 'DEMO', 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
 INSERT INTO cotContrato (numdoc, fecha, fecha_validez, fecha_termino, indefinido, rut, nomcte, tipocontrato, tipoemision, dia, unineg, grupo, login,
     mes01, mes02, mes03, mes04, mes05, mes06, mes07, mes08, mes09, mes10, mes11, mes12)
-VALUES (2, GETDATE(), GETDATE(), DATEADD(day, 365, GETDATE()), 0, 11111111, 'FERRETERIA DOS SPA', 2, 2, 0, 1, 'ARRIENDO', 'DEMO', 1, 0, 0, 1, 0, 0, 1, 0, 0, 1, 0, 0)
+VALUES (2, GETDATE(), GETDATE(), DATEADD(day, 365, GETDATE()), 0, 77111222, 'FERRETERIA LOS ANDES LTDA', 2, 2, 0, 1, 'ARRIENDO', 'DEMO', 1, 0, 0, 1, 0, 0, 1, 0, 0, 1, 0, 0)
 GO
 -- Lines of a contract (afecto 1 = taxed).
 CREATE TABLE cotContratoDetalle (
     numdoc bigint NOT NULL,
     linea int NOT NULL,
+    codbus varchar(50) NOT NULL DEFAULT '',
     nomart varchar(200) NOT NULL,
     cantidad decimal(18,2) NOT NULL,
     precio decimal(18,2) NOT NULL,
@@ -341,11 +342,12 @@ INSERT INTO cotContratoDetalle (numdoc, linea, nomart, cantidad, precio) VALUES 
 INSERT INTO cotContratoDetalle (numdoc, linea, nomart, cantidad, precio) VALUES (1, 2, 'VISITA TECNICA', 2, 10000)
 INSERT INTO cotContratoDetalle (numdoc, linea, nomart, cantidad, precio, afecto) VALUES (2, 1, 'ARRIENDO BODEGA', 1, 300000, 0)
 GO
--- Documents issued for a contract, one per contract, month and year.
+-- Documents issued for a contract (coddoc: the sales document type), one per contract, month and year.
 CREATE TABLE cotContratoFacturas (
     numdoc bigint NOT NULL,
     mes int NOT NULL,
     anio int NOT NULL,
+    coddoc int NOT NULL DEFAULT 1,
     tipodocumento varchar(50) NOT NULL,
     numinv bigint NOT NULL,
     fecdoc datetime NOT NULL,
@@ -376,7 +378,7 @@ SELECT c.numdoc, c.fecha AS fecha_ingreso, c.fecha_validez, c.fecha_termino, c.i
     CASE WHEN @tipo = 3 THEN d.precio ELSE 0 END AS Precio,
     CASE WHEN @tipo = 3 THEN d.cantidad * d.precio ELSE 0 END AS PrecioTotal,
     (SELECT COUNT(*) FROM cotContratoDetalle AS x WHERE x.numdoc = c.numdoc) AS Total_Lineas,
-    f.tipodocumento, f.numinv, f.fecdoc,
+    f.coddoc, 1 AS origen, f.tipodocumento, f.numinv, f.fecdoc,
     CASE WHEN @tipo = 4 THEN f.exento ELSE ISNULL((SELECT SUM(x.cantidad * x.precio) FROM cotContratoDetalle AS x WHERE x.numdoc = c.numdoc AND x.afecto = 0), 0) END AS exento,
     CASE WHEN @tipo = 4 THEN f.neto ELSE ISNULL((SELECT SUM(x.cantidad * x.precio) FROM cotContratoDetalle AS x WHERE x.numdoc = c.numdoc AND x.afecto = 1), 0) END AS neto,
     CASE WHEN @tipo = 4 THEN f.iva ELSE ISNULL((SELECT SUM(x.cantidad * x.precio) * 0.19 FROM cotContratoDetalle AS x WHERE x.numdoc = c.numdoc AND x.afecto = 1), 0) END AS iva,
