@@ -67,4 +67,41 @@ Public Class ContratosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FacturarMes_EmiteElDocumentoDelContratoYLoMarca_LaSegundaVezNoQuedaNada()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim f As Form = bd.Formulario("FrmFacturarcontratos")
+            ' The issuing company as the start-up loads it (My.DTE mdlEmpresa.Actualizar).
+            f.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+            f.Show()
+            ' Due this month: contract 1 (monthly); contract 2 already has this month's document.
+            Assert.Equal(1, CType(Control(f, "DgvContratos"), DataGridView).Rows.Count)
+            Dim documentos = "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10"
+            Dim antes = CInt(Valor(bd, documentos))
+            Assert.Equal(1, CObj(f).Facturar())
+            Dim numinv = Valor(bd, "SELECT numinv FROM cotContratoFacturas WHERE numdoc = 1 AND mes = MONTH(GETDATE()) AND anio = YEAR(GETDATE())")
+            Assert.Equal("96555444", Valor(bd, "SELECT rutcte FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = " & numinv))
+            Assert.Equal("77350", Valor(bd, "SELECT CAST(total AS int) FROM cotContratoFacturas WHERE numdoc = 1 AND numinv = " & numinv))
+            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND folio = " & numinv))
+
+            Assert.Equal(0, CType(Control(f, "DgvContratos"), DataGridView).Rows.Count)
+            Assert.Equal(0, CObj(f).Facturar())
+            Assert.Equal(antes + 1, CInt(Valor(bd, documentos)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DuplicaMasivo_CopiaElContratoConSusLineasUnPeriodoDespues()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim f As Form = bd.Formulario("FrmDuplicaMasivo")
+            f.Show()
+            CType(CType(Control(f, "DgvContratos"), DataGridView).DataSource, Data.DataTable).Select("numdoc = 2")(0)("duplicar") = True
+            Assert.Equal(1, CObj(f).Duplicar())
+            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM cotContratoDetalle WHERE numdoc = 3"))
+            Assert.Equal("77111222", Valor(bd, "SELECT rut FROM cotContrato WHERE numdoc = 3"))
+            ' Contract 2 is quarterly: its copy starts three months later.
+            Assert.Equal("3", Valor(bd, "SELECT DATEDIFF(month, (SELECT fecha FROM cotContrato WHERE numdoc = 2), fecha) FROM cotContrato WHERE numdoc = 3"))
+        End Using
+    End Sub
+
 End Class
