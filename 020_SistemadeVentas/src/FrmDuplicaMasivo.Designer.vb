@@ -42,7 +42,7 @@ Partial Class FrmDuplicaMasivo
         Me.DgvContratos.Size = New System.Drawing.Size(736, 340)
         Me.DgvContratos.TabIndex = 1
         Me.DgvContratos.AllowUserToAddRows = False
-        Me.DgvContratos.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DgvContratos.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         '
         'LblInfo
         '

@@ -104,7 +104,7 @@ Partial Class FrmFacturarcontratos
         Me.DgvContratos.Size = New System.Drawing.Size(736, 340)
         Me.DgvContratos.TabIndex = 8
         Me.DgvContratos.AllowUserToAddRows = False
-        Me.DgvContratos.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.DgvContratos.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         '
         'LblInfo
         '
