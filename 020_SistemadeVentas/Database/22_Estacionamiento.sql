@@ -67,7 +67,8 @@ UPDATE venEstacionamiento SET salida = @salida, usuarioSal = @usuario, estadia =
     idDescuento = @idDescuento, codDocDescuento = @codDocDescuento, montoDescuento = @montoDescuento
 WHERE codEstacionamiento = @codEstacionamiento
 GO
--- Discount rules: a purchase between desde and hasta (NULL: no top) takes valor minutes or pesos off the stay.
+-- Discount rules of a branch: a purchase between desde and hasta (NULL: no top) takes valor minutes or pesos off
+-- the stay; branch 0 lists them all.
 CREATE TABLE venEstacionamientoDescuentos (
     id_descuento bigint IDENTITY(1,1) PRIMARY KEY,
     id_sucursal int NOT NULL DEFAULT 0,
@@ -84,12 +85,12 @@ CREATE TABLE venEstacionamientoDescuentos (
     logmod varchar(50) NULL
 )
 INSERT INTO venEstacionamientoDescuentos (id_sucursal, tipo, desde, hasta, tipo_descuento, valor, activo, orden, fecing, loging)
-VALUES (0, 'rango', 10000, NULL, 'minutos', 30, 1, 1, GETDATE(), 'DEMO')
+VALUES (1, 'rango', 10000, NULL, 'minutos', 30, 1, 1, GETDATE(), 'DEMO')
 GO
 CREATE PROCEDURE sp_Dalrizo_venEstacionamientoDescuentos_listar @id_sucursal int, @soloActivos bit
 AS
 SELECT * FROM venEstacionamientoDescuentos
-WHERE (id_sucursal = 0 OR id_sucursal = @id_sucursal) AND (@soloActivos = 0 OR activo = 1)
+WHERE (@id_sucursal = 0 OR id_sucursal = @id_sucursal) AND (@soloActivos = 0 OR activo = 1)
 ORDER BY orden, id_descuento
 GO
 CREATE PROCEDURE sp_Dalrizo_venEstacionamientoDescuentos_read @id_descuento bigint

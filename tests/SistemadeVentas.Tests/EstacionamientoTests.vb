@@ -12,6 +12,10 @@ Public Class EstacionamientoTests
     ''' texts of the boxes, one a line.
     ''' </summary>
     Private Shared Function Ejecutar(ByVal form As Form, ByVal metodo As String, ByVal ParamArray args() As Object) As String
+        Return Contestando(Sub() form.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(form, If(args.Length = 0, {Nothing, EventArgs.Empty}, args)))
+    End Function
+
+    Private Shared Function Contestando(ByVal accion As Action) As String
         Dim textos As New Text.StringBuilder()
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick, Sub()
@@ -22,7 +26,7 @@ Public Class EstacionamientoTests
                                End Sub
         reloj.Start()
         Try
-            form.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(form, If(args.Length = 0, {Nothing, EventArgs.Empty}, args))
+            accion()
         Finally
             reloj.Stop()
         End Try
@@ -263,6 +267,26 @@ Public Class EstacionamientoTests
             Assert.Contains("Ticket N°", salida.Controls("LblIngreso").Text)
             ' Under the minimum stay of 14 minutes, charged as 14 at 30.
             Assert.Equal("Total $420", salida.Controls("LblTotal").Text)
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DescuentosEstacionamiento_GrabaLaReglaDeUnaSucursal()
+        Using bd As New BaseDemo()
+            Dim form = CType(bd.Formulario("FrmDescuentosEstacionamiento"), Form)
+            bd.Variable("idContrato") = 1
+            Assert.Equal("", Contestando(Sub() form.Show()))
+            Dim control = Function(nombre As String) CObj(form.Controls.Find(nombre, True).First())
+            control("CmbSucursal").SelectedValue = 1
+            control("CmbTipoDescuento").SelectedValue = "pesos"
+            control("IntDesde").Value = 5000
+            control("IntHasta").Value = 9999
+            control("IntValor").Value = 0
+            Assert.Contains("Descuento ($): Debe ser mayor a 0", Ejecutar(form, "BtnGrabar_Click"))
+            control("IntValor").Value = 500
+            Ejecutar(form, "BtnGrabar_Click")
+            Assert.Equal(1L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM venEstacionamientoDescuentos WHERE id_sucursal = 1 AND tipo_descuento = 'pesos' AND valor = 500 AND desde = 5000 AND hasta = 9999")))
             form.Close()
         End Using
     End Sub
