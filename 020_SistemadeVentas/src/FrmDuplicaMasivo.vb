@@ -53,4 +53,9 @@ Public Class FrmDuplicaMasivo
         LblInfo.Text = If(copiados.Count = 0, "", "Contratos creados: " & String.Join(", ", copiados))
         Return copiados.Count
     End Function
+
+    ''' <summary>Commits the check box at once, so the click counts without leaving the cell.</summary>
+    Private Sub DgvContratos_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles DgvContratos.CurrentCellDirtyStateChanged
+        If DgvContratos.IsCurrentCellDirty Then DgvContratos.CommitEdit(DataGridViewDataErrorContexts.Commit)
+    End Sub
 End Class

@@ -115,4 +115,9 @@ Public Class FrmFacturarcontratos
             doc.Close()
         End Try
     End Function
+
+    ''' <summary>Commits the check box at once, so the click counts without leaving the cell.</summary>
+    Private Sub DgvContratos_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles DgvContratos.CurrentCellDirtyStateChanged
+        If DgvContratos.IsCurrentCellDirty Then DgvContratos.CommitEdit(DataGridViewDataErrorContexts.Commit)
+    End Sub
 End Class
