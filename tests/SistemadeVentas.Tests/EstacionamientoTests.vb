@@ -58,7 +58,9 @@ Public Class EstacionamientoTests
             Assert.Equal("", Ejecutar(form, "BtnIngresar_Click"))
             Dim cod = Convert.ToInt64(Valor(bd, "SELECT codEstacionamiento FROM venEstacionamiento WHERE patente = 'CCCC11' AND salida IS NULL AND tipo = 1"))
             Assert.Equal(cod.ToString("000000000000"), Valor(bd, "SELECT codbar FROM venEstacionamiento WHERE patente = 'CCCC11'"))
-            Dim ticket = File.ReadAllText(Path.Combine(If(Environment.GetEnvironmentVariable("PRINTER_SPOOL_DIR"), "/tmp"), impresora & ".prn"))
+            Dim spool = Path.Combine(If(Environment.GetEnvironmentVariable("PRINTER_SPOOL_DIR"), "/tmp"), impresora & ".prn")
+            Dim ticket = File.ReadAllText(spool)
+            File.Delete(spool)
             Assert.Contains("Patente: CCCC11", ticket)
             Assert.Contains(cod.ToString("000000000000"), ticket)
 
