@@ -61,6 +61,7 @@ Public Class EstacionamientoTests
             Dim spool = Path.Combine(If(Environment.GetEnvironmentVariable("PRINTER_SPOOL_DIR"), "/tmp"), impresora & ".prn")
             Dim ticket = File.ReadAllText(spool)
             File.Delete(spool)
+            bd.Variable("imp_Estacionamiento") = ""
             Assert.Contains("Patente: CCCC11", ticket)
             Assert.Contains(cod.ToString("000000000000"), ticket)
 
