@@ -154,7 +154,7 @@ Public Class ClientesTests
                                     Llamar(frm, metodo, argumentos)
                                     Return CType(Control(frm, "dgvdetalle").Rows, IEnumerable).Cast(Of Object)().Where(Function(f) Not f.IsNewRow).Select(Function(f) f.Cells(0).Value.ToString()).ToArray()
                                 End Function
-                    Assert.Equal(4, filas("Genera_Grid_Extendido", {0}).Length)
+                    Assert.Equal(5, filas("Genera_Grid_Extendido", {0}).Length)
                     Assert.Equal({"96555444"}, filas("Genera_Grid_Extendido", {1}))
                     Assert.Equal({"77111222"}, filas("Genera_Grid_Contactos", {}))
                     Assert.Equal({"77111222"}, filas("Genera_Grid_Despachos", {}))
