@@ -15,7 +15,9 @@ Public Class EstacionamientoTests
         Return Contestando(Sub() form.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(form, If(args.Length = 0, {Nothing, EventArgs.Empty}, args)))
     End Function
 
-    Private Shared Function Contestando(ByVal accion As Action) As String
+    ''' <summary>Runs accion, answering every message box it opens with its first button (Sí / Aceptar); returns
+    ''' the texts of the boxes, one a line.</summary>
+    Friend Shared Function Contestando(ByVal accion As Action) As String
         Dim textos As New Text.StringBuilder()
         Dim reloj As New Timer With {.Interval = 50}
         AddHandler reloj.Tick, Sub()

@@ -16,21 +16,7 @@ Public Class MaestrosTests
         For Each campo In campos
             form.Controls(campo.Split("="c)(0)).Text = campo.Substring(campo.IndexOf("="c) + 1)
         Next
-        Dim textos As New Text.StringBuilder()
-        Dim reloj As New Timer With {.Interval = 50}
-        AddHandler reloj.Tick, Sub()
-                                   For Each caja In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                                       textos.AppendLine(CStr(caja.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(caja)))
-                                       caja.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).First().PerformClick()
-                                   Next
-                               End Sub
-        reloj.Start()
-        Try
-            form.GetType().GetMethod(boton & "_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, EventArgs.Empty})
-        Finally
-            reloj.Stop()
-        End Try
-        Return textos.ToString()
+        Return EstacionamientoTests.Contestando(Sub() form.GetType().GetMethod(boton & "_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, EventArgs.Empty}))
     End Function
 
     Private Shared Function Abrir(ByVal bd As BaseDemo, ByVal nombre As String) As Form
