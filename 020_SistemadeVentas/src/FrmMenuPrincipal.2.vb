@@ -272,6 +272,8 @@ Partial Public Class FrmMenuPrincipal
                     culture.NumberFormat.NumberGroupSeparator = "."
                     culture.NumberFormat.NumberDecimalDigits = 2
                     culture.NumberFormat.CurrencyDecimalDigits = 2
+                    ' the short date that ConfigurarRegionalChile's script sets, where no such script runs (Mono)
+                    culture.DateTimeFormat.ShortDatePattern = "dd/MM/yyyy"
                     Threading.Thread.CurrentThread.CurrentCulture = culture
                     Threading.Thread.CurrentThread.CurrentUICulture = culture
                     ConfigurarRegionalChile()

@@ -85,7 +85,20 @@ namespace DevComponents.DotNetBar
     }
 
     /// <summary>The page a ribbon tab shows.</summary>
-    public class RibbonPanel : Panel { }
+    public class RibbonPanel : Panel
+    {
+        public RibbonPanel() { AutoScroll = true; }
+
+        /// <summary>Bars docked left past the panel's right edge are reached by scrolling.</summary>
+        protected override void OnLayout(LayoutEventArgs levent)
+        {
+            int width = 0;
+            foreach (Control bar in Controls)
+                if (bar.Dock == DockStyle.Left) width += bar.Width;
+            if (AutoScrollMinSize.Width != width) AutoScrollMinSize = new Size(width, 0);
+            base.OnLayout(levent);
+        }
+    }
 
     /// <summary>A ribbon tab: a button in the ribbon's tab row that shows its Panel.</summary>
     public class RibbonTabItem : BaseItem
