@@ -1,5 +1,8 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+''' <summary>
+''' Full-size viewer of an article's images: shows listimagenes(idactual) with its description, and steps to the
+''' previous or next image. The images come from FormImagenesArticulo.AbrirVisor, each tagged with its slot's
+''' data (idarchivo, idorden, name, descripcion).
+''' </summary>
 Public Class FormArticuloImagenVsor
     Public codigoarticulo As String
     Public listimagenes As New List(Of Image)
@@ -7,6 +10,26 @@ Public Class FormArticuloImagenVsor
     Public idactual As Integer
 
     Private Sub FormArticuloImagenVsor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        If idactual >= 0 AndAlso idactual < listimagenes.Count Then PictureBox1.Image = listimagenes(idactual)
+        Muestra()
+    End Sub
+
+    Private Sub Muestra()
+        If idactual < 0 OrElse idactual >= listimagenes.Count Then Exit Sub
+        PictureBox1.Image = listimagenes(idactual)
+        Dim datos = TryCast(PictureBox1.Image.Tag, Dictionary(Of String, String))
+        LblDescripcion.Text = If(datos Is Nothing, "", datos("descripcion"))
+        LblPosicion.Text = (idactual + 1) & " de " & listimagenes.Count
+        BtnAnterior.Enabled = idactual > 0
+        BtnSiguiente.Enabled = idactual < listimagenes.Count - 1
+    End Sub
+
+    Private Sub BtnAnterior_Click(sender As Object, e As EventArgs) Handles BtnAnterior.Click
+        idactual -= 1
+        Muestra()
+    End Sub
+
+    Private Sub BtnSiguiente_Click(sender As Object, e As EventArgs) Handles BtnSiguiente.Click
+        idactual += 1
+        Muestra()
     End Sub
 End Class

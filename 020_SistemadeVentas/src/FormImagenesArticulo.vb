@@ -540,7 +540,8 @@ Public Class FormImagenesArticulo
         Highlighter1.SetHighlightColor(imagen, DevComponents.DotNetBar.Validator.eHighlightColor.Orange)
     End Sub
 
-    Private Sub PictureBox1_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_DoubleClick(sender As Object, e As EventArgs) Handles PictureBox1.DoubleClick, PictureBox2.DoubleClick, PictureBox3.DoubleClick, PictureBox4.DoubleClick, PictureBox5.DoubleClick, _
+            PictureBox6.DoubleClick, PictureBox7.DoubleClick, PictureBox8.DoubleClick, PictureBox9.DoubleClick
         AbrirVisor(sender)
     End Sub
     Private Sub AbrirVisor(ByVal sender As Object)

@@ -60,6 +60,13 @@ Partial Class FrmMaestroArticulos
         Me.BtnGrabar = New DevComponents.DotNetBar.ButtonX()
         Me.BtnBorrar = New DevComponents.DotNetBar.ButtonX()
         Me.BtnSalir = New DevComponents.DotNetBar.ButtonX()
+        Me.LabelX14 = New DevComponents.DotNetBar.LabelX()
+        Me.CmbImpAdi = New System.Windows.Forms.ComboBox()
+        Me.LblValorImp = New DevComponents.DotNetBar.LabelX()
+        Me.LabelX15 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtImpBase = New System.Windows.Forms.TextBox()
+        Me.LabelX16 = New DevComponents.DotNetBar.LabelX()
+        Me.TxtImpVariable = New System.Windows.Forms.TextBox()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -382,6 +389,59 @@ Partial Class FrmMaestroArticulos
         Me.BtnSalir.TabIndex = 37
         Me.BtnSalir.Text = "Salir"
         '
+        'LabelX14
+        '
+        Me.LabelX14.Location = New System.Drawing.Point(280, 208)
+        Me.LabelX14.Name = "LabelX14"
+        Me.LabelX14.Size = New System.Drawing.Size(80, 20)
+        Me.LabelX14.TabIndex = 38
+        Me.LabelX14.Text = "Imp. Adicional"
+        '
+        'CmbImpAdi
+        '
+        Me.CmbImpAdi.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbImpAdi.Location = New System.Drawing.Point(365, 208)
+        Me.CmbImpAdi.Name = "CmbImpAdi"
+        Me.CmbImpAdi.Size = New System.Drawing.Size(130, 21)
+        Me.CmbImpAdi.TabIndex = 39
+        '
+        'LblValorImp
+        '
+        Me.LblValorImp.Location = New System.Drawing.Point(500, 208)
+        Me.LblValorImp.Name = "LblValorImp"
+        Me.LblValorImp.Size = New System.Drawing.Size(50, 20)
+        Me.LblValorImp.TabIndex = 40
+        '
+        'LabelX15
+        '
+        Me.LabelX15.Location = New System.Drawing.Point(280, 236)
+        Me.LabelX15.Name = "LabelX15"
+        Me.LabelX15.Size = New System.Drawing.Size(80, 20)
+        Me.LabelX15.TabIndex = 41
+        Me.LabelX15.Text = "Imp. Base"
+        '
+        'TxtImpBase
+        '
+        Me.TxtImpBase.Location = New System.Drawing.Point(365, 236)
+        Me.TxtImpBase.Name = "TxtImpBase"
+        Me.TxtImpBase.Size = New System.Drawing.Size(80, 20)
+        Me.TxtImpBase.TabIndex = 42
+        '
+        'LabelX16
+        '
+        Me.LabelX16.Location = New System.Drawing.Point(280, 264)
+        Me.LabelX16.Name = "LabelX16"
+        Me.LabelX16.Size = New System.Drawing.Size(80, 20)
+        Me.LabelX16.TabIndex = 43
+        Me.LabelX16.Text = "Imp. Variable"
+        '
+        'TxtImpVariable
+        '
+        Me.TxtImpVariable.Location = New System.Drawing.Point(365, 264)
+        Me.TxtImpVariable.Name = "TxtImpVariable"
+        Me.TxtImpVariable.Size = New System.Drawing.Size(80, 20)
+        Me.TxtImpVariable.TabIndex = 44
+        '
         'FrmMaestroArticulos
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -425,6 +485,13 @@ Partial Class FrmMaestroArticulos
         Me.Controls.Add(Me.BtnGrabar)
         Me.Controls.Add(Me.BtnBorrar)
         Me.Controls.Add(Me.BtnSalir)
+        Me.Controls.Add(Me.LabelX14)
+        Me.Controls.Add(Me.CmbImpAdi)
+        Me.Controls.Add(Me.LblValorImp)
+        Me.Controls.Add(Me.LabelX15)
+        Me.Controls.Add(Me.TxtImpBase)
+        Me.Controls.Add(Me.LabelX16)
+        Me.Controls.Add(Me.TxtImpVariable)
         Me.Name = "FrmMaestroArticulos"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Maestro de Artículos"
@@ -471,4 +538,11 @@ Partial Class FrmMaestroArticulos
     Friend WithEvents BtnGrabar As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnBorrar As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnSalir As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LabelX14 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbImpAdi As System.Windows.Forms.ComboBox
+    Friend WithEvents LblValorImp As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX15 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtImpBase As System.Windows.Forms.TextBox
+    Friend WithEvents LabelX16 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtImpVariable As System.Windows.Forms.TextBox
 End Class

@@ -1,8 +1,8 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Article master: the article of family + subfamily + code under its search code (codbus), read, saved and
-''' deleted through Articulos, its price in the chosen list through ClsListaPrecio and its stock in every
-''' warehouse (Articulos.StockGeneral). An article that is in use (Articulos.ArtEnUso) is not deleted.
+''' deleted through Articulos, its price in the chosen list through ClsListaPrecio, its additional tax (a code of
+''' VenImpuestos, read through ClsImpuestos) and its stock in every warehouse (Articulos.StockGeneral). An article that is in use (Articulos.ArtEnUso) is not deleted.
 ''' </summary>
 Public Class FrmMaestroArticulos
 
@@ -10,6 +10,23 @@ Public Class FrmMaestroArticulos
         Dim unidades As New Unidades(StrCon)
         unidades.CargaCombo(Me)
         FrmListaPrecioRangos.CargaListas(CmbLista)
+        Dim impuestos As New BD(StrCon)
+        impuestos.SetSentencia("SELECT codigo, descripcion FROM VenImpuestos ORDER BY codigo")
+        Dim tabla = impuestos.ObtenerDataset().Tables(0)
+        Dim sinImpuesto = tabla.NewRow()
+        sinImpuesto("codigo") = "0"
+        sinImpuesto("descripcion") = "SIN IMPUESTO ADICIONAL"
+        tabla.Rows.InsertAt(sinImpuesto, 0)
+        CmbImpAdi.DisplayMember = "descripcion"
+        CmbImpAdi.ValueMember = "codigo"
+        CmbImpAdi.DataSource = tabla
+    End Sub
+
+    ''' <summary>Shows the rate of the chosen additional tax.</summary>
+    Private Sub CmbImpAdi_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbImpAdi.SelectedIndexChanged
+        Dim impuesto As New ClsImpuestos(StrCon)
+        impuesto.codigo = CStr(CmbImpAdi.SelectedValue)
+        LblValorImp.Text = If(impuesto.Leer(), impuesto.valor & " %", "")
     End Sub
 
     Public Sub ConsultaFam()
@@ -60,6 +77,9 @@ Public Class FrmMaestroArticulos
         CmbCodUni.SelectedValue = CInt(art.coduni)
         CmbMedAlt.SelectedValue = CInt(art.medalt)
         CmbMedPro.SelectedValue = CInt(art.codunipro)
+        CmbImpAdi.SelectedValue = CStr(CInt(Val(art.imp_adi)))
+        TxtImpBase.Text = art.impbase
+        TxtImpVariable.Text = art.impvariable
         ConsultaFam()
         ConsultaSub()
         ConsultaPrecio()
@@ -76,9 +96,10 @@ Public Class FrmMaestroArticulos
     End Sub
 
     Private Sub Limpiar()
-        For Each txt In {TxtNomArt, TxtCodBar, TxtCodAlt, TxtCosto, TxtPrecio}
+        For Each txt In {TxtNomArt, TxtCodBar, TxtCodAlt, TxtCosto, TxtPrecio, TxtImpBase, TxtImpVariable}
             txt.Clear()
         Next
+        CmbImpAdi.SelectedValue = "0"
         LblStock.Text = "0"
         PictureBox1.Image = Nothing
         PictureBox1.Tag = Nothing
@@ -150,6 +171,9 @@ Public Class FrmMaestroArticulos
         art.codunipro = CLng(If(CmbMedPro.SelectedValue, 1))
         art.costo = TxtCosto.Text
         art.precio = TxtPrecio.Text
+        art.imp_adi = CStr(If(CmbImpAdi.SelectedValue, "0"))
+        art.impbase = CStr(Val(TxtImpBase.Text))
+        art.impvariable = CStr(Val(TxtImpVariable.Text))
         art.Grabar()
         If Not existe Then AsignaCodBus(art)
         If CmbLista.SelectedValue IsNot Nothing Then
@@ -251,6 +275,16 @@ Public Class FrmMaestroArticulos
         imagenes.Owner = Me
         imagenes.ShowDialog()
         CArgaImagen()
+    End Sub
+
+    ''' <summary>Opens the viewer on the article's main image.</summary>
+    Private Sub PictureBox1_DoubleClick(sender As Object, e As EventArgs) Handles PictureBox1.DoubleClick
+        If PictureBox1.Image Is Nothing Then Exit Sub
+        Dim imagenes As New FormImagenesArticulo
+        imagenes.Owner = Me
+        imagenes.Text = "IMAGENES " & TxtCodBus.Text.Trim & " " & TxtNomArt.Text.Trim
+        imagenes.codigoarticulo = TxtCodBus.Text.Trim
+        imagenes.CargaDocumentacion(True, True)
     End Sub
 
     Private Sub BtnDocumentos_Click(sender As Object, e As EventArgs) Handles BtnDocumentos.Click

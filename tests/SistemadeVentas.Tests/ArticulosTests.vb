@@ -100,6 +100,59 @@ Public Class ArticulosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MaestroArticulos_ImpuestoAdicionalGrabadoYLeido()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmMaestroArticulos")
+            frm.Show()
+            frm.Consulta("0101002", False)
+            CType(frm.Controls("CmbImpAdi"), ComboBox).SelectedValue = "24"
+            Assert.Equal("31.5 %", frm.Controls("LblValorImp").Text)
+            frm.Controls("TxtImpBase").Text = "3"
+            frm.Controls("TxtImpVariable").Text = "2"
+            Mensajes(Sub() frm.Controls("BtnGrabar").PerformClick())
+            frm.Close()
+            Assert.Equal(24L, Convert.ToInt64(Valor(bd, "SELECT imp_adi FROM InvArticulos WHERE codbus = '0101002'")))
+            Assert.Equal(3L, Convert.ToInt64(Valor(bd, "SELECT impbase FROM InvArticulos WHERE codbus = '0101002'")))
+
+            Dim lee = bd.Formulario("FrmMaestroArticulos")
+            lee.Show()
+            lee.Consulta("0101002", False)
+            Assert.Equal("24", CType(lee.Controls("CmbImpAdi"), ComboBox).SelectedValue)
+            Assert.Equal("2", lee.Controls("TxtImpVariable").Text)
+            lee.Consulta("0101001", False)
+            Assert.Equal("0", CType(lee.Controls("CmbImpAdi"), ComboBox).SelectedValue)
+            lee.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ArticuloImagenVsor_AbreEnLaPrincipalYRecorre()
+        Using bd As New BaseDemo()
+            Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+                cn.Open()
+                For Each imagen In {"1, 0, 'FRENTE'", "2, 1, 'LADO'"}
+                    Dim cmd As New Data.SqlClient.SqlCommand("INSERT INTO Prixus_76123456_ARCHIVOS.dbo.invImagenesArticulo (codbus, idorden, principal, descripcion, archivo) VALUES ('0101001', " & imagen & ", @png)", cn)
+                    cmd.Parameters.AddWithValue("@png", Convert.FromBase64String("iVBORw0KGgoAAAANSUhEUgAAAAEAAAABCAYAAAAfFcSJAAAADUlEQVR42mP8z8BQDwAEhQGAhKmMIQAAAABJRU5ErkJggg=="))
+                    cmd.ExecuteNonQuery()
+                Next
+            End Using
+            Dim frm = bd.Formulario("FrmMaestroArticulos")
+            frm.Show()
+            frm.Consulta("0101001", False)
+            Dim foto = frm.Controls("PictureBox1")
+            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(foto, {EventArgs.Empty})
+            Dim visor = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Name = "FormArticuloImagenVsor")
+            Assert.Equal("2 de 2", visor.Controls.Find("LblPosicion", True)(0).Text)
+            Assert.Equal("LADO", visor.Controls.Find("LblDescripcion", True)(0).Text)
+            CType(visor.Controls.Find("BtnAnterior", True)(0), IButtonControl).PerformClick()
+            Assert.Equal("FRENTE", visor.Controls.Find("LblDescripcion", True)(0).Text)
+            Assert.False(visor.Controls.Find("BtnAnterior", True)(0).Enabled)
+            visor.Close()
+            frm.Close()
+        End Using
+    End Sub
+
     Private Shared Function Precio(ByVal bd As BaseDemo, ByVal lista As Integer, ByVal codbus As String, ByVal cantidad As Decimal) As Decimal
         Dim precios = bd.Nuevo("ClsListaPrecio")
         precios.codigo = lista.ToString()
