@@ -64,14 +64,14 @@ CREATE TABLE CobCobradores (
 )
 INSERT INTO CobCobradores (codcob, nomcob) VALUES (1, 'JUAN PEREZ')
 GO
--- Additional taxes; valor is the rate in percent.
+-- Additional taxes; valor is the rate in percent, written as typed on an es-CL system (decimal comma).
 CREATE TABLE VenImpuestos (
     codigo varchar(10) NOT NULL PRIMARY KEY,
     descripcion varchar(100) NOT NULL,
     valor varchar(20) NULL
 )
 INSERT INTO VenImpuestos (codigo, descripcion, valor) VALUES ('27', 'BEBIDAS ANALCOHOLICAS', '10')
-INSERT INTO VenImpuestos (codigo, descripcion, valor) VALUES ('24', 'LICORES', '31.5')
+INSERT INTO VenImpuestos (codigo, descripcion, valor) VALUES ('24', 'LICORES', '31,5')
 GO
 -- Sales analysis codes (conAnalisis) grouped by type (conTipoAnalisis); cotNotaPedido.analisis uses them.
 CREATE TABLE conTipoAnalisis (

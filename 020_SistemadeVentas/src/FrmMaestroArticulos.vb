@@ -270,21 +270,19 @@ Public Class FrmMaestroArticulos
 
     Private Sub BtnImagenes_Click(sender As Object, e As EventArgs) Handles BtnImagenes.Click
         If TxtCodBus.Text.Trim = "" Then Exit Sub
-        Dim imagenes As New FormImagenesArticulo
-        imagenes.codigoarticulo = TxtCodBus.Text.Trim
-        imagenes.Owner = Me
-        imagenes.ShowDialog()
+        Imagenes().ShowDialog()
         CArgaImagen()
     End Sub
+
+    Private Function Imagenes() As FormImagenesArticulo
+        Return New FormImagenesArticulo With {.Owner = Me, .codigoarticulo = TxtCodBus.Text.Trim,
+            .Text = "IMAGENES " & TxtCodBus.Text.Trim & " " & TxtNomArt.Text.Trim}
+    End Function
 
     ''' <summary>Opens the viewer on the article's main image.</summary>
     Private Sub PictureBox1_DoubleClick(sender As Object, e As EventArgs) Handles PictureBox1.DoubleClick
         If PictureBox1.Image Is Nothing Then Exit Sub
-        Dim imagenes As New FormImagenesArticulo
-        imagenes.Owner = Me
-        imagenes.Text = "IMAGENES " & TxtCodBus.Text.Trim & " " & TxtNomArt.Text.Trim
-        imagenes.codigoarticulo = TxtCodBus.Text.Trim
-        imagenes.CargaDocumentacion(True, True)
+        Imagenes().CargaDocumentacion(True, True)
     End Sub
 
     Private Sub BtnDocumentos_Click(sender As Object, e As EventArgs) Handles BtnDocumentos.Click

@@ -107,7 +107,7 @@ Public Class ArticulosTests
             frm.Show()
             frm.Consulta("0101002", False)
             CType(frm.Controls("CmbImpAdi"), ComboBox).SelectedValue = "24"
-            Assert.Equal("31.5 %", frm.Controls("LblValorImp").Text)
+            Assert.Equal("31,5 %", frm.Controls("LblValorImp").Text)
             frm.Controls("TxtImpBase").Text = "3"
             frm.Controls("TxtImpVariable").Text = "2"
             Mensajes(Sub() frm.Controls("BtnGrabar").PerformClick())
