@@ -332,15 +332,16 @@ CREATE PROCEDURE sp_ven_grillaArticulos @bodega int, @listaprecio int, @caracter
     @subfamilia varchar(10), @codbus varchar(30), @codbar varchar(30), @nomart varchar(200), @tipo int, @comercio int,
     @estado int, @codalt varchar(30)
 AS
-SELECT a.codbus, a.codbar, a.codalt, a.nomart, a.codfam, f.nomfam, a.codsub, s.nomsub, '' AS nomuni, '' AS marca,
+SELECT a.codbus, a.codbar, a.codalt, a.nomart, a.codfam, f.nomfam, a.codsub, s.nomsub, ISNULL(u.nomuni, '') AS nomuni, '' AS marca,
     0 AS caracteristica, '' AS nomCaracteristica, a.costo, ISNULL(l.valor1, 0) AS valor, ISNULL(l.valorBruto1, 0) AS precioVenta,
     CASE WHEN ISNULL(l.valor1, 0) = 0 THEN 0 ELSE (l.valor1 - a.costo) * 100 / l.valor1 END AS margenVenta,
-    ISNULL(l.valor1, 0) AS UltimoPrecio, 0 AS imp_adi,
+    ISNULL(l.valor1, 0) AS UltimoPrecio, a.imp_adi,
     ISNULL((SELECT SUM(k.saltot) FROM InvStock AS k WHERE k.codbus = a.codbus AND (@bodega = 0 OR k.codbod = @bodega)), 0) AS stogen,
     0 AS stomin, 0 AS stomax, 'ACTIVO' AS estado, NULL AS idJumpSeller, NULL AS idWooCommerce
 FROM InvArticulos AS a
     LEFT JOIN InvFamilia AS f ON f.codfam = a.codfam
     LEFT JOIN InvSubFamilia AS s ON s.codfam = a.codfam AND s.codsub = a.codsub
+    LEFT JOIN InvUnidadMedida AS u ON u.coduni = a.coduni
     LEFT JOIN venListaDetalleRango AS l ON l.codlis = @listaprecio AND l.codbus = a.codbus
 WHERE (@familia = '(TODAS)' OR @familia = '0' OR a.codfam = @familia)
     AND (@subfamilia = '(TODAS)' OR @subfamilia = '0' OR a.codsub = @subfamilia)

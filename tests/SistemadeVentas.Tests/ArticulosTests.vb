@@ -114,6 +114,12 @@ Public Class ArticulosTests
             frm.Close()
             Assert.Equal(24L, Convert.ToInt64(Valor(bd, "SELECT imp_adi FROM InvArticulos WHERE codbus = '0101002'")))
             Assert.Equal(3L, Convert.ToInt64(Valor(bd, "SELECT impbase FROM InvArticulos WHERE codbus = '0101002'")))
+            Dim filtro = "bodega,listaprecio,caracteristica,familia,subfamilia,codbus,codbar,nomart,tipo,comercio,estado,codalt".Split(","c).ToDictionary(Function(k) k, Function(k) "0")
+            filtro("familia") = "(TODAS)" : filtro("subfamilia") = "(TODAS)" : filtro("listaprecio") = "1"
+            filtro("codbus") = "0101002" : filtro("codbar") = "" : filtro("nomart") = "" : filtro("codalt") = ""
+            Dim listado = CType(bd.Nuevo("Articulos").grilla_Articulos(filtro), Data.DataSet).Tables(0).Rows(0)
+            Assert.Equal(24L, Convert.ToInt64(listado("imp_adi")))
+            Assert.Equal("UNIDAD", listado("nomuni"))
 
             Dim lee = bd.Formulario("FrmMaestroArticulos")
             lee.Show()
