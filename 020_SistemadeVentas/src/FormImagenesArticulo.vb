@@ -512,7 +512,8 @@ Public Class FormImagenesArticulo
         CargaDocumentacion(False, False, True)
     End Sub
 
-    Private Sub Pic1_Click(sender As Object, e As EventArgs)
+    Private Sub Pic1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click, PictureBox2.Click, PictureBox3.Click, PictureBox4.Click, PictureBox5.Click, _
+            PictureBox6.Click, PictureBox7.Click, PictureBox8.Click, PictureBox9.Click
         For Each Ctxt As Control In Me.Panel1.Controls
             If TypeOf Ctxt Is PictureBox Then
                 Highlighter1.SetHighlightColor(Ctxt, DevComponents.DotNetBar.Validator.eHighlightColor.None)
@@ -521,7 +522,8 @@ Public Class FormImagenesArticulo
         Highlighter1.SetHighlightColor(sender, DevComponents.DotNetBar.Validator.eHighlightColor.Orange)
     End Sub
 
-    Private Sub Pic1_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub Pic1_MouseLeave(sender As Object, e As EventArgs) Handles PictureBox1.MouseLeave, PictureBox2.MouseLeave, PictureBox3.MouseLeave, PictureBox4.MouseLeave, PictureBox5.MouseLeave, _
+            PictureBox6.MouseLeave, PictureBox7.MouseLeave, PictureBox8.MouseLeave, PictureBox9.MouseLeave
         Highlighter1.SetHighlightColor(sender, DevComponents.DotNetBar.Validator.eHighlightColor.None)
     End Sub
 
