@@ -597,6 +597,7 @@ CREATE TABLE xmlcompras_76123456 (
     motivo_sii varchar(200) NOT NULL DEFAULT '',
     dte_hash varchar(100) NOT NULL DEFAULT '',
     dte_xml varbinary(max) NULL,
+    dte_xml_url varchar(500) NULL,
     PRIMARY KEY (rut_dv, tipo_sii, numdoc)
 )
 INSERT INTO xmlcompras_76123456 (rut_dv, tipo_sii, numdoc, fecha_emision, fecha_vencimiento, fecha_recepcion_sii, razon_social, neto, iva, total, cant_item, estado_sii, motivo_sii, dte_hash)

@@ -23,6 +23,7 @@ Partial Class FrmControlFolio
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.DgvFolios = New DevComponents.DotNetBar.Controls.DataGridViewX()
+        Me.DgvFoliosCaja = New DevComponents.DotNetBar.Controls.DataGridViewX()
         Me.BtnCargarCaf = New DevComponents.DotNetBar.ButtonX()
         Me.SuspendLayout()
         '
@@ -33,14 +34,24 @@ Partial Class FrmControlFolio
         Me.DgvFolios.Location = New System.Drawing.Point(12, 12)
         Me.DgvFolios.Name = "DgvFolios"
         Me.DgvFolios.ReadOnly = True
-        Me.DgvFolios.Size = New System.Drawing.Size(660, 300)
+        Me.DgvFolios.Size = New System.Drawing.Size(660, 240)
         Me.DgvFolios.TabIndex = 0
+        '
+        'DgvFoliosCaja
+        '
+        Me.DgvFoliosCaja.AllowUserToAddRows = False
+        Me.DgvFoliosCaja.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DgvFoliosCaja.Location = New System.Drawing.Point(12, 260)
+        Me.DgvFoliosCaja.Name = "DgvFoliosCaja"
+        Me.DgvFoliosCaja.ReadOnly = True
+        Me.DgvFoliosCaja.Size = New System.Drawing.Size(660, 180)
+        Me.DgvFoliosCaja.TabIndex = 2
         '
         'BtnCargarCaf
         '
         Me.BtnCargarCaf.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.BtnCargarCaf.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
-        Me.BtnCargarCaf.Location = New System.Drawing.Point(552, 320)
+        Me.BtnCargarCaf.Location = New System.Drawing.Point(552, 448)
         Me.BtnCargarCaf.Name = "BtnCargarCaf"
         Me.BtnCargarCaf.Size = New System.Drawing.Size(120, 30)
         Me.BtnCargarCaf.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
@@ -51,8 +62,9 @@ Partial Class FrmControlFolio
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(684, 362)
+        Me.ClientSize = New System.Drawing.Size(684, 490)
         Me.Controls.Add(Me.BtnCargarCaf)
+        Me.Controls.Add(Me.DgvFoliosCaja)
         Me.Controls.Add(Me.DgvFolios)
         Me.Name = "FrmControlFolio"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -62,5 +74,6 @@ Partial Class FrmControlFolio
     End Sub
 
     Friend WithEvents DgvFolios As DevComponents.DotNetBar.Controls.DataGridViewX
+    Friend WithEvents DgvFoliosCaja As DevComponents.DotNetBar.Controls.DataGridViewX
     Friend WithEvents BtnCargarCaf As DevComponents.DotNetBar.ButtonX
 End Class

@@ -1,7 +1,9 @@
 ''' <summary>
 ''' Folio control: the folio authorizations (CAF) loaded in VENcaf per SII document type, with the
 ''' folios used (the DTEs stored in VenDte inside the range), the last one and those left; a CAF
-''' file from the SII is loaded into VENcaf as Dte.vb loaded it into VenDteFolios.
+''' file from the SII is loaded into VENcaf as Dte.vb loaded it into VenDteFolios. Below, the ranges
+''' each cash desk holds (VenFoliosCaja) with the documents saved in them and the folio its point of
+''' sale takes next (ClsFoliosOffline; 0 when none is left).
 ''' </summary>
 Public Class FrmControlFolio
 
@@ -20,6 +22,21 @@ Public Class FrmControlFolio
             Call New SqlClient.SqlDataAdapter(sql, cn).Fill(dt)
         End Using
         DgvFolios.DataSource = dt
+
+        Dim cajas As New DataTable
+        Using cn As New SqlClient.SqlConnection(StrCon)
+            Call New SqlClient.SqlDataAdapter("SELECT f.sucursal AS Sucursal, f.caja AS Caja, c.descripcion AS Descripcion, f.codsii AS Tipo, f.folini AS Desde, f.folfin AS Hasta, " &
+                "(SELECT COUNT(*) FROM venEncabezado e WHERE e.codsii = f.codsii AND e.numinv BETWEEN f.folini AND f.folfin) AS Usados " &
+                "FROM VenFoliosCaja f LEFT JOIN pvtCajas c ON c.sucursal = f.sucursal AND c.codigo = f.caja ORDER BY f.sucursal, f.caja, f.codsii, f.folini", cn).Fill(cajas)
+        End Using
+        cajas.Columns.Add("Proximo", GetType(Long))
+        Dim folios As New ClsFoliosOffline
+        For Each fila As DataRow In cajas.Rows
+            Dim folio = folios.ObtenerProximoFolio(StrCon, fila("Sucursal"), fila("Caja"), fila("Tipo"))
+            If Not folios.VerificarFolioEnRango(StrCon, folio, fila("Sucursal"), fila("Caja"), fila("Tipo")) Then folio = folios.ObtenerProximoRango(StrCon, folio, fila("Sucursal"), fila("Caja"), fila("Tipo"))
+            fila("Proximo") = folio
+        Next
+        DgvFoliosCaja.DataSource = cajas
     End Sub
 
     Private Sub BtnCargarCaf_Click(sender As Object, e As EventArgs) Handles BtnCargarCaf.Click

@@ -208,6 +208,12 @@ Public Class FrmIngresoBoleta
         Dim enc As New ClsEncabezado(StrCon) With {.grudoc = "10", .coddoc = codigodoc}
         enc.UltimoDocto()
         folio = CStr(CLng(Val(enc.numinv)) + 1)
+        If losParam.FoliosCaja = 1 Then
+            ' Folios handed per cash desk (VenFoliosCaja): the next one of this desk's ranges.
+            Dim deCaja = New ClsFoliosOffline().ObtenerFolioOProximoRango(StrCon, sucursal, caja, CInt(tipo("codsii")))
+            If deCaja Is Nothing Then folio = "" : Exit Sub
+            folio = CStr(deCaja)
+        End If
         Dim exento = Lineas.Rows.Cast(Of DataRow)().Where(Function(f) CInt(f("exento")) = 1).Sum(Function(f) CDec(f("pretot")))
         Dim neto = Math.Round((Total - exento) * 100 / (100 + CDec(Val(losParam.moniva))), 0)
         Dim codpag = If(respuestaTbk = "", CStr(CmbFormaPago.SelectedValue), FormaPagoTarjeta())

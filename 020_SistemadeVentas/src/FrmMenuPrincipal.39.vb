@@ -98,9 +98,17 @@ Partial Public Class FrmMenuPrincipal
             For Each Row As DataGridViewRow In DgvListaDoc.Rows
                 tbDoc.Rows.Add(Row.Index, Row.Cells("codsii").Value, Row.Cells("numinv").Value)
             Next
-            Dim xml As String = String.Format("C:\\PrixusDTE\\DteEmitidosBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd"))
+            Dim xml As String = Path.Combine(carpetaDte, String.Format("DteEmitidosBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd")))
             Await Task.Run(Sub()
-
+                               ' Each document's signed XML from the DTE service, named tipo_folio.xml as the received ones; a
+                               ' document the service does not hold is left out.
+                               Directory.CreateDirectory(xml)
+                               For Each dr As DataRow In tbDoc.Rows
+                                   Dim item = moServiceDTE.ObtenerDte(dr("numinv").ToString, dr("codsii").ToString, infoToken:=MdlVariables.token).Items.FirstOrDefault()
+                                   If item Is Nothing Then Continue For
+                                   Dim IdDte As Integer = LibreDte.Rest.DataServiceDTE.Deserialize(Of LibreDte.Rest.Model.Dte)(item).Id
+                                   File.WriteAllBytes(Path.Combine(xml, $"{dr("codsii")}_{dr("numinv")}.xml"), moServiceDTE.ObtenerXmlDteAsync(IdDte, dr("codsii").ToString, infoToken:=MdlVariables.token).Result)
+                               Next
                            End Sub)
             MsgBox(String.Format("Descarga de DTE completada exitosamente. Por favor, dirigirse a la siguiente ruta: {0}", xml))
             btnDocumEmitDescarXml.Enabled = True
@@ -140,7 +148,7 @@ Partial Public Class FrmMenuPrincipal
                 Next
                 ' The folder name is Rut plus the date as yyyyMMdd, so repeated runs on the same
                 ' day write into the same folder.
-                Dim pdf As String = String.Format("C:\\PrixusDTE\\DteEmitidosPdfBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd"))
+                Dim pdf As String = Path.Combine(carpetaDte, String.Format("DteEmitidosPdfBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd")))
                 ' The folder is created even when no row qualifies. CreateDirectory does nothing
                 ' if the folder already exists, so runs on the same day share one folder.
                 Directory.CreateDirectory(pdf)
@@ -153,8 +161,14 @@ Partial Public Class FrmMenuPrincipal
                 cancellationTokenSource = New CancellationTokenSource()
                 cancellationToken = cancellationTokenSource.Token
                 Await Task.Run(Sub()
-
-
+                                   ' Each document's PDF from the DTE service, as the balance grid's download (40.vb) gets it.
+                                   For Each dr As DataRow In tbDoc.Rows
+                                       Dim item = moServiceDTE.ObtenerDte(dr("numinv").ToString, dr("codsii").ToString, infoToken:=MdlVariables.token).Items.FirstOrDefault()
+                                       If item Is Nothing Then Continue For
+                                       Dim IdDte As Integer = LibreDte.Rest.DataServiceDTE.Deserialize(Of LibreDte.Rest.Model.Dte)(item).Id
+                                       ObtenerDocPdf(Path.Combine(pdf, $"N°{dr("numinv")}-{dr("codsii")}{dr("origen")}.pdf"), moServiceDTE.GenerarPdfDteAsync(IdDte, dr("codsii").ToString, infoToken:=MdlVariables.token))
+                                       If cancellationToken.IsCancellationRequested Then Exit For
+                                   Next
                                End Sub, cancellationToken)
                 ' The message depends only on whether cancellation was requested by the time the
                 ' awaited task returns.
@@ -186,9 +200,9 @@ Partial Public Class FrmMenuPrincipal
             For Each Row As DataGridViewRow In dgvDocumRecib.Rows
                 tbDoc.Rows.Add(Row.Index, Row.Cells(dgvDocumRecibCodsii.Name).Value, Row.Cells(dgvDocumRecibFolio.Name).Value)
             Next
-            Dim xml As String = String.Format("C:\\PrixusDTE\\DteRecibidosBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd"))
+            Dim xml As String = Path.Combine(carpetaDte, String.Format("DteRecibidosBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd")))
             Await Task.Run(Sub()
-
+                               Call New el With {.aod = xml, .aoe = tbDoc}.DescargarXmlCompras()
                            End Sub)
             MsgBox(String.Format("Descarga de DTE completada exitosamente. Por favor, dirigirse a la siguiente ruta: {0}", xml))
             btnDocumRecibDescarXml.Enabled = True

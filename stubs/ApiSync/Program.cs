@@ -3,6 +3,7 @@
 //   GET  dte/{tipo}/{id}       the DTEs the program stored (VenDte of the company database) with folio id,
 //                              tipo "fact" = invoices (SII 33, 34) or an SII code: {"Items":[{"Id":folio,...}]}
 //   GET  dte/{tipo}/{id}/pdf   that DTE printed from its XML as a PDF
+//   GET  dte/{tipo}/{id}/xml   that DTE's signed XML as stored
 //   POST peldarex/sync/maestros/{entidad}   a master sent by a central database: appended to the posts file,
 //                              once per Idempotency-Key; 401 without a bearer token
 // It reads the company database from the SQLite file the SQL Server stand-in keeps it in.
@@ -56,10 +57,11 @@ namespace ApiSync
             if (ctx.Request.HttpMethod == "GET" && partes.Length >= 3 && partes[0] == "dte")
             {
                 var dtes = Buscar(partes[1], Uri.UnescapeDataString(partes[2]));
-                if (partes.Length == 4 && partes[3] == "pdf")
+                if (partes.Length == 4 && (partes[3] == "pdf" || partes[3] == "xml"))
                 {
                     if (dtes.Count == 0) { Responder(ctx, 404, "application/json", Encoding.UTF8.GetBytes("{\"message\":\"DTE no encontrado\"}")); return; }
-                    Responder(ctx, 200, "application/pdf", Pdf(XDocument.Parse(dtes[0].Xml)));
+                    if (partes[3] == "xml") Responder(ctx, 200, "application/xml", Encoding.GetEncoding("ISO-8859-1").GetBytes(dtes[0].Xml));
+                    else Responder(ctx, 200, "application/pdf", Pdf(XDocument.Parse(dtes[0].Xml)));
                     return;
                 }
                 var items = dtes.Select(d => new { Id = d.Folio, Tipo = d.Codsii, Folio = d.Folio, Fecha = d.Fecha });

@@ -111,56 +111,178 @@ Public Class DteTests
         EnSta(Sub()
                   Using bd As New BaseDemo(), avisos As New Dialogos()
                       Emitir(bd, 1, "1004") : Emitir(bd, 1, "1005")
-                      Dim raiz = IO.Path.GetDirectoryName(New Uri(GetType(DteTests).Assembly.CodeBase).LocalPath)
-                      While Not IO.Directory.Exists(IO.Path.Combine(raiz, "stubs"))
-                          raiz = IO.Path.GetDirectoryName(raiz)
-                      End While
-                      Dim datos = CStr(GetType(BaseDemo).GetField("datos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(bd))
-                      Dim sonda As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-                      sonda.Start()
-                      Dim puerto = CType(sonda.LocalEndpoint, Net.IPEndPoint).Port
-                      sonda.Stop()
-                      Using servicio = Process.Start(New ProcessStartInfo("dotnet", """" & IO.Path.Combine(raiz, "stubs", "ApiSync", "bin", "Debug", "ApiSync.dll") & """ --port " & puerto &
-                                                                   " --db """ & IO.Path.Combine(datos, "prixus_76123456.db") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                          Try
-                              Assert.StartsWith("listening on", servicio.StandardOutput.ReadLine())
-                              ' ExecuteCommand opens the folder through cmd, which the win32 stand-in gives.
-                              Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(raiz, "stubs", "win32") & ":" & Environment.GetEnvironmentVariable("PATH"))
-                              bd.Variable("urlApiSync") = "http://127.0.0.1:" & puerto
-                              bd.Variable("token") = "demo"
-                              bd.Variable("carpetaDte") = IO.Path.Combine(datos, "PrixusDTE")
-                              Dim principal = bd.Formulario("FrmMenuPrincipal")
-                              principal.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
-                              Dim grilla As New Data.DataTable
-                              grilla.Columns.Add("codsii") : grilla.Columns.Add("numinv") : grilla.Columns.Add("origen")
-                              grilla.Rows.Add("33", "1004", "") : grilla.Rows.Add("33", "1005", "")
-                              Campo(principal, "dgvFacturasPagadas").DataSource = grilla
-                              ' The click's continuations run here, on this thread, as the window's message loop runs them.
-                              Dim cola As New ColaDeMensajes()
-                              Threading.SynchronizationContext.SetSynchronizationContext(cola)
-                              principal.GetType().GetMethod("btnSaldoDocDescarPdf_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, {Nothing, EventArgs.Empty})
-                              ' The button reads "Cancelar PDF" while the download runs and again "Descargar PDF" once its message is closed.
-                              Dim boton = principal.GetType().GetField("_btnSaldoDocDescarPdf", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(principal)
-                              Assert.Equal("Cancelar PDF", boton.Text)
-                              Dim limite = Now.AddSeconds(20)
-                              While boton.Text <> "Descargar PDF" AndAlso Now < limite
-                                  Dim pendiente As Action = Nothing
-                                  If cola.Pendientes.TryDequeue(pendiente) Then pendiente() Else Threading.Thread.Sleep(50)
-                                  Windows.Forms.Application.DoEvents()
-                              End While
-                              Dim carpeta = IO.Path.Combine(datos, "PrixusDTE", "DteSaldosPdfBackup_76123456_" & Now.ToString("yyyyMMdd"))
-                              Assert.Equal("Descargar PDF", boton.Text)
-                              For Each folio In {"1004", "1005"}
-                                  Dim pdf = IO.File.ReadAllBytes(IO.Path.Combine(carpeta, "N°" & folio & "-33.pdf"))
-                                  Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(pdf, 0, 4))
-                              Next
-                          Finally
-                              servicio.Kill()
-                          End Try
-                      End Using
+                      Servicio(bd, Sub(principal, cola)
+                                       Dim grilla As New Data.DataTable
+                                       grilla.Columns.Add("codsii") : grilla.Columns.Add("numinv") : grilla.Columns.Add("origen")
+                                       grilla.Rows.Add("33", "1004", "") : grilla.Rows.Add("33", "1005", "")
+                                       Campo(principal, "dgvFacturasPagadas").DataSource = grilla
+                                       ' The button reads "Cancelar PDF" while the download runs and again "Descargar PDF" once its message is closed.
+                                       Dim boton = Pulsar(principal, "btnSaldoDocDescarPdf")
+                                       Assert.Equal("Cancelar PDF", boton.Text)
+                                       Esperar(cola, Function() boton.Text = "Descargar PDF")
+                                       Pdfs(bd, "DteSaldosPdfBackup")
+                                   End Sub)
                   End Using
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DescargaMasivaEmitidos_DosFacturas_XmlFirmadoYPdfDesdeElServicio()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      Emitir(bd, 1, "1004") : Emitir(bd, 1, "1005")
+                      Servicio(bd, Sub(principal, cola)
+                                       Dim grilla As New Data.DataTable
+                                       grilla.Columns.Add("codsii") : grilla.Columns.Add("numinv") : grilla.Columns.Add("origen") : grilla.Columns.Add("estado_sii")
+                                       grilla.Rows.Add("33", "1004", "", "3") : grilla.Rows.Add("33", "1005", "", "3")
+                                       Campo(principal, "DgvListaDoc").DataSource = grilla
+                                       Dim xml = Pulsar(principal, "btnDocumEmitDescarXml")
+                                       Esperar(cola, Function() xml.Enabled)
+                                       For Each folio In {"1004", "1005"}
+                                           Dim documento As New Xml.XmlDocument With {.PreserveWhitespace = True}
+                                           documento.Load(IO.Path.Combine(Carpeta(bd, "DteEmitidosBackup"), "33_" & folio & ".xml"))
+                                           Assert.Equal(folio, documento.GetElementsByTagName("Folio")(0).InnerText)
+                                           Verificar(documento)
+                                       Next
+                                       Dim pdf = Pulsar(principal, "btnDocumEmitDescarPdf")
+                                       Esperar(cola, Function() pdf.Text = "Descargar PDF")
+                                       Pdfs(bd, "DteEmitidosPdfBackup")
+                                   End Sub)
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DescargaMasivaRecibidos_DosDocumentosDelDia_SusXml()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      FacturasGlobales(bd)
+                      bd.Variable("carpetaDte") = IO.Path.Combine(Datos(bd), "PrixusDTE")
+                      Dim principal = bd.Formulario("FrmMenuPrincipal")
+                      principal.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+                      Pulsar(principal, "btnDocumRecib")
+                      Dim cola As New ColaDeMensajes()
+                      Threading.SynchronizationContext.SetSynchronizationContext(cola)
+                      Dim boton = Pulsar(principal, "btnDocumRecibDescarXml")
+                      Esperar(cola, Function() boton.Enabled)
+                      Dim recibidos = Carpeta(bd, "DteRecibidosBackup")
+                      Assert.Equal({"33_8001.xml", "34_310.xml"}, IO.Directory.GetFiles(recibidos).Select(Function(f) IO.Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
+                      Dim documento As New Xml.XmlDocument
+                      documento.Load(IO.Path.Combine(recibidos, "34_310.xml"))
+                      Assert.Equal("Ferreteria Los Andes Ltda", documento.GetElementsByTagName("RznSoc")(0).InnerText)
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FoliosPorCaja_DosBoletasDeLaCaja_TomanSusRangosYElControlLosMuestra()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Ejecutar("UPDATE venParametros SET foliosCaja = 1")
+            bd.Ejecutar("DELETE FROM VenFoliosCaja WHERE caja = 1")
+            bd.Ejecutar("INSERT INTO VenFoliosCaja (sucursal, caja, codsii, folini, folfin) VALUES (1, 1, 39, 5001, 5001)")
+            bd.Ejecutar("INSERT INTO VenFoliosCaja (sucursal, caja, codsii, folini, folfin) VALUES (1, 1, 39, 6001, 6100)")
+            ' The first folio of the desk's first range, then, that one full, the start of the next.
+            Assert.Equal({"5001", "6001"}, {Boleta(bd), Boleta(bd)})
+            Dim frm = bd.Formulario("FrmControlFolio")
+            frm.Listar()
+            Dim filas = CType(Campo(frm, "DgvFoliosCaja").DataSource, Data.DataTable).Rows.Cast(Of Data.DataRow)().Select(Function(f) f("Caja") & ":" & f("Desde") & ":" & f("Usados") & ":" & f("Proximo")).ToArray()
+            Assert.Equal({"1:5001:1:6002", "1:6001:1:6002", "2:3501:0:3501"}, filas)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FoliosPorCaja_RangoDeLaCajaAgotado_NoSeEmite()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Ejecutar("UPDATE venParametros SET foliosCaja = 1")
+            ' The demo receipts 3001 and 3002 fill it.
+            bd.Ejecutar("UPDATE VenFoliosCaja SET folfin = 3002 WHERE caja = 1")
+            Assert.Equal("", Boleta(bd))
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE codsii = 39 AND numinv > 3002"))
+        End Using
+    End Sub
+
+    ' A receipt of one hammer issued at the demo cash desk through FrmIngresoBoleta; its folio ("" when none).
+    Private Shared Function Boleta(ByVal bd As BaseDemo) As String
+        Environment.SetEnvironmentVariable("PRINTER_SPOOL_DIR", IO.Path.GetTempPath())
+        bd.Variable("imp_bol_elec") = "BOLETAS"
+        Dim frm = bd.Formulario("FrmIngresoBoleta")
+        frm.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+        frm.Show()
+        frm.AgregaLinea2("0101001", 1D, 0D, "")
+        Dim folio As String = Nothing
+        frm.EmitirBoleta(folio, "")
+        frm.Close()
+        Return folio
+    End Function
+
+    ' The main window with the web service stand-in (stubs/ApiSync) on the demo database as urlApiSync, the
+    ' download folder under the test's data; accion gets the window and the queue its clicks' continuations run from.
+    Private Shared Sub Servicio(ByVal bd As BaseDemo, ByVal accion As Action(Of Object, ColaDeMensajes))
+        Dim raiz = IO.Path.GetDirectoryName(New Uri(GetType(DteTests).Assembly.CodeBase).LocalPath)
+        While Not IO.Directory.Exists(IO.Path.Combine(raiz, "stubs"))
+            raiz = IO.Path.GetDirectoryName(raiz)
+        End While
+        Dim sonda As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        sonda.Start()
+        Dim puerto = CType(sonda.LocalEndpoint, Net.IPEndPoint).Port
+        sonda.Stop()
+        Using servicio = Process.Start(New ProcessStartInfo("dotnet", """" & IO.Path.Combine(raiz, "stubs", "ApiSync", "bin", "Debug", "ApiSync.dll") & """ --port " & puerto &
+                                                   " --db """ & IO.Path.Combine(Datos(bd), "prixus_76123456.db") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Try
+                Assert.StartsWith("listening on", servicio.StandardOutput.ReadLine())
+                ' ExecuteCommand opens the folder through cmd, which the win32 stand-in gives.
+                Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(raiz, "stubs", "win32") & ":" & Environment.GetEnvironmentVariable("PATH"))
+                bd.Variable("urlApiSync") = "http://127.0.0.1:" & puerto
+                bd.Variable("token") = "demo"
+                bd.Variable("carpetaDte") = IO.Path.Combine(Datos(bd), "PrixusDTE")
+                Dim principal = bd.Formulario("FrmMenuPrincipal")
+                principal.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+                ' The clicks' continuations run here, on this thread, as the window's message loop runs them.
+                Dim cola As New ColaDeMensajes()
+                Threading.SynchronizationContext.SetSynchronizationContext(cola)
+                accion(principal, cola)
+            Finally
+                servicio.Kill()
+            End Try
+        End Using
+    End Sub
+
+    ' Clicks the main window's button nombre as a click on it does (its OnClick); the button.
+    Private Shared Function Pulsar(ByVal principal As Object, ByVal nombre As String) As Object
+        Dim boton = principal.GetType().GetField("_" & nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(principal)
+        boton.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+        Return boton
+    End Function
+
+    ' Runs the posted continuations and the window's messages until listo holds (20 s at most).
+    Private Shared Sub Esperar(ByVal cola As ColaDeMensajes, ByVal listo As Func(Of Boolean))
+        Dim limite = Now.AddSeconds(20)
+        While Not listo() AndAlso Now < limite
+            Dim pendiente As Action = Nothing
+            If cola.Pendientes.TryDequeue(pendiente) Then pendiente() Else Threading.Thread.Sleep(50)
+            Windows.Forms.Application.DoEvents()
+        End While
+        Assert.True(listo())
+    End Sub
+
+    ' Today's download folder prefijo_<rut>_<yyyyMMdd> under the test's DTE folder: the company's rut in the balance
+    ' grid's (40.vb), the global rut in the others' (39.vb names it Rut, which is MdlVariables.rut there).
+    Private Shared Function Carpeta(ByVal bd As BaseDemo, ByVal prefijo As String) As String
+        Dim rut = If(prefijo = "DteSaldosPdfBackup", "76123456", CStr(bd.Variable("rut")))
+        Return IO.Path.Combine(Datos(bd), "PrixusDTE", prefijo & "_" & rut & "_" & Now.ToString("yyyyMMdd"))
+    End Function
+
+    ' The PDFs of invoices 1004 and 1005 in today's folder prefijo.
+    Private Shared Sub Pdfs(ByVal bd As BaseDemo, ByVal prefijo As String)
+        For Each folio In {"1004", "1005"}
+            Dim pdf = IO.File.ReadAllBytes(IO.Path.Combine(Carpeta(bd, prefijo), "N°" & folio & "-33.pdf"))
+            Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(pdf, 0, 4))
+        Next
+    End Sub
+
+    Private Shared Function Datos(ByVal bd As BaseDemo) As String
+        Return CStr(GetType(BaseDemo).GetField("datos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(bd))
+    End Function
 
     ' FrmGeneradorCesion as btnCesionGenerar_Click creates it, for the invoices (SII 33) of these folios.
     Private Shared Function Cesion(ByVal bd As BaseDemo, ParamArray folios() As String) As Object
@@ -190,13 +312,18 @@ Public Class DteTests
             cn.Open()
             xml.Load(New IO.MemoryStream(CType(New Data.SqlClient.SqlCommand(sql, cn).ExecuteScalar(), Byte())))
         End Using
+        Verificar(xml)
+        Return xml
+    End Function
+
+    ' Checks each signature of xml.
+    Private Shared Sub Verificar(ByVal xml As Xml.XmlDocument)
         For Each elemento As Xml.XmlElement In xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")
             Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
             firma.LoadXml(elemento)
             Assert.True(firma.CheckSignature())
         Next
-        Return xml
-    End Function
+    End Sub
 
     ' A synchronization context that keeps what is posted to it for the test's own loop to run.
     Private NotInheritable Class ColaDeMensajes

@@ -2,7 +2,7 @@ Namespace LibreDte.Rest
 
     ''' <summary>
     ''' Client of the electronic documents (DTE) web service: a document's data and its PDF, for
-    ''' the bulk PDF download (FrmMenuPrincipal.40.vb). Requests carry the session token as a
+    ''' the bulk PDF and XML downloads (FrmMenuPrincipal.39.vb, 40.vb). Requests carry the session token as a
     ''' bearer token.
     ''' </summary>
     Public Class ServiceDTE
@@ -25,6 +25,13 @@ Namespace LibreDte.Rest
         Public Async Function GenerarPdfDteAsync(ByVal id As Integer, ByVal tipo As String, Optional ByVal infoToken As String = "") As Task(Of Byte())
             Using cliente = NuevoCliente(infoToken)
                 Return Await cliente.GetByteArrayAsync($"{urlBase}/dte/{tipo}/{id}/pdf")
+            End Using
+        End Function
+
+        ''' <summary>GET dte/{tipo}/{id}/xml: the document's signed XML.</summary>
+        Public Async Function ObtenerXmlDteAsync(ByVal id As Integer, ByVal tipo As String, Optional ByVal infoToken As String = "") As Task(Of Byte())
+            Using cliente = NuevoCliente(infoToken)
+                Return Await cliente.GetByteArrayAsync($"{urlBase}/dte/{tipo}/{id}/xml")
             End Using
         End Function
 
