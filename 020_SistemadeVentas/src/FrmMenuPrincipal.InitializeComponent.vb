@@ -12288,6 +12288,7 @@ Partial Class FrmMenuPrincipal
         '
         Me.cmbCondicionFacturasPagadas.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbCondicionFacturasPagadas.FormattingEnabled = True
+        Me.cmbCondicionFacturasPagadas.Items.AddRange(New Object() {"TODAS", "CONTADO", "PLAZOS"})
         Me.cmbCondicionFacturasPagadas.Location = New System.Drawing.Point(107, 18)
         Me.cmbCondicionFacturasPagadas.Name = "cmbCondicionFacturasPagadas"
         Me.cmbCondicionFacturasPagadas.Size = New System.Drawing.Size(150, 23)

@@ -112,6 +112,13 @@ Public Class DteTests
                   Using bd As New BaseDemo(), avisos As New Dialogos()
                       Emitir(bd, 1, "1004") : Emitir(bd, 1, "1005")
                       Servicio(bd, Sub(principal, cola)
+                                       ' The grid's tab opens on its credit-terms filter ("PLAZOS"), with the classes the window's Load
+                                       ' gives it; the download then takes the two invoices.
+                                       For Each miembro In {"unEncabezado:ClsEncabezado", "ParametrosVen:ParametrosVen"}
+                                           principal.GetType().GetField(miembro.Split(":"c)(0), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).SetValue(principal, bd.Nuevo(miembro.Split(":"c)(1)))
+                                       Next
+                                       Pulsar(principal, "btnFacturasPagadas")
+                                       Assert.Equal("PLAZOS", Campo(principal, "cmbCondicionFacturasPagadas").Text)
                                        Dim grilla As New Data.DataTable
                                        grilla.Columns.Add("codsii") : grilla.Columns.Add("numinv") : grilla.Columns.Add("origen")
                                        grilla.Rows.Add("33", "1004", "") : grilla.Rows.Add("33", "1005", "")
