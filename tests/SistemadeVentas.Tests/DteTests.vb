@@ -182,6 +182,22 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub DetalleAcuse_DocumentoRecibidoAceptado_MuestraElMotivoDelSii()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      FacturasGlobales(bd)
+                      Dim principal = bd.Formulario("FrmMenuPrincipal")
+                      principal.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+                      Pulsar(principal, "btnDocumRecib")
+                      Dim grilla = Campo(principal, "dgvDocumRecib")
+                      Dim fila = CType(grilla.Rows, IEnumerable).Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(f) f.Cells("dgvDocumRecibFolio").Value.ToString() = "8001")
+                      principal.GetType().GetMethod("dgvDocumRecib_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, {grilla, New Windows.Forms.DataGridViewCellEventArgs(grilla.Columns("acuse").Index, fila.Index)})
+                      Assert.Equal({"Detalle del Acuse: Acepta Contenido del Documento"}, avisos.Textos.ToArray())
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FoliosPorCaja_DosBoletasDeLaCaja_TomanSusRangosYElControlLosMuestra()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             bd.Ejecutar("UPDATE venParametros SET foliosCaja = 1")
