@@ -34,7 +34,7 @@ Partial Class FrmControlFolio
         Me.DgvFolios.Location = New System.Drawing.Point(12, 12)
         Me.DgvFolios.Name = "DgvFolios"
         Me.DgvFolios.ReadOnly = True
-        Me.DgvFolios.Size = New System.Drawing.Size(660, 240)
+        Me.DgvFolios.Size = New System.Drawing.Size(836, 240)
         Me.DgvFolios.TabIndex = 0
         '
         'DgvFoliosCaja
@@ -44,14 +44,14 @@ Partial Class FrmControlFolio
         Me.DgvFoliosCaja.Location = New System.Drawing.Point(12, 260)
         Me.DgvFoliosCaja.Name = "DgvFoliosCaja"
         Me.DgvFoliosCaja.ReadOnly = True
-        Me.DgvFoliosCaja.Size = New System.Drawing.Size(660, 180)
+        Me.DgvFoliosCaja.Size = New System.Drawing.Size(836, 180)
         Me.DgvFoliosCaja.TabIndex = 2
         '
         'BtnCargarCaf
         '
         Me.BtnCargarCaf.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.BtnCargarCaf.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
-        Me.BtnCargarCaf.Location = New System.Drawing.Point(552, 448)
+        Me.BtnCargarCaf.Location = New System.Drawing.Point(728, 448)
         Me.BtnCargarCaf.Name = "BtnCargarCaf"
         Me.BtnCargarCaf.Size = New System.Drawing.Size(120, 30)
         Me.BtnCargarCaf.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
@@ -62,7 +62,7 @@ Partial Class FrmControlFolio
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(684, 490)
+        Me.ClientSize = New System.Drawing.Size(860, 490)
         Me.Controls.Add(Me.BtnCargarCaf)
         Me.Controls.Add(Me.DgvFoliosCaja)
         Me.Controls.Add(Me.DgvFolios)

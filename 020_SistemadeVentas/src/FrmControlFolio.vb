@@ -2,8 +2,8 @@
 ''' Folio control: the folio authorizations (CAF) loaded in VENcaf per SII document type, with the
 ''' folios used (the DTEs stored in VenDte inside the range), the last one and those left; a CAF
 ''' file from the SII is loaded into VENcaf as Dte.vb loaded it into VenDteFolios. Below, the ranges
-''' each cash desk holds (VenFoliosCaja) with the documents saved in them and the folio its point of
-''' sale takes next (ClsFoliosOffline; 0 when none is left).
+''' each cash desk holds (VenFoliosCaja) with the documents saved in them, those left and the folio its
+''' point of sale takes next (ClsFoliosOffline; 0 when none is left).
 ''' </summary>
 Public Class FrmControlFolio
 
@@ -26,7 +26,8 @@ Public Class FrmControlFolio
         Dim cajas As New DataTable
         Using cn As New SqlClient.SqlConnection(StrCon)
             Call New SqlClient.SqlDataAdapter("SELECT f.sucursal AS Sucursal, f.caja AS Caja, c.descripcion AS Descripcion, f.codsii AS Tipo, f.folini AS Desde, f.folfin AS Hasta, " &
-                "(SELECT COUNT(*) FROM venEncabezado e WHERE e.codsii = f.codsii AND e.numinv BETWEEN f.folini AND f.folfin) AS Usados " &
+                "(SELECT COUNT(*) FROM venEncabezado e WHERE e.codsii = f.codsii AND e.numinv BETWEEN f.folini AND f.folfin) AS Usados, " &
+                "f.folfin - f.folini + 1 - (SELECT COUNT(*) FROM venEncabezado e WHERE e.codsii = f.codsii AND e.numinv BETWEEN f.folini AND f.folfin) AS Disponibles " &
                 "FROM VenFoliosCaja f LEFT JOIN pvtCajas c ON c.sucursal = f.sucursal AND c.codigo = f.caja ORDER BY f.sucursal, f.caja, f.codsii, f.folini", cn).Fill(cajas)
         End Using
         cajas.Columns.Add("Proximo", GetType(Long))

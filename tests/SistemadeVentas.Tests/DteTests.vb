@@ -208,8 +208,8 @@ Public Class DteTests
             Assert.Equal({"5001", "6001"}, {Boleta(bd), Boleta(bd)})
             Dim frm = bd.Formulario("FrmControlFolio")
             frm.Listar()
-            Dim filas = CType(Campo(frm, "DgvFoliosCaja").DataSource, Data.DataTable).Rows.Cast(Of Data.DataRow)().Select(Function(f) f("Caja") & ":" & f("Desde") & ":" & f("Usados") & ":" & f("Proximo")).ToArray()
-            Assert.Equal({"1:5001:1:6002", "1:6001:1:6002", "2:3501:0:3501"}, filas)
+            Dim filas = CType(Campo(frm, "DgvFoliosCaja").DataSource, Data.DataTable).Rows.Cast(Of Data.DataRow)().Select(Function(f) f("Caja") & ":" & f("Desde") & ":" & f("Usados") & ":" & f("Disponibles") & ":" & f("Proximo")).ToArray()
+            Assert.Equal({"1:5001:1:0:6002", "1:6001:1:99:6002", "2:3501:0:500:3501"}, filas)
         End Using
     End Sub
 
