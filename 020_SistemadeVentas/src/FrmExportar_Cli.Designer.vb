@@ -22,13 +22,45 @@ Partial Class FrmExportar_Cli
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.LblCarpeta = New DevComponents.DotNetBar.LabelX()
+        Me.BtnExportar = New DevComponents.DotNetBar.ButtonX()
+        Me.TxtMensajes = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.SuspendLayout()
+        '
+        'LblCarpeta
+        '
+        Me.LblCarpeta.Text = ""
+        Me.LblCarpeta.Location = New System.Drawing.Point(12, 12)
+        Me.LblCarpeta.Name = "LblCarpeta"
+        Me.LblCarpeta.Size = New System.Drawing.Size(456, 20)
+        Me.LblCarpeta.TabIndex = 0
+        '
+        'BtnExportar
+        '
+        Me.BtnExportar.Text = "Exportar"
+        Me.BtnExportar.Location = New System.Drawing.Point(12, 40)
+        Me.BtnExportar.Name = "BtnExportar"
+        Me.BtnExportar.Size = New System.Drawing.Size(100, 26)
+        Me.BtnExportar.TabIndex = 1
+        '
+        'TxtMensajes
+        '
+        Me.TxtMensajes.Multiline = True
+        Me.TxtMensajes.ReadOnly = True
+        Me.TxtMensajes.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TxtMensajes.Location = New System.Drawing.Point(12, 76)
+        Me.TxtMensajes.Name = "TxtMensajes"
+        Me.TxtMensajes.Size = New System.Drawing.Size(456, 200)
+        Me.TxtMensajes.TabIndex = 2
         '
         'FrmExportar_Cli
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(384, 120)
+        Me.ClientSize = New System.Drawing.Size(480, 290)
+        Me.Controls.Add(Me.LblCarpeta)
+        Me.Controls.Add(Me.BtnExportar)
+        Me.Controls.Add(Me.TxtMensajes)
         Me.Name = "FrmExportar_Cli"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Exportar Clientes"
@@ -36,4 +68,7 @@ Partial Class FrmExportar_Cli
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents LblCarpeta As DevComponents.DotNetBar.LabelX
+    Friend WithEvents BtnExportar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents TxtMensajes As DevComponents.DotNetBar.Controls.TextBoxX
 End Class

@@ -542,6 +542,7 @@ namespace SqlServer
         int Call(List<string> parts, List<Arg> args, IOutput output)
         {
             string name = parts[parts.Count - 1];
+            if (name.Equals("xp_cmdshell", StringComparison.OrdinalIgnoreCase)) return CmdShell(args, output);
             string db = parts.Count >= 3 && parts[0].Length > 0 ? parts[0] : null;
             string schema = db == null ? null : Schema(db);
             var def = ProcDefinition(schema, name);

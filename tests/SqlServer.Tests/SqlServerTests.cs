@@ -227,5 +227,63 @@ namespace SqlServer.Tests
                 Assert.Equal("tienda", rows[1][1]);
             }
         }
+
+        static string Lines(SqlCommand cmd)
+        {
+            var lines = new System.Collections.Generic.List<string>();
+            foreach (DataRow r in Fill(cmd).Rows) lines.Add(r.IsNull(0) ? "NULL" : (string)r[0]);
+            return string.Join("|", lines);
+        }
+
+        [Fact]
+        public void XpCmdShell_BcpCopiesRowsOutAndInKeepingEmptyTextAndNull()
+        {
+            string file = "c:" + System.IO.Path.Combine(server.Data, "ventas.txt").Replace('/', '\\');
+            using (var c = Open())
+            {
+                new SqlCommand("CREATE TABLE VentasCopia (numero INT NOT NULL PRIMARY KEY, rut VARCHAR(12), total MONEY, fecha DATETIME)", c).ExecuteNonQuery();
+                var cmd = new SqlCommand("DECLARE @cmd varchar(300) SET @cmd = 'bcp \"SELECT numero, rut, total, fecha FROM Ventas WHERE numero = 3 UNION ALL SELECT 40, '''', NULL, ''2024-05-01 08:00:00''\" queryout \"' + @f + '\" -c -t;' EXEC master..xp_cmdshell @cmd", c);
+                cmd.Parameters.AddWithValue("@f", file);
+                Assert.Equal("Starting copy...|2 rows copied.|NULL", Lines(cmd));
+                cmd.CommandText = "DECLARE @cmd varchar(300) SET @cmd = 'bcp Tienda..VentasCopia in \"' + @f + '\" -c -t;' EXEC master..xp_cmdshell @cmd";
+                Assert.Equal("Starting copy...|2 rows copied.|NULL", Lines(cmd));
+                var copia = Fill(new SqlCommand("SELECT rut, total, fecha FROM VentasCopia ORDER BY numero", c)).Rows;
+                Assert.Equal("2-7", copia[0][0]);
+                Assert.Equal(900m, copia[0][1]);
+                Assert.Equal("", copia[1][0]);
+                Assert.Equal(DBNull.Value, copia[1][1]);
+                Assert.Equal(new DateTime(2024, 5, 1, 8, 0, 0), copia[1][2]);
+                // a row already there is reported and skipped; a missing file copies nothing
+                Assert.Contains("NativeError = 2627|", Lines(cmd));
+                Assert.EndsWith("0 rows copied.|NULL", Lines(cmd));
+                cmd.Parameters["@f"].Value = file + ".no";
+                Assert.Equal("SQLState = S1000, NativeError = 0|Error = Unable to open BCP host data-file|NULL", Lines(cmd));
+            }
+        }
+
+        [Fact]
+        public void XpCmdShell_MakesAndMovesFoldersAndFilesAndRefusesOtherCommands()
+        {
+            string dir = "c:" + server.Data.Replace('/', '\\') + "\\bcp";
+            using (var c = Open())
+            {
+                var cmd = new SqlCommand("EXEC @rc = master..xp_cmdshell @c", c);
+                var rc = cmd.Parameters.Add("@rc", SqlDbType.Int);
+                rc.Direction = ParameterDirection.Output;
+                cmd.Parameters.AddWithValue("@c", "mkdir \"" + dir + "\\input\"");
+                Assert.Equal("NULL", Lines(cmd));
+                Assert.Equal("Ya existe el subdirectorio o el archivo " + dir + "\\input.|NULL", Lines(cmd));
+                Assert.Equal(1, rc.Value);
+                System.IO.File.WriteAllText(server.Data + "/bcp/input/a.txt", "x");
+                cmd.Parameters["@c"].Value = "move \"" + dir + "\\input\\a.txt\" \"" + dir + "\"";
+                Assert.Equal("        1 archivo(s) movido(s).|NULL", Lines(cmd));
+                Assert.True(System.IO.File.Exists(server.Data + "/bcp/a.txt"));
+                Assert.Equal("El sistema no puede encontrar el archivo especificado.|NULL", Lines(cmd));
+                cmd.Parameters["@c"].Value = "del \"" + dir + "\\a.txt\"";
+                Assert.StartsWith("\"del\" no se reconoce", Lines(cmd));
+                Assert.Equal(1, rc.Value);
+                Assert.True(System.IO.File.Exists(server.Data + "/bcp/a.txt"));
+            }
+        }
     }
 }
