@@ -61,6 +61,7 @@ Partial Class FrmExportar_Doc
         '
         'DtpDesde
         '
+        Me.DtpDesde.Format = DevComponents.Editors.eDateTimePickerFormat.[Short]
         Me.DtpDesde.Location = New System.Drawing.Point(188, 40)
         Me.DtpDesde.Name = "DtpDesde"
         Me.DtpDesde.Size = New System.Drawing.Size(110, 20)
@@ -84,6 +85,7 @@ Partial Class FrmExportar_Doc
         '
         'DtpHasta
         '
+        Me.DtpHasta.Format = DevComponents.Editors.eDateTimePickerFormat.[Short]
         Me.DtpHasta.Location = New System.Drawing.Point(354, 40)
         Me.DtpHasta.Name = "DtpHasta"
         Me.DtpHasta.Size = New System.Drawing.Size(110, 20)
