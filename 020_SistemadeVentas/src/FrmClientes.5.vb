@@ -726,7 +726,10 @@ Partial Public Class FrmClientes
     End Sub
 
     Private Sub ButtonItem2_Click_1(sender As Object, e As EventArgs) Handles ButtonItem2.Click
-
+        Genera_Grid_Extendido(0)
+        FrmWait2.Show()
+        GridAExcel("Clientes")
+        FrmWait2.Close()
     End Sub
 
     Private Sub txtFoncte2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFoncte2.KeyPress

@@ -27,10 +27,11 @@ Partial Class FrmWait2
         '
         'Barra2
         '
-        Me.Barra2.Location = New System.Drawing.Point(12, 12)
+        Me.Barra2.Location = New System.Drawing.Point(12, 48)
         Me.Barra2.Name = "Barra2"
-        Me.Barra2.Size = New System.Drawing.Size(300, 23)
+        Me.Barra2.Size = New System.Drawing.Size(360, 23)
         Me.Barra2.TabIndex = 0
+        Me.Barra2.TextVisible = True
         '
         'FrmWait2
         '

@@ -1,4 +1,5 @@
-' Placeholder for a form the first commit lacks (issue 12): only the members its callers use.
-' Its working screen comes in a later issue.
+''' <summary>
+''' The progress of FrmClientes.GridAExcel: one step per cell of the grid sent to Excel.
+''' </summary>
 Public Class FrmWait2
 End Class

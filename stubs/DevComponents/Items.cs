@@ -109,8 +109,7 @@ namespace DevComponents.DotNetBar
             var entry = new ToolStripMenuItem(Markup.Plain(Text)) { Enabled = Enabled };
             if (SubItems.Count > 0)
                 entry.DropDownItems.AddRange(ItemHost.MenuItems(SubItems));
-            else
-                entry.Click += (s, e) => RaiseClick();
+            entry.Click += (s, e) => RaiseClick();
             yield return entry;
         }
     }

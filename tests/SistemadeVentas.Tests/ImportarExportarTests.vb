@@ -15,8 +15,8 @@ Public Class ImportarExportarTests
         Return form
     End Function
 
-    Private Shared Function Llamar(ByVal form As Form, ByVal metodo As String) As Object
-        Return form.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(form, Nothing)
+    Private Shared Function Llamar(ByVal form As Form, ByVal metodo As String, ByVal ParamArray args() As Object) As Object
+        Return form.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(form, If(args.Length = 0, Nothing, args))
     End Function
 
     Private Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As Long
@@ -137,6 +137,27 @@ Public Class ImportarExportarTests
             exportar.Controls("TxtMensajes").Text = ""
             Assert.Contains("mayor que su fin", EstacionamientoTests.Contestando(Sub() CType(exportar.Controls("BtnExportar"), Button).PerformClick()))
             Assert.Equal("", exportar.Controls("TxtMensajes").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Clientes_GenerarArchivoEnviaElListadoAExcel()
+        Using bd As New BaseDemo()
+            Dim clientes = CType(bd.Formulario("FrmClientes"), Form)
+            clientes.Show()
+            Dim antes = Date.Now.AddSeconds(-1)
+            Assert.Equal("", EstacionamientoTests.Contestando(Sub() Llamar(clientes, "ButtonItem2_Click_1", Nothing, EventArgs.Empty)))
+            Dim libro = New DirectoryInfo(Path.GetTempPath()).GetFiles("Libro*.xlsx").Where(Function(f) f.LastWriteTime >= antes).OrderBy(Function(f) f.LastWriteTime).Last()
+            Dim xml As New Text.StringBuilder
+            Using zip = IO.Compression.ZipFile.OpenRead(libro.FullName)
+                For Each parte In zip.Entries.Where(Function(z) z.FullName.EndsWith(".xml"))
+                    Using r As New StreamReader(parte.Open())
+                        xml.Append(r.ReadToEnd())
+                    End Using
+                Next
+            End Using
+            Assert.Contains("name=""Clientes""", xml.ToString())
+            Assert.Contains("FERRETERIA LOS ANDES LTDA", xml.ToString())
         End Using
     End Sub
 End Class
