@@ -103,8 +103,8 @@ CREATE TABLE conCtacteImportacion (
     pais int NOT NULL
 )
 GO
--- tipo 0 imports the file's national clients (country 1), 1 its export clients; a client already
--- there is left as it is.
+-- Into the demo company's clients (Prixus_76123456): tipo 0 imports the file's national clients
+-- (country 1), 1 its export clients; a client already there is left as it is.
 CREATE PROCEDURE sp_Importacion_Clientes @archivo varchar(200), @tipo int, @unidad varchar(5), @servidor varchar(100)
 AS
 SET NOCOUNT ON
