@@ -287,6 +287,7 @@ CREATE TABLE venEncabezado (
     estado_sii int NOT NULL DEFAULT 0,
     estado_com int NOT NULL DEFAULT 0,
     url varchar(500) NOT NULL DEFAULT '',
+    urlAwsPdf417 varchar(500) NULL,
     tip_con int NOT NULL DEFAULT 0,
     doc_con bigint NOT NULL DEFAULT 0,
     indtraslado int NOT NULL DEFAULT 1,

@@ -63,6 +63,7 @@ Partial Class FrmDocumentos
         Me.BtnCliente = New DevComponents.DotNetBar.ButtonX()
         Me.BtnReferencias = New DevComponents.DotNetBar.ButtonX()
         Me.BtnLineasNC = New DevComponents.DotNetBar.ButtonX()
+        Me.BtnDatosExportacion = New DevComponents.DotNetBar.ButtonX()
         Me.LblEstado = New DevComponents.DotNetBar.LabelX()
         Me.LblGrupo = New DevComponents.DotNetBar.LabelX()
         Me.LblTipo = New DevComponents.DotNetBar.LabelX()
@@ -173,6 +174,7 @@ Partial Class FrmDocumentos
         '
         'TabPage5
         '
+        Me.TabPage5.Controls.Add(Me.BtnDatosExportacion)
         Me.TabPage5.Name = "TabPage5"
         Me.TabPage5.Text = "Exportación"
         '
@@ -359,6 +361,14 @@ Partial Class FrmDocumentos
         Me.BtnLineasNC.Size = New System.Drawing.Size(90, 26)
         Me.BtnLineasNC.TabIndex = 48
         Me.BtnLineasNC.Text = "Líneas NC..."
+        '
+        'BtnDatosExportacion
+        '
+        Me.BtnDatosExportacion.Location = New System.Drawing.Point(12, 12)
+        Me.BtnDatosExportacion.Name = "BtnDatosExportacion"
+        Me.BtnDatosExportacion.Size = New System.Drawing.Size(150, 26)
+        Me.BtnDatosExportacion.TabIndex = 49
+        Me.BtnDatosExportacion.Text = "Datos de exportación..."
         '
         'TxtExento
         '
@@ -650,6 +660,7 @@ Partial Class FrmDocumentos
     Friend WithEvents BtnCliente As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnReferencias As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnLineasNC As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents BtnDatosExportacion As DevComponents.DotNetBar.ButtonX
     Friend WithEvents LblEstado As DevComponents.DotNetBar.LabelX
     Friend WithEvents LblGrupo As DevComponents.DotNetBar.LabelX
     Friend WithEvents LblTipo As DevComponents.DotNetBar.LabelX

@@ -145,17 +145,76 @@ Public Class DocumentosTests
             Assert.False(frm.GenerarDTE(False, False, False, False))
             Assert.True(frm.Imprimir(), String.Join(" | ", avisos.Textos))
 
-            Dim visor = Windows.Forms.Application.OpenForms("FrmVisorStimulsoft")
-            Dim textos As New List(Of String)
-            Dim visorControl As Object = visor.Controls.Find("StiViewerControl1", True)(0)
-            For Each pagina In visorControl.Report.RenderedPages
-                For Each componente In pagina.Components
-                    If componente.GetType().GetProperty("Text") IsNot Nothing Then textos.Add(Convert.ToString(componente.Text))
-                Next
-            Next
+            Dim textos = TextosDelVisor()
             Assert.Contains(textos, Function(t) t.Contains("FERRETERIA LOS ANDES"))
             Assert.Contains(textos, Function(t) t.Contains("MARTILLO CARPINTERO"))
             Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 5 AND numinv = 1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FacturaElectronica_ImpresaConSuPlantillaDeVenFormatos()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Factura(frm, "1004")
+            Assert.True(frm.Imprimir(), String.Join(" | ", avisos.Textos))
+
+            Assert.Contains(TextosDelVisor(), Function(t) t.Contains("MARTILLO CARPINTERO"))
+            Assert.Empty(avisos.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VariasBodegas_LineaDeLaBodegaElegidaYSinLineaAlCancelar()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Ejecutar("UPDATE PvtParametros SET multiBodegas = 1")
+            bd.Ejecutar("INSERT INTO InvBodega (codbod, nombod, tipo, codSuc) VALUES (2, 'BODEGA SUR', 1, 1)")
+            Dim frm = Abrir(bd, "1")
+            frm.AgregarArticulo("0101001", 1D)
+            Assert.Equal(0, Campo(frm, "DgvDetalle").Rows.Count)
+
+            avisos.Respuestas("FrmSeleccionarBodegaMulti") = Sub(f)
+                                                                 Campo(f, "CmbBodega").SelectedIndex = 1
+                                                                 Campo(f, "ButtonAceptar").PerformClick()
+                                                             End Sub
+            Factura(frm, "1004")
+            Assert.Equal("2", Valor(bd, "SELECT MIN(codbod) FROM venDetalle WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Lotes_LaFacturaSacaDelPrimeroEnVencerNoDuplicaAlRegrabarYDevuelveAlEliminar()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Ejecutar("INSERT INTO invDetalleLotes (tipo, codbus, lote, fechaVencimiento, cantidad, codDoc, numDoc) VALUES (1, '0101002', 'L-2026-00', '2027-01-31', 3, 1, 2)")
+            Dim frm = Abrir(bd, "1")
+            Factura(frm, "1004")
+            Assert.True(frm.Grabar())
+            Assert.Equal("0|69", SaldosLotes(bd))
+            Assert.Equal("4", Valor(bd, "SELECT SUM(cantidad) FROM invDetalleLotes WHERE tipo = 2 AND codDoc = 33 AND numDoc = 1004"))
+
+            Assert.True(frm.Eliminar())
+            Assert.Equal("3|70", SaldosLotes(bd))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FacturaExportacion_DatosDeExportacionGrabadosConElDocumentoYLeidosParaSuDte()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Assert.False(Campo(frm, "BtnDatosExportacion").Enabled)
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 8
+            avisos.Respuestas("DatosExportacion") = Sub(f)
+                                                        Campo(f, "CmbCodClauVenta").SelectedValue = 5
+                                                        Campo(f, "TxtMarcas").Text = "FX-1"
+                                                        f.Close()
+                                                    End Sub
+            Campo(frm, "TabControl1").SelectedIndex = 4
+            Campo(frm, "BtnDatosExportacion").PerformClick()
+            Factura(frm, "1")
+            Assert.Equal("5|FX-1", Valor(bd, "SELECT CONVERT(varchar, CodClauVenta) + '|' + Marcas FROM VenExportacionDatos WHERE codsii = 110 AND numinv = 1"))
+
+            Assert.True(frm.copiar_datos())
+            Assert.Equal("FX-1", bd.Variable("dic_documento")("Marcas"))
         End Using
     End Sub
 
@@ -178,6 +237,28 @@ Public Class DocumentosTests
             Assert.Equal("56", frm.Documentos.CodSII)
         End Using
     End Sub
+
+    ' The balances of the demo screwdriver's lots, the first to expire first.
+    Private Shared Function SaldosLotes(ByVal bd As BaseDemo) As String
+        Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
+            Dim lotes As New Data.DataTable
+            Call New Data.SqlClient.SqlDataAdapter("EXEC sp_invLotesSeries '0101002'", cn).Fill(lotes)
+            Return String.Join("|", lotes.Rows.Cast(Of Data.DataRow)().Select(Function(r) Convert.ToDecimal(r("saldo")).ToString("0")))
+        End Using
+    End Function
+
+    ' The texts of the pages the report viewer (FrmVisorStimulsoft) shows.
+    Private Shared Function TextosDelVisor() As List(Of String)
+        Dim visor = Windows.Forms.Application.OpenForms("FrmVisorStimulsoft")
+        Dim textos As New List(Of String)
+        Dim visorControl As Object = visor.Controls.Find("StiViewerControl1", True)(0)
+        For Each pagina In visorControl.Report.RenderedPages
+            For Each componente In pagina.Components
+                If componente.GetType().GetProperty("Text") IsNot Nothing Then textos.Add(Convert.ToString(componente.Text))
+            Next
+        Next
+        Return textos
+    End Function
 
     ' The lines of invoice folio with what credit notes left of them, as AyuSeleccionLineasNC lists them.
     Private Shared Function SaldoLineas(ByVal bd As BaseDemo, ByVal folio As String) As Data.DataTable
@@ -235,15 +316,23 @@ Public Class DocumentosTests
 
 End Class
 
-''' <summary>Closes the message boxes and dialogs the program opens while a test runs, keeping their texts.</summary>
+''' <summary>
+''' Closes the message boxes and dialogs the program opens while a test runs, keeping their texts; a dialog whose type
+''' has an answer in Respuestas is answered by it instead.
+''' </summary>
 Public NotInheritable Class Dialogos
     Implements IDisposable
 
     Public ReadOnly Textos As New List(Of String)
+    Public ReadOnly Respuestas As New Dictionary(Of String, Action(Of Windows.Forms.Form))
     Private WithEvents Reloj As New Windows.Forms.Timer With {.Interval = 300, .Enabled = True}
 
     Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
         For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(x) x.Modal).ToList()
+            If Respuestas.ContainsKey(f.GetType().Name) Then
+                Respuestas(f.GetType().Name)(f)
+                Continue For
+            End If
             Textos.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Windows.Forms.Control)().Select(Function(c) c.Text)))
             f.Close()
         Next
