@@ -21,8 +21,11 @@ namespace Stimulsoft.Report
             }
         }
 
-        /// <summary>Paints page with its top left corner at origin; scale is graphics units per point.</summary>
-        internal static void Paint(Graphics g, StiPage page, float scale, PointF origin)
+        /// <summary>
+        /// Paints page with its top left corner at origin; scale is graphics units per point. Texts are clipped to their
+        /// component unless clip is false: Mono's printing (cairo PostScript) drops text clipped to a rectangle.
+        /// </summary>
+        internal static void Paint(Graphics g, StiPage page, float scale, PointF origin, bool clip = true)
         {
             float k = (float)PointsPerUnit(page.Unit) * scale;
             g.FillRectangle(Brushes.White, origin.X, origin.Y, (float)page.PageWidth * k, (float)page.PageHeight * k);
@@ -63,6 +66,7 @@ namespace Stimulsoft.Report
                 using (var format = new StringFormat { Alignment = Horizontal(component), LineAlignment = Vertical(component) })
                 {
                     if (style?.TextOptions != null && !style.TextOptions.WordWrap) format.FormatFlags |= StringFormatFlags.NoWrap;
+                    if (!clip) format.FormatFlags |= StringFormatFlags.NoClip;
                     g.DrawString(text, scaled, brush, box, format);
                 }
             }

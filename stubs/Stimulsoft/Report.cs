@@ -472,7 +472,7 @@ namespace Stimulsoft.Report
                 int next = 0;
                 document.PrintPage += (sender, e) =>
                 {
-                    StiPagePainter.Paint(e.Graphics, RenderedPages[next], 100f / 72f, new PointF(0, 0));
+                    StiPagePainter.Paint(e.Graphics, RenderedPages[next], 100f / 72f, new PointF(0, 0), false);
                     e.HasMorePages = ++next < RenderedPages.Count;
                 };
                 if (showPrintDialog)

@@ -165,6 +165,27 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub FacturaElectronica_ImpresaDirectoEnLaImpresoraDeDocumentos()
+        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(carpeta)
+        IO.File.WriteAllText(IO.Path.Combine(carpeta, "config.ini"), "[DTE_PELDAREX]" & vbLf & "MODALIDAD=2" & vbLf)
+        Using bd As New BaseDemo(), avisos As New Dialogos(), servidor As New ServidorImpresion(carpeta, "DOCUMENTOS")
+            Dim dirini = bd.Variable("dirini")
+            bd.Variable("dirini") = IO.Path.Combine(carpeta, "config.ini")
+            bd.Variable("imp_doc_elec") = "DOCUMENTOS"
+            Try
+                Dim frm = Abrir(bd, "1")
+                Factura(frm, "1004")
+                Assert.True(frm.Imprimir(), String.Join(" | ", avisos.Textos))
+            Finally
+                bd.Variable("dirini") = dirini
+            End Try
+            Assert.StartsWith("%!PS", IO.File.ReadAllText(IO.Path.Combine(carpeta, "DOCUMENTOS.prn")))
+            Assert.Empty(avisos.Textos)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub VariasBodegas_LineaDeLaBodegaElegidaYSinLineaAlCancelar()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             bd.Ejecutar("UPDATE PvtParametros SET multiBodegas = 1")
@@ -314,6 +335,35 @@ Public Class DocumentosTests
         Return frm.Controls.Find(nombre, True)(0)
     End Function
 
+End Class
+
+''' <summary>
+''' The print server stand-in (stubs/CupsServer) with one printer whose jobs go to carpeta/impresora.prn; Mono's printing
+''' finds it through CUPS_SERVER.
+''' </summary>
+Public NotInheritable Class ServidorImpresion
+    Implements IDisposable
+
+    Private ReadOnly servidor As Process
+
+    Public Sub New(ByVal carpeta As String, ByVal impresora As String)
+        Dim raiz = IO.Path.GetDirectoryName(New Uri(GetType(ServidorImpresion).Assembly.CodeBase).LocalPath)
+        While Not IO.Directory.Exists(IO.Path.Combine(raiz, "stubs"))
+            raiz = IO.Path.GetDirectoryName(raiz)
+        End While
+        Dim puerto = New Random().Next(18100, 18200)
+        Dim inicio As New ProcessStartInfo("dotnet", """" & IO.Path.Combine(raiz, "stubs", "CupsServer", "bin", "Debug", "CupsServer.dll") & """ --port " & puerto &
+                                           " --printer " & impresora) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        inicio.EnvironmentVariables("PRINTER_SPOOL_DIR") = carpeta
+        servidor = Process.Start(inicio)
+        servidor.StandardOutput.ReadLine()
+        Environment.SetEnvironmentVariable("CUPS_SERVER", "127.0.0.1:" & puerto)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        servidor.Kill()
+        servidor.WaitForExit()
+    End Sub
 End Class
 
 ''' <summary>
