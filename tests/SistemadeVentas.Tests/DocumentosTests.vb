@@ -224,13 +224,12 @@ Public Class DocumentosTests
             Dim frm = Abrir(bd, "1")
             Assert.False(Campo(frm, "BtnDatosExportacion").Enabled)
             Campo(frm, "Cmb_TipoDocto").SelectedValue = 8
-            avisos.Respuestas("DatosExportacion") = Sub(f)
-                                                        Campo(f, "CmbCodClauVenta").SelectedValue = 5
-                                                        Campo(f, "TxtMarcas").Text = "FX-1"
-                                                        f.Close()
-                                                    End Sub
             Campo(frm, "TabControl1").SelectedIndex = 4
             Campo(frm, "BtnDatosExportacion").PerformClick()
+            Dim datos = Windows.Forms.Application.OpenForms("DatosExportacion")
+            Campo(datos, "CmbCodClauVenta").SelectedValue = 5
+            Campo(datos, "TxtMarcas").Text = "FX-1"
+            datos.Close()
             Factura(frm, "1")
             Assert.Equal("5|FX-1", Valor(bd, "SELECT CONVERT(varchar, CodClauVenta) + '|' + Marcas FROM VenExportacionDatos WHERE codsii = 110 AND numinv = 1"))
 
