@@ -20,6 +20,8 @@ Public Class FrmIngresoBoleta
     Private cajero As Integer
     Private tbkMonto As Long
     Private ReadOnly valesRescatados As New List(Of Long)
+    ''' <summary>The parking stay (venEstacionamiento.codEstacionamiento) that a line charges; its receipt number is written back on issue.</summary>
+    Private estacionamiento As String = ""
 
     Public Sub New()
         InitializeComponent()
@@ -80,6 +82,7 @@ Public Class FrmIngresoBoleta
         fila("cantidad") = cantidad
         fila("preuni") = If(precio > 0, precio, Math.Round(CDec(Val(articulo.precio)) * (100 + If(fila("exento") = 1, 0, CDec(Val(losParam.moniva)))) / 100, 0))
         Lineas.Rows.Add(fila)
+        If Not String.IsNullOrEmpty(codestacionamiento) Then estacionamiento = codestacionamiento
         CalculaTotales()
         Return True
     End Function
@@ -252,6 +255,9 @@ Public Class FrmIngresoBoleta
             Ejecutar("UPDATE cotNotaPedido SET estado = 1 WHERE coddoc = 2 AND numdoc = @np", New SqlParameter("@np", np))
         Next
         valesRescatados.Clear()
+        If estacionamiento <> "" Then Ejecutar("UPDATE venEstacionamiento SET numBoleta = @folio WHERE codEstacionamiento = @cod",
+                                               New SqlParameter("@folio", CLng(folio)), New SqlParameter("@cod", CInt(estacionamiento)))
+        estacionamiento = ""
         EmitirDte(enc.codsii, folio)
         Imprimir(enc, recibido, respuestaTbk)
         If respuestaTbk = "" Then AbrirCajonDirecto()

@@ -91,7 +91,7 @@ Public Class ArticulosTests
             frm.Controls("TxtCodSub").Text = "01"
             frm.Controls("TxtNomArt").Text = "SIN CODIGO"
             Assert.Equal(1, Mensajes(Sub() frm.Controls("BtnGrabar").PerformClick()))
-            Assert.Equal(2L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos")))
+            Assert.Equal(2L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos WHERE codbus <> 'EST'")))
 
             frm.Consulta("0101001", False)
             Assert.Equal(1, Mensajes(Sub() frm.Controls("BtnBorrar").PerformClick()))
@@ -198,7 +198,7 @@ Public Class ArticulosTests
                          grilla.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("estado").Value)).ToArray())
             Assert.Equal("HUINCHA 5 M", Valor(bd, "SELECT nomart FROM InvArticulos WHERE codbus = '0101012' AND coduni = 2"))
             Assert.Equal(3190D, Convert.ToDecimal(Valor(bd, "SELECT valor1 FROM venListaDetalleRango WHERE codlis = 1 AND codbus = '0101011'")))
-            Assert.Equal(5L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos")))
+            Assert.Equal(5L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM InvArticulos WHERE codbus <> 'EST'")))
             frm.Close()
         End Using
     End Sub
@@ -280,7 +280,7 @@ Public Class ArticulosTests
             frm.Consulta()
             Assert.Equal("Vigencia: 01-01-2026 - 31-12-2026", frm.Controls("LblVigencia").Text)
             Dim grilla = CType(frm.Controls("DgvResumen"), DataGridView)
-            Assert.Equal({"0101002:1", "0101001:2"}, grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("codbus").Value & ":" & r.Cells("rangos").Value).ToArray())
+            Assert.Equal({"0101002:1", "EST:1", "0101001:2"}, grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("codbus").Value & ":" & r.Cells("rangos").Value).ToArray())
             frm.Close()
         End Using
     End Sub
@@ -292,8 +292,8 @@ Public Class ArticulosTests
             frm.Show()
             Dim archivo = Path.GetTempFileName()
             frm.Controls("TxtArchivo").Text = archivo
-            Assert.Equal(2, frm.Exportar())
-            Assert.Equal({"0101002;DESTORNILLADOR PALETA 6 MM;2975", "0101001;MARTILLO CARPINTERO 16 OZ;11900"}, File.ReadAllLines(archivo))
+            Assert.Equal(3, frm.Exportar())
+            Assert.Equal({"0101002;DESTORNILLADOR PALETA 6 MM;2975", "EST;ESTACIONAMIENTO MINUTO;30", "0101001;MARTILLO CARPINTERO 16 OZ;11900"}, File.ReadAllLines(archivo))
             File.Delete(archivo)
             frm.Close()
         End Using

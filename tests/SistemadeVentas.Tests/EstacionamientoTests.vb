@@ -74,26 +74,34 @@ Public Class EstacionamientoTests
     End Sub
 
     <Fact>
-    Public Sub Salida_PrecioDeLaListaDelaPatenteConTopeYCobro()
+    Public Sub Salida_PrecioDeLaListaDelaPatenteConTopeYCobroEnBoleta()
         Using bd As New BaseDemo()
-            bd.Ejecutar("UPDATE VenParametros SET estArticulo = 'EST'")
-            bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (1, 'EST', 25, 30)")
+            Dim spool = PuntoVentaTests.Impresora(bd)
             bd.Ejecutar("INSERT INTO venListaEncabezadoRango (codlis, nomlis) VALUES (2, 'CONVENIO')")
             bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (2, 'EST', 17, 20)")
             bd.Ejecutar("INSERT INTO venEstacionamientoListaPrecios (patente, descripcion, listaPrecios, topePago) VALUES ('DDDD22', 'CONVENIO', 2, 1000)")
             bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt) VALUES ('X1', 'EEEE33', DATEADD(minute, -60, GETDATE()), 'DEMO')")
             bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt) VALUES ('X2', 'DDDD22', DATEADD(minute, -60, GETDATE()), 'DEMO')")
             Dim form = CType(bd.Formulario("FrmEstacionamientoSalida"), Form)
+            PuntoVentaTests.EmpresaDte(form)
             form.Show()
             Assert.Contains("Ingrese la patente", Ejecutar(form, "ConsultarPatenteExterna", ""))
             Assert.Contains("Consulte primero", Ejecutar(form, "BtnCobrar_Click"))
 
-            ' The general list: 60 minutes at 30; the placeholder receipt refuses the line (its message).
+            ' The demo's parking article at 30 a minute in the general list: 60 minutes, charged on a receipt 39 paid in cash.
             Ejecutar(form, "ConsultarPatenteExterna", "eeee33")
             Assert.Contains("$1.800", form.Controls("LblTotal").Text)
-            Assert.Contains("FrmEstacionamientoSalida(136)", Ejecutar(form, "BtnCobrar_Click"))
+            Dim antes = Application.OpenForms.Cast(Of Form)().ToList()
+            Ejecutar(form, "BtnCobrar_Click")
             Assert.Equal(1800D, Convert.ToDecimal(Valor(bd, "SELECT monto FROM venEstacionamiento WHERE codbar = 'X1'")))
             Assert.Equal(60L, Convert.ToInt64(Valor(bd, "SELECT estadia FROM venEstacionamiento WHERE codbar = 'X1' AND salida IS NOT NULL")))
+            Dim boleta As Object = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "FrmIngresoBoleta" AndAlso Not antes.Contains(f))
+            Contestando(Sub() boleta.Pagar())
+            boleta.Close()
+            Assert.Equal("1800|ESTACIONAMIENTO MINUTO|60", Valor(bd, "SELECT CAST(CAST(e.total AS int) AS varchar) + '|' + d.nomart + '|' + CAST(CAST(d.cantidad AS int) AS varchar) " &
+                                                        "FROM venEncabezado AS e INNER JOIN venDetalle AS d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv WHERE e.codsii = 39 AND e.numinv = 3003"))
+            Assert.Equal(3003L, Convert.ToInt64(Valor(bd, "SELECT numBoleta FROM venEstacionamiento WHERE codbar = 'X1'")))
+            Assert.Contains("N° 3003", IO.File.ReadAllText(spool))
 
             ' The plate's own list: 60 minutes at 20, held to its cap of 1000; found by its ticket's bar code.
             Ejecutar(form, "ConsultarPatenteExterna", "X2")
@@ -149,8 +157,6 @@ Public Class EstacionamientoTests
     End Sub
 
     Private Shared Sub Tarifa(ByVal bd As BaseDemo, ByVal ParamArray estadias() As String)
-        bd.Ejecutar("UPDATE VenParametros SET estArticulo = 'EST'")
-        bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (1, 'EST', 25, 30)")
         For Each estadia In estadias
             bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt) VALUES ('" & estadia.Split(":"c)(0) & "', '" &
                         estadia.Split(":"c)(0) & "', DATEADD(minute, -" & estadia.Split(":"c)(1) & ", GETDATE()), 'DEMO')")

@@ -205,7 +205,7 @@ Public Class PuntoVentaTests
     End Sub
 
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
-    Private Shared Function Impresora(ByVal bd As BaseDemo) As String
+    Friend Shared Function Impresora(ByVal bd As BaseDemo) As String
         Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(carpeta)
         Environment.SetEnvironmentVariable("PRINTER_SPOOL_DIR", carpeta)
@@ -215,10 +215,15 @@ Public Class PuntoVentaTests
 
     Private Shared Function Abrir(ByVal bd As BaseDemo) As Object
         Dim frm = bd.Formulario("FrmIngresoBoleta")
-        frm.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+        EmpresaDte(frm)
         frm.Show()
         Return frm
     End Function
+
+    ''' <summary>The demo company as the DTE path of the program that holds form reads it.</summary>
+    Friend Shared Sub EmpresaDte(ByVal form As Object)
+        form.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+    End Sub
 
 End Class
 
