@@ -1,7 +1,8 @@
 Public Class AutoServicioRegistrarVentaInput
     ''' <summary>
-    ''' Dim inside a class declares a Private field, so Pedido cannot be reached from outside this
-    ''' class.
+    ''' The voucher's order that the sale issues.
     ''' </summary>
-    Dim Pedido As ClsPedido
+    Public Pedido As ClsPedido
+    ''' <summary>The terminal's reply of the card payment.</summary>
+    Public RespuestaTbk As String
 End Class

@@ -30,6 +30,8 @@ Friend Class FrmAutoservicioPrincipal
     '============================================================
     '---------- Transbank
     Private ReadOnly transbankInteractor As AutoServicioTransbankInteractor
+    '---------- Venta: el vale pagado se emite como boleta
+    Private ReadOnly registrarVentaInteractor As New AutoServicioRegistrarVentaInteractor()
 
     '============================================================
     ' Main Dictionary
@@ -419,8 +421,17 @@ Friend Class FrmAutoservicioPrincipal
                     ' Procesar flujo y datos
                     If postAccionFlujoEntreVistas Then
 
-                        ' Si el pago fue Aprobado (flujo)
-                        Await Me.SeleccionarVista(idVista:=AutoServicioConstantes.EnumIdVista.VISTA_APROBADO)
+                        ' Emitir la venta del vale pagado (el pedido de la vista de detalles, la respuesta del equipo)
+                        Dim venta = Await Me.registrarVentaInteractor.Procesar(New AutoServicioRegistrarVentaInput With {
+                            .Pedido = DirectCast(Me.Vistas(AutoServicioConstantes.EnumIdVista.VISTA_DETALLES), IAutoServicioVistaPuertoEntrada(Of AutoServicioDetallesCompraInput)).DatosEntrada.NotaPedidoEncabezado,
+                            .RespuestaTbk = DirectCast(sender, IAutoServicioVistaPuertoSalida(Of AutoServicioTransbankOutput)).DatosSalida.RespuestaCruda})
+                        If venta.Item2.Any Then
+                            Await Me.SeleccionarVista(Of AutoServicioMensajeInput)(idVista:=AutoServicioConstantes.EnumIdVista.VISTA_MENSAJE,
+                                                                                   datosEntrada:=New AutoServicioMensajeInput(Me.Vistas(AutoServicioConstantes.EnumIdVista.VISTA_PRINCIPAL), String.Join(vbNewLine, venta.Item2)))
+                        Else
+                            ' Si el pago fue Aprobado (flujo)
+                            Await Me.SeleccionarVista(idVista:=AutoServicioConstantes.EnumIdVista.VISTA_APROBADO)
+                        End If
                     End If
 
                 ElseIf sender.Propiedades.VistaManifiesto.Id = AutoServicioConstantes.EnumIdVista.VISTA_TIEMPO_AGOTADO Then

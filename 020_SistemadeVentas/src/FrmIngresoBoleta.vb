@@ -151,13 +151,17 @@ Public Class FrmIngresoBoleta
     End Sub
 
     ''' <summary>
-    ''' Pays with the selected form: a card through the Transbank terminal (FrmPtbk, which hands the
+    ''' A voucher (NotaVenta) is saved and printed unpaid (EmitirVale). Otherwise pays with the selected form: a card through the Transbank terminal (FrmPtbk, which hands the
     ''' approval back through AgregarTbk), cash with the amount received (the total when empty) and its
     ''' change shown in FrmVuelto; then the receipt is issued.
     ''' </summary>
     Public Sub Pagar()
         If Lineas.Rows.Count = 0 Then
             Mensajes("Debe ingresar artículos antes de pagar", 1)
+            Exit Sub
+        End If
+        If NotaVenta Then
+            EmitirVale("")
             Exit Sub
         End If
         Dim respuestaTbk = ""
@@ -185,6 +189,58 @@ Public Class FrmIngresoBoleta
             vuelto.Label4.Text = FormatNumber(recibido - CDec(Val(TxtTotal.Tag)), 0)
             vuelto.Show()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Saves the lines as a voucher (NotaVenta): an order (cotNotaPedido coddoc 2, origin 2, pending) with the next number
+    ''' and its voucher row (ClsPedido.Grabar_vALE; bar code 990, the order in 9 digits and the EAN-13 check digit), and
+    ''' prints it with its bar code; the cash desk (RescatarVale) or the self-service kiosk charges it by that code.
+    ''' Empty numero when it was not saved.
+    ''' </summary>
+    Public Sub EmitirVale(ByRef numero As String)
+        numero = ""
+        CalculaTotales()
+        Dim iva = CDec(Val(losParam.moniva))
+        Dim exento = Lineas.Rows.Cast(Of DataRow)().Where(Function(f) CInt(f("exento")) = 1).Sum(Function(f) CDec(f("pretot")))
+        Dim hoy = Date.Now.ToString("yyyyMMdd")
+        Dim pedido As New ClsPedido(StrCon) With {.coddoc = "2"}
+        pedido.numdoc = If(pedido.UltimoDocto(), CStr(CLng(Val(pedido.numdoc)) + 1), "1")
+        pedido.fecha_ingreso = hoy : pedido.FechaValidez = hoy : pedido.fechatermino = hoy
+        pedido.cliente = CStr(Val(TxtRutCliente.Text)) : pedido.sucursal = CStr(sucursal) : pedido.codloc = CStr(sucursal)
+        pedido.vendedor = CStr(Val(CmbVendedor.SelectedValue)) : pedido.origen = 2 : pedido.estado = "0"
+        pedido.precio = Num(Total) : pedido.mon_iva = Num(Total - exento - Math.Round((Total - exento) * 100 / (100 + iva), 0))
+        pedido.mon_exento = Num(exento) : pedido.totimpadi = "0" : pedido.descuentoglo = "0" : pedido.cantidad_dias = "0"
+        pedido.poriva = Num(iva) : pedido.utm = "0"
+        If Not pedido.Grabar(True, False) Then Exit Sub
+        Dim numlin = 0
+        For Each fila As DataRow In Lineas.Rows
+            numlin += 1
+            pedido.numlin = CStr(numlin) : pedido.cod_articulo = fila("codbus").ToString : pedido.nomart = fila("nomart").ToString
+            pedido.cantidad = Num(fila("cantidad")) : pedido.preunibruto = Num(fila("preuni"))
+            pedido.precio = Num(Math.Round(CDec(fila("preuni")) * 100 / (100 + If(CInt(fila("exento")) = 1, 0, iva)), 4))
+            pedido.prelis = pedido.precio : pedido.tipoexento = CInt(fila("exento")) : pedido.imp_base = "0" : pedido.imp_variable = "0"
+            pedido.fechaentrega = hoy : pedido.idlinea = "2-" & pedido.numdoc & "-" & numlin : pedido.codbod = "1"
+            pedido.Grabar_Detalle()
+        Next
+        Dim codigo = "990" & pedido.numdoc.PadLeft(9, "0"c)
+        codigo &= FrmRescateVales.ChecksumEAN13(codigo)
+        pedido.precio = Num(Total)
+        If Not pedido.Grabar_vALE(pedido.numdoc, Date.Now, "0", "", sucursal, codigo) Then Exit Sub
+        numero = pedido.numdoc
+        Dim t As New Text.StringBuilder
+        t.AppendLine("VALE N° " & numero).AppendLine(Date.Now.ToString("dd-MM-yyyy HH:mm"))
+        For Each fila As DataRow In Lineas.Rows
+            t.AppendLine(fila("nomart").ToString).AppendLine(CDec(fila("cantidad")).ToString("0.##") & " x " & CDec(fila("preuni")).ToString("0") & "  " & CDec(fila("pretot")).ToString("0"))
+        Next
+        t.AppendLine("TOTAL " & Total.ToString("0"))
+        ' The bar code as ESC/POS prints it (GS k, EAN-13), its digits below, and the cut.
+        t.Append(ChrW(&H1D) & "k" & ChrW(2) & codigo & ChrW(0)).AppendLine().AppendLine(codigo)
+        t.Append(ChrW(&H1D) & "V" & ChrW(1))
+        If ClsUtilpvt.PrintRaw(imp_bol_elec, t.ToString) Then pedido.MarcaImpreso()
+        Lineas.Rows.Clear()
+        TxtTotal.Text = "0"
+        txtNuminv.Text = numero
+        Mensajes("Vale N° " & numero & " emitido", 0)
     End Sub
 
     ''' <summary>The type (cobFormasPago.tippag) of the selected payment form: E cash, T card.</summary>
@@ -330,9 +386,11 @@ Public Class FrmIngresoBoleta
         If respuestaTbk = "" Then
             t.AppendLine("VUELTO " & (recibido - CDec(enc.total)).ToString("0"))
         Else
-            ' The terminal's voucher (reply field 15, after the payment type FrmPtbk puts first), in lines of 40.
+            ' The terminal's voucher (reply field 15 counted from the reply's code 0210: FrmPtbk puts the payment type
+            ' before it, the kiosks hand the raw reply, which begins with STX), in lines of 40.
             Dim campos = respuestaTbk.Split("|"c)
-            Dim voucher = If(campos.Length > 16, campos(16), "")
+            Dim inicio = Array.FindIndex(campos, Function(c) c.EndsWith("0210"))
+            Dim voucher = If(inicio >= 0 AndAlso campos.Length > inicio + 15, campos(inicio + 15), "")
             For i = 0 To voucher.Length - 1 Step 40
                 t.AppendLine(Mid(voucher, i + 1, 40).TrimEnd)
             Next

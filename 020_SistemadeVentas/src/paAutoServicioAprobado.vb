@@ -1,5 +1,6 @@
-' Placeholder for the self-service view shown after an approved payment, which the first commit lacks
-' (issue 12). It ends the sale and returns to the main view when touched.
+''' <summary>
+''' The self-service view shown once the paid voucher is issued; touched, it returns to the main view.
+''' </summary>
 Public Class paAutoServicioAprobado
     Implements IAutoServicioVista
     Public Property Propiedades As IAutoServicioVistaPropiedades Implements IAutoServicioVista.Propiedades

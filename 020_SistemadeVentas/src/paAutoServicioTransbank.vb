@@ -153,16 +153,24 @@ Public Class paAutoServicioTransbank
 
         IniciarTareaTiempoAgotado()
 
-        Await ProcesarDatosEntrada()
-
-        Await TerminarProceso()
+        ' The payment starts once the orchestrator has shown this view and released its lock, which
+        ' would otherwise drop the payment's end (NotificarTermino).
+        BeginInvoke(New MethodInvoker(AddressOf ProcesarPago))
 
         Await Task.CompletedTask
 
     End Function
+
+    Private Async Sub ProcesarPago()
+
+        Await ProcesarDatosEntrada()
+
+        Await TerminarProceso()
+
+    End Sub
     Private Async Function TerminarProceso() As Task
 
-        Dim printSuccess = PosTbkCs.Utils.ExtractPrintField(DatosSalida.RespuestaCruda, DatosSalida.RespuestaImpresion)
+        Dim printSuccess = PosTbkCs.Utils.ExtractPrintField(_tbk.rawResponse, DatosSalida.RespuestaImpresion)
 
         ' Only an approved sale whose print data was extracted ends without errors; the terminal's
         ' own errors come first in the list.
@@ -204,7 +212,7 @@ Public Class paAutoServicioTransbank
 
         Try
             ' lblMensaje is passed so the terminal's progress messages appear on screen.
-            _tbk = New AutoServicioTbk(_tbkPortName, _tbkTimeout, 50D, lblMensaje, _tbkTipo, _tbkIdLocal)
+            _tbk = New AutoServicioTbk(_tbkPortName, _tbkTimeout, DatosEntrada.Amount, lblMensaje, _tbkTipo, _tbkIdLocal)
 
             Await _tbk.ProcesarVenta
 

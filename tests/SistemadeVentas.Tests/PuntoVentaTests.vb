@@ -191,18 +191,73 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
-    Public Sub Vale_RescatadoPorCodigoDeBarras_SusLineasEnLaBoletaYElPedidoFacturado()
+    Public Sub Vale_EmitidoSinPagoYRescatadoEnCajaPorSuCodigoDeBarras()
         Using bd As New BaseDemo(), avisos As New Dialogos()
-            Impresora(bd)
-            Dim frm = Abrir(bd)
-            Assert.True(frm.RescatarVale("2000000070011"))
-            Assert.Equal("59500", DocumentosTests.Campo(frm, "TxtTotal").Text)
-            frm.Pagar()
-            Assert.Equal("59500", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
-            Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201"))
-            Assert.False(frm.RescatarVale("2000000070011"))
+            Dim spool = Impresora(bd)
+            Dim vale = Abrir(bd)
+            vale.NotaVenta = True
+            Assert.True(vale.AgregaLinea2("0101002", 2D, 0D, ""))
+            vale.Pagar()
+            Dim numero = DocumentosTests.Campo(vale, "txtNuminv").Text
+            Dim codigo = DocumentosTests.Valor(bd, "SELECT codigobarras FROM PvtVales WHERE np = " & numero)
+            Assert.Matches("^990\d{10}$", codigo)
+            Assert.Contains(codigo, IO.File.ReadAllText(spool))
+            Assert.Equal("0|5950|2", DocumentosTests.Valor(bd, "SELECT CAST(estado AS varchar) + '|' + CAST(CAST(precio AS int) AS varchar) + '|' + CAST(origen AS varchar) FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
+            Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND numinv = 3003"))
+
+            Dim caja = Abrir(bd)
+            Assert.True(caja.RescatarVale(codigo))
+            Assert.Equal("5950", DocumentosTests.Campo(caja, "TxtTotal").Text)
+            caja.Pagar()
+            Assert.Equal("5950", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
+            Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
+            Assert.False(caja.RescatarVale(codigo))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AutoServicio_ValeLeidoPagadoConTarjeta_BoletaEmitida()
+        Using bd As New BaseDemo(), terminal As New TerminalTbk(), avisos As New Dialogos()
+            Dim spool = Impresora(bd)
+            bd.Variable("dirini") = terminal.ConfigIni
+            Dim frm = bd.Formulario("FrmIngresoAutoServicio")
+            EmpresaDte(frm)
+            frm.Show()
+            Dim kiosko As Object = CType(frm, Windows.Forms.Form).Controls.OfType(Of Windows.Forms.Form)().Single()
+            Dim vista = Function(id As Integer) kiosko.Vistas(id)
+            Dim activa = Function(id As Integer) Esperar(Function() kiosko.Vistas IsNot Nothing AndAlso kiosko.Vistas.ContainsKey(id) AndAlso CBool(kiosko.Vistas(id).Propiedades.VistaActiva))
+            Dim invocar = Sub(control As Object, metodo As String, args As Object())
+                              control.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, args)
+                          End Sub
+            Assert.True(activa(1))
+            invocar(vista(1), "PrixusRoundedButton1_Click", {Nothing, EventArgs.Empty})
+            Assert.True(activa(2))
+            ' The voucher of the demo order 201 read by the scanner: 990, the order in 9 digits, its check digit; then Enter.
+            For Each tecla In "9900000002015"
+                invocar(vista(2), "TextBox1_KeyDown", {Nothing, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.D0 + (AscW(tecla) - 48))})
+            Next
+            invocar(vista(2), "TextBox1_KeyDown", {Nothing, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.Enter)})
+            Assert.True(activa(3))
+            Assert.Equal("$59.500", vista(3).Controls.Find("lblTotal", True)(0).Text)
+            invocar(vista(3), "btnPagar_Click", {Nothing, EventArgs.Empty})
+            Assert.True(activa(5))
+            Assert.Equal("59500|2", DocumentosTests.Valor(bd, "SELECT CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(tipopago AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201"))
+            ' The terminal charged the voucher's total, and its voucher follows the receipt.
+            Assert.Contains("MONTO $59500", IO.File.ReadAllText(spool))
+            frm.Close()
+        End Using
+    End Sub
+
+    ''' <summary>Pumps the message loop until the condition holds (True) or 30 seconds pass (False).</summary>
+    Private Shared Function Esperar(ByVal condicion As Func(Of Boolean)) As Boolean
+        Dim limite = Date.Now.AddSeconds(30)
+        While Not condicion() AndAlso Date.Now < limite
+            Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return condicion()
+    End Function
 
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
     Friend Shared Function Impresora(ByVal bd As BaseDemo) As String
