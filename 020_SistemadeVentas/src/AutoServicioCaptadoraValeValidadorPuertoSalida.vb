@@ -59,7 +59,8 @@ Public Class AutoServicioCaptadoraValeValidadorPuertoSalida
             'aqui preguntamos si ya fue emitido
             If valeEstado.Item2.Any Then
                 respuesta.AddRange(valeEstado.Item2)
-            ElseIf valeEstado.Item1 = 2 Then
+            ElseIf valeEstado.Item1 <> 0 Then
+                ' 0 is a pending order; the order of an issued voucher is invoiced (1, by its receipt's references).
                 respuesta.Add($"Error vale N° ({codigoBarraValeId}), Ya fue emitido.")
             End If
         End If

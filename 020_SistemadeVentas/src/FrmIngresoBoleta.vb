@@ -33,6 +33,10 @@ Public Class FrmIngresoBoleta
         Next
         Lineas.Columns.Add("exento", GetType(Integer)).DefaultValue = 0
         DgvDetalle.DataSource = Lineas
+    End Sub
+
+    ''' <summary>The grid's titles and hidden columns, set again whenever binding builds its columns anew (as Mono does once the window is shown).</summary>
+    Private Sub DgvDetalle_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles DgvDetalle.DataBindingComplete
         For Each c In "codfam codsub exento".Split(" "c)
             DgvDetalle.Columns(c).Visible = False
         Next
@@ -307,8 +311,17 @@ Public Class FrmIngresoBoleta
                  New SqlParameter("@tipopago", CInt(codpag)), New SqlParameter("@monto", Total), New SqlParameter("@montopago", recibido),
                  New SqlParameter("@vuelto", recibido - Total), New SqlParameter("@sucursal", sucursal), New SqlParameter("@caja", caja),
                  New SqlParameter("@idcierre", SesionCaja(caja, sucursal, cajero)), New SqlParameter("@tbk", respuestaTbk), New SqlParameter("@login", login_id))
+        ' The receipt invoices each voucher's order: a reference per line (cotReferencias), from which the order's
+        ' state follows (1 once every line is covered).
         For Each np In valesRescatados
-            Ejecutar("UPDATE cotNotaPedido SET estado = 1 WHERE coddoc = 2 AND numdoc = @np", New SqlParameter("@np", np))
+            Dim pedido As New ClsPedido(StrCon) With {.numdoc = CStr(np), .tip_ref = enc.codsii, .num_ref = folio, .fechaentrega = hoy.ToString("yyyyMMdd"), .dirdes = ""}
+            For Each linea As DataRow In FrmDocumentos.Tabla("SELECT cod_articulo, cantidad FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np",
+                                                             New SqlParameter("@np", np)).Rows
+                pedido.cod_articulo = linea("cod_articulo").ToString
+                pedido.cantidad_des = Num(linea("cantidad"))
+                pedido.Graba_Referencia()
+            Next
+            pedido.ActualizaEstadoNP()
         Next
         valesRescatados.Clear()
         If estacionamiento <> "" Then Ejecutar("UPDATE venEstacionamiento SET numBoleta = @folio WHERE codEstacionamiento = @cod",

@@ -45,6 +45,7 @@ Partial Class paAutoServicioAprobado
         Me.PrixusRoundedButton1.Size = New System.Drawing.Size(675, 80)
         Me.PrixusRoundedButton1.TabIndex = 1
         Me.PrixusRoundedButton1.Text = "FINALIZAR"
+        Me.PrixusRoundedButton1.Font = New System.Drawing.Font("Rubik", 20.0!, System.Drawing.FontStyle.Bold)
         '
         'paAutoServicioAprobado
         '

@@ -233,10 +233,13 @@ Public Class PuntoVentaTests
             invocar(vista(1), "PrixusRoundedButton1_Click", {Nothing, EventArgs.Empty})
             Assert.True(activa(2))
             ' The voucher of the demo order 201 read by the scanner: 990, the order in 9 digits, its check digit; then Enter.
-            For Each tecla In "9900000002015"
-                invocar(vista(2), "TextBox1_KeyDown", {Nothing, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.D0 + (AscW(tecla) - 48))})
-            Next
-            invocar(vista(2), "TextBox1_KeyDown", {Nothing, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.Enter)})
+            Dim escanear = Sub()
+                               For Each tecla In "9900000002015"
+                                   invocar(vista(2), "TextBox1_KeyDown", {Nothing, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.D0 + (AscW(tecla) - 48))})
+                               Next
+                               invocar(vista(2), "TextBox1_KeyDown", {Nothing, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.Enter)})
+                           End Sub
+            escanear()
             Assert.True(activa(3))
             Assert.Equal("$59.500", vista(3).Controls.Find("lblTotal", True)(0).Text)
             invocar(vista(3), "btnPagar_Click", {Nothing, EventArgs.Empty})
@@ -245,6 +248,15 @@ Public Class PuntoVentaTests
             Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 201"))
             ' The terminal charged the voucher's total, and its voucher follows the receipt.
             Assert.Contains("MONTO $59500", IO.File.ReadAllText(spool))
+
+            ' The same voucher again: refused as issued before any payment.
+            invocar(vista(5), "PrixusRoundedButton1_Click", {Nothing, EventArgs.Empty})
+            Assert.True(activa(1))
+            invocar(vista(1), "PrixusRoundedButton1_Click", {Nothing, EventArgs.Empty})
+            Assert.True(activa(2))
+            escanear()
+            Assert.True(activa(6))
+            Assert.Contains("Ya fue emitido", CStr(vista(6).DatosEntrada.Mensaje))
             frm.Close()
         End Using
     End Sub
