@@ -45,6 +45,7 @@ Public Class FrmIngresoBoleta
             DgvDetalle.Columns(titulos(i)).HeaderText = titulos(i + 1)
         Next
         DgvDetalle.Columns("nomart").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        DgvDetalle.Columns("cantidad").DefaultCellStyle.Format = "0.###"
     End Sub
 
     ''' <summary>Loads the types, sellers and payment forms, the cash desk and its session; a saved receipt when the Tag names one.</summary>
@@ -97,9 +98,12 @@ Public Class FrmIngresoBoleta
     ''' the receipt is issued. False when the code is no pending voucher.
     ''' </summary>
     Public Function RescatarVale(ByVal codigobarras As String) As Boolean
-        Dim np = Valor("SELECT v.np FROM PvtVales AS v INNER JOIN cotNotaPedido AS c ON c.coddoc = 2 AND c.numdoc = v.np WHERE v.codigobarras = @codigo AND c.estado = 0",
+        Dim np = Valor("SELECT v.np FROM PvtVales AS v INNER JOIN cotNotaPedido AS c ON c.coddoc = 2 AND c.numdoc = v.np WHERE v.codigobarras = @codigo",
                        New SqlParameter("@codigo", codigobarras))
         If np Is Nothing OrElse IsDBNull(np) OrElse valesRescatados.Contains(CLng(np)) Then Return False
+        ' Its state follows from the references of the documents that invoiced it (a scale's voucher is saved with estado 1).
+        Dim pedido As New ClsPedido(StrCon) With {.numdoc = CStr(np)}
+        If pedido.ActualizaEstadoNP() <> 0 Then Return False
         For Each linea As DataRow In FrmDocumentos.Tabla("SELECT cod_articulo, cantidad, precio FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np ORDER BY numlin",
                                            New SqlParameter("@np", CLng(np))).Rows
             AgregaLinea2(linea("cod_articulo").ToString, CDec(linea("cantidad")), Math.Round(CDec(linea("precio")) * (100 + CDec(Val(losParam.moniva))) / 100, 0), "")

@@ -212,6 +212,9 @@ Public Class PuntoVentaTests
             Assert.Equal("5950", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
             Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
             Assert.False(caja.RescatarVale(codigo))
+            ' A scale's voucher is saved with estado 1 but no document invoiced it yet: it is still pending.
+            bd.Ejecutar("UPDATE cotNotaPedido SET estado = 1 WHERE coddoc = 2 AND numdoc = 201")
+            Assert.True(caja.RescatarVale("2000000070011"))
         End Using
     End Sub
 
