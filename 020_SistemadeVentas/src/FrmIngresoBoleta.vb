@@ -104,13 +104,18 @@ Public Class FrmIngresoBoleta
         ' Its state follows from the references of the documents that invoiced it (a scale's voucher is saved with estado 1).
         Dim pedido As New ClsPedido(StrCon) With {.numdoc = CStr(np)}
         If pedido.ActualizaEstadoNP() <> 0 Then Return False
-        For Each linea As DataRow In FrmDocumentos.Tabla("SELECT cod_articulo, cantidad, precio FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np ORDER BY numlin",
-                                           New SqlParameter("@np", CLng(np))).Rows
-            AgregaLinea2(linea("cod_articulo").ToString, CDec(linea("cantidad")), Math.Round(CDec(linea("precio")) * (100 + CDec(Val(losParam.moniva))) / 100, 0), "")
-        Next
+        AgregaLineasVale(CLng(np))
         valesRescatados.Add(CLng(np))
         Return True
     End Function
+
+    ''' <summary>The lines of the voucher's order (cotNotaPedido coddoc 2) at their prices with VAT.</summary>
+    Private Sub AgregaLineasVale(ByVal np As Long)
+        For Each linea As DataRow In FrmDocumentos.Tabla("SELECT cod_articulo, cantidad, precio FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np ORDER BY numlin",
+                                           New SqlParameter("@np", np)).Rows
+            AgregaLinea2(linea("cod_articulo").ToString, CDec(linea("cantidad")), Math.Round(CDec(linea("precio")) * (100 + CDec(Val(losParam.moniva))) / 100, 0), "")
+        Next
+    End Sub
 
     ''' <summary>A bar code typed or read, with Enter: a voucher, or one unit of the article.</summary>
     Private Sub TxtCodigo_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtCodigo.KeyDown
@@ -416,10 +421,15 @@ Public Class FrmIngresoBoleta
         If ClsUtilpvt.PrintRaw(imp_bol_elec, t.ToString) Then enc.MarcaImpreso()
     End Sub
 
-    ''' <summary>Shows a saved receipt (MP.16 abrirBoleta) with its lines; it is not issued again.</summary>
+    ''' <summary>Shows a saved receipt or voucher (MP.16 abrirBoleta) with its lines; it is not issued again.</summary>
     Private Sub LeerBoleta(ByVal codigo As String, ByVal folio As String)
-        CmbTipoBoleta.SelectedValue = CInt(Val(codigo))
         txtNuminv.Text = folio
+        If NotaVenta Then
+            AgregaLineasVale(CLng(Val(folio)))
+            BtnPagar.Enabled = False
+            Exit Sub
+        End If
+        CmbTipoBoleta.SelectedValue = CInt(Val(codigo))
         Dim e = FrmDocumentos.Tabla("SELECT rutcte, codven FROM venEncabezado WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv",
                       New SqlParameter("@codsii", CInt(Val(codigo))), New SqlParameter("@numinv", CLng(Val(folio))))
         If e.Rows.Count = 0 Then Exit Sub

@@ -204,6 +204,13 @@ Public Class PuntoVentaTests
             Assert.Contains(codigo, IO.File.ReadAllText(spool))
             Assert.Equal("0|5950|2", DocumentosTests.Valor(bd, "SELECT CAST(estado AS varchar) + '|' + CAST(CAST(precio AS int) AS varchar) + '|' + CAST(origen AS varchar) FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
             Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND numinv = 3003"))
+            ' Opened again from the orders grid as MP.16 abrirBoleta does: its lines, not to be issued again.
+            Dim abierto = bd.Formulario("FrmIngresoBoleta")
+            abierto.NotaVenta = True
+            abierto.Tag = New String() {"2", "2", numero, "True"}
+            abierto.Show()
+            Assert.Equal("5950", DocumentosTests.Campo(abierto, "TxtTotal").Text)
+            Assert.False(DocumentosTests.Campo(abierto, "BtnPagar").Enabled)
 
             Dim caja = Abrir(bd)
             Assert.True(caja.RescatarVale(codigo))
