@@ -227,6 +227,8 @@ Public Class PuntoVentaTests
 
     <Fact>
     Public Sub AutoServicio_ValeLeidoPagadoConTarjeta_BoletaEmitida()
+        ' The kiosk moves between its views on pool threads; the screens of earlier tests may still hold the pool's first ones.
+        Threading.ThreadPool.SetMinThreads(64, 64)
         Using bd As New BaseDemo(), terminal As New TerminalTbk(), avisos As New Dialogos()
             Dim spool = Impresora(bd)
             bd.Variable("dirini") = terminal.ConfigIni
