@@ -20,6 +20,8 @@ Public Class FrmIngresoBoleta
     Private cajero As Integer
     Private tbkMonto As Long
     Private ReadOnly valesRescatados As New List(Of Long)
+    ''' <summary>The parking stay (venEstacionamiento.codEstacionamiento) that a line charges; its receipt number is written back on issue.</summary>
+    Private estacionamiento As String = ""
 
     Public Sub New()
         InitializeComponent()
@@ -31,6 +33,10 @@ Public Class FrmIngresoBoleta
         Next
         Lineas.Columns.Add("exento", GetType(Integer)).DefaultValue = 0
         DgvDetalle.DataSource = Lineas
+    End Sub
+
+    ''' <summary>The grid's titles and hidden columns, set again whenever binding builds its columns anew (as Mono does once the window is shown).</summary>
+    Private Sub DgvDetalle_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles DgvDetalle.DataBindingComplete
         For Each c In "codfam codsub exento".Split(" "c)
             DgvDetalle.Columns(c).Visible = False
         Next
@@ -39,6 +45,7 @@ Public Class FrmIngresoBoleta
             DgvDetalle.Columns(titulos(i)).HeaderText = titulos(i + 1)
         Next
         DgvDetalle.Columns("nomart").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        DgvDetalle.Columns("cantidad").DefaultCellStyle.Format = "0.###"
     End Sub
 
     ''' <summary>Loads the types, sellers and payment forms, the cash desk and its session; a saved receipt when the Tag names one.</summary>
@@ -80,6 +87,7 @@ Public Class FrmIngresoBoleta
         fila("cantidad") = cantidad
         fila("preuni") = If(precio > 0, precio, Math.Round(CDec(Val(articulo.precio)) * (100 + If(fila("exento") = 1, 0, CDec(Val(losParam.moniva)))) / 100, 0))
         Lineas.Rows.Add(fila)
+        If Not String.IsNullOrEmpty(codestacionamiento) Then estacionamiento = codestacionamiento
         CalculaTotales()
         Return True
     End Function
@@ -90,16 +98,24 @@ Public Class FrmIngresoBoleta
     ''' the receipt is issued. False when the code is no pending voucher.
     ''' </summary>
     Public Function RescatarVale(ByVal codigobarras As String) As Boolean
-        Dim np = Valor("SELECT v.np FROM PvtVales AS v INNER JOIN cotNotaPedido AS c ON c.coddoc = 2 AND c.numdoc = v.np WHERE v.codigobarras = @codigo AND c.estado = 0",
+        Dim np = Valor("SELECT v.np FROM PvtVales AS v INNER JOIN cotNotaPedido AS c ON c.coddoc = 2 AND c.numdoc = v.np WHERE v.codigobarras = @codigo",
                        New SqlParameter("@codigo", codigobarras))
         If np Is Nothing OrElse IsDBNull(np) OrElse valesRescatados.Contains(CLng(np)) Then Return False
-        For Each linea As DataRow In FrmDocumentos.Tabla("SELECT cod_articulo, cantidad, precio FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np ORDER BY numlin",
-                                           New SqlParameter("@np", CLng(np))).Rows
-            AgregaLinea2(linea("cod_articulo").ToString, CDec(linea("cantidad")), Math.Round(CDec(linea("precio")) * (100 + CDec(Val(losParam.moniva))) / 100, 0), "")
-        Next
+        ' Its state follows from the references of the documents that invoiced it (a scale's voucher is saved with estado 1).
+        Dim pedido As New ClsPedido(StrCon) With {.numdoc = CStr(np)}
+        If pedido.ActualizaEstadoNP() <> 0 Then Return False
+        AgregaLineasVale(CLng(np))
         valesRescatados.Add(CLng(np))
         Return True
     End Function
+
+    ''' <summary>The lines of the voucher's order (cotNotaPedido coddoc 2) at their prices with VAT.</summary>
+    Private Sub AgregaLineasVale(ByVal np As Long)
+        For Each linea As DataRow In FrmDocumentos.Tabla("SELECT cod_articulo, cantidad, precio FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np ORDER BY numlin",
+                                           New SqlParameter("@np", np)).Rows
+            AgregaLinea2(linea("cod_articulo").ToString, CDec(linea("cantidad")), Math.Round(CDec(linea("precio")) * (100 + CDec(Val(losParam.moniva))) / 100, 0), "")
+        Next
+    End Sub
 
     ''' <summary>A bar code typed or read, with Enter: a voucher, or one unit of the article.</summary>
     Private Sub TxtCodigo_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtCodigo.KeyDown
@@ -148,13 +164,17 @@ Public Class FrmIngresoBoleta
     End Sub
 
     ''' <summary>
-    ''' Pays with the selected form: a card through the Transbank terminal (FrmPtbk, which hands the
+    ''' A voucher (NotaVenta) is saved and printed unpaid (EmitirVale). Otherwise pays with the selected form: a card through the Transbank terminal (FrmPtbk, which hands the
     ''' approval back through AgregarTbk), cash with the amount received (the total when empty) and its
     ''' change shown in FrmVuelto; then the receipt is issued.
     ''' </summary>
     Public Sub Pagar()
         If Lineas.Rows.Count = 0 Then
             Mensajes("Debe ingresar artículos antes de pagar", 1)
+            Exit Sub
+        End If
+        If NotaVenta Then
+            EmitirVale("")
             Exit Sub
         End If
         Dim respuestaTbk = ""
@@ -182,6 +202,58 @@ Public Class FrmIngresoBoleta
             vuelto.Label4.Text = FormatNumber(recibido - CDec(Val(TxtTotal.Tag)), 0)
             vuelto.Show()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Saves the lines as a voucher (NotaVenta): an order (cotNotaPedido coddoc 2, origin 2, pending) with the next number
+    ''' and its voucher row (ClsPedido.Grabar_vALE; bar code 990, the order in 9 digits and the EAN-13 check digit), and
+    ''' prints it with its bar code; the cash desk (RescatarVale) or the self-service kiosk charges it by that code.
+    ''' Empty numero when it was not saved.
+    ''' </summary>
+    Public Sub EmitirVale(ByRef numero As String)
+        numero = ""
+        CalculaTotales()
+        Dim iva = CDec(Val(losParam.moniva))
+        Dim exento = Lineas.Rows.Cast(Of DataRow)().Where(Function(f) CInt(f("exento")) = 1).Sum(Function(f) CDec(f("pretot")))
+        Dim hoy = Date.Now.ToString("yyyyMMdd")
+        Dim pedido As New ClsPedido(StrCon) With {.coddoc = "2"}
+        pedido.numdoc = If(pedido.UltimoDocto(), CStr(CLng(Val(pedido.numdoc)) + 1), "1")
+        pedido.fecha_ingreso = hoy : pedido.FechaValidez = hoy : pedido.fechatermino = hoy
+        pedido.cliente = CStr(Val(TxtRutCliente.Text)) : pedido.sucursal = CStr(sucursal) : pedido.codloc = CStr(sucursal)
+        pedido.vendedor = CStr(Val(CmbVendedor.SelectedValue)) : pedido.origen = 2 : pedido.estado = "0"
+        pedido.precio = Num(Total) : pedido.mon_iva = Num(Total - exento - Math.Round((Total - exento) * 100 / (100 + iva), 0))
+        pedido.mon_exento = Num(exento) : pedido.totimpadi = "0" : pedido.descuentoglo = "0" : pedido.cantidad_dias = "0"
+        pedido.poriva = Num(iva) : pedido.utm = "0"
+        If Not pedido.Grabar(True, False) Then Exit Sub
+        Dim numlin = 0
+        For Each fila As DataRow In Lineas.Rows
+            numlin += 1
+            pedido.numlin = CStr(numlin) : pedido.cod_articulo = fila("codbus").ToString : pedido.nomart = fila("nomart").ToString
+            pedido.cantidad = Num(fila("cantidad")) : pedido.preunibruto = Num(fila("preuni"))
+            pedido.precio = Num(Math.Round(CDec(fila("preuni")) * 100 / (100 + If(CInt(fila("exento")) = 1, 0, iva)), 4))
+            pedido.prelis = pedido.precio : pedido.tipoexento = CInt(fila("exento")) : pedido.imp_base = "0" : pedido.imp_variable = "0"
+            pedido.fechaentrega = hoy : pedido.idlinea = "2-" & pedido.numdoc & "-" & numlin : pedido.codbod = "1"
+            pedido.Grabar_Detalle()
+        Next
+        Dim codigo = "990" & pedido.numdoc.PadLeft(9, "0"c)
+        codigo &= FrmRescateVales.ChecksumEAN13(codigo)
+        pedido.precio = Num(Total)
+        If Not pedido.Grabar_vALE(pedido.numdoc, Date.Now, "0", "", sucursal, codigo) Then Exit Sub
+        numero = pedido.numdoc
+        Dim t As New Text.StringBuilder
+        t.AppendLine("VALE N° " & numero).AppendLine(Date.Now.ToString("dd-MM-yyyy HH:mm"))
+        For Each fila As DataRow In Lineas.Rows
+            t.AppendLine(fila("nomart").ToString).AppendLine(CDec(fila("cantidad")).ToString("0.##") & " x " & CDec(fila("preuni")).ToString("0") & "  " & CDec(fila("pretot")).ToString("0"))
+        Next
+        t.AppendLine("TOTAL " & Total.ToString("0"))
+        ' The bar code as ESC/POS prints it (GS k, EAN-13), its digits below, and the cut.
+        t.Append(ChrW(&H1D) & "k" & ChrW(2) & codigo & ChrW(0)).AppendLine().AppendLine(codigo)
+        t.Append(ChrW(&H1D) & "V" & ChrW(1))
+        If ClsUtilpvt.PrintRaw(imp_bol_elec, t.ToString) Then pedido.MarcaImpreso()
+        Lineas.Rows.Clear()
+        TxtTotal.Text = "0"
+        txtNuminv.Text = numero
+        Mensajes("Vale N° " & numero & " emitido", 0)
     End Sub
 
     ''' <summary>The type (cobFormasPago.tippag) of the selected payment form: E cash, T card.</summary>
@@ -254,10 +326,22 @@ Public Class FrmIngresoBoleta
                  New SqlParameter("@tipopago", CInt(codpag)), New SqlParameter("@monto", Total), New SqlParameter("@montopago", recibido),
                  New SqlParameter("@vuelto", recibido - Total), New SqlParameter("@sucursal", sucursal), New SqlParameter("@caja", caja),
                  New SqlParameter("@idcierre", SesionCaja(caja, sucursal, cajero)), New SqlParameter("@tbk", respuestaTbk), New SqlParameter("@login", login_id))
+        ' The receipt invoices each voucher's order: a reference per line (cotReferencias), from which the order's
+        ' state follows (1 once every line is covered).
         For Each np In valesRescatados
-            Ejecutar("UPDATE cotNotaPedido SET estado = 1 WHERE coddoc = 2 AND numdoc = @np", New SqlParameter("@np", np))
+            Dim pedido As New ClsPedido(StrCon) With {.numdoc = CStr(np), .tip_ref = enc.codsii, .num_ref = folio, .fechaentrega = hoy.ToString("yyyyMMdd"), .dirdes = ""}
+            For Each linea As DataRow In FrmDocumentos.Tabla("SELECT cod_articulo, cantidad FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np",
+                                                             New SqlParameter("@np", np)).Rows
+                pedido.cod_articulo = linea("cod_articulo").ToString
+                pedido.cantidad_des = Num(linea("cantidad"))
+                pedido.Graba_Referencia()
+            Next
+            pedido.ActualizaEstadoNP()
         Next
         valesRescatados.Clear()
+        If estacionamiento <> "" Then Ejecutar("UPDATE venEstacionamiento SET numBoleta = @folio WHERE codEstacionamiento = @cod",
+                                               New SqlParameter("@folio", CLng(folio)), New SqlParameter("@cod", CInt(estacionamiento)))
+        estacionamiento = ""
         EmitirDte(enc.codsii, folio)
         Imprimir(enc, recibido, respuestaTbk)
         If respuestaTbk = "" Then AbrirCajonDirecto()
@@ -330,9 +414,11 @@ Public Class FrmIngresoBoleta
         If respuestaTbk = "" Then
             t.AppendLine("VUELTO " & (recibido - CDec(enc.total)).ToString("0"))
         Else
-            ' The terminal's voucher (reply field 15, after the payment type FrmPtbk puts first), in lines of 40.
+            ' The terminal's voucher (reply field 15 counted from the reply's code 0210: FrmPtbk puts the payment type
+            ' before it, the kiosks hand the raw reply, which begins with STX), in lines of 40.
             Dim campos = respuestaTbk.Split("|"c)
-            Dim voucher = If(campos.Length > 16, campos(16), "")
+            Dim inicio = Array.FindIndex(campos, Function(c) c.EndsWith("0210"))
+            Dim voucher = If(inicio >= 0 AndAlso campos.Length > inicio + 15, campos(inicio + 15), "")
             For i = 0 To voucher.Length - 1 Step 40
                 t.AppendLine(Mid(voucher, i + 1, 40).TrimEnd)
             Next
@@ -341,10 +427,15 @@ Public Class FrmIngresoBoleta
         If ClsUtilpvt.PrintRaw(imp_bol_elec, t.ToString) Then enc.MarcaImpreso()
     End Sub
 
-    ''' <summary>Shows a saved receipt (MP.16 abrirBoleta) with its lines; it is not issued again.</summary>
+    ''' <summary>Shows a saved receipt or voucher (MP.16 abrirBoleta) with its lines; it is not issued again.</summary>
     Private Sub LeerBoleta(ByVal codigo As String, ByVal folio As String)
-        CmbTipoBoleta.SelectedValue = CInt(Val(codigo))
         txtNuminv.Text = folio
+        If NotaVenta Then
+            AgregaLineasVale(CLng(Val(folio)))
+            BtnPagar.Enabled = False
+            Exit Sub
+        End If
+        CmbTipoBoleta.SelectedValue = CInt(Val(codigo))
         Dim e = FrmDocumentos.Tabla("SELECT rutcte, codven FROM venEncabezado WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv",
                       New SqlParameter("@codsii", CInt(Val(codigo))), New SqlParameter("@numinv", CLng(Val(folio))))
         If e.Rows.Count = 0 Then Exit Sub
