@@ -1,7 +1,9 @@
 // Stand-in for SIMPLE_API's document generator. It reads the flat file 020 writes for a document
 // (records closed by "}", blocks by "~": header, issuer, receiver and totals; detail lines;
 // discount; additional data; see AutoServicioGeneradorArchivoBoleta.vb; an invoice's file from
-// ClsAcepta.ArchivoFACTURA adds a transport record and a block of references), builds the DTE XML with
+// ClsAcepta.ArchivoFACTURA adds a transport record and a block of references; the export file of
+// ClsAcepta.ArchivoExportacion, types 110 to 112, has three header records, then blocks of customs data,
+// totals in the document's currency and in pesos, detail lines and references), builds the DTE XML with
 // the issuer from the Empresa the caller filled, stamps it (TED) with the folio authorisation
 // (CAF) the caller passes, signs it with the caller's certificate and writes it into dteRaiz.
 // The schemas folder is not read: the SII's XSD files are not shipped.
@@ -61,16 +63,29 @@ namespace SIMPLE_API.AutoGeneradorDTE
                 .ToList();
             string[] Registro(int bloque, int n) => bloque < bloques.Count && n < bloques[bloque].Count ? bloques[bloque][n] : new string[0];
             // The invoice file (ClsAcepta.ArchivoFACTURA) has a transport record before the totals and
-            // its own field order; the receipt file has four header records.
-            bool factura = bloques[0].Count >= 5;
-            string[] enc = Registro(0, 0), rec = Registro(0, 2), tot = Registro(0, factura ? 4 : 3), dsc = Registro(2, 0);
-            int[] pEnc = factura ? new[] { 7, 8 } : new[] { 3, 6 }, pRec = factura ? new[] { 4, 6, 7, 8 } : new[] { 3, 4, 5, 6 };
-            int[] pTot = factura ? new[] { 0, 1, 2, 3, 15 } : new[] { 6, 0, 8, 7, 2 }, pDet = factura ? new[] { 5, 6, 7, 8, 9, 15 } : new[] { 3, 4, 5, 6, 7, 8 };
-            int[] pDsc = factura ? new[] { 2, 3 } : new[] { 3, 4 };
-            var detalles = bloques.Count > 1 ? bloques[1] : new List<string[]>();
-            var referencias = factura && bloques.Count > 3 ? bloques[3].Where(r => Campo(r, 0) != "").ToList() : new List<string[]>();
-
+            // its own field order; the receipt file has four header records; the export file its own
+            // blocks (position -1: a field it does not carry).
+            string[] enc = Registro(0, 0), rec = Registro(0, 2);
             int tipo = int.Parse(Campo(enc, 0));
+            bool exportacion = tipo >= 110 && tipo <= 112, factura = bloques[0].Count >= 5;
+            string[] tot = exportacion ? Registro(2, 0) : Registro(0, factura ? 4 : 3), dsc = exportacion ? new string[0] : Registro(2, 0);
+            int[] pEnc = exportacion ? new[] { 5, 6 } : factura ? new[] { 7, 8 } : new[] { 3, 6 }, pRec = exportacion ? new[] { 5, 6, 7, 8 } : factura ? new[] { 4, 6, 7, 8 } : new[] { 3, 4, 5, 6 };
+            int[] pTot = exportacion ? new[] { -1, 1, -1, -1, 2 } : factura ? new[] { 0, 1, 2, 3, 15 } : new[] { 6, 0, 8, 7, 2 };
+            int[] pDet = exportacion ? new[] { 2, 3, 4, 5, 6, 7 } : factura ? new[] { 5, 6, 7, 8, 9, 15 } : new[] { 3, 4, 5, 6, 7, 8 };
+            int[] pDsc = factura ? new[] { 2, 3 } : new[] { 3, 4 }, pRef = exportacion ? new[] { 3, 4, -1 } : new[] { 4, 5, 6 };
+            int bDet = exportacion ? 3 : 1, bRef = exportacion ? 4 : 3;
+            var detalles = bloques.Count > bDet ? bloques[bDet] : new List<string[]>();
+            var referencias = (factura || exportacion) && bloques.Count > bRef ? bloques[bRef].Where(r => Campo(r, 0) != "").ToList() : new List<string[]>();
+            // The export's customs record (sale mode and clause, transport, ports, weights, countries,
+            // packages) and its packages record.
+            string[] adu = Registro(1, 0), bul = Registro(1, 1);
+            var aduana = !exportacion ? null : new XElement(ns + "Transporte", new XElement(ns + "Aduana",
+                new[] { "CodModVenta", "CodClauVenta", "TotClauVenta", "CodViaTransp", "NombreTransp", "RUTCiaTransp", "NomCiaTransp", "CodPtoEmbarque", "IdAdicPtoEmb",
+                    "CodPtoDesemb", "IdAdicPtoDesemb", "Tara", "CodUnidMedTara", "PesoBruto", "CodUnidPesoBruto", "PesoNeto", "CodUnidPesoNeto" }.Select((n, i) => El(n, Campo(adu, i))),
+                El("TotBultos", Campo(adu, 19)),
+                Campo(bul, 0) == "" ? null : new XElement(ns + "TipoBultos", new[] { "CodTpoBultos", "CantBultos", "Marcas", "IdContainer", "Sello" }.Select((n, i) => El(n, Campo(bul, i)))),
+                El("CodPaisRecep", Campo(adu, 17)), El("CodPaisDestin", Campo(adu, 18))));
+
             long folio = long.Parse(Campo(enc, 1));
             var da = caf.CAF["DA"];
             int tipoCaf = int.Parse(da["TD"].InnerText);
@@ -83,13 +98,16 @@ namespace SIMPLE_API.AutoGeneradorDTE
                 new XElement(ns + "IdDoc", El("TipoDTE", tipo.ToString()), El("Folio", folio.ToString()), El("FchEmis", fecha), El("FmaPago", Campo(enc, pEnc[0])), El("FchVenc", Campo(enc, pEnc[1]))),
                 new XElement(ns + "Emisor", El("RUTEmisor", rutEmisor), El("RznSoc", empresa.RazonSocial), El("GiroEmis", empresa.GiroComercial), El("DirOrigen", empresa.Direccion), El("CmnaOrigen", empresa.Comuna)),
                 new XElement(ns + "Receptor", El("RUTRecep", Campo(rec, 0)), El("CdgIntRecep", Campo(rec, 1)), El("RznSocRecep", Campo(rec, 2)), El("Contacto", Campo(rec, pRec[0])), El("DirRecep", Campo(rec, pRec[1])), El("CmnaRecep", Campo(rec, pRec[2])), El("CiudadRecep", Campo(rec, pRec[3]))),
-                new XElement(ns + "Totales", El("MntNeto", Campo(tot, pTot[0])), El("MntExe", Campo(tot, pTot[1])), El("TasaIVA", Campo(tot, pTot[2])), El("IVA", Campo(tot, pTot[3])), El("MntTotal", Campo(tot, pTot[4]))));
+                aduana,
+                new XElement(ns + "Totales", exportacion ? El("TpoMoneda", Campo(tot, 0)) : null,
+                    El("MntNeto", Campo(tot, pTot[0])), El("MntExe", Campo(tot, pTot[1])), El("TasaIVA", Campo(tot, pTot[2])), El("IVA", Campo(tot, pTot[3])), El("MntTotal", Campo(tot, pTot[4]))),
+                !exportacion ? null : new XElement(ns + "OtraMoneda", El("TpoMoneda", Campo(tot, 4)), El("TpoCambio", Campo(tot, 5)), El("MntExeOtrMnda", Campo(tot, 6)), El("MntTotOtrMnda", Campo(tot, 7))));
             var lineas = detalles.Select((d, i) => new XElement(ns + "Detalle", El("NroLinDet", (i + 1).ToString()),
                 Campo(d, 1) == "" ? null : new XElement(ns + "CdgItem", El("TpoCodigo", "INT1"), El("VlrCodigo", Campo(d, 1))),
                 El("NmbItem", Campo(d, pDet[0])), El("DscItem", Campo(d, pDet[1])), El("QtyItem", Campo(d, pDet[2])), El("UnmdItem", Campo(d, pDet[3])), El("PrcItem", Campo(d, pDet[4])), El("MontoItem", Campo(d, pDet[5])))).ToList();
             var descuento = Campo(dsc, 0) == "" ? null : new XElement(ns + "DscRcgGlobal", El("NroLinDR", "1"), El("TpoMov", Campo(dsc, 0)), El("TpoValor", Campo(dsc, pDsc[0])), El("ValorDR", Campo(dsc, pDsc[1])));
             var refs = referencias.Select((r, i) => new XElement(ns + "Referencia", El("NroLinRef", (i + 1).ToString()), El("TpoDocRef", Campo(r, 0)), El("IndGlobal", Campo(r, 1)),
-                El("FolioRef", Campo(r, 2)), El("FchRef", Campo(r, 4)), El("CodRef", Campo(r, 5)), El("RazonRef", Campo(r, 6)))).ToList();
+                El("FolioRef", Campo(r, 2)), El("FchRef", Campo(r, pRef[0])), El("CodRef", Campo(r, pRef[1])), El("RazonRef", Campo(r, pRef[2])))).ToList();
 
             // The stamp: the document's basic data with the CAF, signed with the CAF's key over
             // its flat text, as it goes into the PDF417 barcode.
@@ -121,7 +139,7 @@ namespace SIMPLE_API.AutoGeneradorDTE
             return uriDte;
         }
 
-        private static string Campo(string[] registro, int i) => i < registro.Length ? registro[i].Trim() : "";
+        private static string Campo(string[] registro, int i) => i >= 0 && i < registro.Length ? registro[i].Trim() : "";
 
         private static string Corto(string texto) => texto.Length > 40 ? texto.Substring(0, 40) : texto;
 

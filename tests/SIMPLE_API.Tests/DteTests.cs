@@ -155,6 +155,31 @@ public class DteTests : IDisposable
         Assert.Equal("12345678-5", doc.GetElementsByTagName("RutReceptor", Sii.NamespaceName)[0].InnerText);
     }
 
+    // The export invoice's file (ClsAcepta.ArchivoExportacion): its customs, currency and peso totals, lines and references.
+    [Fact]
+    public void FacturaDeExportacionConSuAduanaTotalesEnMonedaYPesosLineasYReferencias()
+    {
+        var archivo = Path.Combine(dir, "110_7.txt");
+        File.WriteAllText(archivo, "110|7|2026-12-14|||1|2027-01-13}\r\n"
+            + "76543210-3|EMPRESA DE PRUEBA|VENTAS|123456|||CALLE 1|SANTIAGO|SANTIAGO|ANA}\r\n"
+            + "55.555.555-5|C01|IMPORTADORA ANDINA|0|IMPORTACIONES|compras@andina.pe|AV LIMA 100|LIMA|LIMA}\r\n~\r\n"
+            + "1|5|100|1||||906||||0||120|6|100|6|219|224|3}\r\n4|3|FX-1||}\r\n~\r\n"
+            + "DOLAR USA|0|100|2026-12-14T10:00:00|PESO CL|950.5|0|95050}\r\n~\r\n"
+            + "INT1|A1|A1-TORNILLO||2|UN|50|100}\r\n~\r\n801||55|2026-12-01|}\r\n~\r\n", Latin1);
+        var uri = new GeneradorDTE(empresa, Caf(110, 1, 100), certificado, new Uri(archivo), new Uri(dir + "/"), new Uri(dir + "/"), false).GenerarII();
+
+        var xml = XDocument.Load(uri.LocalPath);
+        string Valor(string nombre) => string.Join("|", xml.Descendants(Sii + nombre).Select(e => e.Value));
+        Assert.Equal("F7T110", xml.Root.Element(Sii + "Exportaciones").Attribute("ID").Value);
+        Assert.Equal("1|2027-01-13", Valor("FmaPago") + "|" + Valor("FchVenc"));
+        Assert.Equal("5|906|224|3|FX-1", string.Join("|", Valor("CodClauVenta"), Valor("CodPtoEmbarque"), Valor("CodPaisDestin"), Valor("TotBultos"), Valor("Marcas")));
+        Assert.Equal("DOLAR USA|PESO CL", Valor("TpoMoneda"));
+        Assert.Equal("100|950.5|95050|", Valor("MntTotal") + "|" + Valor("TpoCambio") + "|" + Valor("MntTotOtrMnda") + "|" + Valor("IVA"));
+        Assert.Equal("A1-TORNILLO|2|50|100", string.Join("|", Valor("NmbItem"), Valor("QtyItem"), Valor("PrcItem"), Valor("MontoItem")));
+        Assert.Equal("801|55|2026-12-01", string.Join("|", Valor("TpoDocRef"), Valor("FolioRef"), Valor("FchRef")));
+        Assert.Equal("100", xml.Descendants(Sii + "MNT").Single().Value);
+    }
+
     [Fact]
     public void UnFolioFueraDelCafNoSeGenera()
     {

@@ -239,6 +239,45 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub FacturaExportacion_DteFirmadoConSuAduanaYTotales()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Empresa(bd)
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 8
+            Campo(frm, "TabControl1").SelectedIndex = 4
+            Campo(frm, "BtnDatosExportacion").PerformClick()
+            Dim datos = Windows.Forms.Application.OpenForms("DatosExportacion")
+            Campo(datos, "CmbCodClauVenta").SelectedValue = 5
+            Campo(datos, "TxtMarcas").Text = "FX-1"
+            datos.Close()
+            Factura(frm, "1")
+            Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
+
+            Dim xml = Dte(bd, 110, 1)
+            Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
+            firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
+            Assert.True(firma.CheckSignature())
+            Assert.Equal("Exportaciones", xml.DocumentElement.FirstChild.LocalName)
+            Assert.Equal("5", xml.GetElementsByTagName("CodClauVenta")(0).InnerText)
+            Assert.Equal("FX-1", xml.GetElementsByTagName("Marcas")(0).InnerText)
+            Assert.Equal("30000", xml.GetElementsByTagName("MntTotal")(0).InnerText)
+            Assert.Equal(2, xml.GetElementsByTagName("Detalle").Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Linea_AlPrecioDeLaListaElegida()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Ejecutar("INSERT INTO venListaEncabezadoRango (codlis, nomlis) VALUES (2, 'LISTA MAYORISTA')")
+            bd.Ejecutar("INSERT INTO venListaDetalleRango (codlis, codbus, valor1, valorBruto1) VALUES (2, '0101001', 8000, 9520)")
+            Dim frm = Abrir(bd, "1")
+            Campo(frm, "CmbCodlis").SelectedValue = 2
+            frm.AgregarArticulo("0101001", 1D)
+            Assert.Equal("8000", Campo(frm, "TxtNeto").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TipoDeDocumento_AgregadoYEditadoEnFrmMDocumentos_LoOfreceFrmDocumentos()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim cfg = bd.Formulario("FrmMDocumentos")
