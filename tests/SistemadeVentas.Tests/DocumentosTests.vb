@@ -53,9 +53,7 @@ Public Class DocumentosTests
             Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
 
             Dim xml = Dte(bd, 33, 1004)
-            Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
-            firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
-            Assert.True(firma.CheckSignature())
+            Assert.True(Firmado(xml))
             Assert.Equal("35700", xml.GetElementsByTagName("MntTotal")(0).InnerText)
             Assert.Equal(2, xml.GetElementsByTagName("Detalle").Count)
             Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
@@ -222,6 +220,7 @@ Public Class DocumentosTests
     Public Sub FacturaExportacion_DatosDeExportacionGrabadosConElDocumentoYLeidosParaSuDte()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
+            Empresa(bd)
             Assert.False(Campo(frm, "BtnDatosExportacion").Enabled)
             Campo(frm, "Cmb_TipoDocto").SelectedValue = 8
             Campo(frm, "TabControl1").SelectedIndex = 4
@@ -233,33 +232,11 @@ Public Class DocumentosTests
             Factura(frm, "1")
             Assert.Equal("5|FX-1", Valor(bd, "SELECT CONVERT(varchar, CodClauVenta) + '|' + Marcas FROM VenExportacionDatos WHERE codsii = 110 AND numinv = 1"))
 
-            Assert.True(frm.copiar_datos())
-            Assert.Equal("FX-1", bd.Variable("dic_documento")("Marcas"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub FacturaExportacion_DteFirmadoConSuAduanaYTotales()
-        Using bd As New BaseDemo(), avisos As New Dialogos()
-            Dim frm = Abrir(bd, "1")
-            Empresa(bd)
-            Campo(frm, "Cmb_TipoDocto").SelectedValue = 8
-            Campo(frm, "TabControl1").SelectedIndex = 4
-            Campo(frm, "BtnDatosExportacion").PerformClick()
-            Dim datos = Windows.Forms.Application.OpenForms("DatosExportacion")
-            Campo(datos, "CmbCodClauVenta").SelectedValue = 5
-            Campo(datos, "TxtMarcas").Text = "FX-1"
-            datos.Close()
-            Factura(frm, "1")
             Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
-
             Dim xml = Dte(bd, 110, 1)
-            Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
-            firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
-            Assert.True(firma.CheckSignature())
+            Assert.True(Firmado(xml))
             Assert.Equal("Exportaciones", xml.DocumentElement.FirstChild.LocalName)
-            Assert.Equal("5", xml.GetElementsByTagName("CodClauVenta")(0).InnerText)
-            Assert.Equal("FX-1", xml.GetElementsByTagName("Marcas")(0).InnerText)
+            Assert.Equal("5|FX-1", xml.GetElementsByTagName("CodClauVenta")(0).InnerText & "|" & xml.GetElementsByTagName("Marcas")(0).InnerText)
             Assert.Equal("30000", xml.GetElementsByTagName("MntTotal")(0).InnerText)
             Assert.Equal(2, xml.GetElementsByTagName("Detalle").Count)
         End Using
@@ -350,6 +327,13 @@ Public Class DocumentosTests
         Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
         xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = " & codsii & " AND folio = " & folio))
         Return xml
+    End Function
+
+    ' Whether the DTE's signature verifies.
+    Private Shared Function Firmado(ByVal xml As Xml.XmlDocument) As Boolean
+        Dim firma As New Security.Cryptography.Xml.SignedXml(xml)
+        firma.LoadXml(CType(xml.GetElementsByTagName("Signature", "http://www.w3.org/2000/09/xmldsig#")(0), Xml.XmlElement))
+        Return firma.CheckSignature()
     End Function
 
     Friend Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
