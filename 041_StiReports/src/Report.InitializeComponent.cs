@@ -3,7 +3,9 @@
 // to its component, and declares the query parameters the Connecting handlers fill in. Written
 // from the declared fields and handlers; the positions are a plain layout (each band's texts side
 // by side), as the original ones are not known. The data bands of the pending and issued pages read
-// the orders source, as in the sibling report 040. ReportFile carries the report file name that the
+// the orders source, as in the sibling report 040; the report's file gives their texts no values
+// and them no print condition, so both pages are off and the Emitidos2 page (tipo 999) is the one
+// that prints. ReportFile carries the report file name that the
 // viewer's drill-down (FrmVisorStimulsoft) looks for to open the order of a line.
 namespace StiReports
 {
@@ -397,6 +399,7 @@ namespace StiReports
             this.Pendientes.Margins = new Stimulsoft.Report.Components.StiMargins(1, 1, 1, 1);
             this.Pendientes.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Pendientes.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
+            this.Pendientes.Enabled = false;
             this.PageHeaderBand1 = new Stimulsoft.Report.Components.StiPageHeaderBand();
             this.PageHeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 0D, 19D, 1D);
             this.PageHeaderBand1.Name = "PageHeaderBand1";
@@ -678,6 +681,7 @@ namespace StiReports
             this.Emitidos.Margins = new Stimulsoft.Report.Components.StiMargins(1, 1, 1, 1);
             this.Emitidos.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Emitidos.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
+            this.Emitidos.Enabled = false;
             this.PageHeaderBand2 = new Stimulsoft.Report.Components.StiPageHeaderBand();
             this.PageHeaderBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 0D, 19D, 1D);
             this.PageHeaderBand2.Name = "PageHeaderBand2";

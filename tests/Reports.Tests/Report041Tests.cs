@@ -12,7 +12,7 @@ namespace Reports.Tests
             var from = new DateTime(2026, 3, 1);
             var pages = Report029Tests.Render("VenPedidosUnineg-Analisis.dll", "FecIni", from, "FecFin", new DateTime(2026, 3, 31), "tipo", 999);
 
-            var page = pages[2];
+            var page = pages[0];
             Assert.Contains("Despachos Pendientes U.Negocios/Analisis", page);
             Assert.Contains(from.ToString(), page);
             Assert.Contains("Sucursal:TODAS", page);

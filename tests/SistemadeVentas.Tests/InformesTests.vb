@@ -206,6 +206,16 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub PedidosEmitidosPorUNegocioAnalisis_MuestraLasLineasDeLosPedidos()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 20, 1)
+            Assert.StartsWith("Pedidos Emitidos por U.Negocio/Análisis" & vbLf, texto)
+            Assert.Contains("MARTILLO CARPINTERO 16 OZ", texto)
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RankingDeClientes_OrdenaLosClientesPorVentaNeta()
         Using bd As New BaseDemo()
             Dim texto = Informe(bd, 1, 0)
