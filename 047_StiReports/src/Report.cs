@@ -442,12 +442,12 @@ namespace StiReports
         }
         
         /// <summary>
-        /// The tag packs the document's SII code and number as "10@code @ number"; the double-click
+        /// The tag packs the document's code and number as "10@code @ number"; the double-click
         /// handler that opens the document reads this layout, so keep its separators unchanged.
         /// </summary>
         public void Text1__GetTag(object sender, Stimulsoft.Report.Events.StiValueEventArgs e)
         {
-            e.Value = "10@" + this.ToString(sender, sp_venInformeVentasFPago.codsii, false) + " @ " + this.ToString(sender, sp_venInformeVentasFPago.numinv, false);
+            e.Value = "10@" + this.ToString(sender, sp_venInformeVentasFPago.coddoc, false) + " @ " + this.ToString(sender, sp_venInformeVentasFPago.numinv, false);
         }
         
         /// <summary>

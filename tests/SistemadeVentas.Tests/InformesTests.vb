@@ -25,6 +25,7 @@ Public Class InformesTests
         Dim antes = Abiertas()
         accion()
         Dim nuevo = Abiertas().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft" AndAlso Not antes.Contains(f))
+        If EnVisor IsNot Nothing Then EnVisor(nuevo)
         Dim textos As New List(Of String) From {CStr(nuevo.Text)}
         For Each pagina In Control(nuevo, "StiViewerControl1").Report.RenderedPages
             For Each componente In pagina.Components
@@ -34,6 +35,25 @@ Public Class InformesTests
         nuevo.Close()
         If pantalla IsNot Nothing Then pantalla.Close()
         Return String.Join(vbLf, textos)
+    End Function
+
+    ''' <summary>Run on the viewer that Visor found, before it is closed (a test sets it).</summary>
+    Private Shared EnVisor As Action(Of Object)
+
+    ''' <summary>
+    ''' Double-clicks, in the viewer visor, the rendered text of the report that shows texto, as the
+    ''' viewer's DoubleClickComponent does, and gives the windows that the click opened.
+    ''' </summary>
+    Private Shared Function DobleClic(ByVal visor As Object, ByVal texto As String) As List(Of Object)
+        Dim componente As Object = Nothing
+        For Each pagina In Control(visor, "StiViewerControl1").Report.RenderedPages
+            For Each c In pagina.Components
+                If c.GetType().Name = "StiText" AndAlso c.Text = texto Then componente = c
+            Next
+        Next
+        Dim antes = Abiertas()
+        visor.GetType().GetMethod("StiViewerControl1_DoubleClickComponent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(visor, {componente, EventArgs.Empty})
+        Return Abiertas().Where(Function(f) Not antes.Contains(f)).ToList()
     End Function
 
     ''' <summary>
@@ -212,6 +232,22 @@ Public Class InformesTests
             Assert.StartsWith("Pedidos Emitidos por U.Negocio/Análisis" & vbLf, texto)
             Assert.Contains("MARTILLO CARPINTERO 16 OZ", texto)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VentasDelDia_DobleClicEnUnDocumentoLoAbre()
+        Using bd As New BaseDemo()
+            Dim abiertas As List(Of Object) = Nothing
+            EnVisor = Sub(v) abiertas = DobleClic(v, "FE-1001")
+            Try
+                Informe(bd, 37, 0)
+            Finally
+                EnVisor = Nothing
+            End Try
+            Dim documento = abiertas.Single(Function(f) f.GetType().Name = "FrmDocumentos")
+            Assert.Equal("1001", Control(documento, "txtNuminv").Text)
+            documento.Close()
         End Using
     End Sub
 
