@@ -48,7 +48,7 @@ Public Class InformesTests
         Dim componente As Object = Nothing
         For Each pagina In Control(visor, "StiViewerControl1").Report.RenderedPages
             For Each c In pagina.Components
-                If c.GetType().Name = "StiText" AndAlso c.Text = texto Then componente = c
+                If c.GetType().Name = "StiText" AndAlso c.Text = texto AndAlso c.TagValue IsNot Nothing Then componente = c
             Next
         Next
         Dim antes = Abiertas()
@@ -226,12 +226,23 @@ Public Class InformesTests
     End Sub
 
     <Fact>
-    Public Sub PedidosEmitidosPorUNegocioAnalisis_MuestraLasLineasDeLosPedidos()
+    Public Sub PedidosEmitidosPorUNegocioAnalisis_MuestraLasLineasYAbreElPedido()
         Using bd As New BaseDemo()
-            Dim texto = Informe(bd, 20, 1)
+            Dim abiertas As List(Of Object) = Nothing
+            EnVisor = Sub(v) abiertas = DobleClic(v, "201")
+            Dim texto As String
+            Try
+                texto = Informe(bd, 20, 1)
+            Finally
+                EnVisor = Nothing
+            End Try
             Assert.StartsWith("Pedidos Emitidos por U.Negocio/Análisis" & vbLf, texto)
             Assert.Contains("MARTILLO CARPINTERO 16 OZ", texto)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
+            ' a double click on an order's number opens that order
+            Dim pedido = abiertas.Single(Function(f) f.GetType().Name = "FrmNotaPedido")
+            Assert.Equal("201", Control(pedido, "txtNuminv").Text)
+            pedido.Close()
         End Using
     End Sub
 
