@@ -149,9 +149,11 @@ CREATE TABLE pvtMovCajaEnc (
     login_id varchar(100) NULL
 )
 INSERT INTO pvtMovCajaEnc (tipo, caja, sucursal, cajero, cajerocierre, fechainicio, fechacierre, monto, totalventas, totalentradas, totalsalidas, efectivocaja, efectivo, diferencia, comentario, estado, login_id, correlativocierre)
-VALUES (1, 1, 1, 1, 1, GETDATE(), GETDATE(), 50000, 17850, 0, 2000, 65850, 65850, 0, 'SIN NOVEDAD', 1, 'DEMO', 1)
+VALUES (1, 1, 1, 1, 1, GETDATE(), GETDATE(), 50000, 11900, 0, 2000, 59900, 59900, 0, 'SIN NOVEDAD', 1, 'DEMO', 1)
 INSERT INTO pvtMovCajaEnc (tipo, caja, sucursal, cajero, fechainicio, monto, totalventas, efectivocaja, estado, login_id, correlativocierre)
 VALUES (1, 1, 1, 1, GETDATE(), 50000, 23800, 73800, 0, 'DEMO', 2)
+INSERT INTO pvtMovCajaEnc (tipo, tipomovimiento, caja, sucursal, cajero, fechainicio, monto, comentario, estado, login_id, correlativocierre)
+VALUES (3, 2, 1, 1, 1, GETDATE(), 2000, 'RETIRO', 1, 'DEMO', 1)
 GO
 -- Openings and closings between two dates (the whole days); estado -1, caja 0, codloc 0 and
 -- cajero 0 mean all.

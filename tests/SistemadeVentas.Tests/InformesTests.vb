@@ -263,6 +263,19 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub InformeDeCaja_MuestraLasVentasPagosYSalidasDelCierre()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 28, 0, "N° Cierre", "1")
+            Assert.StartsWith("Informe de Caja" & vbLf, texto)
+            Assert.Contains("BOLETA ELECTRONICA", texto)
+            Assert.Contains("TOTAL VENTAS" & vbLf & "11900", texto)
+            Assert.Contains("RETIRO DE EFECTIVO", texto)
+            Assert.Contains("TOTAL SALIDAS" & vbLf & "2000", texto)
+            Assert.Contains("TOTAL EFECTIVO SISTEMA" & vbLf & "59900,00", texto)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RankingDeClientes_OrdenaLosClientesPorVentaNeta()
         Using bd As New BaseDemo()
             Dim texto = Informe(bd, 1, 0)
