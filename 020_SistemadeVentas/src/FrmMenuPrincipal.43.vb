@@ -60,9 +60,9 @@ Partial Public Class FrmMenuPrincipal
             Case 19
                 archivo = "VenDespachosPendientesArticulo" : titulo = "Pedidos " & estado & " por Artículo"
                 fijos("tipo") = subtipo : pedir = filtrosPedidos
-            Case 20 ' report 041 holds the texts of its issued-orders page only, the one it prints for tipo 999
-                archivo = "VenPedidosUnineg-Analisis" : titulo = "Pedidos " & estado & " por U.Negocio/Análisis"
-                fijos("tipo") = If(subtipo = 1, 999, subtipo) : pedir = filtrosPedidos
+            Case 20 ' report 041 holds texts for its issued-orders page only, which it prints for tipo 999
+                If subtipo = 1 Then archivo = "VenPedidosUnineg-Analisis" : titulo = "Pedidos Emitidos por U.Negocio/Análisis"
+                fijos("tipo") = 999 : pedir = filtrosPedidos
             Case 21 ' tipo 1 and 2 by customer, 3 and 4 by business unit; odd = detail, even = summary
                 archivo = "ventasAnalisis"
                 titulo = "Ventas Análisis por " & If(subtipo <= 2, "Cliente", "U.Negocio") & If(subtipo Mod 2 = 1, " (Detalle)", " (Resumen)")

@@ -240,6 +240,8 @@ namespace Stimulsoft.Report.Components
         public string Text { get; set; }
         internal StiGetValue EndValue;
         internal bool Deferred;
+        /// <summary>The row of each data source when a deferred copy was rendered.</summary>
+        internal int[] Rows = new int[0];
 
         /// <summary>Gives the final value to the copies rendered with StoreToPrinted, now and at the end of the render.</summary>
         public void SetText(StiGetValue getValue)

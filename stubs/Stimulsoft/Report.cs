@@ -199,7 +199,7 @@ namespace Stimulsoft.Report
             {
                 var end = ((StiSimpleText)copy.Template).EndValue;
                 PageNumber = copy.Page.Number;
-                copy.Text = end != null ? end(copy) : "";
+                copy.Text = end != null ? AtRows(copy, end) : "";
             }
             deferred.Clear();
             IsRendered = true;
@@ -242,13 +242,24 @@ namespace Stimulsoft.Report
             }
         }
 
+        /// <summary>The final text of a copy, with the data sources on the rows they were on when it was rendered (a row's share of a total).</summary>
+        private string AtRows(StiSimpleText copy, StiGetValue end)
+        {
+            var sources = Dictionary.DataSources.Cast<StiDataSource>().ToList();
+            var now = sources.Select(source => source.Position).ToList();
+            for (var i = 0; i < sources.Count && i < copy.Rows.Length; i++) sources[i].Position = copy.Rows[i];
+            var text = end(copy);
+            for (var i = 0; i < sources.Count; i++) sources[i].Position = now[i];
+            return text;
+        }
+
         /// <summary>Gives the copies of template rendered so far with StoreToPrinted their final text.</summary>
         internal void ResolveDeferred(StiSimpleText template)
         {
             foreach (var copy in deferred.Where(c => c.Template == template).ToList())
             {
                 PageNumber = copy.Page.Number;
-                copy.Text = template.EndValue(copy);
+                copy.Text = AtRows(copy, template.EndValue);
                 deferred.Remove(copy);
             }
             if (current != null) PageNumber = current.Number;
@@ -434,7 +445,11 @@ namespace Stimulsoft.Report
             {
                 text.Evaluate();
                 if (text is StiText full) full.EvaluateTagAndToolTip();
-                if (text.Deferred) deferred.Add(text);
+                if (text.Deferred)
+                {
+                    text.Rows = Dictionary.DataSources.Cast<StiDataSource>().Select(source => source.Position).ToArray();
+                    deferred.Add(text);
+                }
             }
             if (copy is BarCodes.StiBarCode barCode) barCode.Evaluate();
             if (copy is StiRichText rich) rich.Evaluate();

@@ -282,6 +282,9 @@ Public Class InformesTests
             Assert.StartsWith("Ranking de Clientes" & vbLf, texto)
             Dim primero = texto.IndexOf("FERRETERIA LOS ANDES LTDA")
             Assert.InRange(primero, 0, texto.IndexOf("DISTRIBUIDORA SUR S.A.") - 1)
+            ' each client's share of the total, 120.000 and 75.000 of 195.000
+            Assert.Contains("61.54", texto)
+            Assert.Contains("38.46", texto)
         End Using
     End Sub
 
