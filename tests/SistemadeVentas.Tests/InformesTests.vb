@@ -57,6 +57,21 @@ Public Class InformesTests
     End Function
 
     ''' <summary>
+    ''' Informe, with a double click on the rendered text texto in the viewer it opens (DobleClic):
+    ''' gives the viewer's text, and in abiertas the windows that the click opened.
+    ''' </summary>
+    Private Shared Function InformeConDobleClic(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal subtipo As Integer, ByVal texto As String, ByRef abiertas As List(Of Object), ParamArray valores() As String) As String
+        Dim nuevas As List(Of Object) = Nothing
+        EnVisor = Sub(v) nuevas = DobleClic(v, texto)
+        Try
+            Return Informe(bd, tipo, subtipo, valores)
+        Finally
+            EnVisor = Nothing
+            abiertas = nuevas
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Opens the report screen pantalla, fills its boxes (control name, text), clicks its BtnImprimir
     ''' and gives the viewer's text (Visor).
     ''' </summary>
@@ -215,13 +230,18 @@ Public Class InformesTests
     End Sub
 
     <Fact>
-    Public Sub InformeVentasDelDia_MuestraLosDocumentosDelVendedorConSuPago()
+    Public Sub InformeVentasDelDia_MuestraLosDocumentosDelVendedorYAbreElDocumento()
         Using bd As New BaseDemo()
-            Dim texto = Informe(bd, 37, 0, "Vendedor", "2")
+            Dim abiertas As List(Of Object) = Nothing
+            Dim texto = InformeConDobleClic(bd, 37, 0, "FEE-501", abiertas, "Vendedor", "2")
             Assert.StartsWith("Ventas del Día" & vbLf, texto)
             Assert.Contains("FEE-501", texto)
             Assert.Contains("PENDIENTE", texto)
             Assert.DoesNotContain("FE-1001", texto)
+            ' a double click on a document's number opens that document
+            Dim documento = abiertas.Single(Function(f) f.GetType().Name = "FrmDocumentos")
+            Assert.Equal("501", Control(documento, "txtNuminv").Text)
+            documento.Close()
         End Using
     End Sub
 
@@ -229,13 +249,7 @@ Public Class InformesTests
     Public Sub PedidosEmitidosPorUNegocioAnalisis_MuestraLasLineasYAbreElPedido()
         Using bd As New BaseDemo()
             Dim abiertas As List(Of Object) = Nothing
-            EnVisor = Sub(v) abiertas = DobleClic(v, "201")
-            Dim texto As String
-            Try
-                texto = Informe(bd, 20, 1)
-            Finally
-                EnVisor = Nothing
-            End Try
+            Dim texto = InformeConDobleClic(bd, 20, 1, "201", abiertas)
             Assert.StartsWith("Pedidos Emitidos por U.Negocio/Análisis" & vbLf, texto)
             Assert.Contains("MARTILLO CARPINTERO 16 OZ", texto)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
@@ -243,22 +257,6 @@ Public Class InformesTests
             Dim pedido = abiertas.Single(Function(f) f.GetType().Name = "FrmNotaPedido")
             Assert.Equal("201", Control(pedido, "txtNuminv").Text)
             pedido.Close()
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub VentasDelDia_DobleClicEnUnDocumentoLoAbre()
-        Using bd As New BaseDemo()
-            Dim abiertas As List(Of Object) = Nothing
-            EnVisor = Sub(v) abiertas = DobleClic(v, "FE-1001")
-            Try
-                Informe(bd, 37, 0)
-            Finally
-                EnVisor = Nothing
-            End Try
-            Dim documento = abiertas.Single(Function(f) f.GetType().Name = "FrmDocumentos")
-            Assert.Equal("1001", Control(documento, "txtNuminv").Text)
-            documento.Close()
         End Using
     End Sub
 
