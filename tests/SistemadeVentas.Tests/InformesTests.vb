@@ -58,16 +58,19 @@ Public Class InformesTests
 
     ''' <summary>
     ''' Informe, with a double click on the rendered text texto in the viewer it opens (DobleClic):
-    ''' gives the viewer's text, and in abiertas the windows that the click opened.
+    ''' gives the viewer's text, and in folio the number (txtNuminv) shown by the one window of type
+    ''' ventana that the click opened, which is closed after.
     ''' </summary>
-    Private Shared Function InformeConDobleClic(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal subtipo As Integer, ByVal texto As String, ByRef abiertas As List(Of Object), ParamArray valores() As String) As String
+    Private Shared Function InformeConDobleClic(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal subtipo As Integer, ByVal texto As String, ByVal ventana As String, ByRef folio As String, ParamArray valores() As String) As String
         Dim nuevas As List(Of Object) = Nothing
         EnVisor = Sub(v) nuevas = DobleClic(v, texto)
         Try
             Return Informe(bd, tipo, subtipo, valores)
         Finally
             EnVisor = Nothing
-            abiertas = nuevas
+            Dim abierta = nuevas.Single(Function(f) f.GetType().Name = ventana)
+            folio = Control(abierta, "txtNuminv").Text
+            abierta.Close()
         End Try
     End Function
 
@@ -232,31 +235,27 @@ Public Class InformesTests
     <Fact>
     Public Sub InformeVentasDelDia_MuestraLosDocumentosDelVendedorYAbreElDocumento()
         Using bd As New BaseDemo()
-            Dim abiertas As List(Of Object) = Nothing
-            Dim texto = InformeConDobleClic(bd, 37, 0, "FEE-501", abiertas, "Vendedor", "2")
+            Dim folio As String = Nothing
+            Dim texto = InformeConDobleClic(bd, 37, 0, "FEE-501", "FrmDocumentos", folio, "Vendedor", "2")
             Assert.StartsWith("Ventas del Día" & vbLf, texto)
             Assert.Contains("FEE-501", texto)
             Assert.Contains("PENDIENTE", texto)
             Assert.DoesNotContain("FE-1001", texto)
             ' a double click on a document's number opens that document
-            Dim documento = abiertas.Single(Function(f) f.GetType().Name = "FrmDocumentos")
-            Assert.Equal("501", Control(documento, "txtNuminv").Text)
-            documento.Close()
+            Assert.Equal("501", folio)
         End Using
     End Sub
 
     <Fact>
     Public Sub PedidosEmitidosPorUNegocioAnalisis_MuestraLasLineasYAbreElPedido()
         Using bd As New BaseDemo()
-            Dim abiertas As List(Of Object) = Nothing
-            Dim texto = InformeConDobleClic(bd, 20, 1, "201", abiertas)
+            Dim folio As String = Nothing
+            Dim texto = InformeConDobleClic(bd, 20, 1, "201", "FrmNotaPedido", folio)
             Assert.StartsWith("Pedidos Emitidos por U.Negocio/Análisis" & vbLf, texto)
             Assert.Contains("MARTILLO CARPINTERO 16 OZ", texto)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
             ' a double click on an order's number opens that order
-            Dim pedido = abiertas.Single(Function(f) f.GetType().Name = "FrmNotaPedido")
-            Assert.Equal("201", Control(pedido, "txtNuminv").Text)
-            pedido.Close()
+            Assert.Equal("201", folio)
         End Using
     End Sub
 
