@@ -32,7 +32,8 @@ Public Class FrmParametrosInforme
             ElseIf TypeOf valor Is Boolean Then
                 control = New CheckBox With {.Checked = CBool(valor)}
             Else
-                control = New TextBox With {.Text = Convert.ToString(valor)}
+                ' A code the report leaves unset (Nothing) starts at 0, all.
+                control = New TextBox With {.Text = If(valor Is Nothing, "0", Convert.ToString(valor))}
             End If
             control.SetBounds(130, y, 150, 20)
             Controls.Add(control)

@@ -260,6 +260,17 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub VentasAnalisisPorCliente_ConElClienteDelDialogoEnTodos()
+        Using bd As New BaseDemo()
+            ' the report's client field starts unset: the dialog offers 0, all clients
+            Dim texto = Informe(bd, 21, 2)
+            Assert.StartsWith("Ventas Análisis por Cliente (Resumen)" & vbLf, texto)
+            Assert.Contains("FERRETERIA LOS ANDES LTDA", texto)
+            Assert.Contains("DISTRIBUIDORA SUR S.A.", texto)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub InformeDeCaja_MuestraLasVentasPagosYSalidasDelCierre()
         Using bd As New BaseDemo()
             Dim texto = Informe(bd, 28, 0, "N° Cierre", "1")
