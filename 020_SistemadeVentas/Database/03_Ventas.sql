@@ -442,12 +442,13 @@ WHERE p.coddoc = @tipo AND (@codigo = 0 OR p.unineg = @codigo)
 ORDER BY p.unineg, p.numdoc
 GO
 -- Sales lines by analysis and business unit (Informe 21): the lines of the sales documents between two
--- dates with their client; analysis, business unit, branch and client 0 mean all.
+-- dates with their client; analysis, business unit, branch and client 0 mean all. libro '+' adds a line to the
+-- report's totals, '-' (credit notes) subtracts it.
 CREATE PROCEDURE sp_venEstadisticas @analisis int, @unineg int, @codsuc int, @fecini datetime, @fecfin datetime, @cliente int,
     @codloc int = 0, @codfam varchar(10) = '', @codsub varchar(10) = '', @codbus varchar(30) = ''
 AS
 SELECT e.fecdoc, e.coddoc, d.nomdoc AS alias_doc, e.numinv, e.rutcte, CAST(e.rutcte AS varchar(12)) + '-' + c.digcte AS rut,
-    c.nomcte, l.codbus, l.nomart, l.cantidad, l.preuni, l.pretot, 'VENTAS' AS libro,
+    c.nomcte, l.codbus, l.nomart, l.cantidad, l.preuni, l.pretot, CASE WHEN e.codsii = 61 THEN '-' ELSE '+' END AS libro,
     0 AS codanalisisdet, '' AS analisisdet, e.unineg AS coduninegdet, u.descripcion AS uninegdet
 FROM venEncabezado e
 INNER JOIN venDetalle l ON l.grudoc = e.grudoc AND l.coddoc = e.coddoc AND l.numinv = e.numinv

@@ -267,6 +267,8 @@ Public Class InformesTests
             Assert.StartsWith("Ventas Análisis por Cliente (Resumen)" & vbLf, texto)
             Assert.Contains("FERRETERIA LOS ANDES LTDA", texto)
             Assert.Contains("DISTRIBUIDORA SUR S.A.", texto)
+            ' a client's net sales: FERRETERIA LOS ANDES LTDA's invoice 1001, 100.000
+            Assert.Contains("FERRETERIA LOS ANDES LTDA" & vbLf & "100000", texto)
         End Using
     End Sub
 
