@@ -25,6 +25,7 @@ Public Class InformesTests
         Dim antes = Abiertas()
         accion()
         Dim nuevo = Abiertas().Single(Function(f) f.GetType().Name = "FrmVisorStimulsoft" AndAlso Not antes.Contains(f))
+        If EnVisor IsNot Nothing Then EnVisor(nuevo)
         Dim textos As New List(Of String) From {CStr(nuevo.Text)}
         For Each pagina In Control(nuevo, "StiViewerControl1").Report.RenderedPages
             For Each componente In pagina.Components
@@ -34,6 +35,43 @@ Public Class InformesTests
         nuevo.Close()
         If pantalla IsNot Nothing Then pantalla.Close()
         Return String.Join(vbLf, textos)
+    End Function
+
+    ''' <summary>Run on the viewer that Visor found, before it is closed (a test sets it).</summary>
+    Private Shared EnVisor As Action(Of Object)
+
+    ''' <summary>
+    ''' Double-clicks, in the viewer visor, the rendered text of the report that shows texto, as the
+    ''' viewer's DoubleClickComponent does, and gives the windows that the click opened.
+    ''' </summary>
+    Private Shared Function DobleClic(ByVal visor As Object, ByVal texto As String) As List(Of Object)
+        Dim componente As Object = Nothing
+        For Each pagina In Control(visor, "StiViewerControl1").Report.RenderedPages
+            For Each c In pagina.Components
+                If c.GetType().Name = "StiText" AndAlso c.Text = texto AndAlso c.TagValue IsNot Nothing Then componente = c
+            Next
+        Next
+        Dim antes = Abiertas()
+        visor.GetType().GetMethod("StiViewerControl1_DoubleClickComponent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(visor, {componente, EventArgs.Empty})
+        Return Abiertas().Where(Function(f) Not antes.Contains(f)).ToList()
+    End Function
+
+    ''' <summary>
+    ''' Informe, with a double click on the rendered text texto in the viewer it opens (DobleClic):
+    ''' gives the viewer's text, and in folio the number (txtNuminv) shown by the one window of type
+    ''' ventana that the click opened, which is closed after.
+    ''' </summary>
+    Private Shared Function InformeConDobleClic(ByVal bd As BaseDemo, ByVal tipo As Integer, ByVal subtipo As Integer, ByVal texto As String, ByVal ventana As String, ByRef folio As String, ParamArray valores() As String) As String
+        Dim nuevas As List(Of Object) = Nothing
+        EnVisor = Sub(v) nuevas = DobleClic(v, texto)
+        Try
+            Return Informe(bd, tipo, subtipo, valores)
+        Finally
+            EnVisor = Nothing
+            Dim abierta = nuevas.Single(Function(f) f.GetType().Name = ventana)
+            folio = Control(abierta, "txtNuminv").Text
+            abierta.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -195,13 +233,55 @@ Public Class InformesTests
     End Sub
 
     <Fact>
-    Public Sub InformeVentasDelDia_MuestraLosDocumentosDelVendedorConSuPago()
+    Public Sub InformeVentasDelDia_MuestraLosDocumentosDelVendedorYAbreElDocumento()
         Using bd As New BaseDemo()
-            Dim texto = Informe(bd, 37, 0, "Vendedor", "2")
+            Dim folio As String = Nothing
+            Dim texto = InformeConDobleClic(bd, 37, 0, "FEE-501", "FrmDocumentos", folio, "Vendedor", "2")
             Assert.StartsWith("Ventas del Día" & vbLf, texto)
             Assert.Contains("FEE-501", texto)
             Assert.Contains("PENDIENTE", texto)
             Assert.DoesNotContain("FE-1001", texto)
+            ' a double click on a document's number opens that document
+            Assert.Equal("501", folio)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PedidosEmitidosPorUNegocioAnalisis_MuestraLasLineasYAbreElPedido()
+        Using bd As New BaseDemo()
+            Dim folio As String = Nothing
+            Dim texto = InformeConDobleClic(bd, 20, 1, "201", "FrmNotaPedido", folio)
+            Assert.StartsWith("Pedidos Emitidos por U.Negocio/Análisis" & vbLf, texto)
+            Assert.Contains("MARTILLO CARPINTERO 16 OZ", texto)
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
+            ' a double click on an order's number opens that order
+            Assert.Equal("201", folio)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VentasAnalisisPorCliente_ConElClienteDelDialogoEnTodos()
+        Using bd As New BaseDemo()
+            ' the report's client field starts unset: the dialog offers 0, all clients
+            Dim texto = Informe(bd, 21, 2)
+            Assert.StartsWith("Ventas Análisis por Cliente (Resumen)" & vbLf, texto)
+            Assert.Contains("FERRETERIA LOS ANDES LTDA", texto)
+            Assert.Contains("DISTRIBUIDORA SUR S.A.", texto)
+            ' a client's net sales: FERRETERIA LOS ANDES LTDA's invoice 1001, 100.000
+            Assert.Contains("FERRETERIA LOS ANDES LTDA" & vbLf & "100000", texto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InformeDeCaja_MuestraLasVentasPagosYSalidasDelCierre()
+        Using bd As New BaseDemo()
+            Dim texto = Informe(bd, 28, 0, "N° Cierre", "1")
+            Assert.StartsWith("Informe de Caja" & vbLf, texto)
+            Assert.Contains("BOLETA ELECTRONICA", texto)
+            Assert.Contains("TOTAL VENTAS" & vbLf & "11900", texto)
+            Assert.Contains("RETIRO DE EFECTIVO", texto)
+            Assert.Contains("TOTAL SALIDAS" & vbLf & "2000", texto)
+            Assert.Contains("TOTAL EFECTIVO SISTEMA" & vbLf & "59900,00", texto)
         End Using
     End Sub
 
@@ -212,6 +292,9 @@ Public Class InformesTests
             Assert.StartsWith("Ranking de Clientes" & vbLf, texto)
             Dim primero = texto.IndexOf("FERRETERIA LOS ANDES LTDA")
             Assert.InRange(primero, 0, texto.IndexOf("DISTRIBUIDORA SUR S.A.") - 1)
+            ' each client's share of the total, 120.000 and 75.000 of 195.000
+            Assert.Contains("61.54", texto)
+            Assert.Contains("38.46", texto)
         End Using
     End Sub
 
