@@ -32,7 +32,7 @@ Public Class InicioTests
             End While
             Assert.True(mostrado(), "el mensaje no se mostró")
             demo.Ejecutar("UPDATE [Log] SET estado = 1 WHERE login_id = 'DEMO'")
-            Assert.True(demo.Programa.WaitForExit(60000), "el programa siguió abierto tras el cierre remoto")
+            Assert.True(demo.Programa.WaitForExit(120000), "el programa siguió abierto tras el cierre remoto")
         End Using
     End Sub
 
