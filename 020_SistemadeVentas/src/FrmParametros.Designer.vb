@@ -54,12 +54,22 @@ Partial Class FrmParametros
         Me.LblMesCon = New DevComponents.DotNetBar.LabelX()
         Me.TxtMesCon = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.ChkFechaFijaCon = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.GrpCorreo = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.LblSmtpServidor = New DevComponents.DotNetBar.LabelX()
+        Me.TxtSmtpServidor = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblSmtpPuerto = New DevComponents.DotNetBar.LabelX()
+        Me.TxtSmtpPuerto = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblSmtpUsuario = New DevComponents.DotNetBar.LabelX()
+        Me.TxtSmtpUsuario = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.LblSmtpClave = New DevComponents.DotNetBar.LabelX()
+        Me.TxtSmtpClave = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.BtnGrabar = New DevComponents.DotNetBar.ButtonX()
         Me.BtnSalir = New DevComponents.DotNetBar.ButtonX()
         Me.GrpVentas.SuspendLayout()
         Me.GrpInventario.SuspendLayout()
         Me.GrpCotizaciones.SuspendLayout()
         Me.GrpContabilidad.SuspendLayout()
+        Me.GrpCorreo.SuspendLayout()
         Me.SuspendLayout()
         '
         'GrpVentas
@@ -334,6 +344,83 @@ Partial Class FrmParametros
         Me.ChkFechaFijaCon.TabIndex = 31
         Me.ChkFechaFijaCon.Text = "Fecha fija"
         '
+        'GrpCorreo
+        '
+        Me.GrpCorreo.Controls.Add(Me.LblSmtpServidor)
+        Me.GrpCorreo.Controls.Add(Me.TxtSmtpServidor)
+        Me.GrpCorreo.Controls.Add(Me.LblSmtpPuerto)
+        Me.GrpCorreo.Controls.Add(Me.TxtSmtpPuerto)
+        Me.GrpCorreo.Controls.Add(Me.LblSmtpUsuario)
+        Me.GrpCorreo.Controls.Add(Me.TxtSmtpUsuario)
+        Me.GrpCorreo.Controls.Add(Me.LblSmtpClave)
+        Me.GrpCorreo.Controls.Add(Me.TxtSmtpClave)
+        Me.GrpCorreo.Location = New System.Drawing.Point(12, 254)
+        Me.GrpCorreo.Name = "GrpCorreo"
+        Me.GrpCorreo.Size = New System.Drawing.Size(562, 110)
+        Me.GrpCorreo.TabIndex = 34
+        Me.GrpCorreo.Text = "Correo"
+        '
+        'LblSmtpServidor
+        '
+        Me.LblSmtpServidor.Location = New System.Drawing.Point(10, 24)
+        Me.LblSmtpServidor.Name = "LblSmtpServidor"
+        Me.LblSmtpServidor.Size = New System.Drawing.Size(100, 20)
+        Me.LblSmtpServidor.TabIndex = 35
+        Me.LblSmtpServidor.Text = "Servidor SMTP"
+        '
+        'TxtSmtpServidor
+        '
+        Me.TxtSmtpServidor.Location = New System.Drawing.Point(110, 24)
+        Me.TxtSmtpServidor.Name = "TxtSmtpServidor"
+        Me.TxtSmtpServidor.Size = New System.Drawing.Size(150, 20)
+        Me.TxtSmtpServidor.TabIndex = 36
+        '
+        'LblSmtpPuerto
+        '
+        Me.LblSmtpPuerto.Location = New System.Drawing.Point(290, 24)
+        Me.LblSmtpPuerto.Name = "LblSmtpPuerto"
+        Me.LblSmtpPuerto.Size = New System.Drawing.Size(100, 20)
+        Me.LblSmtpPuerto.TabIndex = 37
+        Me.LblSmtpPuerto.Text = "Puerto"
+        '
+        'TxtSmtpPuerto
+        '
+        Me.TxtSmtpPuerto.Location = New System.Drawing.Point(390, 24)
+        Me.TxtSmtpPuerto.Name = "TxtSmtpPuerto"
+        Me.TxtSmtpPuerto.Size = New System.Drawing.Size(150, 20)
+        Me.TxtSmtpPuerto.TabIndex = 38
+        '
+        'LblSmtpUsuario
+        '
+        Me.LblSmtpUsuario.Location = New System.Drawing.Point(10, 54)
+        Me.LblSmtpUsuario.Name = "LblSmtpUsuario"
+        Me.LblSmtpUsuario.Size = New System.Drawing.Size(100, 20)
+        Me.LblSmtpUsuario.TabIndex = 39
+        Me.LblSmtpUsuario.Text = "Usuario"
+        '
+        'TxtSmtpUsuario
+        '
+        Me.TxtSmtpUsuario.Location = New System.Drawing.Point(110, 54)
+        Me.TxtSmtpUsuario.Name = "TxtSmtpUsuario"
+        Me.TxtSmtpUsuario.Size = New System.Drawing.Size(150, 20)
+        Me.TxtSmtpUsuario.TabIndex = 40
+        '
+        'LblSmtpClave
+        '
+        Me.LblSmtpClave.Location = New System.Drawing.Point(290, 54)
+        Me.LblSmtpClave.Name = "LblSmtpClave"
+        Me.LblSmtpClave.Size = New System.Drawing.Size(100, 20)
+        Me.LblSmtpClave.TabIndex = 41
+        Me.LblSmtpClave.Text = "Clave"
+        '
+        'TxtSmtpClave
+        '
+        Me.TxtSmtpClave.Location = New System.Drawing.Point(390, 54)
+        Me.TxtSmtpClave.Name = "TxtSmtpClave"
+        Me.TxtSmtpClave.Size = New System.Drawing.Size(150, 20)
+        Me.TxtSmtpClave.TabIndex = 42
+        Me.TxtSmtpClave.UseSystemPasswordChar = True
+        '
         'BtnGrabar
         '
         Me.BtnGrabar.Location = New System.Drawing.Point(912, 255)
@@ -354,11 +441,12 @@ Partial Class FrmParametros
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1112, 300)
+        Me.ClientSize = New System.Drawing.Size(1112, 376)
         Me.Controls.Add(Me.GrpVentas)
         Me.Controls.Add(Me.GrpInventario)
         Me.Controls.Add(Me.GrpCotizaciones)
         Me.Controls.Add(Me.GrpContabilidad)
+        Me.Controls.Add(Me.GrpCorreo)
         Me.Controls.Add(Me.BtnGrabar)
         Me.Controls.Add(Me.BtnSalir)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -370,6 +458,7 @@ Partial Class FrmParametros
         Me.GrpInventario.ResumeLayout(False)
         Me.GrpCotizaciones.ResumeLayout(False)
         Me.GrpContabilidad.ResumeLayout(False)
+        Me.GrpCorreo.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -408,4 +497,13 @@ Partial Class FrmParametros
     Friend WithEvents ChkFechaFijaCon As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents BtnGrabar As DevComponents.DotNetBar.ButtonX
     Friend WithEvents BtnSalir As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents GrpCorreo As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents LblSmtpServidor As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtSmtpServidor As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblSmtpPuerto As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtSmtpPuerto As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblSmtpUsuario As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtSmtpUsuario As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LblSmtpClave As DevComponents.DotNetBar.LabelX
+    Friend WithEvents TxtSmtpClave As DevComponents.DotNetBar.Controls.TextBoxX
 End Class

@@ -101,6 +101,23 @@ Public Class ParametrosPrixus
             Leer = False
         End Try
     End Function
+    ''' <summary>
+    ''' Stores the mail server that Leer reads back; the password is encrypted with the passphrase Leer
+    ''' decrypts it with, as varchar so that Leer's convert(VARCHAR, ...) gives it back.
+    ''' </summary>
+    Function GrabarSmtp() As Boolean
+        Dim msj As String = ""
+        Dim sql = " UPDATE [PRIXUS].[dbo].[Parametros] SET Smtp_servidor = @servidor, Smtp_puerto = @puerto, Smtp_usuario = @usuario"
+        sql = sql & ", Smtp_clave = ENCRYPTBYPASSPHRASE('PASSPHRASE_PLACEHOLDER', @clave)"
+        Dim parametros As New List(Of SqlClient.SqlParameter) From {
+            New SqlClient.SqlParameter("@servidor", _Smtp_Servidor),
+            New SqlClient.SqlParameter("@puerto", _Smtp_Puerto),
+            New SqlClient.SqlParameter("@usuario", _Smtp_Usuario),
+            New SqlClient.SqlParameter("@clave", SqlDbType.VarChar) With {.Value = _Smtp_Clave}}
+        _bd.obtenerValor(sql, parametros, CommandType.Text, msj)
+        If msj <> "" Then mensaje_ex = msj
+        Return msj = ""
+    End Function
     Function LeerUsuario() As Boolean
         Dim dr As SqlClient.SqlDataReader
         LeerUsuario = False

@@ -241,6 +241,8 @@ namespace SqlServer
             c.CreateFunction("DATEPART", (string part, object v) => v == null ? (long?)null : DatePart(part, Date(v)));
             c.CreateFunction("DATENAME", (string part, object v) => v == null ? null : DateName(part, Date(v)));
             c.CreateFunction("HASHBYTES", (string alg, object v) => v == null ? null : Hash(alg, v is byte[] b ? b : Ansi.GetBytes(Convert.ToString(v, Inv))));
+            c.CreateFunction("ENCRYPTBYPASSPHRASE", (string pass, object v) => v == null ? null : Crypt(pass, v is byte[] b ? b : Encoding.UTF8.GetBytes(Convert.ToString(v, Inv)), true));
+            c.CreateFunction("DECRYPTBYPASSPHRASE", (string pass, object v) => v is byte[] b ? Crypt(pass, b, false) : null);
             c.CreateFunction("EOMONTH", (object v) => { var d = Date(v); return new DateTime(d.Year, d.Month, 1).AddMonths(1).AddDays(-1).ToString(DateFormat, Inv); });
         }
 
@@ -287,6 +289,27 @@ namespace SqlServer
                 case "SHA2_256": return System.Security.Cryptography.SHA256.HashData(data);
                 case "SHA2_512": return System.Security.Cryptography.SHA512.HashData(data);
                 default: throw new TsqlException(50000, "HASHBYTES algorithm " + alg + " is not supported.");
+            }
+        }
+
+        /// <summary>ENCRYPTBYPASSPHRASE / DECRYPTBYPASSPHRASE: AES-GCM under a key hashed from the passphrase (nonce,
+        /// tag, then the data); a wrong passphrase or data not encrypted so decrypts to NULL, as in SQL Server.</summary>
+        static byte[] Crypt(string pass, byte[] data, bool encrypt)
+        {
+            using (var aes = new System.Security.Cryptography.AesGcm(System.Security.Cryptography.SHA256.HashData(Encoding.UTF8.GetBytes(pass ?? "")), 16))
+            {
+                if (encrypt)
+                {
+                    var r = new byte[28 + data.Length];
+                    System.Security.Cryptography.RandomNumberGenerator.Fill(r.AsSpan(0, 12));
+                    aes.Encrypt(r.AsSpan(0, 12), data, r.AsSpan(28), r.AsSpan(12, 16));
+                    return r;
+                }
+                if (data.Length < 28) return null;
+                var plain = new byte[data.Length - 28];
+                try { aes.Decrypt(data.AsSpan(0, 12), data.AsSpan(28), data.AsSpan(12, 16), plain); }
+                catch (System.Security.Cryptography.CryptographicException) { return null; }
+                return plain;
             }
         }
 

@@ -59,6 +59,30 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub Parametros_CorreoGrabadoCifradoSeLeeAlAbrirDeNuevo()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmParametros")
+            frm.Show()
+            Assert.Equal("localhost", Control(frm, "TxtSmtpServidor").Text)
+            Control(frm, "TxtSmtpServidor").Text = "smtp.demo.cl"
+            Control(frm, "TxtSmtpPuerto").Text = "587"
+            Control(frm, "TxtSmtpUsuario").Text = "avisos@demo.cl"
+            Control(frm, "TxtSmtpClave").Text = "clave-secreta"
+            Control(frm, "BtnGrabar").PerformClick()
+            frm.Close()
+            Assert.Equal("cifrada", DocumentosTests.Valor(bd, "SELECT CASE WHEN Smtp_clave IS NULL THEN 'nula' WHEN CONVERT(varchar(100), Smtp_clave) = 'clave-secreta' THEN 'plana' ELSE 'cifrada' END FROM PRIXUS.dbo.Parametros"))
+
+            Dim otra = bd.Formulario("FrmParametros")
+            otra.Show()
+            Assert.Equal("smtp.demo.cl", Control(otra, "TxtSmtpServidor").Text)
+            Assert.Equal("587", Control(otra, "TxtSmtpPuerto").Text)
+            Assert.Equal("avisos@demo.cl", Control(otra, "TxtSmtpUsuario").Text)
+            Assert.Equal("clave-secreta", Control(otra, "TxtSmtpClave").Text)
+            otra.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PerfilSinCotizaciones_SuUsuarioNuevoNoVeLosBotonesDeCotizacion()
         Using bd As New BaseDemo()
             Dim perfiles = bd.Formulario("FrmPerfiles")

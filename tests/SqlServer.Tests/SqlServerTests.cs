@@ -227,5 +227,21 @@ namespace SqlServer.Tests
                 Assert.Equal("tienda", rows[1][1]);
             }
         }
+    
+
+        [Fact]
+        public void EncryptByPassphrase_DecryptsWithTheSamePassphraseOnly()
+        {
+            using (var c = Open())
+            {
+                var cmd = new SqlCommand("SELECT convert(VARCHAR, DECRYPTBYPASSPHRASE('clave', ENCRYPTBYPASSPHRASE('clave', @texto))), " +
+                                         "DECRYPTBYPASSPHRASE('otra', ENCRYPTBYPASSPHRASE('clave', @texto)), DECRYPTBYPASSPHRASE('clave', NULL)", c);
+                cmd.Parameters.Add("@texto", SqlDbType.VarChar).Value = "secreto";
+                var row = Fill(cmd).Rows[0];
+                Assert.Equal("secreto", row[0]);
+                Assert.Equal(DBNull.Value, row[1]);
+                Assert.Equal(DBNull.Value, row[2]);
+            }
+        }
     }
 }
