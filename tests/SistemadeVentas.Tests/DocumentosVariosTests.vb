@@ -199,4 +199,20 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub InformeDGI_DocumentosEmitidosDelPeriodoConLosNombresDePanama()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("frmInformeDGI")
+            frm.Show()
+            DocumentosTests.Campo(frm, "BtnGenerar").PerformClick()
+            Dim grilla As Windows.Forms.DataGridView = DocumentosTests.Campo(frm, "DgvInforme")
+            Dim emitidos = DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND flgimp = 'S' AND CONVERT(date, fecdoc) BETWEEN CONVERT(date, DATEADD(day, 1 - DAY(GETDATE()), GETDATE())) AND CONVERT(date, GETDATE())")
+            Assert.Equal(emitidos, CStr(grilla.Rows.Count))
+            Assert.Contains(grilla.Rows.Cast(Of Windows.Forms.DataGridViewRow)(), Function(r) CLng(r.Cells("numinv").Value) = 1001 AndAlso CStr(r.Cells("RutCliente").Value) <> "")
+            Assert.DoesNotContain(grilla.Rows.Cast(Of Windows.Forms.DataGridViewRow)(), Function(r) CLng(r.Cells("numinv").Value) = 1002)
+            Assert.Equal("RUC", grilla.Columns("RutCliente").HeaderText)
+            Assert.Equal("ITBMS", grilla.Columns("iva").HeaderText)
+        End Using
+    End Sub
+
 End Class
