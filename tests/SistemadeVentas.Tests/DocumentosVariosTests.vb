@@ -215,4 +215,42 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DatosExportacion_GrabadosConLaFacturaDeExportacionYLeidosAlAbrirla()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmDocumentos")
+            frm.Tag = New String() {"1", Nothing, Nothing, Nothing}
+            frm.Show()
+            frm.NuevoDocumento()
+            DocumentosTests.Campo(frm, "Cmb_TipoDocto").SelectedValue = 11
+            DocumentosTests.Campo(frm, "txtRutcte").Text = "96555444"
+            frm.Consulta_Cte(False)
+            frm.AgregarArticulo("0101001", 2D)
+            DocumentosTests.Campo(frm, "txtNuminv").Text = "1"
+            Dim pestanas As Windows.Forms.TabControl = DocumentosTests.Campo(frm, "TabControl1")
+            pestanas.SelectedIndex = 4
+            Dim datos = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.Name = "DatosExportacion")
+            DocumentosTests.Campo(datos, "CodPaisDestin").SelectedValue = 224
+            DocumentosTests.Campo(datos, "CmbCodViaTransp").SelectedValue = 4
+            DocumentosTests.Campo(datos, "TxtMarcas").Text = "DEMO"
+            datos.Close()
+            Assert.True(frm.Grabar(), String.Join(" | ", avisos.Textos))
+            Assert.Equal("224 4 DEMO", DocumentosTests.Valor(bd, "SELECT CONVERT(varchar, CodPaisDestin) + ' ' + CONVERT(varchar, CodViaTransp) + ' ' + Marcas FROM VenExportacionDatos WHERE codsii = 110 AND numinv = 1"))
+            Assert.True(frm.copiar_datos())
+            Assert.Equal("224", bd.Variable("dic_documento")("CodPaisDestin"))
+            frm.Close()
+
+            Dim otra = bd.Formulario("FrmDocumentos")
+            otra.grupodocto = 10
+            otra.Tag = New String() {"1", "11", "1", Nothing, Nothing}
+            otra.Show()
+            pestanas = DocumentosTests.Campo(otra, "TabControl1")
+            pestanas.SelectedIndex = 4
+            datos = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.Name = "DatosExportacion")
+            Assert.Equal(224, DocumentosTests.Campo(datos, "CodPaisDestin").SelectedValue)
+            Assert.Equal("DEMO", DocumentosTests.Campo(datos, "TxtMarcas").Text)
+            otra.Close()
+        End Using
+    End Sub
+
 End Class
