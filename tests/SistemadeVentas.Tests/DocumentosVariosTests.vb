@@ -216,7 +216,7 @@ Public Class DocumentosVariosTests
     End Sub
 
     <Fact>
-    Public Sub DatosExportacion_GrabadosConLaFacturaDeExportacionYLeidosAlAbrirla()
+    Public Sub DatosExportacion_GrabadosConLaFacturaDeExportacionYLeidosDesdeElExportador()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmDocumentos")
             frm.Tag = New String() {"1", Nothing, Nothing, Nothing}
@@ -240,16 +240,20 @@ Public Class DocumentosVariosTests
             Assert.Equal("224", bd.Variable("dic_documento")("CodPaisDestin"))
             frm.Close()
 
-            Dim otra = bd.Formulario("FrmDocumentos")
-            otra.grupodocto = 10
-            otra.Tag = New String() {"1", "11", "1", Nothing, Nothing}
-            otra.Show()
-            pestanas = DocumentosTests.Campo(otra, "TabControl1")
-            pestanas.SelectedIndex = 4
+            ' The ribbon's Exportador opens the saved invoice on its export data; no number is refused.
+            Dim exportador = bd.Formulario("FrmExportador")
+            exportador.Show()
+            DocumentosTests.Campo(exportador, "CmbCoddoc").SelectedValue = 11
+            Assert.Null(exportador.Abrir())
+            Assert.Single(avisos.Textos)
+            DocumentosTests.Campo(exportador, "TxtNumero").Value = 1
+            Dim otra = exportador.Abrir()
+            Assert.Equal("DISTRIBUIDORA SUR S.A.", DocumentosTests.Campo(otra, "txtNomcte").Text)
             datos = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.Name = "DatosExportacion")
             Assert.Equal(224, DocumentosTests.Campo(datos, "CodPaisDestin").SelectedValue)
             Assert.Equal("DEMO", DocumentosTests.Campo(datos, "TxtMarcas").Text)
             otra.Close()
+            exportador.Close()
         End Using
     End Sub
 
