@@ -44,6 +44,7 @@ Partial Class frmInformeDGI
         '
         'DtpDesde
         '
+        Me.DtpDesde.Format = DevComponents.Editors.eDateTimePickerFormat.[Short]
         Me.DtpDesde.Location = New System.Drawing.Point(68, 12)
         Me.DtpDesde.Name = "DtpDesde"
         Me.DtpDesde.Size = New System.Drawing.Size(110, 20)
@@ -60,6 +61,7 @@ Partial Class frmInformeDGI
         '
         'DtpHasta
         '
+        Me.DtpHasta.Format = DevComponents.Editors.eDateTimePickerFormat.[Short]
         Me.DtpHasta.Location = New System.Drawing.Point(246, 12)
         Me.DtpHasta.Name = "DtpHasta"
         Me.DtpHasta.Size = New System.Drawing.Size(110, 20)

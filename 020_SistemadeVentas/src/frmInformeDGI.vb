@@ -21,6 +21,7 @@ Public Class frmInformeDGI
         For i = 0 To titulos.Length - 1
             DgvInforme.Columns(i).HeaderText = titulos(i)
         Next
+        DgvInforme.Columns("fecdoc").DefaultCellStyle.Format = "dd-MM-yyyy"
         Dim panama As New ClsPanama(StrCon)
         If panama.Leer() Then
             DgvInforme.Columns("RutCliente").HeaderText = panama.IdentificadorUnicoEmp
