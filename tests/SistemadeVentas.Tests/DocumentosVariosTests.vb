@@ -199,4 +199,64 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub InformeDGI_DocumentosEmitidosDelPeriodoConLosNombresDePanama()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("frmInformeDGI")
+            frm.Show()
+            DocumentosTests.Campo(frm, "BtnGenerar").PerformClick()
+            Dim grilla As Windows.Forms.DataGridView = DocumentosTests.Campo(frm, "DgvInforme")
+            Dim emitidos = DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND flgimp = 'S' AND CONVERT(date, fecdoc) BETWEEN CONVERT(date, DATEADD(day, 1 - DAY(GETDATE()), GETDATE())) AND CONVERT(date, GETDATE())")
+            Assert.Equal(emitidos, CStr(grilla.Rows.Count))
+            Assert.Contains(grilla.Rows.Cast(Of Windows.Forms.DataGridViewRow)(), Function(r) CLng(r.Cells("numinv").Value) = 1001 AndAlso CStr(r.Cells("RutCliente").Value) <> "")
+            Assert.DoesNotContain(grilla.Rows.Cast(Of Windows.Forms.DataGridViewRow)(), Function(r) CLng(r.Cells("numinv").Value) = 1002)
+            Assert.Equal("RUC", grilla.Columns("RutCliente").HeaderText)
+            Assert.Equal("ITBMS", grilla.Columns("iva").HeaderText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DatosExportacion_GrabadosConLaFacturaDeExportacionYLeidosDesdeElExportador()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmDocumentos")
+            frm.Tag = New String() {"1", Nothing, Nothing, Nothing}
+            frm.Show()
+            frm.NuevoDocumento()
+            DocumentosTests.Campo(frm, "Cmb_TipoDocto").SelectedValue = 8
+            DocumentosTests.Campo(frm, "txtRutcte").Text = "96555444"
+            frm.Consulta_Cte(False)
+            frm.AgregarArticulo("0101001", 2D)
+            DocumentosTests.Campo(frm, "txtNuminv").Text = "1"
+            Dim pestanas As Windows.Forms.TabControl = DocumentosTests.Campo(frm, "TabControl1")
+            pestanas.SelectedIndex = 4
+            DocumentosTests.Campo(frm, "BtnDatosExportacion").PerformClick()
+            Dim datos = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.Name = "DatosExportacion")
+            DocumentosTests.Campo(datos, "CodPaisDestin").SelectedValue = 224
+            DocumentosTests.Campo(datos, "CmbCodViaTransp").SelectedValue = 4
+            DocumentosTests.Campo(datos, "TxtMarcas").Text = "DEMO"
+            datos.Close()
+            Assert.True(frm.Grabar(), String.Join(" | ", avisos.Textos))
+            Assert.Equal("224 4 DEMO", DocumentosTests.Valor(bd, "SELECT CONVERT(varchar, CodPaisDestin) + ' ' + CONVERT(varchar, CodViaTransp) + ' ' + Marcas FROM VenExportacionDatos WHERE codsii = 110 AND numinv = 1"))
+            Assert.True(frm.copiar_datos())
+            Assert.Equal("224", bd.Variable("dic_documento")("CodPaisDestin"))
+            frm.Close()
+
+            ' The ribbon's Exportador opens the saved invoice on its export data; no number is refused.
+            Dim exportador = bd.Formulario("FrmExportador")
+            exportador.Show()
+            DocumentosTests.Campo(exportador, "CmbCoddoc").SelectedValue = 8
+            Assert.Null(exportador.Abrir())
+            Assert.Single(avisos.Textos)
+            DocumentosTests.Campo(exportador, "TxtNumero").Value = 1
+            Dim otra = exportador.Abrir()
+            Assert.Equal("DISTRIBUIDORA SUR S.A.", DocumentosTests.Campo(otra, "txtNomcte").Text)
+            DocumentosTests.Campo(otra, "BtnDatosExportacion").PerformClick()
+            datos = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.Name = "DatosExportacion")
+            Assert.Equal(224, DocumentosTests.Campo(datos, "CodPaisDestin").SelectedValue)
+            Assert.Equal("DEMO", DocumentosTests.Campo(datos, "TxtMarcas").Text)
+            otra.Close()
+            exportador.Close()
+        End Using
+    End Sub
+
 End Class

@@ -285,5 +285,20 @@ namespace SqlServer.Tests
                 Assert.True(System.IO.File.Exists(server.Data + "/bcp/a.txt"));
             }
         }
+
+        [Fact]
+        public void EncryptByPassphrase_DecryptsWithTheSamePassphraseOnly()
+        {
+            using (var c = Open())
+            {
+                var cmd = new SqlCommand("SELECT convert(VARCHAR, DECRYPTBYPASSPHRASE('clave', ENCRYPTBYPASSPHRASE('clave', @texto))), " +
+                                         "DECRYPTBYPASSPHRASE('otra', ENCRYPTBYPASSPHRASE('clave', @texto)), DECRYPTBYPASSPHRASE('clave', NULL)", c);
+                cmd.Parameters.Add("@texto", SqlDbType.VarChar).Value = "secreto";
+                var row = Fill(cmd).Rows[0];
+                Assert.Equal("secreto", row[0]);
+                Assert.Equal(DBNull.Value, row[1]);
+                Assert.Equal(DBNull.Value, row[2]);
+            }
+        }
     }
 }
