@@ -41,30 +41,12 @@ Public Class FrmInformePedidos
     ''' database, renders it and shows it in FrmVisorStimulsoft; Nothing when the report is not there.
     ''' </summary>
     Friend Shared Function MostrarInforme(ByVal archivo As String, ByVal titulo As String, ByVal valores As Dictionary(Of String, Object)) As Stimulsoft.Report.StiReport
-        Dim ruta = IO.Path.Combine(My.Application.Info.DirectoryPath, "Informes", archivo & ".dll")
-        If Not IO.File.Exists(ruta) Then
-            Alerta_Msgbox("No se encontró el informe " & ruta, "Informes")
-            Return Nothing
-        End If
-        Dim report = Stimulsoft.Report.StiReport.GetReportFromAssembly(ruta, False)
+        Dim report = FrmMenuPrincipal.CargarInforme(archivo)
+        If report Is Nothing Then Return Nothing
         For Each valor In valores
             report(valor.Key) = valor.Value
         Next
-        If TypeOf report("RutEmpresa") Is String Then
-            report("RutEmpresa") = rutempresa
-        Else
-            report("RutEmpresa") = CInt(rutempresa)
-        End If
-        For Each db In report.Dictionary.Databases.Cast(Of Stimulsoft.Report.Dictionary.StiDatabase).OfType(Of Stimulsoft.Report.Dictionary.StiSqlDatabase)
-            db.ConnectionString = "Data Source=" & mi_Servidor & ";Initial Catalog=" & bdempresa & ";Persist Security Info=True;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=100"
-        Next
-        report.RequestParameters = False
-        report.Render()
-        Dim visor As New FrmVisorStimulsoft
-        visor.Text = titulo
-        visor.StiViewerControl1.Zoom = 0.91
-        visor.StiViewerControl1.Report = report
-        visor.Show()
+        FrmMenuPrincipal.MostrarInforme(report, titulo)
         Return report
     End Function
 End Class

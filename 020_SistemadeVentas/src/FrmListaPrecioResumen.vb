@@ -33,12 +33,11 @@ Public Class FrmListaPrecioResumen
 
     Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles BtnImprimir.Click
         If CmbLista.SelectedValue Is Nothing Then Exit Sub
-        Dim report = FrmEtiquetasArticulo.Informe("ReportListaDePrecios")
+        Dim report = FrmMenuPrincipal.CargarInforme("ReportListaDePrecios")
         If report Is Nothing Then Exit Sub
         report("Lista") = CStr(CmbLista.SelectedValue)
         report("Familia") = "0"
         report("SubFamilia") = "0"
-        report("RutEmpresa") = rutempresa
         FrmEtiquetasArticulo.Muestra(report, "Lista de Precios " & CmbLista.Text)
     End Sub
 
