@@ -13,11 +13,7 @@ Public Class CotizacionesTests
         AddHandler AppDomain.CurrentDomain.AssemblyResolve,
             Function(s, e)
                 If Not e.Name.StartsWith("System.Resources.Extensions,") Then Return Nothing
-                Dim raiz = Path.GetDirectoryName(New Uri(GetType(CotizacionesTests).Assembly.CodeBase).LocalPath)
-                While Not Directory.Exists(Path.Combine(raiz, "020_SistemadeVentas"))
-                    raiz = Path.GetDirectoryName(raiz)
-                End While
-                Return Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "System.Resources.Extensions.dll"))
+                Return Reflection.Assembly.LoadFrom(Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "bin", "Debug", "System.Resources.Extensions.dll"))
             End Function
     End Sub
 

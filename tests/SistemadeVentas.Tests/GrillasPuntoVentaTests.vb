@@ -63,11 +63,17 @@ Public NotInheritable Class BaseDemo
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
     Public ReadOnly StrCon As String
 
-    Public Sub New()
-        Dim raiz = Path.GetDirectoryName(New Uri(GetType(BaseDemo).Assembly.CodeBase).LocalPath)
-        While Not Directory.Exists(Path.Combine(raiz, "020_SistemadeVentas"))
-            raiz = Path.GetDirectoryName(raiz)
+    ''' <summary>The repository's root folder, above this test assembly.</summary>
+    Public Shared Function Raiz() As String
+        Dim carpeta = Path.GetDirectoryName(New Uri(GetType(BaseDemo).Assembly.CodeBase).LocalPath)
+        While Not Directory.Exists(Path.Combine(carpeta, "020_SistemadeVentas"))
+            carpeta = Path.GetDirectoryName(carpeta)
         End While
+        Return carpeta
+    End Function
+
+    Public Sub New()
+        Dim raiz = BaseDemo.Raiz()
         ' The program's classes may open the display; a display of its own only when there is none, kept
         ' to the end of the run, since the test host keeps its connection to it.
         If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("DISPLAY")) Then

@@ -57,11 +57,7 @@ Public NotInheritable Class ProgramaDemo
     ''' <param name="empresa">T-SQL run on the company database before the start (settings of a test).</param>
     ''' <param name="entorno">Environment variables of the program's process.</param>
     Public Sub New(Optional ByVal empresa As String = "", Optional ByVal entorno As Collections.Generic.Dictionary(Of String, String) = Nothing)
-        Dim carpeta = Path.GetDirectoryName(New Uri(GetType(ProgramaDemo).Assembly.CodeBase).LocalPath)
-        Dim raiz = carpeta
-        While Not Directory.Exists(Path.Combine(raiz, "020_SistemadeVentas"))
-            raiz = Path.GetDirectoryName(raiz)
-        End While
+        Dim raiz = BaseDemo.Raiz()
         Dim exe = Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "Sistema de Ventas.exe")
         Assert.True(File.Exists(exe), exe & " no existe: compile 020")
 

@@ -9,11 +9,7 @@ Public Class KlapConfTests
         Using bd As New BaseDemo()
             Dim ini = Path.GetTempFileName()
             Dim klap = bd.StrCon.Replace("Prixus_76123456", "Klap_Api")
-            Dim raiz = Path.GetDirectoryName(New Uri(GetType(BaseDemo).Assembly.CodeBase).LocalPath)
-            While Not Directory.Exists(Path.Combine(raiz, "009_ZalvoFen"))
-                raiz = Path.GetDirectoryName(raiz)
-            End While
-            Dim tabla = File.ReadAllText(Path.Combine(raiz, "009_ZalvoFen", "Database", "Transaction_Callback.sql"))
+            Dim tabla = File.ReadAllText(Path.Combine(BaseDemo.Raiz(), "009_ZalvoFen", "Database", "Transaction_Callback.sql"))
             Using cn As New SqlClient.SqlConnection(klap)
                 cn.Open()
                 Call New SqlClient.SqlCommand(tabla.Split({"GO"}, StringSplitOptions.None)(1), cn).ExecuteNonQuery()

@@ -325,10 +325,7 @@ Public NotInheritable Class TerminalTbk
         While Not (File.Exists(carpeta & "/pos") AndAlso File.Exists(carpeta & "/equipo")) AndAlso Date.Now < limite
             Threading.Thread.Sleep(50)
         End While
-        Dim raiz = Path.GetDirectoryName(New Uri(GetType(TerminalTbk).Assembly.CodeBase).LocalPath)
-        While Not Directory.Exists(Path.Combine(raiz, "stubs"))
-            raiz = Path.GetDirectoryName(raiz)
-        End While
+        Dim raiz = BaseDemo.Raiz()
         terminal = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(raiz, "stubs", "TbkTerminal", "bin", "Debug", "TbkTerminal.exe") & """ " & carpeta & "/equipo") With {
                                  .UseShellExecute = False, .RedirectStandardOutput = True})
         terminal.StandardOutput.ReadLine()

@@ -29,10 +29,7 @@ Public Class TiendaTests
         sonda.Start()
         Dim puerto = CType(sonda.LocalEndpoint, Net.IPEndPoint).Port
         sonda.Stop()
-        Dim raiz = Path.GetDirectoryName(New Uri(GetType(TiendaTests).Assembly.CodeBase).LocalPath)
-        While Not Directory.Exists(Path.Combine(raiz, "stubs"))
-            raiz = Path.GetDirectoryName(raiz)
-        End While
+        Dim raiz = BaseDemo.Raiz()
         Dim tienda = Process.Start(New ProcessStartInfo("dotnet", """" & Path.Combine(raiz, "stubs", "ShopApi", "bin", "Debug", "ShopApi.dll") & """ " & puerto & " """ & archivo & """") With {
             .UseShellExecute = False, .RedirectStandardOutput = True})
         Try
