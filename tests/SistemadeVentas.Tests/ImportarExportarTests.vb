@@ -148,16 +148,9 @@ Public Class ImportarExportarTests
             Dim antes = Date.Now.AddSeconds(-1)
             Assert.Equal("", EstacionamientoTests.Contestando(Sub() Llamar(clientes, "ButtonItem2_Click_1", Nothing, EventArgs.Empty)))
             Dim libro = New DirectoryInfo(Path.GetTempPath()).GetFiles("Libro*.xlsx").Where(Function(f) f.LastWriteTime >= antes).OrderBy(Function(f) f.LastWriteTime).Last()
-            Dim xml As New Text.StringBuilder
-            Using zip = IO.Compression.ZipFile.OpenRead(libro.FullName)
-                For Each parte In zip.Entries.Where(Function(z) z.FullName.EndsWith(".xml"))
-                    Using r As New StreamReader(parte.Open())
-                        xml.Append(r.ReadToEnd())
-                    End Using
-                Next
-            End Using
-            Assert.Contains("name=""Clientes""", xml.ToString())
-            Assert.Contains("FERRETERIA LOS ANDES LTDA", xml.ToString())
+            Dim xml = PedidosTests.TextoLibro(libro.FullName)
+            Assert.Contains("name=""Clientes""", xml)
+            Assert.Contains("FERRETERIA LOS ANDES LTDA", xml)
         End Using
     End Sub
 End Class

@@ -266,6 +266,19 @@ Public Class PedidosTests
     End Sub
 
     ''' <summary>The texts of every page of a rendered report.</summary>
+    ''' <summary>The XML parts of an .xlsx workbook, as one text.</summary>
+    Friend Shared Function TextoLibro(ByVal archivo As String) As String
+        Dim xml As New Text.StringBuilder
+        Using zip = IO.Compression.ZipFile.OpenRead(archivo)
+            For Each parte In zip.Entries.Where(Function(z) z.FullName.EndsWith(".xml"))
+                Using r As New StreamReader(parte.Open())
+                    xml.Append(r.ReadToEnd())
+                End Using
+            Next
+        End Using
+        Return xml.ToString()
+    End Function
+
     Private Shared Function Textos(ByVal report As Object) As String
         Dim s As New Text.StringBuilder
         For Each pagina In report.RenderedPages
@@ -317,18 +330,11 @@ Public Class PedidosTests
                                      End Sub)
             CType(Control(f, "BtnExcel"), Button).PerformClick()
             f.Close()
-            Dim xml As New Text.StringBuilder
-            Using zip = IO.Compression.ZipFile.OpenRead(archivo)
-                For Each parte In zip.Entries.Where(Function(z) z.FullName.EndsWith(".xml"))
-                    Using r As New StreamReader(parte.Open())
-                        xml.Append(r.ReadToEnd())
-                    End Using
-                Next
-            End Using
+            Dim xml = TextoLibro(archivo)
             File.Delete(archivo)
             ' order 202's screwdrivers with the guide 5001 that dispatched them
-            Assert.Contains("DESTORNILLADOR PALETA 6 MM", xml.ToString())
-            Assert.Contains("5001", xml.ToString())
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", xml)
+            Assert.Contains("5001", xml)
         End Using
     End Sub
 
