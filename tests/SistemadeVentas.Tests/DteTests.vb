@@ -271,7 +271,7 @@ Public Class DteTests
     End Sub
 
     ' Clicks the main window's button nombre as a click on it does (its OnClick); the button.
-    Private Shared Function Pulsar(ByVal principal As Object, ByVal nombre As String) As Object
+    Friend Shared Function Pulsar(ByVal principal As Object, ByVal nombre As String) As Object
         Dim boton = principal.GetType().GetField("_" & nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(principal)
         boton.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
         Return boton

@@ -301,4 +301,31 @@ Public Class EstacionamientoTests
             form.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Grilla_ImprimirValeReimprimeLaPatenteYElTicketDeLaEstadia()
+        Dim carpeta = Path.Combine(Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(carpeta)
+        Using bd As New BaseDemo(), servidor As New ServidorImpresion(carpeta, "ESTACIONAMIENTO")
+            bd.Variable("imp_Estacionamiento") = "ESTACIONAMIENTO"
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    DteTests.Pulsar(menu, "btnGrillaEstacionamiento")
+                    Dim grilla = CType(menu.GetType().GetProperty("dgvEstacionamiento", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(menu), DataGridView)
+                    ' The demo's car still inside, ticket 2.
+                    grilla.CurrentCell = grilla.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("dgvEstacionamientoPatente").Value) = "WXYZ34").Cells(0)
+                    DteTests.Pulsar(menu, "btnEstImprimirVale")
+                    menu.Dispose()
+                End Sub)
+            bd.Variable("imp_Estacionamiento") = ""
+        End Using
+        ' The printed PostScript's text, through Ghostscript.
+        Dim gs = Process.Start(New ProcessStartInfo("gs", "-q -dSAFER -dBATCH -dNOPAUSE -sDEVICE=txtwrite -sOutputFile=- """ & Path.Combine(carpeta, "ESTACIONAMIENTO.prn") & """") With {
+                               .UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim vale = gs.StandardOutput.ReadToEnd()
+        Directory.Delete(carpeta, True)
+        Assert.Contains("Patente: WXYZ34", vale)
+        Assert.Contains("000000000002", vale)
+    End Sub
 End Class
