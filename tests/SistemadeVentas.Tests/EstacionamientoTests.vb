@@ -328,4 +328,38 @@ Public Class EstacionamientoTests
         Assert.Contains("Patente: WXYZ34", vale)
         Assert.Contains("000000000002", vale)
     End Sub
+
+    <Fact>
+    Public Sub LprEntrada_IniciaLaCamaraConLaEmpresaYLaConexion()
+        Using bd As New BaseDemo()
+            ' ExecuteCommand starts the program through cmd, which the win32 stand-in gives.
+            Environment.SetEnvironmentVariable("PATH", Path.Combine(BaseDemo.Raiz(), "stubs", "win32") & ":" & Environment.GetEnvironmentVariable("PATH"))
+            ' The handler looks for the camera programs beside the process's base folder, here the tests'.
+            Dim carpeta = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Estacionamiento")
+            If Not Directory.Exists(carpeta) Then Process.Start("ln", "-s """ & Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "bin", "Debug", "Estacionamiento") & """ """ & carpeta & """").WaitForExit()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    menu.unRegistro = bd.Nuevo("Registro")
+                    menu.unRegistro.Leer()
+                    Assert.Equal("", Contestando(Sub() DteTests.Pulsar(menu, "btnEstLprEntrada")))
+                    menu.Dispose()
+                End Sub)
+            Dim linea = Function(p As Process)
+                            Try
+                                Return File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace(ChrW(0), " ")
+                            Catch ex As IOException
+                                Return ""
+                            End Try
+                        End Function
+            Dim camara As Process = Nothing
+            For intento = 1 To 100
+                camara = Process.GetProcesses().FirstOrDefault(Function(p) linea(p).Contains("PeldarexZktecoLprEntrada.exe DEMO|" & bd.StrCon & "|"))
+                If camara IsNot Nothing Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
+            Assert.NotNull(camara)
+            camara.Kill()
+        End Using
+    End Sub
 End Class
