@@ -29,6 +29,8 @@ Partial Class FrmMargenVentas
         Me.DtpHasta = New System.Windows.Forms.DateTimePicker()
         Me.LblCalculo = New DevComponents.DotNetBar.LabelX()
         Me.CmbCalculo = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.LblTipo = New DevComponents.DotNetBar.LabelX()
+        Me.CmbTipo = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me.BtnImprimir = New DevComponents.DotNetBar.ButtonX()
         Me.GrpParametros.SuspendLayout()
         Me.SuspendLayout()
@@ -43,9 +45,11 @@ Partial Class FrmMargenVentas
         Me.GrpParametros.Controls.Add(Me.DtpHasta)
         Me.GrpParametros.Controls.Add(Me.LblCalculo)
         Me.GrpParametros.Controls.Add(Me.CmbCalculo)
+        Me.GrpParametros.Controls.Add(Me.LblTipo)
+        Me.GrpParametros.Controls.Add(Me.CmbTipo)
         Me.GrpParametros.Location = New System.Drawing.Point(12, 12)
         Me.GrpParametros.Name = "GrpParametros"
-        Me.GrpParametros.Size = New System.Drawing.Size(336, 110)
+        Me.GrpParametros.Size = New System.Drawing.Size(336, 140)
         Me.GrpParametros.TabIndex = 0
         Me.GrpParametros.Text = "Parametros del Informe"
         '
@@ -103,11 +107,29 @@ Partial Class FrmMargenVentas
         Me.CmbCalculo.Size = New System.Drawing.Size(150, 21)
         Me.CmbCalculo.TabIndex = 5
         '
+        'LblTipo
+        '
+        Me.LblTipo.BackColor = System.Drawing.Color.Transparent
+        Me.LblTipo.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.LblTipo.Location = New System.Drawing.Point(15, 100)
+        Me.LblTipo.Name = "LblTipo"
+        Me.LblTipo.Size = New System.Drawing.Size(110, 23)
+        Me.LblTipo.TabIndex = 6
+        Me.LblTipo.Text = "Margen por"
+        '
+        'CmbTipo
+        '
+        Me.CmbTipo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbTipo.Location = New System.Drawing.Point(130, 102)
+        Me.CmbTipo.Name = "CmbTipo"
+        Me.CmbTipo.Size = New System.Drawing.Size(150, 21)
+        Me.CmbTipo.TabIndex = 7
+        '
         'BtnImprimir
         '
         Me.BtnImprimir.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.BtnImprimir.ColorTable = DevComponents.DotNetBar.eButtonColor.Blue
-        Me.BtnImprimir.Location = New System.Drawing.Point(252, 128)
+        Me.BtnImprimir.Location = New System.Drawing.Point(252, 158)
         Me.BtnImprimir.Name = "BtnImprimir"
         Me.BtnImprimir.Size = New System.Drawing.Size(96, 30)
         Me.BtnImprimir.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
@@ -117,7 +139,7 @@ Partial Class FrmMargenVentas
         'FrmMargenVentas
         '
         Me.AcceptButton = Me.BtnImprimir
-        Me.ClientSize = New System.Drawing.Size(360, 196)
+        Me.ClientSize = New System.Drawing.Size(360, 226)
         Me.Controls.Add(Me.BtnImprimir)
         Me.Controls.Add(Me.GrpParametros)
         Me.DoubleBuffered = True
@@ -139,5 +161,7 @@ Partial Class FrmMargenVentas
     Friend WithEvents DtpHasta As System.Windows.Forms.DateTimePicker
     Friend WithEvents LblCalculo As DevComponents.DotNetBar.LabelX
     Friend WithEvents CmbCalculo As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents LblTipo As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbTipo As DevComponents.DotNetBar.Controls.ComboBoxEx
     Friend WithEvents BtnImprimir As DevComponents.DotNetBar.ButtonX
 End Class

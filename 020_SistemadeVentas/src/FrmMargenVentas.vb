@@ -1,7 +1,7 @@
 ''' <summary>
-''' Sales margins: report 032 VenMargenesVenta, each sales document line between two dates with its
-''' sale, cost and margin by family, subfamily and seller; the margin percentage is taken over the
-''' cost or over the sales (the report's Calculo 0 or 1).
+''' Sales margins: report 032 VenMargenesVenta, the sales document lines between two dates with their
+''' sale, cost and margin summed by family, subfamily or article (the report's tipo 2, 3 or 4, the pages
+''' its code prints); the margin percentage is taken over the cost or over the sales (Calculo 0 or 1).
 ''' </summary>
 Public Class FrmMargenVentas
 
@@ -10,6 +10,8 @@ Public Class FrmMargenVentas
         DtpHasta.Value = Today
         CmbCalculo.Items.AddRange({"Costo", "Ventas"})
         CmbCalculo.SelectedIndex = 1
+        CmbTipo.Items.AddRange({"Familia", "Sub-Familia", "Artículo"})
+        CmbTipo.SelectedIndex = 0
     End Sub
 
     Private Sub BtnImprimir_Click(sender As Object, e As EventArgs) Handles BtnImprimir.Click
@@ -19,6 +21,7 @@ Public Class FrmMargenVentas
             report("FecIni") = DtpDesde.Value.Date
             report("FecFin") = DtpHasta.Value.Date
             report("Calculo") = CmbCalculo.SelectedIndex
+            report("tipo") = CmbTipo.SelectedIndex + 2
             FrmMenuPrincipal.MostrarInforme(report, Text)
         Catch ex As Exception
             Alerta_Msgbox(ex.Message, "Alerta")

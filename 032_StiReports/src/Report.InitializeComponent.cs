@@ -4,7 +4,9 @@
 // (InitializeComponent6 and 10, also missing, only pass on to the next part that is there).
 // Written from the declared fields and handlers; the positions of the components that the
 // other parts do not place are a plain layout (each band's texts side by side), as the original
-// ones are not known. The constructor that runs it is missing too and is written here.
+// ones are not known. The constructor that runs it is missing too and is written here. Each page
+// prints for one tipo, as the Conditions handlers of the family (2), subfamily (3), article (4) and
+// seller voucher (6) pages say; the detail and seller pages, whose handlers are missing, take 1 and 5.
 namespace StiReports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -339,6 +341,7 @@ namespace StiReports
             this.MargenDetallado.Margins = new Stimulsoft.Report.Components.StiMargins(1, 1, 1, 1);
             this.MargenDetallado.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.MargenDetallado.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
+            this.MargenDetallado.BeforePrint += (sender, e) => ((Stimulsoft.Report.Components.StiComponent)sender).Enabled = this.tipo == 1;
             this.PageFooterBand4 = new Stimulsoft.Report.Components.StiPageFooterBand();
             this.PageFooterBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 0D, 27.7D, 0.5D);
             this.PageFooterBand4.Name = "PageFooterBand4";
@@ -1489,6 +1492,7 @@ namespace StiReports
             this.MargenVendedor.PageHeight = 21;
             this.MargenVendedor.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.MargenVendedor.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
+            this.MargenVendedor.BeforePrint += (sender, e) => ((Stimulsoft.Report.Components.StiComponent)sender).Enabled = this.tipo == 5;
             this.PageFooterBand5 = new Stimulsoft.Report.Components.StiPageFooterBand();
             this.PageFooterBand5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 0D, 27.7D, 0.5D);
             this.PageFooterBand5.Name = "PageFooterBand5";

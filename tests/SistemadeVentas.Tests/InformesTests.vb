@@ -180,13 +180,14 @@ Public Class InformesTests
     End Sub
 
     <Fact>
-    Public Sub MargenVentas_MuestraVentaCostoYMargenDelPeriodo()
+    Public Sub MargenVentas_MuestraVentaCostoYMargenDeCadaFamilia()
         Using bd As New BaseDemo()
+            ' the screen's first grouping, by family: one row per family and the report's total
             Dim texto = Imprimir(bd, "FrmMargenVentas")
-            Assert.Contains("TOTAL INFORME", texto)
-            ' sales 175.000, cost 99.600: margin 75.400
-            Assert.Contains("175.000", texto)
-            Assert.Contains("75.400", texto)
+            Assert.StartsWith("Margen de Ventas" & vbLf & "Informe Margen de Ventas", texto)
+            ' family 01 HERRAMIENTAS: sales 175.000, cost 99.600, 31 units, margin 75.400 (43,09 % of the sales)
+            Assert.Contains("175000,00" & vbLf & "99600" & vbLf & "0" & vbLf & "31,0000" & vbLf & "175000,00" & vbLf & "75400" & vbLf & "01" & vbLf & "43,09%" & vbCrLf & vbLf & "HERRAMIENTAS", texto)
+            Assert.Contains("Total Informe", texto)
         End Using
     End Sub
 
