@@ -8,6 +8,11 @@ Public Class InformesMenuTests
     ' Informe's fixed fields (tipo or Coddoc) and the dialog's (today, every branch, client, seller ...),
     ' each where the report has it.
     Private Shared Function Paginas(ByVal bd As BaseDemo, ByVal archivo As String, ByVal tipo As Integer) As String
+        Return String.Join("|", Impresos(bd, archivo, tipo).Select(Function(t) CStr(t.Text)))
+    End Function
+
+    ''' <summary>The rendered texts of the report (StiText, with their place on the page).</summary>
+    Private Shared Function Impresos(ByVal bd As BaseDemo, ByVal archivo As String, ByVal tipo As Integer) As List(Of Object)
         ' A pooled connection may point at an earlier test's stand-in, stopped, whose port this one reuses.
         SqlClient.SqlConnection.ClearAllPools()
         Dim exe = bd.Nuevo("Registro").GetType().Assembly.Location
@@ -27,13 +32,13 @@ Public Class InformesMenuTests
         informe.Dictionary.Databases(0).ConnectionString = bd.StrCon
         informe.RequestParameters = False
         informe.Render()
-        Dim textos As New List(Of String)
+        Dim textos As New List(Of Object)
         For Each pagina In informe.RenderedPages
             For Each componente In pagina.Components
-                If componente.GetType().Name = "StiText" Then textos.Add(componente.Text)
+                If componente.GetType().Name = "StiText" Then textos.Add(componente)
             Next
         Next
-        Return String.Join("|", textos)
+        Return textos
     End Function
 
     <Theory>
@@ -47,6 +52,19 @@ Public Class InformesMenuTests
     Public Sub CadaInformeDelMenu_MuestraLasFilasDeLaBase(ByVal archivo As String, ByVal tipo As Integer, ByVal texto As String)
         Using bd As New BaseDemo()
             Assert.Contains(texto, Paginas(bd, archivo, tipo))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Informe19_LaUNegocioYElAnalisisDeUnaLineaBajoSusTitulos()
+        Using bd As New BaseDemo()
+            Dim textos = Impresos(bd, "VenDespachosPendientesArticulo", 1)
+            ' order 202's line, business unit 2 and analysis 1, read at the columns of its titles
+            Dim fila = textos.First(Function(t) t.Text = "202").ClientRectangle.Y
+            Dim valor = Function(titulo As String) textos.First(Function(t) t.ClientRectangle.X = textos.First(Function(c) c.Text = titulo).ClientRectangle.X AndAlso
+                                                                    t.ClientRectangle.Y > fila AndAlso t.ClientRectangle.Y < fila + 1).Text
+            Assert.Equal("2", valor("U.Neg."))
+            Assert.Equal("1", valor("Ana."))
         End Using
     End Sub
 
