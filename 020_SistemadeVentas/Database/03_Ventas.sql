@@ -442,8 +442,9 @@ WHERE p.coddoc = @tipo AND (@codigo = 0 OR p.unineg = @codigo)
 ORDER BY p.unineg, p.numdoc
 GO
 -- Sales lines by analysis and business unit (Informe 21): the lines of the sales documents between two
--- dates with their client; analysis, business unit, branch and client 0 mean all. libro '+' adds a line to the
--- report's totals, '-' (credit notes) subtracts it.
+-- dates with their client, in the order of the report's groups (business unit, then client); analysis,
+-- business unit, branch and client 0 mean all. libro '+' adds a line to the report's totals, '-' (credit
+-- notes) subtracts it.
 CREATE PROCEDURE sp_venEstadisticas @analisis int, @unineg int, @codsuc int, @fecini datetime, @fecfin datetime, @cliente int,
     @codloc int = 0, @codfam varchar(10) = '', @codsub varchar(10) = '', @codbus varchar(30) = ''
 AS
@@ -457,5 +458,5 @@ LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
 LEFT JOIN conUnidadNegocio u ON u.idUniNeg = e.unineg
 WHERE e.grudoc = 10 AND (@unineg = 0 OR e.unineg = @unineg) AND (@codsuc = 0 OR e.codsuc = @codsuc)
     AND (@cliente = 0 OR e.rutcte = @cliente) AND e.fecdoc >= @fecini AND e.fecdoc < DATEADD(day, 1, @fecfin)
-ORDER BY e.rutcte, e.numinv, l.numlin
+ORDER BY e.unineg, e.rutcte, e.numinv, l.numlin
 GO

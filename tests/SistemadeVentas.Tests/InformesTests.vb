@@ -261,7 +261,7 @@ Public Class InformesTests
     End Sub
 
     <Fact>
-    Public Sub VentasAnalisisPorCliente_ConElClienteDelDialogoEnTodos()
+    Public Sub VentasAnalisis_PorClienteYPorUNegocio()
         Using bd As New BaseDemo()
             ' the report's client field starts unset: the dialog offers 0, all clients
             Dim texto = Informe(bd, 21, 2)
@@ -270,6 +270,11 @@ Public Class InformesTests
             Assert.Contains("DISTRIBUIDORA SUR S.A.", texto)
             ' a client's net sales: FERRETERIA LOS ANDES LTDA's invoice 1001, 100.000
             Assert.Contains("FERRETERIA LOS ANDES LTDA" & vbLf & "100000", texto)
+            ' by business unit: each unit once, with its total, and the report's total
+            texto = Informe(bd, 21, 4)
+            Assert.Equal(1, texto.Split(vbLf).Count(Function(t) t = "1 - VENTAS"))
+            Assert.Contains("TOTAL U.NEGOCIOS VENTAS" & vbLf & "125000,00", texto)
+            Assert.Contains("TOTAL GENERAL " & vbLf & "175000,00", texto)
         End Using
     End Sub
 
