@@ -120,7 +120,10 @@ GO
 CREATE PROCEDURE sp_venRankClientes @codsuc int, @fecini datetime, @fecfin datetime, @cantidad int, @tipo bit,
     @unineg int = 0, @analisis int = 0
 AS
-SELECT TOP (@cantidad) e.rutcte, c.nomcte, c.digcte, COUNT(DISTINCT CONVERT(varchar, e.coddoc) + '-' + CONVERT(varchar, e.numinv)) AS totDoctos,
+SELECT TOP (@cantidad) e.rutcte, c.nomcte, c.digcte,
+    (SELECT COUNT(*) FROM venEncabezado x WHERE x.grudoc = 10 AND x.estado <> 9 AND x.rutcte = e.rutcte
+        AND CONVERT(date, x.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+        AND (@codsuc = 0 OR x.codsuc = @codsuc) AND (@unineg = 0 OR x.unineg = @unineg)) AS totDoctos,
     (SELECT SUM(x.neto + x.exento) FROM venEncabezado x WHERE x.grudoc = 10 AND x.estado <> 9 AND x.rutcte = e.rutcte
         AND CONVERT(date, x.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
         AND (@codsuc = 0 OR x.codsuc = @codsuc) AND (@unineg = 0 OR x.unineg = @unineg)) AS ventaTotal,

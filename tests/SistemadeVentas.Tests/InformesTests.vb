@@ -301,6 +301,8 @@ Public Class InformesTests
             ' each client's share of the total, 120.000 and 75.000 of 195.000
             Assert.Contains("61.54", texto)
             Assert.Contains("38.46", texto)
+            ' FERRETERIA LOS ANDES LTDA's documents: invoices 1001 and 1003
+            Assert.Contains("77111222 - 6" & vbLf & "2" & vbLf & "120.000,00", texto)
         End Using
     End Sub
 
