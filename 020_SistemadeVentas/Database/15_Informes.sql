@@ -140,7 +140,8 @@ ORDER BY CASE WHEN @tipo = 1 THEN ventaTotal ELSE -ventaTotal END
 GO
 -- Ventas por forma de pago (report 047, "Ventas del Día"): the sales documents between two dates with
 -- their payment condition, what is paid and the balance; 0 means any customer, SII type, condition,
--- seller.
+-- seller, and after them one row per payment form (codpag -2, the report's "RESUMEN FORMAS DE PAGO")
+-- with what the documents' payments (pvtPagos) add up to in it.
 CREATE PROCEDURE sp_venInformeVentasFPago @rut int, @tipodoc int, @formaPagDoc int, @condPag int, @vendedor int,
     @fecini datetime, @fecfin datetime, @condicion int
 AS
@@ -159,7 +160,18 @@ WHERE e.grudoc = 10 AND e.estado <> 9
     AND (@formaPagDoc = 0 OR e.codpag = @formaPagDoc)
     AND (@condPag = 0 OR e.codpag = @condPag)
     AND (@vendedor = 0 OR e.codven = @vendedor)
-ORDER BY e.fecdoc, e.numinv
+UNION ALL
+-- the same documents (the stand-in has no WITH to name them once), their payments summed by form
+SELECT NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 0, NULL, SUM(g.monto), 0, -2, f.nompag, NULL, NULL
+FROM pvtPagos g
+    INNER JOIN venEncabezado e ON e.grudoc = 10 AND e.codsii = g.tipdoc AND e.numinv = g.numdoc
+    INNER JOIN cobFormasPago f ON f.codpag = g.tipopago
+WHERE e.estado <> 9 AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
+    AND (@rut = 0 OR e.rutcte = @rut) AND (@tipodoc = 0 OR e.codsii = @tipodoc)
+    AND (@formaPagDoc = 0 OR e.codpag = @formaPagDoc) AND (@condPag = 0 OR e.codpag = @condPag)
+    AND (@vendedor = 0 OR e.codven = @vendedor)
+GROUP BY f.codpag, f.nompag
+ORDER BY fecdoc, numinv
 GO
 -- Estadística por vendedor (report 001): per seller, the quotes (cotNotaPedido coddoc 1), orders (coddoc 2)
 -- and sales documents between two dates, counted (tot*) and summed net (sum*); branch 0 = all.

@@ -377,7 +377,10 @@ namespace Stimulsoft.Report
                     }
                 foreach (var group in groups) group.InvokeRendering();
                 Line = r + 1;
-                data.InvokeRendering();
+                // a row that the band's conditions switch off (BeforePrint) adds nothing to the sums its Rendering feeds
+                var probe = data.CloneForRender();
+                probe.InvokeBeforePrint();
+                if (probe.Enabled) data.InvokeRendering();
                 PlaceBand(data, rowsTop);
                 int closed = r == rows.Count - 1 ? 0 : FirstChange(conditions[r], conditions[r + 1]);
                 for (int k = groups.Count - 1; k >= closed; k--)

@@ -244,6 +244,10 @@ Public Class InformesTests
             Assert.DoesNotContain("FE-1001", texto)
             ' a double click on a document's number opens that document
             Assert.Equal("501", folio)
+            ' every seller: the paid amounts of page 1 and, on page 2, the payments of the day's boletas by form
+            texto = Informe(bd, 37, 0)
+            Assert.Contains("TOTAL GENERAL " & vbLf & "240400,00" & vbLf & "190650", texto)
+            Assert.Contains("RESUMEN FORMAS DE PAGO" & vbLf & "EFECTIVO" & vbLf & "11900" & vbLf & "TARJETA DEBITO" & vbLf & "5950", texto)
         End Using
     End Sub
 
