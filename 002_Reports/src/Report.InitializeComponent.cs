@@ -537,7 +537,7 @@ namespace Reports
             this.RichText1.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.RichText1__GetValue);
             // Text6
             this.Text6 = new Stimulsoft.Report.Components.StiText();
-            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.5, 2.45, 0.5);
             this.Text6.Name = "Text6";
             this.Text6.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text6.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -773,6 +773,10 @@ namespace Reports
                     this.Text37,
                     this.RichText1,
                     this.Text6,
+                    this.ValorPie("TextIva", 0.0, "Monto_Iva_Documento"),
+                    this.ValorPie("TextNeto", 2.45, "Neto_Documento"),
+                    this.ValorPie("TextDescuento", 4.9, "Descuento_Documento"),
+                    this.ValorPie("TextTotal", 12.25, "Total_Documento"),
                     this.EndPointPrimitive10,
                     this.EndPointPrimitive11,
                     this.EndPointPrimitive12,
@@ -989,6 +993,22 @@ namespace Reports
             this.DataSources.Add(this.Encabezado);
             this.DataSources.Add(this.Detalle);
             this.DataSources.Add(this.Parametros);
+        }
+
+        /// <summary>
+        /// The value under a caption of the totals band (Pie) at x: the quote's header column columna, as
+        /// Text6 gives the sub-total under SUB-TOTAL.
+        /// </summary>
+        private Stimulsoft.Report.Components.StiText ValorPie(string nombre, double x, string columna)
+        {
+            var texto = new Stimulsoft.Report.Components.StiText();
+            texto.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(x, 0.5, 2.45, 0.5);
+            texto.Name = nombre;
+            texto.Font = new System.Drawing.Font("Arial", 8F);
+            texto.GetValue += (sender, e) => e.Value = ToString(sender, this.Encabezado[columna], true);
+            texto.Page = this.Page1;
+            texto.Parent = this.Pie;
+            return texto;
         }
     }
 }

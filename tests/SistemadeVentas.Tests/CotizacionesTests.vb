@@ -188,8 +188,10 @@ Public Class CotizacionesTests
             Assert.Contains("MARTILLO CARPINTERO 16 OZ", textos)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", textos)
             Assert.Contains("FERRETERIA LOS ANDES LTDA", textos)
-            ' the template's footer prints the subtotal
+            ' the template's footer prints the subtotal, and the quote's IVA and total
             Assert.Contains("12500", textos)
+            Assert.Contains("2375,00", textos)
+            Assert.Contains("14875,00", textos)
             visor.Close()
             frm.Close()
         End Using
