@@ -107,7 +107,7 @@ GO
 -- '0' (or 'Todas') means every list, family and subfamily.
 CREATE PROCEDURE sp_venInformeListaPrecios @Lista varchar(20), @Familia varchar(10), @SubFamilia varchar(10)
 AS
-SELECT a.codbus, a.codbar, a.nomart, l.codlis AS rf1, l.valor1, l.valorBruto1, l.valorBruto1 - l.valor1 AS IVA
+SELECT a.codbus, a.codbar, a.nomart, l.rf1, l.valor1, l.valorBruto1, l.valorBruto1 - l.valor1 AS IVA
 FROM venListaDetalleRango l
     INNER JOIN InvArticulos a ON a.codbus = l.codbus
 WHERE (@Lista IN ('', '0', 'Todas') OR CONVERT(varchar, l.codlis) = @Lista)

@@ -201,6 +201,8 @@ Public Class InformesTests
             Assert.Contains("Informe Lista de Precios", texto)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
             Assert.Contains("11.900,00", texto)
+            ' the quantity column is the first range's start (0), not the list's number (1)
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM" & vbLf & "0,00" & vbLf & "2.500,00", texto)
         End Using
     End Sub
 
