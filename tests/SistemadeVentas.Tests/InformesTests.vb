@@ -180,13 +180,14 @@ Public Class InformesTests
     End Sub
 
     <Fact>
-    Public Sub MargenVentas_MuestraVentaCostoYMargenDelPeriodo()
+    Public Sub MargenVentas_MuestraVentaCostoYMargenDeCadaFamilia()
         Using bd As New BaseDemo()
+            ' the screen's first grouping, by family: one row per family and the report's total
             Dim texto = Imprimir(bd, "FrmMargenVentas")
-            Assert.Contains("TOTAL INFORME", texto)
-            ' sales 175.000, cost 99.600: margin 75.400
-            Assert.Contains("175.000", texto)
-            Assert.Contains("75.400", texto)
+            Assert.StartsWith("Margen de Ventas" & vbLf & "Informe Margen de Ventas", texto)
+            ' family 01 HERRAMIENTAS: sales 175.000, cost 99.600, 31 units, margin 75.400 (43,09 % of the sales)
+            Assert.Contains("175000,00" & vbLf & "99600" & vbLf & "0" & vbLf & "31,0000" & vbLf & "175000,00" & vbLf & "75400" & vbLf & "01" & vbLf & "43,09%" & vbCrLf & vbLf & "HERRAMIENTAS", texto)
+            Assert.Contains("Total Informe", texto)
         End Using
     End Sub
 
@@ -200,6 +201,8 @@ Public Class InformesTests
             Assert.Contains("Informe Lista de Precios", texto)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
             Assert.Contains("11.900,00", texto)
+            ' the quantity column is the first range's start (0), not the list's number (1)
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM" & vbLf & "0,00" & vbLf & "2.500,00", texto)
         End Using
     End Sub
 
@@ -243,6 +246,10 @@ Public Class InformesTests
             Assert.DoesNotContain("FE-1001", texto)
             ' a double click on a document's number opens that document
             Assert.Equal("501", folio)
+            ' every seller: the paid amounts of page 1 and, on page 2, the payments of the day's boletas by form
+            texto = Informe(bd, 37, 0)
+            Assert.Contains("TOTAL GENERAL " & vbLf & "240400,00" & vbLf & "190650", texto)
+            Assert.Contains("RESUMEN FORMAS DE PAGO" & vbLf & "EFECTIVO" & vbLf & "11900" & vbLf & "TARJETA DEBITO" & vbLf & "5950", texto)
         End Using
     End Sub
 
@@ -260,7 +267,7 @@ Public Class InformesTests
     End Sub
 
     <Fact>
-    Public Sub VentasAnalisisPorCliente_ConElClienteDelDialogoEnTodos()
+    Public Sub VentasAnalisis_PorClienteYPorUNegocio()
         Using bd As New BaseDemo()
             ' the report's client field starts unset: the dialog offers 0, all clients
             Dim texto = Informe(bd, 21, 2)
@@ -269,6 +276,11 @@ Public Class InformesTests
             Assert.Contains("DISTRIBUIDORA SUR S.A.", texto)
             ' a client's net sales: FERRETERIA LOS ANDES LTDA's invoice 1001, 100.000
             Assert.Contains("FERRETERIA LOS ANDES LTDA" & vbLf & "100000", texto)
+            ' by business unit: each unit once, with its total, and the report's total
+            texto = Informe(bd, 21, 4)
+            Assert.Equal(1, texto.Split(vbLf).Count(Function(t) t = "1 - VENTAS"))
+            Assert.Contains("TOTAL U.NEGOCIOS VENTAS" & vbLf & "125000,00", texto)
+            Assert.Contains("TOTAL GENERAL " & vbLf & "175000,00", texto)
         End Using
     End Sub
 
@@ -295,6 +307,8 @@ Public Class InformesTests
             ' each client's share of the total, 120.000 and 75.000 of 195.000
             Assert.Contains("61.54", texto)
             Assert.Contains("38.46", texto)
+            ' FERRETERIA LOS ANDES LTDA's documents: invoices 1001 and 1003
+            Assert.Contains("77111222 - 6" & vbLf & "2" & vbLf & "120.000,00", texto)
         End Using
     End Sub
 
