@@ -328,7 +328,7 @@ namespace StiReports
             // The distinct key combines coddoc, the constant and numinv. Text70_CountDistinct uses
             // the identical expression, so change both together or the two document counts will
             // stop agreeing.
-            Text28_CountDistinct.CalcItem((sp_venEstadistica_Analisis.coddoc & 45 & sp_venEstadistica_Analisis.numinv));
+            Text28_CountDistinct.CalcItem((sp_venEstadistica_Analisis.coddoc + "-" + sp_venEstadistica_Analisis.numinv));
             // Quantity is summed for every row whatever its libro, unlike pretot, so deducted rows
             // still add to the quantity.
             Text106_Sum.CalcItem(sp_venEstadistica_Analisis.cantidad);
@@ -454,7 +454,7 @@ namespace StiReports
                 Text67_Sum2.CalcItem(sp_venEstadistica_Analisis.pretot);
             }
             // Must stay identical to the key used for Text28_CountDistinct.
-            Text70_CountDistinct.CalcItem((sp_venEstadistica_Analisis.coddoc & 45 & sp_venEstadistica_Analisis.numinv));
+            Text70_CountDistinct.CalcItem((sp_venEstadistica_Analisis.coddoc + "-" + sp_venEstadistica_Analisis.numinv));
             // Summed for every row regardless of libro, as with Text106_Sum.
             Text63_Sum.CalcItem(sp_venEstadistica_Analisis.cantidad);
         }

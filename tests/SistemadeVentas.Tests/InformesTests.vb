@@ -276,6 +276,8 @@ Public Class InformesTests
             Assert.Contains("DISTRIBUIDORA SUR S.A.", texto)
             ' a client's net sales: FERRETERIA LOS ANDES LTDA's invoice 1001, 100.000
             Assert.Contains("FERRETERIA LOS ANDES LTDA" & vbLf & "100000", texto)
+            ' its documents counted one by one: DISTRIBUIDORA SUR S.A.'s 501 and 1002
+            Assert.Contains("DISTRIBUIDORA SUR S.A." & vbLf & "75000,00" & vbLf & "2" & vbLf, texto)
             ' by business unit: each unit once, with its total, and the report's total
             texto = Informe(bd, 21, 4)
             Assert.Equal(1, texto.Split(vbLf).Count(Function(t) t = "1 - VENTAS"))
