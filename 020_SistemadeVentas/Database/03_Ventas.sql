@@ -122,7 +122,7 @@ AS
 SELECT n.numdoc, n.vale AS Vale, n.tipoVenta, n.referencias,
     CASE n.estado WHEN 0 THEN 'PENDIENTE' WHEN 1 THEN 'ENTREGADO' ELSE 'CERRADO' END AS Estadoped,
     n.cotizacion AS Cotizacion, n.orden_compra, n.fecha_ingreso, n.fecha_Validez, n.cliente AS RutCliente, n.nomcte,
-    n.plazo_entrega, n.subtotal, n.descuento, n.mon_exento, n.neto AS Neto, n.mon_iva, n.totimpadi, n.precio, v.nomven, n.login, n.url
+    n.plazo_entrega, n.subtotal, n.descuento, n.mon_exento, n.neto AS Neto, n.mon_iva, n.totimpadi, n.precio, v.nomven, n.login, n.url, n.origen
 FROM cotNotaPedido AS n
     LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
 WHERE n.coddoc = @coddoc AND CONVERT(date, n.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)

@@ -34,18 +34,37 @@ Public Class GrillasVentasTests
     Public Sub Pedidos_PendientesYEntregadosDeHoy()
         Using bd As New BaseDemo()
             Dim ped = bd.Nuevo("ClsPedido")
-            Dim filtro = Function(estado As Integer, vendedor As String)
-                             Dim p As New Collections.Generic.Dictionary(Of String, String)
-                             p("FecIni") = Date.Now : p("FecFin") = Date.Now
-                             p("Rut") = 0 : p("CodDoc") = 2 : p("login") = "*" : p("analisis") = 0 : p("unineg") = 0
-                             p("codloc") = 0 : p("tipoVenta") = -1 : p("Estado") = estado : p("Fecha_Validez") = ""
-                             p("Vendedor") = vendedor : p("numOrdenCompra") = "" : p("numPedido") = "0"
-                             Return p
-                         End Function
-            Assert.Equal("202,201", Numeros(ped.Lista_Pedidos(filtro(0, "0"), "")))
-            Assert.Equal("201", Numeros(ped.Lista_Pedidos(filtro(3, "0"), "")))
-            Assert.Equal("202", Numeros(ped.Lista_Pedidos(filtro(2, "0"), "")))
-            Assert.Equal("202", Numeros(ped.Lista_Pedidos(filtro(0, "1"), "")))
+            Assert.Equal("202,201", Numeros(ped.Lista_Pedidos(FiltroPedidos(0, "0"), "")))
+            Assert.Equal("201", Numeros(ped.Lista_Pedidos(FiltroPedidos(3, "0"), "")))
+            Assert.Equal("202", Numeros(ped.Lista_Pedidos(FiltroPedidos(2, "0"), "")))
+            Assert.Equal("202", Numeros(ped.Lista_Pedidos(FiltroPedidos(0, "1"), "")))
+        End Using
+    End Sub
+
+    ''' <summary>Today's orders of the tab estado and the seller as Filtrar_Cot asks for them.</summary>
+    Private Shared Function FiltroPedidos(ByVal estado As Integer, ByVal vendedor As String) As Collections.Generic.Dictionary(Of String, String)
+        Dim p As New Collections.Generic.Dictionary(Of String, String)
+        p("FecIni") = Date.Now : p("FecFin") = Date.Now
+        p("Rut") = 0 : p("CodDoc") = 2 : p("login") = "*" : p("analisis") = 0 : p("unineg") = 0
+        p("codloc") = 0 : p("tipoVenta") = -1 : p("Estado") = estado : p("Fecha_Validez") = ""
+        p("Vendedor") = vendedor : p("numOrdenCompra") = "" : p("numPedido") = "0"
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub PedidosEmitidos_DobleClicAbreElPedido()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(Sub()
+                Dim menu = bd.Formulario("FrmMenuPrincipal")
+                Dim campos = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+                ' The grid as Filtrar_Cot fills it; a double click on order 201's row opens that order.
+                Dim grilla = menu.GetType().GetProperty("DgvListaPedidos", campos).GetValue(menu)
+                grilla.DataSource = bd.Nuevo("ClsPedido").Lista_Pedidos(FiltroPedidos(0, "0"), "").Tables(0)
+                menu.GetType().GetMethod("DgvListaPedidos_CellDoubleClick", campos).Invoke(menu, {grilla, New Windows.Forms.DataGridViewCellEventArgs(0, 1)})
+                Dim pedido = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.Name = "FrmNotaPedido")
+                Assert.Equal("201", pedido.Controls.Find("txtNuminv", True)(0).Text)
+                pedido.Close()
+            End Sub)
         End Using
     End Sub
 
