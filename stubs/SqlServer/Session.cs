@@ -586,12 +586,14 @@ namespace SqlServer
                     string p = formal[k];
                     if (!scope.Vars.ContainsKey(p))
                         throw new TsqlException(201, "Procedure or function '" + name + "' expects parameter '@" + p + "', which was not supplied.");
-                    // numbers, bits and dates take the parameter's declared type, as SQL Server converts them
+                    // numbers, bits and dates take the parameter's declared type, as SQL Server converts them; so
+                    // does a number given for a character parameter (0 for a varchar is '0')
                     var d = decls[k];
                     int typeAt = d.Count > 2 && d[1].Is("AS") ? 2 : 1;
                     string type = typeAt < d.Count ? d[typeAt].Text : "";
                     if (typeAt + 1 < d.Count && d[typeAt + 1].IsOp("(")) type += string.Concat(d.Skip(typeAt + 1).TakeWhile(x => !x.IsOp(")")).Select(x => x.Text)) + ")";
-                    if (scope.Vars[p] != null && Regex.IsMatch(type, @"^(int|bigint|smallint|tinyint|bit|decimal|numeric|money|smallmoney|float|real|datetime|smalldatetime|datetime2|date)\b", RegexOptions.IgnoreCase))
+                    if (scope.Vars[p] != null && (Regex.IsMatch(type, @"^(int|bigint|smallint|tinyint|bit|decimal|numeric|money|smallmoney|float|real|datetime|smalldatetime|datetime2|date)\b", RegexOptions.IgnoreCase)
+                        || (scope.Vars[p] is long || scope.Vars[p] is double) && Regex.IsMatch(type, @"^n?(var)?char\b", RegexOptions.IgnoreCase)))
                         scope.Vars[p] = Values.ConvertTo(type, scope.Vars[p], -1);
                 }
                 if (++depth > 32) throw new TsqlException(217, "Maximum stored procedure nesting level exceeded (limit 32).");

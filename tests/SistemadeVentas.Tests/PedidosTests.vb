@@ -100,8 +100,17 @@ Public Class PedidosTests
     Public Sub NotaPedido_DesdeCotizacionTomaSusLineasYLaAcepta()
         Using bd As New BaseDemo()
             Dim f = Abrir(bd, "FrmNotaPedido")
-            Control(f, "TxtRut").Text = "77111222"
-            Assert.True(f.GetType().GetMethod("DesdeCotizacion").Invoke(f, {"101"}))
+            Control(f, "TxtRut").Text = "12345678"
+            ' "Desde Cotización" lists the client's pending quotes (101) in ayuDoctosCliente; a double click takes it
+            Dim listadas As Integer
+            Responder("ayuDoctosCliente", Sub(d)
+                                              Dim dgv As DataGridView = Control(d, "dgvAyuda")
+                                              listadas = dgv.Rows.Count
+                                              If listadas = 0 Then d.Close() Else d.GetType().GetMethod("dgvAyuda_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                                  Invoke(d, {dgv, New DataGridViewCellEventArgs(0, 0)})
+                                          End Sub)
+            CType(Control(f, "BtnCotizacion"), Button).PerformClick()
+            Assert.Equal(1, listadas)
             Assert.True(GrabarPedido(f))
             f.Close()
             Assert.Equal(101, CInt(Valor(bd, "SELECT cotizacion FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 203")))
