@@ -385,6 +385,8 @@ Public Class FrmCotizacion
             Cotizacion.imp_base = CDec(fila("imp_base")).ToString(Inv)
             Cotizacion.imp_variable = CDec(fila("imp_variable")).ToString(Inv)
             Cotizacion.preunibruto = Math.Round(CDec(fila("precio")) * (1 + poriva / 100), 2).ToString(Inv)
+            ' the quote's date as the lines' delivery date, by which Cotizaciones por Artículo lists them
+            Cotizacion.fechaentrega = DtpFecha.Value.ToString("yyyyMMdd")
             Cotizacion.Grabar_Detalle()
         Next
         existe = True

@@ -320,8 +320,14 @@ Public Class PedidosTests
             Assert.DoesNotContain("DESTORNILLADOR PALETA 6 MM", pendientes)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmInformePedidos"))
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmPedidosporArticulo", 2))
-            ' by article from quotes: quote 101's hammers
-            Assert.Contains("MARTILLO CARPINTERO 16 OZ", Informe(bd, "FrmPedidosporArticulo", 1))
+            ' by article from quotes: a quote of screwdrivers made in FrmCotizacion, listed by its lines' delivery date
+            Dim cot = Abrir(bd, "FrmCotizacion")
+            Control(cot, "TxtRut").Text = "77111222"
+            cot.GetType().GetMethod("AgregaArticulo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cot, {"0101002"})
+            Responder("FrmNumeroDoctoCot", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
+            CType(Control(cot, "BtnGrabar"), Button).PerformClick()
+            cot.Close()
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmPedidosporArticulo", 1))
             ' the year's accumulated sales (sp_venVentasAcumuladas, the procedure of report 043 too)
             Assert.Contains("210.000", Informe(bd, "FrmResumenAnualPedidos"))
         End Using
