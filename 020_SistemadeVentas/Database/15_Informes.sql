@@ -9,9 +9,10 @@ UPDATE venEncabezado SET codven = 2 WHERE grudoc = 10 AND numinv = 501
 GO
 -- Matriz de ventas (report 043): @tipo 1 = one row per year from @periodo on, 2 = one row per seller
 -- of year @periodo; columns 1..12 = net sales of each month, months after @mes left at 0 (0 = the whole year).
--- 0 means any branch, business unit, customer and (as the end of the range) any seller.
+-- 0 means any branch, business unit, customer and (as the end of the range) any seller. @pedidos 1 sums the
+-- orders (cotNotaPedido coddoc 2, by their date and local) instead: report 042, Resumen Anual de Pedidos.
 CREATE PROCEDURE sp_venVentasAcumuladas @tipo int, @periodo int, @mes int, @sucursal int, @unineg int,
-    @analisis int, @cliente int, @vendedorIni int, @vendedorFin int
+    @analisis int, @cliente int, @vendedorIni int, @vendedorFin int, @pedidos int = 0
 AS
 SELECT CASE WHEN @tipo = 1 THEN CONVERT(varchar, YEAR(e.fecdoc)) ELSE CONVERT(varchar, @periodo) END AS periodo,
     CONVERT(varchar, @mes) AS mes,
@@ -28,10 +29,10 @@ SELECT CASE WHEN @tipo = 1 THEN CONVERT(varchar, YEAR(e.fecdoc)) ELSE CONVERT(va
     SUM(CASE WHEN MONTH(e.fecdoc) = 10 THEN e.neto + e.exento ELSE 0 END) AS [10],
     SUM(CASE WHEN MONTH(e.fecdoc) = 11 THEN e.neto + e.exento ELSE 0 END) AS [11],
     SUM(CASE WHEN MONTH(e.fecdoc) = 12 THEN e.neto + e.exento ELSE 0 END) AS [12]
-FROM venEncabezado e
+FROM (SELECT fecdoc, neto, exento, codven, codsuc, unineg, rutcte FROM venEncabezado WHERE @pedidos = 0 AND grudoc = 10 AND estado <> 9
+    UNION ALL SELECT fecha_ingreso, neto, mon_exento, vendedor, codloc, unineg, cliente FROM cotNotaPedido WHERE @pedidos = 1 AND coddoc = 2) e
     LEFT JOIN venVendedores v ON v.codven = e.codven
-WHERE e.grudoc = 10 AND e.estado <> 9
-    AND ((@tipo = 1 AND YEAR(e.fecdoc) >= @periodo) OR (@tipo <> 1 AND YEAR(e.fecdoc) = @periodo))
+WHERE ((@tipo = 1 AND YEAR(e.fecdoc) >= @periodo) OR (@tipo <> 1 AND YEAR(e.fecdoc) = @periodo))
     AND (@mes = 0 OR MONTH(e.fecdoc) <= @mes)
     AND (@sucursal = 0 OR e.codsuc = @sucursal)
     AND (@unineg = 0 OR e.unineg = @unineg)

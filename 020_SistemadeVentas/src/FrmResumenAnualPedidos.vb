@@ -12,8 +12,17 @@ Public Class FrmResumenAnualPedidos
 
     Public Function Informe() As Stimulsoft.Report.StiReport
         Dim vendedor = CInt(CmbVendedor.SelectedValue)
-        Return FrmInformePedidos.MostrarInforme("VenResumenAnualPedidos", "Resumen Anual de Pedidos", New Dictionary(Of String, Object) From {
-            {"periodo", CInt(Val(TxtPeriodo.Text))}, {"cliente", CInt(Val(TxtCliente.Text))},
-            {"vendedorIni", vendedor}, {"vendedorFin", vendedor}})
+        Dim report = FrmMenuPrincipal.CargarInforme("VenResumenAnualPedidos")
+        If report Is Nothing Then Return Nothing
+        ' The report's two sources call the sales' sp_venVentasAcumuladas; its last argument, @pedidos 1, has it sum the orders.
+        For Each fuente As Stimulsoft.Report.Dictionary.StiSqlSource In report.Dictionary.DataSources.Cast(Of Object).Where(Function(d) d.Name.StartsWith("sp_venVentasAcumuladas"))
+            AddHandler fuente.Connecting, Sub() fuente.SqlCommand &= ", 1"
+        Next
+        report("periodo") = CInt(Val(TxtPeriodo.Text))
+        report("cliente") = CInt(Val(TxtCliente.Text))
+        report("vendedorIni") = vendedor
+        report("vendedorFin") = vendedor
+        FrmMenuPrincipal.MostrarInforme(report, "Resumen Anual de Pedidos")
+        Return report
     End Function
 End Class

@@ -328,8 +328,8 @@ Public Class PedidosTests
             CType(Control(cot, "BtnGrabar"), Button).PerformClick()
             cot.Close()
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmPedidosporArticulo", 1))
-            ' the year's accumulated sales (sp_venVentasAcumuladas, the procedure of report 043 too)
-            Assert.Contains("210.000", Informe(bd, "FrmResumenAnualPedidos"))
+            ' the year's orders, not its sales: 201's 50.000 + 202's 15.000 this month
+            Assert.Contains("65.000", Informe(bd, "FrmResumenAnualPedidos"))
         End Using
     End Sub
 
