@@ -411,14 +411,7 @@ Public Class FrmCotizacion
             Alerta_Msgbox("No se encontró el informe Cotizacion en " & IO.Path.GetDirectoryName(rutaInforme), "Cotización")
             Return
         End If
-        Dim report As Stimulsoft.Report.StiReport = Stimulsoft.Report.StiReport.GetReportFromAssembly(rutaInforme, False)
-        report.RegData(Cotizacion.Ds_Plantilla(1, CInt(CODDOC), CLng(txtNuminv.Text)))
-        report("Coddoc") = CLng(CODDOC)
-        report("Numdoc") = CLng(txtNuminv.Text)
-        report("RutEmpresa") = CInt(rutempresa)
-        report.ReportName = "Cotización " & txtNuminv.Text
-        report.RequestParameters = False
-        report.Render()
+        Dim report = Informe(CLng(txtNuminv.Text))
         Dim visor As New FrmVisorStimulsoft
         visor.StiViewerControl1.Localize()
         visor.Text = report.ReportName
@@ -426,4 +419,17 @@ Public Class FrmCotizacion
         visor.StiViewerControl1.Report = report
         visor.Show()
     End Sub
+
+    ''' <summary>Quote numdoc rendered through report 002, for the viewer and for the main window's bulk PDF of the quotes.</summary>
+    Public Shared Function Informe(ByVal numdoc As Long) As Stimulsoft.Report.StiReport
+        Dim report = Stimulsoft.Report.StiReport.GetReportFromAssembly(IO.Path.Combine(My.Application.Info.DirectoryPath, "Informes", "Cotizacion.dll"), False)
+        report.RegData(New ClsPedido(StrCon).Ds_Plantilla(1, CInt(CODDOC), numdoc))
+        report("Coddoc") = CLng(CODDOC)
+        report("Numdoc") = numdoc
+        report("RutEmpresa") = CInt(rutempresa)
+        report.ReportName = "Cotización " & numdoc
+        report.RequestParameters = False
+        report.Render(False)
+        Return report
+    End Function
 End Class

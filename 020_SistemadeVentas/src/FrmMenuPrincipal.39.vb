@@ -236,7 +236,7 @@ Partial Public Class FrmMenuPrincipal
                     ' becomes id.
                     tbDoc.Rows.Add(Row.Index, 1, Row.Cells("numdoc").Value)
                 Next
-                Dim pdf As String = String.Format("C:\\PrixusCotizaciones\\CotizacionesPdfBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd"))
+                Dim pdf As String = Path.Combine(carpetaCotizaciones, String.Format("CotizacionesPdfBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd")))
                 Directory.CreateDirectory(pdf)
                 If tbDoc.Rows.Count > 0 Then
                     Call ExecuteCommand(String.Format("explorer {0}", FormatPathToDos(pdf)))
@@ -245,7 +245,11 @@ Partial Public Class FrmMenuPrincipal
                 cancellationToken = cancellationTokenSource.Token
 
                 Await Task.Run(Sub()
-
+                                   ' Each quote's PDF through report 002, as FrmCotizacion prints it.
+                                   For Each dr As DataRow In tbDoc.Rows
+                                       FrmCotizacion.Informe(CLng(dr("numinv"))).ExportDocument(Stimulsoft.Report.StiExportFormat.Pdf, Path.Combine(pdf, $"Cotizacion {dr("numinv")}.pdf"))
+                                       If cancellationToken.IsCancellationRequested Then Exit For
+                                   Next
                                End Sub, cancellationToken)
                 If cancellationToken.IsCancellationRequested Then
                     MsgBox("Proceso de descarga de Cotización cancelado por el usuario.")

@@ -307,6 +307,8 @@ Module MdlVariables
     Public urlApiSync As String = If(Environment.GetEnvironmentVariable("VENTAS_API_SYNC"), "https://api.example")
     ''' <summary>The folder of the DTE bulk downloads (FrmMenuPrincipal.40).</summary>
     Public carpetaDte As String = If(Environment.GetEnvironmentVariable("VENTAS_CARPETA_DTE"), "C:\PrixusDTE")
+    ''' <summary>The folder of the quotes' bulk PDF download (FrmMenuPrincipal.39).</summary>
+    Public carpetaCotizaciones As String = If(Environment.GetEnvironmentVariable("VENTAS_CARPETA_COTIZACIONES"), "C:\PrixusCotizaciones")
     Public DesdeApiFac As Boolean = False
 
     Public cantidadExedeMax As Boolean

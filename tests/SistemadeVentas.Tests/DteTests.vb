@@ -1,6 +1,6 @@
 ''' <summary>
-''' The DTE screens (folio control, a DTE's SII state and history, RCOF, assignment) driven through
-''' their own members on the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb).
+''' The DTE screens (folio control, a DTE's SII state and history, RCOF, assignment) and the main window's
+''' bulk downloads, driven through their own members on the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb).
 ''' </summary>
 Public Class DteTests
 
@@ -129,6 +129,27 @@ Public Class DteTests
                                        Esperar(cola, Function() boton.Text = "Descargar PDF")
                                        Pdfs(bd, "DteSaldosPdfBackup")
                                    End Sub)
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DescargaMasivaCotizaciones_DosCotizacionesDeLaGrilla_SusPdfDelInforme002()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(BaseDemo.Raiz(), "stubs", "win32") & ":" & Environment.GetEnvironmentVariable("PATH"))
+                      bd.Variable("carpetaCotizaciones") = IO.Path.Combine(Datos(bd), "PrixusCotizaciones")
+                      Dim principal = bd.Formulario("FrmMenuPrincipal")
+                      Dim cola As New ColaDeMensajes()
+                      Threading.SynchronizationContext.SetSynchronizationContext(cola)
+                      Dim grilla As New Data.DataTable
+                      grilla.Columns.Add("numdoc") : grilla.Rows.Add("101") : grilla.Rows.Add("102")
+                      Campo(principal, "DgvListaCotizaciones").DataSource = grilla
+                      Dim boton = Pulsar(principal, "btnExportarCotPDF")
+                      Esperar(cola, Function() boton.Text = "Descargar PDF")
+                      Dim pdfs = IO.Directory.GetFiles(bd.Variable("carpetaCotizaciones"), "*.pdf", IO.SearchOption.AllDirectories)
+                      Assert.Equal({"Cotizacion 101.pdf", "Cotizacion 102.pdf"}, pdfs.Select(Function(f) IO.Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
+                      Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(pdfs(0)), 0, 4))
                   End Using
               End Sub)
     End Sub
