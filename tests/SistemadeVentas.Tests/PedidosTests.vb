@@ -100,8 +100,17 @@ Public Class PedidosTests
     Public Sub NotaPedido_DesdeCotizacionTomaSusLineasYLaAcepta()
         Using bd As New BaseDemo()
             Dim f = Abrir(bd, "FrmNotaPedido")
-            Control(f, "TxtRut").Text = "77111222"
-            Assert.True(f.GetType().GetMethod("DesdeCotizacion").Invoke(f, {"101"}))
+            Control(f, "TxtRut").Text = "12345678"
+            ' "Desde Cotización" lists the client's pending quotes (101) in ayuDoctosCliente; a double click takes it
+            Dim listadas As Integer
+            Responder("ayuDoctosCliente", Sub(d)
+                                              Dim dgv As DataGridView = Control(d, "dgvAyuda")
+                                              listadas = dgv.Rows.Count
+                                              If listadas = 0 Then d.Close() Else d.GetType().GetMethod("dgvAyuda_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                                  Invoke(d, {dgv, New DataGridViewCellEventArgs(0, 0)})
+                                          End Sub)
+            CType(Control(f, "BtnCotizacion"), Button).PerformClick()
+            Assert.Equal(1, listadas)
             Assert.True(GrabarPedido(f))
             f.Close()
             Assert.Equal(101, CInt(Valor(bd, "SELECT cotizacion FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 203")))
@@ -311,10 +320,16 @@ Public Class PedidosTests
             Assert.DoesNotContain("DESTORNILLADOR PALETA 6 MM", pendientes)
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmInformePedidos"))
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmPedidosporArticulo", 2))
-            ' by article from quotes: quote 101's hammers
-            Assert.Contains("MARTILLO CARPINTERO 16 OZ", Informe(bd, "FrmPedidosporArticulo", 1))
-            ' the year's accumulated sales (sp_venVentasAcumuladas, the procedure of report 043 too)
-            Assert.Contains("210.000", Informe(bd, "FrmResumenAnualPedidos"))
+            ' by article from quotes: a quote of screwdrivers made in FrmCotizacion, listed by its lines' delivery date
+            Dim cot = Abrir(bd, "FrmCotizacion")
+            Control(cot, "TxtRut").Text = "77111222"
+            cot.GetType().GetMethod("AgregaArticulo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cot, {"0101002"})
+            Responder("FrmNumeroDoctoCot", Sub(d) CType(Control(d, "BtnAceptar"), Button).PerformClick())
+            CType(Control(cot, "BtnGrabar"), Button).PerformClick()
+            cot.Close()
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM", Informe(bd, "FrmPedidosporArticulo", 1))
+            ' the year's orders, not its sales: 201's 50.000 + 202's 15.000 this month
+            Assert.Contains("65.000", Informe(bd, "FrmResumenAnualPedidos"))
         End Using
     End Sub
 
