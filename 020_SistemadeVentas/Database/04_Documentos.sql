@@ -375,7 +375,7 @@ CREATE PROCEDURE sp_venListadoDocumentos @grudoc int, @coddoc int, @fecini datet
     @flgimp varchar(1), @codloc int, @contab int, @puntoventa int, @codpag int, @login_id varchar(100),
     @login varchar(100), @vendedor int, @cajero int, @unineg varchar(20), @numdoc varchar(20), @origen int, @muestraCompra int
 AS
-SELECT e.grudoc, e.coddoc, e.codsii, s.alias_doc, e.numinv, e.numinv AS numinvini, e.numinvfin, e.numinv AS orden,
+SELECT e.grudoc, e.coddoc, v.nomdoc, e.codsii, s.alias_doc, e.numinv, e.numinv AS numinvini, e.numinvfin, e.numinv AS orden,
     e.fecdoc, e.fecven, CONVERT(varchar, e.rutcte) + '-' + c.digcte AS RutCliente, c.nomcte, e.comprobante, e.unineg,
     (SELECT COUNT(*) FROM venDetalle d WHERE d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv) AS Total_Lineas,
     e.subtotal, e.descuentos, e.exento, e.neto, e.iva, e.totimpadi, e.total AS Total, e.estado, e.estado_sii, e.estado_com,
@@ -383,6 +383,7 @@ SELECT e.grudoc, e.coddoc, e.codsii, s.alias_doc, e.numinv, e.numinv AS numinvin
 FROM venEncabezado e
     LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
     LEFT JOIN venDocumentosSii s ON s.codsii = e.codsii
+    LEFT JOIN VenDocumentos v ON v.grudoc = e.grudoc AND v.coddoc = e.coddoc
 WHERE e.grudoc = @grudoc
     AND (@coddoc = 0 OR e.coddoc = @coddoc)
     AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)

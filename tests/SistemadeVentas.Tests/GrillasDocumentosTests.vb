@@ -25,7 +25,14 @@ Public Class GrillasDocumentosTests
                 Assert.Contains("1001", emitidos)
                 Assert.Contains("501", emitidos)
                 Assert.DoesNotContain("1002", emitidos)
+                ' The row's DTE button reads its document's name (no url: nothing opens).
+                Dim lista = miembro("DgvListaDoc")
+                lista.GetType().GetMethod("OnCellContentClick", campos).Invoke(lista, {New System.Windows.Forms.DataGridViewCellEventArgs(lista.Columns("BotonWeb").Index, 0)})
 
+                miembro("txtDocumentosNumDocFiltro").Text = "1001"
+                pulsar("BtnFiltrarDoc")
+                Assert.Equal({"1001"}, grilla())
+                miembro("txtDocumentosNumDocFiltro").Text = ""
                 miembro("CheckContab").Checked = True
                 pulsar("BtnFiltrarDoc")
                 Assert.Empty(grilla())
