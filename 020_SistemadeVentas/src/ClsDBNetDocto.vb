@@ -17,6 +17,8 @@ Public Class ClsDBNetDocto
     Dim unaRegion As ClsRegion
     Dim unArticulo As Articulos
     Dim unUniMed As Unidades
+    ''' <summary>The form whose document is written (the caller sets it; FrmDocumentos below names this one).</summary>
+    Public FrmDocumentos As FrmDocumentos
     Private Declare Function MakeSureDirectoryPathExists Lib "imagehlp.dll" (ByVal lpPath As String) As Long
     ''' <summary>
     ''' Adds a trailing backslash because MakeSureDirectoryPathExists only creates folders up to the
@@ -50,6 +52,9 @@ Public Class ClsDBNetDocto
         ' "alremex" one; reordering these calls swaps their databases.
         oConexión.BDD_("ventas")
         Documentos = New ClsMDocumentos(StrCon)
+        unParametro = New ParametrosVen(StrCon)
+        unParametro.Leer()
+        unEncabezado = New ClsEncabezado(StrCon)
         oConexión.BDD_("alremex")
         unRegistro = New Registro(StrCon)
         If unRegistro.Leer Then

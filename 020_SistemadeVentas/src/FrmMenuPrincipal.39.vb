@@ -98,7 +98,7 @@ Partial Public Class FrmMenuPrincipal
             For Each Row As DataGridViewRow In DgvListaDoc.Rows
                 tbDoc.Rows.Add(Row.Index, Row.Cells("codsii").Value, Row.Cells("numinv").Value)
             Next
-            Dim xml As String = Path.Combine(carpetaDte, String.Format("DteEmitidosBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd")))
+            Dim xml As String = Path.Combine(carpetaDte, String.Format("DteEmitidosBackup_{0}_{1}", mdlEmpresa.Rut, Now.ToString("yyyyMMdd")))
             Await Task.Run(Sub()
                                ' Each document's signed XML from the DTE service, named tipo_folio.xml as the received ones; a
                                ' document the service does not hold is left out.
@@ -148,7 +148,7 @@ Partial Public Class FrmMenuPrincipal
                 Next
                 ' The folder name is Rut plus the date as yyyyMMdd, so repeated runs on the same
                 ' day write into the same folder.
-                Dim pdf As String = Path.Combine(carpetaDte, String.Format("DteEmitidosPdfBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd")))
+                Dim pdf As String = Path.Combine(carpetaDte, String.Format("DteEmitidosPdfBackup_{0}_{1}", mdlEmpresa.Rut, Now.ToString("yyyyMMdd")))
                 ' The folder is created even when no row qualifies. CreateDirectory does nothing
                 ' if the folder already exists, so runs on the same day share one folder.
                 Directory.CreateDirectory(pdf)
@@ -200,7 +200,7 @@ Partial Public Class FrmMenuPrincipal
             For Each Row As DataGridViewRow In dgvDocumRecib.Rows
                 tbDoc.Rows.Add(Row.Index, Row.Cells(dgvDocumRecibCodsii.Name).Value, Row.Cells(dgvDocumRecibFolio.Name).Value)
             Next
-            Dim xml As String = Path.Combine(carpetaDte, String.Format("DteRecibidosBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd")))
+            Dim xml As String = Path.Combine(carpetaDte, String.Format("DteRecibidosBackup_{0}_{1}", mdlEmpresa.Rut, Now.ToString("yyyyMMdd")))
             Await Task.Run(Sub()
                                Call New el With {.aod = xml, .aoe = tbDoc}.DescargarXmlCompras()
                            End Sub)
@@ -236,7 +236,7 @@ Partial Public Class FrmMenuPrincipal
                     ' becomes id.
                     tbDoc.Rows.Add(Row.Index, 1, Row.Cells("numdoc").Value)
                 Next
-                Dim pdf As String = String.Format("C:\\PrixusCotizaciones\\CotizacionesPdfBackup_{0}_{1}", Rut, Now.ToString("yyyyMMdd"))
+                Dim pdf As String = String.Format("C:\\PrixusCotizaciones\\CotizacionesPdfBackup_{0}_{1}", mdlEmpresa.Rut, Now.ToString("yyyyMMdd"))
                 Directory.CreateDirectory(pdf)
                 If tbDoc.Rows.Count > 0 Then
                     Call ExecuteCommand(String.Format("explorer {0}", FormatPathToDos(pdf)))

@@ -17,6 +17,26 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub OtrosEmisores_DBNetSignatureYAcepta_EscribenElArchivoDelDocumento()
+        ' Without in-house DTE the parameters' doctoelectronico chooses the writer; each writes into directorio1 (Signature
+        ' then notifies on the main window, so on a thread that may make it).
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      Dim carpeta = IO.Path.Combine(Datos(bd), "DteOtros")
+                      bd.Ejecutar("UPDATE VenParametros SET dteHab = 0, directorio1 = '" & carpeta & "'")
+                      bd.Variable("G_Acepta_Servidor") = "127.0.0.1" : bd.Variable("G_Acepta_Puerto") = "1" : bd.Variable("G_Acepta_Directorio") = carpeta
+                      For Each emisor In {"S:1005:033_NPG_FACAFE_1005.SPF", "A:1006:E77111222T33F1006.txt", "D:1004:E077111222T033F0000001004.txt"}
+                          Dim partes = emisor.Split(":"c)
+                          bd.Ejecutar("UPDATE VenParametros SET doctoelectronico = '" & partes(0) & "'")
+                          bd.Nuevo("ParametrosVen").GetType().GetMethod("InvalidarCacheParametros").Invoke(Nothing, Nothing)
+                          Emitir(bd, 1, partes(1))
+                          Assert.Contains(partes(1), IO.File.ReadAllText(IO.Path.Combine(carpeta, partes(2)), Text.Encoding.GetEncoding("ISO-8859-1")))
+                      Next
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ControlFolio_ArchivoSinRango_NoSeCarga()
         Using bd As New BaseDemo()
             Dim ruta = IO.Path.GetTempFileName()
@@ -288,11 +308,9 @@ Public Class DteTests
         Assert.True(listo())
     End Sub
 
-    ' Today's download folder prefijo_<rut>_<yyyyMMdd> under the test's DTE folder: the company's rut in the balance
-    ' grid's (40.vb), the global rut in the others' (39.vb names it Rut, which is MdlVariables.rut there).
+    ' Today's download folder prefijo_<company rut>_<yyyyMMdd> under the test's DTE folder.
     Private Shared Function Carpeta(ByVal bd As BaseDemo, ByVal prefijo As String) As String
-        Dim rut = If(prefijo = "DteSaldosPdfBackup", "76123456", CStr(bd.Variable("rut")))
-        Return IO.Path.Combine(Datos(bd), "PrixusDTE", prefijo & "_" & rut & "_" & Now.ToString("yyyyMMdd"))
+        Return IO.Path.Combine(Datos(bd), "PrixusDTE", prefijo & "_76123456_" & Now.ToString("yyyyMMdd"))
     End Function
 
     ' The PDFs of invoices 1004 and 1005 in today's folder prefijo.
