@@ -85,6 +85,8 @@ Partial Class FrmDocumentos
         Me.LblTotal = New DevComponents.DotNetBar.LabelX()
         Me.LblExento = New DevComponents.DotNetBar.LabelX()
         Me.LblImpAdi = New DevComponents.DotNetBar.LabelX()
+        Me.CmbMotivo = New System.Windows.Forms.ComboBox()
+        Me.LblMotivo = New DevComponents.DotNetBar.LabelX()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage2.SuspendLayout()
@@ -142,6 +144,8 @@ Partial Class FrmDocumentos
         Me.TabPage2.Controls.Add(Me.DgvReferencias)
         Me.TabPage2.Controls.Add(Me.BtnReferencias)
         Me.TabPage2.Controls.Add(Me.BtnLineasNC)
+        Me.TabPage2.Controls.Add(Me.LblMotivo)
+        Me.TabPage2.Controls.Add(Me.CmbMotivo)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Text = "Referencias"
         '
@@ -249,6 +253,22 @@ Partial Class FrmDocumentos
         Me.DgvReferencias.Name = "DgvReferencias"
         Me.DgvReferencias.Size = New System.Drawing.Size(560, 150)
         Me.DgvReferencias.TabIndex = 15
+        '
+        'LblMotivo
+        '
+        Me.LblMotivo.Location = New System.Drawing.Point(220, 173)
+        Me.LblMotivo.Name = "LblMotivo"
+        Me.LblMotivo.Size = New System.Drawing.Size(95, 20)
+        Me.LblMotivo.Text = "Motivo nota"
+        '
+        'CmbMotivo
+        '
+        Me.CmbMotivo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CmbMotivo.Items.AddRange(New Object() {"ANULA DOCUMENTO", "CORRIGE TEXTO", "CORRIGE MONTOS"})
+        Me.CmbMotivo.Location = New System.Drawing.Point(320, 172)
+        Me.CmbMotivo.Name = "CmbMotivo"
+        Me.CmbMotivo.Size = New System.Drawing.Size(200, 21)
+        Me.CmbMotivo.TabIndex = 49
         '
         'ColumnTipoRef
         '
@@ -682,4 +702,6 @@ Partial Class FrmDocumentos
     Friend WithEvents LblTotal As DevComponents.DotNetBar.LabelX
     Friend WithEvents LblExento As DevComponents.DotNetBar.LabelX
     Friend WithEvents LblImpAdi As DevComponents.DotNetBar.LabelX
+    Friend WithEvents CmbMotivo As System.Windows.Forms.ComboBox
+    Friend WithEvents LblMotivo As DevComponents.DotNetBar.LabelX
 End Class

@@ -71,6 +71,7 @@ Public Class DocumentosTests
             Campo(frm, "txtRutcte").Text = "77111222"
             frm.Consulta_Cte(False)
             Campo(frm, "DgvReferencias").Rows.Add("33", "1004", Date.Today.ToString("dd-MM-yyyy"))
+            Campo(frm, "CmbMotivo").SelectedIndex = 2
             Dim lineas = SaldoLineas(bd, "1004")
             lineas.Rows(0)("cantidadNC") = 1D
             frm.AgregarLineasNC(Ayuda(bd).InvokeMember("ConstruirLineasNC", Reflection.BindingFlags.InvokeMethod, Nothing, Nothing, {lineas}))
@@ -82,6 +83,7 @@ Public Class DocumentosTests
             Dim xml = Dte(bd, 61, 1)
             Assert.Equal("33", xml.GetElementsByTagName("TpoDocRef")(0).InnerText)
             Assert.Equal("1004", xml.GetElementsByTagName("FolioRef")(0).InnerText)
+            Assert.Equal("3 CORRIGE MONTOS", xml.GetElementsByTagName("CodRef")(0)?.InnerText & " " & xml.GetElementsByTagName("RazonRef")(0)?.InnerText)
             Assert.Equal("11900", xml.GetElementsByTagName("MntTotal")(0).InnerText)
             Assert.Equal(1D, Convert.ToDecimal(SaldoLineas(bd, "1004").Select("codbus = '0101001'").Single()("saldoCantidad")))
         End Using
@@ -228,6 +230,7 @@ Public Class DocumentosTests
             Dim datos = Windows.Forms.Application.OpenForms("DatosExportacion")
             Campo(datos, "CmbCodClauVenta").SelectedValue = 5
             Campo(datos, "TxtMarcas").Text = "FX-1"
+            Campo(datos, "TxtNombCiaTransp").Text = "NAVIERA SUR"
             datos.Close()
             Factura(frm, "1")
             Assert.Equal("5|FX-1", Valor(bd, "SELECT CONVERT(varchar, CodClauVenta) + '|' + Marcas FROM VenExportacionDatos WHERE codsii = 110 AND numinv = 1"))
@@ -236,7 +239,8 @@ Public Class DocumentosTests
             Dim xml = Dte(bd, 110, 1)
             Assert.True(Firmado(xml))
             Assert.Equal("Exportaciones", xml.DocumentElement.FirstChild.LocalName)
-            Assert.Equal("5|FX-1", xml.GetElementsByTagName("CodClauVenta")(0).InnerText & "|" & xml.GetElementsByTagName("Marcas")(0).InnerText)
+            Assert.Equal("5|FX-1|NAVIERA SUR", xml.GetElementsByTagName("CodClauVenta")(0).InnerText & "|" & xml.GetElementsByTagName("Marcas")(0).InnerText &
+                         "|" & xml.GetElementsByTagName("NomCiaTransp")(0)?.InnerText)
             Assert.Equal("30000", xml.GetElementsByTagName("MntTotal")(0).InnerText)
             Assert.Equal(2, xml.GetElementsByTagName("Detalle").Count)
         End Using
