@@ -321,6 +321,8 @@ Module MdlVariables
     Public userOffiline As String
     Public RutEmpresaOffiline As String
     Public DteOffiline As Boolean
+    ''' <summary>ElraRa's work folder (DTE_OFFLINE_CARPETA, as 023 reads it): offline DTEs go to its 0_Pendientes.</summary>
+    Public carpetaOffline As String = If(Environment.GetEnvironmentVariable("DTE_OFFLINE_CARPETA"), "C:\PeldarexDTE\Offline")
     ''' <summary>
     ''' This value is stored as the sistema column in Log. Insertar_Log and ConexionOK must use the
     ''' same value to find each other's rows.

@@ -3,6 +3,10 @@
 ''' </summary>
 Public Class OfflineDto
 
+    ''' <summary>The company's RUT and its database's connection string, encrypted (EncDec with DTE_OFFLINE_CLAVE).</summary>
+    Public Property A As String
+    Public Property B As String
+
     Public Property TipoDte As Integer
     Public Property Folio As String
     Public Property FechaEmision As DateTime

@@ -32,8 +32,31 @@ Public Class DteTests
                           Emitir(bd, 1, partes(1))
                           Assert.Contains(partes(1), IO.File.ReadAllText(IO.Path.Combine(carpeta, partes(2)), Text.Encoding.GetEncoding("ISO-8859-1")))
                       Next
+                      bd.Variable("G_Acepta_Servidor") = "" : bd.Variable("G_Acepta_Directorio") = ""
                   End Using
               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Offline_FacturaFirmadaSinEnviar_SuArchivoEnLosPendientesDeElraRa()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' As config.ini [DTE_PELDAREX] OFFLINE=1 and ElraRa's folder and key (DTE_OFFLINE_CARPETA, DTE_OFFLINE_CLAVE) give it.
+            Dim carpeta = IO.Path.Combine(Datos(bd), "Offline")
+            bd.Variable("DteOffiline") = True : bd.Variable("carpetaOffline") = carpeta
+            Environment.SetEnvironmentVariable("DTE_OFFLINE_CLAVE", "k")
+            Try
+                Emitir(bd, 1, "1007")
+            Finally
+                bd.Variable("DteOffiline") = False
+            End Try
+            Dim json = IO.File.ReadAllText(IO.Path.Combine(carpeta, "0_Pendientes", "76123456;1;33;1007"))
+            Dim campo = Function(n As String) Text.RegularExpressions.Regex.Match(json, """" & n & """: ""?([^"",\r\n]*)").Groups(1).Value
+            Dim cifrado As New EncDec.Clase_EncDec
+            cifrado.a("k")
+            Assert.Equal({"76123456", bd.Variable("StrCon"), "33", "1007"}, {cifrado.DecryptText(campo("A")), cifrado.DecryptText(campo("B")), campo("TipoDte"), campo("Folio")})
+            Assert.Contains("<Folio>1007</Folio>", IO.File.ReadAllText(campo("PathDte")))
+            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND folio = 1007"))
+        End Using
     End Sub
 
     <Fact>
