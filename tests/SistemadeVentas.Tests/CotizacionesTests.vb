@@ -211,6 +211,29 @@ Public Class CotizacionesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Oportunidades_MarcarUnaFilaHabilitaActividadYCotizar()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    ' what the window's Load sets up: the session's user, database and parameters
+                    For Each campo In {"unusuario:Usuarios", "myBD:BD", "ParametrosVen:ParametrosVen"}
+                        menu.GetType().GetField(campo.Split(":"c)(0), Flags).SetValue(menu, bd.Nuevo(campo.Split(":"c)(1)))
+                    Next
+                    Invocar(menu, "btnOportunidades_Click", Nothing, EventArgs.Empty)
+                    Dim grilla = Miembro(menu, "dgvListaOportunidades")
+                    Assert.False(Miembro(menu, "btnActividadOpor").Enabled)
+                    ' a click on the first row's check box, as the grid takes it from the mouse
+                    grilla.CurrentCell = grilla.Rows(0).Cells("check")
+                    Invocar(grilla, "OnCellContentClick", Celda(0, 0))
+                    Assert.True(Miembro(menu, "btnActividadOpor").Enabled)
+                    Assert.True(Miembro(menu, "btnCotizaOpor").Enabled)
+                    menu.Dispose()
+                End Sub)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Picks row <paramref name="fila"/> of AyuMaestrosCRM with a double click when it opens; its check of
     ''' the connection needs the program's own process, which the start sets.

@@ -10,6 +10,18 @@ namespace DevComponents.DotNetBar.Controls
     public class DataGridViewX : DataGridView
     {
         public bool HighlightSelectedColumnHeaders { get; set; }
+
+        /// <summary>
+        /// A click on a check box ticks it; the Windows grid then raises CurrentCellDirtyStateChanged, which a
+        /// handler uses to commit the tick and read the rows. Mono's grid ticks the box without raising it.
+        /// </summary>
+        protected override void OnCellContentClick(DataGridViewCellEventArgs e)
+        {
+            base.OnCellContentClick(e);
+            if (Type.GetType("Mono.Runtime") != null && CurrentCell is DataGridViewCheckBoxCell cell && !cell.ReadOnly
+                && cell.ColumnIndex == e.ColumnIndex && cell.RowIndex == e.RowIndex && IsCurrentCellInEditMode)
+                OnCurrentCellDirtyStateChanged(EventArgs.Empty);
+        }
     }
 
     public class BeforeCellPaintEventArgs : EventArgs
