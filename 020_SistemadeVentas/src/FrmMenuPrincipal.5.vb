@@ -539,7 +539,8 @@ Partial Public Class FrmMenuPrincipal
             Dim Paraselectproceso As String
             Try
                 Dim ListarioProcess As New List(Of Process)
-                For Each Pross As Process In Process.GetProcesses()
+                ' By name: under Mono, the name of a process that ends during a full listing cannot be read.
+                For Each Pross As Process In Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(ruta))
                     ' A path such as "C:\Addons\Stock.exe" matches ProcessName "Stock". The
                     ' comparison is case-sensitive.
                     If (Pross.ProcessName & ".exe" = IO.Path.GetFileName(ruta) = True) Then

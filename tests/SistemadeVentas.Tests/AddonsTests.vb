@@ -11,7 +11,7 @@ Public Class AddonsTests
             Dim carpeta = Path.Combine(Path.GetTempPath(), "addon-" & Guid.NewGuid().ToString("N"))
             Directory.CreateDirectory(carpeta)
             Dim programa = Path.Combine(carpeta, "addon.sh")
-            File.WriteAllText(programa, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & Path.Combine(carpeta, "args.txt") & """" & vbLf)
+            File.WriteAllText(programa, "#!/bin/sh" & vbLf & "echo ""$@"" >> """ & Path.Combine(carpeta, "args.txt") & """" & vbLf)
             Process.Start("chmod", "+x """ & programa & """").WaitForExit()
             Try
                 Dim menu As Object = Nothing
@@ -30,12 +30,18 @@ Public Class AddonsTests
                 Dim boton = menu.GetType().GetField("_ButtonItemAddon1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(menu)
                 Assert.Equal("Inventario", boton.Text)
 
-                menu.GetType().GetMethod("ButtonItemAddon1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {Nothing, EventArgs.Empty})
+                ' ten clicks while other processes start and end, as the listing of processes runs
+                Dim otros = Process.Start("sh", "-c ""while :; do /bin/true; done""")
+                For i = 1 To 10
+                    menu.GetType().GetMethod("ButtonItemAddon1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {Nothing, EventArgs.Empty})
+                Next
+                otros.Kill()
                 Dim args = Path.Combine(carpeta, "args.txt")
                 Dim limite = Date.Now.AddSeconds(20)
-                While Not File.Exists(args) AndAlso Date.Now < limite
+                While Not (File.Exists(args) AndAlso File.ReadAllLines(args).Length = 10) AndAlso Date.Now < limite
                     Threading.Thread.Sleep(200)
                 End While
+                Assert.Equal(10, File.ReadAllLines(args).Length)
                 Assert.StartsWith(CStr(bd.Variable("mi_Servidor")) & "&&&sa&&&", File.ReadAllText(args))
                 menu.Dispose()
             Finally
