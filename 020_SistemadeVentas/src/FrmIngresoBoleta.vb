@@ -76,8 +76,9 @@ Public Class FrmIngresoBoleta
     ''' <summary>Adds a line for the article; False when it was not added.</summary>
     ''' <remarks>precio 0 takes the article's price with VAT (the receipt's prices are gross).</remarks>
     Public Function AgregaLinea2(ByVal codbus As String, ByVal cantidad As Decimal, ByVal precio As Decimal, ByVal codestacionamiento As String) As Boolean
-        Dim articulo As New Articulos(StrCon) With {.codbus = codbus}
-        If cantidad <= 0 OrElse Not articulo.Leer(False) Then Return False
+        Dim articulo As New Articulos(StrCon)
+        ' By its search code, bar code or alternative code (sp_invArticulo_Leer mode 1).
+        If cantidad <= 0 OrElse Not articulo.LeerBus(codbus) Then Return False
         Dim fila = Lineas.NewRow()
         fila("codbus") = articulo.codbus
         fila("nomart") = articulo.nomart
@@ -98,15 +99,21 @@ Public Class FrmIngresoBoleta
     ''' the receipt is issued. False when the code is no pending voucher.
     ''' </summary>
     Public Function RescatarVale(ByVal codigobarras As String) As Boolean
-        Dim np = Valor("SELECT v.np FROM PvtVales AS v INNER JOIN cotNotaPedido AS c ON c.coddoc = 2 AND c.numdoc = v.np WHERE v.codigobarras = @codigo",
-                       New SqlParameter("@codigo", codigobarras))
-        If np Is Nothing OrElse IsDBNull(np) OrElse valesRescatados.Contains(CLng(np)) Then Return False
+        Dim np = NumeroVale(codigobarras)
+        If np Is Nothing OrElse valesRescatados.Contains(CLng(np)) Then Return False
         ' Its state follows from the references of the documents that invoiced it (a scale's voucher is saved with estado 1).
         Dim pedido As New ClsPedido(StrCon) With {.numdoc = CStr(np)}
         If pedido.ActualizaEstadoNP() <> 0 Then Return False
         AgregaLineasVale(CLng(np))
         valesRescatados.Add(CLng(np))
         Return True
+    End Function
+
+    ''' <summary>The order (PvtVales.np, cotNotaPedido coddoc 2) of the voucher with that bar code; Nothing when the code is no voucher.</summary>
+    Private Function NumeroVale(ByVal codigobarras As String) As Object
+        Dim np = Valor("SELECT v.np FROM PvtVales AS v INNER JOIN cotNotaPedido AS c ON c.coddoc = 2 AND c.numdoc = v.np WHERE v.codigobarras = @codigo",
+                       New SqlParameter("@codigo", codigobarras))
+        Return If(IsDBNull(np), Nothing, np)
     End Function
 
     ''' <summary>The lines of the voucher's order (cotNotaPedido coddoc 2) at their prices with VAT.</summary>
@@ -120,8 +127,12 @@ Public Class FrmIngresoBoleta
     ''' <summary>A bar code typed or read, with Enter: a voucher, or one unit of the article.</summary>
     Private Sub TxtCodigo_KeyDown(sender As Object, e As KeyEventArgs) Handles TxtCodigo.KeyDown
         If e.KeyCode <> Keys.Enter OrElse TxtCodigo.Text.Trim = "" Then Exit Sub
+        Dim vale = NumeroVale(TxtCodigo.Text.Trim)
         If RescatarVale(TxtCodigo.Text.Trim) Then
             Mensajes("Vale " & TxtCodigo.Text.Trim & " agregado", 0)
+        ElseIf vale IsNot Nothing Then
+            ' A voucher issued before, or already on this receipt: refused as the kiosk refuses it.
+            Mensajes("Error vale N° (" & CStr(vale) & "), " & If(valesRescatados.Contains(CLng(vale)), "ya está en la boleta.", "Ya fue emitido."), 1)
         ElseIf AgregaLinea2(TxtCodigo.Text.Trim, 1, 0, "") Then
             Mensajes("(1) Articulos Agregados", 0)
             FocoUltimaLinea()

@@ -6,23 +6,23 @@
 Public Class PuntoVentaTests
 
     <Fact>
-    Public Sub BoletaEfectivo_DosArticulos_GrabadaConPagoYVueltoImpresaYEnLaGrilla()
+    Public Sub BoletaEfectivo_DosArticulosPorCodigoDeBarras_GrabadaConPagoVueltoYDteConSusTotales()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim spool = Impresora(bd)
             Dim frm = Abrir(bd)
-            Assert.True(frm.AgregaLinea2("0101001", 1D, 0D, ""))
-            Assert.True(frm.AgregaLinea2("0101002", 2D, 0D, ""))
-            Assert.Equal("17850", DocumentosTests.Campo(frm, "TxtTotal").Text)
+            Leer(frm, "7800000000017")
+            Leer(frm, "7800000000024")
+            Assert.Equal("14875", DocumentosTests.Campo(frm, "TxtTotal").Text)
             DocumentosTests.Campo(frm, "TxtPago").Text = "20000"
             frm.Pagar()
 
             Assert.Equal("3003", DocumentosTests.Campo(frm, "txtNuminv").Text)
-            Assert.Equal("17850|15000|2850|S", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) + '|' + flgimp FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
+            Assert.Equal("14875|12500|2375|S", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) + '|' + flgimp FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
             Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venDetalle WHERE grudoc = 10 AND coddoc = 4 AND numinv = 3003"))
-            Assert.Equal("1|20000|2150|2", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) + '|' + CAST(idcierre AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Equal("1|20000|5125|2", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) + '|' + CAST(idcierre AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
             Dim ticket = IO.File.ReadAllText(spool)
             Assert.Contains("N° 3003", ticket)
-            Assert.Contains("VUELTO 2150", ticket)
+            Assert.Contains("VUELTO 5125", ticket)
             Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 39 AND folio = 3003"))
 
             Dim filtro As New Dictionary(Of String, String) From {
@@ -219,6 +219,8 @@ Public Class PuntoVentaTests
             Assert.Equal("5950", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
             Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
             Assert.False(caja.RescatarVale(codigo))
+            Leer(caja, codigo)
+            Assert.Contains("Ya fue emitido", CStr(DocumentosTests.Campo(caja, "LblMensaje").Text))
             ' A scale's voucher is saved with estado 1 but no document invoiced it yet: it is still pending.
             bd.Ejecutar("UPDATE cotNotaPedido SET estado = 1 WHERE coddoc = 2 AND numdoc = 201")
             Assert.True(caja.RescatarVale("2000000070011"))
@@ -282,6 +284,12 @@ Public Class PuntoVentaTests
         End While
         Return condicion()
     End Function
+
+    ''' <summary>A code typed or read by the scanner into the cash desk's code box, then Enter.</summary>
+    Private Shared Sub Leer(ByVal frm As Object, ByVal codigo As String)
+        DocumentosTests.Campo(frm, "TxtCodigo").Text = codigo
+        frm.GetType().GetMethod("TxtCodigo_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.Enter)})
+    End Sub
 
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
     Friend Shared Function Impresora(ByVal bd As BaseDemo) As String
