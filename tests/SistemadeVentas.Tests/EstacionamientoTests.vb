@@ -101,6 +101,7 @@ Public Class EstacionamientoTests
             Assert.Equal("1800|ESTACIONAMIENTO MINUTO|60", Valor(bd, "SELECT CAST(CAST(e.total AS int) AS varchar) + '|' + d.nomart + '|' + CAST(CAST(d.cantidad AS int) AS varchar) " &
                                                         "FROM venEncabezado AS e INNER JOIN venDetalle AS d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv WHERE e.codsii = 39 AND e.numinv = 3003"))
             Assert.Equal(3003L, Convert.ToInt64(Valor(bd, "SELECT numBoleta FROM venEstacionamiento WHERE codbar = 'X1'")))
+            Assert.Contains("<MntNeto>1513</MntNeto><MntExe>0</MntExe><TasaIVA>19</TasaIVA><IVA>287</IVA><MntTotal>1800</MntTotal>", CStr(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 39 AND folio = 3003")))
             Assert.Contains("N° 3003", IO.File.ReadAllText(spool))
 
             ' The plate's own list: 60 minutes at 20, held to its cap of 1000; found by its ticket's bar code.

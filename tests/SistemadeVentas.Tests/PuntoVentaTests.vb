@@ -23,7 +23,9 @@ Public Class PuntoVentaTests
             Dim ticket = IO.File.ReadAllText(spool)
             Assert.Contains("N° 3003", ticket)
             Assert.Contains("VUELTO 5125", ticket)
-            Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 39 AND folio = 3003"))
+            ' The DTE 39 carries the receipt's own totals: its prices include the VAT.
+            Assert.Contains("<MntNeto>12500</MntNeto><MntExe>0</MntExe><TasaIVA>19</TasaIVA><IVA>2375</IVA><MntTotal>14875</MntTotal>",
+                            DocumentosTests.Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 39 AND folio = 3003"))
 
             Dim filtro As New Dictionary(Of String, String) From {
                 {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"codloc", "0"}, {"FlgImp", ""},
