@@ -22,13 +22,16 @@ Public Class FrmIngresoBoleta
     Private ReadOnly valesRescatados As New List(Of Long)
     ''' <summary>The parking stay (venEstacionamiento.codEstacionamiento) that a line charges; its receipt number is written back on issue.</summary>
     Private estacionamiento As String = ""
+    ''' <summary>The promotion (pvtPromociones: tipo, idpromocion, descripcion, cantidad, porcentaje, monto) each article's lines get; Nothing when none was chosen.</summary>
+    Private ReadOnly promociones As New Dictionary(Of String, DataRow)
+    Private visor As FrmVisorPromociones
 
     Public Sub New()
         InitializeComponent()
         For Each c In "codbus nomart codfam codsub".Split(" "c)
             Lineas.Columns.Add(c, GetType(String))
         Next
-        For Each c In "cantidad preuni pretot".Split(" "c)
+        For Each c In "cantidad preuni descuento pretot".Split(" "c)
             Lineas.Columns.Add(c, GetType(Decimal)).DefaultValue = 0D
         Next
         Lineas.Columns.Add("exento", GetType(Integer)).DefaultValue = 0
@@ -40,7 +43,7 @@ Public Class FrmIngresoBoleta
         For Each c In "codfam codsub exento".Split(" "c)
             DgvDetalle.Columns(c).Visible = False
         Next
-        Dim titulos = {"codbus", "Código", "nomart", "Descripción", "cantidad", "Cantidad", "preuni", "Precio", "pretot", "Total"}
+        Dim titulos = {"codbus", "Código", "nomart", "Descripción", "cantidad", "Cantidad", "preuni", "Precio", "descuento", "Descuento", "pretot", "Total"}
         For i = 0 To titulos.Length - 1 Step 2
             DgvDetalle.Columns(titulos(i)).HeaderText = titulos(i + 1)
         Next
@@ -74,7 +77,7 @@ Public Class FrmIngresoBoleta
     End Sub
 
     ''' <summary>Adds a line for the article; False when it was not added.</summary>
-    ''' <remarks>precio 0 takes the article's price with VAT (the receipt's prices are gross).</remarks>
+    ''' <remarks>precio 0 takes the article's price with VAT (the receipt's prices are gross) and, on a receipt, its promotion.</remarks>
     Public Function AgregaLinea2(ByVal codbus As String, ByVal cantidad As Decimal, ByVal precio As Decimal, ByVal codestacionamiento As String) As Boolean
         Dim articulo As New Articulos(StrCon)
         ' By its search code, bar code or alternative code (sp_invArticulo_Leer mode 1).
@@ -88,10 +91,59 @@ Public Class FrmIngresoBoleta
         fila("cantidad") = cantidad
         fila("preuni") = If(precio > 0, precio, Math.Round(CDec(Val(articulo.precio)) * (100 + If(fila("exento") = 1, 0, CDec(Val(losParam.moniva)))) / 100, 0))
         Lineas.Rows.Add(fila)
+        If precio = 0 AndAlso Not NotaVenta Then AplicarPromocion(articulo)
         If Not String.IsNullOrEmpty(codestacionamiento) Then estacionamiento = codestacionamiento
         CalculaTotales()
         Return True
     End Function
+
+    ''' <summary>
+    ''' The article's active promotion (pvtPromociones of today; the article, its family or its subfamily in
+    ''' pvtPromocionesFiltro, tipofiltro 3, 1, 2) whose quantity the article's lines reach: each of them gets its
+    ''' percentage, or its amount a unit, as discount. FrmSeleccionDescuento chooses when more than one applies,
+    ''' once per article; coupons (tipo 1) wait for the client's coupon. FrmVisorPromociones shows the discounts.
+    ''' </summary>
+    Private Sub AplicarPromocion(ByVal articulo As Articulos)
+        Dim filas = Lineas.Rows.Cast(Of DataRow)().Where(Function(f) f("codbus").ToString = articulo.codbus).ToList
+        If Not promociones.ContainsKey(articulo.codbus) Then
+            Dim datos = FrmDocumentos.Tabla("SELECT DISTINCT p.tipo, p.idpromocion, p.descripcion, p.cantidad, p.porcentaje, p.monto FROM pvtPromociones AS p " &
+                "INNER JOIN pvtPromocionesFiltro AS f ON f.tipo = p.tipo AND f.idpromocion = p.idpromocion " &
+                "WHERE p.activo = 1 AND p.tipo <> 1 AND p.cantidad <= @cantidad AND p.fecini <= @ahora AND p.fecfin >= @hoy AND ((f.tipofiltro = 3 AND f.codbus = @codbus) " &
+                "OR (f.tipofiltro = 1 AND f.codfam = @codfam) OR (f.tipofiltro = 2 AND f.codfam = @codfam AND f.codsub = @codsub)) ORDER BY p.tipo, p.idpromocion",
+                New SqlParameter("@cantidad", filas.Sum(Function(f) CDec(f("cantidad")))), New SqlParameter("@ahora", Date.Now), New SqlParameter("@hoy", Date.Today),
+                New SqlParameter("@codbus", articulo.codbus), New SqlParameter("@codfam", articulo.codfam), New SqlParameter("@codsub", articulo.codsub))
+            If datos.Rows.Count = 0 Then Exit Sub
+            Dim elegida = datos.Rows(0)
+            If datos.Rows.Count > 1 Then
+                Using seleccion As New FrmSeleccionDescuento With {.datos = datos}
+                    elegida = If(seleccion.ShowDialog(Me) = DialogResult.OK, CType(seleccion.DgvDescuento.CurrentRow.DataBoundItem, DataRowView).Row, Nothing)
+                End Using
+            End If
+            promociones(articulo.codbus) = elegida
+        End If
+        Dim promocion = promociones(articulo.codbus)
+        If promocion Is Nothing Then Exit Sub
+        Dim bruto = filas.Sum(Function(f) CDec(f("cantidad")) * CDec(f("preuni")))
+        Dim total = Math.Min(bruto, Math.Round(If(CDec(promocion("porcentaje")) > 0, bruto * CDec(promocion("porcentaje")) / 100, filas.Sum(Function(f) CDec(f("cantidad"))) * CDec(promocion("monto"))), 0))
+        Dim resto = total
+        For Each f In filas
+            ' The article's discount shared among its lines by their amount; the last one takes what rounding leaves.
+            f("descuento") = If(f Is filas.Last OrElse bruto = 0, resto, Math.Round(total * CDec(f("cantidad")) * CDec(f("preuni")) / bruto, 0))
+            resto -= CDec(f("descuento"))
+        Next
+        If visor Is Nothing OrElse visor.IsDisposed Then
+            visor = New FrmVisorPromociones
+            visor.dgvdetalle.AllowUserToAddRows = False
+            visor.Show(Me)
+        End If
+        visor.dgvdetalle.Rows.Clear()
+        For i = 0 To Lineas.Rows.Count - 1
+            Dim f = Lineas.Rows(i)
+            If CDec(f("descuento")) > 0 Then visor.dgvdetalle.Rows.Add(i + 1, f("codbus"), f("nomart") & " - " & promociones(f("codbus").ToString)("descripcion").ToString, CInt(f("descuento")))
+        Next
+        Activate()
+        TxtCodigo.Focus()
+    End Sub
 
     ''' <summary>
     ''' A voucher read by its bar code (PvtVales.codigobarras) whose order (cotNotaPedido, coddoc 2) is still
@@ -152,10 +204,10 @@ Public Class FrmIngresoBoleta
         If DgvDetalle.Rows.Count > 0 Then DgvDetalle.CurrentCell = DgvDetalle.Rows(DgvDetalle.Rows.Count - 1).Cells("nomart")
     End Sub
 
-    ''' <summary>Each line's total and the receipt's; the VAT is included in the prices.</summary>
+    ''' <summary>Each line's total (less its promotion's discount) and the receipt's; the VAT is included in the prices.</summary>
     Private Sub CalculaTotales()
         For Each fila As DataRow In Lineas.Rows
-            fila("pretot") = Math.Round(CDec(fila("cantidad")) * CDec(fila("preuni")), 0)
+            fila("pretot") = Math.Round(CDec(fila("cantidad")) * CDec(fila("preuni")) - CDec(fila("descuento")), 0)
         Next
         TxtTotal.Text = Total.ToString("0")
     End Sub
@@ -326,7 +378,7 @@ Public Class FrmIngresoBoleta
                 .codfam = fila("codfam").ToString, .codsub = fila("codsub").ToString, .codart = "", .nomart = fila("nomart").ToString,
                 .codbus = fila("codbus").ToString, .coduni = "0", .cantidad = Num(fila("cantidad")), .salcan = Num(fila("cantidad")),
                 .unialt = "0", .canalt = "0", .preuni = Num(fila("preuni")), .pretot = Num(fila("pretot")), .codbod = "1", .boddes = "0",
-                .glolin = "", .costo = "0", .porcdescuento = "0", .descuento = "0", .porcadicional = "0", .adicional = "0", .codcen = "0",
+                .glolin = "", .costo = "0", .porcdescuento = "0", .descuento = Num(fila("descuento")), .porcadicional = "0", .adicional = "0", .codcen = "0",
                 .codana = "0", .tip_adicional = "0", .codloc = CStr(sucursal), .np = "0", .tipoexento = CInt(fila("exento"))}
             det.Grabar_Detalle()
         Next
@@ -350,6 +402,14 @@ Public Class FrmIngresoBoleta
             pedido.ActualizaEstadoNP()
         Next
         valesRescatados.Clear()
+        ' The promotions the receipt used, with their discount (pvtDetallePromociones).
+        For Each usada In Lineas.Rows.Cast(Of DataRow)().Where(Function(f) CDec(f("descuento")) > 0).GroupBy(Function(f) promociones(f("codbus").ToString))
+            Ejecutar("INSERT INTO pvtDetallePromociones (tipopromocion, idpromocion, tipdoc, numdoc, monto) VALUES (@tipo, @id, @tipdoc, @numdoc, @monto)",
+                     New SqlParameter("@tipo", usada.Key("tipo")), New SqlParameter("@id", usada.Key("idpromocion")), New SqlParameter("@tipdoc", CInt(enc.codsii)),
+                     New SqlParameter("@numdoc", CLng(folio)), New SqlParameter("@monto", usada.Sum(Function(f) CDec(f("descuento")))))
+        Next
+        promociones.Clear()
+        If visor IsNot Nothing Then visor.Close()
         If estacionamiento <> "" Then Ejecutar("UPDATE venEstacionamiento SET numBoleta = @folio WHERE codEstacionamiento = @cod",
                                                New SqlParameter("@folio", CLng(folio)), New SqlParameter("@cod", CInt(estacionamiento)))
         estacionamiento = ""
@@ -419,6 +479,7 @@ Public Class FrmIngresoBoleta
         t.AppendLine(CmbTipoBoleta.Text & " N° " & enc.numinv).AppendLine(enc.fecdoc.ToString("dd-MM-yyyy HH:mm"))
         For Each fila As DataRow In Lineas.Rows
             t.AppendLine(fila("nomart").ToString).AppendLine(CDec(fila("cantidad")).ToString("0.##") & " x " & CDec(fila("preuni")).ToString("0") & "  " & CDec(fila("pretot")).ToString("0"))
+            If CDec(fila("descuento")) > 0 Then t.AppendLine("DESCUENTO -" & CDec(fila("descuento")).ToString("0"))
         Next
         t.AppendLine("TOTAL " & enc.total).AppendLine("IVA INCLUIDO " & enc.iva)
         t.AppendLine(If(respuestaTbk = "", CmbFormaPago.Text, "TARJETA") & " " & recibido.ToString("0"))
@@ -453,7 +514,7 @@ Public Class FrmIngresoBoleta
         TxtRutCliente.Text = e.Rows(0)("rutcte").ToString
         ConsultaCliente()
         CmbVendedor.SelectedValue = CInt(Val(e.Rows(0)("codven").ToString))
-        For Each f As DataRow In FrmDocumentos.Tabla("SELECT d.codbus, d.nomart, d.codfam, d.codsub, d.cantidad, d.preuni, d.pretot, d.exento FROM venDetalle AS d " &
+        For Each f As DataRow In FrmDocumentos.Tabla("SELECT d.codbus, d.nomart, d.codfam, d.codsub, d.cantidad, d.preuni, d.descuento, d.pretot, d.exento FROM venDetalle AS d " &
                                        "INNER JOIN venEncabezado AS e ON e.grudoc = d.grudoc AND e.coddoc = d.coddoc AND e.numinv = d.numinv " &
                                        "WHERE e.grudoc = 10 AND e.codsii = @codsii AND e.numinv = @numinv ORDER BY d.numlin",
                                        New SqlParameter("@codsii", CInt(Val(codigo))), New SqlParameter("@numinv", CLng(Val(folio)))).Rows

@@ -141,8 +141,30 @@ Public Class PuntoVentaTests
             DocumentosTests.Campo(frm, "CmbFormaPago").SelectedValue = 2
             frm.Pagar()
             Assert.Equal("3003", DocumentosTests.Campo(frm, "txtNuminv").Text)
-            Assert.Equal("2|5950|0", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            ' The demo promotion VERANO: 10 % off two units.
+            Assert.Equal("2|5355|0", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Equal("VERANO|595", DocumentosTests.Valor(bd, "SELECT idpromocion + '|' + CAST(CAST(monto AS int) AS varchar) FROM pvtDetallePromociones WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Contains("DESCUENTO -595", IO.File.ReadAllText(spool))
             Assert.Contains("COMPROBANTE DE VENTA", IO.File.ReadAllText(spool))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Promociones_DosAplicables_ElegidaEnFrmSeleccionDescuentoUnaSolaPorFamilia()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' A second active promotion, on the family 01 of both demo articles: 500 off a unit from one unit.
+            bd.Ejecutar("INSERT INTO pvtPromociones (tipo, idpromocion, descripcion, fecini, fecfin, activo, cantidad, monto) VALUES (6, 'FAMILIA', 'PACK FAMILIA', GETDATE(), DATEADD(day, 1, GETDATE()), 1, 1, 500)")
+            bd.Ejecutar("INSERT INTO pvtPromocionesFiltro (tipo, idpromocion, tipofiltro, codfam) VALUES (6, 'FAMILIA', 1, '01')")
+            avisos.Respuestas("FrmSeleccionDescuento") = Sub(f)
+                                                             Dim grilla = CType(f.Controls("DgvDescuento"), Windows.Forms.DataGridView)
+                                                             grilla.CurrentCell = grilla.Rows(1).Cells(1)
+                                                             CType(f.Controls("BtnPagos"), Windows.Forms.Button).PerformClick()
+                                                         End Sub
+            Dim frm = Abrir(bd)
+            frm.AgregaLinea2("0101002", 2D, 0D, "")
+            Assert.Equal("4950", DocumentosTests.Campo(frm, "TxtTotal").Text)
+            frm.AgregaLinea2("0101001", 1D, 0D, "")
+            Assert.Equal("16350", DocumentosTests.Campo(frm, "TxtTotal").Text)
         End Using
     End Sub
 
