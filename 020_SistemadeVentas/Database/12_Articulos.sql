@@ -115,17 +115,17 @@ END
 INSERT INTO venListaPrecioHistorico (codlis, codbus, valor1, valorBruto1, fecha) VALUES (@codlis, @codbus, @precio, ROUND(@precio * 1.19, 0), GETDATE())
 GO
 -- The net price of @cantidad units: the range with the highest "from" quantity not above it (@desdeCero 1 = only
--- the ranges from 0); @origen is the caller's screen.
+-- the ranges from 0); @origen is the caller's screen, and 1 (the point of sale's price checkers) gets the gross price.
 CREATE PROCEDURE sp_venPreciorango @codlis int, @codbus varchar(30), @cantidad decimal(18,4), @origen int, @desdeCero int
 AS
 SELECT TOP 1 p.Precio FROM (
-    SELECT rf1 AS rf, valor1 AS Precio FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus
-    UNION ALL SELECT rf2, valor2 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor2 <> 0
-    UNION ALL SELECT rf3, valor3 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor3 <> 0
-    UNION ALL SELECT rf4, valor4 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor4 <> 0
-    UNION ALL SELECT rf5, valor5 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor5 <> 0
-    UNION ALL SELECT rf6, valor6 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor6 <> 0
-    UNION ALL SELECT rf7, valor7 FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor7 <> 0
+    SELECT rf1 AS rf, CASE WHEN @origen = 1 THEN valorBruto1 ELSE valor1 END AS Precio FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus
+    UNION ALL SELECT rf2, CASE WHEN @origen = 1 THEN valorBruto2 ELSE valor2 END FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor2 <> 0
+    UNION ALL SELECT rf3, CASE WHEN @origen = 1 THEN valorBruto3 ELSE valor3 END FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor3 <> 0
+    UNION ALL SELECT rf4, CASE WHEN @origen = 1 THEN valorBruto4 ELSE valor4 END FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor4 <> 0
+    UNION ALL SELECT rf5, CASE WHEN @origen = 1 THEN valorBruto5 ELSE valor5 END FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor5 <> 0
+    UNION ALL SELECT rf6, CASE WHEN @origen = 1 THEN valorBruto6 ELSE valor6 END FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor6 <> 0
+    UNION ALL SELECT rf7, CASE WHEN @origen = 1 THEN valorBruto7 ELSE valor7 END FROM venListaDetalleRango WHERE codlis = @codlis AND codbus = @codbus AND valor7 <> 0
 ) AS p
 WHERE p.rf <= @cantidad AND (@desdeCero = 0 OR p.rf = 0)
 ORDER BY p.rf DESC

@@ -169,6 +169,19 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
+    Public Sub ConsultaPrecios_ListaDeLaConfiguracionDemo_PrecioConIvaPorCodigoDeBarras()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("dirini") = IO.Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "config.ini")
+            Dim frm = bd.Formulario("FrmConsultaPrecios")
+            frm.Show()
+            DocumentosTests.Campo(frm, "TxtCodigo").Text = "7800000000017"
+            frm.GetType().GetMethod("TxtCodigo_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.KeyPressEventArgs(ChrW(13))})
+            Assert.Equal("$ 11.900", DocumentosTests.Campo(frm, "LblPrecio").Text)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ConceptoDeCaja_NuevoConElCodigoSiguiente_EdicionOK()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmClasificacionConceptos")
