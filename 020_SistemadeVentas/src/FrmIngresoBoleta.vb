@@ -24,6 +24,8 @@ Public Class FrmIngresoBoleta
     Private estacionamiento As String = ""
     ''' <summary>The promotion (pvtPromociones: tipo, idpromocion, descripcion, cantidad, porcentaje, monto) each article's lines get; Nothing when none was chosen.</summary>
     Private ReadOnly promociones As New Dictionary(Of String, DataRow)
+    ''' <summary>How many promotions applied to each article when its promotion was chosen.</summary>
+    Private ReadOnly ofrecidas As New Dictionary(Of String, Integer)
     Private visor As FrmVisorPromociones
 
     Public Sub New()
@@ -101,18 +103,19 @@ Public Class FrmIngresoBoleta
     ''' The article's active promotion (pvtPromociones of today; the article, its family or its subfamily in
     ''' pvtPromocionesFiltro, tipofiltro 3, 1, 2) whose quantity the article's lines reach: each of them gets its
     ''' percentage, or its amount a unit, as discount. FrmSeleccionDescuento chooses when more than one applies,
-    ''' once per article; coupons (tipo 1) wait for the client's coupon. FrmVisorPromociones shows the discounts.
+    ''' again only when more apply (a larger quantity); coupons (tipo 1) wait for the client's coupon.
+    ''' FrmVisorPromociones shows the discounts.
     ''' </summary>
     Private Sub AplicarPromocion(ByVal articulo As Articulos)
         Dim filas = Lineas.Rows.Cast(Of DataRow)().Where(Function(f) f("codbus").ToString = articulo.codbus).ToList
-        If Not promociones.ContainsKey(articulo.codbus) Then
-            Dim datos = FrmDocumentos.Tabla("SELECT DISTINCT p.tipo, p.idpromocion, p.descripcion, p.cantidad, p.porcentaje, p.monto FROM pvtPromociones AS p " &
-                "INNER JOIN pvtPromocionesFiltro AS f ON f.tipo = p.tipo AND f.idpromocion = p.idpromocion " &
-                "WHERE p.activo = 1 AND p.tipo <> 1 AND p.cantidad <= @cantidad AND p.fecini <= @ahora AND p.fecfin >= @hoy AND ((f.tipofiltro = 3 AND f.codbus = @codbus) " &
-                "OR (f.tipofiltro = 1 AND f.codfam = @codfam) OR (f.tipofiltro = 2 AND f.codfam = @codfam AND f.codsub = @codsub)) ORDER BY p.tipo, p.idpromocion",
-                New SqlParameter("@cantidad", filas.Sum(Function(f) CDec(f("cantidad")))), New SqlParameter("@ahora", Date.Now), New SqlParameter("@hoy", Date.Today),
-                New SqlParameter("@codbus", articulo.codbus), New SqlParameter("@codfam", articulo.codfam), New SqlParameter("@codsub", articulo.codsub))
-            If datos.Rows.Count = 0 Then Exit Sub
+        Dim datos = FrmDocumentos.Tabla("SELECT DISTINCT p.tipo, p.idpromocion, p.descripcion, p.cantidad, p.porcentaje, p.monto FROM pvtPromociones AS p " &
+            "INNER JOIN pvtPromocionesFiltro AS f ON f.tipo = p.tipo AND f.idpromocion = p.idpromocion " &
+            "WHERE p.activo = 1 AND p.tipo <> 1 AND p.cantidad <= @cantidad AND p.fecini <= @ahora AND p.fecfin >= @hoy AND ((f.tipofiltro = 3 AND f.codbus = @codbus) " &
+            "OR (f.tipofiltro = 1 AND f.codfam = @codfam) OR (f.tipofiltro = 2 AND f.codfam = @codfam AND f.codsub = @codsub)) ORDER BY p.tipo, p.idpromocion",
+            New SqlParameter("@cantidad", filas.Sum(Function(f) CDec(f("cantidad")))), New SqlParameter("@ahora", Date.Now), New SqlParameter("@hoy", Date.Today),
+            New SqlParameter("@codbus", articulo.codbus), New SqlParameter("@codfam", articulo.codfam), New SqlParameter("@codsub", articulo.codsub))
+        If datos.Rows.Count = 0 Then Exit Sub
+        If Not ofrecidas.ContainsKey(articulo.codbus) OrElse datos.Rows.Count > ofrecidas(articulo.codbus) Then
             Dim elegida = datos.Rows(0)
             If datos.Rows.Count > 1 Then
                 Using seleccion As New FrmSeleccionDescuento With {.datos = datos}
@@ -120,6 +123,7 @@ Public Class FrmIngresoBoleta
                 End Using
             End If
             promociones(articulo.codbus) = elegida
+            ofrecidas(articulo.codbus) = datos.Rows.Count
         End If
         Dim promocion = promociones(articulo.codbus)
         If promocion Is Nothing Then Exit Sub
@@ -409,6 +413,7 @@ Public Class FrmIngresoBoleta
                      New SqlParameter("@numdoc", CLng(folio)), New SqlParameter("@monto", usada.Sum(Function(f) CDec(f("descuento")))))
         Next
         promociones.Clear()
+        ofrecidas.Clear()
         If visor IsNot Nothing Then visor.Close()
         If estacionamiento <> "" Then Ejecutar("UPDATE venEstacionamiento SET numBoleta = @folio WHERE codEstacionamiento = @cod",
                                                New SqlParameter("@folio", CLng(folio)), New SqlParameter("@cod", CInt(estacionamiento)))

@@ -150,21 +150,24 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
-    Public Sub Promociones_DosAplicables_ElegidaEnFrmSeleccionDescuentoUnaSolaPorFamilia()
+    Public Sub Promociones_UnaAplicadaSolaYDosElegidasEnFrmSeleccionDescuento()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' A second active promotion, on the family 01 of both demo articles: 500 off a unit from one unit.
-            bd.Ejecutar("INSERT INTO pvtPromociones (tipo, idpromocion, descripcion, fecini, fecfin, activo, cantidad, monto) VALUES (6, 'FAMILIA', 'PACK FAMILIA', GETDATE(), DATEADD(day, 1, GETDATE()), 1, 1, 500)")
-            bd.Ejecutar("INSERT INTO pvtPromocionesFiltro (tipo, idpromocion, tipofiltro, codfam) VALUES (6, 'FAMILIA', 1, '01')")
+            bd.Ejecutar("INSERT INTO pvtPromociones (tipo, idpromocion, descripcion, fecini, fecfin, activo, cantidad, monto) VALUES (2, 'FAMILIA', 'FAMILIA 01', GETDATE(), DATEADD(day, 1, GETDATE()), 1, 1, 500)")
+            bd.Ejecutar("INSERT INTO pvtPromocionesFiltro (tipo, idpromocion, tipofiltro, codfam) VALUES (2, 'FAMILIA', 1, '01')")
             avisos.Respuestas("FrmSeleccionDescuento") = Sub(f)
                                                              Dim grilla = CType(f.Controls("DgvDescuento"), Windows.Forms.DataGridView)
                                                              grilla.CurrentCell = grilla.Rows(1).Cells(1)
                                                              CType(f.Controls("BtnPagos"), Windows.Forms.Button).PerformClick()
                                                          End Sub
             Dim frm = Abrir(bd)
-            frm.AgregaLinea2("0101002", 2D, 0D, "")
-            Assert.Equal("4950", DocumentosTests.Campo(frm, "TxtTotal").Text)
+            frm.AgregaLinea2("0101002", 1D, 0D, "")
+            Assert.Equal("2475", DocumentosTests.Campo(frm, "TxtTotal").Text)
+            ' The second unit reaches VERANO too: the second row of the choice.
+            frm.AgregaLinea2("0101002", 1D, 0D, "")
+            Assert.Equal("5355", DocumentosTests.Campo(frm, "TxtTotal").Text)
             frm.AgregaLinea2("0101001", 1D, 0D, "")
-            Assert.Equal("16350", DocumentosTests.Campo(frm, "TxtTotal").Text)
+            Assert.Equal("16755", DocumentosTests.Campo(frm, "TxtTotal").Text)
         End Using
     End Sub
 
