@@ -6,24 +6,26 @@
 Public Class PuntoVentaTests
 
     <Fact>
-    Public Sub BoletaEfectivo_DosArticulos_GrabadaConPagoYVueltoImpresaYEnLaGrilla()
+    Public Sub BoletaEfectivo_DosArticulosPorCodigoDeBarras_GrabadaConPagoVueltoYDteConSusTotales()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim spool = Impresora(bd)
             Dim frm = Abrir(bd)
-            Assert.True(frm.AgregaLinea2("0101001", 1D, 0D, ""))
-            Assert.True(frm.AgregaLinea2("0101002", 2D, 0D, ""))
-            Assert.Equal("17850", DocumentosTests.Campo(frm, "TxtTotal").Text)
+            Leer(frm, "7800000000017")
+            Leer(frm, "7800000000024")
+            Assert.Equal("14875", DocumentosTests.Campo(frm, "TxtTotal").Text)
             DocumentosTests.Campo(frm, "TxtPago").Text = "20000"
             frm.Pagar()
 
             Assert.Equal("3003", DocumentosTests.Campo(frm, "txtNuminv").Text)
-            Assert.Equal("17850|15000|2850|S", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) + '|' + flgimp FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
+            Assert.Equal("14875|12500|2375|S", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) + '|' + flgimp FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
             Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venDetalle WHERE grudoc = 10 AND coddoc = 4 AND numinv = 3003"))
-            Assert.Equal("1|20000|2150|2", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) + '|' + CAST(idcierre AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Equal("1|20000|5125|2", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) + '|' + CAST(idcierre AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
             Dim ticket = IO.File.ReadAllText(spool)
             Assert.Contains("N° 3003", ticket)
-            Assert.Contains("VUELTO 2150", ticket)
-            Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 39 AND folio = 3003"))
+            Assert.Contains("VUELTO 5125", ticket)
+            ' The DTE 39 carries the receipt's own totals: its prices include the VAT.
+            Assert.Contains("<MntNeto>12500</MntNeto><MntExe>0</MntExe><TasaIVA>19</TasaIVA><IVA>2375</IVA><MntTotal>14875</MntTotal>",
+                            DocumentosTests.Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 39 AND folio = 3003"))
 
             Dim filtro As New Dictionary(Of String, String) From {
                 {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"codloc", "0"}, {"FlgImp", ""},
@@ -139,8 +141,46 @@ Public Class PuntoVentaTests
             DocumentosTests.Campo(frm, "CmbFormaPago").SelectedValue = 2
             frm.Pagar()
             Assert.Equal("3003", DocumentosTests.Campo(frm, "txtNuminv").Text)
-            Assert.Equal("2|5950|0", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            ' The demo promotion VERANO: 10 % off two units.
+            Assert.Equal("2|5355|0", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Equal("VERANO|595", DocumentosTests.Valor(bd, "SELECT idpromocion + '|' + CAST(CAST(monto AS int) AS varchar) FROM pvtDetallePromociones WHERE tipdoc = 39 AND numdoc = 3003"))
+            Assert.Contains("DESCUENTO -595", IO.File.ReadAllText(spool))
             Assert.Contains("COMPROBANTE DE VENTA", IO.File.ReadAllText(spool))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Promociones_UnaAplicadaSolaYDosElegidasEnFrmSeleccionDescuento()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' A second active promotion, on the family 01 of both demo articles: 500 off a unit from one unit.
+            bd.Ejecutar("INSERT INTO pvtPromociones (tipo, idpromocion, descripcion, fecini, fecfin, activo, cantidad, monto) VALUES (2, 'FAMILIA', 'FAMILIA 01', GETDATE(), DATEADD(day, 1, GETDATE()), 1, 1, 500)")
+            bd.Ejecutar("INSERT INTO pvtPromocionesFiltro (tipo, idpromocion, tipofiltro, codfam) VALUES (2, 'FAMILIA', 1, '01')")
+            avisos.Respuestas("FrmSeleccionDescuento") = Sub(f)
+                                                             Dim grilla = CType(f.Controls("DgvDescuento"), Windows.Forms.DataGridView)
+                                                             grilla.CurrentCell = grilla.Rows(1).Cells(1)
+                                                             CType(f.Controls("BtnPagos"), Windows.Forms.Button).PerformClick()
+                                                         End Sub
+            Dim frm = Abrir(bd)
+            frm.AgregaLinea2("0101002", 1D, 0D, "")
+            Assert.Equal("2475", DocumentosTests.Campo(frm, "TxtTotal").Text)
+            ' The second unit reaches VERANO too: the second row of the choice.
+            frm.AgregaLinea2("0101002", 1D, 0D, "")
+            Assert.Equal("5355", DocumentosTests.Campo(frm, "TxtTotal").Text)
+            frm.AgregaLinea2("0101001", 1D, 0D, "")
+            Assert.Equal("16755", DocumentosTests.Campo(frm, "TxtTotal").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConsultaPrecios_ListaDeLaConfiguracionDemo_PrecioConIvaPorCodigoDeBarras()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("dirini") = IO.Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "config.ini")
+            Dim frm = bd.Formulario("FrmConsultaPrecios")
+            frm.Show()
+            DocumentosTests.Campo(frm, "TxtCodigo").Text = "7800000000017"
+            frm.GetType().GetMethod("TxtCodigo_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.KeyPressEventArgs(ChrW(13))})
+            Assert.Equal("$ 11.900", DocumentosTests.Campo(frm, "LblPrecio").Text)
+            frm.Close()
         End Using
     End Sub
 
@@ -219,6 +259,8 @@ Public Class PuntoVentaTests
             Assert.Equal("5950", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
             Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
             Assert.False(caja.RescatarVale(codigo))
+            Leer(caja, codigo)
+            Assert.Contains("Ya fue emitido", CStr(DocumentosTests.Campo(caja, "LblMensaje").Text))
             ' A scale's voucher is saved with estado 1 but no document invoiced it yet: it is still pending.
             bd.Ejecutar("UPDATE cotNotaPedido SET estado = 1 WHERE coddoc = 2 AND numdoc = 201")
             Assert.True(caja.RescatarVale("2000000070011"))
@@ -282,6 +324,12 @@ Public Class PuntoVentaTests
         End While
         Return condicion()
     End Function
+
+    ''' <summary>A code typed or read by the scanner into the cash desk's code box, then Enter.</summary>
+    Private Shared Sub Leer(ByVal frm As Object, ByVal codigo As String)
+        DocumentosTests.Campo(frm, "TxtCodigo").Text = codigo
+        frm.GetType().GetMethod("TxtCodigo_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.Enter)})
+    End Sub
 
     ''' <summary>The receipt printer as the spool file of the printing stand-in, in a folder of the test's own.</summary>
     Friend Shared Function Impresora(ByVal bd As BaseDemo) As String
