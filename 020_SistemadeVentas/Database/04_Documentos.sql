@@ -606,6 +606,16 @@ VALUES ('96555444-0', 33, 8001, GETDATE(), DATEADD(day, 30, GETDATE()), GETDATE(
 INSERT INTO xmlcompras_76123456 (rut_dv, tipo_sii, numdoc, fecha_emision, fecha_recepcion_sii, razon_social, exento, total, cant_item, estado_sii, dte_hash)
 VALUES ('77111222-6', 34, 310, GETDATE(), GETDATE(), 'Ferreteria Los Andes Ltda', 45000, 45000, 1, 16, 'd4e5f6')
 GO
+-- The company's DTEs with the state the SII gave each (written by the SII's tracking and 023 ElraRa, whose
+-- script 023_ElraRa/Database/ElraRa.sql has its other columns): what sp_venActualizarEstadosVenDte copies.
+CREATE TABLE xmlventas_76123456 (
+    tipo_sii int NOT NULL,
+    numdoc bigint NOT NULL,
+    estado_sii int NOT NULL,
+    trackid varchar(50) NULL,
+    PRIMARY KEY (tipo_sii, numdoc)
+)
+GO
 CREATE TABLE xmlcesion_76123456 (
     tipo_sii int NOT NULL,
     numdoc bigint NOT NULL,

@@ -5,14 +5,24 @@ GO
 -- A plain invoice on paper beside the electronic types (printed with report 027).
 INSERT INTO VenDocumentos (grudoc, coddoc, nomdoc, codsii) VALUES (10, 5, 'FACTURA', 30)
 GO
--- The signed DTE of each document, as clsIngresarDTE.GuardarDTE stores it.
+-- The signed DTE of each document (numinv = its folio), as clsIngresarDTE.GuardarDTE stores it with
+-- its PDF417 stamp (PNG) that clsImpresionDTE prints; estado_sii as sp_venActualizarEstadosVenDte copies it.
 CREATE TABLE VenDte (
     codsii int NOT NULL,
-    folio bigint NOT NULL,
+    numinv bigint NOT NULL,
     xml varchar(max) NOT NULL,
     fecha datetime NULL,
-    PRIMARY KEY (codsii, folio)
+    estado_sii int NOT NULL DEFAULT 0,
+    pdf417 varbinary(max) NULL,
+    PRIMARY KEY (codsii, numinv)
 )
+GO
+-- "Actualizar Estado SII": the SII states of the company's DTEs (facturas.xmlventas_<rut>) into VenDte and
+-- the documents the grids list.
+CREATE PROCEDURE sp_venActualizarEstadosVenDte @rut varchar(20)
+AS
+EXEC ('UPDATE venDTE SET estado_sii = x.estado_sii FROM facturas.dbo.[xmlventas_' + REPLACE(@rut, ']', ']]') + '] x WHERE x.tipo_sii = venDTE.codsii AND x.numdoc = venDTE.numinv')
+UPDATE venEncabezado SET estado_sii = d.estado_sii FROM venDTE d WHERE d.codsii = venEncabezado.codsii AND d.numinv = venEncabezado.numinv
 GO
 -- Folio authorizations (CAF XML) by SII code and folio range (clsEmitirDTE.ObtenerCaf).
 CREATE TABLE VENcaf (

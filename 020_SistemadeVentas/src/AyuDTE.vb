@@ -15,7 +15,7 @@ Public Class AyuDTE
         Using cn As New SqlClient.SqlConnection(StrCon)
             Dim cmd As New SqlClient.SqlCommand("SELECT s.nomsii, e.fecdoc, e.rutcte, c.nomcte, e.total, e.estado_sii, d.fecha FROM venEncabezado e " &
                 "LEFT JOIN venDocumentosSii s ON s.codsii = e.codsii LEFT JOIN conCtacte c ON c.rutcte = e.rutcte " &
-                "LEFT JOIN VenDte d ON d.codsii = e.codsii AND d.folio = e.numinv WHERE e.codsii = @codsii AND e.numinv = @folio", cn)
+                "LEFT JOIN VenDte d ON d.codsii = e.codsii AND d.numinv = e.numinv WHERE e.codsii = @codsii AND e.numinv = @folio", cn)
             cmd.Parameters.AddWithValue("@codsii", CInt(Val(tipoDte)))
             cmd.Parameters.AddWithValue("@folio", CLng(Val(folio)))
             cn.Open()

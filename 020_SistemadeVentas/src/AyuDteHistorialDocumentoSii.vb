@@ -13,7 +13,7 @@ Public Class AyuDteHistorialDocumentoSii
         Dim dt As New DataTable
         Using cn As New SqlClient.SqlConnection(StrCon)
             Dim cmd As New SqlClient.SqlCommand("SELECT fecdoc AS Fecha, 'Documento grabado' AS Evento, '' AS Detalle, 0 AS estado_sii, 0 AS estado_com FROM venEncabezado WHERE codsii = @codsii AND numinv = @folio " &
-                "UNION ALL SELECT fecha, 'DTE generado y firmado', '', 0, 0 FROM VenDte WHERE codsii = @codsii AND folio = @folio " &
+                "UNION ALL SELECT fecha, 'DTE generado y firmado', '', 0, 0 FROM VenDte WHERE codsii = @codsii AND numinv = @folio " &
                 "UNION ALL SELECT fecmod, 'Estado SII', '', estado_sii, 0 FROM venEncabezado WHERE codsii = @codsii AND numinv = @folio AND estado_sii > 0 " &
                 "UNION ALL SELECT fecmod, 'Respuesta del receptor', '', 0, estado_com FROM venEncabezado WHERE codsii = @codsii AND numinv = @folio AND estado_com > 0 " &
                 "UNION ALL SELECT r.fecdoc, 'Referenciado por ' + t.nomdoc, CAST(r.numinv AS varchar(20)), 0, 0 FROM venEncabezado r INNER JOIN VenDocumentos t ON t.grudoc = r.grudoc AND t.coddoc = r.coddoc " &

@@ -13,9 +13,9 @@ Public Class FrmControlFolio
 
     Public Sub Listar()
         Dim sql As String = "SELECT c.codsii AS Tipo, s.nomsii AS Documento, c.folini AS Desde, c.folfin AS Hasta, " &
-            "(SELECT COUNT(*) FROM VenDte d WHERE d.codsii = c.codsii AND d.folio BETWEEN c.folini AND c.folfin) AS Usados, " &
-            "(SELECT ISNULL(MAX(d.folio), 0) FROM VenDte d WHERE d.codsii = c.codsii AND d.folio BETWEEN c.folini AND c.folfin) AS Ultimo, " &
-            "c.folfin - c.folini + 1 - (SELECT COUNT(*) FROM VenDte d WHERE d.codsii = c.codsii AND d.folio BETWEEN c.folini AND c.folfin) AS Disponibles " &
+            "(SELECT COUNT(*) FROM VenDte d WHERE d.codsii = c.codsii AND d.numinv BETWEEN c.folini AND c.folfin) AS Usados, " &
+            "(SELECT ISNULL(MAX(d.numinv), 0) FROM VenDte d WHERE d.codsii = c.codsii AND d.numinv BETWEEN c.folini AND c.folfin) AS Ultimo, " &
+            "c.folfin - c.folini + 1 - (SELECT COUNT(*) FROM VenDte d WHERE d.codsii = c.codsii AND d.numinv BETWEEN c.folini AND c.folfin) AS Disponibles " &
             "FROM VENcaf c LEFT JOIN venDocumentosSii s ON s.codsii = c.codsii ORDER BY c.codsii, c.folini"
         Dim dt As New DataTable
         Using cn As New SqlClient.SqlConnection(StrCon)

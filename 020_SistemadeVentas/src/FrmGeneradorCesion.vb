@@ -42,7 +42,7 @@ Public Class FrmGeneradorCesion
             Dim dte As New Xml.XmlDocument With {.PreserveWhitespace = True}
             Dim estadoSii As Integer
             Using cn As New SqlClient.SqlConnection(StrCon)
-                Dim cmd As New SqlClient.SqlCommand("SELECT d.xml, e.estado_sii FROM VenDte d INNER JOIN venEncabezado e ON e.codsii = d.codsii AND e.numinv = d.folio WHERE d.codsii = @codsii AND d.folio = @folio", cn)
+                Dim cmd As New SqlClient.SqlCommand("SELECT d.xml, e.estado_sii FROM VenDte d INNER JOIN venEncabezado e ON e.codsii = d.codsii AND e.numinv = d.numinv WHERE d.codsii = @codsii AND d.numinv = @folio", cn)
                 cmd.Parameters.AddWithValue("@codsii", CInt(documento.Codsii))
                 cmd.Parameters.AddWithValue("@folio", CLng(documento.Numdoc))
                 cn.Open()

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Base of clsEmitirDTE: records a generated electronic document (DTE) in the company database
-''' (VenDte: SII code, folio and the signed XML), so it can be sent and printed later.
+''' (VenDte: SII code, folio (numinv) and the signed XML), so it can be sent and printed later.
 ''' </summary>
 Public Class clsIngresarDTE
 
@@ -16,7 +16,7 @@ Public Class clsIngresarDTE
         Dim folio As Long = CLng(idDoc.Elements().First(Function(e) e.Name.LocalName = "Folio").Value)
 
         Using cn As New SqlClient.SqlConnection(MdlVariables.StrCon)
-            Dim cmd As New SqlClient.SqlCommand("DELETE FROM VenDte WHERE codsii = @codsii AND folio = @folio; INSERT INTO VenDte (codsii, folio, xml, fecha) VALUES (@codsii, @folio, @xml, @fecha)", cn)
+            Dim cmd As New SqlClient.SqlCommand("DELETE FROM VenDte WHERE codsii = @codsii AND numinv = @folio; INSERT INTO VenDte (codsii, numinv, xml, fecha) VALUES (@codsii, @folio, @xml, @fecha)", cn)
             cmd.Parameters.AddWithValue("@codsii", codsii)
             cmd.Parameters.AddWithValue("@folio", folio)
             cmd.Parameters.AddWithValue("@xml", xml)

@@ -89,7 +89,7 @@ namespace ApiSync
             {
                 cn.Open();
                 var cmd = cn.CreateCommand();
-                cmd.CommandText = "SELECT codsii, folio, fecha, xml FROM VenDte WHERE folio = $folio AND " +
+                cmd.CommandText = "SELECT codsii, numinv, fecha, xml FROM VenDte WHERE numinv = $folio AND " +
                     (tipo == "fact" ? "codsii IN (33, 34)" : "codsii = $tipo") + " ORDER BY codsii";
                 cmd.Parameters.AddWithValue("$folio", long.Parse(id));
                 if (tipo != "fact") cmd.Parameters.AddWithValue("$tipo", int.Parse(tipo));

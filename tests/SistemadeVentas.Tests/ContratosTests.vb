@@ -82,7 +82,7 @@ Public Class ContratosTests
             Dim numinv = Valor(bd, "SELECT numinv FROM cotContratoFacturas WHERE numdoc = 1 AND mes = MONTH(GETDATE()) AND anio = YEAR(GETDATE())")
             Assert.Equal("96555444", Valor(bd, "SELECT rutcte FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = " & numinv))
             Assert.Equal("77350", Valor(bd, "SELECT CAST(total AS int) FROM cotContratoFacturas WHERE numdoc = 1 AND numinv = " & numinv))
-            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND folio = " & numinv))
+            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND numinv = " & numinv))
 
             Assert.Equal(0, CType(Control(f, "DgvContratos"), DataGridView).Rows.Count)
             Assert.Equal(0, CObj(f).Facturar())

@@ -130,7 +130,7 @@ Public Class DocumentosTests
 
             Dim xml = Dte(bd, 33, 1002)
             Assert.Equal("29750", xml.GetElementsByTagName("MntTotal")(0).InnerText)
-            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND folio IN (1002, 1004)"))
+            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND numinv IN (1002, 1004)"))
         End Using
     End Sub
 
@@ -325,7 +325,7 @@ Public Class DocumentosTests
     ' The DTE stored for codsii and folio (VenDte), as signed.
     Private Shared Function Dte(ByVal bd As BaseDemo, ByVal codsii As Integer, ByVal folio As Long) As Xml.XmlDocument
         Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
-        xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = " & codsii & " AND folio = " & folio))
+        xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = " & codsii & " AND numinv = " & folio))
         Return xml
     End Function
 

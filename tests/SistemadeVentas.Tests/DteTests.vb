@@ -198,6 +198,27 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub ActualizarEstadoSii_EstadoDelSiiDeUnaFacturaEmitida_EnVenDteYLaGrilla()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      Emitir(bd, 1, "1004")
+                      bd.Ejecutar("INSERT INTO facturas.dbo.xmlventas_76123456 (tipo_sii, numdoc, estado_sii) VALUES (33, 1004, 3)")
+                      Dim principal = bd.Formulario("FrmMenuPrincipal")
+                      ' What the window's Load sets up for the grid: the session's classes and the check column.
+                      For Each miembro In {"unusuario:Usuarios", "unEncabezado:ClsEncabezado", "ParametrosVen:ParametrosVen"}
+                          principal.GetType().GetField(miembro.Split(":"c)(0), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).SetValue(principal, bd.Nuevo(miembro.Split(":"c)(1)))
+                      Next
+                      principal.GetType().GetField("chek", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(principal).Name = "Sel"
+                      Pulsar(principal, "BtnDocumentosEmitidos")
+                      Pulsar(principal, "btnActualizaEstadoDTEDoc")
+                      Assert.Equal("3", Valor(bd, "SELECT estado_sii FROM VenDte WHERE codsii = 33 AND numinv = 1004"))
+                      Dim fila = CType(Campo(principal, "DgvListaDoc").Rows, IEnumerable).Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(f) f.Cells("numinv").Value.ToString() = "1004")
+                      Assert.Equal("3", fila.Cells("estado_sii").Value.ToString())
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FoliosPorCaja_DosBoletasDeLaCaja_TomanSusRangosYElControlLosMuestra()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             bd.Ejecutar("UPDATE venParametros SET foliosCaja = 1")

@@ -23,7 +23,7 @@ Public Class PuntoVentaTests
             Dim ticket = IO.File.ReadAllText(spool)
             Assert.Contains("N° 3003", ticket)
             Assert.Contains("VUELTO 2150", ticket)
-            Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 39 AND folio = 3003"))
+            Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 39 AND numinv = 3003"))
 
             Dim filtro As New Dictionary(Of String, String) From {
                 {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"codloc", "0"}, {"FlgImp", ""},
