@@ -405,7 +405,9 @@ Public NotInheritable Class Dialogos
                 Respuestas(f.GetType().Name)(f)
                 Continue For
             End If
-            Textos.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Windows.Forms.Control)().Select(Function(c) c.Text)))
+            ' Mono's message box draws its text, kept in its field msgbox_text.
+            Dim mensaje = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Textos.Add(f.Text & ": " & If(mensaje Is Nothing, "", mensaje.GetValue(f) & " ") & String.Join(" ", f.Controls.Cast(Of Windows.Forms.Control)().Select(Function(c) c.Text)))
             f.Close()
         Next
     End Sub

@@ -198,6 +198,22 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub EnvioAlSii_DosFacturas_NumerosDeAtencionCrecientesConSuSobre()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Emitir(bd, 1, "1004") : Emitir(bd, 1, "1005")
+            ' The track ID each issue shows (MsgBox), the second envelope kept under it by the reception.
+            Dim ids = avisos.Textos.Select(Function(t) CLng(Text.RegularExpressions.Regex.Match(t, ": (\d+)").Groups(1).Value)).ToArray()
+            Assert.Equal(2, ids.Length)
+            Assert.True(ids(0) > 0 AndAlso ids(1) > ids(0), String.Join(" | ", avisos.Textos))
+            Dim parametros = bd.Nuevo("ParametrosVen")
+            parametros.Leer()
+            Dim sobre As New Xml.XmlDocument
+            sobre.Load(New Uri(New Uri(parametros.DteURL_Documentos & "\"), "RecepcionSII/" & ids(1) & ".xml").LocalPath)
+            Assert.Equal("1005", sobre.GetElementsByTagName("Folio")(0).InnerText)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ActualizarEstadoSii_EstadoDelSiiDeUnaFacturaEmitida_EnVenDteYLaGrilla()
         EnSta(Sub()
                   Using bd As New BaseDemo(), avisos As New Dialogos()
