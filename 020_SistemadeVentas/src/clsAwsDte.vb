@@ -142,7 +142,7 @@ Public NotInheritable Class clsAwsDte
 
     End Sub
 
-    Private Shared Function GenerarImagenTimbre(dte As ChileSystems.DTE.Engine.Documento.DTE, codsii As Integer, numinv As Long) As Byte()
+    Friend Shared Function GenerarImagenTimbre(dte As ChileSystems.DTE.Engine.Documento.DTE, codsii As Integer, numinv As Long) As Byte()
         Dim imageBytes As Byte()
 
         Dim timbreMssg As String = String.Empty

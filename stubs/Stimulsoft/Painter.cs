@@ -1,4 +1,4 @@
-// Stand-in for Stimulsoft's page painter: draws a rendered page (fills, borders, lines, texts) with GDI+
+// Stand-in for Stimulsoft's page painter: draws a rendered page (fills, borders, lines, images, texts) with GDI+
 // for the viewer and the printer.
 using System.Drawing;
 using Stimulsoft.Base.Drawing;
@@ -56,6 +56,7 @@ namespace Stimulsoft.Report
                         if ((sides & StiBorderSides.Left) != 0) g.DrawLine(pen, box.Left, box.Top, box.Left, box.Bottom);
                         if ((sides & StiBorderSides.Right) != 0) g.DrawLine(pen, box.Right, box.Top, box.Right, box.Bottom);
                     }
+                if (component is StiImage picture && picture.Image != null) g.DrawImage(picture.Image, box);
                 var text = TextOf(component);
                 if (string.IsNullOrEmpty(text)) continue;
                 var style = component as StiText;

@@ -221,8 +221,23 @@ namespace Stimulsoft.Report
             {
                 AddLine(table.TableName, width, FontStyle.Bold);
                 foreach (DataRow row in table.Rows)
+                {
                     AddLine(string.Join("  ", table.Columns.Cast<DataColumn>().Select(c => c.ColumnName + ": " + ToString(row[c]))), width, FontStyle.Regular);
+                    foreach (var bytes in row.ItemArray.OfType<byte[]>()) AddImage(bytes, width);
+                }
             }
+        }
+
+        /// <summary>A picture the row holds (an image column, such as a DTE's PDF417 stamp), 3 units high, under its line.</summary>
+        private void AddImage(byte[] bytes, double width)
+        {
+            Image image;
+            try { image = Image.FromStream(new MemoryStream(bytes)); }
+            catch (ArgumentException) { return; }
+            if (cursor + 3 > contentHeight) NewPage();
+            var w = global::System.Math.Min(width, 3.0 * image.Width / image.Height);
+            current.Components.Add(new StiImage { Image = image, ClientRectangle = new RectangleD(0, cursor, w, w * image.Height / image.Width), Page = current });
+            cursor += 3;
         }
 
         private void AddLine(string text, double width, FontStyle style)

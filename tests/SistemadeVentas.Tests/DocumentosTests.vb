@@ -45,18 +45,25 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
-    Public Sub FacturaElectronica_DteEscritoFirmadoYGuardado()
+    Public Sub FacturaElectronica_DteEscritoFirmadoGuardadoEImpresoConElTimbreDeSuTed()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
             Empresa(bd)
             Factura(frm, "1004")
-            Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
+            Assert.True(frm.GenerarDTE(True, False, False, False), String.Join(" | ", avisos.Textos))
 
             Dim xml = Dte(bd, 33, 1004)
             Assert.True(Firmado(xml))
             Assert.Equal("35700", xml.GetElementsByTagName("MntTotal")(0).InnerText)
             Assert.Equal(2, xml.GetElementsByTagName("Detalle").Count)
             Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
+
+            ' The picture on the preview's page, read back as a PDF417 bar code.
+            Dim visor As Object = Windows.Forms.Application.OpenForms("FrmVisorStimulsoft").Controls.Find("StiViewerControl1", True)(0)
+            Dim imagen = CType(visor.Report.RenderedPages, IEnumerable).Cast(Of Object)().SelectMany(Function(p) CType(p.Components, IEnumerable).Cast(Of Object)()).Single(Function(c) c.GetType().Name = "StiImage").Image
+            Dim zxing = Reflection.Assembly.LoadFrom(Path.Combine(Path.GetDirectoryName(frm.GetType().Assembly.Location), "zxing.dll"))
+            Dim timbre As String = Activator.CreateInstance(zxing.GetType("ZXing.BarcodeReader")).Decode(imagen).Text
+            Assert.StartsWith("<TED version=""1.0""><DD><RE>76123456-0</RE><TD>33</TD><F>1004</F>", timbre)
         End Using
     End Sub
 
