@@ -599,6 +599,7 @@ CREATE TABLE xmlcompras_76123456 (
     dte_hash varchar(100) NOT NULL DEFAULT '',
     dte_xml varbinary(max) NULL,
     dte_xml_url varchar(500) NULL,
+    fecha_acuse datetime NULL,
     PRIMARY KEY (rut_dv, tipo_sii, numdoc)
 )
 INSERT INTO xmlcompras_76123456 (rut_dv, tipo_sii, numdoc, fecha_emision, fecha_vencimiento, fecha_recepcion_sii, razon_social, neto, iva, total, cant_item, estado_sii, motivo_sii, dte_hash)
@@ -644,6 +645,20 @@ CREATE TABLE documentos_sii (
 INSERT INTO documentos_sii (codsii, alias_doc, descripcion) VALUES (33, 'FE', 'Factura Electrónica')
 INSERT INTO documentos_sii (codsii, alias_doc, descripcion) VALUES (34, 'FEE', 'Factura Exenta Electrónica')
 INSERT INTO documentos_sii (codsii, alias_doc, descripcion) VALUES (61, 'NCE', 'Nota de Crédito Electrónica')
+GO
+-- The received documents' states that the acceptance and claim (FrmMenuPrincipal.41.vb ActualizarAcuseAsync,
+-- on ConexionFacturaGlobal) record here too.
+CREATE TABLE xmlcompras_76123456 (
+    rut_dv varchar(12) NOT NULL,
+    tipo_sii int NOT NULL,
+    numdoc bigint NOT NULL,
+    estado_sii int NOT NULL DEFAULT 16,
+    motivo_sii varchar(200) NOT NULL DEFAULT '',
+    fecha_acuse datetime NULL,
+    PRIMARY KEY (rut_dv, tipo_sii, numdoc)
+)
+INSERT INTO xmlcompras_76123456 (rut_dv, tipo_sii, numdoc, estado_sii, motivo_sii)
+SELECT rut_dv, tipo_sii, numdoc, estado_sii, motivo_sii FROM facturas.dbo.xmlcompras_76123456
 GO
 -- One row per RCOF sent: fecha_contable is the day it summarises, secuencia_envio its send number
 -- that day; cantNN / totalNN the count and amount of documents of SII type NN (39 boleta, 41 boleta

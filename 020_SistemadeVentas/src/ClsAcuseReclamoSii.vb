@@ -13,7 +13,7 @@ Public Class ClsAcuseReclamoSii
         Dim respuestaServicio As String
 
         ' Definir la URL del endpoint
-        Dim url As String = "https://api.gestion.example/dte/aceptacionreclamo"
+        Dim url As String = urlApiGestion & "/dte/aceptacionreclamo"
 
         ' Crear el cuerpo de la solicitud (body)
         Dim body = New With {

@@ -305,6 +305,8 @@ Module MdlVariables
     Public idEmpresa As Integer
     Public token As String
     Public urlApiSync As String = If(Environment.GetEnvironmentVariable("VENTAS_API_SYNC"), "https://api.example")
+    ''' <summary>The management web service of the buyer's acceptances and claims (ClsAcuseReclamoSii).</summary>
+    Public urlApiGestion As String = If(Environment.GetEnvironmentVariable("VENTAS_API_GESTION"), "https://api.gestion.example")
     ''' <summary>The folder of the DTE bulk downloads (FrmMenuPrincipal.40).</summary>
     Public carpetaDte As String = If(Environment.GetEnvironmentVariable("VENTAS_CARPETA_DTE"), "C:\PrixusDTE")
     Public DesdeApiFac As Boolean = False

@@ -6,7 +6,9 @@
 //   GET  dte/{tipo}/{id}/xml   that DTE's signed XML as stored
 //   POST peldarex/sync/maestros/{entidad}   a master sent by a central database: appended to the posts file,
 //                              once per Idempotency-Key; 401 without a bearer token
-// It reads the company database from the SQLite file the SQL Server stand-in keeps it in.
+//   POST dte/aceptacionreclamo a buyer's acceptance or claim of a received document (ClsAcuseReclamoSii, at the
+//                              setting VENTAS_API_GESTION): recorded in facturas.xmlcompras_<rut> beside the --db file
+// It reads the company database from the SQLite file the SQL Server stand-in keeps it in, and its neighbours.
 // Usage: ApiSync --port N --db <data folder>/prixus_<rut>.db [--posts file]
 using System;
 using System.Collections.Generic;
@@ -76,8 +78,63 @@ namespace ApiSync
                     File.AppendAllText(posts, JsonSerializer.Serialize(new { entidad = partes[3], clave, cuerpo = JsonDocument.Parse(cuerpo).RootElement }) + "\n");
                 Responder(ctx, 200, "application/json", Encoding.UTF8.GetBytes("{\"ok\":true}"));
             }
+            else if (ctx.Request.HttpMethod == "POST" && string.Join("/", partes) == "dte/aceptacionreclamo")
+            {
+                if (!(ctx.Request.Headers["Authorization"] ?? "").StartsWith("Bearer ")) { Responder(ctx, 401, "application/json", Encoding.UTF8.GetBytes("{\"message\":\"Sin token\"}")); return; }
+                var acuse = JsonDocument.Parse(new StreamReader(ctx.Request.InputStream, Encoding.UTF8).ReadToEnd()).RootElement;
+                string error = Acusar(acuse.GetProperty("IdContrato").GetInt32(), acuse.GetProperty("IdEmpresa").GetInt32(), acuse.GetProperty("RutEmisor").GetString() + "-" + acuse.GetProperty("DigEmisor").GetString(),
+                    acuse.GetProperty("TipoDTE").GetInt32(), acuse.GetProperty("Folio").GetInt64(), acuse.GetProperty("CodReclamo").GetString());
+                if (error != null) Responder(ctx, 400, "application/json", Encoding.UTF8.GetBytes(JsonSerializer.Serialize(new { message = error })));
+                else Responder(ctx, 200, "application/json", Encoding.UTF8.GetBytes(JsonSerializer.Serialize(new { message = "Consulta realizada exitosamente" })));
+            }
             else
                 Responder(ctx, 404, "application/json", Encoding.UTF8.GetBytes("{\"message\":\"Ruta desconocida\"}"));
+        }
+
+        // The SII's texts of the buyer's answers, as the received-documents grid shows and filters them.
+        private static readonly Dictionary<string, string> Motivos = new Dictionary<string, string>
+        {
+            ["ERM"] = "Acepta Contenido del Documento", ["ACD"] = "Acepta Contenido del Documento", ["RCD"] = "Reclama Contenido del Documento",
+            ["RFP"] = "Reclamo por Falta Parcial de Mercaderías", ["RFT"] = "Reclamo por Falta Total de Mercaderías",
+        };
+
+        // Records the acceptance or claim of a received document (types 33, 34, 43) of the company of that contract in
+        // facturas.xmlcompras_<rut> (state 15 and the answer's text), as the SII's registry gives it back; why not, or null.
+        private static string Acusar(int contrato, int empresa, string rutEmisor, int tipo, long folio, string codigo)
+        {
+            if (!Motivos.ContainsKey(codigo)) return "Código de acuse o reclamo desconocido: " + codigo;
+            if (tipo != 33 && tipo != 34 && tipo != 43) return "Tipo de documento sin acuse ni reclamo: " + tipo;
+            string carpeta = Path.GetDirectoryName(Path.GetFullPath(db));
+            object rut;
+            using (var cn = Abrir(Path.Combine(carpeta, "peldarex.db")))
+            {
+                var cmd = cn.CreateCommand();
+                cmd.CommandText = "SELECT rut FROM Empresas WHERE id_contrato = $contrato AND id_empresa = $empresa";
+                cmd.Parameters.AddWithValue("$contrato", contrato);
+                cmd.Parameters.AddWithValue("$empresa", empresa);
+                rut = cmd.ExecuteScalar();
+            }
+            if (rut == null) return "Empresa desconocida";
+            using (var cn = Abrir(Path.Combine(carpeta, "facturas.db")))
+            {
+                var cmd = cn.CreateCommand();
+                cmd.CommandText = "UPDATE xmlcompras_" + Convert.ToInt64(rut) + " SET estado_sii = 15, motivo_sii = $motivo " +
+                    "WHERE rut_dv = $emisor AND tipo_sii = $tipo AND numdoc = $folio AND estado_sii <> 15";
+                cmd.Parameters.AddWithValue("$motivo", Motivos[codigo]);
+                cmd.Parameters.AddWithValue("$emisor", rutEmisor);
+                cmd.Parameters.AddWithValue("$tipo", tipo);
+                cmd.Parameters.AddWithValue("$folio", folio);
+                return cmd.ExecuteNonQuery() == 1 ? null : "Documento no recibido o ya acusado";
+            }
+        }
+
+        // A database of the SQL Server stand-in, with the collation of its text columns (case ignored).
+        private static SqliteConnection Abrir(string archivo)
+        {
+            var cn = new SqliteConnection("Data Source=" + archivo + ";Pooling=False;Default Timeout=30");
+            cn.Open();
+            cn.CreateCollation("CI", (a, b) => string.Compare(a.TrimEnd(), b.TrimEnd(), StringComparison.OrdinalIgnoreCase));
+            return cn;
         }
 
         private class Dte { public int Codsii; public long Folio; public string Fecha; public string Xml; }

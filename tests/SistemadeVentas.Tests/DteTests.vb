@@ -235,6 +235,27 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub AcuseRecibo_DocumentoRecibidoEnEspera_RegistradoPorElServicioYEnLaGrilla()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      FacturasGlobales(bd)
+                      Servicio(bd, Sub(principal, cola)
+                                       bd.Variable("idContrato") = 1 : bd.Variable("idEmpresa") = 1
+                                       Pulsar(principal, "btnDocumRecib")
+                                       Dim fila = CType(Campo(principal, "dgvDocumRecib").Rows, IEnumerable).Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(f) f.Cells("dgvDocumRecibFolio").Value.ToString() = "310")
+                                       fila.Cells("CheckBoxAcuse").Value = True
+                                       ' What "Aceptar" runs once its question is answered yes.
+                                       Dim tarea As Threading.Tasks.Task = principal.GetType().GetMethod("AcuseDteAceptacion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, Nothing)
+                                       Esperar(cola, Function() tarea.IsCompleted)
+                                       Assert.Equal("15 Acepta Contenido del Documento", Valor(bd, "SELECT CONVERT(varchar, estado_sii) + ' ' + motivo_sii FROM facturas.dbo.xmlcompras_76123456 WHERE numdoc = 310"))
+                                       Assert.Equal("15", fila.Cells("dgvDocumRecibEstadoSii").Value.ToString())
+                                       Assert.DoesNotContain(avisos.Textos, Function(t) t.Contains("NO Acusados"))
+                                   End Sub)
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FoliosPorCaja_DosBoletasDeLaCaja_TomanSusRangosYElControlLosMuestra()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             bd.Ejecutar("UPDATE venParametros SET foliosCaja = 1")
@@ -293,6 +314,7 @@ Public Class DteTests
                 ' ExecuteCommand opens the folder through cmd, which the win32 stand-in gives.
                 Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(raiz, "stubs", "win32") & ":" & Environment.GetEnvironmentVariable("PATH"))
                 bd.Variable("urlApiSync") = "http://127.0.0.1:" & puerto
+                bd.Variable("urlApiGestion") = "http://127.0.0.1:" & puerto
                 bd.Variable("token") = "demo"
                 bd.Variable("carpetaDte") = IO.Path.Combine(Datos(bd), "PrixusDTE")
                 Dim principal = bd.Formulario("FrmMenuPrincipal")
