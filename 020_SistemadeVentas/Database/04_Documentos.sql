@@ -600,12 +600,29 @@ CREATE TABLE xmlcompras_76123456 (
     dte_hash varchar(100) NOT NULL DEFAULT '',
     dte_xml varbinary(max) NULL,
     dte_xml_url varchar(500) NULL,
+    fecha_acuse datetime NULL,
     PRIMARY KEY (rut_dv, tipo_sii, numdoc)
 )
 INSERT INTO xmlcompras_76123456 (rut_dv, tipo_sii, numdoc, fecha_emision, fecha_vencimiento, fecha_recepcion_sii, razon_social, neto, iva, total, cant_item, estado_sii, motivo_sii, dte_hash)
 VALUES ('96555444-0', 33, 8001, GETDATE(), DATEADD(day, 30, GETDATE()), GETDATE(), 'Distribuidora Sur S.A.', 200000, 38000, 238000, 3, 15, 'Acepta Contenido del Documento', 'a1b2c3')
 INSERT INTO xmlcompras_76123456 (rut_dv, tipo_sii, numdoc, fecha_emision, fecha_recepcion_sii, razon_social, exento, total, cant_item, estado_sii, dte_hash)
 VALUES ('77111222-6', 34, 310, GETDATE(), GETDATE(), 'Ferreteria Los Andes Ltda', 45000, 45000, 1, 16, 'd4e5f6')
+GO
+-- The company's issued DTEs with the state the SII gave each (written by the SII's tracking and by 023 ElraRa for
+-- an offline DTE): what sp_venActualizarEstadosVenDte copies and what the documents grid's XML button reads.
+CREATE TABLE xmlventas_76123456 (
+    tipo_sii int NOT NULL,
+    numdoc bigint NOT NULL,
+    estado_sii int NOT NULL,
+    dte_xml varbinary(max) NULL,
+    dte_xml_url varchar(500) NULL,
+    trackid varchar(50) NULL,
+    dte_hash varchar(100) NULL,
+    correo_com varchar(200) NULL,
+    fecha_emision datetime NULL,
+    nombre_formato_impresion varchar(100) NULL,
+    PRIMARY KEY (tipo_sii, numdoc)
+)
 GO
 CREATE TABLE xmlcesion_76123456 (
     tipo_sii int NOT NULL,
@@ -635,6 +652,20 @@ CREATE TABLE documentos_sii (
 INSERT INTO documentos_sii (codsii, alias_doc, descripcion) VALUES (33, 'FE', 'Factura Electrónica')
 INSERT INTO documentos_sii (codsii, alias_doc, descripcion) VALUES (34, 'FEE', 'Factura Exenta Electrónica')
 INSERT INTO documentos_sii (codsii, alias_doc, descripcion) VALUES (61, 'NCE', 'Nota de Crédito Electrónica')
+GO
+-- The received documents' states that the acceptance and claim (FrmMenuPrincipal.41.vb ActualizarAcuseAsync,
+-- on ConexionFacturaGlobal) record here too.
+CREATE TABLE xmlcompras_76123456 (
+    rut_dv varchar(12) NOT NULL,
+    tipo_sii int NOT NULL,
+    numdoc bigint NOT NULL,
+    estado_sii int NOT NULL DEFAULT 16,
+    motivo_sii varchar(200) NOT NULL DEFAULT '',
+    fecha_acuse datetime NULL,
+    PRIMARY KEY (rut_dv, tipo_sii, numdoc)
+)
+INSERT INTO xmlcompras_76123456 (rut_dv, tipo_sii, numdoc, estado_sii, motivo_sii)
+SELECT rut_dv, tipo_sii, numdoc, estado_sii, motivo_sii FROM facturas.dbo.xmlcompras_76123456
 GO
 -- One row per RCOF sent: fecha_contable is the day it summarises, secuencia_envio its send number
 -- that day; cantNN / totalNN the count and amount of documents of SII type NN (39 boleta, 41 boleta

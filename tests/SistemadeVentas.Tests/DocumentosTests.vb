@@ -45,18 +45,25 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
-    Public Sub FacturaElectronica_DteEscritoFirmadoYGuardado()
+    Public Sub FacturaElectronica_DteEscritoFirmadoGuardadoEImpresoConElTimbreDeSuTed()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
             Empresa(bd)
             Factura(frm, "1004")
-            Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
+            Assert.True(frm.GenerarDTE(True, False, False, False), String.Join(" | ", avisos.Textos))
 
             Dim xml = Dte(bd, 33, 1004)
             Assert.True(Firmado(xml))
             Assert.Equal("35700", xml.GetElementsByTagName("MntTotal")(0).InnerText)
             Assert.Equal(2, xml.GetElementsByTagName("Detalle").Count)
             Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
+
+            ' The picture on the preview's page, read back as a PDF417 bar code.
+            Dim visor As Object = Windows.Forms.Application.OpenForms("FrmVisorStimulsoft").Controls.Find("StiViewerControl1", True)(0)
+            Dim imagen = CType(visor.Report.RenderedPages, IEnumerable).Cast(Of Object)().SelectMany(Function(p) CType(p.Components, IEnumerable).Cast(Of Object)()).Single(Function(c) c.GetType().Name = "StiImage").Image
+            Dim zxing = Reflection.Assembly.LoadFrom(Path.Combine(Path.GetDirectoryName(frm.GetType().Assembly.Location), "zxing.dll"))
+            Dim timbre As String = Activator.CreateInstance(zxing.GetType("ZXing.BarcodeReader")).Decode(imagen).Text
+            Assert.StartsWith("<TED version=""1.0""><DD><RE>76123456-0</RE><TD>33</TD><F>1004</F>", timbre)
         End Using
     End Sub
 
@@ -132,7 +139,7 @@ Public Class DocumentosTests
 
             Dim xml = Dte(bd, 33, 1002)
             Assert.Equal("29750", xml.GetElementsByTagName("MntTotal")(0).InnerText)
-            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND folio IN (1002, 1004)"))
+            Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND numinv IN (1002, 1004)"))
         End Using
     End Sub
 
@@ -329,7 +336,7 @@ Public Class DocumentosTests
     ' The DTE stored for codsii and folio (VenDte), as signed.
     Private Shared Function Dte(ByVal bd As BaseDemo, ByVal codsii As Integer, ByVal folio As Long) As Xml.XmlDocument
         Dim xml As New Xml.XmlDocument With {.PreserveWhitespace = True}
-        xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = " & codsii & " AND folio = " & folio))
+        xml.LoadXml(Valor(bd, "SELECT xml FROM VenDte WHERE codsii = " & codsii & " AND numinv = " & folio))
         Return xml
     End Function
 
@@ -409,7 +416,9 @@ Public NotInheritable Class Dialogos
                 Respuestas(f.GetType().Name)(f)
                 Continue For
             End If
-            Textos.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Windows.Forms.Control)().Select(Function(c) c.Text)))
+            ' Mono's message box draws its text, kept in its field msgbox_text.
+            Dim mensaje = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Textos.Add(f.Text & ": " & If(mensaje Is Nothing, "", mensaje.GetValue(f) & " ") & String.Join(" ", f.Controls.Cast(Of Windows.Forms.Control)().Select(Function(c) c.Text)))
             f.Close()
         Next
     End Sub

@@ -55,7 +55,7 @@ Public Class DteTests
             cifrado.a("k")
             Assert.Equal({"76123456", bd.Variable("StrCon"), "33", "1007"}, {cifrado.DecryptText(campo("A")), cifrado.DecryptText(campo("B")), campo("TipoDte"), campo("Folio")})
             Assert.Contains("<Folio>1007</Folio>", IO.File.ReadAllText(campo("PathDte")))
-            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND folio = 1007"))
+            Assert.Equal("1", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND numinv = 1007"))
         End Using
     End Sub
 
@@ -262,6 +262,64 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub EnvioAlSii_DosFacturas_NumerosDeAtencionCrecientesConSuSobre()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Emitir(bd, 1, "1004") : Emitir(bd, 1, "1005")
+            ' The track ID each issue shows (MsgBox), the second envelope kept under it by the reception.
+            Dim ids = avisos.Textos.Select(Function(t) CLng(Text.RegularExpressions.Regex.Match(t, ": (\d+)").Groups(1).Value)).ToArray()
+            Assert.Equal(2, ids.Length)
+            Assert.True(ids(0) > 0 AndAlso ids(1) > ids(0), String.Join(" | ", avisos.Textos))
+            Dim parametros = bd.Nuevo("ParametrosVen")
+            parametros.Leer()
+            Dim sobre As New Xml.XmlDocument
+            sobre.Load(New Uri(New Uri(parametros.DteURL_Documentos & "\"), "RecepcionSII/" & ids(1) & ".xml").LocalPath)
+            Assert.Equal("1005", sobre.GetElementsByTagName("Folio")(0).InnerText)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ActualizarEstadoSii_EstadoDelSiiDeUnaFacturaEmitida_EnVenDteYLaGrilla()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      Emitir(bd, 1, "1004")
+                      bd.Ejecutar("INSERT INTO facturas.dbo.xmlventas_76123456 (tipo_sii, numdoc, estado_sii) VALUES (33, 1004, 3)")
+                      Dim principal = bd.Formulario("FrmMenuPrincipal")
+                      ' What the window's Load sets up for the grid: the session's classes and the check column.
+                      For Each miembro In {"unusuario:Usuarios", "unEncabezado:ClsEncabezado", "ParametrosVen:ParametrosVen"}
+                          principal.GetType().GetField(miembro.Split(":"c)(0), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).SetValue(principal, bd.Nuevo(miembro.Split(":"c)(1)))
+                      Next
+                      principal.GetType().GetField("chek", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(principal).Name = "Sel"
+                      Pulsar(principal, "BtnDocumentosEmitidos")
+                      Pulsar(principal, "btnActualizaEstadoDTEDoc")
+                      Assert.Equal("3", Valor(bd, "SELECT estado_sii FROM VenDte WHERE codsii = 33 AND numinv = 1004"))
+                      Dim fila = CType(Campo(principal, "DgvListaDoc").Rows, IEnumerable).Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(f) f.Cells("numinv").Value.ToString() = "1004")
+                      Assert.Equal("3", fila.Cells("estado_sii").Value.ToString())
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AcuseRecibo_DocumentoRecibidoEnEspera_RegistradoPorElServicioYEnLaGrilla()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      FacturasGlobales(bd)
+                      Servicio(bd, Sub(principal, cola)
+                                       bd.Variable("idContrato") = 1 : bd.Variable("idEmpresa") = 1
+                                       Pulsar(principal, "btnDocumRecib")
+                                       Dim fila = CType(Campo(principal, "dgvDocumRecib").Rows, IEnumerable).Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(f) f.Cells("dgvDocumRecibFolio").Value.ToString() = "310")
+                                       fila.Cells("CheckBoxAcuse").Value = True
+                                       ' What "Aceptar" runs once its question is answered yes.
+                                       Dim tarea As Threading.Tasks.Task = principal.GetType().GetMethod("AcuseDteAceptacion", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, Nothing)
+                                       Esperar(cola, Function() tarea.IsCompleted)
+                                       Assert.Equal("15 Acepta Contenido del Documento", Valor(bd, "SELECT CONVERT(varchar, estado_sii) + ' ' + motivo_sii FROM facturas.dbo.xmlcompras_76123456 WHERE numdoc = 310"))
+                                       Assert.Equal("15", fila.Cells("dgvDocumRecibEstadoSii").Value.ToString())
+                                       Assert.DoesNotContain(avisos.Textos, Function(t) t.Contains("NO Acusados"))
+                                   End Sub)
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FoliosPorCaja_DosBoletasDeLaCaja_TomanSusRangosYElControlLosMuestra()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             bd.Ejecutar("UPDATE venParametros SET foliosCaja = 1")
@@ -320,6 +378,7 @@ Public Class DteTests
                 ' ExecuteCommand opens the folder through cmd, which the win32 stand-in gives.
                 Environment.SetEnvironmentVariable("PATH", IO.Path.Combine(raiz, "stubs", "win32") & ":" & Environment.GetEnvironmentVariable("PATH"))
                 bd.Variable("urlApiSync") = "http://127.0.0.1:" & puerto
+                bd.Variable("urlApiGestion") = "http://127.0.0.1:" & puerto
                 bd.Variable("token") = "demo"
                 bd.Variable("carpetaDte") = IO.Path.Combine(Datos(bd), "PrixusDTE")
                 Dim principal = bd.Formulario("FrmMenuPrincipal")
