@@ -36,6 +36,22 @@ Public Class InicioTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TuberiaDelPuntoDeVentaIntegrado_ContestaLaLinea()
+        ' A temp folder of its own: under Mono the pipe is the socket CoreFxPipe_<name> there, apart from other programs'.
+        Dim carpeta = Path.Combine(Path.GetTempPath(), "tuberia-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(carpeta)
+        Using demo As New ProgramaDemo(entorno:=New Collections.Generic.Dictionary(Of String, String) From {{"TMPDIR", carpeta}})
+            Assert.True(demo.EsperarVentana("COMERCIAL DEMO SPA"), "la ventana principal no se abrió")
+            Using cliente As New IO.Pipes.NamedPipeClientStream(".", Path.Combine(carpeta, "CoreFxPipe_Sistema de Ventas - 76123456"), IO.Pipes.PipeDirection.InOut)
+                cliente.Connect(10000)
+                Call New StreamWriter(cliente) With {.AutoFlush = True}.WriteLine("TEST")
+                Assert.StartsWith("OK" & Environment.MachineName & ": ", New StreamReader(cliente).ReadLine())
+            End Using
+        End Using
+        Directory.Delete(carpeta, True)
+    End Sub
+
 End Class
 
 ''' <summary>
