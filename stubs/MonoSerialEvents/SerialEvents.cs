@@ -8,7 +8,11 @@
 // first event of a connection until the bytes have waited 200 ms, and stops once another thread
 // raises the event. So a port whose bytes are read by polling within 200 ms of arriving (PosTbk) gets
 // no event until a read is slower; nothing here handles DataReceived on such a port.
+// Mono's SerialPort(IContainer) also leaves the port out of the container, so a form's Dispose never
+// closed its designer port: the port stayed open and its events reached the disposed form. The
+// patched constructor adds the port to the container, as the Windows runtime does.
 using System;
+using System.ComponentModel;
 using System.IO.Ports;
 using System.Reflection;
 using System.Runtime.CompilerServices;
@@ -38,6 +42,14 @@ namespace MonoSerialEvents
             harmony.Patch(typeof(SerialPort).GetMethod(nameof(SerialPort.Open)),
                 postfix: new HarmonyMethod(typeof(SerialEvents), nameof(Opened)));
             harmony.Patch(OnDataReceived, prefix: new HarmonyMethod(typeof(SerialEvents), nameof(Raising)));
+            harmony.Patch(typeof(SerialPort).GetConstructor(new[] { typeof(IContainer) }),
+                postfix: new HarmonyMethod(typeof(SerialEvents), nameof(Created)));
+        }
+
+        private static void Created(SerialPort __instance, IContainer container)
+        {
+            if (__instance.Container == null)
+                container.Add(__instance);
         }
 
         private static void Opened(SerialPort __instance)

@@ -1,12 +1,20 @@
 // Stand-in for a Transbank card terminal (a device, not rebuilt). It sits on one end of a
 // pseudo-terminal pair (socat -d -d pty,raw,echo=0 pty,raw,echo=0) and answers each framed request
-// (STX command|fields ETX LRC) with ACK, or NAK when the LRC is wrong. A poll (0100) gets the ACK
-// alone; a sale (0200) gets the progress messages 78, 79, 82 when asked for them, then an approved
-// reply (0210, code 00) with the amount and ticket it was sent and a voucher in 40-column lines.
+// (STX command|fields ETX LRC) with ACK, or NAK when the LRC is wrong. A poll (0100) and the change
+// to normal mode (0300) get the ACK alone; a sale (0200) gets the progress messages 78, 79, 82 when
+// asked for them, then an approved reply (0210, code 00) with the amount and ticket it was sent and a
+// voucher in 40-column lines. The other requests are answered from the sales it approved since the
+// last close: the last sale (0250 -> 0260, the sale's reply again, or code 11 when there is none),
+// the void of an operation number (1200 -> 1210: 00, or 04 when voided before, 05 when unknown),
+// totals (0700 -> 0710: count and amount of the sales not voided), their detail (0260 -> 0261: count,
+// amount and one voucher line a sale), the close (0500 -> 0510, which clears them) and the key load
+// (0800 -> 0810). Each request gets one reply frame at most.
 // Usage: mono TbkTerminal.exe <pty path>
 using System;
+using System.Collections.Generic;
 using System.Globalization;
 using System.IO;
+using System.Linq;
 using System.Text;
 using System.Threading;
 
@@ -16,7 +24,13 @@ namespace TbkTerminal
     {
         const byte Stx = 0x02, Etx = 0x03, Ack = 0x06, Nak = 0x15;
 
+        const string Commerce = "597000000001", Terminal = "T0000001";
+
         static int operation;
+
+        // The replies of the sales approved since the last close, by operation number, and the voided ones.
+        static readonly List<string[]> sales = new List<string[]>();
+        static readonly HashSet<string> voided = new HashSet<string>();
 
         public static int Main(string[] args)
         {
@@ -69,7 +83,38 @@ namespace TbkTerminal
         static void Answer(Stream port, string request)
         {
             string[] fields = request.Split('|');
-            if (fields[0] != "0200") return;
+            var open = sales.Where(sale => !voided.Contains(sale[8])).ToList();
+            switch (fields[0])
+            {
+                case "0200":
+                    break;
+                case "0250":
+                    SendFrame(port, sales.Count == 0 ? Join("0260", "11", Commerce, Terminal) : Join(new[] { "0260" }.Concat(sales.Last().Skip(1)).ToArray()));
+                    return;
+                case "1200":
+                    string[] sold = sales.FirstOrDefault(sale => sale[8] == fields[1].Trim());
+                    string code = sold == null ? "05" : voided.Contains(sold[8]) ? "04" : "00";
+                    if (code == "00") voided.Add(sold[8]);
+                    SendFrame(port, Join("1210", code, Commerce, Terminal, sold == null ? "" : sold[5], fields[1].Trim()));
+                    return;
+                case "0700":
+                    SendFrame(port, Join("0710", "00", open.Count.ToString(), open.Sum(sale => long.Parse(sale[6])).ToString()));
+                    return;
+                case "0260":
+                    string detail = Line("DETALLE DE VENTAS") + string.Concat(open.Select(sale => Line("OP " + sale[8] + " AUT " + sale[5] + " $" + sale[6])));
+                    SendFrame(port, Join("0261", "00", Commerce, Terminal, open.Count.ToString(), open.Sum(sale => long.Parse(sale[6])).ToString(), detail));
+                    return;
+                case "0500":
+                    sales.Clear();
+                    voided.Clear();
+                    SendFrame(port, Join("0510", "00", Commerce, Terminal));
+                    return;
+                case "0800":
+                    SendFrame(port, Join("0810", "00", Commerce, Terminal));
+                    return;
+                default:
+                    return;
+            }
             string amount = fields[1], ticket = fields[2];
             // The progress-message flag is the last field, whether or not a voucher flag stands before it.
             if (fields.Length > 4 && fields[fields.Length - 2] == "1")
@@ -86,10 +131,14 @@ namespace TbkTerminal
             string voucher = Line("COMPROBANTE DE VENTA") + Line("MONTO $" + amount) + Line("TICKET " + ticket) +
                              Line("AUTORIZACION " + authorization) + Line("OPERACION " + op) + Line(now.ToString("dd/MM/yyyy HH:mm:ss"));
             Thread.Sleep(150);
-            SendFrame(port, string.Join("|", "0210", "00", "597000000001", "T0000001", ticket, authorization, amount, "6623",
+            string[] reply = { "0210", "00", Commerce, Terminal, ticket, authorization, amount, "6623",
                 op.ToString(CultureInfo.InvariantCulture), "DB", now.ToString("ddMMyyyy"), "0", "VI", now.ToString("ddMMyyyy"),
-                now.ToString("HHmmss"), voucher, "0", "0", "0", ""));
+                now.ToString("HHmmss"), voucher, "0", "0", "0", "" };
+            sales.Add(reply);
+            SendFrame(port, Join(reply));
         }
+
+        static string Join(params string[] fields) => string.Join("|", fields);
 
         static string Line(string text) => text.PadRight(40).Substring(0, 40);
 

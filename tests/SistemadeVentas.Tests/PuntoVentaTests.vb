@@ -145,6 +145,38 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
+    Public Sub MenuTbk_UltimaVentaAnulacionTotalesYCierre_RespondidosPorElTerminal()
+        Using bd As New BaseDemo(), terminal As New TerminalTbk(), avisos As New Dialogos()
+            ' What each terminal dialog (FrmPtbk) shows until it closes; the void's number typed in FrmIngresoTouch.
+            Dim vistos As New List(Of String), numero = ""
+            avisos.Respuestas("FrmPtbk") = Sub(f) vistos.Add(CStr(DocumentosTests.Campo(f, "Label3").Text))
+            avisos.Respuestas("FrmIngresoTouch") = Sub(f)
+                                                       DocumentosTests.Campo(f, "Ingreso").Text = numero
+                                                       f.Close()
+                                                   End Sub
+            Impresora(bd)
+            bd.Variable("dirini") = terminal.ConfigIni
+            Dim caja = Abrir(bd)
+            caja.AgregaLinea2("0101002", 2D, 0D, "")
+            DocumentosTests.Campo(caja, "CmbFormaPago").SelectedValue = 2
+            caja.Pagar()
+            Dim menu = bd.Formulario("FrmMENUTBK")
+            Dim pulsar = Function(boton As String, anular As String) As String
+                             numero = anular
+                             vistos.Clear()
+                             menu.GetType().GetMethod(boton & "_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {Nothing, EventArgs.Empty})
+                             Return vistos.LastOrDefault()
+                         End Function
+            Assert.Equal("COMPLETADO CORRECTAMENTE", pulsar("BtnTBKUltimaVenta", ""))
+            Assert.Equal("NO EXISTE TRANSACCIÓN PARA ANULAR", pulsar("BtnTBKAnularVenta", "9"))
+            Assert.Equal("APROBADO", pulsar("BtnTBKAnularVenta", "1"))
+            Assert.Equal("TRANSACCIÓN YA FUE ANULADA", pulsar("BtnTBKAnularVenta", "1"))
+            Assert.Equal("COMPLETADO CORRECTAMENTE", pulsar("BtnTBKTotales", ""))
+            Assert.Equal("APROBADO", pulsar("BtnTBKCerrarPos", ""))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ConceptoDeCaja_NuevoConElCodigoSiguiente_EdicionOK()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmClasificacionConceptos")
