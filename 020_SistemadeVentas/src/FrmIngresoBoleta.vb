@@ -164,7 +164,8 @@ Public Class FrmIngresoBoleta
     End Sub
 
     ''' <summary>
-    ''' A voucher (NotaVenta) is saved and printed unpaid (EmitirVale). Otherwise pays with the selected form: a card through the Transbank terminal (FrmPtbk, which hands the
+    ''' A voucher (NotaVenta) is saved and printed unpaid (EmitirVale). Otherwise pays with the selected form: a card through the Soltarix terminal
+    ''' when config.ini names one ([PUNTO VENTA] PUERTOGETNET, Frm_Soltarix), else the Transbank terminal (FrmPtbk, which hands the
     ''' approval back through AgregarTbk), cash with the amount received (the total when empty) and its
     ''' change shown in FrmVuelto; then the receipt is issued.
     ''' </summary>
@@ -178,7 +179,17 @@ Public Class FrmIngresoBoleta
             Exit Sub
         End If
         Dim respuestaTbk = ""
-        If TipoPago() = "T" Then
+        Dim ini As New CIniClass With {.Archivo = dirini}
+        Dim soltarix = ini.LeeIni("PUNTO VENTA", "PUERTOGETNET", "")
+        If TipoPago() = "T" AndAlso soltarix <> "" Then
+            ' The cash desk's Soltarix terminal: its sale (function 100), which the dialog stores in PvtGnetTrans.
+            Dim venta = New Frm_Soltarix(100, CLng(Total), 0, "", "0", losParam.SendMessage = 1, losParam.PrintOnPos = 1, 0, "", StrCon, soltarix).ReturnResponse()
+            If venta.Item1 = "" Then
+                Mensajes("Pago con tarjeta no aprobado", 1)
+                Exit Sub
+            End If
+            respuestaTbk = String.Join("|", {venta.Item1, venta.Item2, venta.Item3, venta.Item4})
+        ElseIf TipoPago() = "T" Then
             tbkMonto = 0
             Dim tbk As New FrmPtbk With {.formulariopadre = Me, .comando = FrmPtbk.EnvioReq.Venta, .tipopago = CInt(CmbFormaPago.SelectedValue),
                 .parametros = New Dictionary(Of String, String) From {{"Monto", Total.ToString("0")}}}

@@ -154,12 +154,7 @@ Public Class PuntoVentaTests
                                                        DocumentosTests.Campo(f, "Ingreso").Text = numero
                                                        f.Close()
                                                    End Sub
-            Impresora(bd)
-            bd.Variable("dirini") = terminal.ConfigIni
-            Dim caja = Abrir(bd)
-            caja.AgregaLinea2("0101002", 2D, 0D, "")
-            DocumentosTests.Campo(caja, "CmbFormaPago").SelectedValue = 2
-            caja.Pagar()
+            Dim caja = VentaConTarjeta(bd, terminal)
             Dim menu = bd.Formulario("FrmMENUTBK")
             Dim pulsar = Function(boton As String, anular As String) As String
                              numero = anular
@@ -173,6 +168,29 @@ Public Class PuntoVentaTests
             Assert.Equal("TRANSACCIÓN YA FUE ANULADA", pulsar("BtnTBKAnularVenta", "1"))
             Assert.Equal("COMPLETADO CORRECTAMENTE", pulsar("BtnTBKTotales", ""))
             Assert.Equal("APROBADO", pulsar("BtnTBKCerrarPos", ""))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BoletaTarjeta_TerminalSoltarix_VentaGrabadaYAnuladaDesdeElMenu()
+        Using bd As New BaseDemo(), terminal As New TerminalTbk("SoltarixTerminal", "PUERTOGETNET"), avisos As New Dialogos()
+            ' The terminal's dialog ends by itself; the void's InputBox (a plain form) gets the sale's operation.
+            avisos.Respuestas("Frm_Soltarix") = Sub(f)
+                                                End Sub
+            avisos.Respuestas("Form") = Sub(f)
+                                            f.Controls.OfType(Of Windows.Forms.TextBox)().Single().Text = "1"
+                                            f.AcceptButton.PerformClick()
+                                        End Sub
+            Dim caja = VentaConTarjeta(bd, terminal)
+            Assert.Equal("3003", DocumentosTests.Campo(caja, "txtNuminv").Text)
+            Dim venta = "SELECT CAST(Amount AS varchar) + '|' + CAST(OperationId AS varchar) + '|' + CAST(AnulacionId AS varchar) FROM PvtGnetTrans"
+            Assert.Equal("5950|1|0", DocumentosTests.Valor(bd, venta))
+            Assert.Equal("2|1|0|DB|Aprobado", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + tbk FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+
+            Dim menu = bd.Formulario("FrmMenuSoltaRix")
+            menu.Show()
+            menu.GetType().GetMethod("BtnTBKAnularVenta_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {Nothing, EventArgs.Empty})
+            Assert.Equal("5950|1|2", DocumentosTests.Valor(bd, venta))
         End Using
     End Sub
 
@@ -324,6 +342,17 @@ Public Class PuntoVentaTests
         Return IO.Path.Combine(carpeta, "BOLETAS.prn")
     End Function
 
+    ''' <summary>The cash desk on the terminal of its config.ini: two 0101002 paid by card (payment form 2).</summary>
+    Private Shared Function VentaConTarjeta(ByVal bd As BaseDemo, ByVal terminal As TerminalTbk) As Object
+        Impresora(bd)
+        bd.Variable("dirini") = terminal.ConfigIni
+        Dim caja = Abrir(bd)
+        caja.AgregaLinea2("0101002", 2D, 0D, "")
+        DocumentosTests.Campo(caja, "CmbFormaPago").SelectedValue = 2
+        caja.Pagar()
+        Return caja
+    End Function
+
     Private Shared Function Abrir(ByVal bd As BaseDemo) As Object
         Dim frm = bd.Formulario("FrmIngresoBoleta")
         EmpresaDte(frm)
@@ -339,8 +368,8 @@ Public Class PuntoVentaTests
 End Class
 
 ''' <summary>
-''' The Transbank terminal stand-in (stubs/TbkTerminal) on one end of a pseudo-terminal pair, and a
-''' config.ini that points the program's [PUNTO VENTA] PUERTOTBK at the other; the program's serial
+''' The Transbank terminal stand-in (stubs/TbkTerminal), or the integrated one, on one end of a pseudo-terminal pair, and a
+''' config.ini that points the program's [PUNTO VENTA] PUERTOTBK (PUERTOGETNET) at the other; the program's serial
 ''' events as its start registers them.
 ''' </summary>
 Public NotInheritable Class TerminalTbk
@@ -350,7 +379,8 @@ Public NotInheritable Class TerminalTbk
     Private ReadOnly socat, terminal As Process
     Public ReadOnly ConfigIni As String = Path.Combine(carpeta, "config.ini")
 
-    Public Sub New()
+    ''' <param name="equipo">The stand-in (stubs/equipo), the integrated one with its key PUERTOGETNET.</param>
+    Public Sub New(Optional ByVal equipo As String = "TbkTerminal", Optional ByVal clave As String = "PUERTOTBK")
         Directory.CreateDirectory(carpeta)
         socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & carpeta & "/pos pty,raw,echo=0,link=" & carpeta & "/equipo") With {.UseShellExecute = False})
         Dim limite = Date.Now.AddSeconds(10)
@@ -358,10 +388,10 @@ Public NotInheritable Class TerminalTbk
             Threading.Thread.Sleep(50)
         End While
         Dim raiz = BaseDemo.Raiz()
-        terminal = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(raiz, "stubs", "TbkTerminal", "bin", "Debug", "TbkTerminal.exe") & """ " & carpeta & "/equipo") With {
+        terminal = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(raiz, "stubs", equipo, "bin", "Debug", equipo & ".exe") & """ " & carpeta & "/equipo") With {
                                  .UseShellExecute = False, .RedirectStandardOutput = True})
         terminal.StandardOutput.ReadLine()
-        File.WriteAllText(ConfigIni, "[PUNTO VENTA]" & vbLf & "PUERTOTBK=" & carpeta & "/pos" & vbLf)
+        File.WriteAllText(ConfigIni, "[PUNTO VENTA]" & vbLf & clave & "=" & carpeta & "/pos" & vbLf)
         Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
             .GetType("MonoSerialEvents.SerialEvents").GetMethod("Register").Invoke(Nothing, Nothing)
     End Sub
