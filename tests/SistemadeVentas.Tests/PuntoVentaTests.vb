@@ -224,13 +224,14 @@ Public Class PuntoVentaTests
             Dim caja = VentaConTarjeta(bd, terminal)
             Assert.Equal("3003", DocumentosTests.Campo(caja, "txtNuminv").Text)
             Dim venta = "SELECT CAST(Amount AS varchar) + '|' + CAST(OperationId AS varchar) + '|' + CAST(AnulacionId AS varchar) FROM PvtGnetTrans"
-            Assert.Equal("5950|1|0", DocumentosTests.Valor(bd, venta))
+            ' Two 0101002 with the demo promotion VERANO (10 %): 5.355.
+            Assert.Equal("5355|1|0", DocumentosTests.Valor(bd, venta))
             Assert.Equal("2|1|0|DB|Aprobado", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + tbk FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
 
             Dim menu = bd.Formulario("FrmMenuSoltaRix")
             menu.Show()
             menu.GetType().GetMethod("BtnTBKAnularVenta_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(menu, {Nothing, EventArgs.Empty})
-            Assert.Equal("5950|1|2", DocumentosTests.Valor(bd, venta))
+            Assert.Equal("5355|1|2", DocumentosTests.Valor(bd, venta))
         End Using
     End Sub
 
