@@ -41,6 +41,8 @@ Public Class InicioTests
         ' A temp folder of its own: under Mono the pipe is the socket CoreFxPipe_<name> there, apart from other programs'.
         Dim carpeta = Path.Combine(Path.GetTempPath(), "tuberia-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(carpeta)
+        ' What a killed program leaves there: its socket's file, which no longer serves.
+        File.WriteAllText(Path.Combine(carpeta, "CoreFxPipe_Sistema de Ventas - 76123456"), "")
         Using demo As New ProgramaDemo(entorno:=New Collections.Generic.Dictionary(Of String, String) From {{"TMPDIR", carpeta}})
             Assert.True(demo.EsperarVentana("COMERCIAL DEMO SPA"), "la ventana principal no se abrió")
             Using cliente As New IO.Pipes.NamedPipeClientStream(".", Path.Combine(carpeta, "CoreFxPipe_Sistema de Ventas - 76123456"), IO.Pipes.PipeDirection.InOut)
