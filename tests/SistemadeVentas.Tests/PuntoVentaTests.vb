@@ -250,6 +250,23 @@ Public Class PuntoVentaTests
             frm.Close()
             Assert.Equal("True", datos("EdicionOK"))
             Assert.Equal("PAGO DE FLETE", DocumentosTests.Valor(bd, "SELECT descripcion FROM pvtMovimientosCajas WHERE tipo = 3 AND codigo = 3"))
+            ' Conceptos de Caja from the menu gives no type: the concept is saved with tipo '' and the list still loads it.
+            frm = bd.Formulario("FrmClasificacionConceptos")
+            frm.tipoconcepto = ""
+            frm.Tag = New Dictionary(Of String, String) From {{"Nuevo", "True"}, {"Edicion", "False"}, {"Id", ""}, {"Descripcion", ""}}
+            frm.Show()
+            DocumentosTests.Campo(frm, "TxtDescripcion").Text = "sin tipo"
+            Assert.True(frm.Grabar())
+            frm.Close()
+            Reflection.Assembly.LoadFrom(IO.Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
+                .GetType("MonoSerialEvents.GridColumns").GetMethod("Register").Invoke(Nothing, Nothing)
+            Dim lista = bd.Formulario("ayuConceptosCaja")
+            avisos.Textos.Clear()
+            lista.Show()
+            lista.FILTRAR()
+            Assert.Empty(avisos.Textos)
+            Assert.Equal(DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM pvtMovimientosCajas"), CStr(DocumentosTests.Campo(lista, "dgvAyuda").RowCount))
+            lista.Close()
         End Using
     End Sub
 
