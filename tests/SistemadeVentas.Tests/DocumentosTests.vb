@@ -262,6 +262,12 @@ Public Class DocumentosTests
             Campo(frm, "CmbCodlis").SelectedValue = 2
             frm.AgregarArticulo("0101001", 1D)
             Assert.Equal("8000", Campo(frm, "TxtNeto").Text)
+            ' A receipt keyed here is priced with VAT, which its totals take out again.
+            frm.NuevoDocumento()
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 4
+            Campo(frm, "CmbCodlis").SelectedValue = 2
+            frm.AgregarArticulo("0101001", 1D)
+            Assert.Equal("8000|1520|9520", Campo(frm, "TxtNeto").Text & "|" & Campo(frm, "TxtIva").Text & "|" & Campo(frm, "TxtTotal").Text)
         End Using
     End Sub
 
