@@ -656,8 +656,9 @@ Partial Public Class FrmMenuPrincipal
         ' without listening. Mono has no \\.\pipe\: it keeps each pipe as the socket
         ' CoreFxPipe_<name> in the temp folder, whose file a killed program leaves behind, so only
         ' the sockets bound now (/proc/net/unix) are open pipes.
-        Dim files = If(Type.GetType("Mono.Runtime") Is Nothing, System.IO.Directory.GetFiles("\\.\pipe\"),
-                       System.IO.Directory.GetFiles(System.IO.Path.GetTempPath(), "CoreFxPipe_*").Where(Function(f) System.IO.File.ReadAllText("/proc/net/unix").Contains(f)).ToArray())
+        Dim enlazados = If(Type.GetType("Mono.Runtime") Is Nothing, Nothing, System.IO.File.ReadAllText("/proc/net/unix"))
+        Dim files = If(enlazados Is Nothing, System.IO.Directory.GetFiles("\\.\pipe\"),
+                       System.IO.Directory.GetFiles(System.IO.Path.GetTempPath(), "CoreFxPipe_*").Where(Function(f) enlazados.Contains(f)).ToArray())
         For i As Integer = 0 To files.Length - 1
             If files(i).Contains(name) Then
                 Exit Sub
