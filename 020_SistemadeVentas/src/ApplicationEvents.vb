@@ -8,6 +8,7 @@ Namespace My
             WindowsInstaller.Installer.Register()
             MonoSerialEvents.SerialEvents.Register() ' FrmPtbk's SerialPort raises DataReceived under Mono too
             MonoSerialEvents.GridColumns.Register() ' the grids find a column by name in any case under Mono too
+            MonoSerialEvents.ListValues.Register() ' a combo's SelectedValue finds its row by the column's type under Mono too
             MonoIcons.AssociatedIcons.Register() ' the add-on buttons' icons under Mono
         End Sub
 

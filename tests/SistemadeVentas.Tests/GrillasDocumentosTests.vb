@@ -36,6 +36,21 @@ Public Class GrillasDocumentosTests
                 miembro("CheckContab").Checked = True
                 pulsar("BtnFiltrarDoc")
                 Assert.Empty(grilla())
+
+                ' F4 on the business-unit filter, SERVICIOS double-clicked in the look-up: the filter shows it (the
+                ' program's start-up gives Mono the grids' column look-up and the combo's value by its column's type).
+                For Each parche In {"GridColumns", "ListValues"}
+                    Reflection.Assembly.LoadFrom(IO.Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
+                        .GetType("MonoSerialEvents." & parche).GetMethod("Register").Invoke(Nothing, Nothing)
+                Next
+                EstacionamientoTests.Responder("ayuCentroCosto", Sub(f)
+                                                                      Dim ayuda = CType(f.Controls.Find("dgvAyuda", True).Single(), System.Windows.Forms.DataGridView)
+                                                                      Dim fila = ayuda.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "SERVICIOS")
+                                                                      ayuda.CurrentCell = fila.Cells(1)
+                                                                      ayuda.GetType().GetMethod("OnCellDoubleClick", campos).Invoke(ayuda, {New System.Windows.Forms.DataGridViewCellEventArgs(1, fila.Index)})
+                                                                  End Sub)
+                menu.GetType().GetMethod("cmbNegocioDocumentos_KeyDown", campos).Invoke(menu, {Nothing, New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.F4)})
+                Assert.Equal("SERVICIOS", miembro("cmbNegocioDocumentos").Text)
             End Sub)
         End Using
     End Sub
