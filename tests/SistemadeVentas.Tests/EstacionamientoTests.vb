@@ -146,7 +146,7 @@ Public Class EstacionamientoTests
     End Sub
 
     ''' <summary>Answers the first visible form of the type named, once, from the thread's message loop.</summary>
-    Private Shared Sub Responder(ByVal nombre As String, ByVal accion As Action(Of Form))
+    Friend Shared Sub Responder(ByVal nombre As String, ByVal accion As Action(Of Form))
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = nombre AndAlso x.Visible)
@@ -280,6 +280,31 @@ Public Class EstacionamientoTests
             ' Under the minimum stay of 14 minutes, charged as 14 at 30.
             Assert.Equal("Total $420", salida.Controls("LblTotal").Text)
             form.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AutoServicio_ElTicketLeidoMuestraLaEstadiaYElTotal()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    DteTests.Pulsar(menu, "btnAutoServicio")
+                    Dim kiosko = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "FrmPosAutoServicio")
+                    ' The kiosk fills the screen, an upright one (the tests' display lies wide).
+                    kiosko.Bounds = New Drawing.Rectangle(0, 0, 1080, 1920)
+                    ' The demo's car still inside read by the scanner: ticket 2's digits, then Enter.
+                    For Each tecla In "000000000002".Select(Function(c) Keys.D0 + (AscW(c) - 48)).Concat({Keys.Enter})
+                        kiosko.GetType().GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kiosko, {New Message(), tecla})
+                    Next
+                    Dim campo = Function(nombre As String) kiosko.Controls.Find(nombre, True).Single()
+                    ' Under the minimum stay of 14 minutes, charged as 14 at 30; both in view.
+                    Assert.Equal("14", campo("txtEstadiaMinutos").Text)
+                    Assert.Equal("$420,00", campo("txtTotalPagar").Text)
+                    Assert.True(campo("txtEstadiaMinutos").Height > 0 AndAlso campo("txtTotalPagar").Height > 0)
+                    kiosko.Close()
+                    menu.Dispose()
+                End Sub)
         End Using
     End Sub
 
