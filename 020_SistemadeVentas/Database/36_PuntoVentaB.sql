@@ -15,12 +15,12 @@ AS
 SELECT CASE WHEN EXISTS (SELECT 1 FROM cotNotaPedido WHERE coddoc = @coddoc AND numdoc = @numdoc) THEN 1 ELSE 0 END
 GO
 -- The lines of a point-of-sale document shown again; @tipo 2: the lines of the voucher's order (cotNotaPedido
--- coddoc 2, number @numinv) at their prices with VAT.
+-- coddoc 2, number @numinv) at their prices and discounts with VAT.
 CREATE PROCEDURE sp_venDetallePuntoVenta @tipo int, @coddoc int, @numinv bigint, @origendoc int, @grudoc int, @referencia bigint
 AS
 SELECT d.numlin, d.nomart, ISNULL(u.abruni, '') AS abruni, d.cantidad,
-    ROUND(d.precio * (100 + p.moniva) / 100, 0) AS preuni, d.descuento,
-    ROUND(d.cantidad * d.precio * (100 + p.moniva) / 100, 0) AS pretot, d.numdoc, d.coddoc
+    ROUND(d.precio * (100 + p.moniva) / 100, 0) AS preuni, ROUND(d.descuento * (100 + p.moniva) / 100, 0) AS descuento,
+    ROUND((d.cantidad * d.precio - d.descuento) * (100 + p.moniva) / 100, 0) AS pretot, d.numdoc, d.coddoc
 FROM cotNotaPedidoDetalle AS d
     CROSS JOIN (SELECT TOP 1 moniva FROM VenParametros) AS p
     LEFT JOIN InvArticulos AS a ON a.codbus = d.cod_articulo

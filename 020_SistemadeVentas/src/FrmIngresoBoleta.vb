@@ -79,7 +79,7 @@ Public Class FrmIngresoBoleta
     End Sub
 
     ''' <summary>Adds a line for the article; False when it was not added.</summary>
-    ''' <remarks>precio 0 takes the article's price with VAT (the receipt's prices are gross) and, on a receipt, its promotion.</remarks>
+    ''' <remarks>precio 0 takes the article's price with VAT (the receipt's prices are gross); every line but a parking stay's gets its promotion.</remarks>
     Public Function AgregaLinea2(ByVal codbus As String, ByVal cantidad As Decimal, ByVal precio As Decimal, ByVal codestacionamiento As String) As Boolean
         Dim articulo As New Articulos(StrCon)
         ' By its search code, bar code or alternative code (sp_invArticulo_Leer mode 1).
@@ -93,7 +93,7 @@ Public Class FrmIngresoBoleta
         fila("cantidad") = cantidad
         fila("preuni") = If(precio > 0, precio, Math.Round(CDec(Val(articulo.precio)) * (100 + If(fila("exento") = 1, 0, CDec(Val(losParam.moniva)))) / 100, 0))
         Lineas.Rows.Add(fila)
-        If precio = 0 AndAlso Not NotaVenta Then AplicarPromocion(articulo)
+        If codestacionamiento = "" Then AplicarPromocion(articulo)
         If Not String.IsNullOrEmpty(codestacionamiento) Then estacionamiento = codestacionamiento
         CalculaTotales()
         Return True
@@ -310,6 +310,7 @@ Public Class FrmIngresoBoleta
             pedido.cantidad = Num(fila("cantidad")) : pedido.preunibruto = Num(fila("preuni"))
             pedido.precio = Num(Math.Round(CDec(fila("preuni")) * 100 / (100 + If(CInt(fila("exento")) = 1, 0, iva)), 4))
             pedido.prelis = pedido.precio : pedido.tipoexento = CInt(fila("exento")) : pedido.imp_base = "0" : pedido.imp_variable = "0"
+            pedido.descuento = Num(Math.Round(CDec(fila("descuento")) * 100 / (100 + If(CInt(fila("exento")) = 1, 0, iva)), 4))
             pedido.fechaentrega = hoy : pedido.idlinea = "2-" & pedido.numdoc & "-" & numlin : pedido.codbod = "1"
             pedido.Grabar_Detalle()
         Next
@@ -328,6 +329,8 @@ Public Class FrmIngresoBoleta
         t.Append(ChrW(&H1D) & "k" & ChrW(2) & codigo & ChrW(0)).AppendLine().AppendLine(codigo)
         t.Append(ChrW(&H1D) & "V" & ChrW(1))
         If ClsUtilpvt.PrintRaw(imp_bol_elec, t.ToString) Then pedido.MarcaImpreso()
+        promociones.Clear() : ofrecidas.Clear()
+        If visor IsNot Nothing Then visor.Close()
         Lineas.Rows.Clear()
         TxtTotal.Text = "0"
         txtNuminv.Text = numero

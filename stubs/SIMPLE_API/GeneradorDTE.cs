@@ -71,7 +71,7 @@ namespace SIMPLE_API.AutoGeneradorDTE
             string[] tot = exportacion ? Registro(2, 0) : Registro(0, factura ? 4 : 3), dsc = exportacion ? new string[0] : Registro(2, 0);
             int[] pEnc = exportacion ? new[] { 5, 6 } : factura ? new[] { 7, 8 } : new[] { 3, 6 }, pRec = exportacion ? new[] { 5, 6, 7, 8 } : factura ? new[] { 4, 6, 7, 8 } : new[] { 3, 4, 5, 6 };
             int[] pTot = exportacion ? new[] { -1, 1, -1, -1, 2 } : factura ? new[] { 0, 1, 2, 3, 15 } : new[] { 6, 0, 8, 7, 2 };
-            int[] pDet = exportacion ? new[] { 2, 3, 4, 5, 6, 7 } : factura ? new[] { 5, 6, 7, 8, 9, 15 } : new[] { 3, 4, 5, 6, 7, 8 };
+            int[] pDet = exportacion ? new[] { 2, 3, 4, 5, 6, 7, -1 } : factura ? new[] { 5, 6, 7, 8, 9, 15, 11 } : new[] { 3, 4, 5, 6, 7, 8, -1 };
             int[] pDsc = factura ? new[] { 2, 3 } : new[] { 3, 4 }, pRef = exportacion ? new[] { 3, 4, -1 } : new[] { 4, 5, 6 };
             int bDet = exportacion ? 3 : 1, bRef = exportacion ? 4 : 3;
             var detalles = bloques.Count > bDet ? bloques[bDet] : new List<string[]>();
@@ -102,9 +102,11 @@ namespace SIMPLE_API.AutoGeneradorDTE
                 new XElement(ns + "Totales", exportacion ? El("TpoMoneda", Campo(tot, 0)) : null,
                     El("MntNeto", Campo(tot, pTot[0])), El("MntExe", Campo(tot, pTot[1])), El("TasaIVA", Campo(tot, pTot[2])), El("IVA", Campo(tot, pTot[3])), El("MntTotal", Campo(tot, pTot[4]))),
                 !exportacion ? null : new XElement(ns + "OtraMoneda", El("TpoMoneda", Campo(tot, 4)), El("TpoCambio", Campo(tot, 5)), El("MntExeOtrMnda", Campo(tot, 6)), El("MntTotOtrMnda", Campo(tot, 7))));
+            // A line's discount (only the invoice file carries it, 0 when none) is its DescuentoMonto.
             var lineas = detalles.Select((d, i) => new XElement(ns + "Detalle", El("NroLinDet", (i + 1).ToString()),
                 Campo(d, 1) == "" ? null : new XElement(ns + "CdgItem", El("TpoCodigo", "INT1"), El("VlrCodigo", Campo(d, 1))),
-                El("NmbItem", Campo(d, pDet[0])), El("DscItem", Campo(d, pDet[1])), El("QtyItem", Campo(d, pDet[2])), El("UnmdItem", Campo(d, pDet[3])), El("PrcItem", Campo(d, pDet[4])), El("MontoItem", Campo(d, pDet[5])))).ToList();
+                El("NmbItem", Campo(d, pDet[0])), El("DscItem", Campo(d, pDet[1])), El("QtyItem", Campo(d, pDet[2])), El("UnmdItem", Campo(d, pDet[3])), El("PrcItem", Campo(d, pDet[4])),
+                El("DescuentoMonto", Campo(d, pDet[6]).TrimStart('0')), El("MontoItem", Campo(d, pDet[5])))).ToList();
             var descuento = Campo(dsc, 0) == "" ? null : new XElement(ns + "DscRcgGlobal", El("NroLinDR", "1"), El("TpoMov", Campo(dsc, 0)), El("TpoValor", Campo(dsc, pDsc[0])), El("ValorDR", Campo(dsc, pDsc[1])));
             var refs = referencias.Select((r, i) => new XElement(ns + "Referencia", El("NroLinRef", (i + 1).ToString()), El("TpoDocRef", Campo(r, 0)), El("IndGlobal", Campo(r, 1)),
                 El("FolioRef", Campo(r, 2)), El("FchRef", Campo(r, pRef[0])), El("CodRef", Campo(r, pRef[1])), El("RazonRef", Campo(r, pRef[2])))).ToList();

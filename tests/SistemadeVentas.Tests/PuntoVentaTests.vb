@@ -145,6 +145,7 @@ Public Class PuntoVentaTests
             Assert.Equal("2|5355|0", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
             Assert.Equal("VERANO|595", DocumentosTests.Valor(bd, "SELECT idpromocion + '|' + CAST(CAST(monto AS int) AS varchar) FROM pvtDetallePromociones WHERE tipdoc = 39 AND numdoc = 3003"))
             Assert.Contains("DESCUENTO -595", IO.File.ReadAllText(spool))
+            Assert.Contains("<DescuentoMonto>595</DescuentoMonto>", DocumentosTests.Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 39 AND numinv = 3003"))
             Assert.Contains("COMPROBANTE DE VENTA", IO.File.ReadAllText(spool))
         End Using
     End Sub
@@ -304,27 +305,28 @@ Public Class PuntoVentaTests
             Dim spool = Impresora(bd)
             Dim vale = Abrir(bd)
             vale.NotaVenta = True
+            ' Two 0101002 with the demo promotion VERANO (10 %), kept when the voucher is charged.
             Assert.True(vale.AgregaLinea2("0101002", 2D, 0D, ""))
             vale.Pagar()
             Dim numero = DocumentosTests.Campo(vale, "txtNuminv").Text
             Dim codigo = DocumentosTests.Valor(bd, "SELECT codigobarras FROM PvtVales WHERE np = " & numero)
             Assert.Matches("^990\d{10}$", codigo)
             Assert.Contains(codigo, IO.File.ReadAllText(spool))
-            Assert.Equal("0|5950|2", DocumentosTests.Valor(bd, "SELECT CAST(estado AS varchar) + '|' + CAST(CAST(precio AS int) AS varchar) + '|' + CAST(origen AS varchar) FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
+            Assert.Equal("0|5355|2", DocumentosTests.Valor(bd, "SELECT CAST(estado AS varchar) + '|' + CAST(CAST(precio AS int) AS varchar) + '|' + CAST(origen AS varchar) FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
             Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND numinv = 3003"))
             ' Opened again from the orders grid as MP.16 abrirBoleta does: its lines, not to be issued again.
             Dim abierto = bd.Formulario("FrmIngresoBoleta")
             abierto.NotaVenta = True
             abierto.Tag = New String() {"2", "2", numero, "True"}
             abierto.Show()
-            Assert.Equal("5950", DocumentosTests.Campo(abierto, "TxtTotal").Text)
+            Assert.Equal("5355", DocumentosTests.Campo(abierto, "TxtTotal").Text)
             Assert.False(DocumentosTests.Campo(abierto, "BtnPagar").Enabled)
 
             Dim caja = Abrir(bd)
             Assert.True(caja.RescatarVale(codigo))
-            Assert.Equal("5950", DocumentosTests.Campo(caja, "TxtTotal").Text)
+            Assert.Equal("5355", DocumentosTests.Campo(caja, "TxtTotal").Text)
             caja.Pagar()
-            Assert.Equal("5950", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
+            Assert.Equal("5355", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
             Assert.Equal("1", DocumentosTests.Valor(bd, "SELECT estado FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
             Assert.False(caja.RescatarVale(codigo))
             Leer(caja, codigo)
