@@ -502,11 +502,10 @@ Public Class FrmIngresoBoleta
         If respuestaTbk = "" Then
             t.AppendLine("VUELTO " & (recibido - CDec(enc.total)).ToString("0"))
         Else
-            ' The terminal's voucher (reply field 15 counted from the reply's code 0210: FrmPtbk puts the payment type
-            ' before it, the kiosks hand the raw reply, which begins with STX), in lines of 40.
+            ' The self-service terminal's voucher (field 15 of the reply the kiosks hand as it came, from its code 0210), in
+            ' lines of 40; the POS Integrado's reply (FrmPtbk, after the payment type) has none: that terminal prints its own.
             Dim campos = respuestaTbk.Split("|"c)
-            Dim inicio = Array.FindIndex(campos, Function(c) c.EndsWith("0210"))
-            Dim voucher = If(inicio >= 0 AndAlso campos.Length > inicio + 15, campos(inicio + 15), "")
+            Dim voucher = If(campos(0) = "0210" AndAlso campos.Length > 15, campos(15), "")
             For i = 0 To voucher.Length - 1 Step 40
                 t.AppendLine(Mid(voucher, i + 1, 40).TrimEnd)
             Next

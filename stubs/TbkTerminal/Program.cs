@@ -2,15 +2,21 @@
 // pseudo-terminal pair (socat -d -d pty,raw,echo=0 pty,raw,echo=0) and answers each framed request
 // (STX command|fields ETX LRC) with ACK, or NAK when the LRC is wrong. A poll (0100) and the change
 // to normal mode (0300) get the ACK alone; a sale (0200) gets the progress messages 78, 79, 82 when
-// asked for them, then an approved reply (0210, code 00) with the amount and ticket it was sent and a
-// voucher in 40-column lines. The other requests are answered from the sales it approved since the
-// last close: the last sale (0250 -> 0260, the sale's reply again, or code 11 when there is none),
+// asked for them, then an approved reply (0210, code 00) with the amount and ticket it was sent. As the
+// device, it sends the next frame only once the program has acknowledged the one before (ACK), or after
+// a second without it, and the first progress message after the card is read. A POS Integrado sale
+// (0200|amount|ticket|||flag|) is answered in its layout (instalments after the amount, operation
+// number as field 10, then card, dates, employee and tip); a self-service one (0200|amount|ticket|
+// voucher flag|flag|) in the self-service layout, with a voucher in 40-column lines as field 15. The
+// other requests are answered from the sales it approved since the last close: the last sale
+// (0250 -> 0260, the sale's reply again, or code 11 when there is none),
 // the void of an operation number (1200 -> 1210: 00, or 04 when voided before, 05 when unknown),
 // totals (0700 -> 0710: count and amount of the sales not voided), their detail (0260 -> 0261: count,
 // amount and one voucher line a sale), the close (0500 -> 0510, which clears them) and the key load
 // (0800 -> 0810). Each request gets one reply frame at most.
 // Usage: mono TbkTerminal.exe <pty path>
 using System;
+using System.Collections.Concurrent;
 using System.Collections.Generic;
 using System.Globalization;
 using System.IO;
@@ -28,8 +34,10 @@ namespace TbkTerminal
 
         static int operation;
 
-        // The replies of the sales approved since the last close, by operation number, and the voided ones.
-        static readonly List<string[]> sales = new List<string[]>();
+        static readonly BlockingCollection<int> received = new BlockingCollection<int>();
+
+        // The replies of the sales approved since the last close with their operation numbers, and the voided ones.
+        static readonly List<(string Op, string[] Reply)> sales = new List<(string Op, string[] Reply)>();
         static readonly HashSet<string> voided = new HashSet<string>();
 
         public static int Main(string[] args)
@@ -45,11 +53,17 @@ namespace TbkTerminal
             using (var port = new FileStream(args[0], FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1))
             {
                 Console.WriteLine("Transbank terminal stand-in listening on " + args[0]);
+                // The bytes read, also while a reply waits for the program's acknowledgement.
+                new Thread(() =>
+                {
+                    int read;
+                    while ((read = input.ReadByte()) >= 0) received.Add(read);
+                    received.CompleteAdding();
+                }) { IsBackground = true }.Start();
                 var frame = new StringBuilder();
                 bool inFrame = false, lrcNext = false;
                 byte lrc = 0;
-                int b;
-                while ((b = input.ReadByte()) >= 0)
+                foreach (int b in received.GetConsumingEnumerable())
                 {
                     if (lrcNext)
                     {
@@ -83,26 +97,26 @@ namespace TbkTerminal
         static void Answer(Stream port, string request)
         {
             string[] fields = request.Split('|');
-            var open = sales.Where(sale => !voided.Contains(sale[8])).ToList();
+            var open = sales.Where(sale => !voided.Contains(sale.Op)).ToList();
             switch (fields[0])
             {
                 case "0200":
                     break;
                 case "0250":
-                    SendFrame(port, sales.Count == 0 ? Join("0260", "11", Commerce, Terminal) : Join(new[] { "0260" }.Concat(sales.Last().Skip(1)).ToArray()));
+                    SendFrame(port, sales.Count == 0 ? Join("0260", "11", Commerce, Terminal) : Join(new[] { "0260" }.Concat(sales.Last().Reply.Skip(1)).ToArray()));
                     return;
                 case "1200":
-                    string[] sold = sales.FirstOrDefault(sale => sale[8] == fields[1].Trim());
-                    string code = sold == null ? "05" : voided.Contains(sold[8]) ? "04" : "00";
-                    if (code == "00") voided.Add(sold[8]);
+                    string[] sold = sales.FirstOrDefault(sale => sale.Op == fields[1].Trim()).Reply;
+                    string code = sold == null ? "05" : voided.Contains(fields[1].Trim()) ? "04" : "00";
+                    if (code == "00") voided.Add(fields[1].Trim());
                     SendFrame(port, Join("1210", code, Commerce, Terminal, sold == null ? "" : sold[5], fields[1].Trim()));
                     return;
                 case "0700":
-                    SendFrame(port, Join("0710", "00", open.Count.ToString(), open.Sum(sale => long.Parse(sale[6])).ToString()));
+                    SendFrame(port, Join("0710", "00", open.Count.ToString(), open.Sum(sale => long.Parse(sale.Reply[6])).ToString()));
                     return;
                 case "0260":
-                    string detail = Line("DETALLE DE VENTAS") + string.Concat(open.Select(sale => Line("OP " + sale[8] + " AUT " + sale[5] + " $" + sale[6])));
-                    SendFrame(port, Join("0261", "00", Commerce, Terminal, open.Count.ToString(), open.Sum(sale => long.Parse(sale[6])).ToString(), detail));
+                    string detail = Line("DETALLE DE VENTAS") + string.Concat(open.Select(sale => Line("OP " + sale.Op + " AUT " + sale.Reply[5] + " $" + sale.Reply[6])));
+                    SendFrame(port, Join("0261", "00", Commerce, Terminal, open.Count.ToString(), open.Sum(sale => long.Parse(sale.Reply[6])).ToString(), detail));
                     return;
                 case "0500":
                     sales.Clear();
@@ -119,10 +133,12 @@ namespace TbkTerminal
             // The progress-message flag is the last field, whether or not a voucher flag stands before it.
             if (fields.Length > 4 && fields[fields.Length - 2] == "1")
             {
+                // The card is read before the first message, so the program takes the ACK before it on its own.
+                Thread.Sleep(1000);
                 foreach (var code in new[] { "78", "79", "82" })
                 {
-                    Thread.Sleep(150);
                     SendFrame(port, "0900|" + code + "|");
+                    Acknowledged();
                 }
             }
             int op = Interlocked.Increment(ref operation);
@@ -130,12 +146,19 @@ namespace TbkTerminal
             string authorization = (100000 + op).ToString(CultureInfo.InvariantCulture);
             string voucher = Line("COMPROBANTE DE VENTA") + Line("MONTO $" + amount) + Line("TICKET " + ticket) +
                              Line("AUTORIZACION " + authorization) + Line("OPERACION " + op) + Line(now.ToString("dd/MM/yyyy HH:mm:ss"));
+            string number = op.ToString(CultureInfo.InvariantCulture), date = now.ToString("ddMMyyyy"), time = now.ToString("HHmmss");
             Thread.Sleep(150);
-            string[] reply = { "0210", "00", Commerce, Terminal, ticket, authorization, amount, "6623",
-                op.ToString(CultureInfo.InvariantCulture), "DB", now.ToString("ddMMyyyy"), "0", "VI", now.ToString("ddMMyyyy"),
-                now.ToString("HHmmss"), voucher, "0", "0", "0", "" };
-            sales.Add(reply);
+            string[] reply = fields[3] == ""
+                ? new[] { "0210", "00", Commerce, Terminal, ticket, authorization, amount, "0", "", "6623", number, "DB", date, "0", "VI", date, time, "0", "0", "" }
+                : new[] { "0210", "00", Commerce, Terminal, ticket, authorization, amount, "6623", number, "DB", date, "0", "VI", date, time, voucher, "0", "0", "0", "" };
+            sales.Add((number, reply));
             SendFrame(port, Join(reply));
+        }
+
+        // Until the program's ACK (its NAK or another byte is passed over), or a second without one.
+        static void Acknowledged()
+        {
+            while (received.TryTake(out int b, 1000) && b != Ack) { }
         }
 
         static string Join(params string[] fields) => string.Join("|", fields);

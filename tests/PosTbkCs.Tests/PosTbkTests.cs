@@ -16,13 +16,13 @@ namespace PosTbkCs.Tests
         {
             using (var terminal = new PtyTerminal("TbkTerminal.exe"))
             {
-                var tbk = new PosTbk(terminal.HostPort, Enums.TipoEquipoTbk.PosIntegrado, 5000);
+                var tbk = new PosTbk(terminal.HostPort, Enums.TipoEquipoTbk.PosAutoServicio, 5000);
                 var responses = new List<TbkResponseEventArgs>();
                 tbk.ResponseChange += (sender, e) => responses.Add(e);
 
-                await tbk.Sale(new CancellationTokenSource(15000).Token, 1500, "77");
+                await tbk.Sale(new CancellationTokenSource(15000).Token, 1500, "77", true);
 
-                Assert.True(terminal.Printed("RX 0200|1500|77|||1| (LRC ok)"), terminal.Output);
+                Assert.True(terminal.Printed("RX 0200|1500|77|1|1| (LRC ok)"), terminal.Output);
                 Assert.Equal(new[] { 103, 104, 78, 79, 82, 0 }, responses.Select(r => r.ResponseCode));
                 var reply = responses.Last();
                 Assert.True(reply.Success);

@@ -130,22 +130,32 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
-    Public Sub BoletaTarjeta_TerminalTransbankAprueba_PagoYVoucherImpreso()
-        Using bd As New BaseDemo(), terminal As New TerminalTbk(), avisos As New Windows.Forms.Timer With {.Interval = 300, .Enabled = True}
-            ' The program's message boxes (the DTE's track number) are closed; the terminal's dialog is left to end by itself.
-            AddHandler avisos.Tick, Sub() Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.Modal AndAlso f.Name <> "FrmPtbk").ToList().ForEach(Sub(f) f.Close())
+    Public Sub BoletaTarjeta_TerminalTransbankApruebaDosVentas_PagosYUnArchivoDePagoCadaUna()
+        Using bd As New BaseDemo(), terminal As New TerminalTbk(), avisos As New Dialogos()
+            ' What the terminal's dialog (FrmPtbk) shows until it ends by itself; the program's message boxes (the DTE's track number) are closed.
+            Dim vistos As New List(Of String)
+            avisos.Respuestas("FrmPtbk") = Sub(f) vistos.Add(CStr(DocumentosTests.Campo(f, "Label3").Text))
+            ' The payment files, after the terminal and the sale's operation number (1 and 2 on a terminal just started).
+            Dim archivo = Function(operacion As Integer) IO.Path.Combine(Windows.Forms.Application.StartupPath, "tbk", "T0000001_" & operacion & ".txt")
+            IO.File.Delete(archivo(1))
+            IO.File.Delete(archivo(2))
             Dim spool = Impresora(bd)
             bd.Variable("dirini") = terminal.ConfigIni
             Dim frm = Abrir(bd)
-            frm.AgregaLinea2("0101002", 2D, 0D, "")
-            DocumentosTests.Campo(frm, "CmbFormaPago").SelectedValue = 2
-            frm.Pagar()
-            Assert.Equal("3003", DocumentosTests.Campo(frm, "txtNuminv").Text)
-            ' The demo promotion VERANO: 10 % off two units.
-            Assert.Equal("2|5355|0", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+            For Each numero In {3003, 3004}
+                vistos.Clear()
+                frm.AgregaLinea2("0101002", 2D, 0D, "")
+                DocumentosTests.Campo(frm, "CmbFormaPago").SelectedValue = 2
+                frm.Pagar()
+                Assert.Equal(CStr(numero), DocumentosTests.Campo(frm, "txtNuminv").Text)
+                Assert.Equal("APROBADO", vistos.LastOrDefault())
+                ' The demo promotion VERANO: 10 % off two units.
+                Assert.Equal("2|5355|0", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = " & numero))
+            Next
             Assert.Equal("VERANO|595", DocumentosTests.Valor(bd, "SELECT idpromocion + '|' + CAST(CAST(monto AS int) AS varchar) FROM pvtDetallePromociones WHERE tipdoc = 39 AND numdoc = 3003"))
             Assert.Contains("DESCUENTO -595", IO.File.ReadAllText(spool))
-            Assert.Contains("COMPROBANTE DE VENTA", IO.File.ReadAllText(spool))
+            Assert.StartsWith("2|0210|00|597000000001|T0000001|0|100001|5355|", IO.File.ReadAllText(archivo(1)))
+            Assert.StartsWith("2|0210|00|597000000001|T0000001|0|100002|5355|", IO.File.ReadAllText(archivo(2)))
         End Using
     End Sub
 
