@@ -397,6 +397,7 @@ Partial Class FrmDocumentos
         Me.TxtExento.Size = New System.Drawing.Size(200, 20)
         Me.TxtExento.TabIndex = 35
         Me.TxtExento.ReadOnly = True
+        Me.TxtExento.Text = "0"
         '
         'TxtImpAdi
         '

@@ -655,8 +655,8 @@ Partial Public Class FrmMenuPrincipal
         ' this product and company name, another instance is serving it, so this worker returns
         ' without listening. Mono has no \\.\pipe\: it keeps each pipe as the socket
         ' CoreFxPipe_<name> in the temp folder, whose file a killed program leaves behind, so only
-        ' the sockets bound now (/proc/net/unix) are open pipes.
-        Dim enlazados = If(Type.GetType("Mono.Runtime") Is Nothing, Nothing, System.IO.File.ReadAllText("/proc/net/unix"))
+        ' the sockets bound now (the path fields of /proc/net/unix, after its seven others) are open pipes.
+        Dim enlazados = If(Type.GetType("Mono.Runtime") Is Nothing, Nothing, System.IO.File.ReadAllLines("/proc/net/unix").Select(Function(l) System.Text.RegularExpressions.Regex.Match(l, "^(\S+ +){7}(.*)$").Groups(2).Value).ToList())
         Dim files = If(enlazados Is Nothing, System.IO.Directory.GetFiles("\\.\pipe\"),
                        System.IO.Directory.GetFiles(System.IO.Path.GetTempPath(), "CoreFxPipe_*").Where(Function(f) enlazados.Contains(f)).ToArray())
         For i As Integer = 0 To files.Length - 1
@@ -676,6 +676,7 @@ Partial Public Class FrmMenuPrincipal
                 Dim texto As String = r.ReadLine
                 msg = texto
                 pipeok = False
+                resppipe = ""
                 Dim timer As Decimal = 0
                 ' Order matters. Any message containing OPEN goes to progress 3 even if it also
                 ' contains DTE, and only then are TEST, non-DTE and DTE messages told apart.

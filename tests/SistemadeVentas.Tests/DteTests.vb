@@ -278,6 +278,36 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub TuberiaLineasDTE_DosComprasDelMes_SuFacturaDeCompra46ConSusLineasYCOMPRAOKAContabilidad()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      Dim principal = bd.Formulario("FrmMenuPrincipal")
+                      principal.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+                      ' Accounting's pipe, which is told of each purchase invoice issued.
+                      Dim respuestas As New Concurrent.ConcurrentQueue(Of String)
+                      Dim contabilidad = Threading.Tasks.Task.Run(Sub()
+                                                                      For i = 1 To 2
+                                                                          Using tuberia As New IO.Pipes.NamedPipeServerStream("Contabilidad - 76123456")
+                                                                              tuberia.WaitForConnection()
+                                                                              respuestas.Enqueue(New IO.StreamReader(tuberia).ReadLine())
+                                                                              Call New IO.StreamWriter(tuberia) With {.AutoFlush = True}.WriteLine("OK")
+                                                                          End Using
+                                                                      Next
+                                                                  End Sub)
+                      ' What the pipe server hands the window for a line with DTE: the line, progress 2.
+                      For Each correlativo In {"1", "2"}
+                          principal.GetType().GetField("msg", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(principal, "DTE@COMPRA@2026@12@46@" & correlativo & "@" & correlativo)
+                          principal.GetType().GetMethod("BackgroundWorker1_ProgressChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, {Nothing, New ComponentModel.ProgressChangedEventArgs(2, Nothing)})
+                      Next
+                      Assert.True(contabilidad.Wait(10000), String.Join(" | ", avisos.Textos))
+                      Assert.Equal({"RESP@VEN@COMPRAOK@@@@@@", "RESP@VEN@COMPRAOK@@@@@@"}, respuestas.ToArray())
+                      Assert.Contains("<NmbItem>CHATARRA DE FIERRO</NmbItem>", Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 46 AND numinv = 1"))
+                      Assert.Contains("<NmbItem>LENA DE EUCALIPTO</NmbItem>", Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 46 AND numinv = 2"))
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ActualizarEstadoSii_EstadoDelSiiDeUnaFacturaEmitida_EnVenDteYLaGrilla()
         EnSta(Sub()
                   Using bd As New BaseDemo(), avisos As New Dialogos()

@@ -42,16 +42,27 @@ Public Class InicioTests
         Dim carpeta = Path.Combine(Path.GetTempPath(), "tuberia-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(carpeta)
         ' What a killed program leaves there: its socket's file, which no longer serves.
-        File.WriteAllText(Path.Combine(carpeta, "CoreFxPipe_Sistema de Ventas - 76123456"), "")
-        Using demo As New ProgramaDemo(entorno:=New Collections.Generic.Dictionary(Of String, String) From {{"TMPDIR", carpeta}})
+        Dim tuberia = Path.Combine(carpeta, "CoreFxPipe_Sistema de Ventas - 76123456")
+        File.WriteAllText(tuberia, "")
+        ' Another program's socket, bound at a path that ends in that one (/var/tmp/... ends in /tmp/...).
+        Directory.CreateDirectory("/var" & carpeta)
+        Using otro As New IO.Pipes.NamedPipeServerStream("/var" & tuberia), demo As New ProgramaDemo(entorno:=New Collections.Generic.Dictionary(Of String, String) From {{"TMPDIR", carpeta}})
             Assert.True(demo.EsperarVentana("COMERCIAL DEMO SPA"), "la ventana principal no se abrió")
-            Using cliente As New IO.Pipes.NamedPipeClientStream(".", Path.Combine(carpeta, "CoreFxPipe_Sistema de Ventas - 76123456"), IO.Pipes.PipeDirection.InOut)
-                cliente.Connect(10000)
-                Call New StreamWriter(cliente) With {.AutoFlush = True}.WriteLine("TEST")
-                Assert.StartsWith("OK" & Environment.MachineName & ": ", New StreamReader(cliente).ReadLine())
-            End Using
+            Dim linea = Function(texto As String)
+                            ' The server closes its socket after each answer: a client right after one can be reset (README).
+                            Threading.Thread.Sleep(500)
+                            Using cliente As New IO.Pipes.NamedPipeClientStream(".", tuberia, IO.Pipes.PipeDirection.InOut)
+                                cliente.Connect(10000)
+                                Call New StreamWriter(cliente) With {.AutoFlush = True}.WriteLine(texto)
+                                Return New StreamReader(cliente).ReadLine()
+                            End Using
+                        End Function
+            ' OPEN without its fields is never answered (the window's handler fails before it), so it times out.
+            Assert.Equal("ERROR TIEMPO DE ESPERA SUPERADO", linea("OPEN"))
+            Assert.StartsWith("OK" & Environment.MachineName & ": ", linea("TEST"))
         End Using
         Directory.Delete(carpeta, True)
+        Directory.Delete("/var" & carpeta, True)
     End Sub
 
 End Class
