@@ -335,7 +335,7 @@ VALUES (50, 1, 52, 2002, GETDATE(), GETDATE(), 96555444, 1, 1, 'DEMO', 20000, 20
 INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, fecdoc, fecven, rutcte, unineg, item, login, flgimp, estado_sii, indtraslado)
 VALUES (50, 1, 52, 2003, GETDATE(), GETDATE(), 77111222, 1, 1, 'DEMO', 'S', 3, 5)
 GO
--- Document lines: codbus names the article, nomart is the text printed on the line.
+-- Document lines: codbus names the article, nomart is the text printed on the line, codana its sales analysis (conAnalisis).
 CREATE TABLE venDetalle (
     grudoc int NOT NULL,
     coddoc int NOT NULL,
@@ -357,6 +357,7 @@ CREATE TABLE venDetalle (
     adicional decimal(18,2) NOT NULL DEFAULT 0,
     tip_impadi int NOT NULL DEFAULT 0,
     exento int NOT NULL DEFAULT 0,
+    codana int NOT NULL DEFAULT 0,
     PRIMARY KEY (grudoc, coddoc, numinv, numlin)
 )
 INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo) VALUES (10, 1, 1001, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 8, 10000, 80000, 6000)

@@ -141,15 +141,16 @@ ORDER BY CASE WHEN @tipo = 1 THEN ventaTotal ELSE -ventaTotal END
 GO
 -- Ventas por forma de pago (report 047, "Ventas del Día"): the sales documents between two dates with
 -- their payment condition, what is paid and the balance; 0 means any customer, SII type, condition,
--- seller, and after them one row per payment form (codpag -2, the report's "RESUMEN FORMAS DE PAGO")
--- with what the documents' payments (pvtPagos) add up to in it.
+-- seller, with the date of the document's last payment (pagodocumentos, pvtPagos), and after them one row per
+-- payment form (codpag -2, the report's "RESUMEN FORMAS DE PAGO") with what the documents' payments (pvtPagos) add up to in it.
 CREATE PROCEDURE sp_venInformeVentasFPago @rut int, @tipodoc int, @formaPagDoc int, @condPag int, @vendedor int,
     @fecini datetime, @fecfin datetime, @condicion int
 AS
 SELECT e.rutcte, CONVERT(varchar, e.rutcte) + '-' + c.digcte AS RutCliente, c.nomcte, e.coddoc, e.codsii, s.alias_doc,
     e.numinv, e.fecdoc, e.fecven, e.total, p.nompag AS codpagFact, e.total - e.saldodocumento AS montoPagado,
     e.saldodocumento AS saldo, e.codpag, p.nompag, CASE WHEN e.saldodocumento = 0 THEN 'PAGADO' ELSE 'PENDIENTE' END AS estado,
-    e.origen
+    e.origen, (SELECT MAX(x.fecha) FROM (SELECT fechapago AS fecha FROM pagodocumentos WHERE tipondcto = e.codsii AND ndcto = e.numinv
+        UNION ALL SELECT fecing FROM pvtPagos WHERE tipdoc = e.codsii AND numdoc = e.numinv) AS x) AS fechapago
 FROM venEncabezado e
     LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
     LEFT JOIN venDocumentosSii s ON s.codsii = e.codsii
@@ -163,7 +164,7 @@ WHERE e.grudoc = 10 AND e.estado <> 9
     AND (@vendedor = 0 OR e.codven = @vendedor)
 UNION ALL
 -- the same documents (the stand-in has no WITH to name them once), their payments summed by form
-SELECT NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 0, NULL, SUM(g.monto), 0, -2, f.nompag, NULL, NULL
+SELECT NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, NULL, 0, NULL, SUM(g.monto), 0, -2, f.nompag, NULL, NULL, NULL
 FROM pvtPagos g
     INNER JOIN venEncabezado e ON e.grudoc = 10 AND e.codsii = g.tipdoc AND e.numinv = g.numdoc
     INNER JOIN cobFormasPago f ON f.codpag = g.tipopago

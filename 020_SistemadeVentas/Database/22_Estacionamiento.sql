@@ -145,7 +145,7 @@ IF @tipo = 2
     SELECT 3, 'Total recaudado', COUNT(*), ISNULL(SUM(monto), 0),
         '$' + CAST(CAST(ISNULL(SUM(monto), 0) AS int) AS varchar(20)), CAST(1 AS bit)
     FROM venEstacionamiento
-    WHERE salida >= @fecha AND salida < DATEADD(DAY, 1, @fecha)
+    WHERE salida >= @fecha AND salida < DATEADD(DAY, 1, @fecha) AND monto > 0
         AND (@operador = 'TODOS' OR usuarioSal = @operador)
 ELSE IF @tipo = 3
     SELECT 1 AS Orden, 'Entradas' AS Indicador, COUNT(*) AS Cantidad FROM venEstacionamiento

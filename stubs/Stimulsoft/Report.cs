@@ -371,6 +371,10 @@ namespace Stimulsoft.Report
                 rows.Add(index);
                 conditions.Add(groups.Select(g => g.GetCondition()).ToArray());
             }
+            // a group header's default sort direction (ascending) puts each group's rows together, the data band's own order within it
+            var grouped = Enumerable.Range(0, rows.Count).OrderBy(r => conditions[r], Comparer<object[]>.Create(CompareConditions)).ToList();
+            rows = grouped.Select(r => rows[r]).ToList();
+            conditions = grouped.Select(r => conditions[r]).ToList();
             data.InvokeBeginRender();
             for (int r = 0; r < rows.Count; r++)
             {
@@ -406,6 +410,18 @@ namespace Stimulsoft.Report
                 }
             }
             data.InvokeEndRender();
+        }
+
+        private static int CompareConditions(object[] a, object[] b)
+        {
+            for (int k = 0; k < a.Length; k++)
+            {
+                object x = a[k] is DBNull ? null : a[k], y = b[k] is DBNull ? null : b[k];
+                int c = x == null || y == null || x.GetType() == y.GetType() ? global::System.Collections.Comparer.Default.Compare(x, y)
+                    : string.CompareOrdinal(Convert.ToString(x, CultureInfo.InvariantCulture), Convert.ToString(y, CultureInfo.InvariantCulture));
+                if (c != 0) return c;
+            }
+            return 0;
         }
 
         private static int FirstChange(object[] before, object[] after)

@@ -234,6 +234,9 @@ Public Class EstacionamientoTests
                         "VALUES ('000000000101', 'LLLL11', GETDATE(), 'DEMO', GETDATE(), 'DEMO', 60, 1800, 0)")
             bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt, salida, usuarioSal, estadia, monto, montoDescuento) " &
                         "VALUES ('000000000102', 'MMMM22', GETDATE(), 'DEMO', GETDATE(), 'DEMO', 60, 900, 900)")
+            ' an exit left as a debt: nothing charged
+            bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt, salida, usuarioSal, estadia, monto, montoDescuento) " &
+                        "VALUES ('000000000103', 'VPK404', GETDATE(), 'DEMO', GETDATE(), 'DEMO', 60, 0, 0)")
             GrillasDocumentosTests.EnHiloSta(
                 Sub()
                     Dim form = CType(bd.Formulario("FrmCierreEstacionamiento"), Form)
@@ -251,9 +254,9 @@ Public Class EstacionamientoTests
                     Next
                     Dim informe = String.Join("|", textos)
                     Assert.Contains("Operador|:|TODOS", informe)
-                    ' The demo's stay closed today ($2500) and the two above, one with its discount.
+                    ' The demo's stay closed today ($2500) and the two above charged, one with its discount; the debt is no ticket charged.
                     Assert.Contains("Tickets cobrados|3|$5200|Descuentos|1|$900|Total recaudado|3|$5200", informe)
-                    Assert.Contains("Salidas|3", informe)
+                    Assert.Contains("Salidas|4", informe)
                     visor.Close()
                     form.Close()
                 End Sub)

@@ -247,7 +247,12 @@ Public Class InformesTests
             ' a double click on a document's number opens that document
             Assert.Equal("501", folio)
             ' every seller: the paid amounts of page 1 and, on page 2, the payments of the day's boletas by form
+            ' a payment of FE-1002 (a collection) and the day's boletas paid at the cash desk: the date of each
+            bd.Ejecutar("EXEC sp_Venpagodocumentos_ins 1, 1002, 1, 10000, '', '2026-12-13 10:00:00', 96555444, '0', 1, '', 33, '2026-12-13 10:00:00', 10000, 0, '', NULL, 'n', 0, NULL")
             texto = Informe(bd, 37, 0)
+            Dim filas = texto.Split(vbLf).ToList()
+            Assert.Equal(New Date(2026, 12, 13, 10, 0, 0), Date.Parse(filas(filas.IndexOf("FE-1002") + 9)))
+            Assert.Equal(Date.Today, Date.Parse(filas(filas.IndexOf("BEL-3001") + 9)).Date)
             Assert.Contains("TOTAL GENERAL " & vbLf & "240400,00" & vbLf & "190650", texto)
             Assert.Contains("RESUMEN FORMAS DE PAGO" & vbLf & "EFECTIVO" & vbLf & "11900" & vbLf & "TARJETA DEBITO" & vbLf & "5950", texto)
         End Using
@@ -283,6 +288,24 @@ Public Class InformesTests
             Assert.Equal(1, texto.Split(vbLf).Count(Function(t) t = "1 - VENTAS"))
             Assert.Contains("TOTAL U.NEGOCIOS VENTAS" & vbLf & "125000,00", texto)
             Assert.Contains("TOTAL GENERAL " & vbLf & "175000,00", texto)
+            ' two clients' invoices in units 1 and 2 (listed unit by unit), their lines of analyses 1 MESON and 2 TERRENO
+            For Each factura In {"9001, 12345678, 1", "9002, 11111111, 1", "9003, 12345678, 2", "9004, 11111111, 2"}
+                bd.Ejecutar("INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, rutcte, unineg, fecdoc) VALUES (10, 1, 33, " & factura & ", GETDATE())")
+            Next
+            For Each linea In {"9001, 1, 44000, 1", "9002, 1, 10000, 1", "9003, 1, 5000, 1", "9004, 1, 17000, 1", "9004, 2, 5000, 2"}
+                bd.Ejecutar("INSERT INTO venDetalle (grudoc, coddoc, codbus, nomart, cantidad, numinv, numlin, pretot, codana) VALUES (10, 1, '0101001', 'MARTILLO', 1, " & linea & ")")
+            Next
+            ' each client once in its analysis, with both units' documents
+            texto = Informe(bd, 21, 2)
+            Assert.Contains("MESON" & vbLf & "1" & vbLf, texto)
+            Assert.Equal(1, texto.Split(vbLf).Count(Function(t) t = "CLIENTE UNO LTDA"))
+            Assert.Contains("CLIENTE UNO LTDA" & vbLf & "49000,00" & vbLf & "2" & vbLf, texto)
+            Assert.Contains("FERRETERIA DOS SPA" & vbLf & "27000,00" & vbLf & "2" & vbLf, texto)
+            Assert.Contains("TOTAL TERRENO" & vbLf & "5000,00", texto)
+            ' the analysis asked for: its lines only
+            texto = Informe(bd, 21, 2, "Análisis", "2")
+            Assert.DoesNotContain("CLIENTE UNO LTDA", texto)
+            Assert.Contains("FERRETERIA DOS SPA" & vbLf & "5000,00" & vbLf & "1" & vbLf, texto)
         End Using
     End Sub
 
