@@ -7,7 +7,7 @@ Namespace My
         Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
             WindowsInstaller.Installer.Register()
             MonoSerialEvents.SerialEvents.Register() ' FrmPtbk's SerialPort raises DataReceived under Mono too
-            MonoSerialEvents.GridColumns.Register() ' the grids find a column by name in any case under Mono too
+            MonoSerialEvents.GridColumns.Register() ' the grids find a column by name in any case, take a check box's click and scroll past hidden columns under Mono too
             MonoIcons.AssociatedIcons.Register() ' the add-on buttons' icons under Mono
         End Sub
 

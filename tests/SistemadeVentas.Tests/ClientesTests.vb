@@ -165,9 +165,6 @@ Public Class ClientesTests
     <Fact>
     Public Sub LaAyudaDeClientes_FormateaSusColumnasPorNombreSinAviso()
         Using bd As New BaseDemo(), avisos As New Dialogos()
-            ' the program's start-up registers the grids' column look-up under Mono (ApplicationEvents.vb)
-            Reflection.Assembly.LoadFrom(Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
-                .GetType("MonoSerialEvents.GridColumns").GetMethod("Register").Invoke(Nothing, Nothing)
             Dim ayuda = bd.Formulario("ayuClientes")
             ayuda.Show()
             ' FormatGrid hides the query's RUT column as "rut", its first

@@ -104,4 +104,15 @@ Public Class ContratosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DuplicaMasivo_DosContratosMarcadosConClicEnSusCasillas_AmbosDuplicados()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim f As Form = bd.Formulario("FrmDuplicaMasivo")
+            f.Show()
+            GrillasDocumentosTests.Clic(Control(f, "DgvContratos"), "duplicar", 0)
+            GrillasDocumentosTests.Clic(Control(f, "DgvContratos"), "duplicar", 1)
+            Assert.Equal(2, CObj(f).Duplicar())
+        End Using
+    End Sub
+
 End Class

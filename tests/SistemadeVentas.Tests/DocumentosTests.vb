@@ -97,6 +97,39 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub NotaCredito_DosDeTresLineasMarcadasConClic_AgregarHabilitadoAlPrimero()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Campo(frm, "txtNuminv").Text = "1004"
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            For Each codigo In {"0101001", "0101002", "0101002"}
+                frm.AgregarArticulo(codigo, 1D)
+            Next
+            Assert.True(frm.Grabar())
+            frm.NuevoDocumento()
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 3
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            Campo(frm, "DgvReferencias").Rows.Add("33", "1004", Date.Today.ToString("dd-MM-yyyy"))
+            ' In the lines' dialog: a click on the first line's box, then on the third's, then Agregar.
+            Dim alPrimero As String = Nothing
+            avisos.Respuestas("AyuSeleccionLineasNC") =
+                Sub(ayuda)
+                    GrillasDocumentosTests.Clic(Campo(ayuda, "dgvLineas"), "Sel", 0)
+                    alPrimero = Campo(ayuda, "lblContador").Text & " " & Campo(ayuda, "btnAgregar").Enabled
+                    GrillasDocumentosTests.Clic(Campo(ayuda, "dgvLineas"), "Sel", 2)
+                    Campo(ayuda, "btnAgregar").PerformClick()
+                End Sub
+            Campo(frm, "TabControl1").SelectedIndex = 1
+            Campo(frm, "BtnLineasNC").PerformClick()
+            Assert.Equal("1 de 3 líneas seleccionadas True", alPrimero)
+            Assert.Equal(2, Campo(frm, "DgvDetalle").Rows.Count)
+            Assert.Equal("14875", Campo(frm, "TxtTotal").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub GuiaDespacho_DesdeBtnGuias_GrabadaEnElGrupoDeGuias()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "2")

@@ -249,14 +249,35 @@ Public Class DteTests
     Public Sub DetalleAcuse_DocumentoRecibidoAceptado_MuestraElMotivoDelSii()
         EnSta(Sub()
                   Using bd As New BaseDemo(), avisos As New Dialogos()
-                      FacturasGlobales(bd)
-                      Dim principal = bd.Formulario("FrmMenuPrincipal")
-                      principal.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
-                      Pulsar(principal, "btnDocumRecib")
+                      Dim principal = Recibidos(bd)
                       Dim grilla = Campo(principal, "dgvDocumRecib")
                       Dim fila = CType(grilla.Rows, IEnumerable).Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(f) f.Cells("dgvDocumRecibFolio").Value.ToString() = "8001")
                       principal.GetType().GetMethod("dgvDocumRecib_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, {grilla, New Windows.Forms.DataGridViewCellEventArgs(grilla.Columns("acuse").Index, fila.Index)})
                       Assert.Equal({"Detalle del Acuse: Acepta Contenido del Documento"}, avisos.Textos.ToArray())
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DocumentosRecibidos_LaVistaEmpiezaEnAcuseYSigueAlCursorHastaMotivoSii()
+        EnSta(Sub()
+                  Using bd As New BaseDemo(), avisos As New Dialogos()
+                      Dim grilla = Campo(Recibidos(bd), "dgvDocumRecib")
+                      Dim enVista = Function(columna As Object) As Boolean
+                                        Dim celda As Drawing.Rectangle = grilla.GetCellDisplayRectangle(columna.Index, -1, False)
+                                        Return celda.Width > 0 AndAlso celda.X >= grilla.RowHeadersWidth AndAlso celda.Right <= grilla.ClientSize.Width
+                                    End Function
+                      ' Right after the grid fills, its first column is in view.
+                      Assert.True(enVista(grilla.Columns("CheckBoxAcuse")))
+                      ' The right arrow key takes the current cell from Tipo DTE through each column after it, each in view.
+                      Dim leidas As New List(Of String)
+                      While Not leidas.Contains(grilla.CurrentCell.OwningColumn.HeaderText)
+                          Assert.True(enVista(grilla.CurrentCell.OwningColumn), grilla.CurrentCell.OwningColumn.HeaderText)
+                          leidas.Add(grilla.CurrentCell.OwningColumn.HeaderText)
+                          grilla.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grilla, {New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.Right)})
+                      End While
+                      Assert.Equal(20, leidas.Count)
+                      Assert.Equal("Motivo SII", leidas.Last())
                   End Using
               End Sub)
     End Sub
@@ -448,6 +469,15 @@ Public Class DteTests
         Dim formas = bd.Nuevo("Registro").GetType().Assembly.GetType("Sistema_de_Ventas.My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
         formas.FrmMenuPrincipal.ParametrosVen = bd.Nuevo("ParametrosVen")
     End Sub
+
+    ' The main window of the demo company with Documentos Recibidos open from its ribbon button.
+    Private Shared Function Recibidos(ByVal bd As BaseDemo) As Object
+        FacturasGlobales(bd)
+        Dim principal = bd.Formulario("FrmMenuPrincipal")
+        principal.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
+        Pulsar(principal, "btnDocumRecib")
+        Return principal
+    End Function
 
     ' The signed XML stored in the column sql reads from the database of global conexion; each of its signatures checked.
     Private Shared Function Firmado(ByVal bd As BaseDemo, ByVal conexion As String, ByVal sql As String) As Xml.XmlDocument

@@ -40,6 +40,18 @@ Public Class GrillasDocumentosTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A click of the mouse in the middle of the cell where the grid shows it, as the grid takes it from its window:
+    ''' button down, click and up at that one point.
+    ''' </summary>
+    Friend Shared Sub Clic(ByVal grilla As Object, ByVal columna As String, ByVal fila As Integer)
+        Dim celda As Drawing.Rectangle = grilla.GetCellDisplayRectangle(grilla.Columns(columna).Index, fila, False)
+        Dim e As New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, celda.X + celda.Width \ 2, celda.Y + celda.Height \ 2, 0)
+        For Each metodo In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+            GetType(System.Windows.Forms.DataGridView).GetMethod(metodo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {e})
+        Next
+    End Sub
+
     ' The main window asks for a single-threaded apartment on the thread that creates it, as the
     ' program's own start thread is. Mono's WinForms keeps to one such thread: every test's windows
     ' are made on the same one.

@@ -83,6 +83,9 @@ Public NotInheritable Class BaseDemo
             AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() xvfb.Kill()
         End If
         programa = Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "Sistema de Ventas.exe"))
+        ' what the program's start-up (ApplicationEvents.vb) gives the grids under Mono
+        Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
+            .GetType("MonoSerialEvents.GridColumns").GetMethod("Register").Invoke(Nothing, Nothing)
         ' ParametrosVen keeps the parameters read for 60 s (for any database): each test has a database of its own
         programa.GetType("Sistema_de_Ventas.ParametrosVen").GetMethod("InvalidarCacheParametros").Invoke(Nothing, Nothing)
 

@@ -258,8 +258,6 @@ Public Class PuntoVentaTests
             DocumentosTests.Campo(frm, "TxtDescripcion").Text = "sin tipo"
             Assert.True(frm.Grabar())
             frm.Close()
-            Reflection.Assembly.LoadFrom(IO.Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
-                .GetType("MonoSerialEvents.GridColumns").GetMethod("Register").Invoke(Nothing, Nothing)
             Dim lista = bd.Formulario("ayuConceptosCaja")
             avisos.Textos.Clear()
             lista.Show()

@@ -2,7 +2,6 @@
 // WinForms DataGridView.
 using System;
 using System.Drawing;
-using System.Reflection;
 using System.Windows.Forms;
 using DevComponents.Editors;
 
@@ -10,27 +9,7 @@ namespace DevComponents.DotNetBar.Controls
 {
     public class DataGridViewX : DataGridView
     {
-        /// <summary>Mono's IsCurrentCellDirty, which its grid never sets (absent on Windows).</summary>
-        private static readonly FieldInfo CellDirty = typeof(DataGridView).GetField("isCurrentCellDirty", BindingFlags.NonPublic | BindingFlags.Instance);
-
         public bool HighlightSelectedColumnHeaders { get; set; }
-
-        /// <summary>
-        /// A click on a check box ticks it; the Windows grid then marks the cell dirty and raises
-        /// CurrentCellDirtyStateChanged, which a handler uses to commit the tick and read the rows. Mono's grid
-        /// ticks the box and does neither, so this does both under Mono.
-        /// </summary>
-        protected override void OnCellContentClick(DataGridViewCellEventArgs e)
-        {
-            base.OnCellContentClick(e);
-            if (CellDirty != null && CurrentCell is DataGridViewCheckBoxCell cell && !cell.ReadOnly
-                && cell.ColumnIndex == e.ColumnIndex && cell.RowIndex == e.RowIndex && IsCurrentCellInEditMode)
-            {
-                CellDirty.SetValue(this, true);
-                OnCurrentCellDirtyStateChanged(EventArgs.Empty);
-                CellDirty.SetValue(this, false);
-            }
-        }
     }
 
     public class BeforeCellPaintEventArgs : EventArgs
