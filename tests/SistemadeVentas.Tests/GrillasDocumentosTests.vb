@@ -37,12 +37,7 @@ Public Class GrillasDocumentosTests
                 pulsar("BtnFiltrarDoc")
                 Assert.Empty(grilla())
 
-                ' F4 on the business-unit filter, SERVICIOS double-clicked in the look-up: the filter shows it (the
-                ' program's start-up gives Mono the grids' column look-up and the combo's value by its column's type).
-                For Each parche In {"GridColumns", "ListValues"}
-                    Reflection.Assembly.LoadFrom(IO.Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
-                        .GetType("MonoSerialEvents." & parche).GetMethod("Register").Invoke(Nothing, Nothing)
-                Next
+                ' F4 on the business-unit filter, SERVICIOS double-clicked in the look-up: the filter shows it.
                 EstacionamientoTests.Responder("ayuCentroCosto", Sub(f)
                                                                       Dim ayuda = CType(f.Controls.Find("dgvAyuda", True).Single(), System.Windows.Forms.DataGridView)
                                                                       Dim fila = ayuda.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = "SERVICIOS")
@@ -53,6 +48,18 @@ Public Class GrillasDocumentosTests
                 Assert.Equal("SERVICIOS", miembro("cmbNegocioDocumentos").Text)
             End Sub)
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' A click of the mouse in the middle of the cell where the grid shows it, as the grid takes it from its window:
+    ''' button down, click and up at that one point.
+    ''' </summary>
+    Friend Shared Sub Clic(ByVal grilla As Object, ByVal columna As String, ByVal fila As Integer)
+        Dim celda As Drawing.Rectangle = grilla.GetCellDisplayRectangle(grilla.Columns(columna).Index, fila, False)
+        Dim e As New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, celda.X + celda.Width \ 2, celda.Y + celda.Height \ 2, 0)
+        For Each metodo In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+            GetType(System.Windows.Forms.DataGridView).GetMethod(metodo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {e})
+        Next
     End Sub
 
     ' The main window asks for a single-threaded apartment on the thread that creates it, as the
