@@ -76,7 +76,9 @@ WHERE e.grudoc = 10 AND e.estado <> 9
 ORDER BY e.codven, e.fecdoc, e.numinv, d.numlin
 GO
 -- Márgenes de venta (report 032): each sales document line between two dates with its sale, cost and
--- margin, within the branch, seller, article, family, subfamily and customer ranges.
+-- margin, within the branch, seller, article, family, subfamily and customer ranges; codVenVale is the
+-- seller of the voucher (the order in cotNotaPedido that has one) whose article the line invoiced
+-- (cotReferencias), else the document's seller.
 CREATE PROCEDURE sp_venMargenVentas @fecini datetime, @fecfin datetime, @codloci int, @codlocf int, @codveni int,
     @codvenf int, @codbusi varchar(30), @codbusf varchar(30), @famini varchar(10), @famfin varchar(10),
     @subini varchar(10), @subfin varchar(10), @ctaini int, @ctafin int
@@ -86,7 +88,8 @@ SELECT e.coddoc, e.grudoc, e.numinv, e.fecdoc, d.numlin, a.codfam, a.codsub, a.c
     CONVERT(varchar, e.codven) AS codven, v.nomven, d.pretot AS precioventa, d.cantidad * d.costo AS totalcosto,
     d.pretot - d.cantidad * d.costo AS MARGEN,
     CASE WHEN d.pretot = 0 THEN 0 ELSE (d.pretot - d.cantidad * d.costo) * 100 / d.pretot END AS porcMargen1,
-    CASE WHEN d.costo = 0 THEN 0 ELSE (d.pretot - d.cantidad * d.costo) * 100 / (d.cantidad * d.costo) END AS porcMargen2
+    CASE WHEN d.costo = 0 THEN 0 ELSE (d.pretot - d.cantidad * d.costo) * 100 / (d.cantidad * d.costo) END AS porcMargen2,
+    d.descuento, ISNULL(vale.vendedor, e.codven) AS codVenVale, vv.nomven AS nomVenVale
 FROM venEncabezado e
     INNER JOIN venDetalle d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc AND d.numinv = e.numinv
     LEFT JOIN InvArticulos a ON a.codbus = d.codbus
@@ -94,6 +97,10 @@ FROM venEncabezado e
     LEFT JOIN InvSubFamilia sf ON sf.codfam = a.codfam AND sf.codsub = a.codsub
     LEFT JOIN venVendedores v ON v.codven = e.codven
     LEFT JOIN venDocumentosSii s ON s.codsii = e.codsii
+    LEFT JOIN (SELECT r.Tip_ref, r.Num_ref, r.Cod_bus, MIN(n.vendedor) AS vendedor FROM cotReferencias r
+        INNER JOIN cotNotaPedido n ON n.coddoc = 2 AND n.numdoc = r.Num_NP AND n.vale <> 0
+        GROUP BY r.Tip_ref, r.Num_ref, r.Cod_bus) vale ON vale.Tip_ref = e.codsii AND vale.Num_ref = CONVERT(varchar, e.numinv) AND vale.Cod_bus = d.codbus
+    LEFT JOIN venVendedores vv ON vv.codven = ISNULL(vale.vendedor, e.codven)
 WHERE e.grudoc = 10 AND e.estado <> 9
     AND CONVERT(date, e.fecdoc) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)
     AND e.codloc BETWEEN @codloci AND @codlocf

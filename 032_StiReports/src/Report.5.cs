@@ -396,8 +396,8 @@ namespace StiReports
         public void Text341__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
             // The condition selects the over-cost variant. The sums are taken over
-            // GroupHeaderBand12.
-            e.Value = "#%#{\r\nIIF\r\n(\r\n(Calculo == 0),\r\nFormat(\"{0:0.00%}\",\r\n(Sum(GroupHeaderBand12,sp_venMargenVentas.precioventa)-Sum(GroupHeaderBand12,sp_venMargenVentas.totalcosto))\r\n/Sum(GroupHeaderBand12,sp_venMargenVentas.totalcosto)\r\n)\r\n, \r\n\"\"\r\n)\r\n}";
+            // GroupHeaderBand17.
+            e.Value = "#%#{\r\nIIF\r\n(\r\n(Calculo == 0),\r\nFormat(\"{0:0.00%}\",\r\n(Sum(GroupHeaderBand17,sp_venMargenVentas.precioventa)-Sum(GroupHeaderBand17,sp_venMargenVentas.totalcosto))\r\n/Sum(GroupHeaderBand17,sp_venMargenVentas.totalcosto)\r\n)\r\n, \r\n\"\"\r\n)\r\n}";
             e.StoreToPrinted = true;
         }
 

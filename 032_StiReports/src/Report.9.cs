@@ -162,9 +162,6 @@ namespace StiReports
             ((StiAggregateFunctionService)this.Text174_Sum2).CalcItem(this.sp_venMargenVentas.totalcosto);
             ((StiAggregateFunctionService)this.Text174_Sum3).CalcItem(this.sp_venMargenVentas.totalcosto);
             ((StiAggregateFunctionService)this.Text51_Sum).CalcItem(this.sp_venMargenVentas.cantidad);
-            ((StiAggregateFunctionService)this.Text341_Sum1).CalcItem(this.sp_venMargenVentas.precioventa);
-            ((StiAggregateFunctionService)this.Text341_Sum2).CalcItem(this.sp_venMargenVentas.totalcosto);
-            ((StiAggregateFunctionService)this.Text341_Sum3).CalcItem(this.sp_venMargenVentas.totalcosto);
 
         }
         public void GroupHeaderBand11__Rendering(object sender, System.EventArgs e)
@@ -245,6 +242,9 @@ namespace StiReports
             ((StiAggregateFunctionService)this.Text339_Sum1).CalcItem(this.sp_venMargenVentas.precioventa);
             ((StiAggregateFunctionService)this.Text339_Sum2).CalcItem(this.sp_venMargenVentas.totalcosto);
             ((StiAggregateFunctionService)this.Text340_Sum).CalcItem(this.sp_venMargenVentas.pretot);
+            ((StiAggregateFunctionService)this.Text341_Sum1).CalcItem(this.sp_venMargenVentas.precioventa);
+            ((StiAggregateFunctionService)this.Text341_Sum2).CalcItem(this.sp_venMargenVentas.totalcosto);
+            ((StiAggregateFunctionService)this.Text341_Sum3).CalcItem(this.sp_venMargenVentas.totalcosto);
             ((StiAggregateFunctionService)this.Text342_Sum1).CalcItem(this.sp_venMargenVentas.precioventa);
             ((StiAggregateFunctionService)this.Text342_Sum2).CalcItem(this.sp_venMargenVentas.totalcosto);
             ((StiAggregateFunctionService)this.Text342_Sum3).CalcItem(this.sp_venMargenVentas.precioventa);

@@ -371,6 +371,11 @@ namespace Stimulsoft.Report
                 rows.Add(index);
                 conditions.Add(groups.Select(g => g.GetCondition()).ToArray());
             }
+            // the engine sorts the rows by their groups' conditions, outer group first (a group header's
+            // SortDirection is Ascending unless the report sets it); the rows of one group keep their order
+            var byGroup = Enumerable.Range(0, rows.Count).OrderBy(r => conditions[r], GroupOrder).ToList();
+            rows = byGroup.Select(r => rows[r]).ToList();
+            conditions = byGroup.Select(r => conditions[r]).ToList();
             data.InvokeBeginRender();
             for (int r = 0; r < rows.Count; r++)
             {
@@ -407,6 +412,19 @@ namespace Stimulsoft.Report
             }
             data.InvokeEndRender();
         }
+
+        private static readonly IComparer<object[]> GroupOrder = Comparer<object[]>.Create((a, b) =>
+        {
+            for (int k = 0; k < a.Length; k++)
+            {
+                bool noA = a[k] == null || a[k] is DBNull, noB = b[k] == null || b[k] is DBNull;
+                int c = noA || noB ? noB.CompareTo(noA)
+                    : a[k].GetType() == b[k].GetType() ? Comparer<object>.Default.Compare(a[k], b[k])
+                    : string.Compare(Convert.ToString(a[k], CultureInfo.CurrentCulture), Convert.ToString(b[k], CultureInfo.CurrentCulture), StringComparison.CurrentCulture);
+                if (c != 0) return c;
+            }
+            return 0;
+        });
 
         private static int FirstChange(object[] before, object[] after)
         {

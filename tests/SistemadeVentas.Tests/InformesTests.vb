@@ -180,14 +180,29 @@ Public Class InformesTests
     End Sub
 
     <Fact>
-    Public Sub MargenVentas_MuestraVentaCostoYMargenDeCadaFamilia()
+    Public Sub MargenVentas_MuestraVentaCostoYMargenDeCadaPagina()
         Using bd As New BaseDemo()
             ' the screen's first grouping, by family: one row per family and the report's total
             Dim texto = Imprimir(bd, "FrmMargenVentas")
             Assert.StartsWith("Margen de Ventas" & vbLf & "Informe Margen de Ventas", texto)
             ' family 01 HERRAMIENTAS: sales 175.000, cost 99.600, 31 units, margin 75.400 (43,09 % of the sales)
-            Assert.Contains("175000,00" & vbLf & "99600" & vbLf & "0" & vbLf & "31,0000" & vbLf & "175000,00" & vbLf & "75400" & vbLf & "01" & vbLf & "43,09%" & vbCrLf & vbLf & "HERRAMIENTAS", texto)
+            Assert.Contains("175000,00" & vbLf & "99600" & vbLf & "0,00" & vbLf & "31,0000" & vbLf & "175000,00" & vbLf & "75400" & vbLf & "01" & vbLf & "43,09%" & vbCrLf & vbLf & "HERRAMIENTAS", texto)
             Assert.Contains("Total Informe", texto)
+            ' in detail, each document line under its article: invoice 1001's 8 hammers, 80.000 at a cost of 48.000 (6.000 each)
+            texto = Imprimir(bd, "FrmMargenVentas", "CmbTipo", "Detalle")
+            Assert.Contains("0101001" & vbLf & "MARTILLO CARPINTERO 16 OZ", texto)
+            Assert.Contains("FE 1001" & vbLf & "80000,00" & vbLf & "48000" & vbLf & "40,00%" & vbLf & "0,00" & vbLf & "8,0000" & vbLf & "80000,00" & vbLf & "32000" & vbLf & "6000,0000", texto)
+            ' by seller, PEDRO SOTO's invoice 501 (5 hammers, 50.000, cost 30.000) apart from ANA ROJAS's 1001 and 1002
+            texto = Imprimir(bd, "FrmMargenVentas", "CmbTipo", "Vendedor")
+            Assert.Contains("Vendedores: PEDRO SOTO" & vbLf & "Familia:            HERRAMIENTAS" & vbLf & "Sub Familia:    MANUALES" & vbLf & "0101001" & vbLf &
+                            "7800000000017" & vbLf & "MARTILLO CARPINTERO 16 OZ" & vbLf & "5,0000" & vbLf & "0,00" & vbLf & "50000,00" & vbLf & "30000" & vbLf & "20000,00", texto)
+            ' by the voucher's seller: ANA ROJAS's invoice 1002 invoiced the 10 screwdrivers of voucher 7001, which PEDRO SOTO sold (order 201)
+            bd.Ejecutar("INSERT INTO cotReferencias (Num_NP, Cod_bus, Tip_ref, Num_ref, Cant_des) VALUES (201, '0101002', 33, '1002', 10)")
+            texto = Imprimir(bd, "FrmMargenVentas", "CmbTipo", "Vendedor del Vale")
+            Dim pedro = texto.IndexOf("Vendedores: PEDRO SOTO")
+            Assert.True(pedro > texto.IndexOf("Vendedores: ANA ROJAS"))
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM" & vbLf & "8" & vbLf & "0,000" & vbLf & "20.000,000" & vbLf & "9.600,000", texto.Substring(0, pedro))
+            Assert.Contains("DESTORNILLADOR PALETA 6 MM" & vbLf & "10" & vbLf & "0,000" & vbLf & "25.000,000" & vbLf & "12.000,000", texto.Substring(pedro))
         End Using
     End Sub
 
