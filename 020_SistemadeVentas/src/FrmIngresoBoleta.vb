@@ -33,7 +33,7 @@ Public Class FrmIngresoBoleta
         For Each c In "codbus nomart codfam codsub".Split(" "c)
             Lineas.Columns.Add(c, GetType(String))
         Next
-        For Each c In "cantidad preuni descuento pretot".Split(" "c)
+        For Each c In "cantidad preuni descuento pretot costo".Split(" "c)
             Lineas.Columns.Add(c, GetType(Decimal)).DefaultValue = 0D
         Next
         Lineas.Columns.Add("exento", GetType(Integer)).DefaultValue = 0
@@ -42,7 +42,7 @@ Public Class FrmIngresoBoleta
 
     ''' <summary>The grid's titles and hidden columns, set again whenever binding builds its columns anew (as Mono does once the window is shown).</summary>
     Private Sub DgvDetalle_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles DgvDetalle.DataBindingComplete
-        For Each c In "codfam codsub exento".Split(" "c)
+        For Each c In "codfam codsub exento costo".Split(" "c)
             DgvDetalle.Columns(c).Visible = False
         Next
         Dim titulos = {"codbus", "Código", "nomart", "Descripción", "cantidad", "Cantidad", "preuni", "Precio", "descuento", "Descuento", "pretot", "Total"}
@@ -91,6 +91,7 @@ Public Class FrmIngresoBoleta
         fila("codsub") = articulo.codsub
         fila("exento") = CInt(Val(articulo.exento))
         fila("cantidad") = cantidad
+        fila("costo") = CDec(Val(articulo.costo))
         fila("preuni") = If(precio > 0, precio, Math.Round(CDec(Val(articulo.precio)) * (100 + If(fila("exento") = 1, 0, CDec(Val(losParam.moniva)))) / 100, 0))
         Lineas.Rows.Add(fila)
         If codestacionamiento = "" Then AplicarPromocion(articulo)
@@ -396,7 +397,7 @@ Public Class FrmIngresoBoleta
                 .codfam = fila("codfam").ToString, .codsub = fila("codsub").ToString, .codart = "", .nomart = fila("nomart").ToString,
                 .codbus = fila("codbus").ToString, .coduni = "0", .cantidad = Num(fila("cantidad")), .salcan = Num(fila("cantidad")),
                 .unialt = "0", .canalt = "0", .preuni = Num(fila("preuni")), .pretot = Num(fila("pretot")), .codbod = "1", .boddes = "0",
-                .glolin = "", .costo = "0", .porcdescuento = "0", .descuento = Num(fila("descuento")), .porcadicional = "0", .adicional = "0", .codcen = "0",
+                .glolin = "", .costo = Num(fila("costo")), .porcdescuento = "0", .descuento = Num(fila("descuento")), .porcadicional = "0", .adicional = "0", .codcen = "0",
                 .codana = "0", .tip_adicional = "0", .codloc = CStr(sucursal), .np = "0", .tipoexento = CInt(fila("exento"))}
             det.Grabar_Detalle()
         Next

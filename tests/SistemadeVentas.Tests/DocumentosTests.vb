@@ -25,7 +25,8 @@ Public Class DocumentosTests
             Campo(frm, "txtNuminv").Text = "1004"
             Assert.True(frm.Grabar())
             frm.Close()
-            Assert.Equal("0|2", Valor(bd, "SELECT CAST(MIN(codana) AS varchar) + '|' + CAST(MAX(codana) AS varchar) FROM venDetalle WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
+            ' each line with its analysis and its article's cost (Margen de Ventas)
+            Assert.Equal("0|6000|2|1200", Valor(bd, "SELECT CAST(MIN(codana) AS varchar) + '|' + CAST(CAST(MAX(costo) AS int) AS varchar) + '|' + CAST(MAX(codana) AS varchar) + '|' + CAST(CAST(MIN(costo) AS int) AS varchar) FROM venDetalle WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
 
             Dim filtro As New Dictionary(Of String, String) From {
                 {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"Filtro", "1"},

@@ -18,7 +18,8 @@ Public Class PuntoVentaTests
 
             Assert.Equal("3003", DocumentosTests.Campo(frm, "txtNuminv").Text)
             Assert.Equal("14875|12500|2375|S", DocumentosTests.Valor(bd, "SELECT CAST(CAST(total AS int) AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) + '|' + flgimp FROM venEncabezado WHERE grudoc = 10 AND codsii = 39 AND numinv = 3003"))
-            Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venDetalle WHERE grudoc = 10 AND coddoc = 4 AND numinv = 3003"))
+            ' its two lines, each with its article's cost (Margen de Ventas)
+            Assert.Equal("2|7200", DocumentosTests.Valor(bd, "SELECT CAST(COUNT(*) AS varchar) + '|' + CAST(CAST(SUM(costo) AS int) AS varchar) FROM venDetalle WHERE grudoc = 10 AND coddoc = 4 AND numinv = 3003"))
             Assert.Equal("1|20000|5125|2", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) + '|' + CAST(CAST(vuelto AS int) AS varchar) + '|' + CAST(idcierre AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
             Dim ticket = IO.File.ReadAllText(spool)
             Assert.Contains("N° 3003", ticket)
