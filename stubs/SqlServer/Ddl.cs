@@ -161,7 +161,7 @@ namespace SqlServer
             var items = Split(t.GetRange(open + 1, close - open - 1)).Where(x => x.Count > 0).ToList();
             bool hasIdentity = items.Any(x => x.Any(y => y.Is("IDENTITY")));
             var defs = new List<string>();
-            var dates = new List<string>();
+            var stored = new Dictionary<string, List<string>> { ["dates"] = new List<string>(), ["ints"] = new List<string>() };
             long seed = 1;
             foreach (var item in items)
             {
@@ -180,26 +180,29 @@ namespace SqlServer
                 bool identity;
                 string def = ColumnDef(it, hasIdentity, out identity, out s);
                 defs.Add(def);
+                int end = def.IndexOf('"', 1) + 1;
+                string column = def.Substring(0, end), type = def.Substring(end);
                 if (def.Contains(" COLLATE DT"))
                 {
-                    int end = def.IndexOf('"', 1) + 1;
-                    bool dateOnly = System.Text.RegularExpressions.Regex.IsMatch(def.Substring(end), @"^\s*date\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
-                    dates.Add(def.Substring(0, end) + (dateOnly ? "|1" : "|0"));
+                    bool dateOnly = System.Text.RegularExpressions.Regex.IsMatch(type, @"^\s*date\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+                    stored["dates"].Add(column + " = __date(" + column + (dateOnly ? ", 1)" : ", 0)"));
                 }
+                else if (System.Text.RegularExpressions.Regex.IsMatch(type, @"^\s*(big|small|tiny)?int\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase))
+                    stored["ints"].Add(column + " = CASE WHEN trim(" + column + ") = '' THEN 0 ELSE " + column + " END");
                 if (identity) seed = s;
             }
             Run("CREATE TABLE " + name + " (" + string.Join(", ", defs) + ")");
-            if (dates.Count > 0)
+            foreach (var kind in stored.Where(k => k.Value.Count > 0))
             {
-                // dates are kept in one text form ('yyyy-MM-dd HH:mm:ss.fff'), whatever form the statement wrote
+                // dates are kept in one text form ('yyyy-MM-dd HH:mm:ss.fff'), whatever form the statement wrote, and ''
+                // written into an int column as 0, as SQL Server converts it
                 int dot = name.LastIndexOf('.');
                 string schema = dot < 0 ? "" : name.Substring(0, dot).Trim() + ".";
                 string table = name.Substring(dot + 1).Trim();
-                var cols = dates.Select(d => d.Split('|')[0]).ToList();
-                string set = "UPDATE " + table + " SET " + string.Join(", ", dates.Select(d => d.Split('|')[0] + " = __date(" + d.Split('|')[0] + ", " + d.Split('|')[1] + ")"))
-                    + " WHERE rowid = NEW.rowid; END";
-                Run("CREATE TRIGGER " + schema + "\"" + table.Trim('"') + "__dates_i\" AFTER INSERT ON " + table + " BEGIN " + set);
-                Run("CREATE TRIGGER " + schema + "\"" + table.Trim('"') + "__dates_u\" AFTER UPDATE OF " + string.Join(", ", cols) + " ON " + table + " BEGIN " + set);
+                var cols = kind.Value.Select(d => d.Substring(0, d.IndexOf(" = "))).ToList();
+                string set = "UPDATE " + table + " SET " + string.Join(", ", kind.Value) + " WHERE rowid = NEW.rowid; END";
+                Run("CREATE TRIGGER " + schema + "\"" + table.Trim('"') + "__" + kind.Key + "_i\" AFTER INSERT ON " + table + " BEGIN " + set);
+                Run("CREATE TRIGGER " + schema + "\"" + table.Trim('"') + "__" + kind.Key + "_u\" AFTER UPDATE OF " + string.Join(", ", cols) + " ON " + table + " BEGIN " + set);
             }
             if (seed != 1)
             {

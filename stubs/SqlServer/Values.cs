@@ -112,8 +112,6 @@ namespace SqlServer
                 case SqlType.Int: case SqlType.BigInt: case SqlType.SmallInt: case SqlType.TinyInt:
                     if (v is long) return v;
                     if (v is double dv) return (long)dv;
-                    // SQL Server stores '' written into an int column as 0
-                    if (((string)v).Trim().Length == 0) return 0L;
                     return long.Parse(((string)v).Trim(), Inv);
                 case SqlType.Bit:
                     if (v is string bs) return bs.Trim().Equals("true", StringComparison.OrdinalIgnoreCase) || bs.Trim() == "1";

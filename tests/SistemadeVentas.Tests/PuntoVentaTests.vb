@@ -250,14 +250,18 @@ Public Class PuntoVentaTests
             frm.Close()
             Assert.Equal("True", datos("EdicionOK"))
             Assert.Equal("PAGO DE FLETE", DocumentosTests.Valor(bd, "SELECT descripcion FROM pvtMovimientosCajas WHERE tipo = 3 AND codigo = 3"))
-            ' Conceptos de Caja from the menu gives no type: the concept is saved with tipo '' and the list still loads it.
-            frm = bd.Formulario("FrmClasificacionConceptos")
-            frm.tipoconcepto = ""
-            frm.Tag = New Dictionary(Of String, String) From {{"Nuevo", "True"}, {"Edicion", "False"}, {"Id", ""}, {"Descripcion", ""}}
-            frm.Show()
-            DocumentosTests.Campo(frm, "TxtDescripcion").Text = "sin tipo"
-            Assert.True(frm.Grabar())
-            frm.Close()
+            ' Conceptos de Caja from the menu gives no type: two concepts saved with tipo '' (stored as 0) get codes 1 and 2,
+            ' the list still loads them and Editar opens one from its row.
+            For Each codigo In {"1", "2"}
+                frm = bd.Formulario("FrmClasificacionConceptos")
+                frm.tipoconcepto = ""
+                frm.Tag = New Dictionary(Of String, String) From {{"Nuevo", "True"}, {"Edicion", "False"}, {"Id", ""}, {"Descripcion", ""}}
+                frm.Show()
+                Assert.Equal(codigo, DocumentosTests.Campo(frm, "TxtCodigo").Text)
+                DocumentosTests.Campo(frm, "TxtDescripcion").Text = "sin tipo " & codigo
+                Assert.True(frm.Grabar())
+                frm.Close()
+            Next
             Reflection.Assembly.LoadFrom(IO.Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
                 .GetType("MonoSerialEvents.GridColumns").GetMethod("Register").Invoke(Nothing, Nothing)
             Dim lista = bd.Formulario("ayuConceptosCaja")
@@ -266,6 +270,15 @@ Public Class PuntoVentaTests
             lista.FILTRAR()
             Assert.Empty(avisos.Textos)
             Assert.Equal(DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM pvtMovimientosCajas"), CStr(DocumentosTests.Campo(lista, "dgvAyuda").RowCount))
+            Dim editado = ""
+            avisos.Respuestas("FrmClasificacionConceptos") = Sub(f)
+                                                                 editado = DocumentosTests.Campo(f, "TxtDescripcion").Text
+                                                                 f.Close()
+                                                             End Sub
+            Dim grilla = DocumentosTests.Campo(lista, "dgvAyuda")
+            grilla.CurrentCell = grilla.Rows(grilla.RowCount - 1).Cells("codigo")
+            lista.GetType().GetMethod("Editar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, Nothing)
+            Assert.Equal("SIN TIPO 2", editado)
             lista.Close()
         End Using
     End Sub
