@@ -24,6 +24,8 @@ Public Class FrmMovimientosCaja
     Private Sub BtnConcepto_Click(sender As Object, e As EventArgs) Handles BtnConcepto.Click
         retornoInteger = 0
         Using ayuda As New ayuConceptosCaja With {.Tag = 2, .tipoconcepto = CStr(Tipo)}
+            ' The look-up lists the concepts of the movement's type only (its filter: 1 entradas, 2 salidas).
+            AddHandler ayuda.Load, Sub() ayuda.CmbTipoConcepto.SelectedIndex = Tipo - 1
             ayuda.ShowDialog(Me)
         End Using
         If retornoInteger > 0 Then TxtConcepto.Text = CStr(retornoInteger)
