@@ -150,10 +150,12 @@ CREATE PROCEDURE sp_cotPicking_Ins @id int, @idlinea varchar(60), @codbus varcha
 AS
 INSERT INTO CotNpPicking (id, idlinea, codbus, cantidad, fecha, login) VALUES (@id, @idlinea, @codbus, @cantidad, @fecha, @login)
 GO
--- The last number of a sales document type (group, code), as ClsEncabezado.UltimoDocto reads it.
+-- The last number of a sales document type (group, code), as ClsEncabezado.UltimoDocto reads it: a range of
+-- receipts registered as one row (FrmRegistroBoletas) ends at numinvfin.
 CREATE PROCEDURE sp_VenUltimo_Docto @coddoc int, @grudoc int, @codloc int = 0, @caja int = 0
 AS
-SELECT ISNULL(MAX(numinv), 0) AS numinv FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc
+SELECT ISNULL(MAX(CASE WHEN numinvfin > numinv THEN numinvfin ELSE numinv END), 0) AS numinv FROM venEncabezado
+WHERE grudoc = @grudoc AND coddoc = @coddoc
 GO
 -- Pending order lines (report 018): what is left to dispatch of each line of the pending orders
 -- (estado 0) of a period; 0 means all for a number range end, the client, branch, seller and analysis.

@@ -62,6 +62,12 @@ Public Class DocumentosVariosTests
             DocumentosTests.Campo(frm, "TxtTotal").Value = 119000
             Assert.True(frm.Grabar(), String.Join(" | ", avisos.Textos))
             Assert.Equal("120|100000|19000", DocumentosTests.Valor(bd, "SELECT CAST(numinvfin AS varchar) + '|' + CAST(CAST(neto AS int) AS varchar) + '|' + CAST(CAST(iva AS int) AS varchar) FROM venEncabezado WHERE grudoc = 10 AND coddoc = 7 AND numinv = 100"))
+            ' The next receipt of that type is proposed after the range.
+            bd.Variable("grupodoc") = "10"
+            Dim numero = bd.Formulario("FrmNumeroDocto")
+            numero.Show()
+            Assert.Equal("121", DocumentosTests.Campo(numero, "TxtNumDocto").Text)
+            numero.Close()
 
             ' Folios 110-130 overlap the saved range: refused.
             DocumentosTests.Campo(frm, "TxtNumIni").Value = 110
