@@ -35,7 +35,7 @@ CREATE TABLE VENcaf (
 GO
 CREATE PROCEDURE sp_VenUltimo_Docto_Local @coddoc int, @grudoc int, @codsuc int
 AS
-SELECT ISNULL(MAX(numinv), 0) AS numinv FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc AND codsuc = @codsuc
+SELECT ISNULL(MAX(CASE WHEN numinvfin > numinv THEN numinvfin ELSE numinv END), 0) AS numinv FROM venEncabezado WHERE grudoc = @grudoc AND coddoc = @coddoc AND codsuc = @codsuc
 GO
 -- One header with the columns ClsEncabezado.Leer reads; those the demo does not keep come as 0 or ''.
 CREATE PROCEDURE sp_VenEncabezado_Sel @coddoc int, @grudoc int, @numinv bigint
