@@ -94,8 +94,7 @@ Public Class FrmIngresoBoleta
         fila("costo") = CDec(Val(articulo.costo))
         fila("preuni") = If(precio > 0, precio, Math.Round(CDec(Val(articulo.precio)) * (100 + If(fila("exento") = 1, 0, CDec(Val(losParam.moniva)))) / 100, 0))
         Lineas.Rows.Add(fila)
-        If codestacionamiento = "" Then AplicarPromocion(articulo)
-        If Not String.IsNullOrEmpty(codestacionamiento) Then estacionamiento = codestacionamiento
+        If codestacionamiento = "" Then AplicarPromocion(articulo) Else estacionamiento = codestacionamiento
         CalculaTotales()
         Return True
     End Function
@@ -148,6 +147,13 @@ Public Class FrmIngresoBoleta
         Next
         Activate()
         TxtCodigo.Focus()
+    End Sub
+
+    ''' <summary>The document issued, its lines' promotions end and FrmVisorPromociones closes.</summary>
+    Private Sub TerminarPromociones()
+        promociones.Clear()
+        ofrecidas.Clear()
+        If visor IsNot Nothing Then visor.Close()
     End Sub
 
     ''' <summary>
@@ -330,8 +336,7 @@ Public Class FrmIngresoBoleta
         t.Append(ChrW(&H1D) & "k" & ChrW(2) & codigo & ChrW(0)).AppendLine().AppendLine(codigo)
         t.Append(ChrW(&H1D) & "V" & ChrW(1))
         If ClsUtilpvt.PrintRaw(imp_bol_elec, t.ToString) Then pedido.MarcaImpreso()
-        promociones.Clear() : ofrecidas.Clear()
-        If visor IsNot Nothing Then visor.Close()
+        TerminarPromociones()
         Lineas.Rows.Clear()
         TxtTotal.Text = "0"
         txtNuminv.Text = numero
@@ -427,9 +432,7 @@ Public Class FrmIngresoBoleta
                      New SqlParameter("@tipo", usada.Key("tipo")), New SqlParameter("@id", usada.Key("idpromocion")), New SqlParameter("@tipdoc", CInt(enc.codsii)),
                      New SqlParameter("@numdoc", CLng(folio)), New SqlParameter("@monto", usada.Sum(Function(f) CDec(f("descuento")))))
         Next
-        promociones.Clear()
-        ofrecidas.Clear()
-        If visor IsNot Nothing Then visor.Close()
+        TerminarPromociones()
         If estacionamiento <> "" Then Ejecutar("UPDATE venEstacionamiento SET numBoleta = @folio WHERE codEstacionamiento = @cod",
                                                New SqlParameter("@folio", CLng(folio)), New SqlParameter("@cod", CInt(estacionamiento)))
         estacionamiento = ""
