@@ -28,6 +28,8 @@ Partial Class FrmClasificacionConceptos
         Me.LblCuenta = New System.Windows.Forms.Label()
         Me.TxtCuenta = New System.Windows.Forms.TextBox()
         Me.BtnGrabar = New DevComponents.DotNetBar.ButtonX()
+        Me.RbEntrada = New System.Windows.Forms.RadioButton()
+        Me.RbSalida = New System.Windows.Forms.RadioButton()
         Me.SuspendLayout()
         '
         'LblCodigo
@@ -80,8 +82,26 @@ Partial Class FrmClasificacionConceptos
         Me.BtnGrabar.Location = New System.Drawing.Point(286, 98)
         Me.BtnGrabar.Name = "BtnGrabar"
         Me.BtnGrabar.Size = New System.Drawing.Size(100, 24)
-        Me.BtnGrabar.TabIndex = 6
+        Me.BtnGrabar.TabIndex = 8
         Me.BtnGrabar.Text = "Grabar"
+        '
+        'RbEntrada
+        '
+        Me.RbEntrada.Checked = True
+        Me.RbEntrada.Location = New System.Drawing.Point(12, 100)
+        Me.RbEntrada.Name = "RbEntrada"
+        Me.RbEntrada.Size = New System.Drawing.Size(90, 20)
+        Me.RbEntrada.TabIndex = 6
+        Me.RbEntrada.TabStop = True
+        Me.RbEntrada.Text = "Entrada"
+        '
+        'RbSalida
+        '
+        Me.RbSalida.Location = New System.Drawing.Point(110, 100)
+        Me.RbSalida.Name = "RbSalida"
+        Me.RbSalida.Size = New System.Drawing.Size(90, 20)
+        Me.RbSalida.TabIndex = 7
+        Me.RbSalida.Text = "Salida"
         '
         'FrmClasificacionConceptos
         '
@@ -94,6 +114,8 @@ Partial Class FrmClasificacionConceptos
         Me.Controls.Add(Me.TxtDescripcion)
         Me.Controls.Add(Me.LblCuenta)
         Me.Controls.Add(Me.TxtCuenta)
+        Me.Controls.Add(Me.RbEntrada)
+        Me.Controls.Add(Me.RbSalida)
         Me.Controls.Add(Me.BtnGrabar)
         Me.Name = "FrmClasificacionConceptos"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -109,4 +131,6 @@ Partial Class FrmClasificacionConceptos
     Friend WithEvents LblCuenta As System.Windows.Forms.Label
     Friend WithEvents TxtCuenta As System.Windows.Forms.TextBox
     Friend WithEvents BtnGrabar As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents RbEntrada As System.Windows.Forms.RadioButton
+    Friend WithEvents RbSalida As System.Windows.Forms.RadioButton
 End Class

@@ -262,18 +262,19 @@ Public Class PuntoVentaTests
             frm.Close()
             Assert.Equal("True", datos("EdicionOK"))
             Assert.Equal("PAGO DE FLETE", DocumentosTests.Valor(bd, "SELECT descripcion FROM pvtMovimientosCajas WHERE tipo = 3 AND codigo = 3"))
-            ' Conceptos de Caja from the menu gives no type: two concepts saved with tipo '' (stored as 0) get codes 1 and 2,
-            ' the list still loads them and Editar opens one from its row.
-            For Each codigo In {"1", "2"}
-                frm = bd.Formulario("FrmClasificacionConceptos")
-                frm.tipoconcepto = ""
-                frm.Tag = New Dictionary(Of String, String) From {{"Nuevo", "True"}, {"Edicion", "False"}, {"Id", ""}, {"Descripcion", ""}}
-                frm.Show()
-                Assert.Equal(codigo, DocumentosTests.Campo(frm, "TxtCodigo").Text)
-                DocumentosTests.Campo(frm, "TxtDescripcion").Text = "sin tipo " & codigo
-                Assert.True(frm.Grabar())
-                frm.Close()
-            Next
+            ' Conceptos de Caja from the menu gives no type: the user picks the nature (Entrada first), the title and the
+            ' proposed code follow it, the concept is saved with it; the list loads it and Editar opens it from its row.
+            frm = bd.Formulario("FrmClasificacionConceptos")
+            frm.tipoconcepto = ""
+            frm.Tag = New Dictionary(Of String, String) From {{"Nuevo", "True"}, {"Edicion", "False"}, {"Id", ""}, {"Descripcion", ""}}
+            frm.Show()
+            Assert.Equal("Concepto de Entrada 2", frm.Text & " " & DocumentosTests.Campo(frm, "TxtCodigo").Text)
+            DocumentosTests.Campo(frm, "RbSalida").Checked = True
+            Assert.Equal("Concepto de Salida 4", frm.Text & " " & DocumentosTests.Campo(frm, "TxtCodigo").Text)
+            DocumentosTests.Campo(frm, "TxtDescripcion").Text = "pago de luz"
+            Assert.True(frm.Grabar())
+            frm.Close()
+            Assert.Equal("PAGO DE LUZ", DocumentosTests.Valor(bd, "SELECT descripcion FROM pvtMovimientosCajas WHERE tipo = 3 AND codigo = 4"))
             Dim lista = bd.Formulario("ayuConceptosCaja")
             avisos.Textos.Clear()
             lista.Show()
@@ -288,7 +289,7 @@ Public Class PuntoVentaTests
             Dim grilla = DocumentosTests.Campo(lista, "dgvAyuda")
             grilla.CurrentCell = grilla.Rows(grilla.RowCount - 1).Cells("codigo")
             lista.GetType().GetMethod("Editar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, Nothing)
-            Assert.Equal("SIN TIPO 2", editado)
+            Assert.Equal("PAGO DE LUZ", editado)
             lista.Close()
         End Using
     End Sub
