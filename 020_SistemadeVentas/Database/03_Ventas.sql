@@ -442,21 +442,21 @@ WHERE p.coddoc = @tipo AND (@codigo = 0 OR p.unineg = @codigo)
 ORDER BY p.unineg, p.numdoc
 GO
 -- Sales lines by analysis and business unit (Informe 21): the lines of the sales documents between two
--- dates with their client and the line's analysis; analysis, business unit, branch and client 0 mean all.
+-- dates with their client and the line's analysis and business unit; analysis, business unit, branch and client 0 mean all.
 -- libro '+' adds a line to the report's totals, '-' (credit notes) subtracts it.
 CREATE PROCEDURE sp_venEstadisticas @analisis int, @unineg int, @codsuc int, @fecini datetime, @fecfin datetime, @cliente int,
     @codloc int = 0, @codfam varchar(10) = '', @codsub varchar(10) = '', @codbus varchar(30) = ''
 AS
 SELECT e.fecdoc, e.coddoc, d.nomdoc AS alias_doc, e.numinv, e.rutcte, CAST(e.rutcte AS varchar(12)) + '-' + c.digcte AS rut,
     c.nomcte, l.codbus, l.nomart, l.cantidad, l.preuni, l.pretot, CASE WHEN e.codsii = 61 THEN '-' ELSE '+' END AS libro,
-    l.codana AS codanalisisdet, ISNULL(a.descripcion, '') AS analisisdet, e.unineg AS coduninegdet, u.descripcion AS uninegdet
+    l.codana AS codanalisisdet, ISNULL(a.descripcion, '') AS analisisdet, l.codcen, l.codcen AS coduninegdet, u.descripcion AS uninegdet
 FROM venEncabezado e
 INNER JOIN venDetalle l ON l.grudoc = e.grudoc AND l.coddoc = e.coddoc AND l.numinv = e.numinv
 INNER JOIN VenDocumentos d ON d.grudoc = e.grudoc AND d.coddoc = e.coddoc
 LEFT JOIN conCtacte c ON c.rutcte = e.rutcte
-LEFT JOIN conUnidadNegocio u ON u.idUniNeg = e.unineg
+LEFT JOIN conUnidadNegocio u ON u.idUniNeg = l.codcen
 LEFT JOIN conAnalisis a ON a.tipoAnalisis = '1' AND a.codigoAnalisis = l.codana
-WHERE e.grudoc = 10 AND (@unineg = 0 OR e.unineg = @unineg) AND (@codsuc = 0 OR e.codsuc = @codsuc)
+WHERE e.grudoc = 10 AND (@unineg = 0 OR l.codcen = @unineg) AND (@codsuc = 0 OR e.codsuc = @codsuc)
     AND (@analisis = 0 OR l.codana = @analisis) AND (@cliente = 0 OR e.rutcte = @cliente) AND e.fecdoc >= @fecini AND e.fecdoc < DATEADD(day, 1, @fecfin)
-ORDER BY e.unineg, e.rutcte, e.numinv, l.numlin
+ORDER BY l.codcen, e.rutcte, e.numinv, l.numlin
 GO

@@ -21,6 +21,9 @@ CREATE TABLE conUnidadNegocio (
 INSERT INTO conUnidadNegocio (idUniNeg, descripcion, activo) VALUES (1, 'VENTAS', 1)
 INSERT INTO conUnidadNegocio (idUniNeg, descripcion, activo) VALUES (2, 'SERVICIOS', 1)
 GO
+-- The business units as the line dialog (FrmAdicional_LineaDetalle) lists them for a line's unit (venDetalle.codcen).
+CREATE VIEW CentroCosto AS SELECT idUniNeg AS codcen, descripcion AS nomcen FROM conUnidadNegocio
+GO
 CREATE TABLE conitem (
     codigo int NOT NULL PRIMARY KEY,
     descripcion varchar(100) NOT NULL
@@ -335,7 +338,8 @@ VALUES (50, 1, 52, 2002, GETDATE(), GETDATE(), 96555444, 1, 1, 'DEMO', 20000, 20
 INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, fecdoc, fecven, rutcte, unineg, item, login, flgimp, estado_sii, indtraslado)
 VALUES (50, 1, 52, 2003, GETDATE(), GETDATE(), 77111222, 1, 1, 'DEMO', 'S', 3, 5)
 GO
--- Document lines: codbus names the article, nomart is the text printed on the line, codana its sales analysis (conAnalisis).
+-- Document lines: codbus names the article, nomart is the text printed on the line, codana its sales analysis (conAnalisis),
+-- codcen its business unit (conUnidadNegocio).
 CREATE TABLE venDetalle (
     grudoc int NOT NULL,
     coddoc int NOT NULL,
@@ -358,12 +362,13 @@ CREATE TABLE venDetalle (
     tip_impadi int NOT NULL DEFAULT 0,
     exento int NOT NULL DEFAULT 0,
     codana int NOT NULL DEFAULT 0,
+    codcen int NOT NULL DEFAULT 0,
     PRIMARY KEY (grudoc, coddoc, numinv, numlin)
 )
-INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo) VALUES (10, 1, 1001, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 8, 10000, 80000, 6000)
-INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo) VALUES (10, 1, 1001, 2, '0101002', 'DESTORNILLADOR PALETA 6 MM', 8, 2500, 20000, 1200)
-INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo) VALUES (10, 2, 501, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 5, 10000, 50000, 6000)
-INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo) VALUES (10, 1, 1002, 1, '0101002', 'DESTORNILLADOR PALETA 6 MM', 10, 2500, 25000, 1200)
+INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo, codcen) VALUES (10, 1, 1001, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 8, 10000, 80000, 6000, 1)
+INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo, codcen) VALUES (10, 1, 1001, 2, '0101002', 'DESTORNILLADOR PALETA 6 MM', 8, 2500, 20000, 1200, 1)
+INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo, codcen) VALUES (10, 2, 501, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 5, 10000, 50000, 6000, 2)
+INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo, codcen) VALUES (10, 1, 1002, 1, '0101002', 'DESTORNILLADOR PALETA 6 MM', 10, 2500, 25000, 1200, 1)
 INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo) VALUES (50, 1, 2001, 1, '0101001', 'MARTILLO CARPINTERO 16 OZ', 8, 10000, 80000, 6000)
 INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo) VALUES (50, 1, 2001, 2, '0101002', 'DESTORNILLADOR PALETA 6 MM', 8, 2500, 20000, 1200)
 INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, cantidad, preuni, pretot, costo) VALUES (50, 1, 2002, 1, '0101002', 'DESTORNILLADOR PALETA 6 MM', 8, 2500, 20000, 1200)

@@ -92,9 +92,9 @@ CREATE PROCEDURE sp_VenGrabar_Detalle_R @grudoc int, @coddoc int, @numinv bigint
     @descuentolinealneto decimal(18,2), @descuentoglobal decimal(18,2), @promocion int, @pos_item varchar(20)
 AS
 INSERT INTO venDetalle (grudoc, coddoc, numinv, numlin, codbus, nomart, codbod, cantidad, preuni, pretot, costo, np, codfam,
-    codsub, glolin, descuento, porcadicional, adicional, tip_impadi, exento, codana)
+    codsub, glolin, descuento, porcadicional, adicional, tip_impadi, exento, codana, codcen)
 VALUES (@grudoc, @coddoc, @numinv, @numlin, @codbus, @nomart, @codbod, @cantidad, @preuni, @pretot, @costo, @np, @codfam,
-    @codsub, @glolin, @descuento, @porcadicional, @adicional, @tip_adicional, @tipoexento, @codana)
+    @codsub, @glolin, @descuento, @porcadicional, @adicional, @tip_adicional, @tipoexento, @codana, @codcen)
 GO
 -- ClsEncabezado.Borrar: the document and its lines go.
 CREATE PROCEDURE sp_VenBorrar_Documento_T @grudoc int, @coddoc int, @numinv bigint, @codbod int, @boddes int

@@ -15,9 +15,10 @@ Public Class DocumentosTests
             Assert.Equal("30000", Campo(frm, "TxtNeto").Text)
             Assert.Equal("5700", Campo(frm, "TxtIva").Text)
             Assert.Equal("35700", Campo(frm, "TxtTotal").Text)
-            ' the second line's analysis TERRENO, chosen in its line dialog (a double click on the line)
+            ' the second line's analysis TERRENO and unit SERVICIOS, chosen in its line dialog (a double click on the line)
             avisos.Respuestas("FrmAdicional_LineaDetalle") = Sub(f)
                                                                  Campo(f, "CmbCodAna").SelectedValue = "2"
+                                                                 Campo(f, "CmbCodUni").SelectedValue = 2
                                                                  f.Close()
                                                              End Sub
             frm.GetType().GetMethod("DgvDetalle_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.DataGridViewCellEventArgs(0, 1)})
@@ -25,8 +26,8 @@ Public Class DocumentosTests
             Campo(frm, "txtNuminv").Text = "1004"
             Assert.True(frm.Grabar())
             frm.Close()
-            ' each line with its analysis and its article's cost (Margen de Ventas)
-            Assert.Equal("0|6000|2|1200", Valor(bd, "SELECT CAST(MIN(codana) AS varchar) + '|' + CAST(CAST(MAX(costo) AS int) AS varchar) + '|' + CAST(MAX(codana) AS varchar) + '|' + CAST(CAST(MIN(costo) AS int) AS varchar) FROM venDetalle WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
+            ' each line with its analysis, its article's cost (Margen de Ventas) and its unit
+            Assert.Equal("0|6000|2|1200|2", Valor(bd, "SELECT CAST(MIN(codana) AS varchar) + '|' + CAST(CAST(MAX(costo) AS int) AS varchar) + '|' + CAST(MAX(codana) AS varchar) + '|' + CAST(CAST(MIN(costo) AS int) AS varchar) + '|' + CAST(MAX(codcen) AS varchar) FROM venDetalle WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
 
             Dim filtro As New Dictionary(Of String, String) From {
                 {"FecIni", Date.Now}, {"FecFin", Date.Now}, {"Rut", "0"}, {"GruDoc", "10"}, {"CodDoc", "0"}, {"Filtro", "1"},

@@ -303,12 +303,12 @@ Public Class InformesTests
             Assert.Equal(1, texto.Split(vbLf).Count(Function(t) t = "1 - VENTAS"))
             Assert.Contains("TOTAL U.NEGOCIOS VENTAS" & vbLf & "125000,00", texto)
             Assert.Contains("TOTAL GENERAL " & vbLf & "175000,00", texto)
-            ' two clients' invoices in units 1 and 2 (listed unit by unit), their lines of analyses 1 MESON and 2 TERRENO
-            For Each factura In {"9001, 12345678, 1", "9002, 11111111, 1", "9003, 12345678, 2", "9004, 11111111, 2"}
-                bd.Ejecutar("INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, rutcte, unineg, fecdoc) VALUES (10, 1, 33, " & factura & ", GETDATE())")
+            ' two clients' invoices whose lines are in units 1 and 2 (listed unit by unit), of analyses 1 MESON and 2 TERRENO
+            For Each factura In {"9001, 12345678", "9002, 11111111", "9003, 12345678", "9004, 11111111"}
+                bd.Ejecutar("INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, rutcte, fecdoc) VALUES (10, 1, 33, " & factura & ", GETDATE())")
             Next
-            For Each linea In {"9001, 1, 44000, 1", "9002, 1, 10000, 1", "9003, 1, 5000, 1", "9004, 1, 17000, 1", "9004, 2, 5000, 2"}
-                bd.Ejecutar("INSERT INTO venDetalle (grudoc, coddoc, codbus, nomart, cantidad, numinv, numlin, pretot, codana) VALUES (10, 1, '0101001', 'MARTILLO', 1, " & linea & ")")
+            For Each linea In {"9001, 1, 44000, 1, 1", "9002, 1, 10000, 1, 1", "9003, 1, 5000, 1, 2", "9004, 1, 17000, 1, 2", "9004, 2, 5000, 2, 1"}
+                bd.Ejecutar("INSERT INTO venDetalle (grudoc, coddoc, codbus, nomart, cantidad, numinv, numlin, pretot, codana, codcen) VALUES (10, 1, '0101001', 'MARTILLO', 1, " & linea & ")")
             Next
             ' each client once in its analysis, with both units' documents
             texto = Informe(bd, 21, 2)
@@ -321,6 +321,10 @@ Public Class InformesTests
             texto = Informe(bd, 21, 2, "Análisis", "2")
             Assert.DoesNotContain("CLIENTE UNO LTDA", texto)
             Assert.Contains("FERRETERIA DOS SPA" & vbLf & "5000,00" & vbLf & "1" & vbLf, texto)
+            ' the unit asked for: its lines only, 501 and the lines of 9003 and 9004 in SERVICIOS
+            texto = Informe(bd, 21, 4, "U.Negocio", "2")
+            Assert.DoesNotContain("1 - VENTAS", texto)
+            Assert.Contains("TOTAL GENERAL " & vbLf & "72000,00", texto)
         End Using
     End Sub
 
