@@ -50,6 +50,9 @@ Public Class DocumentosTests
             Assert.Equal("DISTRIBUIDORA SUR S.A.", Campo(frm, "txtNomcte").Text)
             Assert.Equal(1, Campo(frm, "DgvDetalle").Rows.Count)
             Assert.Equal("29750", Campo(frm, "TxtTotal").Text)
+            ' saved again, its line keeps its cost and its unit
+            Assert.True(frm.Grabar())
+            Assert.Equal("1200|1", Valor(bd, "SELECT CAST(CAST(costo AS int) AS varchar) + '|' + CAST(codcen AS varchar) FROM venDetalle WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1002"))
         End Using
     End Sub
 
