@@ -6,11 +6,14 @@
 // It also gives every grid two more things the Windows grid does: a click on a check box marks the cell dirty and
 // raises CurrentCellDirtyStateChanged (Mono's grid only ticks the box), and the horizontal scrolling counts only
 // the shown columns, in display order (Mono's counts hidden columns' widths and maps the scroll bar by Index, so
-// a grid with hidden columns scrolls sideways by itself and its view does not follow the scroll bar).
+// a grid with hidden columns scrolls sideways by itself and its view does not follow the scroll bar), and the
+// frozen columns (those at or left of a Frozen one) stay in view at the left, their room not scrolled (Mono's
+// grid scrolls them away with the rest).
 using System;
 using System.Collections.Generic;
 using System.Linq;
 using System.Reflection;
+using System.Reflection.Emit;
 using System.Windows.Forms;
 using HarmonyLib;
 
@@ -33,9 +36,13 @@ namespace MonoSerialEvents
             harmony.Patch(type.GetMethod(nameof(DataGridViewColumnCollection.Contains), new[] { typeof(string) }), prefix: named);
             harmony.Patch(type.GetMethod(nameof(DataGridViewColumnCollection.Remove), new[] { typeof(string) }), prefix: named);
             harmony.Patch(AccessTools.Method(typeof(DataGridView), "OnCellContentClick"), postfix: new HarmonyMethod(typeof(GridColumns), nameof(Ticked)));
-            var shown = new HarmonyMethod(typeof(GridColumns), nameof(ShownWidths));
-            harmony.Patch(AccessTools.Method(typeof(DataGridView), nameof(DataGridView.DisplayedColumnCount)), transpiler: shown);
-            harmony.Patch(AccessTools.Method(typeof(DataGridView), "MoveCurrentCell"), transpiler: shown);
+            harmony.Patch(AccessTools.Method(typeof(DataGridView), nameof(DataGridView.DisplayedColumnCount)), prefix: new HarmonyMethod(typeof(GridColumns), nameof(Counted)));
+            harmony.Patch(AccessTools.Method(typeof(DataGridView), "MoveCurrentCell"), transpiler: new HarmonyMethod(typeof(GridColumns), nameof(ShownWidths)));
+            harmony.Patch(AccessTools.Method(typeof(DataGridView), "MoveCurrentCell"), transpiler: new HarmonyMethod(typeof(GridColumns), nameof(FrozenInView)));
+            var frozen = new HarmonyMethod(typeof(GridColumns), nameof(FrozenFirst));
+            foreach (var method in new[] { "OnPaint", "GetCellDisplayRectangle", "GetColumnDisplayRectangle", "HitTest" })
+                harmony.Patch(AccessTools.Method(typeof(DataGridView), method), transpiler: frozen);
+            harmony.Patch(AccessTools.Method(typeof(DataGridViewRow), "PaintCells"), transpiler: frozen);
             harmony.Patch(AccessTools.Method(typeof(DataGridView), "OnHScrollBarScroll"), prefix: new HarmonyMethod(typeof(GridColumns), nameof(Scrolled)));
         }
 
@@ -69,22 +76,75 @@ namespace MonoSerialEvents
             }
         }
 
-        /// <summary>A hidden column takes no room where the grid counts which columns are shown or how far to scroll.</summary>
+        /// <summary>A hidden column takes no room where the grid works out how far to scroll.</summary>
         private static IEnumerable<CodeInstruction> ShownWidths(IEnumerable<CodeInstruction> code) =>
             code.MethodReplacer(AccessTools.PropertyGetter(typeof(DataGridViewColumn), nameof(DataGridViewColumn.Width)), AccessTools.Method(typeof(GridColumns), nameof(Width)));
 
         private static int Width(DataGridViewColumn column) => column.Visible ? column.Width : 0;
 
+        private static readonly AccessTools.FieldRef<DataGridView, int> FirstColumn = AccessTools.FieldRefAccess<DataGridView, int>("first_col_index");
+
+        /// <summary>A column at or left of a Frozen one in display order is frozen, as on Windows.</summary>
+        private static bool Frozen(DataGridViewColumn column) =>
+            column.DataGridView.Columns.Cast<DataGridViewColumn>().Any(other => other.Frozen && other.DisplayIndex >= column.DisplayIndex);
+
         /// <summary>
-        /// The scroll bar's offset, in pixels of the shown columns in display order, gives the first column shown: the
-        /// first whose left edge is at or past it, so that each step of the bar brings a column into view. The last
-        /// columns that fit stay in view, and the bar's end shows them.
+        /// The grid paints and finds its columns from the first scrolled one; it goes from the left instead, passing
+        /// over the scrolled ones that are not frozen, so the frozen columns stay in view at the left.
+        /// </summary>
+        private static IEnumerable<CodeInstruction> FrozenFirst(IEnumerable<CodeInstruction> code)
+        {
+            foreach (var instruction in code.MethodReplacer(AccessTools.PropertyGetter(typeof(DataGridViewBand), nameof(DataGridViewBand.Visible)), AccessTools.Method(typeof(GridColumns), nameof(Shown))))
+            {
+                if (instruction.LoadsField(AccessTools.Field(typeof(DataGridView), "first_col_index")))
+                {
+                    instruction.opcode = OpCodes.Call;
+                    instruction.operand = AccessTools.Method(typeof(GridColumns), nameof(Leftmost));
+                }
+                yield return instruction;
+            }
+        }
+
+        private static int Leftmost(DataGridView grid) => 0;
+
+        private static bool Shown(DataGridViewBand band) =>
+            band.Visible && !(band is DataGridViewColumn column && column.DisplayIndex < FirstColumn(column.DataGridView) && !Frozen(column));
+
+        /// <summary>A frozen column is in view: moving to its cell scrolls nothing sideways.</summary>
+        private static IEnumerable<CodeInstruction> FrozenInView(IEnumerable<CodeInstruction> code) =>
+            code.MethodReplacer(AccessTools.Method(typeof(DataGridView), "ColumnIndexToDisplayIndex"), AccessTools.Method(typeof(GridColumns), nameof(Place)));
+
+        private static int Place(DataGridView grid, int index) => Frozen(grid.Columns[index]) ? FirstColumn(grid) : grid.Columns[index].DisplayIndex;
+
+        /// <summary>The grid's columns in display order, how many of them are frozen, and the room right of those.</summary>
+        private static List<DataGridViewColumn> Ordered(DataGridView grid, VScrollBar bar, out int frozen, out int room)
+        {
+            var columns = grid.Columns.Cast<DataGridViewColumn>().OrderBy(column => column.DisplayIndex).ToList();
+            frozen = columns.FindLastIndex(column => column.Frozen) + 1;
+            room = grid.ClientSize.Width - (grid.RowHeadersVisible ? grid.RowHeadersWidth : 0) - (bar.Visible ? bar.Width : 0) - columns.Take(frozen).Sum(Width);
+            return columns;
+        }
+
+        /// <summary>How many columns from the first scrolled one are in view (wholly, or also in part), the frozen ones keeping their room.</summary>
+        private static bool Counted(DataGridView __instance, bool includePartialColumns, int ___first_col_index, VScrollBar ___verticalScrollBar, ref int __result)
+        {
+            var columns = Ordered(__instance, ___verticalScrollBar, out int frozen, out int room);
+            int next = ___first_col_index;
+            while (next < columns.Count && (next < frozen || (room -= Width(columns[next])) >= 0))
+                next++;
+            __result = next - ___first_col_index + (includePartialColumns && next < columns.Count ? 1 : 0);
+            return false;
+        }
+
+        /// <summary>
+        /// The scroll bar's offset, in pixels of the shown columns in display order after the frozen ones, gives the first
+        /// column shown after them: the first whose left edge is at or past it, so that each step of the bar brings a
+        /// column into view. The last columns that fit right of the frozen ones stay in view, and the bar's end shows them.
         /// </summary>
         private static bool Scrolled(DataGridView __instance, ScrollEventArgs e, ref int ___first_col_index, HScrollBar ___horizontalScrollBar, VScrollBar ___verticalScrollBar)
         {
-            var columns = __instance.Columns.Cast<DataGridViewColumn>().OrderBy(column => column.DisplayIndex).ToList();
-            int room = __instance.ClientSize.Width - (__instance.RowHeadersVisible ? __instance.RowHeadersWidth : 0) - (___verticalScrollBar.Visible ? ___verticalScrollBar.Width : 0);
-            int rest = columns.Sum(Width), first = 0;
+            var columns = Ordered(__instance, ___verticalScrollBar, out int first, out int room);
+            int rest = columns.Skip(first).Sum(Width);
             int offset = e.NewValue > ___horizontalScrollBar.Maximum - ___horizontalScrollBar.LargeChange ? int.MaxValue : e.NewValue;
             while (first < columns.Count - 1 && rest > room && offset > 0)
             {

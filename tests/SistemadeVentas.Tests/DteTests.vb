@@ -278,6 +278,8 @@ Public Class DteTests
                       End While
                       Assert.Equal(20, leidas.Count)
                       Assert.Equal("Motivo SII", leidas.Last())
+                      ' The frozen Acuse column stays in view beside it.
+                      Assert.True(enVista(grilla.Columns("CheckBoxAcuse")))
                   End Using
               End Sub)
     End Sub
