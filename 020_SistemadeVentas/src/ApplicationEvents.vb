@@ -9,6 +9,7 @@ Namespace My
             MonoSerialEvents.SerialEvents.Register() ' FrmPtbk's SerialPort raises DataReceived under Mono too
             MonoSerialEvents.GridColumns.Register() ' the grids find a column by name in any case, take a check box's click and scroll past hidden columns under Mono too
             MonoSerialEvents.ListValues.Register() ' a combo's SelectedValue finds its row by the column's type under Mono too
+            MonoSerialEvents.GridSizes.Register() ' a grid's AllCells columns fit the bound rows under Mono too
             MonoIcons.AssociatedIcons.Register() ' the add-on buttons' icons under Mono
         End Sub
 

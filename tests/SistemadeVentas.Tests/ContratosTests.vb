@@ -115,4 +115,18 @@ Public Class ContratosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DuplicaMasivo_ClienteYTotalCabenEnSusColumnas()
+        Using bd As New BaseDemo()
+            Dim f As Form = bd.Formulario("FrmDuplicaMasivo")
+            f.Show()
+            Dim g As DataGridView = Control(f, "DgvContratos")
+            For Each fila As DataGridViewRow In g.Rows
+                For Each columna In {"nomcte", "Total"}
+                    Assert.InRange(fila.Cells(columna).PreferredSize.Width, 1, g.Columns(columna).Width)
+                Next
+            Next
+        End Using
+    End Sub
+
 End Class
