@@ -18,7 +18,7 @@ Public Class FrmIngresoBoleta
     Private sucursal As Integer = 1
     Private caja As Integer = 1
     Private cajero As Integer
-    Private tbkMonto As Long
+    Private tbkOperacion As Long
     Private ReadOnly valesRescatados As New List(Of Long)
     ''' <summary>The parking stay (venEstacionamiento.codEstacionamiento) that a line charges; its receipt number is written back on issue.</summary>
     Private estacionamiento As String = ""
@@ -264,12 +264,12 @@ Public Class FrmIngresoBoleta
             End If
             respuestaTbk = String.Join("|", {venta.Item1, venta.Item2, venta.Item3, venta.Item4})
         ElseIf TipoPago() = "T" Then
-            tbkMonto = 0
+            tbkOperacion = 0
             Dim tbk As New FrmPtbk With {.formulariopadre = Me, .comando = FrmPtbk.EnvioReq.Venta, .tipopago = CInt(CmbFormaPago.SelectedValue),
                 .parametros = New Dictionary(Of String, String) From {{"Monto", Total.ToString("0")}}}
             tbk.ShowDialog(Me)
             tbk.Dispose()
-            If tbkMonto = 0 Then
+            If tbkOperacion = 0 Then
                 Mensajes("Pago con tarjeta no aprobado", 1)
                 Exit Sub
             End If
@@ -546,10 +546,10 @@ Public Class FrmIngresoBoleta
         BtnPagar.Enabled = False
     End Sub
 
-    ''' <summary>The card approval FrmPtbk hands back (authorization code, amount).</summary>
-    Public Sub AgregarTbk(ByVal codigo As String, ByVal monto As Long)
-        tbkMonto = monto
-        Mensajes("Tarjeta aprobada, código " & codigo, 0)
+    ''' <summary>The card approval FrmPtbk hands back (the terminal's id, the sale's operation number).</summary>
+    Public Sub AgregarTbk(ByVal terminal As String, ByVal operacion As Long)
+        tbkOperacion = operacion
+        Mensajes("Tarjeta aprobada, operación " & operacion, 0)
     End Sub
 
     Public Shared Sub Eliminar_Bloqueos()
