@@ -4,7 +4,9 @@
 // to normal mode (0300) get the ACK alone; a sale (0200) gets the progress messages 78, 79, 82 when
 // asked for them, then an approved reply (0210, code 00) with the amount and ticket it was sent. As the
 // device, it sends the next frame only once the program has acknowledged the one before (ACK), or after
-// a second without it, and the first progress message after the card is read. A POS Integrado sale
+// a second without it, and the first progress message after the card is read; it sends nothing more of a
+// sale once the program has closed its end (given as the second argument; a closed COM port drops what
+// arrives) or sent a new request, so no reply outlives its sale. A POS Integrado sale
 // (0200|amount|ticket|||flag|) is answered in its layout (instalments after the amount, operation
 // number as field 10, then card, dates, employee and tip); a self-service one (0200|amount|ticket|
 // voucher flag|flag|) in the self-service layout, with a voucher in 40-column lines as field 15. The
@@ -14,13 +16,14 @@
 // totals (0700 -> 0710: count and amount of the sales not voided), their detail (0260 -> 0261: count,
 // amount and one voucher line a sale), the close (0500 -> 0510, which clears them) and the key load
 // (0800 -> 0810). Each request gets one reply frame at most.
-// Usage: mono TbkTerminal.exe <pty path>
+// Usage: mono TbkTerminal.exe <pty path> [<the program's pty path>]
 using System;
 using System.Collections.Concurrent;
 using System.Collections.Generic;
 using System.Globalization;
 using System.IO;
 using System.Linq;
+using System.Runtime.InteropServices;
 using System.Text;
 using System.Threading;
 
@@ -34,6 +37,10 @@ namespace TbkTerminal
 
         static int operation;
 
+        // The two ends of the pair (programEnd null: taken as always open), and a new request's STX met while a sale waited.
+        static string deviceEnd, programEnd;
+        static bool restart;
+
         static readonly BlockingCollection<int> received = new BlockingCollection<int>();
 
         // The replies of the sales approved since the last close with their operation numbers, and the voided ones.
@@ -42,11 +49,13 @@ namespace TbkTerminal
 
         public static int Main(string[] args)
         {
-            if (args.Length != 1)
+            if (args.Length < 1 || args.Length > 2)
             {
-                Console.Error.WriteLine("Usage: TbkTerminal <pty path>");
+                Console.Error.WriteLine("Usage: TbkTerminal <pty path> [<the program's pty path>]");
                 return 2;
             }
+            deviceEnd = Target(args[0]);
+            programEnd = args.Length == 2 ? Target(args[1]) : null;
             // Reads and writes go through separate streams: Mono's FileStream on a terminal writes
             // back what it has read when one stream does both.
             using (var input = new FileStream(args[0], FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1))
@@ -63,17 +72,24 @@ namespace TbkTerminal
                 var frame = new StringBuilder();
                 bool inFrame = false, lrcNext = false;
                 byte lrc = 0;
-                foreach (int b in received.GetConsumingEnumerable())
+                foreach (int read in received.GetConsumingEnumerable())
                 {
+                    int b = read;
                     if (lrcNext)
                     {
                         lrcNext = false;
                         bool valid = lrc == (byte)b;
                         Console.WriteLine("RX " + frame + (valid ? " (LRC ok)" : " (LRC wrong)"));
+                        // A request left by a program that has closed its end since (while the stand-in was not running) is dropped.
+                        if (!Open()) continue;
                         Send(port, new[] { valid ? Ack : Nak });
                         if (valid) Answer(port, frame.ToString());
+                        if (!restart) continue;
+                        // The new request's STX, which the sale's wait took.
+                        restart = false;
+                        b = Stx;
                     }
-                    else if (b == Stx)
+                    if (b == Stx)
                     {
                         inFrame = true;
                         frame.Clear();
@@ -133,12 +149,12 @@ namespace TbkTerminal
             // The progress-message flag is the last field, whether or not a voucher flag stands before it.
             if (fields.Length > 4 && fields[fields.Length - 2] == "1")
             {
-                // The card is read before the first message, so the program takes the ACK before it on its own.
-                Thread.Sleep(1000);
+                // The card is read in the second before the first message, so the program takes the ACK before it on its own.
+                if (!Acknowledged()) return;
                 foreach (var code in new[] { "78", "79", "82" })
                 {
                     SendFrame(port, "0900|" + code + "|");
-                    Acknowledged();
+                    if (!Acknowledged()) return;
                 }
             }
             int op = Interlocked.Increment(ref operation);
@@ -155,10 +171,47 @@ namespace TbkTerminal
             SendFrame(port, Join(reply));
         }
 
-        // Until the program's ACK (its NAK or another byte is passed over), or a second without one.
-        static void Acknowledged()
+        // Until the program's ACK (its NAK or another byte is passed over), or a second without one: false when the
+        // program closes its end meanwhile, or starts a new request (read next), which ends the sale.
+        static bool Acknowledged()
         {
-            while (received.TryTake(out int b, 1000) && b != Ack) { }
+            for (int i = 0; i < 10; i++)
+            {
+                if (!received.TryTake(out int b, 100)) { if (!Open()) return false; }
+                else if (b == Ack) return true;
+                else if (b == Stx)
+                {
+                    restart = true;
+                    return false;
+                }
+            }
+            return true;
+        }
+
+        // Whether a process holds the program's end of the pair open (/proc/<pid>/fd): one that does not hold this end
+        // too, as socat does.
+        static bool Open()
+        {
+            return programEnd == null || Directory.GetDirectories("/proc").Any(process =>
+            {
+                try
+                {
+                    var held = Directory.GetFileSystemEntries(process + "/fd").Select(Target).ToList();
+                    return held.Contains(programEnd) && !held.Contains(deviceEnd);
+                }
+                catch (Exception) { return false; }
+            });
+        }
+
+        [DllImport("libc")]
+        static extern long readlink(string path, byte[] buffer, long size);
+
+        // Where a link points (socat's link the pseudo-terminal, a descriptor its file), or the path itself.
+        static string Target(string path)
+        {
+            var buffer = new byte[4096];
+            long length = readlink(path, buffer, buffer.Length);
+            return length < 0 ? path : Encoding.UTF8.GetString(buffer, 0, (int)length);
         }
 
         static string Join(params string[] fields) => string.Join("|", fields);

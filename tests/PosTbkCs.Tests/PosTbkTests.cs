@@ -33,6 +33,32 @@ namespace PosTbkCs.Tests
         }
 
         [Fact]
+        public async Task SaleCancelledAtTheCardPromptSendsNothingMoreAndTheNextSaleGetsItsOwnReply()
+        {
+            using (var terminal = new PtyTerminal("TbkTerminal.exe", true))
+            {
+                var tbk = new PosTbk(terminal.HostPort, Enums.TipoEquipoTbk.PosIntegrado, 5000);
+                var cancel = new CancellationTokenSource();
+                var responses = new List<TbkResponseEventArgs>();
+                // The cashier cancels at the card prompt (78) and closes the port: nothing more of that sale is sent.
+                tbk.ResponseChange += (sender, e) =>
+                {
+                    responses.Add(e);
+                    if (e.ResponseCode == 78) cancel.Cancel();
+                };
+
+                await Assert.ThrowsAsync<TransbankTokenCanceledException>(() => tbk.Sale(cancel.Token, 2000, "1"));
+                tbk.Close();
+                Thread.Sleep(2500);
+                Assert.DoesNotContain("TX 0900|82", terminal.Output);
+                await tbk.Sale(new CancellationTokenSource(15000).Token, 1500, "2");
+
+                Assert.Equal(0, responses.Last().ResponseCode);
+                Assert.Contains("|1500|", responses.Last().Response);
+            }
+        }
+
+        [Fact]
         public async Task PollIsAcknowledgedByTheSelfServiceTerminal()
         {
             using (var terminal = new PtyTerminal("TbkTerminal.exe"))

@@ -23,7 +23,8 @@ namespace PosTbkCs.Tests
             get { lock (output) return output.ToString(); }
         }
 
-        public PtyTerminal(string deviceProgram)
+        /// <param name="hostPortToo">The stand-in is also told HostPort (the Transbank one, to see it closed).</param>
+        public PtyTerminal(string deviceProgram, bool hostPortToo = false)
         {
             string folder = Path.Combine(Path.GetTempPath(), "pty-" + Guid.NewGuid().ToString("N"));
             Directory.CreateDirectory(folder);
@@ -32,7 +33,7 @@ namespace PosTbkCs.Tests
             socat = Start("socat", $"-d -d pty,raw,echo=0,link={HostPort} pty,raw,echo=0,link={devicePort}");
             WaitFor(() => File.Exists(HostPort) && File.Exists(devicePort));
             if (deviceProgram == null) return;
-            device = Start("mono", $"\"{Path.Combine(AppDomain.CurrentDomain.BaseDirectory, deviceProgram)}\" {devicePort}");
+            device = Start("mono", $"\"{Path.Combine(AppDomain.CurrentDomain.BaseDirectory, deviceProgram)}\" {devicePort}" + (hostPortToo ? " " + HostPort : ""));
             WaitFor(() => Output.Contains("listening"));
         }
 
