@@ -7,9 +7,8 @@ Namespace My
         Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
             WindowsInstaller.Installer.Register()
             MonoSerialEvents.SerialEvents.Register() ' FrmPtbk's SerialPort raises DataReceived under Mono too
-            MonoSerialEvents.GridColumns.Register() ' the grids find a column by name in any case, take a check box's click and scroll past hidden columns under Mono too
+            MonoSerialEvents.GridColumns.Register() ' the grids find a column by name in any case, take a check box's click, scroll past hidden columns, keep frozen ones and size AllCells columns to their rows under Mono too
             MonoSerialEvents.ListValues.Register() ' a combo's SelectedValue finds its row by the column's type under Mono too
-            MonoSerialEvents.GridSizes.Register() ' a grid's AllCells columns fit the bound rows under Mono too
             MonoIcons.AssociatedIcons.Register() ' the add-on buttons' icons under Mono
         End Sub
 

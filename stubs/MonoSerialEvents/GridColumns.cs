@@ -8,7 +8,10 @@
 // the shown columns, in display order (Mono's counts hidden columns' widths and maps the scroll bar by Index, so
 // a grid with hidden columns scrolls sideways by itself and its view does not follow the scroll bar), and the
 // frozen columns (those at or left of a Frozen one) stay in view at the left, their room not scrolled (Mono's
-// grid scrolls them away with the rest).
+// grid scrolls them away with the rest). Its AllCells / DisplayedCells columns are sized again after the rows are
+// bound from a data source and after a header text is set, each by its own mode (Mono's grid adds bound rows
+// without its rows-added step and keeps the width when a header text changes, so such a column keeps the width it
+// took from its first header when the columns were made).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -23,7 +26,7 @@ namespace MonoSerialEvents
     {
         private static bool registered;
 
-        /// <summary>Patches DataGridViewColumnCollection once per process, on Mono only.</summary>
+        /// <summary>Patches DataGridViewColumnCollection, DataGridView and DataGridViewColumn.HeaderText once per process, on Mono only.</summary>
         public static void Register()
         {
             if (registered || Type.GetType("Mono.Runtime") == null)
@@ -44,6 +47,18 @@ namespace MonoSerialEvents
                 harmony.Patch(AccessTools.Method(typeof(DataGridView), method), transpiler: frozen);
             harmony.Patch(AccessTools.Method(typeof(DataGridViewRow), "PaintCells"), transpiler: frozen);
             harmony.Patch(AccessTools.Method(typeof(DataGridView), "OnHScrollBarScroll"), prefix: new HarmonyMethod(typeof(GridColumns), nameof(Scrolled)));
+            var sized = new HarmonyMethod(typeof(GridColumns), nameof(Sized));
+            harmony.Patch(AccessTools.Method(typeof(DataGridView), "DoBinding"), postfix: sized);
+            harmony.Patch(AccessTools.PropertySetter(typeof(DataGridViewColumn), nameof(DataGridViewColumn.HeaderText)), postfix: sized);
+        }
+
+        private static readonly MethodInfo Resize = AccessTools.Method(typeof(DataGridView), "AutoResizeColumnsInternal");
+
+        private static void Sized(object __instance)
+        {
+            var grid = __instance as DataGridView ?? ((DataGridViewColumn)__instance).DataGridView;
+            if (grid != null)
+                Resize.Invoke(grid, null);
         }
 
         private static readonly MethodInfo DirtyStateChanged = AccessTools.Method(typeof(DataGridView), "OnCurrentCellDirtyStateChanged");

@@ -84,7 +84,7 @@ Public NotInheritable Class BaseDemo
         End If
         programa = Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "Sistema de Ventas.exe"))
         ' what the program's start-up (ApplicationEvents.vb) gives the grids under Mono
-        For Each parche In {"GridColumns", "ListValues", "GridSizes"}
+        For Each parche In {"GridColumns", "ListValues"}
             Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
                 .GetType("MonoSerialEvents." & parche).GetMethod("Register").Invoke(Nothing, Nothing)
         Next
