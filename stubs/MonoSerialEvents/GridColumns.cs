@@ -99,9 +99,11 @@ namespace MonoSerialEvents
 
         private static readonly AccessTools.FieldRef<DataGridView, int> FirstColumn = AccessTools.FieldRefAccess<DataGridView, int>("first_col_index");
 
-        /// <summary>A column at or left of a Frozen one in display order is frozen, as on Windows.</summary>
-        private static bool Frozen(DataGridViewColumn column) =>
-            column.DataGridView.Columns.Cast<DataGridViewColumn>().Any(other => other.Frozen && other.DisplayIndex >= column.DisplayIndex);
+        /// <summary>How many columns are frozen: those at or left of a Frozen one in display order, as on Windows.</summary>
+        private static int FrozenCount(DataGridView grid) =>
+            grid.Columns.Cast<DataGridViewColumn>().Where(column => column.Frozen).Select(column => column.DisplayIndex + 1).DefaultIfEmpty(0).Max();
+
+        private static bool Frozen(DataGridViewColumn column) => column.DisplayIndex < FrozenCount(column.DataGridView);
 
         /// <summary>
         /// The grid paints and finds its columns from the first scrolled one; it goes from the left instead, passing
@@ -135,7 +137,7 @@ namespace MonoSerialEvents
         private static List<DataGridViewColumn> Ordered(DataGridView grid, VScrollBar bar, out int frozen, out int room)
         {
             var columns = grid.Columns.Cast<DataGridViewColumn>().OrderBy(column => column.DisplayIndex).ToList();
-            frozen = columns.FindLastIndex(column => column.Frozen) + 1;
+            frozen = FrozenCount(grid);
             room = grid.ClientSize.Width - (grid.RowHeadersVisible ? grid.RowHeadersWidth : 0) - (bar.Visible ? bar.Width : 0) - columns.Take(frozen).Sum(Width);
             return columns;
         }
