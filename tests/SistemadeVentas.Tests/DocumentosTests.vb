@@ -53,6 +53,10 @@ Public Class DocumentosTests
             ' saved again, its line keeps its cost and its unit
             Assert.True(frm.Grabar())
             Assert.Equal("1200|1", Valor(bd, "SELECT CAST(CAST(costo AS int) AS varchar) + '|' + CAST(codcen AS varchar) FROM venDetalle WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1002"))
+            ' an issued one saved again stays issued
+            frm.SetDocumento(33, 1001)
+            Assert.True(frm.Grabar())
+            Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1001"))
         End Using
     End Sub
 
