@@ -312,6 +312,27 @@ Public Class EstacionamientoTests
     End Sub
 
     <Fact>
+    Public Sub AutoServicio_TrasLaBoletaDeUnPagoElKioscoRecibeLasTeclas()
+        Using bd As New BaseDemo()
+            PuntoVentaTests.Impresora(bd)
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    DteTests.Pulsar(menu, "btnAutoServicio")
+                    Dim kiosko = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = "FrmPosAutoServicio")
+                    PuntoVentaTests.EmpresaDte(kiosko)
+                    ' The paid stay's receipt as the kiosk issues it, its DTE's track-id box answered: the scanner's keys
+                    ' reach the window with the keyboard focus, which must be the kiosk again.
+                    Contestando(Sub() kiosko.GetType().GetMethod("GuardarIngresoBoleta", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kiosko, {"EST", 14, 30D, "2", "0210|00"}))
+                    Assert.Equal(3003L, Convert.ToInt64(Valor(bd, "SELECT numBoleta FROM venEstacionamiento WHERE codEstacionamiento = 2")))
+                    Assert.True(kiosko.ContainsFocus)
+                    kiosko.Close()
+                    menu.Dispose()
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DescuentosEstacionamiento_GrabaLaReglaDeUnaSucursal()
         Using bd As New BaseDemo()
             Dim form = CType(bd.Formulario("FrmDescuentosEstacionamiento"), Form)

@@ -83,8 +83,8 @@ Public NotInheritable Class BaseDemo
             AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() xvfb.Kill()
         End If
         programa = Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "Sistema de Ventas.exe"))
-        ' what the program's start-up (ApplicationEvents.vb) gives the grids under Mono
-        For Each parche In {"GridColumns", "ListValues"}
+        ' what the program's start-up (ApplicationEvents.vb) gives the grids and the dialogs under Mono
+        For Each parche In {"GridColumns", "ListValues", "FormFocus"}
             Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
                 .GetType("MonoSerialEvents." & parche).GetMethod("Register").Invoke(Nothing, Nothing)
         Next
