@@ -37,7 +37,7 @@ Public Class TiendaTests
             End While
             Dim url = "http://127.0.0.1:" & puerto
             ' Both polls page through the orders with the program's one page counter (MdlVariables.page), so the
-            ' WooCommerce orders are taken first and the Jumpseller poll is turned on once they are in.
+            ' WooCommerce orders are taken first and the shop is turned off when the Jumpseller poll is turned on.
             Dim ajustes = "UPDATE VenParametros SET ecomhabilitar = 0, ecomlogin = 'tienda', ecomclave = 'token', ecomdelay = 1000, " &
                           "woocomhabilitar = 1, woocom_consumerKey = 'ck', woocom_consumerSecret = 'cs', woocom_dominio = '" & url & "', woocom_delay = 1000"
             Using demo As New ProgramaDemo(ajustes, New Collections.Generic.Dictionary(Of String, String) From {{"JUMPSELLER_API_URL", url & "/"}})
@@ -51,7 +51,7 @@ Public Class TiendaTests
                                   End While
                               End Sub
                 esperar(2)
-                demo.Ejecutar("UPDATE Prixus_76123456.dbo.VenParametros SET ecomhabilitar = 1")
+                demo.Ejecutar("UPDATE Prixus_76123456.dbo.VenParametros SET ecomhabilitar = 1, woocomhabilitar = 0")
                 esperar(4)
                 Threading.Thread.Sleep(5000)   ' more passes over the same orders
                 Assert.Equal({"0|501", "0|503", "31|0", "32|0"}, importados().ToArray())
