@@ -61,6 +61,21 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub DocumentoEmitidoAbiertoDesdeLaGrilla_EmitirDteNoLoEmiteOtraVez()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmDocumentos")
+            frm.grupodocto = 10
+            frm.Tag = New String() {"1", "1", "1001", Nothing, Nothing}
+            frm.Show()
+            Empresa(bd)
+            Assert.Equal("Emitido", Campo(frm, "LblEstado").Text)
+            Campo(frm, "BtnDte").PerformClick()
+            Assert.Equal("0", Valor(bd, "SELECT COUNT(*) FROM VenDte WHERE codsii = 33 AND numinv = 1001"))
+            Assert.Contains(avisos.Textos, Function(t) t.Contains("N° 1001 ya fue emitido"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FacturaElectronica_DteEscritoFirmadoGuardadoEImpresoConElTimbreDeSuTed()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
