@@ -5,8 +5,15 @@
 // which has no field to click, read no ticket after a payment's message box). Register(), called once at start-up,
 // patches ShowDialog (Lib.Harmony): when no form shown holds the focus after the dialog, the form shown that held it
 // before, else the last form opened that can take it, gets it.
+// It also stands in for Windows' CanFocus, which asks whether the native window and its parents are shown: false
+// during a form's Load (a Focus() there does nothing; the first control in tab order takes the keys once the form
+// shows) and for a control on no shown window. Mono's asks only the managed Visible flags, true in both cases: the
+// folio boxes' Focus() on Cancelar in their Load made Enter cancel, and the kiosk voucher view's loop, focusing its
+// text box after the view left the kiosk, took the keys from every other window. Patched getter: the control must
+// also be on a top-level window, each form on the way up past its Load.
 using System;
 using System.Linq;
+using System.Reflection;
 using System.Windows.Forms;
 using HarmonyLib;
 
@@ -16,14 +23,26 @@ namespace MonoSerialEvents
     {
         private static bool registered;
 
-        /// <summary>Patches Form.ShowDialog once per process, on Mono only.</summary>
+        /// <summary>Patches Form.ShowDialog and Control.CanFocus once per process, on Mono only.</summary>
         public static void Register()
         {
             if (registered || Type.GetType("Mono.Runtime") == null)
                 return;
             registered = true;
-            new Harmony(typeof(FormFocus).FullName).Patch(typeof(Form).GetMethod(nameof(Form.ShowDialog), new[] { typeof(IWin32Window) }),
+            var harmony = new Harmony(typeof(FormFocus).FullName);
+            harmony.Patch(typeof(Form).GetMethod(nameof(Form.ShowDialog), new[] { typeof(IWin32Window) }),
                 prefix: new HarmonyMethod(typeof(FormFocus), nameof(Showing)), postfix: new HarmonyMethod(typeof(FormFocus), nameof(Closed)));
+            harmony.Patch(AccessTools.PropertyGetter(typeof(Control), nameof(Control.CanFocus)),
+                postfix: new HarmonyMethod(typeof(FormFocus), nameof(OnShownWindow)));
+        }
+
+        private static readonly PropertyInfo loaded = typeof(Form).GetProperty("IsLoaded", BindingFlags.Instance | BindingFlags.NonPublic);
+
+        private static void OnShownWindow(Control __instance, ref bool __result)
+        {
+            for (var c = __instance; __result && c != null; c = c.Parent)
+                __result = !(c is Form f) || (bool)loaded.GetValue(f);
+            __result = __result && __instance.TopLevelControl != null;
         }
 
         private static Form Focused() => Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.Visible && f.ContainsFocus);
