@@ -63,6 +63,16 @@ Public Class CotizacionesTests
         hilo.Start()
     End Sub
 
+    ''' <summary>Enter typed in the window <paramref name="nombre"/> when it opens: the key goes to its control holding the keys.</summary>
+    Private Shared Sub Enter(nombre As String)
+        AlAbrirse(nombre, Sub(f)
+                              Dim foco = f.ActiveControl
+                              If foco Is Nothing OrElse Not foco.Focused Then Enter(nombre) : Return
+                              Dim tecla = Windows.Forms.Message.Create(foco.Handle, &H100, New IntPtr(Windows.Forms.Keys.Enter), IntPtr.Zero)
+                              foco.PreProcessMessage(tecla)
+                          End Sub)
+    End Sub
+
     Private Shared Function Celda(columna As Integer, fila As Integer) As Object
         Return Activator.CreateInstance(Type.GetType("System.Windows.Forms.DataGridViewCellEventArgs, System.Windows.Forms, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089"), columna, fila)
     End Function
@@ -112,6 +122,21 @@ Public Class CotizacionesTests
             Assert.Equal(20825D, Convert.ToDecimal(Escalar(bd, "SELECT precio FROM cotNotaPedido WHERE coddoc = 1 AND numdoc = 105")))
             Assert.Equal(2, Convert.ToInt32(Escalar(bd, "SELECT COUNT(*) FROM cotNotaPedidoDetalle WHERE coddoc = 1 AND numdoc = 105")))
             otra.Close()
+        End Using
+    End Sub
+
+    ''' <summary>Enter in the folio box that Grabar opens accepts the proposed number.</summary>
+    <Fact>
+    Public Sub Cotizacion_EnterEnLaCajaDelFolioGrabaConElNumeroPropuesto()
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmCotizacion")
+            frm.Show()
+            Miembro(frm, "TxtRut").Text = "77111222"
+            Invocar(frm, "AgregaArticulo", "0101001")
+            Enter("FrmNumeroDoctoCot")
+            Miembro(frm, "BtnGrabar").PerformClick()
+            Assert.Equal("105", Miembro(frm, "txtNuminv").Text)
+            frm.Close()
         End Using
     End Sub
 

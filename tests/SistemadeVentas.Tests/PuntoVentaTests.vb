@@ -408,6 +408,32 @@ Public Class PuntoVentaTests
         End Using
     End Sub
 
+    ''' <summary>The kiosk's voucher view shown and left, the kiosk closed: the cash desk's code box keeps the keys.</summary>
+    <Fact>
+    Public Sub AutoServicio_CerradoElKioscoLaCajaConservaLasTeclas()
+        Threading.ThreadPool.SetMinThreads(64, 64)
+        Using bd As New BaseDemo()
+            Dim frm = bd.Formulario("FrmIngresoAutoServicio")
+            EmpresaDte(frm)
+            frm.Show()
+            Dim kiosko As Object = CType(frm, Windows.Forms.Form).Controls.OfType(Of Windows.Forms.Form)().Single()
+            For Each id In {1, 2}
+                Assert.True(Esperar(Function() kiosko.Vistas IsNot Nothing AndAlso kiosko.Vistas.ContainsKey(id) AndAlso CBool(kiosko.Vistas(id).Propiedades.VistaActiva)))
+                kiosko.Vistas(id).GetType().GetMethod("PrixusRoundedButton1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(kiosko.Vistas(id), {Nothing, EventArgs.Empty})
+            Next
+            Assert.True(Esperar(Function() CBool(kiosko.Vistas(1).Propiedades.VistaActiva)))
+            frm.Close()
+            Dim caja = Abrir(bd)
+            Dim codigo = DocumentosTests.Campo(caja, "TxtCodigo")
+            codigo.Focus()
+            ' The voucher view's loop gives its text box the focus every 1.5 s.
+            Dim fin = Date.Now.AddSeconds(2)
+            Esperar(Function() Date.Now > fin OrElse Not codigo.Focused)
+            Assert.True(codigo.Focused)
+            caja.Close()
+        End Using
+    End Sub
+
     ''' <summary>Pumps the message loop until the condition holds (True) or 30 seconds pass (False).</summary>
     Private Shared Function Esperar(ByVal condicion As Func(Of Boolean)) As Boolean
         Dim limite = Date.Now.AddSeconds(30)
