@@ -16,7 +16,7 @@ Public Class FrmNumeroDoctoDespacho2
         TopMost = True
         Me.TxtNumDocto.Clear()
         BuscaCorrelativo()
-        ' A focused button takes Enter, so pressing Enter right away cancels instead of accepting.
+        ' Before the window is shown this Focus() does nothing: the number field, first in tab order, takes the keys and Enter accepts.
         Me.Button2.Focus() 'Focus en botón cancelar y no en aceptar
     End Sub
 
