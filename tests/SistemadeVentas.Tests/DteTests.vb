@@ -317,9 +317,11 @@ Public Class DteTests
                                                                           End Using
                                                                       Next
                                                                   End Sub)
-                      ' What the pipe server hands the window for a line with DTE: the line, progress 2.
-                      For Each correlativo In {"1", "2"}
-                          principal.GetType().GetField("msg", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(principal, "DTE@COMPRA@2026@12@46@" & correlativo & "@" & correlativo)
+                      ' What the pipe server hands the window for a line with DTE: the line, progress 2. Constant lines: a string
+                      ' made here and stored in the (large, old) window was at times left stale by Mono's concurrent collector when it
+                      ' moved the string, and a later collection crashed on it (the test host's domain unload); constants do not move.
+                      For Each linea In {"DTE@COMPRA@2026@12@46@1@1", "DTE@COMPRA@2026@12@46@2@2"}
+                          principal.GetType().GetField("msg", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(principal, linea)
                           principal.GetType().GetMethod("BackgroundWorker1_ProgressChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(principal, {Nothing, New ComponentModel.ProgressChangedEventArgs(2, Nothing)})
                       Next
                       Assert.True(contabilidad.Wait(10000), String.Join(" | ", avisos.Textos))
