@@ -64,7 +64,7 @@ Public Class FrmIngresoBoleta
         TxtRutCliente.Text = "66666666"
         ConsultaCliente()
         Dim datos = TryCast(Tag, String())
-        If datos IsNot Nothing AndAlso datos.Length > 2 AndAlso Not String.IsNullOrEmpty(datos(2)) Then LeerBoleta(datos(1), datos(2))
+        If datos IsNot Nothing AndAlso datos.Length > 2 AndAlso Not String.IsNullOrEmpty(datos(2)) Then LeerBoleta(datos(1), datos(2)) : abrirdoc = False
         Text = If(NotaVenta, "Ingreso de Vales", "Ingreso de Boletas")
     End Sub
 

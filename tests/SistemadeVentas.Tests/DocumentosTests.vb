@@ -76,6 +76,25 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub DocumentoAbiertoPorElMenu_LaCotizacionQueSeAbreDespuesEsNueva()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    ' Quote 102 was the last folio opened; then invoice 1001 is opened as the grids and the viewer open it.
+                    bd.Variable("folio") = "102"
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    menu.abrirDocumento("1", "10", "1001")
+                    Dim cotizacion = bd.Formulario("FrmCotizacion")
+                    cotizacion.Show()
+                    Assert.Equal("", Campo(cotizacion, "txtNuminv").Text)
+                    cotizacion.Close()
+                    Windows.Forms.Application.OpenForms("FrmDocumentos").Close()
+                    menu.Dispose()
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FacturaElectronica_DteEscritoFirmadoGuardadoEImpresoConElTimbreDeSuTed()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
