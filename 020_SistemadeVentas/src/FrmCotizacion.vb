@@ -246,6 +246,7 @@ Public Class FrmCotizacion
             adicional_detalle.Item(col) = fila(col).ToString
         Next
         adicional_detalle.Item("max_descuento") = Val(parametroscot.maxdesclin).ToString
+        adicional_detalle.Item("moneda") = "0"
         Dim dialogo As New FrmAdicional_LineaDetalleCot
         dialogo.ShowDialog(Me)
     End Sub
