@@ -11,6 +11,11 @@
 // folio boxes' Focus() on Cancelar in their Load made Enter cancel, and the kiosk voucher view's loop, focusing its
 // text box after the view left the kiosk, took the keys from every other window. Patched getter: the control must
 // also be on a top-level window, each form on the way up past its Load.
+// It stands in, too, for the foreground window that Windows' SendKeys types into (its focused control takes the keys):
+// Mono's sends them to the window XplatUI.GetActive() answers, the window manager's active one or the X input
+// focus's, none here, and its X11 driver drops keys sent to no window (Enter sent as {TAB} did not move Clientes'
+// fields on; "." sent as "," left a line discount without its comma). Patched X11 SendInput: keys sent to no window
+// go to the shown form that holds the focus, whose queue hands them to its focused control, as on Windows.
 using System;
 using System.Linq;
 using System.Reflection;
@@ -23,7 +28,7 @@ namespace MonoSerialEvents
     {
         private static bool registered;
 
-        /// <summary>Patches Form.ShowDialog and Control.CanFocus once per process, on Mono only.</summary>
+        /// <summary>Patches Form.ShowDialog, Control.CanFocus and the X11 driver's SendInput once per process, on Mono only.</summary>
         public static void Register()
         {
             if (registered || Type.GetType("Mono.Runtime") == null)
@@ -34,6 +39,8 @@ namespace MonoSerialEvents
                 prefix: new HarmonyMethod(typeof(FormFocus), nameof(Showing)), postfix: new HarmonyMethod(typeof(FormFocus), nameof(Closed)));
             harmony.Patch(AccessTools.PropertyGetter(typeof(Control), nameof(Control.CanFocus)),
                 postfix: new HarmonyMethod(typeof(FormFocus), nameof(OnShownWindow)));
+            harmony.Patch(AccessTools.Method(AccessTools.TypeByName("System.Windows.Forms.XplatUIX11"), "SendInput"),
+                prefix: new HarmonyMethod(typeof(FormFocus), nameof(ToFocusedForm)));
         }
 
         private static readonly PropertyInfo loaded = typeof(Form).GetProperty("IsLoaded", BindingFlags.Instance | BindingFlags.NonPublic);
@@ -46,6 +53,8 @@ namespace MonoSerialEvents
         }
 
         private static Form Focused() => Application.OpenForms.Cast<Form>().FirstOrDefault(f => f.Visible && f.ContainsFocus);
+
+        private static void ToFocusedForm(ref IntPtr handle) => handle = handle != IntPtr.Zero ? handle : Focused()?.Handle ?? IntPtr.Zero;
 
         private static void Showing(out Form __state) => __state = Focused();
 
