@@ -145,7 +145,7 @@ CREATE PROCEDURE sp_cotListadoCotizacionPVT @coddoc int, @fecini datetime, @fecf
 AS
 SELECT n.numdoc, CASE n.estado WHEN 0 THEN 'PENDIENTE' WHEN 1 THEN 'CON PEDIDO' ELSE 'CERRADA' END AS Estadoped,
     n.orden_compra, n.referencias, n.fecha_ingreso, n.fecha_Validez, n.cliente AS RutCliente, n.nomcte,
-    n.subtotal, n.descuento, n.mon_exento, n.neto AS Neto, n.mon_iva, n.totimpadi, n.precio, v.nomven, n.login
+    n.subtotal, n.descuento, n.mon_exento, n.neto AS Neto, n.mon_iva, n.totimpadi, n.precio, v.nomven, n.login, n.origen
 FROM cotNotaPedido AS n
     LEFT JOIN venVendedores AS v ON v.codven = n.vendedor
 WHERE n.coddoc = @coddoc AND CONVERT(date, n.fecha_ingreso) BETWEEN CONVERT(date, @fecini) AND CONVERT(date, @fecfin)

@@ -239,7 +239,6 @@ Partial Public Class FrmMenuPrincipal
             If DgvListaCotizaciones.Rows(e.RowIndex).Cells("numdoc").Value Then
                 folio = DgvListaCotizaciones.Rows(e.RowIndex).Cells("numdoc").Value
 
-                abrirdoc = True
                 Dim F As New Form
                 ' A window already showing this folio is restored and activated instead of opening
                 ' a second one.
@@ -392,7 +391,6 @@ Partial Public Class FrmMenuPrincipal
             If DgvListaPedidos.Rows(e.RowIndex).Cells("origen").Value = 0 Then
                 If DgvListaPedidos.Rows(e.RowIndex).Cells("numdoc").Value Then
                     folio = DgvListaPedidos.Rows(e.RowIndex).Cells("numdoc").Value
-                    abrirdoc = True
                     Dim F As New Form
                     For Each F In Application.OpenForms()
                         Dim NombreFORM As String = F.Name
@@ -428,7 +426,6 @@ Partial Public Class FrmMenuPrincipal
             If DgvListaCotiPVT.Rows(e.RowIndex).Cells("origen").Value = 0 Then
                 If DgvListaCotiPVT.Rows(e.RowIndex).Cells("numdoc").Value Then
                     folio = DgvListaCotiPVT.Rows(e.RowIndex).Cells("numdoc").Value
-                    abrirdoc = True
                     Dim F As New Form
                     ' Windows are matched by form name and folio text only.
                     For Each F In Application.OpenForms()

@@ -227,6 +227,21 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub DteMasivo_DocumentoYaEmitido_NoLoEmiteOtraVez()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Empresa(bd)
+            Factura(frm, "1004")
+            Assert.True(frm.GenerarDTE(False, False, False, False), String.Join(" | ", avisos.Textos))
+            Dim xml = Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND numinv = 1004")
+            ' a stale Documentos por Emitir list still offers it to the bulk issue
+            Assert.False(frm.DteMasivo(33, 1004))
+            Assert.Contains(avisos.Textos, Function(t) t.Contains("N° 1004 ya fue emitido"))
+            Assert.Equal(xml, Valor(bd, "SELECT xml FROM VenDte WHERE codsii = 33 AND numinv = 1004"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FacturaEnPapel_ImpresaConElInforme027SinDte()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")

@@ -69,6 +69,25 @@ Public Class GrillasVentasTests
     End Sub
 
     <Fact>
+    Public Sub CotizacionesPuntoVenta_DobleClicAbreLaCotizacion()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(Sub()
+                Dim menu = bd.Formulario("FrmMenuPrincipal")
+                Dim campos = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+                ' The grid as Filtrar_CotiPVT fills it (today's quotes); a double click on quote 103's row opens that quote.
+                Dim filtro = FiltroPedidos(0, "0")
+                filtro("CodDoc") = 1
+                Dim grilla = menu.GetType().GetProperty("DgvListaCotiPVT", campos).GetValue(menu)
+                grilla.DataSource = bd.Nuevo("ClsPedido").Lista_Cotizaciones_PVT(filtro, "").Tables(0)
+                menu.GetType().GetMethod("DgvListaCotiPVT_CellDoubleClick", campos).Invoke(menu, {grilla, New Windows.Forms.DataGridViewCellEventArgs(0, 1)})
+                Dim cotizacion = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Single(Function(f) f.Name = "FrmCotizacion")
+                Assert.Equal("103", cotizacion.Controls.Find("txtNuminv", True)(0).Text)
+                cotizacion.Close()
+            End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Contratos_VigentesVencidosDetalleYFacturados()
         Using bd As New BaseDemo()
             Dim contratos = bd.Nuevo("ClsContrato")
