@@ -9,7 +9,7 @@ Namespace My
             MonoSerialEvents.SerialEvents.Register() ' FrmPtbk's SerialPort raises DataReceived under Mono too
             MonoSerialEvents.GridColumns.Register() ' the grids find a column by name in any case, take a check box's click, scroll past hidden columns, keep frozen ones and size AllCells columns to their rows under Mono too
             MonoSerialEvents.ListValues.Register() ' a combo's SelectedValue finds its row by the column's type under Mono too
-            MonoSerialEvents.FormFocus.Register() ' a closed dialog gives the keyboard back to the form it came from, and a control takes it only on a shown window, under Mono too, as on Windows
+            MonoSerialEvents.FormFocus.Register() ' a closed dialog gives the keyboard back to the form it came from, a control takes it only on a shown window, and the keys that SendKeys sends reach the focused control, under Mono too, as on Windows
             MonoSerialEvents.FormKeys.Register() ' a control disabled while it has the focus passes it on, and Enter in a box clicks the form's AcceptButton with the focus left in the box, under Mono too, as on Windows
             MonoIcons.AssociatedIcons.Register() ' the add-on buttons' icons under Mono
         End Sub
