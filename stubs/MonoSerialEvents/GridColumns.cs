@@ -11,7 +11,9 @@
 // grid scrolls them away with the rest). Its AllCells / DisplayedCells columns are sized again after the rows are
 // bound from a data source and after a header text is set, each by its own mode (Mono's grid adds bound rows
 // without its rows-added step and keeps the width when a header text changes, so such a column keeps the width it
-// took from its first header when the columns were made).
+// took from its first header when the columns were made). A grid bound from a data source before its window was made
+// keeps its columns when it is made (Mono's grid binds again there, its generated columns made anew, so a grid bound and
+// formatted on a tab not yet shown, Punto de Venta's quotes, showed every column by its field name, editable).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -50,6 +52,19 @@ namespace MonoSerialEvents
             var sized = new HarmonyMethod(typeof(GridColumns), nameof(Sized));
             harmony.Patch(AccessTools.Method(typeof(DataGridView), "DoBinding"), postfix: sized);
             harmony.Patch(AccessTools.PropertySetter(typeof(DataGridViewColumn), nameof(DataGridViewColumn.HeaderText)), postfix: sized);
+            harmony.Patch(AccessTools.Method(typeof(DataGridView), "OnHandleCreated"), transpiler: new HarmonyMethod(typeof(GridColumns), nameof(BoundOnce)));
+        }
+
+        private static readonly MethodInfo ReBind = AccessTools.Method(typeof(DataGridView), "ReBind");
+
+        /// <summary>When the grid's window is made, it binds only if no column is bound yet.</summary>
+        private static IEnumerable<CodeInstruction> BoundOnce(IEnumerable<CodeInstruction> code) =>
+            code.MethodReplacer(ReBind, AccessTools.Method(typeof(GridColumns), nameof(Bind)));
+
+        private static void Bind(DataGridView grid)
+        {
+            if (!grid.Columns.Cast<DataGridViewColumn>().Any(column => column.IsDataBound))
+                ReBind.Invoke(grid, null);
         }
 
         private static readonly MethodInfo Resize = AccessTools.Method(typeof(DataGridView), "AutoResizeColumnsInternal");
