@@ -3,6 +3,9 @@
 // value to the column's type, so SelectedValue = "2" selects the row whose int key is 2. Mono's compares the
 // value with each row's by Equals and selects nothing. Register(), called once at start-up, patches the
 // setter (Lib.Harmony) to convert the value to the column's type first, as the view does.
+// It also shows an up-down box's value beside its arrows, as Windows does: Mono's box docks its text to fill the
+// box, under the arrows, so a value aligned right (Clientes' Plazo Pago) was drawn under them and not seen (typing
+// 30 after its unseen 0 saved 180). The patched constructor docks the arrows first, the text filling the rest.
 using System;
 using System.ComponentModel;
 using System.Globalization;
@@ -15,7 +18,7 @@ namespace MonoSerialEvents
     {
         private static bool registered;
 
-        /// <summary>Patches ListControl.SelectedValue once per process, on Mono only.</summary>
+        /// <summary>Patches ListControl.SelectedValue and the UpDownBase constructor once per process, on Mono only.</summary>
         public static void Register()
         {
             if (registered || Type.GetType("Mono.Runtime") == null)
@@ -24,7 +27,11 @@ namespace MonoSerialEvents
             new Harmony(typeof(ListValues).FullName).Patch(
                 typeof(ListControl).GetProperty(nameof(ListControl.SelectedValue)).GetSetMethod(),
                 prefix: new HarmonyMethod(typeof(ListValues), nameof(Converted)));
+            new Harmony(typeof(ListValues).FullName).Patch(AccessTools.Constructor(typeof(UpDownBase)),
+                postfix: new HarmonyMethod(typeof(ListValues), nameof(BesideArrows)));
         }
+
+        private static void BesideArrows(Control ___spnSpinner) => ___spnSpinner.SendToBack();
 
         private static void Converted(ListControl __instance, CurrencyManager ___data_manager, ref object value)
         {
