@@ -24,10 +24,10 @@ namespace MonoSerialEvents
             if (registered || Type.GetType("Mono.Runtime") == null)
                 return;
             registered = true;
-            new Harmony(typeof(ListValues).FullName).Patch(
-                typeof(ListControl).GetProperty(nameof(ListControl.SelectedValue)).GetSetMethod(),
+            var harmony = new Harmony(typeof(ListValues).FullName);
+            harmony.Patch(typeof(ListControl).GetProperty(nameof(ListControl.SelectedValue)).GetSetMethod(),
                 prefix: new HarmonyMethod(typeof(ListValues), nameof(Converted)));
-            new Harmony(typeof(ListValues).FullName).Patch(AccessTools.Constructor(typeof(UpDownBase)),
+            harmony.Patch(AccessTools.Constructor(typeof(UpDownBase)),
                 postfix: new HarmonyMethod(typeof(ListValues), nameof(BesideArrows)));
         }
 
