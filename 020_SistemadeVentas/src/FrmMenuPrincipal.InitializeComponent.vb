@@ -4596,7 +4596,7 @@ Partial Class FrmMenuPrincipal
         Me.LblRutCotiPVT.Name = "LblRutCotiPVT"
         Me.LblRutCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblRutCotiPVT.TabIndex = 17
-        Me.LblRutCotiPVT.Text = "Rut Coti PVT"
+        Me.LblRutCotiPVT.Text = "RUT Cliente"
         '
         'LblSucCotiPVT
         '
@@ -4604,7 +4604,7 @@ Partial Class FrmMenuPrincipal
         Me.LblSucCotiPVT.Name = "LblSucCotiPVT"
         Me.LblSucCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblSucCotiPVT.TabIndex = 18
-        Me.LblSucCotiPVT.Text = "Suc Coti PVT"
+        Me.LblSucCotiPVT.Text = "Sucursal"
         '
         'LblUniNegCotiPVT
         '
@@ -4612,7 +4612,7 @@ Partial Class FrmMenuPrincipal
         Me.LblUniNegCotiPVT.Name = "LblUniNegCotiPVT"
         Me.LblUniNegCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblUniNegCotiPVT.TabIndex = 19
-        Me.LblUniNegCotiPVT.Text = "Uni Neg Coti PVT"
+        Me.LblUniNegCotiPVT.Text = "Unidad de Negocio"
         '
         'LblUsuarioCotiPVT
         '
@@ -4620,7 +4620,7 @@ Partial Class FrmMenuPrincipal
         Me.LblUsuarioCotiPVT.Name = "LblUsuarioCotiPVT"
         Me.LblUsuarioCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblUsuarioCotiPVT.TabIndex = 20
-        Me.LblUsuarioCotiPVT.Text = "Usuario Coti PVT"
+        Me.LblUsuarioCotiPVT.Text = "Usuario"
         '
         'LblVendedorCotiPVT
         '
@@ -4628,7 +4628,7 @@ Partial Class FrmMenuPrincipal
         Me.LblVendedorCotiPVT.Name = "LblVendedorCotiPVT"
         Me.LblVendedorCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblVendedorCotiPVT.TabIndex = 21
-        Me.LblVendedorCotiPVT.Text = "Vendedor Coti PVT"
+        Me.LblVendedorCotiPVT.Text = "Vendedor"
         '
         'LblNPedCotiPVT
         '
@@ -4636,7 +4636,7 @@ Partial Class FrmMenuPrincipal
         Me.LblNPedCotiPVT.Name = "LblNPedCotiPVT"
         Me.LblNPedCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblNPedCotiPVT.TabIndex = 22
-        Me.LblNPedCotiPVT.Text = "NPed Coti PVT"
+        Me.LblNPedCotiPVT.Text = "N° Pedido"
         Me.GroupPanelCotiPVTFiltros.Dock = System.Windows.Forms.DockStyle.Top
         '
         'GroupPanelCotiPVTTotales
@@ -7910,7 +7910,7 @@ Partial Class FrmMenuPrincipal
         Me.LblSFAnio.Name = "LblSFAnio"
         Me.LblSFAnio.Size = New System.Drawing.Size(95, 23)
         Me.LblSFAnio.TabIndex = 6
-        Me.LblSFAnio.Text = "SFAnio"
+        Me.LblSFAnio.Text = "Año"
         '
         'IntSFAnio
         '
