@@ -4,7 +4,8 @@ namespace Reports
     {
         /// <summary>
         /// Creates the components, bands and data sources the other parts of this class declare and
-        /// subscribes their handlers; each band holds its texts left to right.
+        /// subscribes their handlers. A column's caption, value and total stand at one x and width, a
+        /// section's title on its own row above its captions, and each label beside its value.
         /// </summary>
         private void InitializeComponent()
         {
@@ -88,7 +89,7 @@ namespace Reports
             this.BandTitulo.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // TxtTitulo
             this.TxtTitulo = new Stimulsoft.Report.Components.StiText();
-            this.TxtTitulo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.TxtTitulo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 5.0, 1.0);
             this.TxtTitulo.Name = "TxtTitulo";
             this.TxtTitulo.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.TxtTitulo.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -97,7 +98,7 @@ namespace Reports
             this.TxtTitulo.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.TxtTitulo__GetValue);
             // TxtEmpresa
             this.TxtEmpresa = new Stimulsoft.Report.Components.StiText();
-            this.TxtEmpresa.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.TxtEmpresa.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.0, 0.0, 11.6, 0.5);
             this.TxtEmpresa.Name = "TxtEmpresa";
             this.TxtEmpresa.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.TxtEmpresa.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -106,7 +107,7 @@ namespace Reports
             this.TxtEmpresa.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.TxtEmpresa__GetValue);
             // TxtSubtitulo
             this.TxtSubtitulo = new Stimulsoft.Report.Components.StiText();
-            this.TxtSubtitulo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.TxtSubtitulo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.0, 0.5, 14.6, 0.5);
             this.TxtSubtitulo.Name = "TxtSubtitulo";
             this.TxtSubtitulo.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.TxtSubtitulo.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -115,7 +116,7 @@ namespace Reports
             this.TxtSubtitulo.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.TxtSubtitulo__GetValue);
             // TxtHoy
             this.TxtHoy = new Stimulsoft.Report.Components.StiText();
-            this.TxtHoy.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.TxtHoy.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.6, 0.0, 3.0, 0.5);
             this.TxtHoy.Name = "TxtHoy";
             this.TxtHoy.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.TxtHoy.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -124,7 +125,7 @@ namespace Reports
             this.TxtHoy.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.TxtHoy__GetValue);
             // LblFecha
             this.LblFecha = new Stimulsoft.Report.Components.StiText();
-            this.LblFecha.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.LblFecha.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 1.0, 1.0, 0.5);
             this.LblFecha.Name = "LblFecha";
             this.LblFecha.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.LblFecha.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -133,7 +134,7 @@ namespace Reports
             this.LblFecha.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.LblFecha__GetValue);
             // SepFecha
             this.SepFecha = new Stimulsoft.Report.Components.StiText();
-            this.SepFecha.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.SepFecha.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.0, 1.0, 0.3, 0.5);
             this.SepFecha.Name = "SepFecha";
             this.SepFecha.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.SepFecha.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -142,7 +143,7 @@ namespace Reports
             this.SepFecha.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.SepFecha__GetValue);
             // ValFecha
             this.ValFecha = new Stimulsoft.Report.Components.StiText();
-            this.ValFecha.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.ValFecha.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.3, 1.0, 2.8, 0.5);
             this.ValFecha.Name = "ValFecha";
             this.ValFecha.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ValFecha.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -151,7 +152,7 @@ namespace Reports
             this.ValFecha.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.ValFecha__GetValue);
             // LblCaja
             this.LblCaja = new Stimulsoft.Report.Components.StiText();
-            this.LblCaja.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.LblCaja.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.3, 1.0, 0.8, 0.5);
             this.LblCaja.Name = "LblCaja";
             this.LblCaja.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.LblCaja.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -160,7 +161,7 @@ namespace Reports
             this.LblCaja.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.LblCaja__GetValue);
             // SepCaja
             this.SepCaja = new Stimulsoft.Report.Components.StiText();
-            this.SepCaja.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 2.45, 0.5);
+            this.SepCaja.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.1, 1.0, 0.3, 0.5);
             this.SepCaja.Name = "SepCaja";
             this.SepCaja.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.SepCaja.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -169,7 +170,7 @@ namespace Reports
             this.SepCaja.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.SepCaja__GetValue);
             // ValCaja
             this.ValCaja = new Stimulsoft.Report.Components.StiText();
-            this.ValCaja.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.5, 2.45, 0.5);
+            this.ValCaja.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.4, 1.0, 3.0, 0.5);
             this.ValCaja.Name = "ValCaja";
             this.ValCaja.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ValCaja.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -178,7 +179,7 @@ namespace Reports
             this.ValCaja.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.ValCaja__GetValue);
             // LblOperador
             this.LblOperador = new Stimulsoft.Report.Components.StiText();
-            this.LblOperador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.5, 2.45, 0.5);
+            this.LblOperador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.6, 1.0, 1.4, 0.5);
             this.LblOperador.Name = "LblOperador";
             this.LblOperador.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.LblOperador.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -187,7 +188,7 @@ namespace Reports
             this.LblOperador.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.LblOperador__GetValue);
             // SepOperador
             this.SepOperador = new Stimulsoft.Report.Components.StiText();
-            this.SepOperador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.5, 2.45, 0.5);
+            this.SepOperador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.0, 1.0, 0.3, 0.5);
             this.SepOperador.Name = "SepOperador";
             this.SepOperador.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.SepOperador.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -196,7 +197,7 @@ namespace Reports
             this.SepOperador.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.SepOperador__GetValue);
             // ValOperador
             this.ValOperador = new Stimulsoft.Report.Components.StiText();
-            this.ValOperador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.5, 2.45, 0.5);
+            this.ValOperador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.3, 1.0, 3.2, 0.5);
             this.ValOperador.Name = "ValOperador";
             this.ValOperador.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ValOperador.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -205,7 +206,7 @@ namespace Reports
             this.ValOperador.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.ValOperador__GetValue);
             // SepUniNeg
             this.SepUniNeg = new Stimulsoft.Report.Components.StiText();
-            this.SepUniNeg.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.5, 2.45, 0.5);
+            this.SepUniNeg.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.7, 1.0, 0.3, 0.5);
             this.SepUniNeg.Name = "SepUniNeg";
             this.SepUniNeg.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.SepUniNeg.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -214,7 +215,7 @@ namespace Reports
             this.SepUniNeg.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.SepUniNeg__GetValue);
             // LblSucursal
             this.LblSucursal = new Stimulsoft.Report.Components.StiText();
-            this.LblSucursal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.5, 2.45, 0.5);
+            this.LblSucursal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.2, 1.0, 1.4, 0.5);
             this.LblSucursal.Name = "LblSucursal";
             this.LblSucursal.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.LblSucursal.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -223,7 +224,7 @@ namespace Reports
             this.LblSucursal.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.LblSucursal__GetValue);
             // SepSucursal
             this.SepSucursal = new Stimulsoft.Report.Components.StiText();
-            this.SepSucursal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.5, 2.45, 0.5);
+            this.SepSucursal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.6, 1.0, 0.3, 0.5);
             this.SepSucursal.Name = "SepSucursal";
             this.SepSucursal.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.SepSucursal.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -232,7 +233,7 @@ namespace Reports
             this.SepSucursal.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.SepSucursal__GetValue);
             // ValSucursal
             this.ValSucursal = new Stimulsoft.Report.Components.StiText();
-            this.ValSucursal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 1.0, 19.6, 0.5);
+            this.ValSucursal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.9, 1.0, 3.7, 0.5);
             this.ValSucursal.Name = "ValSucursal";
             this.ValSucursal.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ValSucursal.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -243,13 +244,13 @@ namespace Reports
             // HeaderResumen
             // 
             this.HeaderResumen = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.HeaderResumen.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.6, 19.6, 0.6);
+            this.HeaderResumen.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.6, 19.6, 1.1);
             this.HeaderResumen.Name = "HeaderResumen";
             this.HeaderResumen.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HeaderResumen.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // TxtSecResumen
             this.TxtSecResumen = new Stimulsoft.Report.Components.StiText();
-            this.TxtSecResumen.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 4.9, 0.5);
+            this.TxtSecResumen.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 19.6, 0.5);
             this.TxtSecResumen.Name = "TxtSecResumen";
             this.TxtSecResumen.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.TxtSecResumen.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -258,7 +259,7 @@ namespace Reports
             this.TxtSecResumen.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.TxtSecResumen__GetValue);
             // HdrResIndicador
             this.HdrResIndicador = new Stimulsoft.Report.Components.StiText();
-            this.HdrResIndicador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 4.9, 0.5);
+            this.HdrResIndicador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 6.0, 0.5);
             this.HdrResIndicador.Name = "HdrResIndicador";
             this.HdrResIndicador.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrResIndicador.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -267,7 +268,7 @@ namespace Reports
             this.HdrResIndicador.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.HdrResIndicador__GetValue);
             // HdrResCantidad
             this.HdrResCantidad = new Stimulsoft.Report.Components.StiText();
-            this.HdrResCantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 4.9, 0.5);
+            this.HdrResCantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.5, 2.0, 0.5);
             this.HdrResCantidad.Name = "HdrResCantidad";
             this.HdrResCantidad.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrResCantidad.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -276,7 +277,7 @@ namespace Reports
             this.HdrResCantidad.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.HdrResCantidad__GetValue);
             // HdrResMonto
             this.HdrResMonto = new Stimulsoft.Report.Components.StiText();
-            this.HdrResMonto.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 4.9, 0.5);
+            this.HdrResMonto.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.0, 0.5, 2.5, 0.5);
             this.HdrResMonto.Name = "HdrResMonto";
             this.HdrResMonto.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrResMonto.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -287,14 +288,14 @@ namespace Reports
             // BandResumen
             // 
             this.BandResumen = new Stimulsoft.Report.Components.StiDataBand();
-            this.BandResumen.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 3.4, 19.6, 0.6);
+            this.BandResumen.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 3.9, 19.6, 0.6);
             this.BandResumen.Name = "BandResumen";
             this.BandResumen.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.BandResumen.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.BandResumen.DataSourceName = "dsResumen";
             // ResIndicador
             this.ResIndicador = new Stimulsoft.Report.Components.StiText();
-            this.ResIndicador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.53, 0.5);
+            this.ResIndicador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.ResIndicador.Name = "ResIndicador";
             this.ResIndicador.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ResIndicador.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -303,7 +304,7 @@ namespace Reports
             this.ResIndicador.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.ResIndicador__GetValue);
             // ResCantidad
             this.ResCantidad = new Stimulsoft.Report.Components.StiText();
-            this.ResCantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.53, 0.0, 6.53, 0.5);
+            this.ResCantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.0, 0.5);
             this.ResCantidad.Name = "ResCantidad";
             this.ResCantidad.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ResCantidad.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -312,7 +313,7 @@ namespace Reports
             this.ResCantidad.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.ResCantidad__GetValue);
             // ResMonto
             this.ResMonto = new Stimulsoft.Report.Components.StiText();
-            this.ResMonto.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.07, 0.0, 6.53, 0.5);
+            this.ResMonto.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.0, 0.0, 2.5, 0.5);
             this.ResMonto.Name = "ResMonto";
             this.ResMonto.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ResMonto.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -323,13 +324,13 @@ namespace Reports
             // HeaderOperacion
             // 
             this.HeaderOperacion = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.HeaderOperacion.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 4.2, 19.6, 0.6);
+            this.HeaderOperacion.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 4.7, 19.6, 1.1);
             this.HeaderOperacion.Name = "HeaderOperacion";
             this.HeaderOperacion.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HeaderOperacion.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // TxtSecOperacion
             this.TxtSecOperacion = new Stimulsoft.Report.Components.StiText();
-            this.TxtSecOperacion.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.53, 0.5);
+            this.TxtSecOperacion.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 19.6, 0.5);
             this.TxtSecOperacion.Name = "TxtSecOperacion";
             this.TxtSecOperacion.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.TxtSecOperacion.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -338,7 +339,7 @@ namespace Reports
             this.TxtSecOperacion.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.TxtSecOperacion__GetValue);
             // HdrOpeIndicador
             this.HdrOpeIndicador = new Stimulsoft.Report.Components.StiText();
-            this.HdrOpeIndicador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.53, 0.0, 6.53, 0.5);
+            this.HdrOpeIndicador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 6.0, 0.5);
             this.HdrOpeIndicador.Name = "HdrOpeIndicador";
             this.HdrOpeIndicador.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrOpeIndicador.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -347,7 +348,7 @@ namespace Reports
             this.HdrOpeIndicador.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.HdrOpeIndicador__GetValue);
             // HdrOpeCantidad
             this.HdrOpeCantidad = new Stimulsoft.Report.Components.StiText();
-            this.HdrOpeCantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.07, 0.0, 6.53, 0.5);
+            this.HdrOpeCantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.5, 2.0, 0.5);
             this.HdrOpeCantidad.Name = "HdrOpeCantidad";
             this.HdrOpeCantidad.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrOpeCantidad.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -358,14 +359,14 @@ namespace Reports
             // BandOperacion
             // 
             this.BandOperacion = new Stimulsoft.Report.Components.StiDataBand();
-            this.BandOperacion.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 5.0, 19.6, 0.6);
+            this.BandOperacion.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 6.0, 19.6, 0.6);
             this.BandOperacion.Name = "BandOperacion";
             this.BandOperacion.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.BandOperacion.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.BandOperacion.DataSourceName = "dsOperacion";
             // OpeIndicador
             this.OpeIndicador = new Stimulsoft.Report.Components.StiText();
-            this.OpeIndicador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.OpeIndicador.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.OpeIndicador.Name = "OpeIndicador";
             this.OpeIndicador.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.OpeIndicador.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -374,7 +375,7 @@ namespace Reports
             this.OpeIndicador.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.OpeIndicador__GetValue);
             // OpeCantidad
             this.OpeCantidad = new Stimulsoft.Report.Components.StiText();
-            this.OpeCantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.OpeCantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.0, 0.5);
             this.OpeCantidad.Name = "OpeCantidad";
             this.OpeCantidad.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.OpeCantidad.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -385,13 +386,13 @@ namespace Reports
             // HeaderAnulados
             // 
             this.HeaderAnulados = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.HeaderAnulados.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 5.8, 19.6, 0.6);
+            this.HeaderAnulados.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 6.8, 19.6, 1.1);
             this.HeaderAnulados.Name = "HeaderAnulados";
             this.HeaderAnulados.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HeaderAnulados.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // TxtSecAnulados
             this.TxtSecAnulados = new Stimulsoft.Report.Components.StiText();
-            this.TxtSecAnulados.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 3.27, 0.5);
+            this.TxtSecAnulados.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 19.6, 0.5);
             this.TxtSecAnulados.Name = "TxtSecAnulados";
             this.TxtSecAnulados.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.TxtSecAnulados.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -400,7 +401,7 @@ namespace Reports
             this.TxtSecAnulados.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.TxtSecAnulados__GetValue);
             // HdrAnuHora
             this.HdrAnuHora = new Stimulsoft.Report.Components.StiText();
-            this.HdrAnuHora.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.27, 0.0, 3.27, 0.5);
+            this.HdrAnuHora.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 1.8, 0.5);
             this.HdrAnuHora.Name = "HdrAnuHora";
             this.HdrAnuHora.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrAnuHora.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -409,7 +410,7 @@ namespace Reports
             this.HdrAnuHora.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.HdrAnuHora__GetValue);
             // HdrAnuTicket
             this.HdrAnuTicket = new Stimulsoft.Report.Components.StiText();
-            this.HdrAnuTicket.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.53, 0.0, 3.27, 0.5);
+            this.HdrAnuTicket.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.8, 0.5, 2.6, 0.5);
             this.HdrAnuTicket.Name = "HdrAnuTicket";
             this.HdrAnuTicket.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrAnuTicket.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -418,7 +419,7 @@ namespace Reports
             this.HdrAnuTicket.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.HdrAnuTicket__GetValue);
             // HdrAnuPatente
             this.HdrAnuPatente = new Stimulsoft.Report.Components.StiText();
-            this.HdrAnuPatente.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 3.27, 0.5);
+            this.HdrAnuPatente.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.4, 0.5, 2.0, 0.5);
             this.HdrAnuPatente.Name = "HdrAnuPatente";
             this.HdrAnuPatente.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrAnuPatente.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -427,7 +428,7 @@ namespace Reports
             this.HdrAnuPatente.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.HdrAnuPatente__GetValue);
             // HdrAnuMotivo
             this.HdrAnuMotivo = new Stimulsoft.Report.Components.StiText();
-            this.HdrAnuMotivo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.07, 0.0, 3.27, 0.5);
+            this.HdrAnuMotivo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.4, 0.5, 8.4, 0.5);
             this.HdrAnuMotivo.Name = "HdrAnuMotivo";
             this.HdrAnuMotivo.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrAnuMotivo.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -436,7 +437,7 @@ namespace Reports
             this.HdrAnuMotivo.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.HdrAnuMotivo__GetValue);
             // HdrAnuValor
             this.HdrAnuValor = new Stimulsoft.Report.Components.StiText();
-            this.HdrAnuValor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.33, 0.0, 3.27, 0.5);
+            this.HdrAnuValor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.8, 0.5, 2.6, 0.5);
             this.HdrAnuValor.Name = "HdrAnuValor";
             this.HdrAnuValor.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HdrAnuValor.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -447,14 +448,14 @@ namespace Reports
             // BandAnulados
             // 
             this.BandAnulados = new Stimulsoft.Report.Components.StiDataBand();
-            this.BandAnulados.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 6.6, 19.6, 0.6);
+            this.BandAnulados.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 8.1, 19.6, 0.6);
             this.BandAnulados.Name = "BandAnulados";
             this.BandAnulados.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.BandAnulados.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.BandAnulados.DataSourceName = "dsAnulados";
             // AnuHora
             this.AnuHora = new Stimulsoft.Report.Components.StiText();
-            this.AnuHora.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 3.92, 0.5);
+            this.AnuHora.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 1.8, 0.5);
             this.AnuHora.Name = "AnuHora";
             this.AnuHora.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.AnuHora.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -463,7 +464,7 @@ namespace Reports
             this.AnuHora.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.AnuHora__GetValue);
             // AnuTicket
             this.AnuTicket = new Stimulsoft.Report.Components.StiText();
-            this.AnuTicket.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.92, 0.0, 3.92, 0.5);
+            this.AnuTicket.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.8, 0.0, 2.6, 0.5);
             this.AnuTicket.Name = "AnuTicket";
             this.AnuTicket.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.AnuTicket.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -472,7 +473,7 @@ namespace Reports
             this.AnuTicket.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.AnuTicket__GetValue);
             // AnuPatente
             this.AnuPatente = new Stimulsoft.Report.Components.StiText();
-            this.AnuPatente.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.84, 0.0, 3.92, 0.5);
+            this.AnuPatente.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.4, 0.0, 2.0, 0.5);
             this.AnuPatente.Name = "AnuPatente";
             this.AnuPatente.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.AnuPatente.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -481,7 +482,7 @@ namespace Reports
             this.AnuPatente.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.AnuPatente__GetValue);
             // AnuMotivo
             this.AnuMotivo = new Stimulsoft.Report.Components.StiText();
-            this.AnuMotivo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.76, 0.0, 3.92, 0.5);
+            this.AnuMotivo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.4, 0.0, 8.4, 0.5);
             this.AnuMotivo.Name = "AnuMotivo";
             this.AnuMotivo.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.AnuMotivo.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -490,7 +491,7 @@ namespace Reports
             this.AnuMotivo.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.AnuMotivo__GetValue);
             // AnuValor
             this.AnuValor = new Stimulsoft.Report.Components.StiText();
-            this.AnuValor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.68, 0.0, 3.92, 0.5);
+            this.AnuValor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.8, 0.0, 2.6, 0.5);
             this.AnuValor.Name = "AnuValor";
             this.AnuValor.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.AnuValor.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -501,13 +502,13 @@ namespace Reports
             // FooterAnulados
             // 
             this.FooterAnulados = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterAnulados.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 7.4, 19.6, 0.6);
+            this.FooterAnulados.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 8.9, 19.6, 0.6);
             this.FooterAnulados.Name = "FooterAnulados";
             this.FooterAnulados.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterAnulados.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // FtrLbl
             this.FtrLbl = new Stimulsoft.Report.Components.StiText();
-            this.FtrLbl.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 4.9, 0.5);
+            this.FtrLbl.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 1.8, 0.5);
             this.FtrLbl.Name = "FtrLbl";
             this.FtrLbl.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FtrLbl.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -516,7 +517,7 @@ namespace Reports
             this.FtrLbl.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.FtrLbl__GetValue);
             // FtrCant
             this.FtrCant = new Stimulsoft.Report.Components.StiText();
-            this.FtrCant.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 4.9, 0.5);
+            this.FtrCant.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.8, 0.0, 2.6, 0.5);
             this.FtrCant.Name = "FtrCant";
             this.FtrCant.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FtrCant.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -525,7 +526,7 @@ namespace Reports
             this.FtrCant.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.FtrCant__GetValue);
             // FtrSep1
             this.FtrSep1 = new Stimulsoft.Report.Components.StiText();
-            this.FtrSep1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 4.9, 0.5);
+            this.FtrSep1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.4, 0.0, 10.4, 0.5);
             this.FtrSep1.Name = "FtrSep1";
             this.FtrSep1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FtrSep1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -533,7 +534,7 @@ namespace Reports
             this.FtrSep1.TextBrush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black);
             // FtrTotal
             this.FtrTotal = new Stimulsoft.Report.Components.StiText();
-            this.FtrTotal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 4.9, 0.5);
+            this.FtrTotal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.8, 0.0, 2.6, 0.5);
             this.FtrTotal.Name = "FtrTotal";
             this.FtrTotal.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FtrTotal.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
