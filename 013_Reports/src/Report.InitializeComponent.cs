@@ -4,7 +4,8 @@ namespace Reports
     {
         /// <summary>
         /// Creates the components, bands and data sources the other parts of this class declare and
-        /// subscribes their handlers; each band holds its texts left to right.
+        /// subscribes their handlers. A column's caption, value and total stand at one x and width, a
+        /// section's title on its own row above its captions, and each label beside its value.
         /// </summary>
         private void InitializeComponent()
         {
@@ -54,13 +55,13 @@ namespace Reports
             // ReportTitleBand1
             // 
             this.ReportTitleBand1 = new Stimulsoft.Report.Components.StiReportTitleBand();
-            this.ReportTitleBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.0, 19.6, 0.6);
+            this.ReportTitleBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.0, 19.6, 1.1);
             this.ReportTitleBand1.Name = "ReportTitleBand1";
             this.ReportTitleBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ReportTitleBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text22
             this.Text22 = new Stimulsoft.Report.Components.StiText();
-            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.8, 0.5);
+            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.0, 0.0, 4.0, 0.5);
             this.Text22.Name = "Text22";
             this.Text22.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text22.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -69,7 +70,7 @@ namespace Reports
             this.Text22.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text22__GetValue);
             // Text33
             this.Text33 = new Stimulsoft.Report.Components.StiText();
-            this.Text33.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.8, 0.0, 2.8, 0.5);
+            this.Text33.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.0, 0.0, 11.6, 0.5);
             this.Text33.Name = "Text33";
             this.Text33.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text33.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -78,7 +79,7 @@ namespace Reports
             this.Text33.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text33__GetValue);
             // Text1
             this.Text1 = new Stimulsoft.Report.Components.StiText();
-            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.6, 0.0, 2.8, 0.5);
+            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 4.0, 0.5);
             this.Text1.Name = "Text1";
             this.Text1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -87,7 +88,7 @@ namespace Reports
             this.Text1.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text1__GetValue);
             // Text34
             this.Text34 = new Stimulsoft.Report.Components.StiText();
-            this.Text34.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.4, 0.0, 2.8, 0.5);
+            this.Text34.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 1.2, 0.5);
             this.Text34.Name = "Text34";
             this.Text34.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text34.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -96,7 +97,7 @@ namespace Reports
             this.Text34.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text34__GetValue);
             // Text35
             this.Text35 = new Stimulsoft.Report.Components.StiText();
-            this.Text35.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.2, 0.0, 2.8, 0.5);
+            this.Text35.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.2, 0.5, 0.8, 0.5);
             this.Text35.Name = "Text35";
             this.Text35.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text35.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -105,7 +106,7 @@ namespace Reports
             this.Text35.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text35__GetValue);
             // Text20
             this.Text20 = new Stimulsoft.Report.Components.StiText();
-            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.0, 0.0, 2.8, 0.5);
+            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.5, 3.8, 0.5);
             this.Text20.Name = "Text20";
             this.Text20.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text20.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -114,7 +115,7 @@ namespace Reports
             this.Text20.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text20__GetValue);
             // Text38
             this.Text38 = new Stimulsoft.Report.Components.StiText();
-            this.Text38.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8, 0.0, 2.8, 0.5);
+            this.Text38.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.2, 0.5, 3.8, 0.5);
             this.Text38.Name = "Text38";
             this.Text38.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text38.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -125,14 +126,14 @@ namespace Reports
             // HeaderBand4
             // 
             this.HeaderBand4 = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.HeaderBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.8, 19.6, 0.6);
+            this.HeaderBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 1.3, 19.6, 1.1);
             this.HeaderBand4.Name = "HeaderBand4";
             this.HeaderBand4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HeaderBand4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.HeaderBand4.BeforePrint += new System.EventHandler(this.HeaderBand4_Conditions);
             // Text18
             this.Text18 = new Stimulsoft.Report.Components.StiText();
-            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 4.9, 0.5);
+            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 19.6, 0.5);
             this.Text18.Name = "Text18";
             this.Text18.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text18.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -141,7 +142,7 @@ namespace Reports
             this.Text18.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text18__GetValue);
             // Text41
             this.Text41 = new Stimulsoft.Report.Components.StiText();
-            this.Text41.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 4.9, 0.5);
+            this.Text41.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 6.0, 0.5);
             this.Text41.Name = "Text41";
             this.Text41.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text41.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -150,7 +151,7 @@ namespace Reports
             this.Text41.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text41__GetValue);
             // Text42
             this.Text42 = new Stimulsoft.Report.Components.StiText();
-            this.Text42.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 4.9, 0.5);
+            this.Text42.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.5, 0.5, 2.0, 0.5);
             this.Text42.Name = "Text42";
             this.Text42.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text42.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -159,7 +160,7 @@ namespace Reports
             this.Text42.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text42__GetValue);
             // Text44
             this.Text44 = new Stimulsoft.Report.Components.StiText();
-            this.Text44.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 4.9, 0.5);
+            this.Text44.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.5, 2.5, 0.5);
             this.Text44.Name = "Text44";
             this.Text44.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text44.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -170,7 +171,7 @@ namespace Reports
             // DataPagosDetalle
             // 
             this.DataPagosDetalle = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataPagosDetalle.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 1.6, 19.6, 0.6);
+            this.DataPagosDetalle.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.6, 19.6, 0.6);
             this.DataPagosDetalle.Name = "DataPagosDetalle";
             this.DataPagosDetalle.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DataPagosDetalle.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -178,7 +179,7 @@ namespace Reports
             this.DataPagosDetalle.BeforePrint += new System.EventHandler(this.DataPagosDetalle_Conditions);
             // Text31
             this.Text31 = new Stimulsoft.Report.Components.StiText();
-            this.Text31.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.53, 0.5);
+            this.Text31.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text31.Name = "Text31";
             this.Text31.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text31.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -187,7 +188,7 @@ namespace Reports
             this.Text31.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text31__GetValue);
             // Text32
             this.Text32 = new Stimulsoft.Report.Components.StiText();
-            this.Text32.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.53, 0.0, 6.53, 0.5);
+            this.Text32.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text32.Name = "Text32";
             this.Text32.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text32.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -196,7 +197,7 @@ namespace Reports
             this.Text32.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text32__GetValue);
             // Text45
             this.Text45 = new Stimulsoft.Report.Components.StiText();
-            this.Text45.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.07, 0.0, 6.53, 0.5);
+            this.Text45.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.5, 0.0, 2.0, 0.5);
             this.Text45.Name = "Text45";
             this.Text45.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text45.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -207,14 +208,14 @@ namespace Reports
             // FooterBand7
             // 
             this.FooterBand7 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.4, 19.6, 0.6);
+            this.FooterBand7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 3.4, 19.6, 0.6);
             this.FooterBand7.Name = "FooterBand7";
             this.FooterBand7.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand7.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.FooterBand7.BeforePrint += new System.EventHandler(this.FooterBand7_Conditions);
             // Text19
             this.Text19 = new Stimulsoft.Report.Components.StiText();
-            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.53, 0.5);
+            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text19.Name = "Text19";
             this.Text19.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text19.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -223,7 +224,7 @@ namespace Reports
             this.Text19.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text19__GetValue);
             // Text47
             this.Text47 = new Stimulsoft.Report.Components.StiText();
-            this.Text47.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.53, 0.0, 6.53, 0.5);
+            this.Text47.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text47.Name = "Text47";
             this.Text47.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text47.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -232,7 +233,7 @@ namespace Reports
             this.Text47.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text47__GetValue);
             // Text48
             this.Text48 = new Stimulsoft.Report.Components.StiText();
-            this.Text48.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.07, 0.0, 6.53, 0.5);
+            this.Text48.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.5, 0.0, 2.0, 0.5);
             this.Text48.Name = "Text48";
             this.Text48.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text48.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -243,14 +244,14 @@ namespace Reports
             // HeaderBand1
             // 
             this.HeaderBand1 = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.HeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 3.2, 19.6, 0.6);
+            this.HeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 4.2, 19.6, 1.1);
             this.HeaderBand1.Name = "HeaderBand1";
             this.HeaderBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HeaderBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.HeaderBand1.BeforePrint += new System.EventHandler(this.HeaderBand1_Conditions);
             // Text14
             this.Text14 = new Stimulsoft.Report.Components.StiText();
-            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.53, 0.5);
+            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 19.6, 0.5);
             this.Text14.Name = "Text14";
             this.Text14.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text14.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -259,7 +260,7 @@ namespace Reports
             this.Text14.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text14__GetValue);
             // Text36
             this.Text36 = new Stimulsoft.Report.Components.StiText();
-            this.Text36.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.53, 0.0, 6.53, 0.5);
+            this.Text36.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 6.0, 0.5);
             this.Text36.Name = "Text36";
             this.Text36.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text36.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -268,7 +269,7 @@ namespace Reports
             this.Text36.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text36__GetValue);
             // Text37
             this.Text37 = new Stimulsoft.Report.Components.StiText();
-            this.Text37.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.07, 0.0, 6.53, 0.5);
+            this.Text37.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.5, 2.5, 0.5);
             this.Text37.Name = "Text37";
             this.Text37.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text37.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -279,7 +280,7 @@ namespace Reports
             // DataBand3
             // 
             this.DataBand3 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 4.0, 19.6, 0.6);
+            this.DataBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 5.5, 19.6, 0.6);
             this.DataBand3.Name = "DataBand3";
             this.DataBand3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DataBand3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -287,7 +288,7 @@ namespace Reports
             this.DataBand3.BeforePrint += new System.EventHandler(this.DataBand3_Conditions);
             // Text9
             this.Text9 = new Stimulsoft.Report.Components.StiText();
-            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text9.Name = "Text9";
             this.Text9.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text9.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -296,7 +297,7 @@ namespace Reports
             this.Text9.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text9__GetValue);
             // Text13
             this.Text13 = new Stimulsoft.Report.Components.StiText();
-            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text13.Name = "Text13";
             this.Text13.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text13.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -307,14 +308,14 @@ namespace Reports
             // FooterBand1
             // 
             this.FooterBand1 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 4.8, 19.6, 0.6);
+            this.FooterBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 6.3, 19.6, 0.6);
             this.FooterBand1.Name = "FooterBand1";
             this.FooterBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.FooterBand1.BeforePrint += new System.EventHandler(this.FooterBand1_Conditions);
             // Text25
             this.Text25 = new Stimulsoft.Report.Components.StiText();
-            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text25.Name = "Text25";
             this.Text25.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text25.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -323,7 +324,7 @@ namespace Reports
             this.Text25.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text25__GetValue);
             // Text26
             this.Text26 = new Stimulsoft.Report.Components.StiText();
-            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text26.Name = "Text26";
             this.Text26.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text26.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -334,7 +335,7 @@ namespace Reports
             // HeaderBand2
             // 
             this.HeaderBand2 = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.HeaderBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 5.6, 19.6, 0.6);
+            this.HeaderBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 7.1, 19.6, 0.6);
             this.HeaderBand2.Name = "HeaderBand2";
             this.HeaderBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HeaderBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -352,7 +353,7 @@ namespace Reports
             // DataBand4
             // 
             this.DataBand4 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 6.4, 19.6, 0.6);
+            this.DataBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 7.9, 19.6, 0.6);
             this.DataBand4.Name = "DataBand4";
             this.DataBand4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DataBand4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -361,7 +362,7 @@ namespace Reports
             this.DataBand4.FilterMethodHandler += new Stimulsoft.Report.Events.StiFilterEventHandler(this.DataBand4__GetFilter);
             // Text15
             this.Text15 = new Stimulsoft.Report.Components.StiText();
-            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text15.Name = "Text15";
             this.Text15.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text15.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -372,7 +373,7 @@ namespace Reports
             this.Text15.TextProcess += new Stimulsoft.Report.Events.StiValueEventHandler(this.Text15_ConditionsTextValue);
             // Text16
             this.Text16 = new Stimulsoft.Report.Components.StiText();
-            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text16.Name = "Text16";
             this.Text16.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text16.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -383,14 +384,14 @@ namespace Reports
             // FooterBand2
             // 
             this.FooterBand2 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 7.2, 19.6, 0.6);
+            this.FooterBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 8.7, 19.6, 0.6);
             this.FooterBand2.Name = "FooterBand2";
             this.FooterBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.FooterBand2.BeforePrint += new System.EventHandler(this.FooterBand2_Conditions);
             // Text23
             this.Text23 = new Stimulsoft.Report.Components.StiText();
-            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text23.Name = "Text23";
             this.Text23.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text23.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -399,7 +400,7 @@ namespace Reports
             this.Text23.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text23__GetValue);
             // Text24
             this.Text24 = new Stimulsoft.Report.Components.StiText();
-            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text24.Name = "Text24";
             this.Text24.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text24.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -410,7 +411,7 @@ namespace Reports
             // HeaderBand3
             // 
             this.HeaderBand3 = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.HeaderBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 8.0, 19.6, 0.6);
+            this.HeaderBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 9.5, 19.6, 0.6);
             this.HeaderBand3.Name = "HeaderBand3";
             this.HeaderBand3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HeaderBand3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -428,7 +429,7 @@ namespace Reports
             // DataBand2
             // 
             this.DataBand2 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 8.8, 19.6, 0.6);
+            this.DataBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 10.3, 19.6, 0.6);
             this.DataBand2.Name = "DataBand2";
             this.DataBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DataBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -437,7 +438,7 @@ namespace Reports
             this.DataBand2.FilterMethodHandler += new Stimulsoft.Report.Events.StiFilterEventHandler(this.DataBand2__GetFilter);
             // Text10
             this.Text10 = new Stimulsoft.Report.Components.StiText();
-            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text10.Name = "Text10";
             this.Text10.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text10.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -446,7 +447,7 @@ namespace Reports
             this.Text10.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text10__GetValue);
             // Text11
             this.Text11 = new Stimulsoft.Report.Components.StiText();
-            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text11.Name = "Text11";
             this.Text11.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text11.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -457,14 +458,14 @@ namespace Reports
             // FooterBand3
             // 
             this.FooterBand3 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 9.6, 19.6, 0.6);
+            this.FooterBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 11.1, 19.6, 0.6);
             this.FooterBand3.Name = "FooterBand3";
             this.FooterBand3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.FooterBand3.BeforePrint += new System.EventHandler(this.FooterBand3_Conditions);
             // Text27
             this.Text27 = new Stimulsoft.Report.Components.StiText();
-            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text27.Name = "Text27";
             this.Text27.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text27.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -473,7 +474,7 @@ namespace Reports
             this.Text27.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text27__GetValue);
             // Text28
             this.Text28 = new Stimulsoft.Report.Components.StiText();
-            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text28.Name = "Text28";
             this.Text28.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text28.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -484,13 +485,13 @@ namespace Reports
             // FooterBand5
             // 
             this.FooterBand5 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 10.4, 19.6, 0.6);
+            this.FooterBand5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 11.9, 19.6, 0.6);
             this.FooterBand5.Name = "FooterBand5";
             this.FooterBand5.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand5.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text39
             this.Text39 = new Stimulsoft.Report.Components.StiText();
-            this.Text39.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text39.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text39.Name = "Text39";
             this.Text39.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text39.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -499,7 +500,7 @@ namespace Reports
             this.Text39.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text39__GetValue);
             // Text40
             this.Text40 = new Stimulsoft.Report.Components.StiText();
-            this.Text40.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text40.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text40.Name = "Text40";
             this.Text40.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text40.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -510,14 +511,14 @@ namespace Reports
             // Headersp_venDetalle
             // 
             this.Headersp_venDetalle = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.Headersp_venDetalle.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 11.2, 19.6, 0.6);
+            this.Headersp_venDetalle.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 12.7, 19.6, 1.1);
             this.Headersp_venDetalle.Name = "Headersp_venDetalle";
             this.Headersp_venDetalle.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Headersp_venDetalle.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.Headersp_venDetalle.BeforePrint += new System.EventHandler(this.Headersp_venDetalle_Conditions);
             // Headersp_venDetalle_codbus
             this.Headersp_venDetalle_codbus = new Stimulsoft.Report.Components.StiText();
-            this.Headersp_venDetalle_codbus.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 3.92, 0.5);
+            this.Headersp_venDetalle_codbus.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 2.0, 0.5);
             this.Headersp_venDetalle_codbus.Name = "Headersp_venDetalle_codbus";
             this.Headersp_venDetalle_codbus.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Headersp_venDetalle_codbus.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -526,7 +527,7 @@ namespace Reports
             this.Headersp_venDetalle_codbus.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Headersp_venDetalle_codbus__GetValue);
             // Headersp_venDetalle_nomart
             this.Headersp_venDetalle_nomart = new Stimulsoft.Report.Components.StiText();
-            this.Headersp_venDetalle_nomart.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.92, 0.0, 3.92, 0.5);
+            this.Headersp_venDetalle_nomart.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.0, 0.5, 2.0, 0.5);
             this.Headersp_venDetalle_nomart.Name = "Headersp_venDetalle_nomart";
             this.Headersp_venDetalle_nomart.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Headersp_venDetalle_nomart.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -535,7 +536,7 @@ namespace Reports
             this.Headersp_venDetalle_nomart.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Headersp_venDetalle_nomart__GetValue);
             // Text2
             this.Text2 = new Stimulsoft.Report.Components.StiText();
-            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.84, 0.0, 3.92, 0.5);
+            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.0, 0.5, 2.0, 0.5);
             this.Text2.Name = "Text2";
             this.Text2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -544,7 +545,7 @@ namespace Reports
             this.Text2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text2__GetValue);
             // Text3
             this.Text3 = new Stimulsoft.Report.Components.StiText();
-            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.76, 0.0, 3.92, 0.5);
+            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.5, 2.5, 0.5);
             this.Text3.Name = "Text3";
             this.Text3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -553,7 +554,7 @@ namespace Reports
             this.Text3.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text3__GetValue);
             // Text21
             this.Text21 = new Stimulsoft.Report.Components.StiText();
-            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.68, 0.0, 3.92, 0.5);
+            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 19.6, 0.5);
             this.Text21.Name = "Text21";
             this.Text21.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text21.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -565,7 +566,7 @@ namespace Reports
             // DataBand1
             // 
             this.DataBand1 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 12.0, 19.6, 0.6);
+            this.DataBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 14.0, 19.6, 0.6);
             this.DataBand1.Name = "DataBand1";
             this.DataBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DataBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -574,7 +575,7 @@ namespace Reports
             this.DataBand1.FilterMethodHandler += new Stimulsoft.Report.Events.StiFilterEventHandler(this.DataBand1__GetFilter);
             // Text5
             this.Text5 = new Stimulsoft.Report.Components.StiText();
-            this.Text5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 4.9, 0.5);
+            this.Text5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.0, 0.0, 2.0, 0.5);
             this.Text5.Name = "Text5";
             this.Text5.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text5.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -583,7 +584,7 @@ namespace Reports
             this.Text5.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text5__GetValue);
             // Text6
             this.Text6 = new Stimulsoft.Report.Components.StiText();
-            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 4.9, 0.5);
+            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.0, 0.0, 2.0, 0.5);
             this.Text6.Name = "Text6";
             this.Text6.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text6.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -592,7 +593,7 @@ namespace Reports
             this.Text6.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text6__GetValue);
             // Text7
             this.Text7 = new Stimulsoft.Report.Components.StiText();
-            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 4.9, 0.5);
+            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text7.Name = "Text7";
             this.Text7.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text7.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -601,7 +602,7 @@ namespace Reports
             this.Text7.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text7__GetValue);
             // Text8
             this.Text8 = new Stimulsoft.Report.Components.StiText();
-            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 4.9, 0.5);
+            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.0, 0.5);
             this.Text8.Name = "Text8";
             this.Text8.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text8.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -613,7 +614,7 @@ namespace Reports
             // DatapvtDetalleEfectivo
             // 
             this.DatapvtDetalleEfectivo = new Stimulsoft.Report.Components.StiDataBand();
-            this.DatapvtDetalleEfectivo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 12.8, 19.6, 0.6);
+            this.DatapvtDetalleEfectivo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 14.8, 19.6, 0.6);
             this.DatapvtDetalleEfectivo.Name = "DatapvtDetalleEfectivo";
             this.DatapvtDetalleEfectivo.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DatapvtDetalleEfectivo.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -622,7 +623,7 @@ namespace Reports
             this.DatapvtDetalleEfectivo.FilterMethodHandler += new Stimulsoft.Report.Events.StiFilterEventHandler(this.DatapvtDetalleEfectivo__GetFilter);
             // DatapvtDetalleEfectivo_valor
             this.DatapvtDetalleEfectivo_valor = new Stimulsoft.Report.Components.StiText();
-            this.DatapvtDetalleEfectivo_valor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 4.9, 0.5);
+            this.DatapvtDetalleEfectivo_valor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.0, 0.0, 2.0, 0.5);
             this.DatapvtDetalleEfectivo_valor.Name = "DatapvtDetalleEfectivo_valor";
             this.DatapvtDetalleEfectivo_valor.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DatapvtDetalleEfectivo_valor.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -631,7 +632,7 @@ namespace Reports
             this.DatapvtDetalleEfectivo_valor.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.DatapvtDetalleEfectivo_valor__GetValue);
             // DatapvtDetalleEfectivo_cantidad
             this.DatapvtDetalleEfectivo_cantidad = new Stimulsoft.Report.Components.StiText();
-            this.DatapvtDetalleEfectivo_cantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 4.9, 0.5);
+            this.DatapvtDetalleEfectivo_cantidad.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.0, 0.0, 2.0, 0.5);
             this.DatapvtDetalleEfectivo_cantidad.Name = "DatapvtDetalleEfectivo_cantidad";
             this.DatapvtDetalleEfectivo_cantidad.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DatapvtDetalleEfectivo_cantidad.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -640,7 +641,7 @@ namespace Reports
             this.DatapvtDetalleEfectivo_cantidad.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.DatapvtDetalleEfectivo_cantidad__GetValue);
             // DatapvtDetalleEfectivo_total
             this.DatapvtDetalleEfectivo_total = new Stimulsoft.Report.Components.StiText();
-            this.DatapvtDetalleEfectivo_total.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 4.9, 0.5);
+            this.DatapvtDetalleEfectivo_total.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.DatapvtDetalleEfectivo_total.Name = "DatapvtDetalleEfectivo_total";
             this.DatapvtDetalleEfectivo_total.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DatapvtDetalleEfectivo_total.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -649,7 +650,7 @@ namespace Reports
             this.DatapvtDetalleEfectivo_total.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.DatapvtDetalleEfectivo_total__GetValue);
             // Text4
             this.Text4 = new Stimulsoft.Report.Components.StiText();
-            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 4.9, 0.5);
+            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.0, 0.5);
             this.Text4.Name = "Text4";
             this.Text4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -661,14 +662,14 @@ namespace Reports
             // FooterBand4
             // 
             this.FooterBand4 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 13.6, 19.6, 0.6);
+            this.FooterBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 15.6, 19.6, 0.6);
             this.FooterBand4.Name = "FooterBand4";
             this.FooterBand4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.FooterBand4.BeforePrint += new System.EventHandler(this.FooterBand4_Conditions);
             // Text29
             this.Text29 = new Stimulsoft.Report.Components.StiText();
-            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text29.Name = "Text29";
             this.Text29.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text29.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -677,7 +678,7 @@ namespace Reports
             this.Text29.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text29__GetValue);
             // Text30
             this.Text30 = new Stimulsoft.Report.Components.StiText();
-            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text30.Name = "Text30";
             this.Text30.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text30.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -688,14 +689,14 @@ namespace Reports
             // FooterBand6
             // 
             this.FooterBand6 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 14.4, 19.6, 0.6);
+            this.FooterBand6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 16.4, 19.6, 0.6);
             this.FooterBand6.Name = "FooterBand6";
             this.FooterBand6.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand6.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.FooterBand6.BeforePrint += new System.EventHandler(this.FooterBand6_Conditions);
             // Text43
             this.Text43 = new Stimulsoft.Report.Components.StiText();
-            this.Text43.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 4.9, 0.5);
+            this.Text43.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text43.Name = "Text43";
             this.Text43.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text43.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -704,7 +705,7 @@ namespace Reports
             this.Text43.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text43__GetValue);
             // Text46
             this.Text46 = new Stimulsoft.Report.Components.StiText();
-            this.Text46.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 4.9, 0.5);
+            this.Text46.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text46.Name = "Text46";
             this.Text46.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text46.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -713,7 +714,7 @@ namespace Reports
             this.Text46.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text46__GetValue);
             // Text49
             this.Text49 = new Stimulsoft.Report.Components.StiText();
-            this.Text49.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 4.9, 0.5);
+            this.Text49.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.7, 0.0, 2.0, 0.5);
             this.Text49.Name = "Text49";
             this.Text49.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text49.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -722,7 +723,7 @@ namespace Reports
             this.Text49.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text49__GetValue);
             // Text50
             this.Text50 = new Stimulsoft.Report.Components.StiText();
-            this.Text50.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 4.9, 0.5);
+            this.Text50.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.7, 0.0, 8.9, 0.5);
             this.Text50.Name = "Text50";
             this.Text50.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text50.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -739,14 +740,14 @@ namespace Reports
             // HeaderBand5
             // 
             this.HeaderBand5 = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.HeaderBand5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 15.2, 19.6, 0.6);
+            this.HeaderBand5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 17.2, 19.6, 1.1);
             this.HeaderBand5.Name = "HeaderBand5";
             this.HeaderBand5.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HeaderBand5.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.HeaderBand5.BeforePrint += new System.EventHandler(this.HeaderBand5_Conditions);
             // Text51
             this.Text51 = new Stimulsoft.Report.Components.StiText();
-            this.Text51.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 3.27, 0.5);
+            this.Text51.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 19.6, 0.5);
             this.Text51.Name = "Text51";
             this.Text51.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text51.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -755,7 +756,7 @@ namespace Reports
             this.Text51.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text51__GetValue);
             // Text52
             this.Text52 = new Stimulsoft.Report.Components.StiText();
-            this.Text52.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.27, 0.0, 3.27, 0.5);
+            this.Text52.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.0, 0.5, 4.0, 0.5);
             this.Text52.Name = "Text52";
             this.Text52.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text52.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -764,7 +765,7 @@ namespace Reports
             this.Text52.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text52__GetValue);
             // Text53
             this.Text53 = new Stimulsoft.Report.Components.StiText();
-            this.Text53.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.53, 0.0, 3.27, 0.5);
+            this.Text53.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 2.0, 0.5);
             this.Text53.Name = "Text53";
             this.Text53.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text53.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -773,7 +774,7 @@ namespace Reports
             this.Text53.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text53__GetValue);
             // Text54
             this.Text54 = new Stimulsoft.Report.Components.StiText();
-            this.Text54.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 3.27, 0.5);
+            this.Text54.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.5, 2.5, 0.5);
             this.Text54.Name = "Text54";
             this.Text54.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text54.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -782,7 +783,7 @@ namespace Reports
             this.Text54.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text54__GetValue);
             // Text55
             this.Text55 = new Stimulsoft.Report.Components.StiText();
-            this.Text55.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.07, 0.0, 3.27, 0.5);
+            this.Text55.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.5, 0.5, 2.0, 0.5);
             this.Text55.Name = "Text55";
             this.Text55.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text55.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -791,7 +792,7 @@ namespace Reports
             this.Text55.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text55__GetValue);
             // Text56
             this.Text56 = new Stimulsoft.Report.Components.StiText();
-            this.Text56.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.33, 0.0, 3.27, 0.5);
+            this.Text56.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.5, 0.5, 2.0, 0.5);
             this.Text56.Name = "Text56";
             this.Text56.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text56.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -800,7 +801,7 @@ namespace Reports
             this.Text56.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text56__GetValue);
             // HorizontalLinePrimitive2
             this.HorizontalLinePrimitive2 = new Stimulsoft.Report.Components.StiHorizontalLinePrimitive();
-            this.HorizontalLinePrimitive2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.5499999999999999, 19.6, 0.0);
+            this.HorizontalLinePrimitive2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 1.05, 19.6, 0.0);
             this.HorizontalLinePrimitive2.Name = "HorizontalLinePrimitive2";
             this.HorizontalLinePrimitive2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HorizontalLinePrimitive2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -808,7 +809,7 @@ namespace Reports
             // DataBand5
             // 
             this.DataBand5 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 16.0, 19.6, 0.6);
+            this.DataBand5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 18.5, 19.6, 0.6);
             this.DataBand5.Name = "DataBand5";
             this.DataBand5.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DataBand5.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -816,7 +817,7 @@ namespace Reports
             this.DataBand5.BeforePrint += new System.EventHandler(this.DataBand5_Conditions);
             // Text57
             this.Text57 = new Stimulsoft.Report.Components.StiText();
-            this.Text57.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 3.92, 0.5);
+            this.Text57.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text57.Name = "Text57";
             this.Text57.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text57.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -825,7 +826,7 @@ namespace Reports
             this.Text57.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text57__GetValue);
             // Text58
             this.Text58 = new Stimulsoft.Report.Components.StiText();
-            this.Text58.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.92, 0.0, 3.92, 0.5);
+            this.Text58.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.0, 0.0, 4.0, 0.5);
             this.Text58.Name = "Text58";
             this.Text58.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text58.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -834,7 +835,7 @@ namespace Reports
             this.Text58.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text58__GetValue);
             // Text59
             this.Text59 = new Stimulsoft.Report.Components.StiText();
-            this.Text59.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.84, 0.0, 3.92, 0.5);
+            this.Text59.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.0, 0.5);
             this.Text59.Name = "Text59";
             this.Text59.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text59.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -843,7 +844,7 @@ namespace Reports
             this.Text59.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text59__GetValue);
             // Text60
             this.Text60 = new Stimulsoft.Report.Components.StiText();
-            this.Text60.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.76, 0.0, 3.92, 0.5);
+            this.Text60.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.5, 0.0, 2.0, 0.5);
             this.Text60.Name = "Text60";
             this.Text60.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text60.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -852,7 +853,7 @@ namespace Reports
             this.Text60.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text60__GetValue);
             // Text61
             this.Text61 = new Stimulsoft.Report.Components.StiText();
-            this.Text61.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.68, 0.0, 3.92, 0.5);
+            this.Text61.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.5, 0.0, 2.0, 0.5);
             this.Text61.Name = "Text61";
             this.Text61.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text61.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -863,14 +864,14 @@ namespace Reports
             // FooterBand8
             // 
             this.FooterBand8 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 16.8, 19.6, 0.6);
+            this.FooterBand8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 19.3, 19.6, 0.6);
             this.FooterBand8.Name = "FooterBand8";
             this.FooterBand8.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand8.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.FooterBand8.BeforePrint += new System.EventHandler(this.FooterBand8_Conditions);
             // Text62
             this.Text62 = new Stimulsoft.Report.Components.StiText();
-            this.Text62.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text62.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.0, 0.5);
             this.Text62.Name = "Text62";
             this.Text62.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text62.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -879,7 +880,7 @@ namespace Reports
             this.Text62.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text62__GetValue);
             // Text63
             this.Text63 = new Stimulsoft.Report.Components.StiText();
-            this.Text63.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text63.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.0, 0.0, 2.5, 0.5);
             this.Text63.Name = "Text63";
             this.Text63.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text63.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
