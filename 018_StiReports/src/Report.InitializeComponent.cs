@@ -4,7 +4,8 @@ namespace StiReports
     {
         /// <summary>
         /// Creates the components, bands and data sources the other parts of this class declare and
-        /// subscribes their handlers; each band holds its texts left to right.
+        /// subscribes their handlers. A column's caption, value and total stand at one x and width, a
+        /// section's title on its own row above its captions, and each label beside its value.
         /// </summary>
         private void InitializeComponent()
         {
@@ -87,7 +88,7 @@ namespace StiReports
             this.ReportTitleBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text1
             this.Text1 = new Stimulsoft.Report.Components.StiText();
-            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 4.0, 0.5);
             this.Text1.Name = "Text1";
             this.Text1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -96,7 +97,7 @@ namespace StiReports
             this.Text1.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text1__GetValue);
             // Text18
             this.Text18 = new Stimulsoft.Report.Components.StiText();
-            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 8.0, 0.5);
             this.Text18.Name = "Text18";
             this.Text18.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text18.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -105,7 +106,7 @@ namespace StiReports
             this.Text18.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text18__GetValue);
             // Text22
             this.Text22 = new Stimulsoft.Report.Components.StiText();
-            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.2, 0.5, 2.8, 0.5);
             this.Text22.Name = "Text22";
             this.Text22.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text22.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -114,7 +115,7 @@ namespace StiReports
             this.Text22.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text22__GetValue);
             // Text23
             this.Text23 = new Stimulsoft.Report.Components.StiText();
-            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.2, 0.5, 1.0, 0.5);
             this.Text23.Name = "Text23";
             this.Text23.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text23.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -123,7 +124,7 @@ namespace StiReports
             this.Text23.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text23__GetValue);
             // Text35
             this.Text35 = new Stimulsoft.Report.Components.StiText();
-            this.Text35.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text35.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.6, 0.0, 7.0, 0.5);
             this.Text35.Name = "Text35";
             this.Text35.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text35.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -132,7 +133,7 @@ namespace StiReports
             this.Text35.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text35__GetValue);
             // Text36
             this.Text36 = new Stimulsoft.Report.Components.StiText();
-            this.Text36.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text36.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8, 0.5, 2.8, 0.5);
             this.Text36.Name = "Text36";
             this.Text36.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text36.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -141,7 +142,7 @@ namespace StiReports
             this.Text36.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text36__GetValue);
             // Text38
             this.Text38 = new Stimulsoft.Report.Components.StiText();
-            this.Text38.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text38.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.0, 0.0, 8.6, 0.5);
             this.Text38.Name = "Text38";
             this.Text38.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text38.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -150,7 +151,7 @@ namespace StiReports
             this.Text38.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text38__GetValue);
             // Text40
             this.Text40 = new Stimulsoft.Report.Components.StiText();
-            this.Text40.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text40.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.2, 0.5, 2.8, 0.5);
             this.Text40.Name = "Text40";
             this.Text40.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text40.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -159,7 +160,7 @@ namespace StiReports
             this.Text40.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text40__GetValue);
             // Text42
             this.Text42 = new Stimulsoft.Report.Components.StiText();
-            this.Text42.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 19.6, 0.5);
+            this.Text42.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.2, 0.5, 1.0, 0.5);
             this.Text42.Name = "Text42";
             this.Text42.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text42.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -180,7 +181,7 @@ namespace StiReports
             this.GroupHeaderBand1.Rendering += new System.EventHandler(this.GroupHeaderBand1__Rendering);
             // Text17
             this.Text17 = new Stimulsoft.Report.Components.StiText();
-            this.Text17.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text17.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.0, 0.0, 8.0, 0.5);
             this.Text17.Name = "Text17";
             this.Text17.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text17.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -189,7 +190,7 @@ namespace StiReports
             this.Text17.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text17__GetValue);
             // Text10
             this.Text10 = new Stimulsoft.Report.Components.StiText();
-            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 1.4, 0.5);
             this.Text10.Name = "Text10";
             this.Text10.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text10.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -198,7 +199,7 @@ namespace StiReports
             this.Text10.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text10__GetValue);
             // Text12
             this.Text12 = new Stimulsoft.Report.Components.StiText();
-            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.8, 0.5, 2.2, 0.5);
             this.Text12.Name = "Text12";
             this.Text12.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text12.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -207,7 +208,7 @@ namespace StiReports
             this.Text12.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text12__GetValue);
             // Text7
             this.Text7 = new Stimulsoft.Report.Components.StiText();
-            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.4, 0.5, 2.0, 0.5);
             this.Text7.Name = "Text7";
             this.Text7.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text7.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -216,7 +217,7 @@ namespace StiReports
             this.Text7.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text7__GetValue);
             // Text4
             this.Text4 = new Stimulsoft.Report.Components.StiText();
-            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.4, 0.5, 1.8, 0.5);
             this.Text4.Name = "Text4";
             this.Text4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -225,7 +226,7 @@ namespace StiReports
             this.Text4.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text4__GetValue);
             // Text9
             this.Text9 = new Stimulsoft.Report.Components.StiText();
-            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.0, 0.5, 5.0, 0.5);
             this.Text9.Name = "Text9";
             this.Text9.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text9.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -234,7 +235,7 @@ namespace StiReports
             this.Text9.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text9__GetValue);
             // Text19
             this.Text19 = new Stimulsoft.Report.Components.StiText();
-            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.6, 0.5, 1.8, 0.5);
             this.Text19.Name = "Text19";
             this.Text19.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text19.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -243,7 +244,7 @@ namespace StiReports
             this.Text19.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text19__GetValue);
             // Text20
             this.Text20 = new Stimulsoft.Report.Components.StiText();
-            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.0, 0.5, 1.6, 0.5);
             this.Text20.Name = "Text20";
             this.Text20.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text20.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -252,7 +253,7 @@ namespace StiReports
             this.Text20.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text20__GetValue);
             // Text21
             this.Text21 = new Stimulsoft.Report.Components.StiText();
-            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 4.9, 0.5);
+            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.0, 0.0, 7.6, 0.5);
             this.Text21.Name = "Text21";
             this.Text21.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text21.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -261,7 +262,7 @@ namespace StiReports
             this.Text21.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text21__GetValue);
             // Text8
             this.Text8 = new Stimulsoft.Report.Components.StiText();
-            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.5, 4.9, 0.5);
+            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.0, 0.5);
             this.Text8.Name = "Text8";
             this.Text8.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text8.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -270,7 +271,7 @@ namespace StiReports
             this.Text8.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text8__GetValue);
             // Text41
             this.Text41 = new Stimulsoft.Report.Components.StiText();
-            this.Text41.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.5, 4.9, 0.5);
+            this.Text41.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.4, 0.5, 2.2, 0.5);
             this.Text41.Name = "Text41";
             this.Text41.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text41.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -279,7 +280,7 @@ namespace StiReports
             this.Text41.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text41__GetValue);
             // Text47
             this.Text47 = new Stimulsoft.Report.Components.StiText();
-            this.Text47.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.5, 4.9, 0.5);
+            this.Text47.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.2, 0.5, 1.6, 0.5);
             this.Text47.Name = "Text47";
             this.Text47.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text47.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -301,7 +302,7 @@ namespace StiReports
             this.Datasp_invTrazaOC_PE.Rendering += new System.EventHandler(this.Datasp_invTrazaOC_PE__Rendering);
             // Text3
             this.Text3 = new Stimulsoft.Report.Components.StiText();
-            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 1.4, 0.5);
             this.Text3.Name = "Text3";
             this.Text3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -312,7 +313,7 @@ namespace StiReports
             this.Text3.GetToolTip += new Stimulsoft.Report.Events.StiValueEventHandler(this.Text3__GetToolTip);
             // Text29
             this.Text29 = new Stimulsoft.Report.Components.StiText();
-            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.4, 0.0, 1.8, 0.5);
             this.Text29.Name = "Text29";
             this.Text29.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text29.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -321,7 +322,7 @@ namespace StiReports
             this.Text29.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text29__GetValue);
             // Text25
             this.Text25 = new Stimulsoft.Report.Components.StiText();
-            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.8, 0.0, 2.2, 0.5);
             this.Text25.Name = "Text25";
             this.Text25.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text25.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -330,7 +331,7 @@ namespace StiReports
             this.Text25.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text25__GetValue);
             // Text6
             this.Text6 = new Stimulsoft.Report.Components.StiText();
-            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.0, 0.0, 5.0, 0.5);
             this.Text6.Name = "Text6";
             this.Text6.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text6.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -339,7 +340,7 @@ namespace StiReports
             this.Text6.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text6__GetValue);
             // Text11
             this.Text11 = new Stimulsoft.Report.Components.StiText();
-            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.0, 0.0, 1.6, 0.5);
             this.Text11.Name = "Text11";
             this.Text11.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text11.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -348,7 +349,7 @@ namespace StiReports
             this.Text11.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text11__GetValue);
             // Text14
             this.Text14 = new Stimulsoft.Report.Components.StiText();
-            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.4, 0.0, 2.0, 0.5);
             this.Text14.Name = "Text14";
             this.Text14.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text14.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -357,7 +358,7 @@ namespace StiReports
             this.Text14.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text14__GetValue);
             // Text24
             this.Text24 = new Stimulsoft.Report.Components.StiText();
-            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.4, 0.0, 2.2, 0.5);
             this.Text24.Name = "Text24";
             this.Text24.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text24.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -366,7 +367,7 @@ namespace StiReports
             this.Text24.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text24__GetValue);
             // Text26
             this.Text26 = new Stimulsoft.Report.Components.StiText();
-            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.6, 0.0, 1.8, 0.5);
             this.Text26.Name = "Text26";
             this.Text26.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text26.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -375,7 +376,7 @@ namespace StiReports
             this.Text26.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text26__GetValue);
             // Text48
             this.Text48 = new Stimulsoft.Report.Components.StiText();
-            this.Text48.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 9.8, 0.5);
+            this.Text48.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.2, 0.0, 1.6, 0.5);
             this.Text48.Name = "Text48";
             this.Text48.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text48.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -384,7 +385,7 @@ namespace StiReports
             this.Text48.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text48__GetValue);
             // Text44
             this.Text44 = new Stimulsoft.Report.Components.StiText();
-            this.Text44.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.5, 9.8, 0.5);
+            this.Text44.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.0, 0.5, 5.0, 0.5);
             this.Text44.Name = "Text44";
             this.Text44.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text44.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -401,7 +402,7 @@ namespace StiReports
             this.GroupFooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text27
             this.Text27 = new Stimulsoft.Report.Components.StiText();
-            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.6, 0.0, 1.8, 0.5);
             this.Text27.Name = "Text27";
             this.Text27.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text27.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -410,7 +411,7 @@ namespace StiReports
             this.Text27.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text27__GetValue);
             // Text45
             this.Text45 = new Stimulsoft.Report.Components.StiText();
-            this.Text45.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text45.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.4, 0.0, 2.2, 0.5);
             this.Text45.Name = "Text45";
             this.Text45.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text45.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -427,7 +428,7 @@ namespace StiReports
             this.FooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text31
             this.Text31 = new Stimulsoft.Report.Components.StiText();
-            this.Text31.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 6.53, 0.5);
+            this.Text31.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.6, 0.0, 1.8, 0.5);
             this.Text31.Name = "Text31";
             this.Text31.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text31.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -436,7 +437,7 @@ namespace StiReports
             this.Text31.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text31__GetValue);
             // Text34
             this.Text34 = new Stimulsoft.Report.Components.StiText();
-            this.Text34.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.53, 0.0, 6.53, 0.5);
+            this.Text34.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.0, 0.0, 6.6, 0.5);
             this.Text34.Name = "Text34";
             this.Text34.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text34.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -445,7 +446,7 @@ namespace StiReports
             this.Text34.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text34__GetValue);
             // Text46
             this.Text46 = new Stimulsoft.Report.Components.StiText();
-            this.Text46.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.07, 0.0, 6.53, 0.5);
+            this.Text46.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.4, 0.0, 2.2, 0.5);
             this.Text46.Name = "Text46";
             this.Text46.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text46.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
