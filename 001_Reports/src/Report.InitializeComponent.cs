@@ -4,7 +4,9 @@ namespace Reports
     {
         /// <summary>
         /// Creates the components, bands and data sources the other parts of this class declare and
-        /// subscribes their handlers; each band holds its texts left to right.
+        /// subscribes their handlers. Each page lays its columns on one grid: a column's caption, its
+        /// value and its sums stand at the same x and width, in the order of the data source's columns;
+        /// titles, labels beside their values and totals' labels left of their sums sit on rows of their own.
         /// </summary>
         private void InitializeComponent()
         {
@@ -74,13 +76,13 @@ namespace Reports
             // ReportTitleBand2
             // 
             this.ReportTitleBand2 = new Stimulsoft.Report.Components.StiReportTitleBand();
-            this.ReportTitleBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.8, 19.6, 1.1);
+            this.ReportTitleBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.8, 19.6, 2.5);
             this.ReportTitleBand2.Name = "ReportTitleBand2";
             this.ReportTitleBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ReportTitleBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text1
             this.Text1 = new Stimulsoft.Report.Components.StiText();
-            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 19.6, 0.5);
             this.Text1.Name = "Text1";
             this.Text1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -89,7 +91,7 @@ namespace Reports
             this.Text1.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text1__GetValue);
             // Text17
             this.Text17 = new Stimulsoft.Report.Components.StiText();
-            this.Text17.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text17.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 1.0, 19.6, 0.5);
             this.Text17.Name = "Text17";
             this.Text17.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text17.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -98,7 +100,7 @@ namespace Reports
             this.Text17.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text17__GetValue);
             // Text22
             this.Text22 = new Stimulsoft.Report.Components.StiText();
-            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 1.5, 1.2, 0.5);
             this.Text22.Name = "Text22";
             this.Text22.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text22.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -107,7 +109,7 @@ namespace Reports
             this.Text22.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text22__GetValue);
             // Text23
             this.Text23 = new Stimulsoft.Report.Components.StiText();
-            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.4, 1.5, 1.2, 0.5);
             this.Text23.Name = "Text23";
             this.Text23.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text23.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -116,7 +118,7 @@ namespace Reports
             this.Text23.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text23__GetValue);
             // Text29
             this.Text29 = new Stimulsoft.Report.Components.StiText();
-            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.2, 1.5, 3.0, 0.5);
             this.Text29.Name = "Text29";
             this.Text29.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text29.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -125,7 +127,7 @@ namespace Reports
             this.Text29.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text29__GetValue);
             // Text27
             this.Text27 = new Stimulsoft.Report.Components.StiText();
-            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.6, 1.5, 3.0, 0.5);
             this.Text27.Name = "Text27";
             this.Text27.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text27.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -134,7 +136,7 @@ namespace Reports
             this.Text27.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text27__GetValue);
             // Text6
             this.Text6 = new Stimulsoft.Report.Components.StiText();
-            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.6, 0.0, 4.0, 0.5);
             this.Text6.Name = "Text6";
             this.Text6.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text6.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -143,7 +145,7 @@ namespace Reports
             this.Text6.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text6__GetValue);
             // Text2
             this.Text2 = new Stimulsoft.Report.Components.StiText();
-            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 14.6, 0.5);
             this.Text2.Name = "Text2";
             this.Text2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -152,7 +154,7 @@ namespace Reports
             this.Text2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text2__GetValue);
             // Text5
             this.Text5 = new Stimulsoft.Report.Components.StiText();
-            this.Text5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 19.6, 0.5);
+            this.Text5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 2.0, 19.6, 0.5);
             this.Text5.Name = "Text5";
             this.Text5.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text5.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -169,7 +171,7 @@ namespace Reports
             this.HeaderBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text11
             this.Text11 = new Stimulsoft.Report.Components.StiText();
-            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.8, 0.5);
+            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.0, 0.0, 1.6, 0.5);
             this.Text11.Name = "Text11";
             this.Text11.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text11.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -178,7 +180,7 @@ namespace Reports
             this.Text11.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text11__GetValue);
             // Text8
             this.Text8 = new Stimulsoft.Report.Components.StiText();
-            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.8, 0.0, 2.8, 0.5);
+            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.0, 0.0, 2.6, 0.5);
             this.Text8.Name = "Text8";
             this.Text8.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text8.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -187,7 +189,7 @@ namespace Reports
             this.Text8.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text8__GetValue);
             // Text13
             this.Text13 = new Stimulsoft.Report.Components.StiText();
-            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.6, 0.0, 2.8, 0.5);
+            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.8, 0.0, 2.6, 0.5);
             this.Text13.Name = "Text13";
             this.Text13.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text13.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -196,7 +198,7 @@ namespace Reports
             this.Text13.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text13__GetValue);
             // Text14
             this.Text14 = new Stimulsoft.Report.Components.StiText();
-            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.4, 0.0, 2.8, 0.5);
+            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 7.0, 0.5);
             this.Text14.Name = "Text14";
             this.Text14.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text14.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -205,7 +207,7 @@ namespace Reports
             this.Text14.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text14__GetValue);
             // Text18
             this.Text18 = new Stimulsoft.Report.Components.StiText();
-            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.2, 0.0, 2.8, 0.5);
+            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.6, 0.0, 2.6, 0.5);
             this.Text18.Name = "Text18";
             this.Text18.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text18.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -214,7 +216,7 @@ namespace Reports
             this.Text18.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text18__GetValue);
             // Text19
             this.Text19 = new Stimulsoft.Report.Components.StiText();
-            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.0, 0.0, 2.8, 0.5);
+            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.2, 0.0, 1.6, 0.5);
             this.Text19.Name = "Text19";
             this.Text19.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text19.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -223,7 +225,7 @@ namespace Reports
             this.Text19.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text19__GetValue);
             // Text20
             this.Text20 = new Stimulsoft.Report.Components.StiText();
-            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8, 0.0, 2.8, 0.5);
+            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.4, 0.0, 1.6, 0.5);
             this.Text20.Name = "Text20";
             this.Text20.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text20.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -241,7 +243,7 @@ namespace Reports
             this.Datasp_venEstadisticasPorVendedor.DataSourceName = "sp_venEstadisticasPorVendedor";
             // Datasp_venEstadisticasPorVendedor_codven
             this.Datasp_venEstadisticasPorVendedor_codven = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_venEstadisticasPorVendedor_codven.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Datasp_venEstadisticasPorVendedor_codven.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 1.4, 0.5);
             this.Datasp_venEstadisticasPorVendedor_codven.Name = "Datasp_venEstadisticasPorVendedor_codven";
             this.Datasp_venEstadisticasPorVendedor_codven.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_venEstadisticasPorVendedor_codven.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -250,7 +252,7 @@ namespace Reports
             this.Datasp_venEstadisticasPorVendedor_codven.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_venEstadisticasPorVendedor_codven__GetValue);
             // Datasp_venEstadisticasPorVendedor_nomven
             this.Datasp_venEstadisticasPorVendedor_nomven = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_venEstadisticasPorVendedor_nomven.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Datasp_venEstadisticasPorVendedor_nomven.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.4, 0.0, 5.6, 0.5);
             this.Datasp_venEstadisticasPorVendedor_nomven.Name = "Datasp_venEstadisticasPorVendedor_nomven";
             this.Datasp_venEstadisticasPorVendedor_nomven.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_venEstadisticasPorVendedor_nomven.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -259,7 +261,7 @@ namespace Reports
             this.Datasp_venEstadisticasPorVendedor_nomven.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_venEstadisticasPorVendedor_nomven__GetValue);
             // Text9
             this.Text9 = new Stimulsoft.Report.Components.StiText();
-            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.8, 0.0, 2.6, 0.5);
             this.Text9.Name = "Text9";
             this.Text9.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text9.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -268,7 +270,7 @@ namespace Reports
             this.Text9.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text9__GetValue);
             // Text10
             this.Text10 = new Stimulsoft.Report.Components.StiText();
-            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.0, 0.0, 1.6, 0.5);
             this.Text10.Name = "Text10";
             this.Text10.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text10.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -277,7 +279,7 @@ namespace Reports
             this.Text10.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text10__GetValue);
             // Text12
             this.Text12 = new Stimulsoft.Report.Components.StiText();
-            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.6, 0.0, 2.6, 0.5);
             this.Text12.Name = "Text12";
             this.Text12.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text12.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -286,7 +288,7 @@ namespace Reports
             this.Text12.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text12__GetValue);
             // Text15
             this.Text15 = new Stimulsoft.Report.Components.StiText();
-            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.4, 0.0, 1.6, 0.5);
             this.Text15.Name = "Text15";
             this.Text15.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text15.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -295,7 +297,7 @@ namespace Reports
             this.Text15.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text15__GetValue);
             // Text16
             this.Text16 = new Stimulsoft.Report.Components.StiText();
-            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.0, 0.0, 2.6, 0.5);
             this.Text16.Name = "Text16";
             this.Text16.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text16.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -304,7 +306,7 @@ namespace Reports
             this.Text16.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text16__GetValue);
             // Datasp_venEstadisticasPorVendedor_totped
             this.Datasp_venEstadisticasPorVendedor_totped = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_venEstadisticasPorVendedor_totped.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Datasp_venEstadisticasPorVendedor_totped.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.2, 0.0, 1.6, 0.5);
             this.Datasp_venEstadisticasPorVendedor_totped.Name = "Datasp_venEstadisticasPorVendedor_totped";
             this.Datasp_venEstadisticasPorVendedor_totped.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_venEstadisticasPorVendedor_totped.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -321,7 +323,7 @@ namespace Reports
             this.FooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text7
             this.Text7 = new Stimulsoft.Report.Components.StiText();
-            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.8, 0.5);
+            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.8, 0.0, 2.6, 0.5);
             this.Text7.Name = "Text7";
             this.Text7.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text7.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -330,7 +332,7 @@ namespace Reports
             this.Text7.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text7__GetValue);
             // Text21
             this.Text21 = new Stimulsoft.Report.Components.StiText();
-            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.8, 0.0, 2.8, 0.5);
+            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.0, 0.0, 1.6, 0.5);
             this.Text21.Name = "Text21";
             this.Text21.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text21.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -339,7 +341,7 @@ namespace Reports
             this.Text21.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text21__GetValue);
             // Text24
             this.Text24 = new Stimulsoft.Report.Components.StiText();
-            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.6, 0.0, 2.8, 0.5);
+            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.6, 0.0, 2.6, 0.5);
             this.Text24.Name = "Text24";
             this.Text24.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text24.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -348,7 +350,7 @@ namespace Reports
             this.Text24.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text24__GetValue);
             // Text25
             this.Text25 = new Stimulsoft.Report.Components.StiText();
-            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.4, 0.0, 2.8, 0.5);
+            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.4, 0.0, 1.6, 0.5);
             this.Text25.Name = "Text25";
             this.Text25.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text25.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -357,7 +359,7 @@ namespace Reports
             this.Text25.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text25__GetValue);
             // Text26
             this.Text26 = new Stimulsoft.Report.Components.StiText();
-            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.2, 0.0, 2.8, 0.5);
+            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.0, 0.0, 2.6, 0.5);
             this.Text26.Name = "Text26";
             this.Text26.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text26.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -366,7 +368,7 @@ namespace Reports
             this.Text26.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text26__GetValue);
             // Text28
             this.Text28 = new Stimulsoft.Report.Components.StiText();
-            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.0, 0.0, 2.8, 0.5);
+            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.2, 0.0, 1.6, 0.5);
             this.Text28.Name = "Text28";
             this.Text28.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text28.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -375,7 +377,7 @@ namespace Reports
             this.Text28.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text28__GetValue);
             // Text30
             this.Text30 = new Stimulsoft.Report.Components.StiText();
-            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8, 0.0, 2.8, 0.5);
+            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 7.0, 0.5);
             this.Text30.Name = "Text30";
             this.Text30.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text30.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
