@@ -6,7 +6,7 @@ namespace Reports
         /// Creates the components, bands and data sources the other parts of this class declare and
         /// subscribes their handlers. Each page lays its columns on one grid: a column's caption, its
         /// value and its sums stand at the same x and width, in the order of the data source's columns;
-        /// titles, labels beside their values and totals' labels left of their sums sit on rows of their own.
+        /// titles stand on rows of their own, each label beside or over its value, a total's label left of its sums.
         /// </summary>
         private void InitializeComponent()
         {
