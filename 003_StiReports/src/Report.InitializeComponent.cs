@@ -4,7 +4,9 @@ namespace StiReports
     {
         /// <summary>
         /// Creates the components, bands and data sources the other parts of this class declare and
-        /// subscribes their handlers; each band holds its texts left to right.
+        /// subscribes their handlers. Each page lays its columns on one grid: a column's caption, its
+        /// value and its sums stand at the same x and width, in the order of the data source's columns;
+        /// titles stand on rows of their own, each label beside or over its value, a total's label left of its sums.
         /// </summary>
         private void InitializeComponent()
         {
@@ -75,13 +77,13 @@ namespace StiReports
             // ReportTitleBand2
             // 
             this.ReportTitleBand2 = new Stimulsoft.Report.Components.StiReportTitleBand();
-            this.ReportTitleBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.8, 19.6, 1.1);
+            this.ReportTitleBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.8, 19.6, 2.5);
             this.ReportTitleBand2.Name = "ReportTitleBand2";
             this.ReportTitleBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ReportTitleBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text1
             this.Text1 = new Stimulsoft.Report.Components.StiText();
-            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 19.6, 0.5);
             this.Text1.Name = "Text1";
             this.Text1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -90,7 +92,7 @@ namespace StiReports
             this.Text1.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text1__GetValue);
             // Text18
             this.Text18 = new Stimulsoft.Report.Components.StiText();
-            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 1.0, 19.6, 0.5);
             this.Text18.Name = "Text18";
             this.Text18.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text18.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -99,7 +101,7 @@ namespace StiReports
             this.Text18.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text18__GetValue);
             // Text22
             this.Text22 = new Stimulsoft.Report.Components.StiText();
-            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 1.5, 1.2, 0.5);
             this.Text22.Name = "Text22";
             this.Text22.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text22.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -108,7 +110,7 @@ namespace StiReports
             this.Text22.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text22__GetValue);
             // Text23
             this.Text23 = new Stimulsoft.Report.Components.StiText();
-            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.4, 1.5, 1.2, 0.5);
             this.Text23.Name = "Text23";
             this.Text23.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text23.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -117,7 +119,7 @@ namespace StiReports
             this.Text23.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text23__GetValue);
             // Text24
             this.Text24 = new Stimulsoft.Report.Components.StiText();
-            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.2, 1.5, 3.0, 0.5);
             this.Text24.Name = "Text24";
             this.Text24.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text24.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -126,7 +128,7 @@ namespace StiReports
             this.Text24.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text24__GetValue);
             // Text32
             this.Text32 = new Stimulsoft.Report.Components.StiText();
-            this.Text32.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text32.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.6, 1.5, 3.0, 0.5);
             this.Text32.Name = "Text32";
             this.Text32.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text32.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -135,7 +137,7 @@ namespace StiReports
             this.Text32.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text32__GetValue);
             // Text35
             this.Text35 = new Stimulsoft.Report.Components.StiText();
-            this.Text35.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text35.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 14.6, 0.5);
             this.Text35.Name = "Text35";
             this.Text35.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text35.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -144,7 +146,7 @@ namespace StiReports
             this.Text35.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text35__GetValue);
             // Text36
             this.Text36 = new Stimulsoft.Report.Components.StiText();
-            this.Text36.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text36.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.6, 0.0, 4.0, 0.5);
             this.Text36.Name = "Text36";
             this.Text36.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text36.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -153,7 +155,7 @@ namespace StiReports
             this.Text36.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text36__GetValue);
             // Text37
             this.Text37 = new Stimulsoft.Report.Components.StiText();
-            this.Text37.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 9.8, 0.5);
+            this.Text37.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 2.0, 1.6, 0.5);
             this.Text37.Name = "Text37";
             this.Text37.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text37.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -162,7 +164,7 @@ namespace StiReports
             this.Text37.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text37__GetValue);
             // Text38
             this.Text38 = new Stimulsoft.Report.Components.StiText();
-            this.Text38.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.5, 9.8, 0.5);
+            this.Text38.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.6, 2.0, 8.0, 0.5);
             this.Text38.Name = "Text38";
             this.Text38.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text38.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -173,7 +175,7 @@ namespace StiReports
             // GroupHeaderBand1
             // 
             this.GroupHeaderBand1 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.1, 19.6, 1.1);
+            this.GroupHeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.1, 19.6, 1.6);
             this.GroupHeaderBand1.Name = "GroupHeaderBand1";
             this.GroupHeaderBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -182,7 +184,7 @@ namespace StiReports
             this.GroupHeaderBand1.EndRender += new System.EventHandler(this.GroupHeaderBand1__EndRender);
             // Text17
             this.Text17 = new Stimulsoft.Report.Components.StiText();
-            this.Text17.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text17.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.0, 0.0, 9.4, 0.5);
             this.Text17.Name = "Text17";
             this.Text17.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text17.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -191,7 +193,7 @@ namespace StiReports
             this.Text17.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text17__GetValue);
             // Text11
             this.Text11 = new Stimulsoft.Report.Components.StiText();
-            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.4, 0.5, 1.8, 0.5);
             this.Text11.Name = "Text11";
             this.Text11.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text11.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -200,7 +202,7 @@ namespace StiReports
             this.Text11.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text11__GetValue);
             // Text10
             this.Text10 = new Stimulsoft.Report.Components.StiText();
-            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 1.4, 0.5);
             this.Text10.Name = "Text10";
             this.Text10.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text10.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -209,7 +211,7 @@ namespace StiReports
             this.Text10.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text10__GetValue);
             // Text12
             this.Text12 = new Stimulsoft.Report.Components.StiText();
-            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.0, 0.5, 2.2, 0.5);
             this.Text12.Name = "Text12";
             this.Text12.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text12.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -218,7 +220,7 @@ namespace StiReports
             this.Text12.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text12__GetValue);
             // Text7
             this.Text7 = new Stimulsoft.Report.Components.StiText();
-            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.4, 1.0, 2.2, 0.5);
             this.Text7.Name = "Text7";
             this.Text7.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text7.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -227,7 +229,7 @@ namespace StiReports
             this.Text7.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text7__GetValue);
             // Text13
             this.Text13 = new Stimulsoft.Report.Components.StiText();
-            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.4, 0.5, 2.2, 0.5);
             this.Text13.Name = "Text13";
             this.Text13.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text13.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -236,7 +238,7 @@ namespace StiReports
             this.Text13.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text13__GetValue);
             // Text4
             this.Text4 = new Stimulsoft.Report.Components.StiText();
-            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.2, 0.5, 10.2, 0.5);
             this.Text4.Name = "Text4";
             this.Text4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -245,7 +247,7 @@ namespace StiReports
             this.Text4.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text4__GetValue);
             // Text2
             this.Text2 = new Stimulsoft.Report.Components.StiText();
-            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.0, 1.0, 1.6, 0.5);
             this.Text2.Name = "Text2";
             this.Text2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -254,7 +256,7 @@ namespace StiReports
             this.Text2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text2__GetValue);
             // Text9
             this.Text9 = new Stimulsoft.Report.Components.StiText();
-            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 3.27, 0.5);
+            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 1.0, 5.0, 0.5);
             this.Text9.Name = "Text9";
             this.Text9.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text9.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -263,7 +265,7 @@ namespace StiReports
             this.Text9.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text9__GetValue);
             // Text19
             this.Text19 = new Stimulsoft.Report.Components.StiText();
-            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.27, 0.5, 3.27, 0.5);
+            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.6, 1.0, 2.8, 0.5);
             this.Text19.Name = "Text19";
             this.Text19.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text19.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -272,7 +274,7 @@ namespace StiReports
             this.Text19.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text19__GetValue);
             // Text20
             this.Text20 = new Stimulsoft.Report.Components.StiText();
-            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.53, 0.5, 3.27, 0.5);
+            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.2, 0.5, 1.8, 0.5);
             this.Text20.Name = "Text20";
             this.Text20.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text20.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -281,7 +283,7 @@ namespace StiReports
             this.Text20.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text20__GetValue);
             // Text14
             this.Text14 = new Stimulsoft.Report.Components.StiText();
-            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.5, 3.27, 0.5);
+            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.6, 1.0, 2.2, 0.5);
             this.Text14.Name = "Text14";
             this.Text14.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text14.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -290,7 +292,7 @@ namespace StiReports
             this.Text14.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text14__GetValue);
             // Text21
             this.Text21 = new Stimulsoft.Report.Components.StiText();
-            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.07, 0.5, 3.27, 0.5);
+            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.4, 0.0, 8.2, 0.5);
             this.Text21.Name = "Text21";
             this.Text21.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text21.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -299,7 +301,7 @@ namespace StiReports
             this.Text21.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text21__GetValue);
             // Text8
             this.Text8 = new Stimulsoft.Report.Components.StiText();
-            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.33, 0.5, 3.27, 0.5);
+            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.0, 0.5);
             this.Text8.Name = "Text8";
             this.Text8.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text8.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -320,7 +322,7 @@ namespace StiReports
             this.Datasp_invTrazaOC_PE.Rendering += new System.EventHandler(this.Datasp_invTrazaOC_PE__Rendering);
             // Text3
             this.Text3 = new Stimulsoft.Report.Components.StiText();
-            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 1.4, 0.5);
             this.Text3.Name = "Text3";
             this.Text3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -329,7 +331,7 @@ namespace StiReports
             this.Text3.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text3__GetValue);
             // Text28
             this.Text28 = new Stimulsoft.Report.Components.StiText();
-            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.4, 0.0, 1.8, 0.5);
             this.Text28.Name = "Text28";
             this.Text28.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text28.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -338,7 +340,7 @@ namespace StiReports
             this.Text28.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text28__GetValue);
             // Text29
             this.Text29 = new Stimulsoft.Report.Components.StiText();
-            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.2, 0.0, 1.8, 0.5);
             this.Text29.Name = "Text29";
             this.Text29.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text29.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -347,7 +349,7 @@ namespace StiReports
             this.Text29.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text29__GetValue);
             // Text25
             this.Text25 = new Stimulsoft.Report.Components.StiText();
-            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.0, 0.0, 2.2, 0.5);
             this.Text25.Name = "Text25";
             this.Text25.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text25.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -358,7 +360,7 @@ namespace StiReports
             this.Text25.TextProcess += new Stimulsoft.Report.Events.StiValueEventHandler(this.Text25_ConditionsTextValue);
             // Text26
             this.Text26 = new Stimulsoft.Report.Components.StiText();
-            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.2, 0.0, 10.2, 0.5);
             this.Text26.Name = "Text26";
             this.Text26.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text26.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -367,7 +369,7 @@ namespace StiReports
             this.Text26.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text26__GetValue);
             // Text15
             this.Text15 = new Stimulsoft.Report.Components.StiText();
-            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.4, 0.0, 2.2, 0.5);
             this.Text15.Name = "Text15";
             this.Text15.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text15.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -376,7 +378,7 @@ namespace StiReports
             this.Text15.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text15__GetValue);
             // Text16
             this.Text16 = new Stimulsoft.Report.Components.StiText();
-            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 5.0, 0.5);
             this.Text16.Name = "Text16";
             this.Text16.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text16.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -385,7 +387,7 @@ namespace StiReports
             this.Text16.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text16__GetValue);
             // Text27
             this.Text27 = new Stimulsoft.Report.Components.StiText();
-            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.0, 0.5, 1.6, 0.5);
             this.Text27.Name = "Text27";
             this.Text27.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text27.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -395,7 +397,7 @@ namespace StiReports
             this.Text27.Click += new System.EventHandler(this.Text27_Click);
             // Text30
             this.Text30 = new Stimulsoft.Report.Components.StiText();
-            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 3.92, 0.5);
+            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.6, 0.5, 2.8, 0.5);
             this.Text30.Name = "Text30";
             this.Text30.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text30.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -404,7 +406,7 @@ namespace StiReports
             this.Text30.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text30__GetValue);
             // Text31
             this.Text31 = new Stimulsoft.Report.Components.StiText();
-            this.Text31.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(3.92, 0.5, 3.92, 0.5);
+            this.Text31.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.4, 0.5, 2.2, 0.5);
             this.Text31.Name = "Text31";
             this.Text31.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text31.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -413,7 +415,7 @@ namespace StiReports
             this.Text31.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text31__GetValue);
             // Text33
             this.Text33 = new Stimulsoft.Report.Components.StiText();
-            this.Text33.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.84, 0.5, 3.92, 0.5);
+            this.Text33.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.6, 0.5, 2.2, 0.5);
             this.Text33.Name = "Text33";
             this.Text33.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text33.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -422,7 +424,7 @@ namespace StiReports
             this.Text33.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text33__GetValue);
             // Text40
             this.Text40 = new Stimulsoft.Report.Components.StiText();
-            this.Text40.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.76, 0.5, 3.92, 0.5);
+            this.Text40.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.8, 0.5, 2.0, 0.5);
             this.Text40.Name = "Text40";
             this.Text40.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text40.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -431,7 +433,7 @@ namespace StiReports
             this.Text40.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text40__GetValue);
             // Text42
             this.Text42 = new Stimulsoft.Report.Components.StiText();
-            this.Text42.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.68, 0.5, 3.92, 0.5);
+            this.Text42.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.8, 0.5, 3.8, 0.5);
             this.Text42.Name = "Text42";
             this.Text42.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text42.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -442,13 +444,13 @@ namespace StiReports
             // GroupFooterBand1
             // 
             this.GroupFooterBand1 = new Stimulsoft.Report.Components.StiGroupFooterBand();
-            this.GroupFooterBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 4.7, 19.6, 0.6);
+            this.GroupFooterBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 4.7, 19.6, 1.1);
             this.GroupFooterBand1.Name = "GroupFooterBand1";
             this.GroupFooterBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupFooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text6
             this.Text6 = new Stimulsoft.Report.Components.StiText();
-            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 19.6, 0.5);
+            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.6, 0.5, 2.2, 0.5);
             this.Text6.Name = "Text6";
             this.Text6.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text6.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -459,13 +461,13 @@ namespace StiReports
             // FooterBand1
             // 
             this.FooterBand1 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 5.5, 19.6, 0.6);
+            this.FooterBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 5.5, 19.6, 1.1);
             this.FooterBand1.Name = "FooterBand1";
             this.FooterBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text34
             this.Text34 = new Stimulsoft.Report.Components.StiText();
-            this.Text34.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 19.6, 0.5);
+            this.Text34.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.6, 0.5, 2.2, 0.5);
             this.Text34.Name = "Text34";
             this.Text34.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text34.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
