@@ -4,7 +4,9 @@ namespace Reports
     {
         /// <summary>
         /// Creates the components, bands and data sources the other parts of this class declare and
-        /// subscribes their handlers; each band holds its texts left to right.
+        /// subscribes their handlers. Each page lays its columns on one grid: a column's caption, its
+        /// value and its sums stand at the same x and width, in the order of the data source's columns;
+        /// titles stand on rows of their own, each label beside or over its value, a total's label left of its sums.
         /// </summary>
         private void InitializeComponent()
         {
@@ -73,13 +75,13 @@ namespace Reports
             // ReportTitleBand1
             // 
             this.ReportTitleBand1 = new Stimulsoft.Report.Components.StiReportTitleBand();
-            this.ReportTitleBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.8, 19.6, 1.1);
+            this.ReportTitleBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.8, 19.6, 2.5);
             this.ReportTitleBand1.Name = "ReportTitleBand1";
             this.ReportTitleBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.ReportTitleBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text5
             this.Text5 = new Stimulsoft.Report.Components.StiText();
-            this.Text5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text5.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 19.6, 0.5);
             this.Text5.Name = "Text5";
             this.Text5.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text5.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -88,7 +90,7 @@ namespace Reports
             this.Text5.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text5__GetValue);
             // Text32
             this.Text32 = new Stimulsoft.Report.Components.StiText();
-            this.Text32.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text32.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 1.0, 19.6, 0.5);
             this.Text32.Name = "Text32";
             this.Text32.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text32.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -97,7 +99,7 @@ namespace Reports
             this.Text32.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text32__GetValue);
             // Text22
             this.Text22 = new Stimulsoft.Report.Components.StiText();
-            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 1.5, 1.2, 0.5);
             this.Text22.Name = "Text22";
             this.Text22.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text22.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -106,7 +108,7 @@ namespace Reports
             this.Text22.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text22__GetValue);
             // Text23
             this.Text23 = new Stimulsoft.Report.Components.StiText();
-            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.4, 1.5, 1.2, 0.5);
             this.Text23.Name = "Text23";
             this.Text23.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text23.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -115,7 +117,7 @@ namespace Reports
             this.Text23.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text23__GetValue);
             // Text29
             this.Text29 = new Stimulsoft.Report.Components.StiText();
-            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.2, 1.5, 3.0, 0.5);
             this.Text29.Name = "Text29";
             this.Text29.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text29.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -124,7 +126,7 @@ namespace Reports
             this.Text29.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text29__GetValue);
             // Text27
             this.Text27 = new Stimulsoft.Report.Components.StiText();
-            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.6, 1.5, 3.0, 0.5);
             this.Text27.Name = "Text27";
             this.Text27.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text27.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -133,7 +135,7 @@ namespace Reports
             this.Text27.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text27__GetValue);
             // Text35
             this.Text35 = new Stimulsoft.Report.Components.StiText();
-            this.Text35.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text35.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 14.6, 0.5);
             this.Text35.Name = "Text35";
             this.Text35.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text35.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -142,7 +144,7 @@ namespace Reports
             this.Text35.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text35__GetValue);
             // Text34
             this.Text34 = new Stimulsoft.Report.Components.StiText();
-            this.Text34.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text34.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.6, 0.0, 4.0, 0.5);
             this.Text34.Name = "Text34";
             this.Text34.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text34.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -151,7 +153,7 @@ namespace Reports
             this.Text34.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text34__GetValue);
             // Text28
             this.Text28 = new Stimulsoft.Report.Components.StiText();
-            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 19.6, 0.5);
+            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 2.0, 19.6, 0.5);
             this.Text28.Name = "Text28";
             this.Text28.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text28.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -172,7 +174,7 @@ namespace Reports
             this.GroupHeaderBand1.Rendering += new System.EventHandler(this.GroupHeaderBand1__Rendering);
             // Text15
             this.Text15 = new Stimulsoft.Report.Components.StiText();
-            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.2, 0.0, 8.0, 0.5);
             this.Text15.Name = "Text15";
             this.Text15.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text15.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -181,7 +183,7 @@ namespace Reports
             this.Text15.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text15__GetValue);
             // Text1
             this.Text1 = new Stimulsoft.Report.Components.StiText();
-            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 1.2, 0.5);
             this.Text1.Name = "Text1";
             this.Text1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -192,13 +194,13 @@ namespace Reports
             // HeaderBand1
             // 
             this.HeaderBand1 = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.HeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.9, 19.6, 1.1);
+            this.HeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 2.9, 19.6, 0.6);
             this.HeaderBand1.Name = "HeaderBand1";
             this.HeaderBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.HeaderBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text11
             this.Text11 = new Stimulsoft.Report.Components.StiText();
-            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.2, 0.0, 3.1, 0.5);
             this.Text11.Name = "Text11";
             this.Text11.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text11.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -207,7 +209,7 @@ namespace Reports
             this.Text11.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text11__GetValue);
             // Text4
             this.Text4 = new Stimulsoft.Report.Components.StiText();
-            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.3, 0.0, 2.2, 0.5);
             this.Text4.Name = "Text4";
             this.Text4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -216,7 +218,7 @@ namespace Reports
             this.Text4.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text4__GetValue);
             // Text19
             this.Text19 = new Stimulsoft.Report.Components.StiText();
-            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.5, 0.0, 2.1, 0.5);
             this.Text19.Name = "Text19";
             this.Text19.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text19.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -225,7 +227,7 @@ namespace Reports
             this.Text19.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text19__GetValue);
             // Text7
             this.Text7 = new Stimulsoft.Report.Components.StiText();
-            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 1.2, 0.5);
             this.Text7.Name = "Text7";
             this.Text7.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text7.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -234,7 +236,7 @@ namespace Reports
             this.Text7.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text7__GetValue);
             // Text2
             this.Text2 = new Stimulsoft.Report.Components.StiText();
-            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.5, 0.0, 2.2, 0.5);
             this.Text2.Name = "Text2";
             this.Text2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -243,7 +245,7 @@ namespace Reports
             this.Text2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text2__GetValue);
             // Text3
             this.Text3 = new Stimulsoft.Report.Components.StiText();
-            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.7, 0.0, 2.2, 0.5);
             this.Text3.Name = "Text3";
             this.Text3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -252,7 +254,7 @@ namespace Reports
             this.Text3.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text3__GetValue);
             // Text8
             this.Text8 = new Stimulsoft.Report.Components.StiText();
-            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text8.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.9, 0.0, 2.2, 0.5);
             this.Text8.Name = "Text8";
             this.Text8.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text8.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -261,7 +263,7 @@ namespace Reports
             this.Text8.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text8__GetValue);
             // Text10
             this.Text10 = new Stimulsoft.Report.Components.StiText();
-            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.3, 0.0, 2.2, 0.5);
             this.Text10.Name = "Text10";
             this.Text10.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text10.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -270,7 +272,7 @@ namespace Reports
             this.Text10.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text10__GetValue);
             // Text13
             this.Text13 = new Stimulsoft.Report.Components.StiText();
-            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 19.6, 0.5);
+            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.1, 0.0, 2.2, 0.5);
             this.Text13.Name = "Text13";
             this.Text13.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text13.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -281,7 +283,7 @@ namespace Reports
             // Datasp_cotInformeporVendedor
             // 
             this.Datasp_cotInformeporVendedor = new Stimulsoft.Report.Components.StiDataBand();
-            this.Datasp_cotInformeporVendedor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 4.2, 19.6, 1.1);
+            this.Datasp_cotInformeporVendedor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 4.2, 19.6, 0.6);
             this.Datasp_cotInformeporVendedor.Name = "Datasp_cotInformeporVendedor";
             this.Datasp_cotInformeporVendedor.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_cotInformeporVendedor.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -291,7 +293,7 @@ namespace Reports
             this.Datasp_cotInformeporVendedor.Rendering += new System.EventHandler(this.Datasp_cotInformeporVendedor__Rendering);
             // Datasp_cotInformeporVendedor_numdoc
             this.Datasp_cotInformeporVendedor_numdoc = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_cotInformeporVendedor_numdoc.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Datasp_cotInformeporVendedor_numdoc.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 1.2, 0.5);
             this.Datasp_cotInformeporVendedor_numdoc.Name = "Datasp_cotInformeporVendedor_numdoc";
             this.Datasp_cotInformeporVendedor_numdoc.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_cotInformeporVendedor_numdoc.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -300,7 +302,7 @@ namespace Reports
             this.Datasp_cotInformeporVendedor_numdoc.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_cotInformeporVendedor_numdoc__GetValue);
             // Datasp_cotInformeporVendedor_fecha_ingreso
             this.Datasp_cotInformeporVendedor_fecha_ingreso = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_cotInformeporVendedor_fecha_ingreso.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Datasp_cotInformeporVendedor_fecha_ingreso.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.2, 0.0, 3.1, 0.5);
             this.Datasp_cotInformeporVendedor_fecha_ingreso.Name = "Datasp_cotInformeporVendedor_fecha_ingreso";
             this.Datasp_cotInformeporVendedor_fecha_ingreso.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_cotInformeporVendedor_fecha_ingreso.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -309,7 +311,7 @@ namespace Reports
             this.Datasp_cotInformeporVendedor_fecha_ingreso.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_cotInformeporVendedor_fecha_ingreso__GetValue);
             // Datasp_cotInformeporVendedor_precio
             this.Datasp_cotInformeporVendedor_precio = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_cotInformeporVendedor_precio.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Datasp_cotInformeporVendedor_precio.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.3, 0.0, 2.2, 0.5);
             this.Datasp_cotInformeporVendedor_precio.Name = "Datasp_cotInformeporVendedor_precio";
             this.Datasp_cotInformeporVendedor_precio.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_cotInformeporVendedor_precio.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -318,7 +320,7 @@ namespace Reports
             this.Datasp_cotInformeporVendedor_precio.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_cotInformeporVendedor_precio__GetValue);
             // Datasp_cotInformeporVendedor_mon_exento
             this.Datasp_cotInformeporVendedor_mon_exento = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_cotInformeporVendedor_mon_exento.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Datasp_cotInformeporVendedor_mon_exento.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.5, 0.0, 2.2, 0.5);
             this.Datasp_cotInformeporVendedor_mon_exento.Name = "Datasp_cotInformeporVendedor_mon_exento";
             this.Datasp_cotInformeporVendedor_mon_exento.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_cotInformeporVendedor_mon_exento.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -327,7 +329,7 @@ namespace Reports
             this.Datasp_cotInformeporVendedor_mon_exento.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_cotInformeporVendedor_mon_exento__GetValue);
             // Datasp_cotInformeporVendedor_subtotal
             this.Datasp_cotInformeporVendedor_subtotal = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_cotInformeporVendedor_subtotal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Datasp_cotInformeporVendedor_subtotal.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.7, 0.0, 2.2, 0.5);
             this.Datasp_cotInformeporVendedor_subtotal.Name = "Datasp_cotInformeporVendedor_subtotal";
             this.Datasp_cotInformeporVendedor_subtotal.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_cotInformeporVendedor_subtotal.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -336,7 +338,7 @@ namespace Reports
             this.Datasp_cotInformeporVendedor_subtotal.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_cotInformeporVendedor_subtotal__GetValue);
             // Text6
             this.Text6 = new Stimulsoft.Report.Components.StiText();
-            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.9, 0.0, 2.2, 0.5);
             this.Text6.Name = "Text6";
             this.Text6.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text6.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -345,7 +347,7 @@ namespace Reports
             this.Text6.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text6__GetValue);
             // Text9
             this.Text9 = new Stimulsoft.Report.Components.StiText();
-            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.1, 0.0, 2.2, 0.5);
             this.Text9.Name = "Text9";
             this.Text9.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text9.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -354,7 +356,7 @@ namespace Reports
             this.Text9.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text9__GetValue);
             // Text12
             this.Text12 = new Stimulsoft.Report.Components.StiText();
-            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.3, 0.0, 2.2, 0.5);
             this.Text12.Name = "Text12";
             this.Text12.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text12.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -363,7 +365,7 @@ namespace Reports
             this.Text12.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text12__GetValue);
             // Text14
             this.Text14 = new Stimulsoft.Report.Components.StiText();
-            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.5, 19.6, 0.5);
+            this.Text14.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.5, 0.0, 2.1, 0.5);
             this.Text14.Name = "Text14";
             this.Text14.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text14.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -380,7 +382,7 @@ namespace Reports
             this.GroupFooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text16
             this.Text16 = new Stimulsoft.Report.Components.StiText();
-            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 2.45, 0.5);
+            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.3, 0.0, 2.2, 0.5);
             this.Text16.Name = "Text16";
             this.Text16.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text16.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -389,7 +391,7 @@ namespace Reports
             this.Text16.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text16__GetValue);
             // Text17
             this.Text17 = new Stimulsoft.Report.Components.StiText();
-            this.Text17.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.45, 0.0, 2.45, 0.5);
+            this.Text17.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.5, 0.0, 2.2, 0.5);
             this.Text17.Name = "Text17";
             this.Text17.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text17.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -398,7 +400,7 @@ namespace Reports
             this.Text17.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text17__GetValue);
             // Text18
             this.Text18 = new Stimulsoft.Report.Components.StiText();
-            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9, 0.0, 2.45, 0.5);
+            this.Text18.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.7, 0.0, 2.2, 0.5);
             this.Text18.Name = "Text18";
             this.Text18.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text18.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -407,7 +409,7 @@ namespace Reports
             this.Text18.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text18__GetValue);
             // Text20
             this.Text20 = new Stimulsoft.Report.Components.StiText();
-            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.35, 0.0, 2.45, 0.5);
+            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.9, 0.0, 2.2, 0.5);
             this.Text20.Name = "Text20";
             this.Text20.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text20.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -416,7 +418,7 @@ namespace Reports
             this.Text20.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text20__GetValue);
             // Text21
             this.Text21 = new Stimulsoft.Report.Components.StiText();
-            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 2.45, 0.5);
+            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.1, 0.0, 2.2, 0.5);
             this.Text21.Name = "Text21";
             this.Text21.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text21.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -425,7 +427,7 @@ namespace Reports
             this.Text21.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text21__GetValue);
             // Text24
             this.Text24 = new Stimulsoft.Report.Components.StiText();
-            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(12.25, 0.0, 2.45, 0.5);
+            this.Text24.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.3, 0.0, 2.2, 0.5);
             this.Text24.Name = "Text24";
             this.Text24.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text24.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -434,7 +436,7 @@ namespace Reports
             this.Text24.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text24__GetValue);
             // Text25
             this.Text25 = new Stimulsoft.Report.Components.StiText();
-            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.7, 0.0, 2.45, 0.5);
+            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.5, 0.0, 2.1, 0.5);
             this.Text25.Name = "Text25";
             this.Text25.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text25.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -443,7 +445,7 @@ namespace Reports
             this.Text25.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text25__GetValue);
             // Text30
             this.Text30 = new Stimulsoft.Report.Components.StiText();
-            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.15, 0.0, 2.45, 0.5);
+            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.3, 0.0, 2.2, 0.5);
             this.Text30.Name = "Text30";
             this.Text30.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text30.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -460,7 +462,7 @@ namespace Reports
             this.FooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             // Text31
             this.Text31 = new Stimulsoft.Report.Components.StiText();
-            this.Text31.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.0, 0.0, 9.8, 0.5);
+            this.Text31.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.9, 0.0, 2.2, 0.5);
             this.Text31.Name = "Text31";
             this.Text31.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text31.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -469,7 +471,7 @@ namespace Reports
             this.Text31.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text31__GetValue);
             // Text33
             this.Text33 = new Stimulsoft.Report.Components.StiText();
-            this.Text33.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.0, 9.8, 0.5);
+            this.Text33.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.7, 0.0, 2.2, 0.5);
             this.Text33.Name = "Text33";
             this.Text33.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text33.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
