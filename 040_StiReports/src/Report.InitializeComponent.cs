@@ -683,7 +683,7 @@ namespace StiReports
 
         public void InitializeComponent3()
         {
-            this.Emitidos.Margins = new Stimulsoft.Report.Components.StiMargins(1, 1, 1, 1);
+            this.Emitidos.Margins = new Stimulsoft.Report.Components.StiMargins(0.5, 0.5, 0.5, 0.5);
             this.GroupHeaderBand3.EndRender += new System.EventHandler(this.GroupHeaderBand3__EndRender);
             this.GroupHeaderBand3.Rendering += new System.EventHandler(this.GroupHeaderBand3__Rendering);
             this.GroupHeaderBand3.BeginRender += new System.EventHandler(this.GroupHeaderBand3__BeginRender);
