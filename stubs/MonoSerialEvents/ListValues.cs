@@ -6,6 +6,10 @@
 // It also shows an up-down box's value beside its arrows, as Windows does: Mono's box docks its text to fill the
 // box, under the arrows, so a value aligned right (Clientes' Plazo Pago) was drawn under them and not seen (typing
 // 30 after its unseen 0 saved 180). The patched constructor docks the arrows first, the text filling the rest.
+// And the up-down's text box selects its text when it first takes the focus with no mouse button down, as Windows'
+// text box does: Mono's up-down text box overrides OnGotFocus without TextBox's, which selects the text on the
+// first focus since the text was set, so the caret stayed before the text (Clientes' Plazo Pago, focused by Enter
+// on Forma de Pago, became 150 when 15 was typed before its 0). The patched OnGotFocus selects it there.
 using System;
 using System.ComponentModel;
 using System.Globalization;
@@ -18,7 +22,7 @@ namespace MonoSerialEvents
     {
         private static bool registered;
 
-        /// <summary>Patches ListControl.SelectedValue and the UpDownBase constructor once per process, on Mono only.</summary>
+        /// <summary>Patches ListControl.SelectedValue, the UpDownBase constructor and its text box's OnGotFocus once per process, on Mono only.</summary>
         public static void Register()
         {
             if (registered || Type.GetType("Mono.Runtime") == null)
@@ -29,9 +33,18 @@ namespace MonoSerialEvents
                 prefix: new HarmonyMethod(typeof(ListValues), nameof(Converted)));
             harmony.Patch(AccessTools.Constructor(typeof(UpDownBase)),
                 postfix: new HarmonyMethod(typeof(ListValues), nameof(BesideArrows)));
+            harmony.Patch(AccessTools.Method(AccessTools.Inner(typeof(UpDownBase), "UpDownTextBox"), "OnGotFocus"),
+                postfix: new HarmonyMethod(typeof(ListValues), nameof(SelectedOnFocus)));
         }
 
         private static void BesideArrows(Control ___spnSpinner) => ___spnSpinner.SendToBack();
+
+        private static void SelectedOnFocus(TextBox __instance, ref bool ___has_been_focused)
+        {
+            if (!___has_been_focused && Control.MouseButtons == MouseButtons.None)
+                __instance.SelectAll();
+            ___has_been_focused = true;
+        }
 
         private static void Converted(ListControl __instance, CurrencyManager ___data_manager, ref object value)
         {
