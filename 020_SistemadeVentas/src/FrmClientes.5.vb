@@ -449,12 +449,6 @@ Partial Public Class FrmClientes
         End If
     End Sub
 
-    Private Sub TxtCiudad_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles TxtCiudad.PreviewKeyDown
-        If e.KeyCode = Keys.Enter Then
-            txtFoncte1.Focus()
-        End If
-    End Sub
-
     Private Sub ButtonItem10_Click(sender As Object, e As EventArgs) Handles ButtonItem10.Click
         Genera_Grid_Extendido(0)
         FrmExportar.archivo = "Archivo_Clientes"
