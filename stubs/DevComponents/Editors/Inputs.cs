@@ -90,11 +90,14 @@ namespace DevComponents.Editors
             e.Handled = true;
         }
 
-        /// <summary>Writes the typed number again in DisplayFormat when the box is left.</summary>
-        protected override void OnLeave(EventArgs e)
+        /// <summary>
+        /// Writes the typed number again, within MinValue and MaxValue, in DisplayFormat when the box is validated:
+        /// when it is left, or when Enter clicks the form's AcceptButton with the focus left in it.
+        /// </summary>
+        protected override void OnValidating(CancelEventArgs e)
         {
             if (!string.IsNullOrWhiteSpace(Text)) ShowValue(ParsedValue());
-            base.OnLeave(e);
+            base.OnValidating(e);
         }
     }
 
