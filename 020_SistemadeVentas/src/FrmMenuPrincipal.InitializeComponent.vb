@@ -4481,7 +4481,7 @@ Partial Class FrmMenuPrincipal
         'dtpFecFinCotiPVT
         '
         Me.dtpFecFinCotiPVT.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpFecFinCotiPVT.Location = New System.Drawing.Point(405, 18)
+        Me.dtpFecFinCotiPVT.Location = New System.Drawing.Point(506, 18)
         Me.dtpFecFinCotiPVT.Name = "dtpFecFinCotiPVT"
         Me.dtpFecFinCotiPVT.Size = New System.Drawing.Size(105, 23)
         Me.dtpFecFinCotiPVT.TabIndex = 4
@@ -4489,14 +4489,14 @@ Partial Class FrmMenuPrincipal
         'dtpFecIniCotiPVT
         '
         Me.dtpFecIniCotiPVT.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpFecIniCotiPVT.Location = New System.Drawing.Point(516, 18)
+        Me.dtpFecIniCotiPVT.Location = New System.Drawing.Point(617, 18)
         Me.dtpFecIniCotiPVT.Name = "dtpFecIniCotiPVT"
         Me.dtpFecIniCotiPVT.Size = New System.Drawing.Size(105, 23)
         Me.dtpFecIniCotiPVT.TabIndex = 5
         '
         'TxtrutCotiPVT
         '
-        Me.TxtrutCotiPVT.Location = New System.Drawing.Point(627, 18)
+        Me.TxtrutCotiPVT.Location = New System.Drawing.Point(329, 45)
         Me.TxtrutCotiPVT.Name = "TxtrutCotiPVT"
         Me.TxtrutCotiPVT.Size = New System.Drawing.Size(85, 23)
         Me.TxtrutCotiPVT.TabIndex = 6
@@ -4505,7 +4505,7 @@ Partial Class FrmMenuPrincipal
         'CheckUltMesCotiPVT
         '
         Me.CheckUltMesCotiPVT.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.CheckUltMesCotiPVT.Location = New System.Drawing.Point(718, 18)
+        Me.CheckUltMesCotiPVT.Location = New System.Drawing.Point(728, 18)
         Me.CheckUltMesCotiPVT.Name = "CheckUltMesCotiPVT"
         Me.CheckUltMesCotiPVT.Size = New System.Drawing.Size(105, 23)
         Me.CheckUltMesCotiPVT.TabIndex = 7
@@ -4514,7 +4514,7 @@ Partial Class FrmMenuPrincipal
         'CheckHoyCotiPVT
         '
         Me.CheckHoyCotiPVT.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Me.CheckHoyCotiPVT.Location = New System.Drawing.Point(829, 18)
+        Me.CheckHoyCotiPVT.Location = New System.Drawing.Point(839, 18)
         Me.CheckHoyCotiPVT.Name = "CheckHoyCotiPVT"
         Me.CheckHoyCotiPVT.Size = New System.Drawing.Size(105, 23)
         Me.CheckHoyCotiPVT.TabIndex = 8
@@ -4542,7 +4542,7 @@ Partial Class FrmMenuPrincipal
         '
         Me.CmbCodSucCotiPVT.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbCodSucCotiPVT.FormattingEnabled = True
-        Me.CmbCodSucCotiPVT.Location = New System.Drawing.Point(228, 45)
+        Me.CmbCodSucCotiPVT.Location = New System.Drawing.Point(521, 45)
         Me.CmbCodSucCotiPVT.Name = "CmbCodSucCotiPVT"
         Me.CmbCodSucCotiPVT.Size = New System.Drawing.Size(150, 23)
         Me.CmbCodSucCotiPVT.TabIndex = 11
@@ -4551,7 +4551,7 @@ Partial Class FrmMenuPrincipal
         '
         Me.CmbUniNegCotiPVT.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbUniNegCotiPVT.FormattingEnabled = True
-        Me.CmbUniNegCotiPVT.Location = New System.Drawing.Point(384, 45)
+        Me.CmbUniNegCotiPVT.Location = New System.Drawing.Point(778, 45)
         Me.CmbUniNegCotiPVT.Name = "CmbUniNegCotiPVT"
         Me.CmbUniNegCotiPVT.Size = New System.Drawing.Size(150, 23)
         Me.CmbUniNegCotiPVT.TabIndex = 12
@@ -4560,7 +4560,7 @@ Partial Class FrmMenuPrincipal
         '
         Me.CmbUsuariosCotiPVT.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbUsuariosCotiPVT.FormattingEnabled = True
-        Me.CmbUsuariosCotiPVT.Location = New System.Drawing.Point(540, 45)
+        Me.CmbUsuariosCotiPVT.Location = New System.Drawing.Point(107, 72)
         Me.CmbUsuariosCotiPVT.Name = "CmbUsuariosCotiPVT"
         Me.CmbUsuariosCotiPVT.Size = New System.Drawing.Size(150, 23)
         Me.CmbUsuariosCotiPVT.TabIndex = 13
@@ -4569,22 +4569,22 @@ Partial Class FrmMenuPrincipal
         '
         Me.CmbVendedorCotiPVT.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbVendedorCotiPVT.FormattingEnabled = True
-        Me.CmbVendedorCotiPVT.Location = New System.Drawing.Point(696, 45)
+        Me.CmbVendedorCotiPVT.Location = New System.Drawing.Point(364, 72)
         Me.CmbVendedorCotiPVT.Name = "CmbVendedorCotiPVT"
         Me.CmbVendedorCotiPVT.Size = New System.Drawing.Size(150, 23)
         Me.CmbVendedorCotiPVT.TabIndex = 14
         '
         'LblFecIngCotiPVT
         '
-        Me.LblFecIngCotiPVT.Location = New System.Drawing.Point(852, 45)
+        Me.LblFecIngCotiPVT.Location = New System.Drawing.Point(405, 18)
         Me.LblFecIngCotiPVT.Name = "LblFecIngCotiPVT"
         Me.LblFecIngCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblFecIngCotiPVT.TabIndex = 15
-        Me.LblFecIngCotiPVT.Text = "Número"
+        Me.LblFecIngCotiPVT.Text = "Fecha Ingreso"
         '
         'txtNumeroCotiPVT
         '
-        Me.txtNumeroCotiPVT.Location = New System.Drawing.Point(953, 45)
+        Me.txtNumeroCotiPVT.Location = New System.Drawing.Point(621, 72)
         Me.txtNumeroCotiPVT.Name = "txtNumeroCotiPVT"
         Me.txtNumeroCotiPVT.Size = New System.Drawing.Size(85, 23)
         Me.txtNumeroCotiPVT.TabIndex = 16
@@ -4592,7 +4592,7 @@ Partial Class FrmMenuPrincipal
         '
         'LblRutCotiPVT
         '
-        Me.LblRutCotiPVT.Location = New System.Drawing.Point(6, 72)
+        Me.LblRutCotiPVT.Location = New System.Drawing.Point(228, 45)
         Me.LblRutCotiPVT.Name = "LblRutCotiPVT"
         Me.LblRutCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblRutCotiPVT.TabIndex = 17
@@ -4600,7 +4600,7 @@ Partial Class FrmMenuPrincipal
         '
         'LblSucCotiPVT
         '
-        Me.LblSucCotiPVT.Location = New System.Drawing.Point(107, 72)
+        Me.LblSucCotiPVT.Location = New System.Drawing.Point(420, 45)
         Me.LblSucCotiPVT.Name = "LblSucCotiPVT"
         Me.LblSucCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblSucCotiPVT.TabIndex = 18
@@ -4608,7 +4608,7 @@ Partial Class FrmMenuPrincipal
         '
         'LblUniNegCotiPVT
         '
-        Me.LblUniNegCotiPVT.Location = New System.Drawing.Point(208, 72)
+        Me.LblUniNegCotiPVT.Location = New System.Drawing.Point(677, 45)
         Me.LblUniNegCotiPVT.Name = "LblUniNegCotiPVT"
         Me.LblUniNegCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblUniNegCotiPVT.TabIndex = 19
@@ -4616,7 +4616,7 @@ Partial Class FrmMenuPrincipal
         '
         'LblUsuarioCotiPVT
         '
-        Me.LblUsuarioCotiPVT.Location = New System.Drawing.Point(309, 72)
+        Me.LblUsuarioCotiPVT.Location = New System.Drawing.Point(6, 72)
         Me.LblUsuarioCotiPVT.Name = "LblUsuarioCotiPVT"
         Me.LblUsuarioCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblUsuarioCotiPVT.TabIndex = 20
@@ -4624,7 +4624,7 @@ Partial Class FrmMenuPrincipal
         '
         'LblVendedorCotiPVT
         '
-        Me.LblVendedorCotiPVT.Location = New System.Drawing.Point(410, 72)
+        Me.LblVendedorCotiPVT.Location = New System.Drawing.Point(263, 72)
         Me.LblVendedorCotiPVT.Name = "LblVendedorCotiPVT"
         Me.LblVendedorCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblVendedorCotiPVT.TabIndex = 21
@@ -4632,7 +4632,7 @@ Partial Class FrmMenuPrincipal
         '
         'LblNPedCotiPVT
         '
-        Me.LblNPedCotiPVT.Location = New System.Drawing.Point(511, 72)
+        Me.LblNPedCotiPVT.Location = New System.Drawing.Point(520, 72)
         Me.LblNPedCotiPVT.Name = "LblNPedCotiPVT"
         Me.LblNPedCotiPVT.Size = New System.Drawing.Size(95, 23)
         Me.LblNPedCotiPVT.TabIndex = 22
