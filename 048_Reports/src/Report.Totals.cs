@@ -2,7 +2,9 @@
 // report totals) clears its sums when it opens (BeginRender), adds every row to them (Rendering)
 // and gives the footer texts their final value through the _GetValue_End methods of Report.cs when
 // it closes (EndRender); ReportWordsToEnd__EndRender fills the page count. Written from the Sum
-// expressions of the texts' GetValue handlers, in the form of report 050's handlers.
+// expressions of the texts' GetValue handlers, in the form of report 050's handlers. The report
+// footer's Neto (Text30) and second-row texts (Text69, Text68, Text70), whose handlers are missing
+// too, sum the column each stands under, as the group footers' texts at its x do.
 namespace Reports
 {
 	public partial class Report : Stimulsoft.Report.StiReport
@@ -121,18 +123,74 @@ namespace Reports
 			this.Text25.TextValue = "";
 			this.Text28_Sum.Init();
 			this.Text28.TextValue = "";
+			this.Text30_Sum.Init();
+			this.Text30.TextValue = "";
+			this.Text68_Sum.Init();
+			this.Text68.TextValue = "";
+			this.Text69_Sum.Init();
+			this.Text69.TextValue = "";
+			this.Text70_Sum.Init();
+			this.Text70.TextValue = "";
 		}
 
 		public void Datasp_cotInformeporVendedor__Rendering(object sender, System.EventArgs e)
 		{
 			this.Text25_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesSubTotal);
 			this.Text28_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesDescuentoGlobal);
+			this.Text30_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesNeto);
+			this.Text68_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesTotalComision);
+			this.Text69_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesComisionArticulo);
+			this.Text70_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesCantidad);
 		}
 
 		public void Datasp_cotInformeporVendedor__EndRender(object sender, System.EventArgs e)
 		{
 			this.Text25.SetText(new Stimulsoft.Report.Components.StiGetValue(this.Text25_GetValue_End));
 			this.Text28.SetText(new Stimulsoft.Report.Components.StiGetValue(this.Text28_GetValue_End));
+			this.Text30.SetText(new Stimulsoft.Report.Components.StiGetValue(this.Text30_GetValue_End));
+			this.Text68.SetText(new Stimulsoft.Report.Components.StiGetValue(this.Text68_GetValue_End));
+			this.Text69.SetText(new Stimulsoft.Report.Components.StiGetValue(this.Text69_GetValue_End));
+			this.Text70.SetText(new Stimulsoft.Report.Components.StiGetValue(this.Text70_GetValue_End));
+		}
+
+		public void Text30__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
+		{
+			e.Value = "#%#{Sum(Datasp_cotInformeporVendedor,sp_venVentasPorVendedorArticulos.DetallesNeto)}";
+			e.StoreToPrinted = true;
+		}
+		public string Text30_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
+		{
+			return string.Format("{0:N0}", (decimal)ChangeType(Text30_Sum.GetValue(), typeof(decimal), true));
+		}
+
+		public void Text68__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
+		{
+			e.Value = "#%#{Sum(Datasp_cotInformeporVendedor,sp_venVentasPorVendedorArticulos.DetallesTotalComision)}";
+			e.StoreToPrinted = true;
+		}
+		public string Text68_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
+		{
+			return string.Format("{0:N0}", (decimal)ChangeType(Text68_Sum.GetValue(), typeof(decimal), true));
+		}
+
+		public void Text69__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
+		{
+			e.Value = "#%#{Sum(Datasp_cotInformeporVendedor,sp_venVentasPorVendedorArticulos.DetallesComisionArticulo)}";
+			e.StoreToPrinted = true;
+		}
+		public string Text69_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
+		{
+			return string.Format("{0:N0}", (decimal)ChangeType(Text69_Sum.GetValue(), typeof(decimal), true));
+		}
+
+		public void Text70__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
+		{
+			e.Value = "#%#{Sum(Datasp_cotInformeporVendedor,sp_venVentasPorVendedorArticulos.DetallesCantidad)}";
+			e.StoreToPrinted = true;
+		}
+		public string Text70_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
+		{
+			return string.Format("{0:N0}", (decimal)ChangeType(Text70_Sum.GetValue(), typeof(decimal), true));
 		}
 
 		public void ReportWordsToEnd__EndRender(object sender, System.EventArgs e)

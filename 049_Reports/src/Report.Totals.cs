@@ -13,7 +13,7 @@ namespace Reports
             this.Text17_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesNeto);
             this.Text64_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesCantidad);
             this.Text3_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesTotalComision);
-            this.Text10_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.subtotal);
+            this.Text10_Sum.CalcItem(this.sp_venVentasPorVendedorArticulos.DetallesSubTotal);
         }
 
         public void GroupHeaderBand4__EndRender(object sender, System.EventArgs e)

@@ -495,14 +495,9 @@ namespace Reports
             return string.Format("{0:N0}", ((decimal)((object)(StiReport.ChangeType(this.Text3_Sum.GetValue(), typeof(decimal), true)))));
         }
         
-        /// <summary>
-        /// This reads the field "subtotal", while the subfamily, family, salesperson and final
-        /// footers sum "DetallesSubTotal". Each footer therefore shows the sum of the field it
-        /// names here.
-        /// </summary>
         public void Text10__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(GroupHeaderBand4,sp_venVentasPorVendedorArticulos.subtotal)}";
+            e.Value = "#%#{Sum(GroupHeaderBand4,sp_venVentasPorVendedorArticulos.DetallesSubTotal)}";
             e.StoreToPrinted = true;
         }
         

@@ -166,6 +166,8 @@ Public Class InformesTests
             Assert.Contains("Vendedor: 2 - PEDRO SOTO", texto)
             Assert.Contains("TOTAL FINAL", texto)
             Assert.Contains("175.000", texto)
+            ' an article's Sub-Total sums its own lines (20.000 of invoice 1001 and 25.000 of 1002), not their documents' subtotals
+            Assert.Contains("0101002 - DESTORNILLADOR PALETA 6 MM" & vbLf & "0" & vbLf & "18" & vbLf & "0" & vbLf & "45.000", texto)
         End Using
     End Sub
 
@@ -176,6 +178,8 @@ Public Class InformesTests
             Assert.Contains("DESTORNILLADOR PALETA 6 MM", texto)
             Assert.DoesNotContain("MARTILLO", texto)
             Assert.Contains("1002", texto)
+            ' TOTAL FINAL: Sub-Total, Desc. and Neto, then Comisión, T.Comisión and Cant.
+            Assert.Contains("TOTAL FINAL" & vbLf & "45.000" & vbLf & "0" & vbLf & "45.000" & vbLf & "0" & vbLf & "0" & vbLf & "18", texto)
         End Using
     End Sub
 
