@@ -530,7 +530,7 @@ namespace Reports
 
         public void Text17__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            // The company tax ID is built the same way as Text41: rutemp, " - ", digemp. The
+            // The company tax ID is built from rutemp, " - ", digemp. The
             // leading space matches the other header lines in this band.
             e.Value = " " + this.ToString(sender, sp_Registro_Sel.rutemp, true) + " - " + this.ToString(sender, sp_Registro_Sel.digemp, true);
         }
@@ -661,9 +661,7 @@ namespace Reports
 
         public void Text41__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            // The value comes from sp_Registro_Sel, the issuing company, even though it sits among
-            // the customer fields fed by sp_venImpresion_Doctos_1_6.
-            e.Value = this.ToString(sender, sp_Registro_Sel.rutemp, true) + " - " + this.ToString(sender, sp_Registro_Sel.digemp, true);
+            e.Value = this.ToString(sender, sp_venImpresion_Doctos_1_6.rutcte, true) + " - " + this.ToString(sender, sp_venImpresion_Doctos_1_6.digcte, true);
         }
 
         public void Text42__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
