@@ -10,9 +10,13 @@
 // their values. The constructor that runs it is missing too and is written here. Each page
 // prints for one tipo, as the Conditions handlers of the family (2), subfamily (3), article (4) and
 // seller voucher (6) pages say; the detail and seller pages, whose handlers are missing, take 1 and 5.
-// Their texts and groups that no handler of the other files gives a value get one here: the seller
-// page groups by seller, family, subfamily and article as the seller voucher page does, and the
-// detail page prints each document line under its family and article.
+// Their texts and groups, and the article page's description and total labels, that no handler of
+// the other files gives a value get one here: the seller page groups by seller, family, subfamily
+// and article as the seller voucher page does, and the detail page prints each document line under
+// its family and article. The bands that hold no texts take no height (DataBand5 and 6 and
+// GroupFooterBand9 and 13 can shrink), so they leave no blank row for each document line or group;
+// the article page's column header grows to the third row that its subfamily margin (Text271)
+// takes, above the article's row.
 namespace StiReports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -432,7 +436,7 @@ namespace StiReports
             this.Text49.Name = "Text49";
             this.Text49.Font = new System.Drawing.Font("Arial", 8F);
             this.GroupHeaderBand7 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.6D, 27.7D, 0.5D);
+            this.GroupHeaderBand7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.6D, 27.7D, 0D);
             this.GroupHeaderBand7.Name = "GroupHeaderBand7";
             this.GroupHeaderBand7.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand7.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -660,7 +664,7 @@ namespace StiReports
             this.Text146.Font = new System.Drawing.Font("Arial", 8F);
             this.Text146.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text146__GetValue);
             this.GroupFooterBand4 = new Stimulsoft.Report.Components.StiGroupFooterBand();
-            this.GroupFooterBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 8.1D, 27.7D, 0.5D);
+            this.GroupFooterBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 8.1D, 27.7D, 0D);
             this.GroupFooterBand4.Name = "GroupFooterBand4";
             this.GroupFooterBand4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupFooterBand4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -844,7 +848,7 @@ namespace StiReports
             this.Text401.Font = new System.Drawing.Font("Arial", 8F);
             this.Text401.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text401__GetValue);
             this.GroupHeaderBand1 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 1.9D, 27.7D, 0.5D);
+            this.GroupHeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 1.9D, 27.7D, 0D);
             this.GroupHeaderBand1.Name = "GroupHeaderBand1";
             this.GroupHeaderBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -950,7 +954,7 @@ namespace StiReports
             this.Text324.Font = new System.Drawing.Font("Arial", 8F);
             this.Text324.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text324__GetValue);
             this.DataBand1 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.3D, 27.7D, 0.5D);
+            this.DataBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.3D, 27.7D, 0D);
             this.DataBand1.Name = "DataBand1";
             this.DataBand1.DataSourceName = "sp_venMargenVentas";
             this.DataBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
@@ -1145,7 +1149,7 @@ namespace StiReports
             this.Text315.Font = new System.Drawing.Font("Arial", 8F);
             this.Text315.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text315__GetValue);
             this.GroupHeaderBand3 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.6D, 27.7D, 0.5D);
+            this.GroupHeaderBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.6D, 27.7D, 0D);
             this.GroupHeaderBand3.Name = "GroupHeaderBand3";
             this.GroupHeaderBand3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -1256,7 +1260,7 @@ namespace StiReports
             this.Text106.Font = new System.Drawing.Font("Arial", 8F);
             this.Text106.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text106__GetValue);
             this.DataBand2 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5D, 27.7D, 0.5D);
+            this.DataBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5D, 27.7D, 0D);
             this.DataBand2.Name = "DataBand2";
             this.DataBand2.DataSourceName = "sp_venMargenVentas";
             this.DataBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
@@ -1340,7 +1344,7 @@ namespace StiReports
             this.Text271.Font = new System.Drawing.Font("Arial", 8F);
             this.Text271.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text271__GetValue);
             this.DataBand3 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.49D, 27.7D, 0.5D);
+            this.DataBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.49D, 27.7D, 0D);
             this.DataBand3.Name = "DataBand3";
             this.DataBand3.DataSourceName = "sp_venMargenVentas";
             this.DataBand3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
@@ -1398,6 +1402,7 @@ namespace StiReports
             this.Text173 = new Stimulsoft.Report.Components.StiText();
             this.Text173.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.8D, 0D, 6.4D, 0.4D);
             this.Text173.Name = "Text173";
+            this.Text173.GetValue += (sender, e) => e.Value = this.sp_venMargenVentas.nomart;
             this.Text173.Font = new System.Drawing.Font("Arial", 8F);
             this.GroupFooterBand7 = new Stimulsoft.Report.Components.StiGroupFooterBand();
             this.GroupFooterBand7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 7.39D, 27.7D, 0.4D);
@@ -1407,6 +1412,7 @@ namespace StiReports
             this.Text200 = new Stimulsoft.Report.Components.StiText();
             this.Text200.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.6D, 0D, 2.6D, 0.4D);
             this.Text200.Name = "Text200";
+            this.Text200.GetValue += (sender, e) => e.Value = "Total Sub Familia";
             this.Text200.Font = new System.Drawing.Font("Arial", 8F);
             this.Text201 = new Stimulsoft.Report.Components.StiText();
             this.Text201.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.2D, 0D, 2.6D, 0.4D);
@@ -1451,6 +1457,7 @@ namespace StiReports
             this.Text208 = new Stimulsoft.Report.Components.StiText();
             this.Text208.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.6D, 0D, 2.6D, 0.4D);
             this.Text208.Name = "Text208";
+            this.Text208.GetValue += (sender, e) => e.Value = "Total Familia";
             this.Text208.Font = new System.Drawing.Font("Arial", 8F);
             this.Text209 = new Stimulsoft.Report.Components.StiText();
             this.Text209.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.2D, 0D, 2.6D, 0.4D);
@@ -1495,6 +1502,7 @@ namespace StiReports
             this.Text217 = new Stimulsoft.Report.Components.StiText();
             this.Text217.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.6D, 0D, 2.6D, 0.4D);
             this.Text217.Name = "Text217";
+            this.Text217.GetValue += (sender, e) => e.Value = "TOTAL INFORME";
             this.Text217.Font = new System.Drawing.Font("Arial", 8F);
             this.Text218 = new Stimulsoft.Report.Components.StiText();
             this.Text218.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.2D, 0D, 2.6D, 0.4D);
@@ -1993,6 +2001,9 @@ namespace StiReports
             this.InitializeComponent5();
             this.MargenArticulos.Margins = new Stimulsoft.Report.Components.StiMargins(1, 1, 1, 1);
             this.MargenVendedorVale.Margins = new Stimulsoft.Report.Components.StiMargins(1, 1, 1, 1);
+            this.DataBand5.ClientRectangle = this.DataBand6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 9.51D, 26.9D, 0D);
+            this.GroupFooterBand9.ClientRectangle = this.GroupFooterBand13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 10.87D, 26.9D, 0D);
+            this.HeaderBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 6.01D, 26.9D, 1.29D);
         }
 
         public void InitializeComponent6()
