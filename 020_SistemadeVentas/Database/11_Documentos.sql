@@ -150,7 +150,7 @@ GO
 CREATE PROCEDURE sp_venImpresion_Doctos_1_6 @coddoc int, @grudoc int, @numdoc bigint
 AS
 SELECT e.numinv, e.fecdoc, e.fecven, e.subtotal, e.descuentos, e.neto, e.iva, e.total, e.coment, e.motivo, '' AS gloser,
-    t.nomdoc, e.rutcte, c.digcte, c.nomcte, c.dircte, c.gircte, c.ciucte AS ciudad, p.descripcion AS Comuna, g.nompag,
+    t.nomdoc, e.rutcte, c.digcte, c.nomcte, c.dircte, c.gircte, c.ciudad, p.descripcion AS Comuna, g.nompag,
     e.docref1, e.fecref1, r1.nomsii AS nomdoc1, e.docref2, e.fecref2, r2.nomsii AS nomdoc2, e.docref3, e.fecref3, r3.nomsii AS nomdoc3,
     '' AS pattra, '' AS ruttra, '' AS digtra, '' AS dirdes, '' AS comdes, '' AS ciudes
 FROM venEncabezado AS e

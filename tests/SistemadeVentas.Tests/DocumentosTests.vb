@@ -253,6 +253,7 @@ Public Class DocumentosTests
             Dim textos = TextosDelVisor()
             Assert.Contains(textos, Function(t) t.Contains("FERRETERIA LOS ANDES"))
             Assert.Contains("77111222 - 6", textos)
+            Assert.Contains("SANTIAGO", textos)
             Assert.Contains(textos, Function(t) t.Contains("MARTILLO CARPINTERO"))
             Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 5 AND numinv = 1"))
         End Using
