@@ -1,6 +1,8 @@
-// Stand-in for Stimulsoft's PDF export: writes the rendered pages' fills, borders, lines and texts with PDFsharp.
+// Stand-in for Stimulsoft's PDF export: writes the rendered pages' fills, borders, lines, images and texts with PDFsharp,
+// each text in the lines, and clipped to the box, that the viewer paints it in.
 using System;
 using System.Drawing;
+using System.Drawing.Imaging;
 using System.IO;
 using PdfSharp.Drawing;
 using PdfSharp.Fonts;
@@ -12,7 +14,7 @@ namespace Stimulsoft.Report.Export
 {
     internal static class StiPdfExport
     {
-        internal static void Write(StiReport report, Stream stream)
+        internal static void Write(StiReport report, Stream stream, float scale)
         {
             if (GlobalFontSettings.FontResolver == null && Environment.OSVersion.Platform != PlatformID.Win32NT) GlobalFontSettings.FontResolver = new StiFontResolver();
             using (var document = new PdfDocument())
@@ -33,14 +35,15 @@ namespace Stimulsoft.Report.Export
                             g.DrawRectangle(new XPen(XColor.FromArgb(page.Border.Color.ToArgb()), global::System.Math.Max(0.5, page.Border.Size)),
                                 page.Margins.Left * k, page.Margins.Top * k, (page.PageWidth - page.Margins.Left - page.Margins.Right) * k,
                                 (page.PageHeight - page.Margins.Top - page.Margins.Bottom) * k);
-                        foreach (StiComponent component in page.Components) Draw(g, page, component, k);
+                        foreach (StiComponent component in page.Components) Draw(g, page, component, k, scale);
                     }
                 }
                 document.Save(stream, false);
             }
         }
 
-        private static void Draw(XGraphics g, StiPage page, StiComponent component, double k)
+        /// <summary>Draws component; its text in the lines the viewer paints it in at scale pixels a point.</summary>
+        private static void Draw(XGraphics g, StiPage page, StiComponent component, double k, float scale)
         {
             var r = component.ClientRectangle;
             var box = new XRect((page.Margins.Left + r.X) * k, (page.Margins.Top + r.Y) * k, r.Width * k, r.Height * k);
@@ -61,19 +64,36 @@ namespace Stimulsoft.Report.Export
                 if ((sides & StiBorderSides.Left) != 0) g.DrawLine(pen, box.Left, box.Top, box.Left, box.Bottom);
                 if ((sides & StiBorderSides.Right) != 0) g.DrawLine(pen, box.Right, box.Top, box.Right, box.Bottom);
             }
+            if (component is StiImage picture && picture.Image != null)
+            {
+                var png = new MemoryStream();
+                picture.Image.Save(png, ImageFormat.Png);
+                png.Position = 0;
+                g.DrawImage(XImage.FromStream(png), box);
+            }
             var text = StiPagePainter.TextOf(component);
             if (string.IsNullOrEmpty(text)) return;
-            var style = component as StiText;
-            var font = style?.Font;
-            var xfont = new XFont(font?.Name ?? "Arial", font?.SizeInPoints ?? 8,
-                (font != null && font.Bold ? XFontStyleEx.Bold : XFontStyleEx.Regular) | (font != null && font.Italic ? XFontStyleEx.Italic : XFontStyleEx.Regular));
-            var color = (style?.TextBrush as StiSolidBrush)?.Color ?? Color.Black;
-            var format = new XStringFormat();
-            var h = StiPagePainter.Horizontal(component);
-            var v = StiPagePainter.Vertical(component);
-            format.Alignment = h == StringAlignment.Center ? XStringAlignment.Center : h == StringAlignment.Far ? XStringAlignment.Far : XStringAlignment.Near;
-            format.LineAlignment = v == StringAlignment.Center ? XLineAlignment.Center : v == StringAlignment.Far ? XLineAlignment.Far : XLineAlignment.Near;
-            g.DrawString(text, xfont, new XSolidBrush(XColor.FromArgb(color.ToArgb())), box, format);
+            var color = ((component as StiText)?.TextBrush as StiSolidBrush)?.Color ?? Color.Black;
+            var brush = new XSolidBrush(XColor.FromArgb(color.ToArgb()));
+            using (var font = StiPagePainter.FontOf(component, 1f))
+            {
+                var xfont = new XFont(font.Name, font.Size, (font.Bold ? XFontStyleEx.Bold : XFontStyleEx.Regular) | (font.Italic ? XFontStyleEx.Italic : XFontStyleEx.Regular));
+                var family = font.FontFamily;
+                double ascent = family.GetCellAscent(font.Style), descent = family.GetCellDescent(font.Style);
+                // the viewer's lines, clipped to the box; PDFsharp's font is not the viewer's, so each line is fitted to its width there
+                var clip = g.Save();
+                g.IntersectClip(box);
+                foreach (var row in StiPagePainter.Lines(component, text, new RectangleF((float)box.X, (float)box.Y, (float)box.Width, (float)box.Height), scale))
+                {
+                    var width = g.MeasureString(row.Key, xfont).Width;
+                    var state = g.Save();
+                    g.TranslateTransform(row.Value.X, row.Value.Y + row.Value.Height * ascent / (ascent + descent));
+                    if (width > 0) g.ScaleTransform(row.Value.Width / width, 1);
+                    g.DrawString(row.Key, xfont, brush, 0, 0, XStringFormats.BaseLineLeft);
+                    g.Restore(state);
+                }
+                g.Restore(clip);
+            }
         }
     }
 

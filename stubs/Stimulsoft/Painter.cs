@@ -1,5 +1,6 @@
 // Stand-in for Stimulsoft's page painter: draws a rendered page (fills, borders, lines, images, texts) with GDI+
-// for the viewer and the printer.
+// for the viewer and the printer, and gives the PDF export the lines, and the report the height, GDI+ lays a text out in.
+using System.Collections.Generic;
 using System.Drawing;
 using Stimulsoft.Base.Drawing;
 using Stimulsoft.Report.BarCodes;
@@ -59,18 +60,88 @@ namespace Stimulsoft.Report
                 if (component is StiImage picture && picture.Image != null) g.DrawImage(picture.Image, box);
                 var text = TextOf(component);
                 if (string.IsNullOrEmpty(text)) continue;
-                var style = component as StiText;
-                var font = style?.Font ?? (component as StiBarCode)?.Font ?? new Font("Arial", 8f);
-                var color = (style?.TextBrush as StiSolidBrush)?.Color ?? Color.Black;
-                using (var scaled = new Font(font.FontFamily, font.SizeInPoints * scale, font.Style, GraphicsUnit.World))
+                var color = ((component as StiText)?.TextBrush as StiSolidBrush)?.Color ?? Color.Black;
+                using (var scaled = FontOf(component, scale))
                 using (var brush = new SolidBrush(color))
-                using (var format = new StringFormat { Alignment = Horizontal(component), LineAlignment = Vertical(component) })
-                {
-                    if (style?.TextOptions != null && !style.TextOptions.WordWrap) format.FormatFlags |= StringFormatFlags.NoWrap;
-                    if (!clip) format.FormatFlags |= StringFormatFlags.NoClip;
+                using (var format = FormatOf(component, clip))
                     g.DrawString(text, scaled, brush, box, format);
-                }
             }
+        }
+
+        /// <summary>The font a text component is drawn with, in graphics units for scale units a point.</summary>
+        internal static Font FontOf(StiComponent component, float scale)
+        {
+            var font = (component as StiText)?.Font ?? (component as StiBarCode)?.Font ?? new Font("Arial", 8f);
+            return new Font(font.FontFamily, font.SizeInPoints * scale, font.Style, GraphicsUnit.World);
+        }
+
+        /// <summary>A text's alignment in its box, wrapped unless its options say not, clipped to the box when clip.</summary>
+        internal static StringFormat FormatOf(StiComponent component, bool clip)
+        {
+            var format = new StringFormat { Alignment = Horizontal(component), LineAlignment = Vertical(component) };
+            var options = (component as StiText)?.TextOptions;
+            if (options != null && !options.WordWrap) format.FormatFlags |= StringFormatFlags.NoWrap;
+            if (!clip) format.FormatFlags |= StringFormatFlags.NoClip;
+            return format;
+        }
+
+        private static readonly Graphics measuring = Graphics.FromImage(new Bitmap(1, 1));
+
+        /// <summary>
+        /// The height in points of text wrapped, as Paint draws it, in a box of the component width points wide: its lines
+        /// at the font's line spacing. GDI+ rounds characters and lines to whole pixels, so that a text is some percent
+        /// wider or narrower at one scale than at another: its lines are counted a tenth narrower, to hold them at any scale.
+        /// </summary>
+        internal static float Height(StiComponent component, string text, double width)
+        {
+            int characters, lines;
+            lock (measuring)
+                using (var font = FontOf(component, 10f))
+                using (var format = FormatOf(component, false))
+                {
+                    measuring.MeasureString(text, font, new SizeF((float)(width * 0.9 * 10f), float.MaxValue), format, out characters, out lines);
+                    return lines * font.GetHeight(measuring) / 10f;
+                }
+        }
+
+        /// <summary>
+        /// The lines Paint draws text in at scale, in the component's box (in points): each line's characters and their box.
+        /// The box of a line is found from its characters': those that a line break or a wrap leaves out have none.
+        /// </summary>
+        internal static List<KeyValuePair<string, RectangleF>> Lines(StiComponent component, string text, RectangleF box, float scale)
+        {
+            var lines = new List<KeyValuePair<string, RectangleF>>();
+            int start = 0, end = -1;
+            var line = RectangleF.Empty;
+            void Add() => lines.Add(new KeyValuePair<string, RectangleF>(text.Substring(start, end - start + 1),
+                new RectangleF(line.X / scale, line.Y / scale, line.Width / scale, line.Height / scale)));
+            lock (measuring)
+                using (var font = FontOf(component, scale))
+                using (var format = FormatOf(component, false))
+                    // GDI+ measures at most 32 ranges at a time
+                    for (int first = 0; first < text.Length; first += 32)
+                    {
+                        var ranges = new CharacterRange[global::System.Math.Min(32, text.Length - first)];
+                        for (int i = 0; i < ranges.Length; i++) ranges[i] = new CharacterRange(first + i, 1);
+                        format.SetMeasurableCharacterRanges(ranges);
+                        var regions = measuring.MeasureCharacterRanges(text, font, new RectangleF(box.X * scale, box.Y * scale, box.Width * scale, box.Height * scale), format);
+                        for (int i = 0; i < regions.Length; i++)
+                        {
+                            var r = regions[i].GetBounds(measuring);
+                            regions[i].Dispose();
+                            if (r.Width <= 0) continue;
+                            if (end >= 0 && r.Y == line.Y) line = RectangleF.Union(line, r);
+                            else
+                            {
+                                if (end >= 0) Add();
+                                start = first + i;
+                                line = r;
+                            }
+                            end = first + i;
+                        }
+                    }
+            if (end >= 0) Add();
+            return lines;
         }
 
         /// <summary>The text a rendered component shows: a text's value, or a bar code's code when its label is shown.</summary>

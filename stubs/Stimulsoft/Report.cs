@@ -207,8 +207,8 @@ namespace Stimulsoft.Report
 
         /// <summary>
         /// A report loaded from a report file has no layout here (the file is not read): its pages list
-        /// the rows registered with RegData, one line a row, so that the data still reaches the viewer,
-        /// the printer and the PDF.
+        /// the rows registered with RegData, one a row wrapped within the page, so that the data still
+        /// reaches the viewer, the printer and the PDF.
         /// </summary>
         private void RenderRegisteredData()
         {
@@ -240,11 +240,17 @@ namespace Stimulsoft.Report
             cursor += 3;
         }
 
+        /// <summary>A line of text, 0.5 units high or as high as its text wraps to in width.</summary>
         private void AddLine(string text, double width, FontStyle style)
         {
-            if (cursor + 0.5 > contentHeight) NewPage();
-            current.Components.Add(new StiText { Text = text, ClientRectangle = new RectangleD(0, cursor, width, 0.5), Font = new Font("Arial", 8f, style), Page = current });
-            cursor += 0.5;
+            var line = new StiText { Text = text, Font = new Font("Arial", 8f, style) };
+            var k = StiPagePainter.PointsPerUnit(ReportUnit);
+            var height = global::System.Math.Max(0.5, StiPagePainter.Height(line, text, width * k) / k);
+            if (cursor + height > contentHeight && cursor > 0) NewPage();
+            line.ClientRectangle = new RectangleD(0, cursor, width, height);
+            line.Page = current;
+            current.Components.Add(line);
+            cursor += height;
         }
 
         private void Attach(StiContainer container)
@@ -494,11 +500,14 @@ namespace Stimulsoft.Report
         #endregion
 
         #region Output
-        public void ExportDocument(StiExportFormat format, string fileName)
+        public void ExportDocument(StiExportFormat format, string fileName) { ExportDocument(format, fileName, 96f / 72f); }
+
+        /// <summary>Exports the texts laid out as the viewer shows them at scale pixels a point (by default at its zoom of 1).</summary>
+        internal void ExportDocument(StiExportFormat format, string fileName, float scale)
         {
             if (format != StiExportFormat.Pdf) throw new NotSupportedException("Only PDF export is available: " + format);
             if (!IsRendered) Render(false);
-            using (var stream = File.Create(fileName)) Export.StiPdfExport.Write(this, stream);
+            using (var stream = File.Create(fileName)) Export.StiPdfExport.Write(this, stream, scale);
         }
 
         /// <summary>Shows the rendered report in a window with the viewer.</summary>
@@ -521,7 +530,9 @@ namespace Stimulsoft.Report
                 int next = 0;
                 document.PrintPage += (sender, e) =>
                 {
-                    StiPagePainter.Paint(e.Graphics, RenderedPages[next], 100f / 72f, new PointF(0, 0), false);
+                    // Mono's printer graphics place texts in points whatever the page unit: the page is painted in points
+                    e.Graphics.PageUnit = GraphicsUnit.Point;
+                    StiPagePainter.Paint(e.Graphics, RenderedPages[next], 1f, new PointF(0, 0), false);
                     e.HasMorePages = ++next < RenderedPages.Count;
                 };
                 if (showPrintDialog)

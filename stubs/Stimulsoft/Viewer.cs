@@ -121,7 +121,7 @@ namespace Stimulsoft.Report.Viewer
         {
             if (report == null) return;
             using (var dialog = new SaveFileDialog { Filter = "PDF (*.pdf)|*.pdf", FileName = (report.ReportName ?? "report") + ".pdf" })
-                if (dialog.ShowDialog(this) == DialogResult.OK) report.ExportDocument(StiExportFormat.Pdf, dialog.FileName);
+                if (dialog.ShowDialog(this) == DialogResult.OK) report.ExportDocument(StiExportFormat.Pdf, dialog.FileName, PixelsPerPoint);
         }
 
         private class DoubleBufferedPanel : Panel
