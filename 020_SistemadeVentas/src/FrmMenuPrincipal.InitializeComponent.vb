@@ -4481,18 +4481,18 @@ Partial Class FrmMenuPrincipal
         'dtpFecFinCotiPVT
         '
         Me.dtpFecFinCotiPVT.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpFecFinCotiPVT.Location = New System.Drawing.Point(506, 18)
+        Me.dtpFecFinCotiPVT.Location = New System.Drawing.Point(617, 18)
         Me.dtpFecFinCotiPVT.Name = "dtpFecFinCotiPVT"
         Me.dtpFecFinCotiPVT.Size = New System.Drawing.Size(105, 23)
-        Me.dtpFecFinCotiPVT.TabIndex = 4
+        Me.dtpFecFinCotiPVT.TabIndex = 5
         '
         'dtpFecIniCotiPVT
         '
         Me.dtpFecIniCotiPVT.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpFecIniCotiPVT.Location = New System.Drawing.Point(617, 18)
+        Me.dtpFecIniCotiPVT.Location = New System.Drawing.Point(506, 18)
         Me.dtpFecIniCotiPVT.Name = "dtpFecIniCotiPVT"
         Me.dtpFecIniCotiPVT.Size = New System.Drawing.Size(105, 23)
-        Me.dtpFecIniCotiPVT.TabIndex = 5
+        Me.dtpFecIniCotiPVT.TabIndex = 4
         '
         'TxtrutCotiPVT
         '
