@@ -11,7 +11,7 @@ Namespace My
             MonoSerialEvents.FormFinalizer.Register() ' a dialog collected undisposed leaves its owner and the forms it owns alone under Mono too, as on Windows
             MonoSerialEvents.ListValues.Register() ' a combo's SelectedValue finds its row by the column's type, and an up-down box shows its value beside its arrows and selects it when it first takes the focus, under Mono too
             MonoSerialEvents.FormFocus.Register() ' a closed dialog gives the keyboard back to the form it came from, a control takes it only on a shown window, and the keys that SendKeys sends reach the focused control, under Mono too, as on Windows
-            MonoSerialEvents.FormKeys.Register() ' a control disabled while it has the focus passes it on, and Enter in a box clicks the form's AcceptButton with the focus left in the box, under Mono too, as on Windows
+            MonoSerialEvents.FormKeys.Register() ' a control disabled while it has the focus passes it on, and Enter in a box clicks the form's AcceptButton with the focus left in the box, and a letter that names no button of a message box does nothing, under Mono too, as on Windows
             MonoIcons.AssociatedIcons.Register() ' the add-on buttons' icons under Mono
         End Sub
 
