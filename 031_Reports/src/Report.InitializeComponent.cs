@@ -5,6 +5,8 @@
 // page lays its columns on one grid: a caption, its value and its sums at the same x and width
 // (the book's lines in two rows: the document, then its amounts), a section title on its own row
 // above its captions, and each label beside its value.
+// The bands that hold no texts (GroupHeaderBand2, DataBand1) take no height, so they leave no
+// blank row for each group or line.
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -519,7 +521,7 @@ namespace Reports
             this.Text86.Font = new System.Drawing.Font("Arial", 8F);
             this.Text86.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text86__GetValue);
             this.GroupHeaderBand2 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.1D, 19D, 0.5D);
+            this.GroupHeaderBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.1D, 19D, 0D);
             this.GroupHeaderBand2.Name = "GroupHeaderBand2";
             this.GroupHeaderBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -528,7 +530,7 @@ namespace Reports
             this.GroupHeaderBand2.EndRender += new System.EventHandler(this.GroupHeaderBand2__EndRender);
             this.GroupHeaderBand2.Rendering += new System.EventHandler(this.GroupHeaderBand2__Rendering);
             this.DataBand1 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.8D, 19D, 0.5D);
+            this.DataBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.8D, 19D, 0D);
             this.DataBand1.Name = "DataBand1";
             this.DataBand1.DataSourceName = "sp_venLibro_Venta";
             this.DataBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);

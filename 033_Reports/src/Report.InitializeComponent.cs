@@ -6,6 +6,8 @@
 // columns on the grid of the totals that InitializeComponent2 places: each article's values under
 // their two-row captions (as report 032 places the same captions), the title's labels beside their
 // values.
+// The bands that hold no texts (GroupHeaderBand9, DataBand3) take no height, so they leave no
+// blank row for each article.
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -170,7 +172,7 @@ namespace Reports
             this.Text172.Font = new System.Drawing.Font("Arial", 8F);
             this.Text172.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text172__GetValue);
             this.GroupHeaderBand9 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.8D, 27.7D, 0.5D);
+            this.GroupHeaderBand9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.8D, 27.7D, 0D);
             this.GroupHeaderBand9.Name = "GroupHeaderBand9";
             this.GroupHeaderBand9.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand9.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -276,7 +278,7 @@ namespace Reports
             this.Text271.Font = new System.Drawing.Font("Arial", 8F);
             this.Text271.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text271__GetValue);
             this.DataBand3 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.2D, 27.7D, 0.5D);
+            this.DataBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.2D, 27.7D, 0D);
             this.DataBand3.Name = "DataBand3";
             this.DataBand3.DataSourceName = "sp_venMargenVentas";
             this.DataBand3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);

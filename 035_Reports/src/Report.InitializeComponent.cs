@@ -5,6 +5,7 @@
 // are not known, so each section's title stands on its own row above its captions, a column's
 // caption, value and total at one x and width, each label beside its value, and the page's own
 // texts (page number, time of issue) on the last row of the page.
+// FooterBand2, which holds no texts, takes no height, so it leaves no blank row.
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -231,7 +232,7 @@ namespace Reports
             this.Text38.Font = new System.Drawing.Font("Arial", 8F);
             this.Text38.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text38__GetValue);
             this.FooterBand2 = new Stimulsoft.Report.Components.StiFooterBand();
-            this.FooterBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 6.2D, 19D, 0.5D);
+            this.FooterBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 6.2D, 19D, 0D);
             this.FooterBand2.Name = "FooterBand2";
             this.FooterBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.FooterBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);

@@ -6,6 +6,8 @@
 // sums at the same x and width (in the detail pages a second row holds Tipo, Cliente and the RUT),
 // the totals' labels left of their sums, the title bands on three rows. The report name follows
 // the folder's data-source file (Report_GEN_10_ventasAnalisis.cs).
+// The bands that hold no texts (GroupHeaderBand2, 4, DataBand2, 3) take no height, so they leave
+// no blank row for each group or line.
 namespace StiReports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -178,7 +180,7 @@ namespace StiReports
             this.Text14.Font = new System.Drawing.Font("Arial", 8F);
             this.Text14.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text14__GetValue);
             this.GroupHeaderBand2 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.6D, 19D, 0.5D);
+            this.GroupHeaderBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.6D, 19D, 0D);
             this.GroupHeaderBand2.Name = "GroupHeaderBand2";
             this.GroupHeaderBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -212,7 +214,7 @@ namespace StiReports
             this.Text109.Font = new System.Drawing.Font("Arial", 8F);
             this.Text109.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text109__GetValue);
             this.DataBand2 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4D, 19D, 0.5D);
+            this.DataBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4D, 19D, 0D);
             this.DataBand2.Name = "DataBand2";
             this.DataBand2.DataSourceName = "sp_venEstadistica_Analisis";
             this.DataBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
@@ -973,7 +975,7 @@ namespace StiReports
             this.Text148.Font = new System.Drawing.Font("Arial", 8F);
             this.Text148.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text148__GetValue);
             this.GroupHeaderBand4 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.3D, 19D, 0.5D);
+            this.GroupHeaderBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.3D, 19D, 0D);
             this.GroupHeaderBand4.Name = "GroupHeaderBand4";
             this.GroupHeaderBand4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -1007,7 +1009,7 @@ namespace StiReports
             this.Text45.Font = new System.Drawing.Font("Arial", 8F);
             this.Text45.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text45__GetValue);
             this.DataBand3 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.7D, 19D, 0.5D);
+            this.DataBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.7D, 19D, 0D);
             this.DataBand3.Name = "DataBand3";
             this.DataBand3.DataSourceName = "sp_venEstadistica_Analisis";
             this.DataBand3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);

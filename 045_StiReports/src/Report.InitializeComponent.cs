@@ -8,6 +8,8 @@
 // their sums, the summary pages' headers on three rows; the other texts stand side by side. Every
 // data band reads the report's one row source, sp_venEstadistica_Analisis. The report name follows
 // the sibling report 044 (ventasAnalisis) and this report's title (sales analysis by article).
+// The bands that hold no texts (GroupHeaderBand2, 7, 10, 11, GroupFooterBand1, DataBand1, 2, 4)
+// take no height, so they leave no blank row for each group or line.
 namespace StiReports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -237,7 +239,7 @@ namespace StiReports
             this.Text39.Font = new System.Drawing.Font("Arial", 8F);
             this.Text39.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text39__GetValue);
             this.GroupHeaderBand11 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 1.9D, 19D, 0.5D);
+            this.GroupHeaderBand11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 1.9D, 19D, 0D);
             this.GroupHeaderBand11.Name = "GroupHeaderBand11";
             this.GroupHeaderBand11.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand11.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -288,7 +290,7 @@ namespace StiReports
             this.Text165.Font = new System.Drawing.Font("Arial", 8F);
             this.Text165.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text165__GetValue);
             this.DataBand2 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.3D, 19D, 0.5D);
+            this.DataBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.3D, 19D, 0D);
             this.DataBand2.Name = "DataBand2";
             this.DataBand2.DataSourceName = "sp_venEstadistica_Analisis";
             this.DataBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
@@ -469,13 +471,13 @@ namespace StiReports
             this.Text18.Font = new System.Drawing.Font("Arial", 8F);
             this.Text18.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text18__GetValue);
             this.GroupHeaderBand2 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.6D, 19D, 0.5D);
+            this.GroupHeaderBand2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.6D, 19D, 0D);
             this.GroupHeaderBand2.Name = "GroupHeaderBand2";
             this.GroupHeaderBand2.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand2.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.GroupHeaderBand2.GetValue += new Stimulsoft.Report.Events.StiValueEventHandler(this.GroupHeaderBand2__GetValue);
             this.GroupHeaderBand7 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.3D, 19D, 0.5D);
+            this.GroupHeaderBand7.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.3D, 19D, 0D);
             this.GroupHeaderBand7.Name = "GroupHeaderBand7";
             this.GroupHeaderBand7.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand7.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -526,13 +528,13 @@ namespace StiReports
             this.Text149.Font = new System.Drawing.Font("Arial", 8F);
             this.Text149.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text149__GetValue);
             this.DataBand1 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.7D, 19D, 0.5D);
+            this.DataBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.7D, 19D, 0D);
             this.DataBand1.Name = "DataBand1";
             this.DataBand1.DataSourceName = "sp_venEstadistica_Analisis";
             this.DataBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.DataBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.GroupFooterBand1 = new Stimulsoft.Report.Components.StiGroupFooterBand();
-            this.GroupFooterBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.4D, 19D, 0.5D);
+            this.GroupFooterBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.4D, 19D, 0D);
             this.GroupFooterBand1.Name = "GroupFooterBand1";
             this.GroupFooterBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupFooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -734,7 +736,7 @@ namespace StiReports
             this.Text135.Name = "Text135";
             this.Text135.Font = new System.Drawing.Font("Arial", 8F);
             this.GroupHeaderBand10 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.3D, 19D, 0.5D);
+            this.GroupHeaderBand10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.3D, 19D, 0D);
             this.GroupHeaderBand10.Name = "GroupHeaderBand10";
             this.GroupHeaderBand10.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand10.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -776,7 +778,7 @@ namespace StiReports
             this.Text138.Name = "Text138";
             this.Text138.Font = new System.Drawing.Font("Arial", 8F);
             this.DataBand4 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.7D, 19D, 0.5D);
+            this.DataBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.7D, 19D, 0D);
             this.DataBand4.Name = "DataBand4";
             this.DataBand4.DataSourceName = "sp_venEstadistica_Analisis";
             this.DataBand4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);

@@ -7,6 +7,8 @@
 // row, the article and its commission and quantity on a second; each total's label left of its
 // sums, each group's label beside its value. The report name follows its title and grouping (sales
 // by seller, family, subfamily and article, with each document's line).
+// The article's group header and footer (GroupHeaderBand4, GroupFooterBand4) hold no texts and
+// take no height, so they leave no blank row around each article.
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -172,7 +174,7 @@ namespace Reports
             this.Text39.Font = new System.Drawing.Font("Arial", 8F);
             this.Text39.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text39__GetValue);
             this.GroupHeaderBand4 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.5D, 19D, 0.5D);
+            this.GroupHeaderBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.5D, 19D, 0D);
             this.GroupHeaderBand4.Name = "GroupHeaderBand4";
             this.GroupHeaderBand4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -312,7 +314,7 @@ namespace Reports
             this.Text64.Font = new System.Drawing.Font("Arial", 8F);
             this.Text64.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text64__GetValue);
             this.GroupFooterBand4 = new Stimulsoft.Report.Components.StiGroupFooterBand();
-            this.GroupFooterBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 6.6D, 19D, 0.5D);
+            this.GroupFooterBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 6.6D, 19D, 0D);
             this.GroupFooterBand4.Name = "GroupFooterBand4";
             this.GroupFooterBand4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupFooterBand4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);

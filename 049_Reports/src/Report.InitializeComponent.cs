@@ -6,6 +6,8 @@
 // 050's report footer places its totals, a column's caption, the article's value and the sums of
 // each group and of the report at the same x and width; each total's label in the article's slot.
 // The report name follows its title and grouping (sales by seller, family, subfamily and article).
+// The bands that hold no texts (GroupHeaderBand4, Datasp_cotInformeporVendedor) take no height,
+// so they leave no blank row for each article or document line.
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -157,7 +159,7 @@ namespace Reports
             this.Text9.Font = new System.Drawing.Font("Arial", 8F);
             this.Text9.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text9__GetValue);
             this.GroupHeaderBand4 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.5D, 19D, 0.5D);
+            this.GroupHeaderBand4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 3.5D, 19D, 0D);
             this.GroupHeaderBand4.Name = "GroupHeaderBand4";
             this.GroupHeaderBand4.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand4.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -206,7 +208,7 @@ namespace Reports
             this.Text2.Font = new System.Drawing.Font("Arial", 8F);
             this.Text2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text2__GetValue);
             this.Datasp_cotInformeporVendedor = new Stimulsoft.Report.Components.StiDataBand();
-            this.Datasp_cotInformeporVendedor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.9D, 19D, 0.5D);
+            this.Datasp_cotInformeporVendedor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.9D, 19D, 0D);
             this.Datasp_cotInformeporVendedor.Name = "Datasp_cotInformeporVendedor";
             this.Datasp_cotInformeporVendedor.DataSourceName = "sp_venVentasPorVendedorArticulos";
             this.Datasp_cotInformeporVendedor.DataSourceName = "sp_venVentasPorVendedorArticulos";

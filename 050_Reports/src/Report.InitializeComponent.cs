@@ -7,6 +7,8 @@
 // Neto between), a column's caption and its sums at the same x and width, the subfamily's name and
 // each total's label in the slot left of them. The report name follows its title and grouping
 // (sales by seller, family and subfamily).
+// The bands that hold no texts (GroupHeaderBand3, Datasp_cotInformeporVendedor) take no height,
+// so they leave no blank row for each subfamily or line.
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -132,7 +134,7 @@ namespace Reports
             this.Text33.Font = new System.Drawing.Font("Arial", 8F);
             this.Text33.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text33__GetValue);
             this.GroupHeaderBand3 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.8D, 27.7D, 0.5D);
+            this.GroupHeaderBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.8D, 27.7D, 0D);
             this.GroupHeaderBand3.Name = "GroupHeaderBand3";
             this.GroupHeaderBand3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -173,7 +175,7 @@ namespace Reports
             this.Text2.Font = new System.Drawing.Font("Arial", 8F);
             this.Text2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text2__GetValue);
             this.Datasp_cotInformeporVendedor = new Stimulsoft.Report.Components.StiDataBand();
-            this.Datasp_cotInformeporVendedor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.2D, 27.7D, 0.5D);
+            this.Datasp_cotInformeporVendedor.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 4.2D, 27.7D, 0D);
             this.Datasp_cotInformeporVendedor.Name = "Datasp_cotInformeporVendedor";
             this.Datasp_cotInformeporVendedor.DataSourceName = "sp_venVentasPorVendedorArticulos";
             this.Datasp_cotInformeporVendedor.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
