@@ -40,6 +40,38 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub Nuevo_TrasElDialogoDeUnaLinea_LaGrillaVaciaTomaLasLineasDelSiguiente()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Dim grilla = Campo(frm, "DgvDetalle")
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            frm.AgregarArticulo("0101001", 2D)
+            frm.AgregarArticulo("0101002", 4D)
+            ' a double click on the second line's quantity: its second click opens the cell's edit, then the line's dialog
+            grilla.CurrentCell = grilla.Rows(1).Cells("cantidad")
+            grilla.BeginEdit(True)
+            frm.GetType().GetMethod("DgvDetalle_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.DataGridViewCellEventArgs(grilla.CurrentCell.ColumnIndex, 1)})
+            Campo(frm, "txtNuminv").Text = "1004"
+            Assert.True(frm.Grabar())
+
+            frm.NuevoDocumento()
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            frm.AgregarArticulo("0101002", 1D)
+            frm.AgregarArticulo("0101001", 3D)
+            ' the new lines shown, the current cell moved over them as Tab does
+            grilla.CurrentCell = grilla.Rows(0).Cells("cantidad")
+            grilla.CurrentCell = grilla.Rows(1).Cells("cantidad")
+            Campo(frm, "txtNuminv").Text = "1005"
+            Assert.True(frm.Grabar())
+            ' each document with its own two lines (count and quantities)
+            Assert.Equal("2|6", Valor(bd, "SELECT CAST(COUNT(*) AS varchar) + '|' + CAST(CAST(SUM(cantidad) AS int) AS varchar) FROM venDetalle WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1004"))
+            Assert.Equal("2|4", Valor(bd, "SELECT CAST(COUNT(*) AS varchar) + '|' + CAST(CAST(SUM(cantidad) AS int) AS varchar) FROM venDetalle WHERE grudoc = 10 AND coddoc = 1 AND numinv = 1005"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DocumentoAbiertoDesdeLaGrilla_MuestraClienteLineasYTotales()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' As MP.16 abrirDocumento opens it: Tag (group type, coddoc, folio) and the group.
