@@ -167,7 +167,7 @@ namespace Reports
             this.Text2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text2__GetValue);
             // Text65
             this.Text65 = new Stimulsoft.Report.Components.StiText();
-            this.Text65.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.8, 1.0, 1.1, 0.5);
+            this.Text65.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 1.0, 3.1, 0.5);
             this.Text65.Name = "Text65";
             this.Text65.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Text65.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -290,7 +290,7 @@ namespace Reports
             this.Datasp_venComisionesVendedor_totneto.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_venComisionesVendedor_totneto__GetValue);
             // Datasp_venComisionesVendedor_tramo
             this.Datasp_venComisionesVendedor_tramo = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_venComisionesVendedor_tramo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.8, 0.5, 1.1, 0.5);
+            this.Datasp_venComisionesVendedor_tramo.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(9.8, 0.5, 3.1, 0.5);
             this.Datasp_venComisionesVendedor_tramo.Name = "Datasp_venComisionesVendedor_tramo";
             this.Datasp_venComisionesVendedor_tramo.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.Datasp_venComisionesVendedor_tramo.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);

@@ -3,9 +3,12 @@
 // finish, subscribes each handler of the other files to its component, and then runs
 // InitializeComponent4. Written from the declared fields and handlers; the original positions of
 // the components that InitializeComponent4 does not place are not known, so each page lays its
-// columns on one grid: a caption, its value and its sums at the same x and width, the sums at the
-// x that InitializeComponent4 gives the pending page's totals, and each label of the title and
-// group header beside its value.
+// columns on one grid: a caption, its value and its sums at the same x and width, the Cant. sums at
+// the x that InitializeComponent4 gives the pending page's totals, and each label of the title and
+// group header beside its value. Precio is 1.8 cm wide, so that a price of five digits and four
+// decimals prints whole and apart from Precio Total, which starts 0.4 cm further right and ends
+// where the pending page's right-aligned totals end (they are set to its x after
+// InitializeComponent4).
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -212,12 +215,12 @@ namespace Reports
             this.Text18.Font = new System.Drawing.Font("Arial", 8F);
             this.Text18.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text18__GetValue);
             this.Text20 = new Stimulsoft.Report.Components.StiText();
-            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.4D, 0.5D);
+            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.8D, 0.5D);
             this.Text20.Name = "Text20";
             this.Text20.Font = new System.Drawing.Font("Arial", 8F);
             this.Text20.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text20__GetValue);
             this.Text22 = new Stimulsoft.Report.Components.StiText();
-            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text22.Name = "Text22";
             this.Text22.Font = new System.Drawing.Font("Arial", 8F);
             this.Text22.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text22__GetValue);
@@ -263,12 +266,12 @@ namespace Reports
             this.Text19.Font = new System.Drawing.Font("Arial", 8F);
             this.Text19.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text19__GetValue);
             this.Text21 = new Stimulsoft.Report.Components.StiText();
-            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.4D, 0.5D);
+            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.8D, 0.5D);
             this.Text21.Name = "Text21";
             this.Text21.Font = new System.Drawing.Font("Arial", 8F);
             this.Text21.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text21__GetValue);
             this.Text23 = new Stimulsoft.Report.Components.StiText();
-            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text23.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text23.Name = "Text23";
             this.Text23.Font = new System.Drawing.Font("Arial", 8F);
             this.Text23.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text23__GetValue);
@@ -308,7 +311,7 @@ namespace Reports
             this.Text112.Font = new System.Drawing.Font("Arial", 8F);
             this.Text112.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text112__GetValue);
             this.Text113 = new Stimulsoft.Report.Components.StiText();
-            this.Text113.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text113.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text113.Name = "Text113";
             this.Text113.Font = new System.Drawing.Font("Arial", 8F);
             this.Text113.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text113__GetValue);
@@ -332,7 +335,7 @@ namespace Reports
             this.Text98.Font = new System.Drawing.Font("Arial", 8F);
             this.Text98.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text98__GetValue);
             this.Text99 = new Stimulsoft.Report.Components.StiText();
-            this.Text99.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text99.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text99.Name = "Text99";
             this.Text99.Font = new System.Drawing.Font("Arial", 8F);
             this.Text99.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text99__GetValue);
@@ -506,12 +509,12 @@ namespace Reports
             this.Text123.Font = new System.Drawing.Font("Arial", 8F);
             this.Text123.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text123__GetValue);
             this.Text124 = new Stimulsoft.Report.Components.StiText();
-            this.Text124.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.4D, 0.5D);
+            this.Text124.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.8D, 0.5D);
             this.Text124.Name = "Text124";
             this.Text124.Font = new System.Drawing.Font("Arial", 8F);
             this.Text124.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text124__GetValue);
             this.Text125 = new Stimulsoft.Report.Components.StiText();
-            this.Text125.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text125.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text125.Name = "Text125";
             this.Text125.Font = new System.Drawing.Font("Arial", 8F);
             this.Text125.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text125__GetValue);
@@ -557,12 +560,12 @@ namespace Reports
             this.Text133.Font = new System.Drawing.Font("Arial", 8F);
             this.Text133.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text133__GetValue);
             this.Text134 = new Stimulsoft.Report.Components.StiText();
-            this.Text134.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.4D, 0.5D);
+            this.Text134.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.8D, 0.5D);
             this.Text134.Name = "Text134";
             this.Text134.Font = new System.Drawing.Font("Arial", 8F);
             this.Text134.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text134__GetValue);
             this.Text135 = new Stimulsoft.Report.Components.StiText();
-            this.Text135.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text135.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text135.Name = "Text135";
             this.Text135.Font = new System.Drawing.Font("Arial", 8F);
             this.Text135.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text135__GetValue);
@@ -602,7 +605,7 @@ namespace Reports
             this.Text140.Font = new System.Drawing.Font("Arial", 8F);
             this.Text140.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text140__GetValue);
             this.Text141 = new Stimulsoft.Report.Components.StiText();
-            this.Text141.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text141.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text141.Name = "Text141";
             this.Text141.Font = new System.Drawing.Font("Arial", 8F);
             this.Text141.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text141__GetValue);
@@ -626,7 +629,7 @@ namespace Reports
             this.Text143.Font = new System.Drawing.Font("Arial", 8F);
             this.Text143.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text143__GetValue);
             this.Text144 = new Stimulsoft.Report.Components.StiText();
-            this.Text144.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text144.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text144.Name = "Text144";
             this.Text144.Font = new System.Drawing.Font("Arial", 8F);
             this.Text144.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text144__GetValue);
@@ -805,12 +808,12 @@ namespace Reports
             this.Text71.Font = new System.Drawing.Font("Arial", 8F);
             this.Text71.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text71__GetValue);
             this.Text72 = new Stimulsoft.Report.Components.StiText();
-            this.Text72.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.4D, 0.5D);
+            this.Text72.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.8D, 0.5D);
             this.Text72.Name = "Text72";
             this.Text72.Font = new System.Drawing.Font("Arial", 8F);
             this.Text72.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text72__GetValue);
             this.Text73 = new Stimulsoft.Report.Components.StiText();
-            this.Text73.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text73.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text73.Name = "Text73";
             this.Text73.Font = new System.Drawing.Font("Arial", 8F);
             this.Text73.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text73__GetValue);
@@ -857,12 +860,12 @@ namespace Reports
             this.Text82.Font = new System.Drawing.Font("Arial", 8F);
             this.Text82.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text82__GetValue);
             this.Text84 = new Stimulsoft.Report.Components.StiText();
-            this.Text84.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.4D, 0.5D);
+            this.Text84.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(23.2D, 0D, 1.8D, 0.5D);
             this.Text84.Name = "Text84";
             this.Text84.Font = new System.Drawing.Font("Arial", 8F);
             this.Text84.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text84__GetValue);
             this.Text86 = new Stimulsoft.Report.Components.StiText();
-            this.Text86.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(24.6D, 0D, 3D, 0.5D);
+            this.Text86.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.5D);
             this.Text86.Name = "Text86";
             this.Text86.Font = new System.Drawing.Font("Arial", 8F);
             this.Text86.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text86__GetValue);
@@ -887,6 +890,8 @@ namespace Reports
             this.CotizacionesCerradas_Watermark = new Stimulsoft.Report.Components.StiWatermark();
             this.CotizacionesAbiertas_Watermark = new Stimulsoft.Report.Components.StiWatermark();
             this.InitializeComponent4();
+            this.Text108.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.4D);
+            this.Text103.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0.2D, 2.6D, 0.4D);
         }
     }
 }

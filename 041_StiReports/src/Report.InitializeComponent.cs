@@ -219,7 +219,7 @@ namespace StiReports
             this.Text74.Font = new System.Drawing.Font("Arial", 8F);
             this.Text74.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text74__GetValue);
             this.Text76 = new Stimulsoft.Report.Components.StiText();
-            this.Text76.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.5D, 0D, 1.4D, 0.8D);
+            this.Text76.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.7D, 0D, 1.2D, 0.8D);
             this.Text76.Name = "Text76";
             this.Text76.Font = new System.Drawing.Font("Arial", 8F);
             this.Text76.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text76__GetValue);
@@ -234,7 +234,7 @@ namespace StiReports
             this.Text78.Font = new System.Drawing.Font("Arial", 8F);
             this.Text78.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text78__GetValue);
             this.Text79 = new Stimulsoft.Report.Components.StiText();
-            this.Text79.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9D, 0D, 1.3D, 0.8D);
+            this.Text79.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.6D, 0D, 1.8D, 0.8D);
             this.Text79.Name = "Text79";
             this.Text79.Font = new System.Drawing.Font("Arial", 8F);
             this.Text79.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text79__GetValue);
@@ -249,7 +249,7 @@ namespace StiReports
             this.Text82.Font = new System.Drawing.Font("Arial", 8F);
             this.Text82.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text82__GetValue);
             this.Text75 = new Stimulsoft.Report.Components.StiText();
-            this.Text75.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.2D, 0D, 1.3D, 0.8D);
+            this.Text75.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.4D, 0D, 1.3D, 0.8D);
             this.Text75.Name = "Text75";
             this.Text75.Font = new System.Drawing.Font("Arial", 8F);
             this.Text75.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text75__GetValue);
@@ -259,7 +259,7 @@ namespace StiReports
             this.Text84.Font = new System.Drawing.Font("Arial", 8F);
             this.Text84.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text84__GetValue);
             this.Text102 = new Stimulsoft.Report.Components.StiText();
-            this.Text102.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1D, 0D, 3.9D, 0.8D);
+            this.Text102.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1D, 0D, 3.6D, 0.8D);
             this.Text102.Name = "Text102";
             this.Text102.Font = new System.Drawing.Font("Arial", 8F);
             this.Text102.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text102__GetValue);
@@ -285,12 +285,12 @@ namespace StiReports
             this.Text85.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text85__GetValue);
             this.Text85.GetToolTip += new Stimulsoft.Report.Events.StiValueEventHandler(this.Text85__GetToolTip);
             this.Text86 = new Stimulsoft.Report.Components.StiText();
-            this.Text86.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.9D, 0D, 1.3D, 0.5D);
+            this.Text86.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(4.6D, 0D, 1.8D, 0.5D);
             this.Text86.Name = "Text86";
             this.Text86.Font = new System.Drawing.Font("Arial", 8F);
             this.Text86.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text86__GetValue);
             this.Text103 = new Stimulsoft.Report.Components.StiText();
-            this.Text103.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.5D, 0D, 1.4D, 0.5D);
+            this.Text103.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7.7D, 0D, 1.2D, 0.5D);
             this.Text103.Name = "Text103";
             this.Text103.Font = new System.Drawing.Font("Arial", 8F);
             this.Text103.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text103__GetValue);
@@ -320,7 +320,7 @@ namespace StiReports
             this.Text110.Font = new System.Drawing.Font("Arial", 8F);
             this.Text110.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text110__GetValue);
             this.Text111 = new Stimulsoft.Report.Components.StiText();
-            this.Text111.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.2D, 0D, 1.3D, 0.5D);
+            this.Text111.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.4D, 0D, 1.3D, 0.5D);
             this.Text111.Name = "Text111";
             this.Text111.Font = new System.Drawing.Font("Arial", 8F);
             this.Text111.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text111__GetValue);
@@ -330,7 +330,7 @@ namespace StiReports
             this.Text112.Font = new System.Drawing.Font("Arial", 8F);
             this.Text112.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text112__GetValue);
             this.Text87 = new Stimulsoft.Report.Components.StiText();
-            this.Text87.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.5D, 0D, 2.4D, 0.5D);
+            this.Text87.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.5D, 0D, 2.1D, 0.5D);
             this.Text87.Name = "Text87";
             this.Text87.Font = new System.Drawing.Font("Arial", 8F);
             this.Text87.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text87__GetValue);
