@@ -8,7 +8,8 @@
 // group header beside its value. Precio is 1.8 cm wide, so that a price of five digits and four
 // decimals prints whole and apart from Precio Total, which starts 0.4 cm further right and ends
 // where the pending page's right-aligned totals end (they are set to its x after
-// InitializeComponent4).
+// InitializeComponent4). The group bands that hold no texts take no height, so they leave no
+// blank row for each group.
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -164,7 +165,7 @@ namespace Reports
             this.Text118.Font = new System.Drawing.Font("Arial", 8F);
             this.Text118.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text118__GetValue);
             this.GroupHeaderBand1 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.4D, 27.7D, 0.5D);
+            this.GroupHeaderBand1.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.4D, 27.7D, 0D);
             this.GroupHeaderBand1.Name = "GroupHeaderBand1";
             this.GroupHeaderBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -291,7 +292,7 @@ namespace Reports
             this.Text77.Font = new System.Drawing.Font("Arial", 8F);
             this.Text77.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text77__GetValue);
             this.GroupFooterBand3 = new Stimulsoft.Report.Components.StiGroupFooterBand();
-            this.GroupFooterBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.5D, 27.7D, 0.5D);
+            this.GroupFooterBand3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.5D, 27.7D, 0D);
             this.GroupFooterBand3.Name = "GroupFooterBand3";
             this.GroupFooterBand3.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupFooterBand3.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -757,7 +758,7 @@ namespace Reports
             this.Text119.Font = new System.Drawing.Font("Arial", 8F);
             this.Text119.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text119__GetValue);
             this.GroupHeaderBand6 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.4D, 27.7D, 0.5D);
+            this.GroupHeaderBand6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 2.4D, 27.7D, 0D);
             this.GroupHeaderBand6.Name = "GroupHeaderBand6";
             this.GroupHeaderBand6.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupHeaderBand6.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
@@ -885,7 +886,7 @@ namespace Reports
             this.Text6.Font = new System.Drawing.Font("Arial", 8F);
             this.Text6.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text6__GetValue);
             this.GroupFooterBand6 = new Stimulsoft.Report.Components.StiGroupFooterBand();
-            this.GroupFooterBand6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.5D, 27.7D, 0.5D);
+            this.GroupFooterBand6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 5.5D, 27.7D, 0D);
             this.GroupFooterBand6.Name = "GroupFooterBand6";
             this.CotizacionesCerradas_Watermark = new Stimulsoft.Report.Components.StiWatermark();
             this.CotizacionesAbiertas_Watermark = new Stimulsoft.Report.Components.StiWatermark();
