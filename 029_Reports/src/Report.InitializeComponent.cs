@@ -7,9 +7,8 @@
 // the x that InitializeComponent4 gives the pending page's totals, and each label of the title and
 // group header beside its value. Precio is 1.8 cm wide, so that a price of five digits and four
 // decimals prints whole and apart from Precio Total, which starts 0.4 cm further right and ends
-// where the pending page's right-aligned totals end (they are set to its x after
-// InitializeComponent4). The group bands that hold no texts take no height, so they leave no
-// blank row for each group.
+// where the pending page's right-aligned totals end. The group bands that hold no texts take no
+// height, so they leave no blank row for each group.
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -891,8 +890,6 @@ namespace Reports
             this.CotizacionesCerradas_Watermark = new Stimulsoft.Report.Components.StiWatermark();
             this.CotizacionesAbiertas_Watermark = new Stimulsoft.Report.Components.StiWatermark();
             this.InitializeComponent4();
-            this.Text108.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0D, 2.6D, 0.4D);
-            this.Text103.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(25D, 0.2D, 2.6D, 0.4D);
         }
     }
 }
