@@ -105,7 +105,8 @@ namespace Stimulsoft.Report
         }
 
         /// <summary>
-        /// The lines Paint draws text in at scale, in the component's box (in points): each line's characters and their box.
+        /// The lines Paint draws text in at scale, in the component's box (in points): each line's characters and their box,
+        /// a line cut at its tabs, each piece in the box it stands in after its tab stop.
         /// The box of a line is found from its characters': those that a line break or a wrap leaves out have none.
         /// </summary>
         internal static List<KeyValuePair<string, RectangleF>> Lines(StiComponent component, string text, RectangleF box, float scale)
@@ -129,6 +130,12 @@ namespace Stimulsoft.Report
                         {
                             var r = regions[i].GetBounds(measuring);
                             regions[i].Dispose();
+                            if (text[first + i] == '\t')
+                            {
+                                if (end >= 0) Add();
+                                end = -1;
+                                continue;
+                            }
                             if (r.Width <= 0) continue;
                             if (end >= 0 && r.Y == line.Y) line = RectangleF.Union(line, r);
                             else

@@ -207,8 +207,9 @@ namespace Stimulsoft.Report
 
         /// <summary>
         /// A report loaded from a report file has no layout here (the file is not read): its pages list
-        /// the rows registered with RegData, one a row wrapped within the page, so that the data still
-        /// reaches the viewer, the printer and the PDF.
+        /// the rows registered with RegData, one a row wrapped within the page, a row's pictures (byte
+        /// columns) drawn under it in place of their values, so that the data still reaches the viewer,
+        /// the printer and the PDF.
         /// </summary>
         private void RenderRegisteredData()
         {
@@ -222,7 +223,8 @@ namespace Stimulsoft.Report
                 AddLine(table.TableName, width, FontStyle.Bold);
                 foreach (DataRow row in table.Rows)
                 {
-                    AddLine(string.Join("  ", table.Columns.Cast<DataColumn>().Select(c => c.ColumnName + ": " + ToString(row[c]))), width, FontStyle.Regular);
+                    AddLine(string.Join("  ", table.Columns.Cast<DataColumn>().Where(c => !(row[c] is byte[]))
+                        .Select(c => c.ColumnName + ": " + ToString(row[c]))), width, FontStyle.Regular);
                     foreach (var bytes in row.ItemArray.OfType<byte[]>()) AddImage(bytes, width);
                 }
             }
@@ -500,9 +502,13 @@ namespace Stimulsoft.Report
         #endregion
 
         #region Output
-        public void ExportDocument(StiExportFormat format, string fileName) { ExportDocument(format, fileName, 96f / 72f); }
+        /// <summary>
+        /// Exports without a viewer as the program's viewers (FrmCotizacion's and the others, at zoom 0.91) save it: GDI+
+        /// rounds glyphs to whole pixels, so that a text that fills its box wraps at one zoom and not at another.
+        /// </summary>
+        public void ExportDocument(StiExportFormat format, string fileName) { ExportDocument(format, fileName, 0.91f * 96f / 72f); }
 
-        /// <summary>Exports the texts laid out as the viewer shows them at scale pixels a point (by default at its zoom of 1).</summary>
+        /// <summary>Exports the texts laid out as the viewer shows them at scale pixels a point.</summary>
         internal void ExportDocument(StiExportFormat format, string fileName, float scale)
         {
             if (format != StiExportFormat.Pdf) throw new NotSupportedException("Only PDF export is available: " + format);
