@@ -10,9 +10,13 @@
 // text box does: Mono's up-down text box overrides OnGotFocus without TextBox's, which selects the text on the
 // first focus since the text was set, so the caret stayed before the text (Clientes' Plazo Pago, focused by Enter
 // on Forma de Pago, became 150 when 15 was typed before its 0). The patched OnGotFocus selects it there.
+// And a date box that takes the focus with no part selected selects its first part, as Windows' does: Mono's
+// selects one only on a click or an arrow key and drops the digits typed with none selected, so a date typed
+// after Tab was lost (Cotizaciones Emitidas' Por Rango). The patched GotFocusHandler selects it; Right goes on.
 using System;
 using System.ComponentModel;
 using System.Globalization;
+using System.Reflection;
 using System.Windows.Forms;
 using HarmonyLib;
 
@@ -22,7 +26,7 @@ namespace MonoSerialEvents
     {
         private static bool registered;
 
-        /// <summary>Patches ListControl.SelectedValue, the UpDownBase constructor and its text box's OnGotFocus once per process, on Mono only.</summary>
+        /// <summary>Patches ListControl.SelectedValue, the UpDownBase constructor, its text box's OnGotFocus and DateTimePicker's GotFocusHandler once per process, on Mono only.</summary>
         public static void Register()
         {
             if (registered || Type.GetType("Mono.Runtime") == null)
@@ -35,6 +39,17 @@ namespace MonoSerialEvents
                 postfix: new HarmonyMethod(typeof(ListValues), nameof(BesideArrows)));
             harmony.Patch(AccessTools.Method(AccessTools.Inner(typeof(UpDownBase), "UpDownTextBox"), "OnGotFocus"),
                 postfix: new HarmonyMethod(typeof(ListValues), nameof(SelectedOnFocus)));
+            harmony.Patch(AccessTools.Method(typeof(DateTimePicker), "GotFocusHandler"),
+                postfix: new HarmonyMethod(typeof(ListValues), nameof(PartOnFocus)));
+        }
+
+        private static readonly MethodInfo selectedPart = AccessTools.Method(typeof(DateTimePicker), "GetSelectedPartIndex");
+        private static readonly MethodInfo nextPart = AccessTools.Method(typeof(DateTimePicker), "SelectNextPart");
+
+        private static void PartOnFocus(DateTimePicker __instance)
+        {
+            if (!__instance.ShowCheckBox && (int)selectedPart.Invoke(__instance, null) < 0)
+                nextPart.Invoke(__instance, null);
         }
 
         private static void BesideArrows(Control ___spnSpinner) => ___spnSpinner.SendToBack();
