@@ -7,7 +7,7 @@ Namespace My
         Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
             WindowsInstaller.Installer.Register()
             MonoSerialEvents.SerialEvents.Register() ' FrmPtbk's SerialPort raises DataReceived under Mono too
-            MonoSerialEvents.GridColumns.Register() ' the grids find a column by name in any case, take a check box's click, scroll past hidden columns, keep frozen ones, size AllCells columns to their rows and keep a bound grid's columns when its window is made under Mono too
+            MonoSerialEvents.GridColumns.Register() ' the grids find a column by name in any case, take a check box's click, scroll past hidden columns, keep frozen ones, size AllCells columns to their rows, keep a bound grid's columns when its window is made and Tab over the shown cells only under Mono too
             MonoSerialEvents.FormFinalizer.Register() ' a dialog collected undisposed leaves its owner and the forms it owns alone under Mono too, as on Windows
             MonoSerialEvents.ListValues.Register() ' a combo's SelectedValue finds its row by the column's type, and an up-down box shows its value beside its arrows and selects it when it first takes the focus, under Mono too
             MonoSerialEvents.FormFocus.Register() ' a closed dialog gives the keyboard back to the form it came from, a control takes it only on a shown window, and the keys that SendKeys sends reach the focused control, under Mono too, as on Windows

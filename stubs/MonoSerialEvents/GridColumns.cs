@@ -14,6 +14,9 @@
 // took from its first header when the columns were made). A grid bound from a data source before its window was made
 // keeps its columns when it is made (Mono's grid binds again there, its generated columns made anew, so a grid bound and
 // formatted on a tab not yet shown, Punto de Venta's quotes, showed every column by its field name, editable).
+// Tab moves over the shown cells only, in display order: from a row's last shown cell to the next row's first, Shift+Tab
+// back (Mono's grid steps to the next column by display index, hidden or not, so a Tab into a hidden column left no
+// current cell, and a line grid that hides columns after its last shown one was left only by the mouse).
 using System;
 using System.Collections.Generic;
 using System.Linq;
@@ -53,7 +56,23 @@ namespace MonoSerialEvents
             harmony.Patch(AccessTools.Method(typeof(DataGridView), "DoBinding"), postfix: sized);
             harmony.Patch(AccessTools.PropertySetter(typeof(DataGridViewColumn), nameof(DataGridViewColumn.HeaderText)), postfix: sized);
             harmony.Patch(AccessTools.Method(typeof(DataGridView), "OnHandleCreated"), transpiler: new HarmonyMethod(typeof(GridColumns), nameof(BoundOnce)));
+            harmony.Patch(AccessTools.Method(typeof(DataGridView), "ProcessTabKey"), transpiler: new HarmonyMethod(typeof(GridColumns), nameof(ShownTabs)));
         }
+
+        /// <summary>Tab counts and places the columns among the shown ones, in display order, as on Windows.</summary>
+        private static IEnumerable<CodeInstruction> ShownTabs(IEnumerable<CodeInstruction> code) => code
+            .MethodReplacer(AccessTools.Method(typeof(DataGridView), "ColumnIndexToDisplayIndex"), AccessTools.Method(typeof(GridColumns), nameof(ShownPlace)))
+            .MethodReplacer(AccessTools.Method(typeof(DataGridView), "ColumnDisplayIndexToIndex"), AccessTools.Method(typeof(GridColumns), nameof(ShownAt)))
+            .MethodReplacer(AccessTools.PropertyGetter(typeof(BaseCollection), nameof(BaseCollection.Count)), AccessTools.Method(typeof(GridColumns), nameof(ShownCount)));
+
+        private static List<DataGridViewColumn> ShownColumns(DataGridView grid) =>
+            grid.Columns.Cast<DataGridViewColumn>().Where(column => column.Visible).OrderBy(column => column.DisplayIndex).ToList();
+
+        private static int ShownPlace(DataGridView grid, int index) => index < 0 ? index : ShownColumns(grid).IndexOf(grid.Columns[index]);
+
+        private static int ShownAt(DataGridView grid, int place) => ShownColumns(grid)[place].Index;
+
+        private static int ShownCount(BaseCollection columns) => columns.Cast<DataGridViewColumn>().Count(column => column.Visible);
 
         private static readonly MethodInfo ReBind = AccessTools.Method(typeof(DataGridView), "ReBind");
 
