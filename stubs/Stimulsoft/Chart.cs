@@ -1,7 +1,10 @@
 // Stand-in for Stimulsoft's charts and bar codes: the layouts set them up; a chart renders as its frame
-// only, a bar code as its code when its label text is shown.
+// only, a bar code as its symbol (ZXing.Net's writer) with its code under it when its label text is shown.
 using System;
+using System.Collections.Generic;
 using System.Drawing;
+using System.Linq;
+using ZXing;
 using Stimulsoft.Base.Drawing;
 using Stimulsoft.Report.Components;
 using Stimulsoft.Report.Events;
@@ -12,22 +15,41 @@ namespace Stimulsoft.Report.BarCodes
     public enum StiQRCodeErrorCorrectionLevel { Level1, Level2, Level3, Level4 }
     public enum StiQRCodeSize { Automatic }
 
-    public abstract class StiBarCodeTypeService { }
-    public class StiCode128AutoBarCodeType : StiBarCodeTypeService { public StiCode128AutoBarCodeType(double module, double height) { } }
+    public abstract class StiBarCodeTypeService
+    {
+        internal abstract BarcodeFormat Format { get; }
+        /// <summary>The code as the symbol holds it.</summary>
+        internal virtual string Symbol(string code) { return code; }
+    }
+    public class StiCode128AutoBarCodeType : StiBarCodeTypeService
+    {
+        public StiCode128AutoBarCodeType(double module, double height) { }
+        internal override BarcodeFormat Format { get { return BarcodeFormat.CODE_128; } }
+    }
     public class StiEAN13BarCodeType : StiBarCodeTypeService
     {
         public StiEAN13BarCodeType(float module, float height, StiEanSupplementType supplementType, string supplementCode, bool showQuietZoneIndicator) { }
+        internal override BarcodeFormat Format { get { return BarcodeFormat.EAN_13; } }
+        /// <summary>A 13-digit code ends in the check digit of its first 12, as EAN-13 requires.</summary>
+        internal override string Symbol(string code)
+        {
+            if (code.Length != 13 || code.Any(c => c < '0' || c > '9')) return code;
+            int sum = 0;
+            for (int i = 0; i < 12; i++) sum += (code[i] - '0') * (i % 2 == 0 ? 1 : 3);
+            return code.Substring(0, 12) + (10 - sum % 10) % 10;
+        }
     }
     public class StiQRCodeBarCodeType : StiBarCodeTypeService
     {
         public StiQRCodeBarCodeType(double module, StiQRCodeErrorCorrectionLevel errorCorrectionLevel, StiQRCodeSize matrixSize) { }
+        internal override BarcodeFormat Format { get { return BarcodeFormat.QR_CODE; } }
     }
 
     public class StiBarCode : StiComponent
     {
         public bool AutoScale { get; set; }
         public Color BackColor { get; set; }
-        public Color ForeColor { get; set; }
+        public Color ForeColor { get; set; } = Color.Black;
         public StiBarCodeTypeService BarCodeType { get; set; }
         public Font Font { get; set; }
         public StiHorAlignment HorAlignment { get; set; }
@@ -42,6 +64,30 @@ namespace Stimulsoft.Report.BarCodes
             var e = new StiValueEventArgs();
             GetBarCode?.Invoke(this, e);
             Code = e.Value?.ToString() ?? "";
+        }
+
+        /// <summary>
+        /// The dark modules of the code's symbol with its quiet zone, fitted to box: a linear code's bars across its
+        /// whole box, a square symbol's modules centred; none when the code does not fit the symbology.
+        /// </summary>
+        internal List<RectangleF> Bars(RectangleF box)
+        {
+            var bars = new List<RectangleF>();
+            ZXing.Common.BitMatrix matrix;
+            try { matrix = new MultiFormatWriter().encode(BarCodeType.Symbol(Code), BarCodeType.Format, 0, 0); }
+            catch (ArgumentException) { return bars; }
+            float w = box.Width / matrix.Width, h = matrix.Height == 1 ? box.Height : w;
+            if (matrix.Height > 1) w = h = global::System.Math.Min(w, box.Height / matrix.Height);
+            float x0 = box.X + (box.Width - w * matrix.Width) / 2, y0 = box.Y + (box.Height - h * matrix.Height) / 2;
+            for (int y = 0; y < matrix.Height; y++)
+                for (int x = 0; x < matrix.Width; x++)
+                {
+                    if (!matrix[x, y]) continue;
+                    int start = x;
+                    while (x + 1 < matrix.Width && matrix[x + 1, y]) x++;
+                    bars.Add(new RectangleF(x0 + start * w, y0 + y * h, (x - start + 1) * w, h));
+                }
+            return bars;
         }
     }
 }

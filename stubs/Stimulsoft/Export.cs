@@ -1,4 +1,4 @@
-// Stand-in for Stimulsoft's PDF export: writes the rendered pages' fills, borders, lines, images and texts with PDFsharp,
+// Stand-in for Stimulsoft's PDF export: writes the rendered pages' fills, borders, lines, images, bar codes and texts with PDFsharp,
 // each text in the lines, and clipped to the box, that the viewer paints it in.
 using System;
 using System.Drawing;
@@ -70,6 +70,14 @@ namespace Stimulsoft.Report.Export
                 picture.Image.Save(png, ImageFormat.Png);
                 png.Position = 0;
                 g.DrawImage(XImage.FromStream(png), box);
+            }
+            if (component is BarCodes.StiBarCode barCode)
+            {
+                var ink = new XSolidBrush(XColor.FromArgb(barCode.ForeColor.ToArgb()));
+                RectangleF label;
+                foreach (var bar in StiPagePainter.Bars(barCode, new RectangleF((float)box.X, (float)box.Y, (float)box.Width, (float)box.Height), 1, out label))
+                    g.DrawRectangle(ink, bar.X, bar.Y, bar.Width, bar.Height);
+                box = new XRect(label.X, label.Y, label.Width, label.Height);
             }
             var text = StiPagePainter.TextOf(component);
             if (string.IsNullOrEmpty(text)) return;

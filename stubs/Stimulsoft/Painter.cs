@@ -1,4 +1,4 @@
-// Stand-in for Stimulsoft's page painter: draws a rendered page (fills, borders, lines, images, texts) with GDI+
+// Stand-in for Stimulsoft's page painter: draws a rendered page (fills, borders, lines, images, bar codes, texts) with GDI+
 // for the viewer and the printer, and gives the PDF export the lines, and the report the height, GDI+ lays a text out in.
 using System.Collections.Generic;
 using System.Drawing;
@@ -58,6 +58,10 @@ namespace Stimulsoft.Report
                         if ((sides & StiBorderSides.Right) != 0) g.DrawLine(pen, box.Right, box.Top, box.Right, box.Bottom);
                     }
                 if (component is StiImage picture && picture.Image != null) g.DrawImage(picture.Image, box);
+                // a bar code's label goes in the foot of its box that its bars leave
+                if (component is StiBarCode barCode)
+                    using (var brush = new SolidBrush(barCode.ForeColor))
+                        foreach (var bar in Bars(barCode, box, scale, out box)) g.FillRectangle(brush, bar);
                 var text = TextOf(component);
                 if (string.IsNullOrEmpty(text)) continue;
                 var color = ((component as StiText)?.TextBrush as StiSolidBrush)?.Color ?? Color.Black;
@@ -151,13 +155,25 @@ namespace Stimulsoft.Report
             return lines;
         }
 
-        /// <summary>The text a rendered component shows: a text's value, or a bar code's code when its label is shown.</summary>
+        /// <summary>The text a rendered component shows: a text's value, or the code a bar code's symbol holds when its label is shown.</summary>
         internal static string TextOf(StiComponent component)
         {
             if (component is StiSimpleText text) return text.Text;
             if (component is StiRichText rich) return rich.Text;
-            if (component is StiBarCode barCode && barCode.ShowLabelText) return barCode.Code;
+            if (component is StiBarCode barCode && barCode.ShowLabelText) return barCode.BarCodeType.Symbol(barCode.Code);
             return null;
+        }
+
+        /// <summary>
+        /// A bar code's bars in box (unit graphics units a point), over the foot of the box that its label's lines take
+        /// when the label is shown: label is that foot.
+        /// </summary>
+        internal static List<RectangleF> Bars(StiBarCode barCode, RectangleF box, float unit, out RectangleF label)
+        {
+            var text = TextOf(barCode);
+            float foot = string.IsNullOrEmpty(text) ? 0 : global::System.Math.Min(box.Height, Height(barCode, text, box.Width / unit) * unit);
+            label = new RectangleF(box.X, box.Bottom - foot, box.Width, foot);
+            return barCode.Bars(new RectangleF(box.X, box.Y, box.Width, box.Height - foot));
         }
 
         internal static StringAlignment Horizontal(StiComponent component)
