@@ -234,8 +234,8 @@ CREATE TABLE InvArticulos (
     caracteristica int NOT NULL DEFAULT 0,
     PRIMARY KEY (codfam, codsub, codart)
 )
-INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101001', '01', '01', '001', '7800000000017', 'MART-16', 'MARTILLO CARPINTERO 16 OZ', 10000, 6000, 40)
-INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101002', '01', '01', '002', '7800000000024', 'DEST-6', 'DESTORNILLADOR PALETA 6 MM', 2500, 1200, 120)
+INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101001', '01', '01', '001', '7800000000016', 'MART-16', 'MARTILLO CARPINTERO 16 OZ', 10000, 6000, 40)
+INSERT INTO InvArticulos (codbus, codfam, codsub, codart, codbar, codalt, nomart, precio, costo, stogen) VALUES ('0101002', '01', '01', '002', '7800000000023', 'DEST-6', 'DESTORNILLADOR PALETA 6 MM', 2500, 1200, 120)
 GO
 CREATE TABLE InvBodega (
     codbod int NOT NULL PRIMARY KEY,

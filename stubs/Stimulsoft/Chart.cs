@@ -3,7 +3,6 @@
 using System;
 using System.Collections.Generic;
 using System.Drawing;
-using System.Linq;
 using ZXing;
 using Stimulsoft.Base.Drawing;
 using Stimulsoft.Report.Components;
@@ -18,8 +17,6 @@ namespace Stimulsoft.Report.BarCodes
     public abstract class StiBarCodeTypeService
     {
         internal abstract BarcodeFormat Format { get; }
-        /// <summary>The code as the symbol holds it.</summary>
-        internal virtual string Symbol(string code) { return code; }
     }
     public class StiCode128AutoBarCodeType : StiBarCodeTypeService
     {
@@ -30,14 +27,6 @@ namespace Stimulsoft.Report.BarCodes
     {
         public StiEAN13BarCodeType(float module, float height, StiEanSupplementType supplementType, string supplementCode, bool showQuietZoneIndicator) { }
         internal override BarcodeFormat Format { get { return BarcodeFormat.EAN_13; } }
-        /// <summary>A 13-digit code ends in the check digit of its first 12, as EAN-13 requires.</summary>
-        internal override string Symbol(string code)
-        {
-            if (code.Length != 13 || code.Any(c => c < '0' || c > '9')) return code;
-            int sum = 0;
-            for (int i = 0; i < 12; i++) sum += (code[i] - '0') * (i % 2 == 0 ? 1 : 3);
-            return code.Substring(0, 12) + (10 - sum % 10) % 10;
-        }
     }
     public class StiQRCodeBarCodeType : StiBarCodeTypeService
     {
@@ -74,7 +63,7 @@ namespace Stimulsoft.Report.BarCodes
         {
             var bars = new List<RectangleF>();
             ZXing.Common.BitMatrix matrix;
-            try { matrix = new MultiFormatWriter().encode(BarCodeType.Symbol(Code), BarCodeType.Format, 0, 0); }
+            try { matrix = new MultiFormatWriter().encode(Code, BarCodeType.Format, 0, 0); }
             catch (ArgumentException) { return bars; }
             float w = box.Width / matrix.Width, h = matrix.Height == 1 ? box.Height : w;
             if (matrix.Height > 1) w = h = global::System.Math.Min(w, box.Height / matrix.Height);

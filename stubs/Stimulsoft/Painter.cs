@@ -155,12 +155,12 @@ namespace Stimulsoft.Report
             return lines;
         }
 
-        /// <summary>The text a rendered component shows: a text's value, or the code a bar code's symbol holds when its label is shown.</summary>
+        /// <summary>The text a rendered component shows: a text's value, or a bar code's code when its label is shown.</summary>
         internal static string TextOf(StiComponent component)
         {
             if (component is StiSimpleText text) return text.Text;
             if (component is StiRichText rich) return rich.Text;
-            if (component is StiBarCode barCode && barCode.ShowLabelText) return barCode.BarCodeType.Symbol(barCode.Code);
+            if (component is StiBarCode barCode && barCode.ShowLabelText) return barCode.Code;
             return null;
         }
 

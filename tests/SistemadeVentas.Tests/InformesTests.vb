@@ -199,7 +199,7 @@ Public Class InformesTests
             ' by seller, PEDRO SOTO's invoice 501 (5 hammers, 50.000, cost 30.000) apart from ANA ROJAS's 1001 and 1002
             texto = Imprimir(bd, "FrmMargenVentas", "CmbTipo", "Vendedor")
             Assert.Contains("Vendedores: PEDRO SOTO" & vbLf & "Familia:            HERRAMIENTAS" & vbLf & "Sub Familia:    MANUALES" & vbLf & "0101001" & vbLf &
-                            "7800000000017" & vbLf & "MARTILLO CARPINTERO 16 OZ" & vbLf & "5,0000" & vbLf & "0,00" & vbLf & "50000,00" & vbLf & "30000" & vbLf & "20000,00", texto)
+                            "7800000000016" & vbLf & "MARTILLO CARPINTERO 16 OZ" & vbLf & "5,0000" & vbLf & "0,00" & vbLf & "50000,00" & vbLf & "30000" & vbLf & "20000,00", texto)
             ' by the voucher's seller: ANA ROJAS's invoice 1002 invoiced the 10 screwdrivers of voucher 7001, which PEDRO SOTO sold (order 201)
             bd.Ejecutar("INSERT INTO cotReferencias (Num_NP, Cod_bus, Tip_ref, Num_ref, Cant_des) VALUES (201, '0101002', 33, '1002', 10)")
             texto = Imprimir(bd, "FrmMargenVentas", "CmbTipo", "Vendedor del Vale")

@@ -10,8 +10,8 @@ Public Class PuntoVentaTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim spool = Impresora(bd)
             Dim frm = Abrir(bd)
-            Leer(frm, "7800000000017")
-            Leer(frm, "7800000000024")
+            Leer(frm, "7800000000016")
+            Leer(frm, "7800000000023")
             Assert.Equal("14875", DocumentosTests.Campo(frm, "TxtTotal").Text)
             DocumentosTests.Campo(frm, "TxtPago").Text = "20000"
             frm.Pagar()
@@ -216,7 +216,7 @@ Public Class PuntoVentaTests
             bd.Variable("dirini") = IO.Path.Combine(BaseDemo.Raiz(), "020_SistemadeVentas", "src", "config.ini")
             Dim frm = bd.Formulario("FrmConsultaPrecios")
             frm.Show()
-            DocumentosTests.Campo(frm, "TxtCodigo").Text = "7800000000017"
+            DocumentosTests.Campo(frm, "TxtCodigo").Text = "7800000000016"
             frm.GetType().GetMethod("TxtCodigo_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.KeyPressEventArgs(ChrW(13))})
             Assert.Equal("$ 11.900", DocumentosTests.Campo(frm, "LblPrecio").Text)
             frm.Close()
