@@ -3,8 +3,9 @@
 // files to its component, and declares the query parameters the Connecting handlers fill in.
 // Written from the declared fields and handlers; the original positions are not known, so the
 // columns stand on one grid in the data source's order: a column's caption, value and sums at the
-// same x and width, in two rows on this portrait page (the amounts on the second), each total's
-// label left of its sums.
+// same x and width, in two rows on this portrait page (the amounts on the second, and N°O/C under
+// the client, whose RUT and name take the first row up to F. Emisión), each total's label left of
+// its sums.
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -111,12 +112,12 @@ namespace Reports
             this.Text11.Font = new System.Drawing.Font("Arial", 8F);
             this.Text11.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text11__GetValue);
             this.Text12 = new Stimulsoft.Report.Components.StiText();
-            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.9D, 0D, 5.2D, 0.5D);
+            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.9D, 0D, 7.1D, 0.5D);
             this.Text12.Name = "Text12";
             this.Text12.Font = new System.Drawing.Font("Arial", 8F);
             this.Text12.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text12__GetValue);
             this.Text13 = new Stimulsoft.Report.Components.StiText();
-            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.1D, 0D, 1.9D, 0.5D);
+            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.9D, 0.5D, 2.4D, 0.5D);
             this.Text13.Name = "Text13";
             this.Text13.Font = new System.Drawing.Font("Arial", 8F);
             this.Text13.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text13__GetValue);
@@ -208,12 +209,12 @@ namespace Reports
             this.Text25.Font = new System.Drawing.Font("Arial", 8F);
             this.Text25.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text25__GetValue);
             this.Text26 = new Stimulsoft.Report.Components.StiText();
-            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.9D, 0D, 5.2D, 0.5D);
+            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.9D, 0D, 7.1D, 0.5D);
             this.Text26.Name = "Text26";
             this.Text26.Font = new System.Drawing.Font("Arial", 8F);
             this.Text26.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text26__GetValue);
             this.Text27 = new Stimulsoft.Report.Components.StiText();
-            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.1D, 0D, 1.9D, 0.5D);
+            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0.9D, 0.5D, 2.4D, 0.5D);
             this.Text27.Name = "Text27";
             this.Text27.Font = new System.Drawing.Font("Arial", 8F);
             this.Text27.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text27__GetValue);

@@ -4,7 +4,8 @@
 // InitializeComponent2. Written from the declared fields and handlers. The positions of the
 // components that InitializeComponent2 does not place are not known: they follow the report
 // footer's totals that it places (Cant. at 9.4, Sub-Total at 11.2, T.Comisión at 18.2, Desc. and
-// Neto between), a column's caption and its sums at the same x and width, the subfamily's name and
+// Neto between, Desc. 0.4 cm right of where the right-aligned Sub-Total ends, so that their values
+// stand apart), a column's caption and its sums at the same x and width, the subfamily's name and
 // each total's label in the slot left of them. The report name follows its title and grouping
 // (sales by seller, family and subfamily).
 // The bands that hold no texts (GroupHeaderBand3, Datasp_cotInformeporVendedor) take no height,
@@ -155,7 +156,7 @@ namespace Reports
             this.Text13.Font = new System.Drawing.Font("Arial", 8F);
             this.Text13.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text13__GetValue);
             this.Text12 = new Stimulsoft.Report.Components.StiText();
-            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.4D, 0D, 2.4D, 0.5D);
+            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.8D, 0D, 2D, 0.5D);
             this.Text12.Name = "Text12";
             this.Text12.Font = new System.Drawing.Font("Arial", 8F);
             this.Text12.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text12__GetValue);
@@ -191,7 +192,7 @@ namespace Reports
             this.Text79.Font = new System.Drawing.Font("Arial", 8F);
             this.Text79.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text79__GetValue);
             this.Text80 = new Stimulsoft.Report.Components.StiText();
-            this.Text80.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.4D, 0D, 2.4D, 0.5D);
+            this.Text80.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.8D, 0D, 2D, 0.5D);
             this.Text80.Name = "Text80";
             this.Text80.Font = new System.Drawing.Font("Arial", 8F);
             this.Text80.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text80__GetValue);
@@ -226,7 +227,7 @@ namespace Reports
             this.Text71.Font = new System.Drawing.Font("Arial", 8F);
             this.Text71.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text71__GetValue);
             this.Text73 = new Stimulsoft.Report.Components.StiText();
-            this.Text73.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.4D, 0D, 2.4D, 0.5D);
+            this.Text73.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.8D, 0D, 2D, 0.5D);
             this.Text73.Name = "Text73";
             this.Text73.Font = new System.Drawing.Font("Arial", 8F);
             this.Text73.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text73__GetValue);
@@ -261,7 +262,7 @@ namespace Reports
             this.Text18.Font = new System.Drawing.Font("Arial", 8F);
             this.Text18.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text18__GetValue);
             this.Text21 = new Stimulsoft.Report.Components.StiText();
-            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.4D, 0D, 2.4D, 0.5D);
+            this.Text21.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.8D, 0D, 2D, 0.5D);
             this.Text21.Name = "Text21";
             this.Text21.Font = new System.Drawing.Font("Arial", 8F);
             this.Text21.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text21__GetValue);
@@ -296,7 +297,7 @@ namespace Reports
             this.Text19.Font = new System.Drawing.Font("Arial", 8F);
             this.Text19.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text19__GetValue);
             this.Text28 = new Stimulsoft.Report.Components.StiText();
-            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.4D, 0.29D, 2.4D, 0.4D);
+            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.8D, 0.29D, 2D, 0.4D);
             this.Text28.Name = "Text28";
             this.Text28.Font = new System.Drawing.Font("Arial", 8F);
             this.Text28.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text28__GetValue);
