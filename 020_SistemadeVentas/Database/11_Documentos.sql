@@ -133,8 +133,12 @@ GO
 -- The lines of a document (AyuSeleccionLineasNC: what a credit note may credit; report 027's lines).
 CREATE PROCEDURE sp_vendetalle @coddoc int, @grudoc int, @numinv bigint
 AS
-SELECT numlin, codbus, nomart, glolin, codfam, codsub, cantidad, '' AS abruni, preuni, descuento, pretot, porcadicional, tip_impadi, exento
-FROM venDetalle WHERE grudoc = @grudoc AND coddoc = @coddoc AND numinv = @numinv ORDER BY numlin
+SELECT d.numlin, d.codbus, d.nomart, d.glolin, d.codfam, d.codsub, d.cantidad, ISNULL(u.abruni, '') AS abruni, d.preuni, d.descuento,
+    d.pretot, d.porcadicional, d.tip_impadi, d.exento
+FROM venDetalle d
+    LEFT JOIN InvArticulos a ON a.codbus = d.codbus
+    LEFT JOIN InvUnidadMedida u ON u.coduni = a.coduni
+WHERE d.grudoc = @grudoc AND d.coddoc = @coddoc AND d.numinv = @numinv ORDER BY d.numlin
 GO
 -- What the credit notes (61) that reference a document already credited, by article: the quantities
 -- (cantidadNC); a credit of quantities leaves the price (precioNC) whole.

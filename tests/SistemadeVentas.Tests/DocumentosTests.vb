@@ -287,6 +287,7 @@ Public Class DocumentosTests
             Assert.Contains("77111222 - 6", textos)
             Assert.Contains("SANTIAGO", textos)
             Assert.Contains(textos, Function(t) t.Contains("MARTILLO CARPINTERO"))
+            Assert.Contains("UN", textos)
             Assert.Equal("S", Valor(bd, "SELECT flgimp FROM venEncabezado WHERE grudoc = 10 AND coddoc = 5 AND numinv = 1"))
         End Using
     End Sub
