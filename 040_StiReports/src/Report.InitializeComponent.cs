@@ -5,11 +5,13 @@
 // InitializeComponent2 created and joins the components to their bands and pages. Written from the
 // declared fields and handlers. The original positions of the components that InitializeComponent2
 // does not place are not known, so they follow the columns it sets on the Emitidos page: the
-// Pendientes page, of the same texts, stands as that page; the Emitidos2 page sets the columns it
-// has in that order and width; each sum stands under its column, its label to the left; the
-// indented texts that no caption names (the seller, Emitidos2's second RUT) take a narrow cell past
-// the last column, as the Emitidos page's seller does. ReportFile carries the report file name
-// that the viewer's drill-down (FrmVisorStimulsoft) looks for to open the order of a line.
+// Pendientes page, of the same texts, stands as that page, save that its columns up to Saldo give
+// the client name, the order number and the title's dates a line wide enough to print them whole;
+// the Emitidos2 page sets the columns it has in that order and width; each sum stands under its
+// column, its label to the left; the indented texts that no caption names (the seller, Emitidos2's
+// second RUT) take a narrow cell past the last column, as the Emitidos page's seller does.
+// ReportFile carries the report file name that the viewer's drill-down (FrmVisorStimulsoft) looks
+// for to open the order of a line.
 namespace StiReports
 {
     public partial class Report : Stimulsoft.Report.StiReport
@@ -95,7 +97,7 @@ namespace StiReports
             this.Text1.Font = new System.Drawing.Font("Arial", 8F);
             this.Text1.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text1__GetValue);
             this.Text22 = new Stimulsoft.Report.Components.StiText();
-            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.2D, 0.2D, 1.8D, 0.4D);
+            this.Text22.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.2D, 0.2D, 2.8D, 0.4D);
             this.Text22.Name = "Text22";
             this.Text22.Font = new System.Drawing.Font("Arial", 8F);
             this.Text22.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text22__GetValue);
@@ -120,7 +122,7 @@ namespace StiReports
             this.Text38.Font = new System.Drawing.Font("Arial", 8F);
             this.Text38.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text38__GetValue);
             this.Text40 = new Stimulsoft.Report.Components.StiText();
-            this.Text40.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.6D, 0.2D, 2D, 0.4D);
+            this.Text40.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(14.6D, 0.2D, 2.8D, 0.4D);
             this.Text40.Name = "Text40";
             this.Text40.Font = new System.Drawing.Font("Arial", 8F);
             this.Text40.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text40__GetValue);
@@ -179,12 +181,12 @@ namespace StiReports
             this.Text8.Font = new System.Drawing.Font("Arial", 8F);
             this.Text8.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text8__GetValue);
             this.Text10 = new Stimulsoft.Report.Components.StiText();
-            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 1.09D, 1.4D, 0.6D);
+            this.Text10.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 1.09D, 1D, 0.6D);
             this.Text10.Name = "Text10";
             this.Text10.Font = new System.Drawing.Font("Arial", 8F);
             this.Text10.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text10__GetValue);
             this.Text12 = new Stimulsoft.Report.Components.StiText();
-            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.4D, 1.09D, 2.4D, 0.6D);
+            this.Text12.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.2D, 1.09D, 1.4D, 0.6D);
             this.Text12.Name = "Text12";
             this.Text12.Font = new System.Drawing.Font("Arial", 8F);
             this.Text12.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text12__GetValue);
@@ -194,37 +196,37 @@ namespace StiReports
             this.Text7.Font = new System.Drawing.Font("Arial", 8F);
             this.Text7.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text7__GetValue);
             this.Text13 = new Stimulsoft.Report.Components.StiText();
-            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 1.09D, 2D, 0.6D);
+            this.Text13.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.6D, 1.09D, 2D, 0.6D);
             this.Text13.Name = "Text13";
             this.Text13.Font = new System.Drawing.Font("Arial", 8F);
             this.Text13.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text13__GetValue);
             this.Text4 = new Stimulsoft.Report.Components.StiText();
-            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.2D, 1.09D, 1.8D, 0.6D);
+            this.Text4.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.9D, 1.09D, 1.9D, 0.6D);
             this.Text4.Name = "Text4";
             this.Text4.Font = new System.Drawing.Font("Arial", 8F);
             this.Text4.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text4__GetValue);
             this.Text9 = new Stimulsoft.Report.Components.StiText();
-            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.8D, 1.09D, 4.6D, 0.6D);
+            this.Text9.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.6D, 1.09D, 4.6D, 0.6D);
             this.Text9.Name = "Text9";
             this.Text9.Font = new System.Drawing.Font("Arial", 8F);
             this.Text9.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text9__GetValue);
             this.Text19 = new Stimulsoft.Report.Components.StiText();
-            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(20.8D, 1.09D, 2D, 0.6D);
+            this.Text19.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(21.6D, 1.09D, 1.2D, 0.6D);
             this.Text19.Name = "Text19";
             this.Text19.Font = new System.Drawing.Font("Arial", 8F);
             this.Text19.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text19__GetValue);
             this.Text20 = new Stimulsoft.Report.Components.StiText();
-            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.4D, 1.09D, 1.4D, 0.6D);
+            this.Text20.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.2D, 1.09D, 1.4D, 0.6D);
             this.Text20.Name = "Text20";
             this.Text20.Font = new System.Drawing.Font("Arial", 8F);
             this.Text20.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text20__GetValue);
             this.Text2 = new Stimulsoft.Report.Components.StiText();
-            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(18.8D, 1.09D, 2D, 0.6D);
+            this.Text2.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(19.6D, 1.09D, 2D, 0.6D);
             this.Text2.Name = "Text2";
             this.Text2.Font = new System.Drawing.Font("Arial", 8F);
             this.Text2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text2__GetValue);
             this.Text47 = new Stimulsoft.Report.Components.StiText();
-            this.Text47.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7D, 1.09D, 1.4D, 0.6D);
+            this.Text47.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.8D, 1.09D, 1.4D, 0.6D);
             this.Text47.Name = "Text47";
             this.Text47.Font = new System.Drawing.Font("Arial", 8F);
             this.Text47.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text47__GetValue);
@@ -234,7 +236,7 @@ namespace StiReports
             this.Text41.Font = new System.Drawing.Font("Arial", 8F);
             this.Text41.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text41__GetValue);
             this.Text94 = new Stimulsoft.Report.Components.StiText();
-            this.Text94.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.4D, 1.09D, 3.8D, 0.6D);
+            this.Text94.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1D, 1.09D, 5.9D, 0.6D);
             this.Text94.Name = "Text94";
             this.Text94.Font = new System.Drawing.Font("Arial", 8F);
             this.Text94.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text94__GetValue);
@@ -249,39 +251,39 @@ namespace StiReports
             this.Datasp_invTrazaOC_PE.FilterMethodHandler += new Stimulsoft.Report.Events.StiFilterEventHandler(this.Datasp_invTrazaOC_PE__GetFilter);
             this.Datasp_invTrazaOC_PE.BeginRender += new System.EventHandler(this.Datasp_invTrazaOC_PE__BeginRender);
             this.Text3 = new Stimulsoft.Report.Components.StiText();
-            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 0.09D, 1.4D, 0.4D);
+            this.Text3.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0D, 0.09D, 1D, 0.4D);
             this.Text3.Name = "Text3";
             this.Text3.Font = new System.Drawing.Font("Arial", 8F);
             this.Text3.GetTag += new Stimulsoft.Report.Events.StiValueEventHandler(this.Text3__GetTag);
             this.Text3.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text3__GetValue);
             this.Text3.GetToolTip += new Stimulsoft.Report.Events.StiValueEventHandler(this.Text3__GetToolTip);
             this.Text29 = new Stimulsoft.Report.Components.StiText();
-            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(5.4D, 0.09D, 1.6D, 0.4D);
+            this.Text29.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(6.9D, 0.09D, 1.9D, 0.4D);
             this.Text29.Name = "Text29";
             this.Text29.Font = new System.Drawing.Font("Arial", 8F);
             this.Text29.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text29__GetValue);
             this.Text25 = new Stimulsoft.Report.Components.StiText();
-            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.4D, 0.09D, 2.4D, 0.4D);
+            this.Text25.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.2D, 0.09D, 1.4D, 0.4D);
             this.Text25.Name = "Text25";
             this.Text25.Font = new System.Drawing.Font("Arial", 8F);
             this.Text25.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text25__GetValue);
             this.Text6 = new Stimulsoft.Report.Components.StiText();
-            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(10.8D, 0.09D, 4.6D, 0.4D);
+            this.Text6.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(11.6D, 0.09D, 4.6D, 0.4D);
             this.Text6.Name = "Text6";
             this.Text6.Font = new System.Drawing.Font("Arial", 8F);
             this.Text6.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text6__GetValue);
             this.Text11 = new Stimulsoft.Report.Components.StiText();
-            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(15.4D, 0.09D, 1.4D, 0.4D);
+            this.Text11.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.2D, 0.09D, 1.4D, 0.4D);
             this.Text11.Name = "Text11";
             this.Text11.Font = new System.Drawing.Font("Arial", 8F);
             this.Text11.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text11__GetValue);
             this.Text15 = new Stimulsoft.Report.Components.StiText();
-            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0.09D, 2D, 0.4D);
+            this.Text15.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.6D, 0.09D, 2D, 0.4D);
             this.Text15.Name = "Text15";
             this.Text15.Font = new System.Drawing.Font("Arial", 8F);
             this.Text15.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text15__GetValue);
             this.Text16 = new Stimulsoft.Report.Components.StiText();
-            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(18.8D, 0.09D, 2D, 0.4D);
+            this.Text16.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(19.6D, 0.09D, 2D, 0.4D);
             this.Text16.Name = "Text16";
             this.Text16.Font = new System.Drawing.Font("Arial", 8F);
             this.Text16.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text16__GetValue);
@@ -296,7 +298,7 @@ namespace StiReports
             this.Text24.Font = new System.Drawing.Font("Arial", 8F);
             this.Text24.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text24__GetValue);
             this.Text26 = new Stimulsoft.Report.Components.StiText();
-            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(20.8D, 0.09D, 2D, 0.4D);
+            this.Text26.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(21.6D, 0.09D, 1.2D, 0.4D);
             this.Text26.Name = "Text26";
             this.Text26.Font = new System.Drawing.Font("Arial", 8F);
             this.Text26.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text26__GetValue);
@@ -306,18 +308,18 @@ namespace StiReports
             this.Text44.Font = new System.Drawing.Font("Arial", 8F);
             this.Text44.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text44__GetValue);
             this.Text95 = new Stimulsoft.Report.Components.StiText();
-            this.Text95.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1.4D, 0.09D, 1.6D, 0.4D);
+            this.Text95.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(1D, 0.09D, 1.6D, 0.4D);
             this.Text95.Name = "Text95";
             this.Text95.Font = new System.Drawing.Font("Arial", 8F);
             this.Text95.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text95__GetValue);
             this.Text95.GetToolTip += new Stimulsoft.Report.Events.StiValueEventHandler(this.Text95__GetToolTip);
             this.Text96 = new Stimulsoft.Report.Components.StiText();
-            this.Text96.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2.4D, 0.09D, 2.8D, 0.4D);
+            this.Text96.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(2D, 0.09D, 4.9D, 0.4D);
             this.Text96.Name = "Text96";
             this.Text96.Font = new System.Drawing.Font("Arial", 8F);
             this.Text96.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text96__GetValue);
             this.Text48 = new Stimulsoft.Report.Components.StiText();
-            this.Text48.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(7D, 0.09D, 1.4D, 0.4D);
+            this.Text48.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(8.8D, 0.09D, 1.4D, 0.4D);
             this.Text48.Name = "Text48";
             this.Text48.Font = new System.Drawing.Font("Arial", 8F);
             this.Text48.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text48__GetValue);
@@ -327,17 +329,17 @@ namespace StiReports
             this.GroupFooterBand1.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 1, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
             this.GroupFooterBand1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
             this.Text27 = new Stimulsoft.Report.Components.StiText();
-            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(20.8D, 0.29D, 2D, 0.4D);
+            this.Text27.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(21.6D, 0.29D, 1.2D, 0.4D);
             this.Text27.Name = "Text27";
             this.Text27.Font = new System.Drawing.Font("Arial", 8F);
             this.Text27.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text27__GetValue);
             this.Text28 = new Stimulsoft.Report.Components.StiText();
-            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(18.8D, 0.29D, 2D, 0.4D);
+            this.Text28.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(19.6D, 0.29D, 2D, 0.4D);
             this.Text28.Name = "Text28";
             this.Text28.Font = new System.Drawing.Font("Arial", 8F);
             this.Text28.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text28__GetValue);
             this.Text30 = new Stimulsoft.Report.Components.StiText();
-            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0.29D, 2D, 0.4D);
+            this.Text30.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(17.6D, 0.29D, 2D, 0.4D);
             this.Text30.Name = "Text30";
             this.Text30.Font = new System.Drawing.Font("Arial", 8F);
             this.Text30.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text30__GetValue);

@@ -229,7 +229,7 @@ namespace StiReports
             this.Text77.Font = new System.Drawing.Font("Arial", 8F);
             this.Text77.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text77__GetValue);
             this.Text78 = new Stimulsoft.Report.Components.StiText();
-            this.Text78.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.6D, 0D, 1.6D, 0.8D);
+            this.Text78.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(13.6D, 0D, 1.4D, 0.8D);
             this.Text78.Name = "Text78";
             this.Text78.Font = new System.Drawing.Font("Arial", 8F);
             this.Text78.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text78__GetValue);
@@ -315,7 +315,7 @@ namespace StiReports
             this.Text109.Font = new System.Drawing.Font("Arial", 8F);
             this.Text109.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text109__GetValue);
             this.Text110 = new Stimulsoft.Report.Components.StiText();
-            this.Text110.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0D, 2D, 0.5D);
+            this.Text110.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0D, 2.2D, 0.5D);
             this.Text110.Name = "Text110";
             this.Text110.Font = new System.Drawing.Font("Arial", 8F);
             this.Text110.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text110__GetValue);
@@ -345,7 +345,7 @@ namespace StiReports
             this.Text100.Font = new System.Drawing.Font("Arial", 8F);
             this.Text100.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text100__GetValue);
             this.Text101 = new Stimulsoft.Report.Components.StiText();
-            this.Text101.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0D, 2D, 0.5D);
+            this.Text101.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0D, 2.2D, 0.5D);
             this.Text101.Name = "Text101";
             this.Text101.Font = new System.Drawing.Font("Arial", 8F);
             this.Text101.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text101__GetValue);
@@ -365,7 +365,7 @@ namespace StiReports
             this.Text105.Font = new System.Drawing.Font("Arial", 8F);
             this.Text105.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text105__GetValue);
             this.Text106 = new Stimulsoft.Report.Components.StiText();
-            this.Text106.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0D, 2D, 0.5D);
+            this.Text106.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0D, 2.2D, 0.5D);
             this.Text106.Name = "Text106";
             this.Text106.Font = new System.Drawing.Font("Arial", 8F);
             this.Text106.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text106__GetValue);
@@ -390,7 +390,7 @@ namespace StiReports
             this.Text91.Font = new System.Drawing.Font("Arial", 8F);
             this.Text91.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text91__GetValue);
             this.Text94 = new Stimulsoft.Report.Components.StiText();
-            this.Text94.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0D, 2D, 0.5D);
+            this.Text94.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(16.8D, 0D, 2.2D, 0.5D);
             this.Text94.Name = "Text94";
             this.Text94.Font = new System.Drawing.Font("Arial", 8F);
             this.Text94.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text94__GetValue);
