@@ -719,14 +719,14 @@ namespace Reports
 			/// <summary>
 			///             dataset "subtotal", type "M"
 			/// </summary>
-			public virtual int subtotal
+			public virtual decimal subtotal
 			{
-				// The dataset type is M, but the property is int. Any fractional part of subtotal
-				// is lost when the value is converted, for example 1234.56 cannot come through
+				// The dataset type is M, and the property is decimal. Any fractional part of subtotal
+				// is kept when the value is converted, for example 1234.56 comes through
 				// unchanged.
 				get
 				{
-					return ((int)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiDataSource)(this))["subtotal"], typeof(int), true)));
+					return ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiDataSource)(this))["subtotal"], typeof(decimal), true)));
 				}
 			}
 
@@ -735,7 +735,7 @@ namespace Reports
 			/// </summary>
 			public virtual int descuento
 			{
-				// Same as subtotal: descuento is an M column exposed as int. Line-level discount
+				// Unlike subtotal, descuento is an M column exposed as int. Line-level discount
 				// amounts are available unrounded in descuento1 as decimal.
 				get
 				{
@@ -870,13 +870,13 @@ namespace Reports
 			/// <summary>
 			///             dataset "exento", type "M"
 			/// </summary>
-			public virtual int exento
+			public virtual decimal exento
 			{
 				get
 				{
-					// exento is an M column exposed as int, while mon_exento is decimal. Totals
-					// built from the two may therefore differ by the lost fraction.
-					return ((int)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiDataSource)(this))["exento"], typeof(int), true)));
+					// exento is an M column exposed as decimal, like mon_exento. Totals
+					// built from the two therefore keep their fractions.
+					return ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiDataSource)(this))["exento"], typeof(decimal), true)));
 				}
 			}
 
