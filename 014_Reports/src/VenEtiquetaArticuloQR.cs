@@ -276,7 +276,7 @@ namespace Reports
                     new Stimulsoft.Report.Dictionary.StiDataParameter("@cantidad", 8, 0)});
             this.DataSources.Add(this.dsEtiqueta);
             this.dsEtiqueta.Type = Stimulsoft.Report.Dictionary.StiSqlSourceType.StoredProcedure;
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", @"Initial Catalog=Peldarex_888;Integrated Security=False;Password=<password>;User ID=sa;Data Source=dbserver.example,63143;Persist Security Info=False", false));
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", @"Initial Catalog=Peldarex_888;Integrated Security=False;Data Source=dbserver.example,63143;Persist Security Info=False", false));
             this.dsEtiqueta.Connecting += new System.EventHandler(this.GetdsEtiqueta_SqlCommand);
         }
 
