@@ -353,8 +353,8 @@ namespace Reports
             this.DataSources.Add(this.DatosSucursal);
             // All data sources read through this one named connection. The timeout of 100 is in
             // seconds, and it uses SQL login rather than Windows authentication.
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Connect Timeout=100;Initial Catalog=SALESDB;Integrated Security=False;Passw" +
-                                "ord=<password>;User ID=<user>;Data Source=dbserver.example,49172;Per" +
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Connect Timeout=100;Initial Catalog=SALESDB;Integrated Security=False;" +
+                                "User ID=<user>;Data Source=dbserver.example,49172;Per" +
                                 "sist Security Info=False", false));
             // Each Connecting handler builds its source's SQL command just before the query runs;
             // the handlers are defined in another part of this class.

@@ -622,7 +622,7 @@ namespace Reports
             // 
             // STIDBCONECCIONAPRIXUS
             // 
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=ERPDB_DEMO;Integrated Security=False;Password=YOUR_PASSWORD;User ID=s" +
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=ERPDB_DEMO;Integrated Security=False;User ID=s" +
                         "a;Data Source=db-server.example,49740;Persist Security Info=False", false));
             // 
             // sp_Registro_Sel

@@ -373,7 +373,7 @@ namespace Reports
             new Stimulsoft.Report.Dictionary.StiDataParameter("@operador", 22, 100)});
             this.DataSources.Add(this.dsAnulados);
             this.dsAnulados.Type = Stimulsoft.Report.Dictionary.StiSqlSourceType.StoredProcedure;
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=Peldarex_999;Integrated Security=False;Password=YOUR_PASSWORD;User ID=YOUR_USER;Da" +
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=Peldarex_999;Integrated Security=False;User ID=YOUR_USER;Da" +
                         "ta Source=reportsdb.example,59730;Persist Security Info=False", false));
             // Each data source builds its SQL command in its Connecting handler, so parameter
             // values are supplied just before the query runs.

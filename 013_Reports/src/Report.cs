@@ -487,7 +487,7 @@ namespace Reports
 			// the document it paid, through tipDocUsadoPago and numDocUsadoPago.
 			this.DetalleCierreNC.Type = Stimulsoft.Report.Dictionary.StiSqlSourceType.StoredProcedure;
 			this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("Conexión", "Conexión", "Integrated Security=False;Data Source=dbserver.example,63143;Initial Cata" +
-                    "log=SALESDB_99999999;Password=<password>;Persist Security Info=True;User ID=sa", false));
+                    "log=SALESDB_99999999;Persist Security Info=True;User ID=sa", false));
 			// Each Connecting handler runs just before its source opens. There the handler sets
 			// the SQL command, including any parameters of the current closing. A source without a
 			// handler here would run whatever command text it already has.

@@ -206,7 +206,7 @@ using Stimulsoft.Report.Dictionary;
                     new Stimulsoft.Report.Dictionary.StiDataParameter("@cantidad", 8, 0)});
             this.DataSources.Add(this.dsEtiqueta);
             this.dsEtiqueta.Type = Stimulsoft.Report.Dictionary.StiSqlSourceType.StoredProcedure;
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=Peldarex_888;Integrated Security=False;Password=<password>;User ID=sa;" +
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=Peldarex_888;Integrated Security=False;User ID=sa;" +
                         "Data Source=sqlserver.example,63143;Persist Security Info=False", false));
             this.dsEtiqueta.Connecting += new System.EventHandler(this.GetdsEtiqueta_SqlCommand);
 		}

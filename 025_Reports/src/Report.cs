@@ -1380,7 +1380,7 @@ namespace Reports
                         new StiDataColumn("nomanalisis", "nomanalisis", "nomanalisis", typeof(string)),
                         new StiDataColumn("nomunineg", "nomunineg", "nomunineg", typeof(string))});
             this.DataSources.Add(this.datosfiltro);
-            this.Dictionary.Databases.Add(new StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=PELDAREX_12345678;Integrated Security=False;Password=<password>;User ID=sa;Data Source=desarrollo.peldarex.example,49172;Persist Security Info=False", false));
+            this.Dictionary.Databases.Add(new StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=PELDAREX_12345678;Integrated Security=False;User ID=sa;Data Source=desarrollo.peldarex.example,49172;Persist Security Info=False", false));
             this.sp_Registro_Sel.Connecting += new System.EventHandler(this.Getsp_Registro_Sel_SqlCommand);
             this.priSucursales.Connecting += new System.EventHandler(this.GetpriSucursales_SqlCommand);
             this.sp_venRankClientes.Connecting += new System.EventHandler(this.Getsp_venRankClientes_SqlCommand);

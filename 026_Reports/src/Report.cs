@@ -1007,7 +1007,7 @@ namespace Reports
 			this.DataSources.Add(sp_Registro_Sel);
 			sp_Registro_Sel.Type = Stimulsoft.Report.Dictionary.StiSqlSourceType.StoredProcedure;
 			this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("Conexión", "Conexión", "Integrated Security=False;Data Source=dbserver.example\\SQLEXPRESS;Initial Catal" +
-			            "og=VENTAS_11111111;Password=<password>;Persist Security Info=True;User ID=" +
+			            "og=VENTAS_11111111;Persist Security Info=True;User ID=" +
 			                "<user>", false));
 			sp_venInformeListaPrecios.Connecting += new System.EventHandler(this.Getsp_venInformeListaPrecios_SqlCommand);
 			sp_Registro_Sel.Connecting += new System.EventHandler(this.Getsp_Registro_Sel_SqlCommand);

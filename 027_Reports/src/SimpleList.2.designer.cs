@@ -1549,7 +1549,7 @@ namespace Reports
             new Stimulsoft.Report.Dictionary.StiDataColumn("regdes", "regdes", "regdes", typeof(string))});
             this.DataSources.Add(this.sp_venImpresion_Doctos_1_6);
             this.Dictionary.Databases.AddRange(new Stimulsoft.Report.Dictionary.StiDatabase[] {
-            new Stimulsoft.Report.Dictionary.StiSqlDatabase("Conexión", "Conexión", "Initial Catalog=SalesDb;Integrated Security=False;Password=<password>;User ID" +
+            new Stimulsoft.Report.Dictionary.StiSqlDatabase("Conexión", "Conexión", "Initial Catalog=SalesDb;Integrated Security=False;User ID" +
                         "=sa;Data Source=dbserver.example\\SQLEXPRESS;Persist Security Info=True", false)});
             this.sp_Registro_Sel.Connecting += new System.EventHandler(this.Getsp_Registro_Sel_SqlCommand);
             this.sp_venDetalle.Connecting += new System.EventHandler(this.Getsp_venDetalle_SqlCommand);

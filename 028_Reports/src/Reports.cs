@@ -380,7 +380,7 @@ namespace Reports
 
             // All three data sources resolve against this one database entry by its name,
             // "Conexión". Renaming the entry without updating the sources breaks their connection.
-            this.Dictionary.Databases.Add(new StiSqlDatabase("Conexión", "Conexión", "User ID=sa;Integrated Security=False;Data Source=db.example,49449;Initial Catalog=SALES_DATABASE;Password=<password>;Persist Security Info=True", false));
+            this.Dictionary.Databases.Add(new StiSqlDatabase("Conexión", "Conexión", "User ID=sa;Integrated Security=False;Data Source=db.example,49449;Initial Catalog=SALES_DATABASE;Persist Security Info=True", false));
             // The Connecting handlers supply the SQL command text for each source just before it
             // connects. Renaming a source without renaming its handler leaves that source with no
             // command to run.

@@ -961,7 +961,7 @@ namespace Reports {
             new Stimulsoft.Report.Dictionary.StiDataColumn("nomven", "nomven", "nomven", typeof(string))});
             this.DataSources.Add(this.datosFiltrosVen);
             this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONEXIONPRINCIPAL", "CONEXIONPRINCIPAL", "User ID=sa;Integrated Security=False;Data Source=dbserver.example,49172;Initial Catalog=" +
-                        "ERPDATOS;Password=<password>;Persist Security Info=True", false));
+                        "ERPDATOS;Persist Security Info=True", false));
             // There is one Connecting handler per data source, attached after all sources and the
             // database are registered. A new data source needs its own line here pointing at its
             // handler.

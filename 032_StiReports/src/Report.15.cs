@@ -1097,7 +1097,7 @@ namespace StiReports
             // Renaming it without renaming the sources' database reference leaves them with no
             // connection to resolve.
             this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Integrated Security=False;Data Source=sqlserver.example,49172;Initial Catalog" +
-                    "=ERP_DATABASE;Password=<password>;User ID=sa", false));
+                    "=ERP_DATABASE;User ID=sa", false));
             this.sp_Registro_Sel.Connecting += new System.EventHandler(this.Getsp_Registro_Sel_SqlCommand);
             this.DatosSucursal.Connecting += new System.EventHandler(this.GetDatosSucursal_SqlCommand);
             this.conCtacte.Connecting += new System.EventHandler(this.GetconCtacte_SqlCommand);

@@ -993,7 +993,7 @@ namespace Reports
             // The database name registered here must match the name the data sources refer to.
             // Otherwise neither stored procedure can open a connection.
             this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Integrated Security=False;Data Source=db.example,49172;Initial Catalog=VENTAS_DB" +
-                ";Password=<password>;Persist Security Info=True;User ID=sa;Connect Timeo" +
+                ";Persist Security Info=True;User ID=sa;Connect Timeo" +
                 "ut=1800", false));
             // These handlers run when a data source connects and build its SQL command. The
             // stored-procedure parameters added above must be filled there before rows are

@@ -534,7 +534,7 @@ namespace Reports
             // The SQL data sources added above fetch through a database registered in the
             // dictionary, and this adds the one named Conexión.
             this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("Conexión", "Conexión", "User ID=sa;Integrated Security=False;Data Source=db.example,49172\r\n;Initial Ca" +
-                        "talog=ErpDatabase;Password=<password>;Persist Security Info=True", false));
+                        "talog=ErpDatabase;Persist Security Info=True", false));
             // Each source's Connecting event fires before that source fetches its rows, which lets
             // its handler prepare the command at that point. A source added to DataSources without
             // a handler here has no such step.

@@ -713,7 +713,7 @@ namespace StiReports
             this.DataSources.Add(this.datosfiltro);
             // Every SQL source below connects through this database entry, matched by name.
             // Renaming the entry breaks them all at connect time.
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", @"Initial Catalog=ErpDatabase;Integrated Security=False;Password=<password>;User ID=<user>;Data Source=erp.example,49740;Persist Security Info=False", false));
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", @"Initial Catalog=ErpDatabase;Integrated Security=False;User ID=<user>;Data Source=erp.example,49740;Persist Security Info=False", false));
             // The Connecting handlers set each source's SQL command text right before it opens.
             // Any parameter or filter values are built there, at run time, not at design time.
             this.sp_Registro_Sel.Connecting += new System.EventHandler(this.Getsp_Registro_Sel_SqlCommand);

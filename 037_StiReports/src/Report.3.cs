@@ -924,7 +924,7 @@ this.datosfiltro.Columns.AddRange(new Stimulsoft.Report.Dictionary.StiDataColumn
 this.DataSources.Add(this.datosfiltro);
 // Every SQL data source registered below is tied to the database registered here under the name
 // CONECCIONAPRIXUS, so renaming it breaks all of them at once.
-this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", @"Initial Catalog=ErpDatabase;Integrated Security=False;Password=<password>;User ID=<user>;Data Source=db.example,49740;Persist Security Info=False", false));
+this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", @"Initial Catalog=ErpDatabase;Integrated Security=False;User ID=<user>;Data Source=db.example,49740;Persist Security Info=False", false));
 // Each Connecting handler builds the SQL command for its data source just before the connection
 // opens. Columns returned by that command must keep the names and types declared above, or the
 // bound text fields come out empty or fail to convert.

@@ -1408,7 +1408,7 @@ this.DataSources.Add(this.datosfiltro);
 // query. The connection string is split across two literals joined with +, and the split falls
 // inside the "User ID" key. Any edit must keep the two pieces adjacent so the key is rebuilt
 // whole.
-this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=SalesDb;Integrated Security=False;Password=<password>;Us" +
+this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=SalesDb;Integrated Security=False;Us" +
                         "er ID=<user>;Data Source=db-server.example,49680;Persist Security Info=False", false));
 // Each data source gets its SQL command from a handler on its Connecting event. The command
 // therefore depends on the state at run time rather than on fixed text in the dictionary. A new

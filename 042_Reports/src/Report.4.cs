@@ -699,7 +699,7 @@ namespace Reports
             // Every data source resolves against this single database named "Conexión". The name
             // must match what the sources reference. The connection string is fixed at design time
             // unless code replaces it before rendering.
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("Conexión", "Conexión", "User ID=sa;Integrated Security=False;Data Source=sqlserver.example,49243\r\n;Initial Catalog=ErpDb_00000000;Password=<password>;Persist Security Info=True", false));
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("Conexión", "Conexión", "User ID=sa;Integrated Security=False;Data Source=sqlserver.example,49243\r\n;Initial Catalog=ErpDb_00000000;Persist Security Info=True", false));
             ((Stimulsoft.Report.Dictionary.StiDataSource)(this.sp_venVentasAcumuladas)).Connecting += new System.EventHandler(this.Getsp_venVentasAcumuladas_SqlCommand);
             ((Stimulsoft.Report.Dictionary.StiDataSource)(this.sp_Registro_Sel)).Connecting += new System.EventHandler(this.Getsp_Registro_Sel_SqlCommand);
             ((Stimulsoft.Report.Dictionary.StiDataSource)(this.meses)).Connecting += new System.EventHandler(this.Getmeses_SqlCommand);

@@ -408,7 +408,7 @@ namespace StiReports
             // Data sources find this connection by its name. Renaming it means renaming the
             // connection reference in every source as well. The last argument, false, turns off
             // the prompt for user name and password.
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=<database>;Integrated Security=False;Password=<password>;User " +
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=<database>;Integrated Security=False;User " +
                         "ID=<user>;Data Source=dbserver.example\\SQLEXPRESS;Persist Security Info=False", false));
             // Each Connecting handler runs before its source opens the connection, which is where
             // that source's SQL command is set. Each source added above has one line here, and a

@@ -918,7 +918,7 @@ namespace StiReports
                 new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS",
                     "CONECCIONAPRIXUS",
                     "Connect Timeout=300;Initial Catalog=SalesDb;Integrated Security=False;" +
-                        "Password=<password>;User ID=sa;Data Source=db-server.example;Persist Securit" +
+                        "User ID=sa;Data Source=db-server.example;Persist Securit" +
                         "y Info=False", false));
             // Each Connecting handler runs when its data source opens the connection, before the
             // data is read. That is where the SQL command text and parameter values are set, so a

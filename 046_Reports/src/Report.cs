@@ -766,7 +766,7 @@ namespace Reports
                     new Stimulsoft.Report.Dictionary.StiDataParameter("@analisis", ((int)(System.Data.SqlDbType.BigInt)), ((int)(0))),
                     new Stimulsoft.Report.Dictionary.StiDataParameter("@unineg", ((int)(System.Data.SqlDbType.BigInt)), ((int)(0)))});
             this.Dictionary.DataSources.Add(this.datosfiltro);
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=Peldarex_12345678;Integrated Security=False;Password=<password>;U" +
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=Peldarex_12345678;Integrated Security=False;U" +
                         "ser ID=sa;Data Source=db.example,49172;Persist Security Info=False", false));
             this.sp_Registro_Sel.Connecting += this.Getsp_Registro_Sel_SqlCommand;
             this.DatosVendedor.Connecting += this.GetDatosVendedor_SqlCommand;

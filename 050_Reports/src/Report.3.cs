@@ -544,7 +544,7 @@ namespace Reports
             // The data sources find their connection through this database name, so renaming it
             // here without renaming it in the sources leaves them without a connection.
             this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "User ID=sa;Integrated Security=False;Data Source=sqlserver.example,49172;Initial Catalog=" +
-                                                       "SalesDb;Password=<password>;Persist Security Info=True", false));
+                                                       "SalesDb;Persist Security Info=True", false));
             #endregion
 
             #region Events
