@@ -455,7 +455,7 @@ namespace Reports
             new Stimulsoft.Report.Dictionary.StiDataColumn("estado", "estado", "estado", typeof(int)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("impreso", "impreso", "impreso", typeof(string)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("listaprecio", "listaprecio", "listaprecio", typeof(int)),
-            new Stimulsoft.Report.Dictionary.StiDataColumn("subtotal", "subtotal", "subtotal", typeof(int)),
+            new Stimulsoft.Report.Dictionary.StiDataColumn("subtotal", "subtotal", "subtotal", typeof(decimal)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("descuento", "descuento", "descuento", typeof(int)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("poriva", "poriva", "poriva", typeof(decimal)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("loging", "loging", "loging", typeof(string)),
@@ -468,7 +468,7 @@ namespace Reports
             new Stimulsoft.Report.Dictionary.StiDataColumn("dir_des", "dir_des", "dir_des", typeof(string)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("com_des", "com_des", "com_des", typeof(string)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("ciu_des", "ciu_des", "ciu_des", typeof(string)),
-            new Stimulsoft.Report.Dictionary.StiDataColumn("exento", "exento", "exento", typeof(int)),
+            new Stimulsoft.Report.Dictionary.StiDataColumn("exento", "exento", "exento", typeof(decimal)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("mon_iva", "mon_iva", "mon_iva", typeof(decimal)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("mon_exento", "mon_exento", "mon_exento", typeof(decimal)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("totimpadi", "totimpadi", "totimpadi", typeof(decimal)),
@@ -622,7 +622,7 @@ namespace Reports
             // 
             // STIDBCONECCIONAPRIXUS
             // 
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=ERPDB_DEMO;Integrated Security=False;Password=YOUR_PASSWORD;User ID=s" +
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=ERPDB_DEMO;Integrated Security=False;User ID=s" +
                         "a;Data Source=db-server.example,49740;Persist Security Info=False", false));
             // 
             // sp_Registro_Sel
