@@ -4,11 +4,11 @@
 // component, and then runs InitializeComponent2. Written from the declared fields and handlers;
 // the original positions of the components that the later stages do not place are not known, so
 // they follow the columns that those stages set: each month's caption over its amount in the
-// columns of n9..n12 and the total (Report.3.cs), the section's title and period on their own rows
-// above the captions as in the per-seller section, the title's labels beside their values, and
-// the page's number and print time at its top right, clear of the title band. Nothing in the
-// folder or in the program names the report; its name follows its title (the program's
-// FrmResumenAnualPedidos).
+// columns of n9..n12 and the total (Report.VendedorComponents.cs), the section's title and period
+// on their own rows above the captions as in the per-seller section, the title's labels beside
+// their values, and the page's number and print time at its top right, clear of the title band.
+// Nothing in the folder or in the program names the report; its name follows its title (the
+// program's FrmResumenAnualPedidos).
 namespace Reports
 {
     public partial class Report : Stimulsoft.Report.StiReport
