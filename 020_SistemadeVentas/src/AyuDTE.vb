@@ -35,7 +35,7 @@ Public Class AyuDTE
         DgvEstado.DataSource = dt
     End Sub
 
-    ''' <summary>The state codes as the DTE grids paint them (FrmMenuPrincipal.19 BtnEstadoSii_BeforeCellPaint).</summary>
+    ''' <summary>The state codes as the DTE grids paint them (FrmMenuPrincipal.DocumentosFiltro BtnEstadoSii_BeforeCellPaint).</summary>
     Public Shared Function EstadoSii(ByVal codigo As Integer) As String
         Select Case codigo
             Case 1, 2 : Return "En espera"

@@ -4,7 +4,7 @@
 ''' </summary>
 Partial Public Class FrmMenuPrincipal
 
-    ''' <summary>Held while the program is open, one per company (2.vb).</summary>
+    ''' <summary>Held while the program is open, one per company (Load.vb).</summary>
     Private mtxEmpresa As Threading.Mutex
     Public idpc As String = ""
     Public usuariolog As String = ""

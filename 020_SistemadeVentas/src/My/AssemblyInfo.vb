@@ -1,5 +1,5 @@
 ' The program's assembly information. The start-up compares the version with VenParametros.version
-' (FrmMenuPrincipal.2.vb); ProductName and ProductVersion name the POS pipe, the balloons and the
+' (FrmMenuPrincipal.Load.vb); ProductName and ProductVersion name the POS pipe, the balloons and the
 ' update prompt.
 <Assembly: System.Reflection.AssemblyTitle("Sistema de Ventas")>
 <Assembly: System.Reflection.AssemblyProduct("Sistema de Ventas")>
