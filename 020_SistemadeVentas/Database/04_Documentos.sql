@@ -126,7 +126,7 @@ INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, g
 -- The clients of the demo quotes, orders, contracts and opportunities (03_Ventas.sql).
 INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, ciudad, pais, codven, gircte) VALUES (12345678, 'C003', 'CLIENTE UNO LTDA', '5', 'Huerfanos 1010', 13101, 1, 'SANTIAGO', 1, 1, 'SERVICIOS')
 INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, ciudad, pais, codven, emacte, gircte) VALUES (11111111, 'C004', 'FERRETERIA DOS SPA', '1', 'Providencia 2020', 13123, 2, 'SANTIAGO', 1, 2, 'ventas@dos.cl', 'FERRETERIA')
--- The generic client of point-of-sale receipts and of the Jumpseller orders (FrmMenuPrincipal.28).
+-- The generic client of point-of-sale receipts and of the Jumpseller orders (FrmMenuPrincipal.EcommerceEstacionamiento).
 INSERT INTO conCtacte (rutcte, codcte, nomcte, digcte, dircte, comcte, codpag, ciudad, pais, codven, gircte) VALUES (66666666, 'C005', 'CLIENTE BOLETA', '6', 'S/D', 13101, 1, 'SANTIAGO', 1, 1, 'PARTICULAR')
 GO
 CREATE TABLE InvFamilia (
@@ -659,7 +659,7 @@ INSERT INTO documentos_sii (codsii, alias_doc, descripcion) VALUES (33, 'FE', 'F
 INSERT INTO documentos_sii (codsii, alias_doc, descripcion) VALUES (34, 'FEE', 'Factura Exenta Electrónica')
 INSERT INTO documentos_sii (codsii, alias_doc, descripcion) VALUES (61, 'NCE', 'Nota de Crédito Electrónica')
 GO
--- The received documents' states that the acceptance and claim (FrmMenuPrincipal.41.vb ActualizarAcuseAsync,
+-- The received documents' states that the acceptance and claim (FrmMenuPrincipal.AcuseDteActualizar.vb ActualizarAcuseAsync,
 -- on ConexionFacturaGlobal) record here too.
 CREATE TABLE xmlcompras_76123456 (
     rut_dv varchar(12) NOT NULL,

@@ -1,4 +1,4 @@
--- Web-shop orders (FrmMenuPrincipal.28 Jumpseller, .36 WooCommerce) and the Klap terminal settings: the look-ups of an order already
+-- Web-shop orders (FrmMenuPrincipal.EcommerceEstacionamiento Jumpseller, .ConvertidasWooCommerce WooCommerce) and the Klap terminal settings: the look-ups of an order already
 -- imported under its shop id, and of the article a shop line names (InvArticulos.idJumpSeller, which both
 -- shops' lines are matched on). The shops are off in the demo; README says how to turn them on.
 USE Prixus_76123456

@@ -307,9 +307,9 @@ Module MdlVariables
     Public urlApiSync As String = If(Environment.GetEnvironmentVariable("VENTAS_API_SYNC"), "https://api.example")
     ''' <summary>The management web service of the buyer's acceptances and claims (ClsAcuseReclamoSii).</summary>
     Public urlApiGestion As String = If(Environment.GetEnvironmentVariable("VENTAS_API_GESTION"), "https://api.gestion.example")
-    ''' <summary>The folder of the DTE bulk downloads (FrmMenuPrincipal.40).</summary>
+    ''' <summary>The folder of the DTE bulk downloads (FrmMenuPrincipal.AcuseDte).</summary>
     Public carpetaDte As String = If(Environment.GetEnvironmentVariable("VENTAS_CARPETA_DTE"), "C:\PrixusDTE")
-    ''' <summary>The folder of the quotes' bulk PDF download (FrmMenuPrincipal.39).</summary>
+    ''' <summary>The folder of the quotes' bulk PDF download (FrmMenuPrincipal.DescargaMasiva).</summary>
     Public carpetaCotizaciones As String = If(Environment.GetEnvironmentVariable("VENTAS_CARPETA_COTIZACIONES"), "C:\PrixusCotizaciones")
     Public DesdeApiFac As Boolean = False
 

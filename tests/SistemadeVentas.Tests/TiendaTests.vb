@@ -1,5 +1,5 @@
 ''' <summary>
-''' The web-shop orders as the main window imports them (FrmMenuPrincipal.28 Jumpseller, .36 WooCommerce):
+''' The web-shop orders as the main window imports them (FrmMenuPrincipal.EcommerceEstacionamiento Jumpseller, .ConvertidasWooCommerce WooCommerce):
 ''' the program started with both shops on, pointed at the shop stand-in (stubs/ShopApi) through its own
 ''' settings, stores the paid / completed orders as orders (coddoc 2) with their lines, once.
 ''' </summary>

@@ -2,7 +2,7 @@ Namespace LibreDte.Rest
 
     ''' <summary>
     ''' Client of the electronic documents (DTE) web service: a document's data and its PDF, for
-    ''' the bulk PDF and XML downloads (FrmMenuPrincipal.39.vb, 40.vb). Requests carry the session token as a
+    ''' the bulk PDF and XML downloads (FrmMenuPrincipal.DescargaMasiva.vb, AcuseDte.vb). Requests carry the session token as a
     ''' bearer token.
     ''' </summary>
     Public Class ServiceDTE

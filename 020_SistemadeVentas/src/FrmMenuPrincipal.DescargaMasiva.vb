@@ -161,7 +161,7 @@ Partial Public Class FrmMenuPrincipal
                 cancellationTokenSource = New CancellationTokenSource()
                 cancellationToken = cancellationTokenSource.Token
                 Await Task.Run(Sub()
-                                   ' Each document's PDF from the DTE service, as the balance grid's download (40.vb) gets it.
+                                   ' Each document's PDF from the DTE service, as the balance grid's download (AcuseDte.vb) gets it.
                                    For Each dr As DataRow In tbDoc.Rows
                                        Dim item = moServiceDTE.ObtenerDte(dr("numinv").ToString, dr("codsii").ToString, infoToken:=MdlVariables.token).Items.FirstOrDefault()
                                        If item Is Nothing Then Continue For

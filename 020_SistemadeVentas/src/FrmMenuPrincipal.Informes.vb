@@ -4,19 +4,19 @@
 ''' </summary>
 Partial Public Class FrmMenuPrincipal
 
-    ''' <summary>Held while the program is open, one per company (2.vb).</summary>
+    ''' <summary>Held while the program is open, one per company (Load.vb).</summary>
     Private mtxEmpresa As Threading.Mutex
     Public idpc As String = ""
     Public usuariolog As String = ""
     Public sucdefault As String = ""
     ''' <summary>The central database (users, sessions), as the other queries name it.</summary>
     Private ReadOnly con_prixusnube As String = "PELDAREX"
-    ''' <summary>The parking ticket selected in the parking grid (38.vb).</summary>
+    ''' <summary>The parking ticket selected in the parking grid (EstacionamientoCobro.vb).</summary>
     Private codestacionamiento As String = ""
-    ''' <summary>Cancels the bulk XML/PDF downloads (39.vb, 40.vb, 42.vb).</summary>
+    ''' <summary>Cancels the bulk XML/PDF downloads (DescargaMasiva.vb, AcuseDte.vb, Exportadores.vb).</summary>
     Private cancellationTokenSource As Threading.CancellationTokenSource
     Private cancellationToken As Threading.CancellationToken
-    ''' <summary>The DTE web service of the bulk PDF download (40.vb).</summary>
+    ''' <summary>The DTE web service of the bulk PDF download (AcuseDte.vb).</summary>
     Private ReadOnly moServiceDTE As New LibreDte.Rest.ServiceDTE(MdlVariables.urlApiSync)
 
     ''' <summary>
