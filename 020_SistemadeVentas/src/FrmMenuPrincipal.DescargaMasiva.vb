@@ -202,7 +202,7 @@ Partial Public Class FrmMenuPrincipal
             Next
             Dim xml As String = Path.Combine(carpetaDte, String.Format("DteRecibidosBackup_{0}_{1}", mdlEmpresa.Rut, Now.ToString("yyyyMMdd")))
             Await Task.Run(Sub()
-                               Call New el With {.aod = xml, .aoe = tbDoc}.DescargarXmlCompras()
+                               Call New ExportadorXmlCompras With {.RutaDestino = xml, .Documentos = tbDoc}.DescargarXmlCompras()
                            End Sub)
             MsgBox(String.Format("Descarga de DTE completada exitosamente. Por favor, dirigirse a la siguiente ruta: {0}", xml))
             btnDocumRecibDescarXml.Enabled = True

@@ -17,23 +17,23 @@ Partial Public Class FrmMenuPrincipal
 
     Private Delegate Sub miFirma()
 
-    Partial Friend NotInheritable Class el
+    Partial Friend NotInheritable Class ExportadorXmlCompras
 
-        Public aod As String
-        Public aoe As DataTable
+        Public RutaDestino As String
+        Public Documentos As DataTable
 
 
         ''' <summary>
-        ''' Writes one XML file per row of aoe into folder aod, querying in batches of rows joined
-        ''' with OR. Rows need codsii, numinv and an id that runs from 0 up to Rows.Count - 1.
+        ''' Writes one XML file per row of Documentos into folder RutaDestino, querying in batches of rows
+        ''' joined with OR. Rows need codsii, numinv and an id that runs from 0 up to Rows.Count - 1.
         ''' </summary>
         Friend Sub DescargarXmlCompras()
             Dim sql = String.Empty
             Dim Incrementa = True
             ' Creates the folder if it is missing and leaves an existing folder as it is.
-            IO.Directory.CreateDirectory(aod)
+            IO.Directory.CreateDirectory(RutaDestino)
 
-            For Each fl As DataRow In aoe.Rows
+            For Each fl As DataRow In Documentos.Rows
                 ' Incrementa marks the start of a batch: the first row opens a new SELECT and
                 ' later rows append OR clauses.
                 If Incrementa = True Then
@@ -45,7 +45,7 @@ Partial Public Class FrmMenuPrincipal
 
                 ' A batch is sent when id is a multiple of 20 or the last index. With 45 rows (ids
                 ' 0 to 44) the queries hold rows {0}, {1-20}, {21-40} and {41-44}.
-                If Convert.ToInt32(fl("id")) = (aoe.Rows.Count - 1) OrElse Convert.ToInt32(fl("id")) Mod 20 = 0 Then
+                If Convert.ToInt32(fl("id")) = (Documentos.Rows.Count - 1) OrElse Convert.ToInt32(fl("id")) Mod 20 = 0 Then
                     Dim obtenerbd = New BD(cnxGlobalProducion)
                     Dim dr = obtenerbd.obtenerDatos(sql, 180)
 
@@ -91,7 +91,7 @@ Partial Public Class FrmMenuPrincipal
 
                         ' Files are named tipo_sii_numdoc.xml. A repeated pair overwrites the
                         ' earlier file, since WriteAllBytes replaces existing files.
-                        Dim nombrexml = Path.Combine(aod, String.Format("{0}_{1}.xml", tpdte, documento))
+                        Dim nombrexml = Path.Combine(RutaDestino, String.Format("{0}_{1}.xml", tpdte, documento))
 
                         File.WriteAllBytes(nombrexml, xmlbasename)
                     End While
@@ -127,7 +127,7 @@ Partial Public Class FrmMenuPrincipal
         End Sub
         Friend Sub ExportarCotizaciones()
             Dim ini As New CIniClass(dirini)
-            Dim PepeCamaron As RenderCotizacion = Nothing
+            Dim render As RenderCotizacion = Nothing
 
             ' Any exception inside a row is swallowed, so one failing quotation does not stop the
             ' rest of the batch.
@@ -135,7 +135,7 @@ Partial Public Class FrmMenuPrincipal
                 Try
                     ' The new holder keeps the previous row's report reference until a new report
                     ' is assigned.
-                    PepeCamaron = New RenderCotizacion(PepeCamaron)
+                    render = New RenderCotizacion(render)
 
                     If Formulario.cancellationToken.IsCancellationRequested Then
                         Exit For
@@ -161,9 +161,9 @@ Partial Public Class FrmMenuPrincipal
                         Continue For
                     End If
 
-                    PepeCamaron.Reporte = New Stimulsoft.Report.StiReport()
+                    render.Reporte = New Stimulsoft.Report.StiReport()
 
-                    PepeCamaron.Reporte.Load(CType(ds.Tables(0).Rows(0).Item("archivo"), Byte()))
+                    render.Reporte.Load(CType(ds.Tables(0).Rows(0).Item("archivo"), Byte()))
                     ds = New DataSet
 
                     If Formulario.cancellationToken.IsCancellationRequested Then
@@ -206,9 +206,9 @@ Partial Public Class FrmMenuPrincipal
                         Exit For
                     End If
 
-                    If (PepeCamaron.Reporte IsNot Nothing) Then
-                        PepeCamaron.Reporte.RegData(ds)
-                        PepeCamaron.Reporte.ReportName = String.Format("COTIZACIÓN N° {0}", fl("numinv"))
+                    If (render.Reporte IsNot Nothing) Then
+                        render.Reporte.RegData(ds)
+                        render.Reporte.ReportName = String.Format("COTIZACIÓN N° {0}", fl("numinv"))
 
                         If Formulario.cancellationToken.IsCancellationRequested Then
                             Exit For
@@ -216,11 +216,11 @@ Partial Public Class FrmMenuPrincipal
 
                         ' Rendering runs on the form's thread through Invoke, which blocks until
                         ' it finishes. The export then runs on the calling thread.
-                        Dim res = Formulario.Invoke(New MethodInvoker(AddressOf PepeCamaron.Renderizar))
-                        PepeCamaron.Reporte.ExportDocument(Stimulsoft.Report.StiExportFormat.Pdf, Path.Combine(RutaDestino, String.Format("Cotizacion {0}.pdf", fl("numinv"))))
+                        Dim res = Formulario.Invoke(New MethodInvoker(AddressOf render.Renderizar))
+                        render.Reporte.ExportDocument(Stimulsoft.Report.StiExportFormat.Pdf, Path.Combine(RutaDestino, String.Format("Cotizacion {0}.pdf", fl("numinv"))))
                     End If
 
-                    PepeCamaron.Reporte.Dispose()
+                    render.Reporte.Dispose()
                 Catch ex As Exception
                 End Try
             Next
@@ -229,7 +229,7 @@ Partial Public Class FrmMenuPrincipal
     End Class
 
     ''' <summary>
-    ''' Holder class so that Render can be passed to Invoke as a parameterless MethodInvoker.
+    ''' Holder class so that render can be passed to Invoke as a parameterless MethodInvoker.
     ''' </summary>
     Friend NotInheritable Class RenderCotizacion
         Public Reporte As Stimulsoft.Report.StiReport
@@ -241,7 +241,7 @@ Partial Public Class FrmMenuPrincipal
         End Sub
 
         Friend Sub Renderizar()
-            Reporte.Render(False)
+            Reporte.render(False)
         End Sub
     End Class
 
@@ -268,12 +268,12 @@ Partial Public Class FrmMenuPrincipal
         Friend Sub ExportarDocumentos()
             Dim ini As New CIniClass(dirini)
             Dim Indice As Integer
-            Dim PepeCamaron As RenderDocumento = Nothing
+            Dim render As RenderDocumento = Nothing
 
             For Each fl As DataRow In Documentos.Rows
 
                 Try
-                    PepeCamaron = New RenderDocumento(PepeCamaron)
+                    render = New RenderDocumento(render)
 
                     If Formulario.cancellationToken.IsCancellationRequested Then
                         Exit For
@@ -312,8 +312,8 @@ Partial Public Class FrmMenuPrincipal
                         Continue For
                     End If
 
-                    PepeCamaron.Reporte = New Stimulsoft.Report.StiReport()
-                    PepeCamaron.Reporte.Load(CType(ds.Tables(0).Rows(0).Item("archivo"), Byte()))
+                    render.Reporte = New Stimulsoft.Report.StiReport()
+                    render.Reporte.Load(CType(ds.Tables(0).Rows(0).Item("archivo"), Byte()))
                     ds = New DataSet
 
                     If Formulario.cancellationToken.IsCancellationRequested Then
@@ -344,21 +344,21 @@ Partial Public Class FrmMenuPrincipal
                         Exit For
                     End If
 
-                    If (PepeCamaron.Reporte IsNot Nothing) Then
-                        PepeCamaron.Reporte.RegData(ds)
-                        PepeCamaron.Reporte.ReportName = String.Format("DTE-{0}-{1}", fl("codsii"), fl("numinv"))
+                    If (render.Reporte IsNot Nothing) Then
+                        render.Reporte.RegData(ds)
+                        render.Reporte.ReportName = String.Format("DTE-{0}-{1}", fl("codsii"), fl("numinv"))
 
                         If Formulario.cancellationToken.IsCancellationRequested Then
                             Exit For
                         End If
 
-                        Dim res = Formulario.Invoke(New MethodInvoker(AddressOf PepeCamaron.Renderizar))
+                        Dim res = Formulario.Invoke(New MethodInvoker(AddressOf render.Renderizar))
                         ' The output file is T{codsii}F{numinv}.pdf in RutaDestino; for example,
                         ' codsii 12 with numinv 450 gives T12F450.pdf.
-                        PepeCamaron.Reporte.ExportDocument(Stimulsoft.Report.StiExportFormat.Pdf, Path.Combine(RutaDestino, String.Format("T{0}F{1}.pdf", fl("codsii"), fl("numinv"))))
+                        render.Reporte.ExportDocument(Stimulsoft.Report.StiExportFormat.Pdf, Path.Combine(RutaDestino, String.Format("T{0}F{1}.pdf", fl("codsii"), fl("numinv"))))
                     End If
 
-                    PepeCamaron.Reporte.Dispose()
+                    render.Reporte.Dispose()
                 Catch ex As Exception
                 End Try
             Next
@@ -376,7 +376,7 @@ Partial Public Class FrmMenuPrincipal
         End Sub
 
         Friend Sub Renderizar()
-            Reporte.Render(False)
+            Reporte.render(False)
         End Sub
     End Class
 
