@@ -1,4 +1,4 @@
--- Tools and security of the sales program (issue 26): the inventory, quote and accounting parameters that
+-- Tools and security of the sales program: the inventory, quote and accounting parameters that
 -- FrmParametros keeps beside VenParametros, the months that FrmAbreCierraMes opens and closes
 -- (mesNN = 1: month closed) and the procedures of profiles, options and permissions
 -- (ClsPerfilesModulos) that FrmPerfiles calls.

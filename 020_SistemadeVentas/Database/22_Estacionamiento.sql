@@ -1,4 +1,4 @@
--- Parking (issue 28): the white and black lists and the price list of plates (ClsEstacionamiento,
+-- Parking: the white and black lists and the price list of plates (ClsEstacionamiento,
 -- FrmEstacionamientoGrillas), the entry and exit of a stay (FrmEstacionamientoEntrada / -Salida), the
 -- discount rules by purchase amount (ClsDescuentoEstacionamiento) and the closing report
 -- (FrmCierreEstacionamiento -> VenEstComplementario). venEstacionamiento is in 05_PuntoVenta.sql.

@@ -1,4 +1,4 @@
--- DTE screens, part B (issue 24): the received documents' own XML, which the bulk download of the
+-- DTE screens, part B: the received documents' own XML, which the bulk download of the
 -- received-documents grid writes out (FrmMenuPrincipal.el.DescargarXmlCompras).
 USE facturas
 GO

@@ -1,4 +1,4 @@
--- Point of sale and parking, second part (issues 27 and 28) of the demo company 76123456: the parking
+-- Point of sale and parking, second part of the demo company 76123456: the parking
 -- article that the exit and the kiosk charge (VenParametros.estArticulo) at its gross price per minute
 -- in the general price list.
 USE Prixus_76123456

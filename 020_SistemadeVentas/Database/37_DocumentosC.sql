@@ -1,4 +1,4 @@
--- Sales documents, part C (issue 17): the demo folio authorisation of the export invoice (110), that of 33 with
+-- Sales documents, part C: the demo folio authorisation of the export invoice (110), that of 33 with
 -- its type (same range and key), as 18_PuntoVenta.sql gives the receipt (39) its own.
 USE Prixus_76123456
 GO
