@@ -451,8 +451,7 @@ namespace SqlServer
                 case 0x6A: case 0x6C:
                     var bytes = new byte[16];
                     Buffer.BlockCopy(d, 1, bytes, 0, Math.Min(12, d.Length - 1));
-                    var dec = new decimal(BitConverter.ToInt32(bytes, 0), BitConverter.ToInt32(bytes, 4), BitConverter.ToInt32(bytes, 8), d[0] == 0, t.Scale);
-                    return dec;
+                    return new decimal(BitConverter.ToInt32(bytes, 0), BitConverter.ToInt32(bytes, 4), BitConverter.ToInt32(bytes, 8), d[0] == 0, t.Scale);
                 case 0x3D: case 0x3A: case 0x6F:
                     if (d.Length == 4)
                         return new DateTime(1900, 1, 1).AddDays(BitConverter.ToUInt16(d, 0)).AddMinutes(BitConverter.ToUInt16(d, 2));
