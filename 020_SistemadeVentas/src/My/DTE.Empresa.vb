@@ -17,7 +17,7 @@ Namespace My.DTE.Estructuras.Empresa
         Public Property DatosOK As Boolean
 
         Public Sub Actualizar(ByVal rutEmpresa As String)
-            Rut = CStr(rutEmpresa).Trim
+            Rut = rutEmpresa.Trim
             Dim unRegistro As New Registro(MdlVariables.StrCon)
             DatosOK = unRegistro.Leer()
             If Not DatosOK Then Exit Sub
