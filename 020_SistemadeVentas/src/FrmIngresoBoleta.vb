@@ -530,12 +530,12 @@ Public Class FrmIngresoBoleta
             Exit Sub
         End If
         CmbTipoBoleta.SelectedValue = CInt(Val(codigo))
-        Dim e = FrmDocumentos.Tabla("SELECT rutcte, codven FROM venEncabezado WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv",
+        Dim encabezado = FrmDocumentos.Tabla("SELECT rutcte, codven FROM venEncabezado WHERE grudoc = 10 AND codsii = @codsii AND numinv = @numinv",
                       New SqlParameter("@codsii", CInt(Val(codigo))), New SqlParameter("@numinv", CLng(Val(folio))))
-        If e.Rows.Count = 0 Then Exit Sub
-        TxtRutCliente.Text = e.Rows(0)("rutcte").ToString
+        If encabezado.Rows.Count = 0 Then Exit Sub
+        TxtRutCliente.Text = encabezado.Rows(0)("rutcte").ToString
         ConsultaCliente()
-        CmbVendedor.SelectedValue = CInt(Val(e.Rows(0)("codven").ToString))
+        CmbVendedor.SelectedValue = CInt(Val(encabezado.Rows(0)("codven").ToString))
         For Each f As DataRow In FrmDocumentos.Tabla("SELECT d.codbus, d.nomart, d.codfam, d.codsub, d.cantidad, d.preuni, d.descuento, d.pretot, d.exento FROM venDetalle AS d " &
                                        "INNER JOIN venEncabezado AS e ON e.grudoc = d.grudoc AND e.coddoc = d.coddoc AND e.numinv = d.numinv " &
                                        "WHERE e.grudoc = 10 AND e.codsii = @codsii AND e.numinv = @numinv ORDER BY d.numlin",
