@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The cash counted before the close (MP.25, Tag 0): how many of each bill and coin the open session of
+''' The cash counted before the close (FrmMenuPrincipal.ContratosSinFacturar, Tag 0): how many of each bill and coin the open session of
 ''' this machine's cash desk holds, saved in pvtDetalleEfectivo (tipo 2 bills, 1 coins, as report 013 reads them) with the total in
 ''' pvtMovCajaEnc.efectivo; the close (FrmCerrarCaja) then opens on that session.
 ''' </summary>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The self-service sale mode (MP.37 BtnModoAutoServicio): the kiosk FrmAutoservicioPrincipal inside this window, on the
+''' The self-service sale mode (FrmMenuPrincipal.FacturasPagadas BtnModoAutoServicio): the kiosk FrmAutoservicioPrincipal inside this window, on the
 ''' program's database and on the Transbank terminal of config.ini ([PUNTO VENTA] PUERTOTBK, TBK_TIMEOUT). The customer
 ''' reads a voucher's bar code, sees its lines, pays them by card and the sale is issued as a receipt.
 ''' </summary>

@@ -6,7 +6,7 @@ Imports System.Data.SqlClient
 ''' prices or vouchers (PvtVales) by their bar code, client, seller, and the payment (cash with its change in FrmVuelto, card through FrmPtbk).
 ''' EmitirBoleta saves it through ClsEncabezado / ClsDetalle with its payment in pvtPagos under the open
 ''' cash session, issues its DTE through FrmDocumentos, prints the ticket on the receipt printer
-''' (ClsUtilpvt) and opens the drawer. MP.16 opens a saved one (Tag: type, code, folio, True).
+''' (ClsUtilpvt) and opens the drawer. FrmMenuPrincipal.AbrirDocumentos opens a saved one (Tag: type, code, folio, True).
 ''' </summary>
 Public Class FrmIngresoBoleta
     ''' <summary>True when the window enters a voucher (vale) instead of a receipt.</summary>
@@ -479,7 +479,7 @@ Public Class FrmIngresoBoleta
         Return If(IsDBNull(id) OrElse id Is Nothing, 0L, CLng(id))
     End Function
 
-    ''' <summary>The electronic document of the receipt, through FrmDocumentos' DTE path, as MP.21's bulk issue drives it.</summary>
+    ''' <summary>The electronic document of the receipt, through FrmDocumentos' DTE path, as FrmMenuPrincipal.GeneraDte's bulk issue drives it.</summary>
     Private Sub EmitirDte(ByVal codsii As String, ByVal folio As String)
         Dim documentos As New FrmDocumentos With {.Opacity = 0, .Tag = New String() {"1", Nothing, Nothing, Nothing, Nothing, Nothing}, .visiblefrom = False}
         Try
@@ -521,7 +521,7 @@ Public Class FrmIngresoBoleta
         If ClsUtilpvt.PrintRaw(imp_bol_elec, t.ToString) Then enc.MarcaImpreso()
     End Sub
 
-    ''' <summary>Shows a saved receipt or voucher (MP.16 abrirBoleta) with its lines; it is not issued again.</summary>
+    ''' <summary>Shows a saved receipt or voucher (FrmMenuPrincipal.AbrirDocumentos abrirBoleta) with its lines; it is not issued again.</summary>
     Private Sub LeerBoleta(ByVal codigo As String, ByVal folio As String)
         txtNuminv.Text = folio
         If NotaVenta Then

@@ -44,7 +44,7 @@ Public Class ContratosTests
             Assert.Equal("2", Valor(bd, "SELECT COUNT(*) FROM cotContratoDetalle WHERE numdoc = 3"))
             Assert.Equal("77111222", Valor(bd, "SELECT rut FROM cotContrato WHERE numdoc = 3"))
 
-            ' As MP.26 DgvListaContratos_CellDoubleClick opens it.
+            ' As FrmMenuPrincipal.MovimientosCaja DgvListaContratos_CellDoubleClick opens it.
             Dim f As Form = bd.Formulario("FrmIngresoContrato")
             Control(f, "txtNuminv").Tag = 3L
             CObj(f).AbrirDocumento()

@@ -74,7 +74,7 @@ Public Class DocumentosTests
     <Fact>
     Public Sub DocumentoAbiertoDesdeLaGrilla_MuestraClienteLineasYTotales()
         Using bd As New BaseDemo(), avisos As New Dialogos()
-            ' As MP.16 abrirDocumento opens it: Tag (group type, coddoc, folio) and the group.
+            ' As FrmMenuPrincipal.AbrirDocumentos abrirDocumento opens it: Tag (group type, coddoc, folio) and the group.
             Dim frm = bd.Formulario("FrmDocumentos")
             frm.grupodocto = 10
             frm.Tag = New String() {"1", "1", "1002", Nothing, Nothing}
@@ -241,7 +241,7 @@ Public Class DocumentosTests
             Empresa(bd)
             Factura(frm, "1004")
             frm.Close()
-            ' As MP.21 GeneraDTEMasivo drives it: hidden, mode 1, no messages of its own.
+            ' As FrmMenuPrincipal.GeneraDte GeneraDTEMasivo drives it: hidden, mode 1, no messages of its own.
             Dim oculto = bd.Formulario("FrmDocumentos")
             oculto.Opacity = 0
             oculto.Tag = New String() {"1", Nothing, Nothing, Nothing, Nothing, Nothing}

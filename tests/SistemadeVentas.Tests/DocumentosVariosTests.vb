@@ -76,7 +76,7 @@ Public Class DocumentosVariosTests
             Assert.Single(avisos.Textos)
             frm.Close()
 
-            ' As MP.17 opens a row of the receipts grid: the range by its first folio.
+            ' As FrmMenuPrincipal.AbrirVentanasFiltrosFecha opens a row of the receipts grid: the range by its first folio.
             Dim abierto = bd.Formulario("FrmRegistroBoletas")
             abierto.Tag = New String() {"7", "100", "120"}
             abierto.Show()

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The point of sale: FrmIngresoBoleta as MP.21 opens it (the demo cash desk 1 of branch 1, cashier 1),
+''' The point of sale: FrmIngresoBoleta as FrmMenuPrincipal.GeneraDte opens it (the demo cash desk 1 of branch 1, cashier 1),
 ''' driven through its own members on the seeded demo database (BaseDemo, GrillasPuntoVentaTests.vb); the
 ''' receipt printer is the stand-in's spool file.
 ''' </summary>
@@ -337,7 +337,7 @@ Public Class PuntoVentaTests
             Assert.Contains(codigo, IO.File.ReadAllText(spool))
             Assert.Equal("0|5355|2", DocumentosTests.Valor(bd, "SELECT CAST(estado AS varchar) + '|' + CAST(CAST(precio AS int) AS varchar) + '|' + CAST(origen AS varchar) FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = " & numero))
             Assert.Equal("0", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM venEncabezado WHERE grudoc = 10 AND numinv = 3003"))
-            ' Opened again from the orders grid as MP.16 abrirBoleta does: its lines, not to be issued again.
+            ' Opened again from the orders grid as FrmMenuPrincipal.AbrirDocumentos abrirBoleta does: its lines, not to be issued again.
             Dim abierto = bd.Formulario("FrmIngresoBoleta")
             abierto.NotaVenta = True
             abierto.Tag = New String() {"2", "2", numero, "True"}
