@@ -102,7 +102,7 @@ using Stimulsoft.Report.Dictionary;
             this.Page1.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(Color.Transparent);
             this.BandEtiqueta = new Stimulsoft.Report.Components.StiDataBand();
             this.BandEtiqueta.CanGrow = false;
-            this.BandEtiqueta.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.4, 5.8, 2.5);
+            this.BandEtiqueta.ClientRectangle = new Stimulsoft.Base.Drawing.RectangleD(0, 0.4, 5.8, 3.3);
             this.BandEtiqueta.DataSourceName = "dsEtiqueta";
             this.BandEtiqueta.Guid = "e19d993b74ef4a42a10ab336ec8be707";
             this.BandEtiqueta.Name = "BandEtiqueta";
