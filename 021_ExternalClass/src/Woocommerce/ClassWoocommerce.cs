@@ -176,9 +176,9 @@ namespace ExternalClass.Woocommerce
         public string Weight { get; set; }
 
         /// <summary>
-        /// A JSON null here cannot go into a non-nullable decimal and fails deserialization.
+        /// A JSON null here is skipped, so the non-nullable decimal keeps its default of zero.
         /// </summary>
-        [Newtonsoft.Json.JsonProperty("stock_quantity")]
+        [Newtonsoft.Json.JsonProperty("stock_quantity", NullValueHandling = NullValueHandling.Ignore)]
         public decimal StockQuantity { get; set; }
 
         [Newtonsoft.Json.JsonProperty("categories")]
