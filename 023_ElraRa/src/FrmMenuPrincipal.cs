@@ -858,8 +858,10 @@ namespace ElraRa
                 _taskUpdateVenDte = new Task(() => UpdateVenDte());
             }
 
-            _taskUpdateDteBdGlobal.Start();
-            _taskUpdateVenDte.Start();
+            if (_taskUpdateDteBdGlobal.Status == TaskStatus.Created)
+                _taskUpdateDteBdGlobal.Start();
+            if (_taskUpdateVenDte.Status == TaskStatus.Created)
+                _taskUpdateVenDte.Start();
             //notificamos por 'push message'
             NotifyByPushMessage("ElraRa. Servicio iniciado.");
         }
