@@ -71,17 +71,23 @@ namespace MivaVio
                             response.Item2 = prueba.ResponseMessage;
                             response.Item3 = prueba.FunctionCode.ToString();
                         }
-                        else if (prueba.FunctionCode == 100
+                        else if ((prueba.FunctionCode == 100
+                            || prueba.FunctionCode == 102
+                            || prueba.FunctionCode == 104
+                            || prueba.FunctionCode == 105
+                            || prueba.FunctionCode == 108)
                             && prueba.ResponseMessage != "Aprobado"
                             && prueba.ResponseMessage != "Aprobada")
                         {
+                            // A declined sale gives its response code; the other functions
+                            // give their function code, which the caller matches per command.
                             response.Item1 = false;
                             response.Item2 = prueba.ResponseMessage;
-                            response.Item3 = prueba.ResponseCode.ToString();
+                            response.Item3 = (prueba.FunctionCode == 100 ? prueba.ResponseCode : prueba.FunctionCode).ToString();
                         }
                         else
                         {
-                            // Every other result, including non-approved codes other than 100,
+                            // Every other result, including non-approved codes not listed above,
                             // reports success.
                             response.Item1 = true;
                             response.Item2 = prueba.ResponseMessage;
