@@ -43,6 +43,8 @@ namespace StiReports
 
 			this.Text379_Sum1.CalcItem(this.sp_venMargenVentas.precioventa);
 
+			this.Text379_Sum2.CalcItem(this.sp_venMargenVentas.totalcosto);
+
 			this.Text379_Sum3.CalcItem(this.sp_venMargenVentas.totalcosto);
 
 		}
