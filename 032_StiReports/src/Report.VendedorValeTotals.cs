@@ -154,7 +154,7 @@ namespace StiReports
         {
             // The expression text is stored alongside the printed value. Text379_GetValue_End does
             // the actual computation.
-            e.Value = "#%#{\r\nIIF\r\n(\r\n(Calculo == 0),\r\nFormat(\"{0:0.00%}\",\r\n(Sum(GroupHeaderBand15,sp_venMargenVentas.precioventa)-Sum(GroupHeaderBand10,sp_venMargenVentas.totalcosto))\r\n/Sum(GroupHeaderBand15,sp_venMargenVentas.totalcosto)\r\n)\r\n, \r\n\"\"\r\n)\r\n}";
+            e.Value = "#%#{\r\nIIF\r\n(\r\n(Calculo == 0),\r\nFormat(\"{0:0.00%}\",\r\n(Sum(GroupHeaderBand15,sp_venMargenVentas.precioventa)-Sum(GroupHeaderBand15,sp_venMargenVentas.totalcosto))\r\n/Sum(GroupHeaderBand15,sp_venMargenVentas.totalcosto)\r\n)\r\n, \r\n\"\"\r\n)\r\n}";
             e.StoreToPrinted = true;
         }
         
