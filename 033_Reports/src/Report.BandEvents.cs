@@ -199,8 +199,8 @@ namespace Reports
 			this.Text279_Sum1.CalcItem(sp_venMargenVentas.precioventa);
 			this.Text279_Sum2.CalcItem(sp_venMargenVentas.totalcosto);
 			this.Text279_Sum3.CalcItem(sp_venMargenVentas.precioventa);
-			this.Text292_Sum1.CalcItem(sp_venMargenVentas.precioventa);
-			this.Text292_Sum2.CalcItem(sp_venMargenVentas.totalcosto);
+			this.Text292_Sum1.CalcItem(sp_venMargenVentas.MARGEN);
+			this.Text292_Sum2.CalcItem(sp_venMargenVentas.precioventa);
 			this.Text292_Sum3.CalcItem(sp_venMargenVentas.descuento);
 		}
 

@@ -255,8 +255,8 @@ namespace Reports {
         public void Text292__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e) {
             e.Value = "#%#{"
                         + "\r\nIIF(\r\n(Calculo==0)\r\n,Format(\"{0:0,00%}\", (\r\n\t\t\t\t\t\tSum(DataBand3,sp_venMar" +
-                "genVentas.precioventa)\r\n\t\t\t\t\t\t/\r\n\t\t\t\t\t\t(\r\n\t\t\t\t\t\t\tSum(DataBand3,sp_venMargenVe" +
-                "ntas.totalcosto)\r\n\t\t\t\t\t\t\t-\r\n\t\t\t\t\t\t\tSum(DataBand3,sp_venMargenVentas.descuento)\r\n\t" +
+                "genVentas.MARGEN)\r\n\t\t\t\t\t\t/\r\n\t\t\t\t\t\t(\r\n\t\t\t\t\t\t\tSum(DataBand3,sp_venMargenVe" +
+                "ntas.precioventa)\r\n\t\t\t\t\t\t\t-\r\n\t\t\t\t\t\t\tSum(DataBand3,sp_venMargenVentas.descuento)\r\n\t" +
                 "\t\t\t\t\t\t)\r\n\t\t\t\t\t  ))\r\n,\r\n\"\"\r\n)}\r\n";
             e.StoreToPrinted = true;
         }
