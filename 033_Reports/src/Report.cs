@@ -360,14 +360,14 @@ namespace Reports
         /// Margin percentage over sale for the whole subfamily. It is printed only when Calculo ==
         /// 1; otherwise an empty string is printed. Sum1 and Sum3 are precioventa and Sum2 is
         /// totalcosto. For example, sale 1000 and cost 800 give (1000 - 800) / 1000 = 0.20, and the
-        /// % format multiplies that by 100. A subfamily whose sale sum is zero makes the decimal
-        /// division throw.
+        /// % format multiplies that by 100. A subfamily whose sale sum is zero prints an empty
+        /// string.
         /// </summary>
         public string Text271_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
             // The trailing "\r\n" mirrors the line break at the end of the stored expression text,
             // so both phases yield the same layout.
-            return Text271.TextFormat.Format(this.CheckExcelValue(sender, this.IIF(Calculo == 1, this.Format(@"{0:0,00%}", (((decimal)StiReport.ChangeType(Text271_Sum1.GetValue(), typeof(decimal), true)) - ((decimal)StiReport.ChangeType(Text271_Sum2.GetValue(), typeof(decimal), true))) / ((decimal)StiReport.ChangeType(Text271_Sum3.GetValue(), typeof(decimal), true))), "") + "\r\n"));
+            return Text271.TextFormat.Format(this.CheckExcelValue(sender, this.IIF(Calculo == 1, ((decimal)StiReport.ChangeType(Text271_Sum3.GetValue(), typeof(decimal), true)) == 0 ? "" : this.Format(@"{0:0,00%}", (((decimal)StiReport.ChangeType(Text271_Sum1.GetValue(), typeof(decimal), true)) - ((decimal)StiReport.ChangeType(Text271_Sum2.GetValue(), typeof(decimal), true))) / ((decimal)StiReport.ChangeType(Text271_Sum3.GetValue(), typeof(decimal), true))), "") + "\r\n"));
         }
         public void Text176__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
@@ -416,12 +416,11 @@ namespace Reports
         }
         /// <summary>
         /// Sum1 is precioventa, and Sum2 and Sum3 are totalcosto. An item with zero total cost
-        /// makes the decimal division throw even when Calculo is not 0, because the argument is
-        /// evaluated before IIF picks a branch.
+        /// prints an empty string, and the division is skipped.
         /// </summary>
         public string Text181_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text181.TextFormat.Format(this.CheckExcelValue(sender, this.IIF(Calculo == 0, this.Format(@"{0:0,00%}", (((decimal)StiReport.ChangeType(Text181_Sum1.GetValue(), typeof(decimal), true)) - ((decimal)StiReport.ChangeType(Text181_Sum2.GetValue(), typeof(decimal), true))) / ((decimal)StiReport.ChangeType(Text181_Sum3.GetValue(), typeof(decimal), true))), "") + "\r\n"));
+            return Text181.TextFormat.Format(this.CheckExcelValue(sender, this.IIF(Calculo == 0, ((decimal)StiReport.ChangeType(Text181_Sum3.GetValue(), typeof(decimal), true)) == 0 ? "" : this.Format(@"{0:0,00%}", (((decimal)StiReport.ChangeType(Text181_Sum1.GetValue(), typeof(decimal), true)) - ((decimal)StiReport.ChangeType(Text181_Sum2.GetValue(), typeof(decimal), true))) / ((decimal)StiReport.ChangeType(Text181_Sum3.GetValue(), typeof(decimal), true))), "") + "\r\n"));
         }
         public void Text289__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
@@ -479,11 +478,11 @@ namespace Reports
         /// <summary>
         /// Sum1 is MARGEN, Sum2 is precioventa and Sum3 is descuento. For example, MARGEN 190 over
         /// net sale 1000 - 50 = 950 gives 0.20. Equal sale and discount sums give a zero divisor,
-        /// and the division throws.
+        /// and an empty string is printed.
         /// </summary>
         public string Text178_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text178.TextFormat.Format(this.CheckExcelValue(sender, this.IIF(Calculo == 1, this.Format(@"{0:0,00%}", ((decimal)StiReport.ChangeType(Text178_Sum1.GetValue(), typeof(decimal), true)) / (((decimal)StiReport.ChangeType(Text178_Sum2.GetValue(), typeof(decimal), true)) - ((decimal)StiReport.ChangeType(Text178_Sum3.GetValue(), typeof(decimal), true)))), "") + "\r\n"));
+            return Text178.TextFormat.Format(this.CheckExcelValue(sender, this.IIF(Calculo == 1, (((decimal)StiReport.ChangeType(Text178_Sum2.GetValue(), typeof(decimal), true)) - ((decimal)StiReport.ChangeType(Text178_Sum3.GetValue(), typeof(decimal), true))) == 0 ? "" : this.Format(@"{0:0,00%}", ((decimal)StiReport.ChangeType(Text178_Sum1.GetValue(), typeof(decimal), true)) / (((decimal)StiReport.ChangeType(Text178_Sum2.GetValue(), typeof(decimal), true)) - ((decimal)StiReport.ChangeType(Text178_Sum3.GetValue(), typeof(decimal), true)))), "") + "\r\n"));
         }
         public void Text200__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
