@@ -577,7 +577,7 @@ namespace Reports
 
         public void Text41__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(facturacion.cantidad)}";
+            e.Value = "#%#{Sum(despachos.cantidad)}";
             e.StoreToPrinted = true;
         }
 
