@@ -61,7 +61,7 @@ namespace Reports {
         /// </summary>
         public void DataBand2__Rendering(object sender, System.EventArgs e) {
             ((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text84_Sum)).CalcItem(this.despachos.neto);
-            ((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text41_Sum)).CalcItem(this.facturacion.cantidad);
+            ((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text41_Sum)).CalcItem(this.despachos.cantidad);
         }
         
         /// <summary>
