@@ -105,9 +105,9 @@ Text83 = new StiText();
 Text83.ClientRectangle = new RectangleD(12.6, 0.09, 2.8, 0.4);
 Text83.Guid = "9a18a6686dcd4d60a9bfb1537b861794";
 Text83.Name = "Text83";
-// This cell lives in a group footer that repeats for every group, yet PrintOn restricts it to the
-// last page. Earlier group footers leave its space blank while the sums beside it still print.
-Text83.PrintOn = Stimulsoft.Report.Components.StiPrintOnType.OnlyLastPage;
+// This cell lives in a group footer that repeats for every group, so PrintOn lets it print on
+// every page, beside the sums of each group.
+Text83.PrintOn = Stimulsoft.Report.Components.StiPrintOnType.AllPages;
 Text83.GetValue += Text83__GetValue;
 // Text83 prints a data column as a label beside the totals and has no aggregate behind it.
 Text83.Type = StiSystemTextType.DataColumn;
