@@ -142,11 +142,11 @@ namespace StiReports
             // The "#%#" prefix marks this text as an expression whose result is filled in after
             // rendering. StoreToPrinted keeps the placeholder on the printed component so
             // Text104_GetValue_End can replace it once the group is complete. Within the current
-            // GroupHeaderAnalisis group, rows whose libro is "+" add pretot and rows whose libro
+            // GroupHeaderDocumentos group, rows whose libro is "+" add pretot and rows whose libro
             // is "-" subtract it. Rows with any other libro value, including none, count in
             // neither sum. Example: pretot 1000 (+), 500 (+) and 200 (-) gives 1300.
-            e.Value = "#%#{\r\nSumIf(GroupHeaderAnalisis,sp_venEstadistica_Analisis.pretot,sp_venEstadistica_Analisis.l" +
-                "ibro == \"+\")\r\n-\r\nSumIf(GroupHeaderAnalisis,sp_venEstadistica_Analisis.pretot,sp_venEstadi" +
+            e.Value = "#%#{\r\nSumIf(GroupHeaderDocumentos,sp_venEstadistica_Analisis.pretot,sp_venEstadistica_Analisis.l" +
+                "ibro == \"+\")\r\n-\r\nSumIf(GroupHeaderDocumentos,sp_venEstadistica_Analisis.pretot,sp_venEstadi" +
                 "stica_Analisis.libro == \"-\")\r\n}";
             e.StoreToPrinted = true;
         }
@@ -162,8 +162,8 @@ namespace StiReports
         
         public void Text107__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            // This is the same expression over the same group as Text104, so both components show
-            // the same net figure for an analysis group.
+            // This is the same expression as Text104 but over GroupHeaderAnalisis, so it shows the
+            // net figure for the whole analysis group rather than for one customer.
             e.Value = "#%#{\r\nSumIf(GroupHeaderAnalisis,sp_venEstadistica_Analisis.pretot,sp_venEstadistica_Analisis.l" +
                 "ibro == \"+\")\r\n-\r\nSumIf(GroupHeaderAnalisis,sp_venEstadistica_Analisis.pretot,sp_venEstadi" +
                 "stica_Analisis.libro == \"-\")\r\n}";
@@ -709,7 +709,7 @@ namespace StiReports
             // while coddoc 12 with numinv 3 gives "12-3"; without the separator both would read
             // "123". Several lines of one document count once. The same number under two document
             // codes counts twice. The count restarts for each GroupHeaderBand4 group.
-            e.Value = "#%#{CountDistinct(GroupHeaderBand4,sp_venEstadistica_Analisis.coddoc & \'-\' & sp_venEs" +
+            e.Value = "#%#{CountDistinct(GroupHeaderBand4,sp_venEstadistica_Analisis.coddoc + \"-\" + sp_venEs" +
                 "tadistica_Analisis.numinv)}";
             e.StoreToPrinted = true;
         }
