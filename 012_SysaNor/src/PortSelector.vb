@@ -45,19 +45,17 @@ Public Class PortSelector
     End Sub
 
     Private Sub btnPortsUpdate_Click(sender As Object, e As EventArgs) Handles btnPortsUpdate.Click
-        Dim soltaRixParams As New SoltaRix(100, 25000, 0, "", "39-150", True, True, 33, "", "", "")
-        ' Blocks until the dialog closes.
-        soltaRixParams.ShowDialog()
+        ActualizarPuertos()
 
     End Sub
 
     Private Sub btnConnect_Click(sender As Object, e As EventArgs) Handles btnConnect.Click
 
-        If clbPorts.SelectedIndex = -1 Then
+        If clbPorts.CheckedItems.Count = 0 Then
             MsgBox("Selecciona un Puerto COM")
             Return
         End If
-        Dim ConnectionStatus = gestorPuertos.ConecctionPort(clbPorts.SelectedItem.ToString)
+        Dim ConnectionStatus = gestorPuertos.ConecctionPort(clbPorts.CheckedItems(0).ToString)
 
         ' Item1 reports success. Item2 is shown either way.
         If Not ConnectionStatus.Item1 Then
