@@ -306,8 +306,10 @@ Public Class SoltaRix
     ''' <summary>
     ''' Records the step in status and advances the bar by one, then decides where its message is
     ''' shown. Steps 1 to 3 come from IniciarComunicacionCom on the UI thread and call
-    ''' ResponseWorker directly. Steps 52 to 54 come from Cancel and run through Invoke. Every other
-    ''' step goes through ReportProgress, so ProgressChanged shows it on the UI thread.
+    ''' ResponseWorker directly, as does step 12 when Cancel reports it on the UI thread (the worker
+    ''' may have finished by then, and ReportProgress would throw). Steps 52 to 54 come from Cancel
+    ''' and run through Invoke. Every other step goes through ReportProgress, so ProgressChanged
+    ''' shows it on the UI thread.
     ''' </summary>
     Private Sub ProgressAuto(ByVal s As Integer)
         ' Stops updates once the form is being disposed, because ExitPOS disposes it while the
@@ -323,7 +325,7 @@ Public Class SoltaRix
             ProgressBarX1.Value += 1
         End If
 
-        If s >= 1 And s <= 3 Then
+        If (s >= 1 And s <= 3) Or (s = 12 And Not InvokeRequired) Then
             ResponseWorker()
         Else
             If s >= 52 And s <= 54 Then
@@ -499,7 +501,6 @@ Public Class SoltaRix
                                 voucher = jsonDataReturn.OperationId.ToString
                             End If
                             ProgressAuto(14)
-                            ExitPOS()
                             Exit Function
                         ElseIf datares.Item1 = False And valDatar = 101 Then
                             ProgressAuto(15)
@@ -534,7 +535,6 @@ Public Class SoltaRix
                             voucherType = "Anulación de Venta"
                             voucher = jsonDataRefund.OperationId.ToString
                             ProgressAuto(17)
-                            ExitPOS()
                             Exit Function
                         ElseIf datares.Item1 = False And valDatar = 102 Then
                             ProgressAuto(18)
@@ -574,7 +574,6 @@ Public Class SoltaRix
                             ' their function code in string_response.
                             response.string_response = "103"
                             ProgressAuto(20)
-                            ExitPOS()
                             Exit Function
                         ElseIf datares.Item1 = False And valDatar = 103 Then
                             ProgressAuto(21)
@@ -610,7 +609,6 @@ Public Class SoltaRix
                     If Integer.TryParse(datares.Item2, valDatar) Then
                         If datares.Item1 And valDatar = 104 Then
                             ProgressAuto(23)
-                            ExitPOS()
                             Exit Function
                         ElseIf datares.Item1 = False And valDatar = 104 Then
                             ProgressAuto(24)
@@ -646,7 +644,6 @@ Public Class SoltaRix
                     If Integer.TryParse(datares.Item2, valDatar) Then
                         If datares.Item1 And valDatar = 105 Then
                             ProgressAuto(26)
-                            ExitPOS()
                             Exit Function
                         ElseIf datares.Item1 = False And valDatar = 105 Then
                             ProgressAuto(27)
@@ -682,7 +679,6 @@ Public Class SoltaRix
                         If datares.Item1 And valDatar = 107 Then
                             ProgressAuto(29)
                             response.string_response = "107"
-                            ExitPOS()
                             Exit Function
                         ElseIf datares.Item1 = False And valDatar = 107 Then
                             ProgressAuto(30)
@@ -718,8 +714,10 @@ Public Class SoltaRix
                     If Integer.TryParse(datares.Item2, valDatar) Then
                         If datares.Item1 = True And valDatar = 108 Then
                             ProgressAuto(32)
+                            Exit Function
                         ElseIf datares.Item1 = False And valDatar = 108 Then
                             ProgressAuto(33)
+                            Exit Function
                         End If
                     Else
                         If datares.Item2 <> "" Then
@@ -745,8 +743,10 @@ Public Class SoltaRix
                     If Integer.TryParse(datares.Item2, valDatar) Then
                         If datares.Item1 And valDatar = 109 Then
                             ProgressAuto(35)
+                            Exit Function
                         ElseIf datares.Item1 = False And valDatar = 109 Then
                             ProgressAuto(36)
+                            Exit Function
                         End If
                     Else
                         If datares.Item2 <> "" Then
@@ -772,8 +772,10 @@ Public Class SoltaRix
                     If Integer.TryParse(datares.Item2, valDatar) Then
                         If datares.Item1 And valDatar = 110 Then
                             ProgressAuto(38)
+                            Exit Function
                         ElseIf datares.Item1 = False And valDatar = 110 Then
                             ProgressAuto(39)
+                            Exit Function
                         End If
                     Else
                         If datares.Item2 <> "" Then
@@ -798,8 +800,10 @@ Public Class SoltaRix
                     If Integer.TryParse(datares.Item2, valDatar) Then
                         If datares.Item1 And valDatar = 111 Then
                             ProgressAuto(41)
+                            Exit Function
                         ElseIf datares.Item1 = False And valDatar = 111 Then
                             ProgressAuto(42)
+                            Exit Function
                         End If
                     Else
                         If datares.Item2 <> "" Then
@@ -826,8 +830,10 @@ Public Class SoltaRix
                     If Integer.TryParse(datares.Item2, valDatar) Then
                         If datares.Item1 And valDatar = 113 Then
                             ProgressAuto(44)
+                            Exit Function
                         ElseIf datares.Item1 = False And valDatar = 113 Then
                             ProgressAuto(45)
+                            Exit Function
 
                         End If
                     Else
@@ -855,8 +861,10 @@ Public Class SoltaRix
                     If Integer.TryParse(datares.Item2, valDatar) Then
                         If datares.Item1 And valDatar = 114 Then
                             ProgressAuto(47)
+                            Exit Function
                         ElseIf datares.Item1 = False And valDatar = 114 Then
                             ProgressAuto(48)
+                            Exit Function
                         End If
                     Else
                         If datares.Item2 <> "" Then
@@ -883,8 +891,10 @@ Public Class SoltaRix
                     If Integer.TryParse(datares.Item2, valDatar) Then
                         If datares.Item1 And valDatar = 115 Then
                             ProgressAuto(50)
+                            Exit Function
                         ElseIf datares.Item1 = False And valDatar = 115 Then
                             ProgressAuto(51)
+                            Exit Function
                         End If
                     Else
                         If datares.Item2 <> "" Then
@@ -916,11 +926,10 @@ Public Class SoltaRix
         Thread.Sleep(2000)
         Dim reading = New MivaVio.ReadingData
         Do
-            ' Exit Function here returns the default tuple (False, Nothing). In VB a Nothing
-            ' string compares equal to "", so callers neither parse it nor count it as a timeout;
-            ' they simply read again.
+            ' A cancelled read throws OperationCanceledException, which ends Send on the worker
+            ' thread; BackgroundWorker catches it there, so the worker finishes.
             If _cancellationTokenSource.IsCancellationRequested Then
-                Exit Function
+                Throw New OperationCanceledException(_cancellationTokenSource.Token)
             End If
 
             Dim datares = reading.RecibingData
@@ -1023,7 +1032,7 @@ Public Class SoltaRix
                     response.resultCom = True
                     response.responseCodeCom = datares.Item3
                     Exit Do
-                ElseIf datares.Item2 <> "Aprobado" And datares.Item2 <> "" And (Convert.ToInt32(datares.Item3) < 78 And Convert.ToInt32(datares.Item3) > 84 And Convert.ToInt32(datares.Item3) <> 0) Then
+                ElseIf datares.Item1 = False And datares.Item2 <> "Aprobado" And datares.Item2 <> "" And (Convert.ToInt32(datares.Item3) < 78 Or Convert.ToInt32(datares.Item3) > 84) And Convert.ToInt32(datares.Item3) <> 0 Then
                     response.resultCom = False
                     response.responseCodeCom = $"Comando {datares.Item2} no aprobado"
                     Exit Do
@@ -1520,7 +1529,7 @@ Public Class SoltaRix
                             Exit Sub
                         End If
                     Else
-                        If resp.responseCodeCom <> "" Then
+                        If resp.responseCodeCom <> "" Or Not datares.Item1 Then
                             messageError = "TimeOut - " & resp.responseCodeCom
                             ProgressAuto(12)
                             If timeoutveces = realizadas Then
