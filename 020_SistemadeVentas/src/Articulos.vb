@@ -1000,11 +1000,14 @@ Public Class Articulos
             If sqlDR.Read() Then
                 ConArt = True
                 sqlDR.Close()
+                _bd.CerrarBD()
                 Return ConArt
             Else
                 ConArt = False
+                sqlDR.Close()
             End If
         End If
+        _bd.CerrarBD()
     End Function
 
     ''' <summary>
@@ -1172,9 +1175,9 @@ Public Class Articulos
             If Not IsDBNull(sqlDR("monori")) Then
                 _monori = sqlDR("monori")
             End If
-            ' precio is read whenever the row exists. comision is read only if the procedure
+            ' precio is read when that column exists and is not NULL. comision is read only if the procedure
             ' returned that column; otherwise Comision keeps its earlier value.
-            If Not IsDBNull(DataRecordExtensions.HasColumn(sqlDR, "precio")) Then
+            If DataRecordExtensions.HasColumn(sqlDR, "precio") AndAlso Not IsDBNull(sqlDR("precio")) Then
 
                 _precio = sqlDR("precio")
             End If
@@ -1446,7 +1449,7 @@ Public Class Articulos
             If Not IsDBNull(sqlDR("monori")) Then
                 _monori = sqlDR("monori")
             End If
-            If Not IsDBNull(DataRecordExtensions.HasColumn(sqlDR, "precio")) Then
+            If DataRecordExtensions.HasColumn(sqlDR, "precio") AndAlso Not IsDBNull(sqlDR("precio")) Then
 
                 _precio = sqlDR("precio")
 
@@ -2001,7 +2004,7 @@ Public Class Articulos
             sql = sql + ",'" + TextoSql(_codart) + "'"
             sql = sql + ",'" + TextoSql(_codbar) + "'"
             sql = sql + ",'" + TextoSql(_nomart) + "'"
-            sql = sql + ",'" + TextoSql(_nomart) + "'"
+            sql = sql + ",'" + TextoSql(_nomart2) + "'"
             sql = sql + ",'" + TextoSql(_coment) + "'"
             sql = sql + "," + NumeroSql(_monori)
             sql = sql + "," + NumeroSql(_coduni)
@@ -2181,7 +2184,7 @@ Public Class Articulos
             Borrar = True
         End If
 
-        _isondatabase = True
+        _isondatabase = False
         _bd.CerrarBD()
     End Function
 
@@ -3059,7 +3062,6 @@ Public Class Articulos
     Public Function precioListaEcom(listaprecio As Integer) As Boolean
         Dim sql As String
         Dim sqlDR As SqlDataReader
-        _stogen = 0
         sql = " SELECT  venListaDetalleRango.valorBruto1 from venListaDetalleRango "
         sql += " INNER JOIN venListaEncabezadoRango ON venListaDetalleRango.codlis = venListaEncabezadoRango.codlis "
         sql += " RIGHT OUTER JOIN invArticulos ON venListaDetalleRango.codbus = invArticulos.codbus "
