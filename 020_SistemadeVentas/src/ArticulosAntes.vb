@@ -48,6 +48,10 @@ Public Class ArticulosAntes
     Public Sub New(strCon As String)
         _bd = New BD(strCon)
     End Sub
+    Private Function EscaparTexto(ByVal s As String) As String
+        If s Is Nothing Then Return ""
+        Return s.Replace("'", "''")
+    End Function
     Public Property codfam As String
         Get
             Return _codfam
@@ -399,10 +403,10 @@ Public Class ArticulosAntes
         Dim rd As SqlClient.SqlDataReader = _bd.obtenerDatos(SQL, 180)
         If Not IsNothing(rd) AndAlso rd.Read Then
             ConArt = True
-            rd.Close()
         Else
             ConArt = False
         End If
+        If Not IsNothing(rd) Then rd.Close()
     End Function
     Public Function ArtEnUso() As Boolean
         Dim SQL As String = "exec sp_invBusca_Articulo "
@@ -418,7 +422,7 @@ Public Class ArticulosAntes
     End Function
     Public Function LeerBarra() As Boolean
         Dim SQL As String = " SELECT nomart,codbus FROM InvArticulos WHERE "
-        SQL += "  codbar = '" & _codbar & "'"
+        SQL += "  codbar = '" & EscaparTexto(_codbar) & "'"
         Dim rd As SqlClient.SqlDataReader = _bd.obtenerDatos(SQL, 180)
         If rd.Read Then
             If Not IsDBNull(rd("nomart")) Then _nomart = rd("nomart")
@@ -431,7 +435,7 @@ Public Class ArticulosAntes
 
     End Function
     Public Function Leer() As Boolean
-        Dim SQL As String = " sp_invArticulo_Leer 0,'" & _codbus & "'"
+        Dim SQL As String = " sp_invArticulo_Leer 0,'" & EscaparTexto(_codbus) & "'"
         Dim rd As SqlClient.SqlDataReader = _bd.obtenerDatos(SQL, 180)
         If rd.Read Then
             If Not IsDBNull(rd("codfam")) Then _codfam = rd("codfam")
@@ -556,34 +560,34 @@ Public Class ArticulosAntes
 
         If _isondatabase Then
             SQL = " UPDATE InvArticulos "
-            SQL += " SET    codbar  = '" & _codbar & "'"
-            SQL += "       ,nomart  = '" & _nomart & "'"
-            SQL += "       ,nomart2  = '" & _nomart2 & "'"
-            SQL += "       ,coment  = '" & _coment & "'"
+            SQL += " SET    codbar  = '" & EscaparTexto(_codbar) & "'"
+            SQL += "       ,nomart  = '" & EscaparTexto(_nomart) & "'"
+            SQL += "       ,nomart2  = '" & EscaparTexto(_nomart2) & "'"
+            SQL += "       ,coment  = '" & EscaparTexto(_coment) & "'"
             SQL += "       ,monori  =  " & _monori
             SQL += "       ,coduni  =  " & _coduni
             SQL += "       ,codunipro  =  " & _codunipro
             SQL += "       ,precio  =  " & _precio.Replace(",", ".")
             SQL += "       ,medalt  =  " & _medalt
             SQL += "       ,faccon  =  " & _faccon.Replace(",", ".")
-            SQL += "       ,codalt  = '" & _codalt & "'"
+            SQL += "       ,codalt  = '" & EscaparTexto(_codalt) & "'"
             SQL += "       ,stomin  =  " & _stomin.Replace(",", ".")
             SQL += "       ,stomax  =  " & _stomax.Replace(",", ".")
             SQL += "       ,costo   =  " & _costo.Replace(",", ".")
             SQL += "       ,salini  =  " & _salini.Replace(",", ".")
             SQL += "       ,proced  =  " & _proced
-            SQL += "       ,ubiinv1 = '" & _ubiinv1 & "'"
-            SQL += "       ,ubiinv2 = '" & _ubiinv2 & "'"
-            SQL += "       ,ubiinv3 = '" & _ubiinv3 & "'"
+            SQL += "       ,ubiinv1 = '" & EscaparTexto(_ubiinv1) & "'"
+            SQL += "       ,ubiinv2 = '" & EscaparTexto(_ubiinv2) & "'"
+            SQL += "       ,ubiinv3 = '" & EscaparTexto(_ubiinv3) & "'"
             SQL += "       ,imp_adi  =  " & _imp_adi.Replace(",", ".")
             SQL += "       ,preciovar  =  " & _preciovar
             SQL += "       ,balanza  =  " & _balanza
             SQL += "       ,compuesto  =  " & _compuesto
             SQL += "       ,activo  =  " & _activo
             SQL += " WHERE "
-            SQL += "     codfam = '" & _codfam & "'"
-            SQL += " AND codsub = '" & _codsub & "'"
-            SQL += " AND codart = '" & _codart & "'"
+            SQL += "     codfam = '" & EscaparTexto(_codfam) & "'"
+            SQL += " AND codsub = '" & EscaparTexto(_codsub) & "'"
+            SQL += " AND codart = '" & EscaparTexto(_codart) & "'"
         Else
             SQL = " INSERT INTO InvArticulos ("
             SQL += "codfam"
@@ -620,29 +624,29 @@ Public Class ArticulosAntes
             SQL += ", activo"
             SQL += ")"
             SQL += " VALUES ( "
-            SQL += " '" & _codfam & "'"
-            SQL += ",'" & _codsub & "'"
-            SQL += ",'" & _codart & "'"
-            SQL += ",'" & _codbar & "'"
-            SQL += ",'" & _nomart & "'"
-            SQL += ",'" & _nomart & "'"
-            SQL += ",'" & _coment & "'"
+            SQL += " '" & EscaparTexto(_codfam) & "'"
+            SQL += ",'" & EscaparTexto(_codsub) & "'"
+            SQL += ",'" & EscaparTexto(_codart) & "'"
+            SQL += ",'" & EscaparTexto(_codbar) & "'"
+            SQL += ",'" & EscaparTexto(_nomart) & "'"
+            SQL += ",'" & EscaparTexto(_nomart2) & "'"
+            SQL += ",'" & EscaparTexto(_coment) & "'"
             SQL += "," & _monori
             SQL += "," & _coduni
             SQL += "," & _codunipro
             SQL += ",0" & _precio.Replace(",", ".")
             SQL += "," & _medalt
             SQL += ",0" & _faccon.Replace(",", ".")
-            SQL += ",'" & _codalt & "'"
+            SQL += ",'" & EscaparTexto(_codalt) & "'"
             SQL += ",0" & _stomin.Replace(",", ".")
             SQL += ",0" & _stomax.Replace(",", ".")
             SQL += ",0" & _stogen.Replace(",", ".")
             SQL += ",0" & _costo.Replace(",", ".")
             SQL += ",0" & _salini.Replace(",", ".")
             SQL += ",0" & _proced
-            SQL += ",'" & _ubiinv1 & "'"
-            SQL += ",'" & _ubiinv2 & "'"
-            SQL += ",'" & _ubiinv3 & "'"
+            SQL += ",'" & EscaparTexto(_ubiinv1) & "'"
+            SQL += ",'" & EscaparTexto(_ubiinv2) & "'"
+            SQL += ",'" & EscaparTexto(_ubiinv3) & "'"
             SQL += ",'" & login_id & "'"
             SQL += ", GETDATE()"
             SQL += ",'" & login_id & "'"
@@ -667,19 +671,19 @@ Public Class ArticulosAntes
             SQL = " DELETE InvArticulos WHERE "
 
             If _codart <> "" Then
-                SQL += "     codart = '" & _codart & "'"
-                SQL += " and codfam = '" & _codfam & "'"
-                SQL += " and codsub = '" & _codsub & "'"
+                SQL += "     codart = '" & EscaparTexto(_codart) & "'"
+                SQL += " and codfam = '" & EscaparTexto(_codfam) & "'"
+                SQL += " and codsub = '" & EscaparTexto(_codsub) & "'"
             Else
                 If _codbar <> "" Then
-                    SQL += " codbar = '" & _codbar & "'"
+                    SQL += " codbar = '" & EscaparTexto(_codbar) & "'"
                 End If
 
             End If
             _bd.EjecutarSQL(SQL, False, True)
             Borrar = True
         End If
-        _isondatabase = True
+        _isondatabase = False
         _bd.CerrarBD()
     End Function
     Public Function Uso() As String
@@ -787,6 +791,7 @@ Public Class ArticulosAntes
             SQL += "    AND CONVERT(DATE,fecha_toma) = '" & _fec_toma & "'"
             _bd.EjecutarSQL(SQL, False, True)
         End If
+        Return True
     End Function
     Public Function Limpiar_Toma() As Boolean
         Dim SQL As String
