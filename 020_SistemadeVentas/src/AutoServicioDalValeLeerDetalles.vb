@@ -10,10 +10,10 @@ Public Class AutoServicioDalValeLeerDetalles
         Return Await Task.Run(Function() As (DataTable, List(Of String))
                                   Dim dt As New DataTable, errores As New List(Of String)
                                   Try
-                                      Dim con As New SqlConnection(cadenaConexion)
+                                      Using con As New SqlConnection(cadenaConexion)
                                       con.Open()
                                       Dim ssql As String = "sp_venDetallePuntoVenta"
-                                      Dim da As New SqlDataAdapter(ssql, con)
+                                      Using da As New SqlDataAdapter(ssql, con)
                                       da.SelectCommand.CommandType = CommandType.StoredProcedure
                                       ' @tipo is fixed at 2 and @grudoc at 0; codsii goes to both
                                       ' @coddoc and @origendoc, and numinv to both @numinv and
@@ -28,6 +28,8 @@ Public Class AutoServicioDalValeLeerDetalles
                                       ' No rows counts as an error, but the empty table is still
                                       ' returned.
                                       If dt.Rows.Count < 1 Then errores.Add("Error, no se obtuvo ningún detalle.")
+                                      End Using
+                                      End Using
                                   Catch ex As Exception
                                       errores.Add("Error al obtener detalles de vale." & ex.Message)
                                   End Try
