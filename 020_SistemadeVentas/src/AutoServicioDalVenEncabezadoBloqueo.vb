@@ -33,6 +33,7 @@ Public Class AutoServicioDalVenEncabezadoBloqueo
             Dim reintentos As Integer = 0
             Dim mantenerReintentando As Boolean = True
 
+            Reintentar:
             While mantenerReintentando And reintentos < 100
 
                 mantenerReintentando = EstadoBloqueo()
@@ -54,9 +55,25 @@ Public Class AutoServicioDalVenEncabezadoBloqueo
 
             Dim Script As String = ""
 
-            Script = " INSERT INTO PELDAREX.dbo.BloqueoFoliosVen "
+            ' The check is repeated in the same serializable transaction as the insert, so only
+            ' one terminal can insert while no other live row exists.
+            Script = " SET XACT_ABORT ON "
+            Script &= " SET TRANSACTION ISOLATION LEVEL SERIALIZABLE "
+            Script &= " DECLARE @insertado INT = 0 "
+            Script &= " BEGIN TRAN "
+            Script &= " IF NOT EXISTS (SELECT 1 FROM sys.sysprocesses AS a INNER JOIN sys.sysdatabases AS b ON a.dbid = b.dbid "
+            Script &= " INNER JOIN PELDAREX.dbo.BloqueoFoliosVen AS c ON a.hostname = c.hostname AND a.hostprocess = c.hostprocess "
+            Script &= " WHERE UPPER(b.name)=@basedatos AND (b.name LIKE N'%PELDAREX_%') "
+            Script &= " AND NOT (a.hostname = @hostname AND a.hostprocess = @hostprocess)) "
+            Script &= " BEGIN "
+            Script &= " INSERT INTO PELDAREX.dbo.BloqueoFoliosVen "
             Script &= " (empresa,hostname,hostprocess,login_id,origen) "
             Script &= "  VALUES (@empresa,@hostname, @hostprocess,@login_id,@origen)"
+            Script &= " SET @insertado = 1 "
+            Script &= " END "
+            Script &= " COMMIT "
+            Script &= " SET TRANSACTION ISOLATION LEVEL READ COMMITTED "
+            Script &= " SELECT @insertado "
 
             Using cnn As New SqlConnection(cadenaConexion)
                 Dim ctl As New SqlCommand(Script, cnn)
@@ -65,11 +82,22 @@ Public Class AutoServicioDalVenEncabezadoBloqueo
                 ctl.Parameters.AddWithValue("@hostprocess", miProceso.Id)
                 ctl.Parameters.AddWithValue("@origen", 1) ' 1 Ventas 99 Dev Ventas
                 ctl.Parameters.AddWithValue("@login_id", login_id)
+                ctl.Parameters.AddWithValue("@basedatos", "PELDAREX_" & rutEmpresa)
                 cnn.Open()
-                ctl.ExecuteScalar()
 
-                exito.Item1 = True
+                Try
+                    exito.Item1 = CInt(ctl.ExecuteScalar()) = 1
+                Catch ex As SqlException When ex.Number = 1205
+                    ' Another terminal inserted at the same moment and this one was rolled back:
+                    ' checks again.
+                End Try
             End Using
+
+            If Not exito.Item1 Then
+                mantenerReintentando = True
+                reintentos += 1
+                GoTo Reintentar
+            End If
         Catch ex As Exception
             exito.Item2 = ex.Message
         End Try
@@ -81,8 +109,8 @@ Public Class AutoServicioDalVenEncabezadoBloqueo
     ''' <returns>True hay bloqueo, False si no</returns>
     Public Function EstadoBloqueo() As Boolean
 
-        ' On a query error the message is shown and False is returned, so the caller proceeds as
-        ' if there were no lock.
+        ' On a query error the message is shown and True is returned, so the caller waits as
+        ' if there were a lock.
         Dim hayBloqueo As Boolean = False
         Try
             Dim Script As String = ""
@@ -96,7 +124,7 @@ Public Class AutoServicioDalVenEncabezadoBloqueo
             Script &= " ON a.hostname = PELDAREX.dbo.BloqueoFoliosVen.hostname AND a.hostprocess = PELDAREX.dbo.BloqueoFoliosVen.hostprocess"
             Script &= " WHERE   UPPER(b.name)=@empresa"
             Script &= " AND    (b.name LIKE N'%PELDAREX_%')"
-            Script &= " AND    (a.hostname <> @hostname AND a.hostprocess <> @hostprocess)"
+            Script &= " AND    NOT (a.hostname = @hostname AND a.hostprocess = @hostprocess)"
 
             Using cnn As New SqlConnection(cadenaConexion)
                 Dim ctl As New SqlCommand(Script, cnn)
@@ -114,6 +142,7 @@ Public Class AutoServicioDalVenEncabezadoBloqueo
 
             End Using
         Catch ex As Exception
+            hayBloqueo = True
             Alerta_Msgbox(ex.Message, "Alerta")
         End Try
 
