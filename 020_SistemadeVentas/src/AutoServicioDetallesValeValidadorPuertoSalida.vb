@@ -9,8 +9,8 @@ Public Class AutoServicioDetallesValeValidadorPuertoSalida
                 OrElse IsNothing(datos.DatosSalida.TotalAmount) Then
             respuesta.Add("Error. Datos de salida vista detalles vacios.")
         Else
-            ' Rejects 49 or less, including zero and negative amounts.
-            If datos.DatosSalida.TotalAmount <= 49 Then
+            ' Rejects less than 50, including zero and negative amounts.
+            If datos.DatosSalida.TotalAmount < 50 Then
                 respuesta.Add("Error. Monto menor a 50 pesos. NO permitido por Transbank.")
             End If
 
