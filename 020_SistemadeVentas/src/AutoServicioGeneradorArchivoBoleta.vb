@@ -335,7 +335,7 @@ Public Class AutoServicioGeneradorArchivoBoleta
 
             'Fecha de resolución SII.
             Dim fechaResLocal As Date = fechaResolucion
-            Dim strFechaRES As String = fechaResLocal.ToString("yyyy-dd-MM")
+            Dim strFechaRES As String = fechaResLocal.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
 
             'Número de resolución.
             Dim num_res As String = numeroResolucion.PadLeft(3).Replace(" ", "0")
