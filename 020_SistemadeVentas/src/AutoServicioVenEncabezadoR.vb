@@ -183,8 +183,8 @@ Public Class AutoServicioVenEncabezadoR
         Me.enc_subtotal = enc_subtotal
         Me.enc_descuentos = 0.00R
         Me.enc_recargos = 0.00R
-        Me.enc_neto = enc_neto
-        Me.enc_iva = enc_iva
+        Me.enc_neto = enc_subtotal
+        Me.enc_iva = enc_total - enc_subtotal
         Me.enc_total = enc_total
         Me.enc_codpag = enc_codpag
         Me.enc_plapag = 0
