@@ -89,8 +89,12 @@ Public Class ayuCierres
         Dim drFil As DataGridViewRow
         drFil = Me.dgvAyuda.CurrentRow
         Dim columna As Integer
-        columna = Me.dgvAyuda.CurrentCell.ColumnIndex
-        Me.colum = columna
+        ' After a search that found no rows there is no current cell; the last searched column
+        ' is kept, so typing still opens the search box.
+        If Me.dgvAyuda.CurrentCell IsNot Nothing Then
+            columna = Me.dgvAyuda.CurrentCell.ColumnIndex
+            Me.colum = columna
+        End If
         Select Case Me.colum
             Case 0 To 2
                 Dim c As Char = e.KeyChar
@@ -110,6 +114,7 @@ Public Class ayuCierres
         Dim drFil As DataGridViewRow
         ' Cell 0 is correlativo, the first selected column. Dragging columns only changes display
         ' order, so the index still holds.
+        If Me.dgvAyuda.CurrentRow Is Nothing Then Exit Sub
         drFil = Me.dgvAyuda.Rows.Item(Me.dgvAyuda.CurrentRow.Index)
         Sistema_de_Ventas.MdlVariables.numerodoc = drFil.Cells.Item(0).Value
         Sistema_de_Ventas.MdlVariables.numerodoc2 = drFil.Cells.Item(0).Value
@@ -182,6 +187,8 @@ Public Class ayuCierres
             End If
         Catch ex As Exception
             MdlVariables.Log(MdlVariables.dirdellog, String.Format("ERROR – ‘{0}’", "Error al Cargar Datos ", Me.Name), ex.StackTrace, True, MessageBoxIcon.Exclamation, "Error Conexión ", False)
+        Finally
+            StrCon.Close()
         End Try
 
     End Sub
