@@ -24,11 +24,14 @@ Public Class AyuCombo
             Case Keys.Escape
                 Me.Tag = 0
                 Me.Close()
+                Return True
             Case Keys.Return
                 Me.Tag = 1
                 Me.Close()
+                Return True
         End Select
 
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub CmbTipoBoleta_Enter(sender As Object, e As EventArgs) Handles CmbTipoBoleta.Enter
