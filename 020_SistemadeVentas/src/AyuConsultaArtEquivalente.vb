@@ -20,7 +20,11 @@ Public Class AyuConsultaArtEquivalente
         Dim fil As Integer
 
         dts = New DataSet()
-        ConsultaAdp.Fill(dts)
+        Try
+            ConsultaAdp.Fill(dts)
+        Finally
+            Consulta.Dispose()
+        End Try
         ' Clearing first stops a repeat call from adding duplicates; no match leaves the grid
         ' empty.
         dgvAyuda.Rows.Clear()
