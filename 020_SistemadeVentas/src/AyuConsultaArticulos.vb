@@ -559,8 +559,14 @@ Public Class AyuConsultaArticulos
         Try
             ' Letter and digit keys pressed on the grid are sent to the description filter, so
             ' typing keeps searching instead of moving the grid.
-            If (Char.IsLetterOrDigit(Convert.ToChar(e.KeyCode))) Then
-                txtFiltroDescripcion.Text = txtFiltroDescripcion.Text & e.KeyCode.ToString
+            Dim tecla As String = ""
+            If (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) Then
+                tecla = Convert.ToChar(e.KeyCode).ToString
+            ElseIf e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9 Then
+                tecla = (CInt(e.KeyCode) - CInt(Keys.NumPad0)).ToString
+            End If
+            If tecla <> "" Then
+                txtFiltroDescripcion.Text = txtFiltroDescripcion.Text & tecla
                 e.SuppressKeyPress = True
                 txtFiltroDescripcion.Select(txtFiltroDescripcion.Text.Length, 0)
                 txtFiltroDescripcion.Focus()
@@ -790,7 +796,7 @@ Public Class AyuConsultaArticulos
                                 nueva("tip_impadi") = unImpAdi.codigo
                                 If CType(frmorigen, FrmNotaPedido).Imp_adicionales.Rows.Count >= 3 Then
                                     ' Rows.Find needs a primary key on Imp_adicionales.
-                                    Dim Rowim As DataRow = CType(frmorigen, FrmNotaPedido).Imp_adicionales.Rows.Find(nueva("tip_impadi").Value)
+                                    Dim Rowim As DataRow = CType(frmorigen, FrmNotaPedido).Imp_adicionales.Rows.Find(nueva("tip_impadi"))
                                     If IsNothing(Rowim) Then
                                         ' When the origin document already has three or more
                                         ' additional taxes and this article's tax is not among
@@ -809,7 +815,7 @@ Public Class AyuConsultaArticulos
                                 nueva("porcadicional") = unImpAdi.valor
                                 nueva("tip_impadi") = unImpAdi.codigo
                                 If CType(frmorigen, FrmDocumentos).Imp_adicionales.Rows.Count >= 3 Then
-                                    Dim Rowim As DataRow = CType(frmorigen, FrmDocumentos).Imp_adicionales.Rows.Find(nueva("tip_impadi").Value)
+                                    Dim Rowim As DataRow = CType(frmorigen, FrmDocumentos).Imp_adicionales.Rows.Find(nueva("tip_impadi"))
                                     If IsNothing(Rowim) Then
                                         Alerta_Msgbox("Supero el Limite de Impuestos Adicionales", "Alerta")
                                         Exit Sub
@@ -833,13 +839,13 @@ Public Class AyuConsultaArticulos
                         End If
                         nueva("precio") = ListaPrecio.PreLis
                     Case "FrmDocumentos"
-                        If ListaPrecio.PreLis > 0 Then
-                            ListaPrecio.codigo = IIf(IsNothing(CType(frmorigen, FrmDocumentos).CmbCodlis.SelectedValue), 0, CType(frmorigen, FrmDocumentos).CmbCodlis.SelectedValue)
-                            ListaPrecio.CodBus = unarticulo.codbus
-                            ListaPrecio.cantidad = 1
-                            If ListaPrecio.TraerPrecioRango(0, 0) Then
+                        ListaPrecio.codigo = IIf(IsNothing(CType(frmorigen, FrmDocumentos).CmbCodlis.SelectedValue), 0, CType(frmorigen, FrmDocumentos).CmbCodlis.SelectedValue)
+                        ListaPrecio.CodBus = unarticulo.codbus
+                        ListaPrecio.cantidad = 1
+                        If ListaPrecio.TraerPrecioRango(0, 0) Then
 
-                            End If
+                        End If
+                        If ListaPrecio.PreLis > 0 Then
                             nueva("preuni") = ListaPrecio.PreLis
                         End If
                 End Select
@@ -881,6 +887,7 @@ Public Class AyuConsultaArticulos
             Close()
             Return True
         End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
 
     Private Sub SeleccionarTodosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SeleccionarTodosToolStripMenuItem.Click
