@@ -224,6 +224,8 @@ Public Class AyuConsultaArticulosCodbar
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            myConn.Close()
         End Try
 
         If dgvAyuda.Rows.Count > 0 Then dgvAyuda.CurrentCell = dgvAyuda(1, 0)
@@ -432,8 +434,9 @@ Public Class AyuConsultaArticulosCodbar
 
             ' A letter or digit typed in the grid is moved to the description filter and
             ' suppressed in the grid, so the user keeps typing a search.
-            If Char.IsLetterOrDigit(Convert.ToChar(e.KeyCode)) Then
-                txtFiltroDescripcion.Text = txtFiltroDescripcion.Text & e.KeyCode.ToString
+            If (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse (e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9) Then
+                Dim tecla As Char = If(e.KeyCode >= Keys.NumPad0, ChrW(CInt(e.KeyCode) - CInt(Keys.NumPad0) + CInt(Keys.D0)), ChrW(CInt(e.KeyCode)))
+                txtFiltroDescripcion.Text = txtFiltroDescripcion.Text & tecla
                 e.SuppressKeyPress = True ' El keypress no se ejecuta pero no es necesario en este control
 
                 txtFiltroDescripcion.Select(txtFiltroDescripcion.Text.Length, 0)
@@ -458,6 +461,11 @@ Public Class AyuConsultaArticulosCodbar
     End Sub
 
     Private Sub btnAyuda_Cliente_Click(sender As System.Object, e As System.EventArgs) Handles btnAyuda_Cliente.Click
+        Dim dicReinicio As New Dictionary(Of TextBoxX, String)
+        For Each clave As TextBoxX In dicFiltros.Keys
+            dicReinicio.Add(clave, Nothing)
+        Next
+        dicFiltros = dicReinicio
         FILTRAR()
     End Sub
 
@@ -479,6 +487,7 @@ Public Class AyuConsultaArticulosCodbar
     End Sub
 
     Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles ButtonX1.Click
+        If IsNothing(dgvAyuda.CurrentRow) Then Exit Sub
         Dim CODBUS As String = dgvAyuda.CurrentRow.Cells("codbus").Value
         LlamaStock(CODBUS, Me)
     End Sub
@@ -509,6 +518,7 @@ Public Class AyuConsultaArticulosCodbar
     End Function
 
     Private Sub ButtonX2_Click(sender As Object, e As EventArgs) Handles ButtonX2.Click
+        If IsNothing(dgvAyuda.CurrentRow) Then Exit Sub
         Dim CODBUS As String = dgvAyuda.CurrentRow.Cells("codbus").Value
         Dim NOMART As String = dgvAyuda.CurrentRow.Cells("nomart").Value
         LLamaImagenes(CODBUS, NOMART)
@@ -526,6 +536,7 @@ Public Class AyuConsultaArticulosCodbar
     End Sub
 
     Private Sub ButtonX3_Click(sender As Object, e As EventArgs) Handles ButtonX3.Click
+        If IsNothing(dgvAyuda.CurrentRow) Then Exit Sub
         Dim CODBUS As String = dgvAyuda.CurrentRow.Cells("codbus").Value
         Dim NOMART As String = dgvAyuda.CurrentRow.Cells("nomart").Value
         LLamaUbicaciones(CODBUS, NOMART)
