@@ -227,6 +227,8 @@ Public Class AyuConsultaArticulosNomart
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
 
         If dgvAyuda.Rows.Count > 0 Then dgvAyuda.CurrentCell = (dgvAyuda.Item(1, 0))
@@ -445,8 +447,9 @@ Public Class AyuConsultaArticulosNomart
             ' Letters typed while the grid has focus are appended to the description filter and
             ' focus moves there, so typing over the list continues the search. SuppressKeyPress
             ' keeps the grid from acting on the key.
-            If Char.IsLetterOrDigit(Convert.ToChar(e.KeyCode)) Then
-                txtFiltroDescripcion.Text = txtFiltroDescripcion.Text + e.KeyCode.ToString()
+            If (e.KeyCode >= Keys.A AndAlso e.KeyCode <= Keys.Z) OrElse (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse (e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9) Then
+                Dim tecla As Char = If(e.KeyCode >= Keys.NumPad0, ChrW(CInt(e.KeyCode) - CInt(Keys.NumPad0) + CInt(Keys.D0)), ChrW(CInt(e.KeyCode)))
+                txtFiltroDescripcion.Text = txtFiltroDescripcion.Text & tecla
                 e.SuppressKeyPress = True
 
                 txtFiltroDescripcion.Select(txtFiltroDescripcion.Text.Length, 0)
@@ -668,7 +671,7 @@ Public Class AyuConsultaArticulosNomart
                                 ' tax code not among them is refused. A code already present is
                                 ' accepted.
                                 If DirectCast(frmorigen, FrmNotaPedido).Imp_adicionales.Rows.Count >= 3 Then
-                                    Dim newRow = DirectCast(frmorigen, FrmNotaPedido).Imp_adicionales.Rows.Find(d("tip_impadi").Value)
+                                    Dim newRow = DirectCast(frmorigen, FrmNotaPedido).Imp_adicionales.Rows.Find(d("tip_impadi"))
                                     If IsNothing(newRow) Then
                                         Alerta_Msgbox("Supero el Limite de Impuestos Adicionales", "Alerta")
                                         ' Return leaves the Sub before the DataSource swap and
@@ -686,7 +689,7 @@ Public Class AyuConsultaArticulosNomart
                                 d("porcadicional") = unImpAdi.valor
                                 d("tip_impadi") = unImpAdi.codigo
                                 If DirectCast(frmorigen, FrmDocumentos).Imp_adicionales.Rows.Count >= 3 Then
-                                    Dim newRow = DirectCast(frmorigen, FrmDocumentos).Imp_adicionales.Rows.Find(d("tip_impadi").Value)
+                                    Dim newRow = DirectCast(frmorigen, FrmDocumentos).Imp_adicionales.Rows.Find(d("tip_impadi"))
                                     If IsNothing(newRow) Then
                                         Alerta_Msgbox("Supero el Limite de Impuestos Adicionales", "Alerta")
                                         Return
@@ -704,7 +707,7 @@ Public Class AyuConsultaArticulosNomart
                     d("tip_impadi") = 0
                 End If
 
-                If ListaPrecio.PreLis > 0 Then
+                If ListaPrecio IsNot Nothing Then
                     Select Case frmorigen.Name
                         Case "FrmNotaPedido"
                             ' With no price list selected, code 0 is used.
@@ -766,7 +769,7 @@ Public Class AyuConsultaArticulosNomart
             Me.Close()
             Return True
         Else
-
+            Return MyBase.ProcessCmdKey(msg, keyData)
         End If
 
     End Function
