@@ -232,6 +232,8 @@ Public Class AyuConsultaStock
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
 
         dgvAyuda.Refresh()
@@ -251,7 +253,7 @@ Public Class AyuConsultaStock
             codigofam = ""
             If dgvAyuda.Rows.Count > 0 Then
                 Dim fila As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-                codigobus = fila.Cells("codbus").Value.ToString.Trim
+                codigobus = fila.Cells(0).Value.ToString.Trim
                 If Tag = 1 Then
                     codigoart = fila.Cells("codart").Value.ToString.Trim
                     codigosub = fila.Cells("codsub").Value.ToString.Trim
