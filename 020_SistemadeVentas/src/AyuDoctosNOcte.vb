@@ -125,6 +125,8 @@ Public Class AyuDoctosNOcte
             ' Errors, including a result without one of the named columns, end here as a message,
             ' and the grid keeps its previous contents.
             MsgBox(ex.Message)
+        Finally
+            Conexion.Dispose()
         End Try
 
     End Sub
@@ -191,6 +193,8 @@ Public Class AyuDoctosNOcte
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Conexion.Dispose()
         End Try
     End Sub
 
