@@ -126,6 +126,7 @@ Public Class ayuFamilias
 
             adaptador.Fill(DataTabla)
             dgvAyuda.DataSource = DataTabla
+            FormatGrid()
             Conexion.Close()
             Pn_Buscar.Visible = False
             dgvAyuda.Focus()
