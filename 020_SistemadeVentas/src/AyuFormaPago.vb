@@ -128,6 +128,10 @@ Public Class AyuFormaPago
                         strSql = strSql & " case activo when 0 then 'NO' when 1 then 'SI' END as descActivo "
                         strSql = strSql & " FROM cobformaspago"
                         strSql = strSql & " WHERE nompag =@buscar"
+                    Case Else
+                        strSql = "SELECT codpag,nompag, activo, "
+                        strSql = strSql & " case activo when 0 then 'NO' when 1 then 'SI' END as descActivo "
+                        strSql = strSql & " FROM cobformaspago"
                 End Select
             End If
             Dim cmd As New SqlCommand(strSql, Con)
@@ -143,6 +147,8 @@ Public Class AyuFormaPago
             Con.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Con.Dispose()
         End Try
     End Sub
 
