@@ -54,6 +54,7 @@ Public Class AyuMaestrosCRM
         dgvAyuda.DataSource = Nothing
         If validar_coneccion(Me.Text, Me.Name & " " & sender.ToString) = False Then
             Me.Close()
+            Exit Sub
         End If
         Try
 
@@ -72,7 +73,10 @@ Public Class AyuMaestrosCRM
 
     Private Sub dgvAyuda_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim dr As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim Col As Integer = dgvAyuda.CurrentCell.ColumnIndex
+        ' After a filter that found no rows there is no current cell; the last searched column
+        ' is kept, so typing still opens the search box.
+        Dim Col As Integer = Val(colum)
+        If dgvAyuda.CurrentCell IsNot Nothing Then Col = dgvAyuda.CurrentCell.ColumnIndex
 
         ' Only printable ASCII opens the search box. The typed character seeds the text, so it is
         ' not lost.
@@ -128,6 +132,7 @@ Public Class AyuMaestrosCRM
     End Sub
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         Dim dr As DataGridViewRow
+        If dgvAyuda.CurrentRow Is Nothing Then Exit Sub
         dr = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' Column 0 is id; this follows bound column order, not display order.
         retornoInteger = dr.Cells(0).Value
