@@ -79,6 +79,8 @@ Public Class ayuMonedas
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            conn.Dispose()
         End Try
 
     End Sub
@@ -87,7 +89,11 @@ Public Class ayuMonedas
         Dim row As DataGridViewRow
         row = dgvAyuda.CurrentRow
         Dim columna As Integer
-        columna = dgvAyuda.CurrentCell.ColumnIndex
+        If dgvAyuda.CurrentCell IsNot Nothing Then
+            columna = dgvAyuda.CurrentCell.ColumnIndex
+        Else
+            columna = colum
+        End If
 
         ' Only printable characters open the search box, so Enter (13) and Escape (27) are left
         ' for KeyDown to pick the row.
@@ -158,6 +164,8 @@ Public Class ayuMonedas
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            conn.Dispose()
         End Try
 
     End Sub
@@ -170,11 +178,13 @@ Public Class ayuMonedas
     End Sub
 
     Private Sub dgvAyuda_KeyDown(sender As Object, e As KeyEventArgs) Handles dgvAyuda.KeyDown
-        ' Escape also returns the current row's code. It does not close without a choice.
+        ' Escape also returns the current row's code; only with no rows does it close without one.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
-            Dim vr As DataGridViewRow
-            vr = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            codigomon = vr.Cells(0).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                Dim vr As DataGridViewRow
+                vr = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                codigomon = vr.Cells(0).Value
+            End If
             Me.Close()
         End If
     End Sub
