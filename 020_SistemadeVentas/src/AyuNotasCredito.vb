@@ -36,7 +36,7 @@ Public Class AyuNotasCredito
     ''' </summary>
     Private Sub CargarNC()
         Try
-            Dim mcn As New SqlClient.SqlConnection(StrCon)
+            Using mcn As New SqlClient.SqlConnection(StrCon)
             mcn.Open()
             Dim mcm As New SqlClient.SqlCommand("sp_pvtBuscarNCDisponibles", mcn)
             mcm.CommandType = CommandType.StoredProcedure
@@ -45,6 +45,7 @@ Public Class AyuNotasCredito
             dtNC = New DataTable
             mda.Fill(dtNC)
             mcn.Close()
+            End Using
 
             dgvNC.DataSource = dtNC
             FormatGrid()
@@ -176,7 +177,11 @@ Public Class AyuNotasCredito
         ' match still validates, so a folio missing from the list is looked up in the database.
         Dim rows = dtNC.Select("numinv = " & folio)
         If rows.Length = 1 Then
-            Dim idx = dtNC.Rows.IndexOf(rows(0))
+            If dgvNC.DataSource IsNot dtNC Then
+                dgvNC.DataSource = dtNC
+                FormatGrid()
+            End If
+            Dim idx = dgvNC.Rows.Cast(Of DataGridViewRow)().ToList().FindIndex(Function(gr) TryCast(gr.DataBoundItem, DataRowView)?.Row Is rows(0))
             ' The bounds check keeps the index within the grid's rows. Outside that range nothing
             ' is validated.
             If idx >= 0 AndAlso idx < dgvNC.Rows.Count Then
