@@ -87,6 +87,8 @@ Public Class AyuPartes
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            conn.Close()
         End Try
 
     End Sub
@@ -130,7 +132,7 @@ Public Class AyuPartes
 
     Sub FILTRAR()
         Dim cn As New ClsConexión
-        cn.BDD_("Inventario")
+        cn.BDD_("ventas")
         Dim conn As New SqlClient.SqlConnection(StrCon)
         Dim stSQL As String = ""
 
@@ -144,11 +146,11 @@ Public Class AyuPartes
                     Case 0
                         ' The searched text goes into the slot that matches the column: column 0
                         ' fills the third argument, column 1 the fourth and column 2 the fifth.
-                        stSQL = "sp_Encabezado " & grupodoc & ", " & codigodoc & ",@buscar,0,0"
+                        stSQL = "exec sp_venEncabezado " & grupodoc & ", " & codigodoc & ",@buscar,0,0"
                     Case 1
-                        stSQL = "sp_Encabezado " & grupodoc & ", " & codigodoc & ",0,@buscar,0"
+                        stSQL = "exec sp_venEncabezado " & grupodoc & ", " & codigodoc & ",0,@buscar,0"
                     Case 2
-                        stSQL = "sp_Encabezado " & grupodoc & ", " & codigodoc & ",0,0,@buscar"
+                        stSQL = "exec sp_venEncabezado " & grupodoc & ", " & codigodoc & ",0,0,@buscar"
                 End Select
             End If
 
@@ -174,6 +176,8 @@ Public Class AyuPartes
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            conn.Close()
         End Try
 
     End Sub
@@ -186,11 +190,13 @@ Public Class AyuPartes
     End Sub
 
     Private Sub dgvAyuda_KeyDown(sender As Object, e As KeyEventArgs) Handles dgvAyuda.KeyDown
-        ' Escape also returns the current row's number rather than closing without a choice.
+        ' Escape also returns the current row's number; only with no rows does it close without one.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
             Dim vr As DataGridViewRow
-            vr = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            numerodoc = vr.Cells(0).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                vr = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                numerodoc = vr.Cells(0).Value
+            End If
             Me.Close()
         End If
     End Sub
