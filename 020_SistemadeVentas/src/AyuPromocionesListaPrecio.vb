@@ -64,9 +64,10 @@ Public Class AyuPromocionesListaPrecio
             dgvAyuda.DataSource = ds.Tables(0)
             FormatGrid()
 
-            Cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Cn.Close()
         End Try
     End Sub
     Private Sub FormatGrid()
@@ -112,6 +113,7 @@ Public Class AyuPromocionesListaPrecio
     End Sub
 
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
+        If e.RowIndex < 0 OrElse dgvAyuda.CurrentRow Is Nothing Then Return
         Dim dr As DataGridViewRow
         dr = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' Cells(0) is tipo and Cells(2) is idpromocion, by position in the SELECT. Reordering the
