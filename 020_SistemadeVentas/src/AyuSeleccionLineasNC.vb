@@ -68,6 +68,11 @@ Public Class AyuSeleccionLineasNC
     ''' </summary>
     Private actualizando As Boolean = False
 
+    ''' <summary>
+    ''' Fuente en negrita compartida por las filas seleccionadas.
+    ''' </summary>
+    Private fuenteNegrita As System.Drawing.Font
+
     Private Sub AyuSeleccionLineasNC_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Missing header values show as empty labels.
         lblValTipoDoc.Text = If(TipoDocumentoRef, "")
@@ -515,7 +520,8 @@ Public Class AyuSeleccionLineasNC
         Dim baseFont As System.Drawing.Font = If(dgvLineas.DefaultCellStyle.Font, dgvLineas.Font)
         If seleccionada Then
             dgvRow.DefaultCellStyle.BackColor = Color.FromArgb(198, 239, 206)
-            dgvRow.DefaultCellStyle.Font = New System.Drawing.Font(baseFont, FontStyle.Bold)
+            If fuenteNegrita Is Nothing Then fuenteNegrita = New System.Drawing.Font(baseFont, FontStyle.Bold)
+            dgvRow.DefaultCellStyle.Font = fuenteNegrita
         Else
             ' Color.Empty lets the row fall back to the alternating Beige and LightSteelBlue
             ' styles set in FormatGrid.
