@@ -41,7 +41,7 @@ Public Class BD : Implements IDisposable
         Try
             conBD = New SqlConnection(strCon)
         Catch ex As Exception
-            info = "Servidor: " + conBD.DataSource.ToString() + "   BD: " + conBD.Database.ToString()
+            If conBD IsNot Nothing Then info = "Servidor: " + conBD.DataSource.ToString() + "   BD: " + conBD.Database.ToString()
             mensaje_ex = ex.Message
             Log(dirdellog, String.Format("ERROR - '{0}'", "Problemas al Abrir Base de Datos - " + info), ex.Message.Trim, True, MessageBoxIcon.Exclamation, "Error de Conexión", False)
         End Try
@@ -61,7 +61,9 @@ Public Class BD : Implements IDisposable
             End If
 
         Catch ex As Exception
-
+            errorbd = ex
+            mensaje_ex = ex.Message
+            Log(dirdellog, String.Format("ERROR - '{0}'", ex.Message), info + " - " + ex.StackTrace + sql, True, MessageBoxIcon.Error, info, False)
         End Try
     End Sub
     ''' <summary>
@@ -106,7 +108,7 @@ Public Class BD : Implements IDisposable
             Catch ex As Exception
                 Sistema_de_Ventas.Log(dirdellog, String.Format("ERROR - '{0}'", ex.Message), info + " - " + ex.StackTrace + sql, False, MessageBoxIcon.Error, info, False)
             Finally
-                conBD.Close()
+                conexion.Close()
             End Try
         End Using
     End Function
@@ -157,12 +159,17 @@ Public Class BD : Implements IDisposable
         info = "Servidor: " + conBD.DataSource.ToString() + "   BD: " + conBD.Database.ToString()
         Log(dirdellog, "Reader sin cerrar detectado; consulta reintentada en conexion nueva", info + " - " + sql + " - " + causa.Message, False, MessageBoxIcon.Information, "Info", False)
         Dim conNueva As New SqlConnection(conBD.ConnectionString)
-        conNueva.Open()
-        Dim cmd As New SqlCommand(sql, conNueva)
-        cmd.CommandTimeout = TimeOut
-        Dim dr As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
-        cmd.Dispose()
-        Return dr
+        Try
+            conNueva.Open()
+            Dim cmd As New SqlCommand(sql, conNueva)
+            cmd.CommandTimeout = TimeOut
+            Dim dr As SqlDataReader = cmd.ExecuteReader(CommandBehavior.CloseConnection)
+            cmd.Dispose()
+            Return dr
+        Catch
+            conNueva.Dispose()
+            Throw
+        End Try
     End Function
 
     Public Function ConsultarSQL() As DataSet
@@ -191,6 +198,7 @@ Public Class BD : Implements IDisposable
 
     End Function
     Public Function ObtenerDataset() As DataSet
+        Dim usoConexionNueva As Boolean = False
         Try
             If conBD.State = ConnectionState.Closed Then
                 conBD.Open()
@@ -202,6 +210,7 @@ Public Class BD : Implements IDisposable
             Try
                 adaptador.Fill(resultado, "TablaConsultada")
             Catch ex As InvalidOperationException When miTran Is Nothing
+                usoConexionNueva = True
                 Log(dirdellog, "Reader sin cerrar detectado; dataset obtenido con conexion nueva", _sentenciaSQL + " - " + ex.Message, False, MessageBoxIcon.Information, "Info", False)
                 Using conNueva As New SqlConnection(conBD.ConnectionString)
                     Dim adaptadorNuevo As New SqlDataAdapter(_sentenciaSQL, conNueva)
@@ -211,7 +220,7 @@ Public Class BD : Implements IDisposable
                 End Using
             End Try
             Mensaje = "La consulta de datos fue Exitosa"
-            If conBD.State = ConnectionState.Open Then
+            If conBD.State = ConnectionState.Open AndAlso Not usoConexionNueva Then
                 conBD.Close()
             End If
             Return resultado
@@ -220,7 +229,7 @@ Public Class BD : Implements IDisposable
             Mensaje = "Se presento el Siguiente Error: " & ex.Message
             Return resultado
         Finally
-            conBD.Close()
+            If Not usoConexionNueva Then conBD.Close()
 
         End Try
 
@@ -264,6 +273,7 @@ Public Class BD : Implements IDisposable
     End Function
     Public Function obtenerValor(ByVal sql As String) As String
         Dim val As String = ""
+        Dim usoConexionNueva As Boolean = False
         Try
             If conBD.State = ConnectionState.Closed Then
                 conBD.Open()
@@ -273,6 +283,7 @@ Public Class BD : Implements IDisposable
             Try
                 val = comando.ExecuteScalar()
             Catch ex As InvalidOperationException When miTran Is Nothing
+                usoConexionNueva = True
                 Log(dirdellog, "Reader sin cerrar detectado; valor obtenido con conexion nueva", sql + " - " + ex.Message, False, MessageBoxIcon.Information, "Info", False)
                 Using conNueva As New SqlConnection(conBD.ConnectionString)
                     Dim cmdNuevo As New SqlCommand(sql, conNueva)
@@ -289,7 +300,7 @@ Public Class BD : Implements IDisposable
             info = "Servidor: " + conBD.DataSource.ToString() + "   BD: " + conBD.Database.ToString()
             Sistema_de_Ventas.Log(dirdellog, String.Format("ERROR {0}", ex.Message), info + " - " + ex.StackTrace, True, MessageBoxIcon.Error, info, False)
         Finally
-            CerrarBD()
+            If Not usoConexionNueva Then CerrarBD()
         End Try
 
         Return val
