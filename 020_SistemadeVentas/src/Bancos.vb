@@ -201,6 +201,7 @@ Public Class Bancos
             ' earlier read or assignment remain.
             If Not IsDBNull(rdr("id_misbancos")) Then _id_misbancos = rdr("id_misbancos")
             If Not IsDBNull(rdr("nomban")) Then _nomban = rdr("nomban")
+            If Not IsDBNull(rdr("codsbif")) Then _codsbif = rdr("codsbif")
             If Not IsDBNull(rdr("ndepositos")) Then _ndepositos = rdr("ndepositos")
             ' The ctacontable column is loaded into the cuenta property.
             If Not IsDBNull(rdr("ctacontable")) Then _cuenta = rdr("ctacontable")
@@ -264,7 +265,7 @@ Public Class Bancos
             _bd.EjecutarSQL(strSQL, False, True)
             Borrar = True
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
 
     ''' <summary>
@@ -288,6 +289,12 @@ Public Class Bancos
         End If
         rdr.Close()
         _bd.CerrarBD()
+        If LeerBanco Then
+            rdr = _bd.obtenerDatos(" SELECT codban FROM cobMisBancos WHERE codban = " & SqlTexto(_codban), 180)
+            _isondatabase = rdr.Read()
+            rdr.Close()
+            _bd.CerrarBD()
+        End If
     End Function
 
 #End Region
