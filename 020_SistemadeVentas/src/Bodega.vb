@@ -199,7 +199,7 @@ Public Class Bodega
             _bd.EjecutarSQL(strsql, False, True)
             Borrar = True
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
     Public Function BorrarUbicacion() As Boolean
         Dim strsql As String
@@ -209,7 +209,7 @@ Public Class Bodega
             _bd.EjecutarSQL(strsql, False, True)
             BorrarUbicacion = True
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
     Public Function Uso(codcon As Integer) As String
         Dim strsql As String
