@@ -16,7 +16,7 @@ Public Class CalendarCell
         ' create its editing control.
         Dim ctl As CalendarEditingControl = DirectCast(DataGridView.EditingControl, CalendarEditingControl)
         ' An empty database value opens the picker on today's date.
-        If Value Is DBNull.Value Then
+        If Value Is Nothing OrElse Value Is DBNull.Value Then
             ctl.Value = Now.Date
         Else
             ctl.Value = CDate(Me.Value)
