@@ -798,7 +798,7 @@ Public Class Clientes
                         If Not IsDBNull(dr.Item("medpag")) Then
                             _medpag = CStr(dr.Item("medpag"))
                         Else
-                            _cobrador = -1
+                            _medpag = -1
                         End If
                         If Not IsDBNull(dr.Item("ciudad")) Then
                             _ciudad = CStr(dr.Item("ciudad"))
@@ -1102,7 +1102,10 @@ Public Class Clientes
 
         ' Setting the flag after the write makes a second Grabar on the same instance an UPDATE,
         ' so saving twice does not insert twice.
-        _bd.EjecutarSQL(strRegistros, False, True)
+        If Not _bd.EjecutarSQL(strRegistros, False, True) Then
+            _baseSync = ""
+            Return False
+        End If
         _isondatabase = True
         ' Sent only after the statement has run, while _baseSync still describes the row as it was
         ' before this save.
@@ -1359,7 +1362,7 @@ Public Class Clientes
             If Not IsDBNull(dr.Item("medpag")) Then
                 _medpag = CStr(dr.Item("medpag"))
             Else
-                _cobrador = -1
+                _medpag = -1
             End If
             If Not IsDBNull(dr.Item("ciudad")) Then
                 _ciudad = CStr(dr.Item("ciudad"))
@@ -1453,6 +1456,8 @@ Public Class Clientes
             strRegistros = strRegistros & "        , GETDATE()"
             strRegistros = strRegistros & "        ," & Convert.ToByte(Exento)
             strRegistros = strRegistros & ")"
+        Else
+            Return False
         End If
 
         _bd.EjecutarSQL(strRegistros, False, True)
@@ -1493,7 +1498,7 @@ Public Class Clientes
 
             Borrar = True
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
 
     ' Leer subcuenta
@@ -2133,7 +2138,7 @@ Public Class Clientes
         ' An empty idcomuna becomes 0 through the "0" prefix.
         strRegistros = "exec sp_SolRegion_Sel_Por_Comuna " & "0" & SqlNumero(_idcomuna)
         dr = _bd.obtenerDatos(strRegistros, 180)
-        If IsDBNull(dr) Then
+        If IsNothing(dr) Then
             Exit Function
         Else
             If dr.Read Then
@@ -2310,6 +2315,7 @@ Public Class Clientes
             If Not IsDBNull(dr.Item("comuna")) Then
                 _nomcom = CStr(dr.Item("comuna"))
             End If
+            leer_comuna = True
         End If
         dr.Close()
 
