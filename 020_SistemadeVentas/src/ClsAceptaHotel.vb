@@ -796,14 +796,14 @@ Public Class ClsAceptaHotel
             Log(MdlVariables.dirdellog, $"ERROR – ‘{"Al Generar Archivo (ClsAceptaHotel)" & msj_error}’", ex.StackTrace, False, MessageBoxIcon.Information, "Cuadro de Mensaje", False)
         Finally
             ' This runs whether or not writing succeeded. The backup file, complete or partial, is
-            ' closed and then copied over any file of the same name in directorio1.
+            ' closed, and only a complete one is copied over any file of the same name in directorio1.
             Try
                 If swArchivo IsNot Nothing Then
                     swArchivo.Close()
                     ' The copy must come after Close, because the writer keeps the backup open and
                     ' may still hold buffered text. Only DirectoryNotFoundException is caught
                     ' here; any other copy error leaves this method.
-                    IO.File.Copy(path_archivo_nombre_backup, path_archivo_nombre, True)
+                    If est_arch Then IO.File.Copy(path_archivo_nombre_backup, path_archivo_nombre, True)
                 End If
             Catch ex As IO.DirectoryNotFoundException
                 msj_error = ex.Message
