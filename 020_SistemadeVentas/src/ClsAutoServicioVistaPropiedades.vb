@@ -29,6 +29,7 @@ Public Class ClsAutoServicioVistaPropiedades
         ' VistaManifiesto is ReadOnly, so this backing-field assignment is the only place it is
         ' set.
         _VistaManifiesto = manifiesto
+        VistaApariencia = apariencia
     End Sub
 End Class
 
