@@ -91,9 +91,9 @@ Public Class ClsCalculoDescuentoEstacionamiento
         If Raplicados < 0 Then Raplicados = 0
         montoFinal = Raplicados * tarifaPorMinuto
         If montoFinal < 0 Then montoFinal = 0
-        ' This records the rule's minutes even when the stay was shorter, so a 3-minute stay under
-        ' a 5-minute rule reports 5.
-        minutosDescontados = Rlibres
+        ' This records only the minutes the stay actually used, so a 3-minute stay under
+        ' a 5-minute rule reports 3.
+        minutosDescontados = Math.Min(Rlibres, estadiaMinutos)
         pesosDescontados = montoBase - montoFinal
         If pesosDescontados < 0 Then pesosDescontados = 0
     End Sub
