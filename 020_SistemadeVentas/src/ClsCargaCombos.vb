@@ -7,6 +7,7 @@ Public Class ClsCargaCombos
     Private _bd As BD
 
     Public Sub New()
+        _bd = New BD(StrCon)
     End Sub
 #Region "Metodos Publicos"
     ''' <summary>
@@ -27,6 +28,7 @@ Public Class ClsCargaCombos
                     .ValueMember = "codigoAnalisis"
                 End With
             End If
+            Return True
         Catch ex As Exception
             Return False
         End Try
@@ -46,6 +48,7 @@ Public Class ClsCargaCombos
                     .ValueMember = "codigoAnalisis"
                 End With
             End If
+            Return True
         Catch ex As Exception
             Return False
         End Try
@@ -64,10 +67,11 @@ Public Class ClsCargaCombos
         If ds.Tables.Count >= 1 Then
             With cmb
                 .DataSource = ds.Tables(0)
-                .DisplayMember = "idunineg"
-                .ValueMember = "descripcion"
+                .DisplayMember = "descripcion"
+                .ValueMember = "idunineg"
             End With
         End If
+        Return True
 
     End Function
 #End Region
