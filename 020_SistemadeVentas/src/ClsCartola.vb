@@ -313,8 +313,10 @@ Public Class ClsCartola
         If Not (IsDBNull(dr("contabilizado"))) Then _contabilizado = dr("contabilizado")
         If Not (IsDBNull(dr("id_rendicion"))) Then _id_rendicion = dr("id_rendicion")
         If Not (IsDBNull(dr("flujo"))) Then _flujo = dr("flujo")
+        Leer = True
       End If
-
+      dr.Close()
+      _bd.CerrarBD()
     Catch ex As Exception
       Return False
     End Try
@@ -329,13 +331,13 @@ Public Class ClsCartola
       sql = "sp_finCartolasIns " & _id_MisBancos
       sql = sql & " , " & _mes
       sql = sql & " , " & _agno
-      sql = sql & " , '" & _fecha & "'"
+      sql = sql & " , '" & _fecha.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
       sql = sql & " , " & _tipoConcepto
       sql = sql & " , " & _concepto
       sql = sql & " , '" & Replace(_descripcion, "'", "''") & "'"
       sql = sql & " , " & _numDocumento
       sql = sql & " , " & _rut
-      sql = sql & " , " & _monto
+      sql = sql & " , " & _monto.ToString(System.Globalization.CultureInfo.InvariantCulture)
       sql = sql & " , " & Literal(_id_rendicion)
       sql = sql & " , " & Literal(_tipoCompro)
       sql = sql & " , " & Literal(_numCompro)
@@ -370,7 +372,8 @@ Public Class ClsCartola
       Dim sql As String
       sql = "DELETE FROM finEncRendiciones "
       sql = sql & " WHERE id_rendicion = " & Literal(_id_rendicion)
-      sql = sql & " AND tipo = 2 = "
+      sql = sql & " AND tipo = 2 "
+      _bd.EjecutarSQL(sql, False, True)
       sql = "DELETE FROM finDetRendiciones "
       sql = sql & " WHERE id_rendicion = " & Literal(_id_rendicion)
       _bd.EjecutarSQL(sql, False, True)
@@ -480,9 +483,10 @@ Public Class ClsCartola
       End If
       dr.Close()
       _bd.CerrarBD()
-      ' An exception skips this return, so the function yields False.
+      ' An exception is passed on to the caller.
       Return Existe
     Catch ex As Exception
+      Throw
 
     End Try
   End Function
