@@ -87,7 +87,7 @@ Public Class ClsComprobante
                 Return False
             End If
         Else
-            dr.Close()
+            If Not IsNothing(dr) Then dr.Close()
             _bd.CerrarBD()
             Return False
         End If
@@ -124,7 +124,7 @@ Public Class ClsComprobante
         Else
             Existe = False
         End If
-        dr.Close()
+        If Not IsNothing(dr) Then dr.Close()
     End Function
 
     Public Function LeerComprobante(ByRef tipo As Integer, ByRef numero As Integer, periodo As Integer) As Boolean
@@ -376,8 +376,7 @@ Public Class ClsComprobante
         sql = sql & "," & ticom
         sql = sql & "," & nucom
         sql = sql & ",'" & fecom & "'"
-        _bd.EjecutarSQL(sql, False, True)
-        resp = True
+        resp = _bd.EjecutarSQL(sql, False, True)
         Return resp
     End Function
 
@@ -492,7 +491,7 @@ Public Class ClsComprobante
                 End If
             End If
         End If
-        dr.Close()
+        If Not IsNothing(dr) Then dr.Close()
 
         If ok Then
             LeeDocumento = True
@@ -516,7 +515,7 @@ Public Class ClsComprobante
                     End If
                 End If
             End If
-            dr.Close()
+            If Not IsNothing(dr) Then dr.Close()
 
             If ok Then
                 LeeDocumento = True
