@@ -604,8 +604,8 @@ Public Class ClsConceptos
         End If
 
         resultado = _bd.EjecutarSQL(SQL, False, True)
-        ' Set whatever EjecutarSQL returned, so any later Grabar on this object issues an UPDATE.
-        _isondatabase = True
+        ' Set only when EjecutarSQL succeeded, so any later Grabar on this object issues an UPDATE.
+        If resultado Then _isondatabase = True
         Return resultado
 
     End Function
