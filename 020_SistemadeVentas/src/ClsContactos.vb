@@ -282,8 +282,9 @@ Public Class ClsContactos
         If _isondatabase Then
             Sql = " UPDATE conContactos "
             ' codsuc is set to the same value the WHERE clause matches, so the branch does not
-            ' change here. dircon is not in the list, so an update keeps the stored address.
+            ' change here.
             Sql += " SET    codsuc = '" & Replace(_codsuc, "'", "''") & "'"
+            Sql += "       ,dircon = '" & Replace(_dircon, "'", "''") & "'"
             Sql += "       ,nomcon = '" & Replace(_nomcon, "'", "''") & "'"
             Sql += "       ,carcon = '" & Replace(_carcon, "'", "''") & "'"
             Sql += "       ,emacon = '" & Replace(_emacon, "'", "''") & "'"
@@ -341,7 +342,7 @@ Public Class ClsContactos
             Sql += " )"
         End If
 
-        _bd.EjecutarSQL(Sql, False, True)
+        If Not _bd.EjecutarSQL(Sql, False, True) Then Return False
         _isondatabase = True
         Return True
     End Function
@@ -350,11 +351,12 @@ Public Class ClsContactos
         Dim resp As Boolean = False
         Dim Sql As String
 
-        ' Matches on rutcte and codsuc only, so every contact of that branch is removed, not just
-        ' codcon. Always returns True.
+        ' Matches on rutcte, codsuc and codcon, so only that contact is removed. Always returns
+        ' True.
         Sql = " DELETE ConContactos "
         Sql += " WHERE rutcte = " & ValorSql(_rutcte)
         Sql += " AND   codsuc = " & ValorSql(_codsuc)
+        Sql += " AND   codcon = " & ValorSql(_codcon)
 
         _bd.EjecutarSQL(Sql, False, True)
 
