@@ -45,6 +45,7 @@ Public Class ClsDBNetDocto
         Dim file As System.IO.StreamWriter
         Dim sError As String = Nothing
         Dim generado As Boolean
+        Dim confirmado As Boolean = False
         Dim rutsalida As String
 
         ' BDD_ switches StrCon to the named database. Each constructor below receives StrCon as it
@@ -74,6 +75,7 @@ Public Class ClsDBNetDocto
         ' Answering No leaves an existing file untouched and ends without querying the database.
         If System.IO.File.Exists(rutsalida) Then
             If (MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", CType(MsgBoxStyle.YesNo, MsgBoxStyle), Nothing) = MsgBoxResult.Yes) Then
+                confirmado = True
             Else
                 Exit Sub
             End If
@@ -121,7 +123,7 @@ Public Class ClsDBNetDocto
                 Exit Sub
             End If
             Try
-                If System.IO.File.Exists(rutsalida) Then
+                If System.IO.File.Exists(rutsalida) AndAlso Not confirmado Then
 
                     If (MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", CType(MsgBoxStyle.YesNo, MsgBoxStyle), Nothing) = MsgBoxResult.Yes) Then
 
@@ -356,8 +358,8 @@ Public Class ClsDBNetDocto
                         file.Write(dsDocto.Tables(0).Rows(0).Item("fecref1"))
                         file.Write(";")
                         ' All three reference slots write the same motivo column. The ";" that
-                        ' follows goes out with WriteLine, so it sits on a line of its own.
-                        file.WriteLine(dsDocto.Tables(0).Rows(0).Item("motivo"))
+                        ' follows goes out with WriteLine, closing the record on the same line.
+                        file.Write(dsDocto.Tables(0).Rows(0).Item("motivo"))
                         file.WriteLine(";")
                     End If
 
@@ -374,7 +376,7 @@ Public Class ClsDBNetDocto
                         file.Write(";")
                         file.Write(dsDocto.Tables(0).Rows(0).Item("fecref2"))
                         file.Write(";")
-                        file.WriteLine(dsDocto.Tables(0).Rows(0).Item("motivo"))
+                        file.Write(dsDocto.Tables(0).Rows(0).Item("motivo"))
                         file.WriteLine(";")
                     End If
                     If dsDocto.Tables(0).Rows(0).Item("tipref3") > 0 Then
@@ -390,7 +392,7 @@ Public Class ClsDBNetDocto
                         file.Write(";")
                         file.Write(dsDocto.Tables(0).Rows(0).Item("fecref3"))
                         file.Write(";")
-                        file.WriteLine(dsDocto.Tables(0).Rows(0).Item("motivo"))
+                        file.Write(dsDocto.Tables(0).Rows(0).Item("motivo"))
                         file.WriteLine(";")
                     End If
                     ' Flush pushes buffered text to disk inside the Try, so a write failure is
@@ -404,7 +406,7 @@ Public Class ClsDBNetDocto
                              "Por favor verifique que el nombre del archivo es correcto, " & Chr(13) & _
                              "(" & rutsalida & ")" & Chr(13) & _
                              "y que tiene los permisos necesarios para escribir en ese directorio." & Chr(13) & Chr(13) & _
-                             "Mensaje de Error: "
+                             "Mensaje de Error: " & exc.Message
                     generado = False
                 Finally
                     ' file is Nothing when CreateText itself failed, so Close is only called on a
@@ -426,16 +428,21 @@ Public Class ClsDBNetDocto
                     End If
                 End If
                 MsgBox(sError, CType(MsgBoxStyle.OkOnly, MsgBoxStyle), "Generación Archivo")
+                sError = Nothing
             Catch exc As Exception
+                sError = exc.Message
             End Try
         Catch exc As Exception
+            sError = exc.Message
         Finally
             ' Runs on every exit from the method, including the Exit Sub branches, and closes the
             ' writer and the connection.
             If file Is Nothing = False Then
                 file.Close()
             End If
-            MsgBox(sError, CType(MsgBoxStyle.OkOnly, MsgBoxStyle), "Generación Archivo")
+            If Not String.IsNullOrEmpty(sError) Then
+                MsgBox(sError, CType(MsgBoxStyle.OkOnly, MsgBoxStyle), "Generación Archivo")
+            End If
             miconexión.Close()
         End Try
 
