@@ -72,7 +72,7 @@ Public Class ClsDatosPago
 
             dr.Close()
         Catch ex As Exception
-            resp = False
+            Throw
         End Try
 
         Return resp
