@@ -206,8 +206,8 @@ Public Class ClsDepositos
         Try
             Dim strSql As String = " sp_depositos_sel "
             strSql &= " '" & Replace(_serie, "'", "''") & "' "
-            strSql &= " , " & _bancodep
-            strSql &= " ," & _numerodep
+            strSql &= " , '" & Replace(_bancodep, "'", "''") & "' "
+            strSql &= " ,'" & Replace(_numerodep, "'", "''") & "' "
             Dim rs As SqlClient.SqlDataReader = _bd.obtenerDatos(strSql, 180)
             If rs.Read Then
 
@@ -277,16 +277,16 @@ Public Class ClsDepositos
         Dim strSql As String
         Try
             strSql = "sp_depositos_ins "
-            strSql &= _bancodep
+            strSql &= "'" & Replace(_bancodep, "'", "''") & "' "
             strSql &= " , '" & Replace(_numerodep, "'", "''") & "' "
             strSql &= " , '" & Replace(_fechadep, "'", "''") & "' "
             strSql &= " , " & _origen
-            strSql &= " , " & _id
+            strSql &= " , '" & Replace(_id, "'", "''") & "' "
             strSql &= " , " & _foliodep
             strSql &= " , '" & Replace(_serie, "'", "''") & "' "
-            strSql &= " , " & _banco
+            strSql &= " , '" & Replace(_banco, "'", "''") & "' "
             strSql &= " , '" & Replace(_fecha, "'", "''") & "' "
-            strSql &= " , " & _rut
+            strSql &= " , '" & Replace(_rut, "'", "''") & "' "
             _bd.EjecutarSQL(strSql, False, True)
             Grabar = True
 
@@ -313,8 +313,8 @@ Public Class ClsDepositos
 
         Try
             Dim strSql As String = " sp_doctos_deposito "
-            strSql &= _numerodep
-            strSql &= " , " & _bancodep
+            strSql &= "'" & Replace(_numerodep, "'", "''") & "' "
+            strSql &= " , '" & Replace(_bancodep, "'", "''") & "' "
             strSql &= " , '" & Replace(_fechadep, "'", "''") & "'"
             Dim rs As SqlClient.SqlDataReader = _bd.obtenerDatos(strSql, 180)
             If rs.Read Then
