@@ -719,8 +719,8 @@ Public Class ClsDetalle
         Dim sql As String
         sql = " SELECT * FROM VenDetalle "
         sql &= " WHERE grudoc = " & _Grudoc
-        sql &= " AND   coddoc = " & _numinv
-        sql &= " And   numinv = " & _Grudoc
+        sql &= " AND   coddoc = " & codigodoc
+        sql &= " And   numinv = " & _numinv
         sql &= " AND   numlin = " & _numlinorden
         If Not _numinv = "" Then
             Dim uaa As SqlDataReader
@@ -920,8 +920,7 @@ Public Class ClsDetalle
         sql &= ",0" & _boddes
         sql &= "," & _tipo_anu
         sql &= "," & saltarstock
-        _bd.EjecutarSQL(sql, False, True)
-        resp = True
+        resp = _bd.EjecutarSQL(sql, False, True)
         _isondatabase = False
         Return resp
     End Function
@@ -937,8 +936,7 @@ Public Class ClsDetalle
         sql &= ",0" & _boddes
         sql &= ", 1"
         sql &= ", 0"
-        _bd.EjecutarSQL(sql, False, True)
-        resp = True
+        resp = _bd.EjecutarSQL(sql, False, True)
         _isondatabase = False
         Return resp
     End Function
