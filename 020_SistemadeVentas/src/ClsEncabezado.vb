@@ -1673,24 +1673,24 @@ Public Class ClsEncabezado
                 If Not IsDBNull(dataReader("desdeguia")) Then
                     Me._desdeguia = dataReader("desdeguia")
                 Else
-                    Me._doc_con = 0
+                    Me._desdeguia = 0
                 End If
 
                 If Not IsDBNull(dataReader("indicadorServicio")) Then
                     Me._IndicadorServicio = dataReader("indicadorServicio")
                 Else
-                    Me._doc_con = 0
+                    Me._IndicadorServicio = 0
                 End If
 
                 If Not IsDBNull(dataReader("formapagoexportacion")) Then
                     Me._FormaPagoExportacion = dataReader("formapagoexportacion")
                 Else
-                    Me._doc_con = 0
+                    Me._FormaPagoExportacion = 0
                 End If
                 If Not IsDBNull(dataReader("identificadorexportacion")) Then
                     Me._IdentificadorExportacion = dataReader("identificadorexportacion")
                 Else
-                    Me._doc_con = 0
+                    Me._IdentificadorExportacion = ""
                 End If
 
                 ' numero artículo 
@@ -1792,6 +1792,10 @@ Public Class ClsEncabezado
     Private Shared Function TextoSQL(ByVal valor As String) As String
         If valor Is Nothing Then Return ""
         Return valor.Replace("'", "''")
+    End Function
+
+    Private Shared Function DecimalTexto(ByVal valor As String) As Decimal
+        Return Convert.ToDecimal(valor.Replace(",", "."), CultureInfo.InvariantCulture)
     End Function
 
     Public Function Grabar(Optional ByVal bodori As Integer = 0, Optional ByVal nuevo As Boolean = False, Optional mostrarmsg As Boolean = True) As Boolean
@@ -1964,8 +1968,8 @@ Public Class ClsEncabezado
             Borrar = True
         End If
 
-        'Está en la base
-        _isondatabase = True
+        'No está en la base
+        _isondatabase = False
     End Function
     Public Function LeerSignature() As Boolean
         LeerSignature = False
@@ -2156,6 +2160,11 @@ Public Class ClsEncabezado
         SQL = SQL & ", '" & mi_Servidor & "'"
 
         MyDataReader = _bd.obtenerDatos(SQL, 180)
+
+        If IsNothing(MyDataReader) Then
+            Exportar_DocumentosE = False
+            Exit Function
+        End If
 
         While MyDataReader.Read
             If Not IsDBNull(MyDataReader("output")) Then
@@ -2550,23 +2559,23 @@ Public Class ClsEncabezado
 
         'Prepara select
         strSQL = "  sp_venListadoDocumentos "
-        strSQL += " '" & filtro("GruDoc") & "'"
-        strSQL += ", '" & filtro("CodDoc") & "'"
-        strSQL += ", '" & filtro("FecIni") & "'"
-        strSQL += ", '" & filtro("FecFin") & "'"
-        strSQL += ", '" & filtro("Rut") & "'"
-        strSQL += ", '" & filtro("FlgImp") & "'"
-        strSQL += ", '" & filtro("codloc") & "'"
-        strSQL += ", '" & filtro("contab") & "'"
-        strSQL += ", '" & filtro("puntoventa") & "'"
-        strSQL += ", '" & filtro("codpag") & "'"
+        strSQL += " '" & TextoSQL(filtro("GruDoc")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("CodDoc")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("FecIni")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("FecFin")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("Rut")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("FlgImp")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("codloc")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("contab")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("puntoventa")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("codpag")) & "'"
         strSQL += ", '" & login_id & "'"
 
-        strSQL += ", '" & filtro("login") & "'"
-        strSQL += ", '" & filtro("vendedor") & "'"
-        strSQL += ", '" & filtro("cajero") & "'"
-        strSQL += ", '" & filtro("unineg") & "'"
-        strSQL += ", '" & filtro("numdoc") & "'"
+        strSQL += ", '" & TextoSQL(filtro("login")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("vendedor")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("cajero")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("unineg")) & "'"
+        strSQL += ", '" & TextoSQL(filtro("numdoc")) & "'"
         strSQL += ", " & filtro("origen")
         strSQL += ", " & filtro("muestraCompra")
 
@@ -2961,7 +2970,7 @@ Public Shared Sub CalcularSaldosLineasNC(acreditado As DataTable,
                 estado = True
             End If
         End If
-        dataReader.Close()
+        If Not IsNothing(dataReader) Then dataReader.Close()
         _bd.CerrarBD()
 
         Return estado
@@ -3141,7 +3150,7 @@ Public Shared Sub CalcularSaldosLineasNC(acreditado As DataTable,
             sql &= "  AND    (codsiiref = " & tipref & " AND numinvref = '" & numinvref & "')"
         Else
             '--buscando si la referencia en el doc actual ya esta al menos en un doc en uso
-            sql &= "  AND    (codsii <> " & codsii & " AND numinv <> " & numinv & ")"
+            sql &= "  AND    NOT (codsii = " & codsii & " AND numinv = " & numinv & ")"
             sql &= "  AND    (codsiiref = " & tipref & " AND numinvref = '" & numinvref & "')"
         End If
 
@@ -3397,26 +3406,26 @@ Public Shared Sub CalcularSaldosLineasNC(acreditado As DataTable,
                 .tipref5 = If(IsNumeric(_tipref5), CInt(_tipref5), 0),
                 .docref5 = If(Not String.IsNullOrEmpty(_docref5), _docref5, String.Empty),
                 .codmon = If(IsNumeric(_codmon), CInt(_codmon), 0),
-                .monpar = CInt(If(IsNumeric(_monpar), Convert.ToDecimal(_monpar.ToString.Replace(".", ",")), 0D)),
+                .monpar = CInt(If(IsNumeric(_monpar), DecimalTexto(_monpar.ToString), 0D)),
                 .codbod = If(IsNumeric(_codbod), CInt(_codbod), 0),
                 .boddes = If(IsNumeric(_boddes), CInt(_boddes), 0),
                 .codcen = If(IsNumeric(_codcen), CInt(_codcen), 0),
                 .flgimp = If(Not String.IsNullOrEmpty(_flgimp), _flgimp, String.Empty),
                 .glosa = If(Not String.IsNullOrEmpty(_glosa), _glosa, String.Empty),
                 .gloser = If(Not String.IsNullOrEmpty(_gloser), _gloser, String.Empty),
-                .subtotal = CInt(If(IsNumeric(_subtotal), Convert.ToDecimal(_subtotal.ToString.Replace(".", ",")), 0D)),
-                .descuentos = CInt(If(IsNumeric(_descuentos), Convert.ToDecimal(_descuentos.ToString.Replace(".", ",")), 0D)),
-                .recargos = CInt(If(IsNumeric(_recargos), Convert.ToDecimal(_recargos.ToString.Replace(".", ",")), 0D)),
-                .neto = CInt(If(IsNumeric(_neto), Convert.ToDecimal(_neto.ToString.Replace(".", ",")), 0D)),
-                .iva = CInt(If(IsNumeric(_iva), Convert.ToDecimal(_iva.ToString.Replace(".", ",")), 0D)),
-                .total = CInt(If(IsNumeric(_total), Convert.ToDecimal(_total.ToString.Replace(".", ",")), 0D)),
+                .subtotal = CInt(If(IsNumeric(_subtotal), DecimalTexto(_subtotal.ToString), 0D)),
+                .descuentos = CInt(If(IsNumeric(_descuentos), DecimalTexto(_descuentos.ToString), 0D)),
+                .recargos = CInt(If(IsNumeric(_recargos), DecimalTexto(_recargos.ToString), 0D)),
+                .neto = CInt(If(IsNumeric(_neto), DecimalTexto(_neto.ToString), 0D)),
+                .iva = CInt(If(IsNumeric(_iva), DecimalTexto(_iva.ToString), 0D)),
+                .total = CInt(If(IsNumeric(_total), DecimalTexto(_total.ToString), 0D)),
                 .codpag = If(IsNumeric(_codpag), CInt(_codpag), 0),
                 .plapag = If(IsNumeric(_plapag), CInt(_plapag), 0),
                 .codlis = If(IsNumeric(_codlis), CInt(_codlis), 0),
                 .codloc = If(IsNumeric(_codloc), CInt(_codloc), 0),
                 .codcon = If(IsNumeric(_codcon), CInt(_codcon), 0),
                 .codsuc = If(IsNumeric(_codsuc), CInt(_codsuc), 0),
-                .exento = CInt(If(IsNumeric(_exento), Convert.ToDecimal(_exento.ToString.Replace(".", ",")), 0D)),
+                .exento = CInt(If(IsNumeric(_exento), DecimalTexto(_exento.ToString), 0D)),
                 .codven = If(IsNumeric(_codven), CInt(_codven), 0),
                 .pattra = If(Not String.IsNullOrEmpty(_pattra), _pattra, String.Empty),
                 .ruttra = If(IsNumeric(_ruttra), CInt(_ruttra), 0),
@@ -3434,19 +3443,19 @@ Public Shared Sub CalcularSaldosLineasNC(acreditado As DataTable,
                 .fecref4 = If(Not String.IsNullOrEmpty(_fecref4), _fecref4, String.Empty),
                 .fecref5 = If(Not String.IsNullOrEmpty(_fecref5), _fecref5, String.Empty),
                 .bodori = bodori,
-                .totimpadi = CInt(If(IsNumeric(_totimpadi), Convert.ToDecimal(_totimpadi.ToString.Replace(".", ",")), 0D)),
+                .totimpadi = CInt(If(IsNumeric(_totimpadi), DecimalTexto(_totimpadi.ToString), 0D)),
                 .saltarinvStock = If(IsNumeric(_saltarstock), _saltarstock, 0),
                 .tipret = If(IsNumeric(_tipret), CInt(_tipret), 0),
-                .ivaret = CInt(If(IsNumeric(_ivaret), Convert.ToDecimal(_ivaret.ToString.Replace(".", ",")), 0D)),
+                .ivaret = CInt(If(IsNumeric(_ivaret), DecimalTexto(_ivaret.ToString), 0D)),
                 .seguro = If(IsNumeric(_seguro), CInt(_seguro), 0),
                 .caja = If(IsNumeric(_caja), CInt(_caja), 0),
                 .cajero = If(IsNumeric(_cajero), CInt(_cajero), 0),
-                .pordescuento = CInt(If(IsNumeric(_pordescuento), Convert.ToDecimal(_pordescuento.ToString.Replace(".", ",")), 0D)),
+                .pordescuento = CInt(If(IsNumeric(_pordescuento), DecimalTexto(_pordescuento.ToString), 0D)),
                 .nuevo = CInt(IIf(nuevo, 1, 0)),
                 .hordoc = If(Not String.IsNullOrEmpty(_fecdoc), _fecdoc.ToString("dd/MM/yyyy HH:mm:ss"), String.Empty),
                 .origen = If(IsNumeric(_origen), CInt(_origen), 0),
-                .utm = CInt(If(IsNumeric(_utm), Convert.ToDecimal(_utm.ToString.Replace(".", ",")), 0D)),
-                .poriva = CInt(If(IsNumeric(_poriva), Convert.ToDecimal(_poriva.ToString.Replace(".", ",")), 0D)),
+                .utm = CInt(If(IsNumeric(_utm), DecimalTexto(_utm.ToString), 0D)),
+                .poriva = CInt(If(IsNumeric(_poriva), DecimalTexto(_poriva.ToString), 0D)),
                 .indicadorservicio = If(IsNumeric(_IndicadorServicio), CInt(_IndicadorServicio), 0),
                 .formapagoexportacion = If(IsNumeric(_FormaPagoExportacion), CInt(_FormaPagoExportacion), 0),
                 .identificadorexportacion = If(Not String.IsNullOrEmpty(_IdentificadorExportacion), _IdentificadorExportacion, String.Empty),
