@@ -72,9 +72,9 @@ Public Class ClsEstacionamiento
         Try
             Sql = "sp_venEstInsertaListaBlanca "
             Sql = Sql & " '" & Trim(_patente).Replace("'", "''") & "'"
-            ' The date is turned into text with the current culture's format, not a fixed one like
-            ' the yyyy-MM-dd used for price lists.
-            Sql = Sql & ",  '" & _fecing & "'"
+            ' The date is turned into text with the fixed sortable format (yyyy-MM-ddTHH:mm:ss), so
+            ' it does not depend on the current culture.
+            Sql = Sql & ",  '" & _fecing.ToString("s") & "'"
             Sql = Sql & ",  '" & Trim(_login).Replace("'", "''") & "'"
             _bd.EjecutarSQL(Sql, False, True)
             ' Set only when EjecutarSQL returns without throwing; a failed insert leaves it
@@ -91,7 +91,7 @@ Public Class ClsEstacionamiento
         Try
             Sql = "sp_venEstInsertaListaNegra "
             Sql = Sql & " '" & Trim(_patente).Replace("'", "''") & "'"
-            Sql = Sql & ",  '" & _fecing & "'"
+            Sql = Sql & ",  '" & _fecing.ToString("s") & "'"
             Sql = Sql & ",  '" & Trim(_login).Replace("'", "''") & "'"
             _bd.EjecutarSQL(Sql, False, True)
             Me._isondatabase = True
