@@ -23,7 +23,7 @@ Public Class ClsFacturacionOffline
             ' Crear un objeto JSON principal
             Dim jsonPrincipal As New JObject(
             New JProperty("encabezado", JObject.FromObject(encabezado)),
-            New JProperty("detalle", JArray.FromObject(detalle))
+            New JProperty("detalle", New JArray(JObject.FromObject(detalle)))
         )
 
             ' Ruta completa del archivo JSON
