@@ -31,11 +31,11 @@ Public Class ClsFoliosCajaService
             ' .Result blocks the calling thread until the response arrives. Any failure, including
             ' a timeout, lands in the Catch below.
             Dim response As HttpResponseMessage = httpClient.GetAsync($"peldarex/autoservicio/folios/read{queryParameters}").Result
-            If response.IsSuccessStatusCode Then
+            If response.StatusCode = HttpStatusCode.NoContent Then
+                Return "No se encontró ningún folio disponible para la caja especificada."
+            ElseIf response.IsSuccessStatusCode Then
                 Dim rpta As String = response.Content.ReadAsStringAsync().Result
                 Return rpta
-            ElseIf response.StatusCode = HttpStatusCode.NoContent Then
-                Return "No se encontró ningún folio disponible para la caja especificada."
             Else
                 Dim errorMessage As String = response.Content.ReadAsStringAsync().Result
                 Dim message As String = ExtractMessageFromJson(errorMessage)
@@ -47,10 +47,12 @@ Public Class ClsFoliosCajaService
     End Function
 
     Private Function ExtractMessageFromJson(jsonContent As String) As String
-        ' Adding 11 skips the 10-character "message": key plus the opening quote of its value. For
-        ' example, {"message":"Sin folios"} gives a start index of 12 and yields Sin folios.
-        Dim startIndex As Integer = jsonContent.IndexOf("""message"":") + 11
-        Dim endIndex As Integer = jsonContent.IndexOf("""", startIndex)
+        ' Searching past the 10-character "message": key finds the opening quote of its value, even
+        ' after spaces. For example, {"message":"Sin folios"} gives a start index of 12 and yields Sin folios.
+        Dim keyIndex As Integer = jsonContent.IndexOf("""message"":")
+        If keyIndex < 0 Then Return jsonContent
+        Dim startIndex As Integer = jsonContent.IndexOf("""", keyIndex + 10) + 1
+        Dim endIndex As Integer = If(startIndex > 0, jsonContent.IndexOf("""", startIndex), -1)
         If startIndex > 0 AndAlso endIndex > 0 Then
             Return jsonContent.Substring(startIndex, endIndex - startIndex)
         End If
