@@ -311,9 +311,8 @@ Public Class ClsFormaPago
                 strCons &= "        ,'" & Replace(_fecing, "'", "''") & "'"
                 strCons &= "        ,'" & Replace(_logmod, "'", "''") & "'"
                 strCons &= "        ,'" & Replace(_fecmod, "'", "''") & "'"
-                ' The INSERT prefixes a 0 to the account, so "1101" is stored as "01101". The
-                ' UPDATE writes the value exactly as given.
-                strCons &= "        ,'0" & Replace(_cuentacontable, "'", "''") & "'"
+                ' The INSERT writes the account exactly as given, as the UPDATE does.
+                strCons &= "        ,'" & Replace(_cuentacontable, "'", "''") & "'"
                 ' The leading 0 keeps the text numeric, so an activo of 1 becomes 01 and is read
                 ' as 1.
                 strCons &= "        ,0" & _activo
@@ -342,7 +341,7 @@ Public Class ClsFormaPago
                 _bd.EjecutarSQL(strCons, False, True)
                 Borrar = True
             End If
-            _isondatabase = True
+            _isondatabase = False
         Catch ex As Exception
             Return False
         End Try
