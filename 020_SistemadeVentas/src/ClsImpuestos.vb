@@ -104,9 +104,10 @@ Public Class ClsImpuestos
             sqlCmd = " DELETE VenImpuestos "
             sqlCmd &= " WHERE  codigo = '" & Replace(_codigo, "'", "''") & "'"
             _bd.EjecutarSQL(sqlCmd, False, True)
+            _isondatabase = False
             Return True
         Else
-            _isondatabase = True
+            _isondatabase = False
         End If
     End Function
 End Class
