@@ -43,7 +43,7 @@ Public Class ClsItem
     Public Function Leer() As Boolean
         Dim Str As String
         Str = " SELECT * FROM ConItem "
-        Str &= " WHERE codigo = " & _coditem
+        Str &= " WHERE codigo = '" & TextoSql(_coditem) & "'"
         Dim Rs As SqlClient.SqlDataReader
         Rs = _bd.obtenerDatos(Str)
         If Rs.Read = True Then
@@ -76,7 +76,7 @@ Public Class ClsItem
             Str &= ",       activo = " & _activo
             Str &= ",       logmod = '" & TextoSql(login_id) & "'"
             Str &= ",       fecmod = GETDATE()"
-            Str &= " WHERE   codigo = " & _coditem
+            Str &= " WHERE   codigo = '" & TextoSql(_coditem) & "'"
         Else
             Str = " INSERT INTO conitem (codigo,descripcion "
             Str &= "                   ,cuenta"
@@ -84,7 +84,7 @@ Public Class ClsItem
             Str &= "                   ,loging"
             Str &= "                   ,logmod"
             Str &= ")"
-            Str &= " VALUES ( " & _coditem
+            Str &= " VALUES ( '" & TextoSql(_coditem) & "'"
             Str &= "         ,'" & TextoSql(_nomitem) & "'"
             Str &= "         ,'" & TextoSql(_ctaitem) & "'"
             Str &= "         ," & _activo
@@ -106,18 +106,17 @@ Public Class ClsItem
         Dim Str As String
         If _isondatabase = True Then
             Str = " DELETE conitem "
-            Str &= " WHERE  codigo = " & _coditem
-            _bd.EjecutarSQL(Str, False, True)
-            Borrar = True
+            Str &= " WHERE  codigo = '" & TextoSql(_coditem) & "'"
+            Borrar = _bd.EjecutarSQL(Str, False, True)
         End If
-        _isondatabase = True
+        _isondatabase = _isondatabase AndAlso Not Borrar
     End Function
     Public Function Uso() As Boolean
         Dim Str As String
         Dim Rs As SqlClient.SqlDataReader
         Uso = False
         Str = " select COUNT(numero) as Total from conComprobantes"
-        Str &= " WHERE item = " & _coditem
+        Str &= " WHERE item = '" & TextoSql(_coditem) & "'"
 
 
         Rs = _bd.obtenerDatos(Str)
@@ -131,6 +130,7 @@ Public Class ClsItem
             If Rs.Read Then
                 If Rs("Total") > 0 Then
                     Uso = True
+                    Rs.Close()
                     Exit Function
                 End If
             End If
