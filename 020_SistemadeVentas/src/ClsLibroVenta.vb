@@ -33,7 +33,7 @@ Public Class ClsLibroVenta
         If Len(Dir(sDirPath, vbDirectory)) = 0 Then
 
             MakeSureDirectoryPathExists(sDirPath)
-            mResultado = Len(Dir(sDirPath, vbDirectory)) = 0
+            mResultado = Len(Dir(sDirPath, vbDirectory)) <> 0
 
         End If
 
@@ -301,6 +301,8 @@ Public Class ClsLibroVenta
                 Archivo.WriteLine(";;;;;;;;;;;;;;")
 
             Next
+
+            UnaConexion.Close()
 
 
             Ok_Grabado = True
@@ -573,7 +575,7 @@ Public Class ClsLibroVenta
             ' Unlike the Signature layout, this header carries the representative's own RUT.
             rutrep = unRegistro.rutrep.ToString() & "-" & unRegistro.digrep.ToString()
             periodoactivo = unParametro.año & "-" & Mes.ToString.PadLeft(2, "0")
-            fechaenvio = "2007-12-28"
+            fechaenvio = Date.Today.ToString("yyyy-MM-dd")
             ' cntrececv takes Pasito before the summary loop below adds to it, so the header
             ' reports the number of detail lines written. Moving this after that loop would count
             ' summary lines too.
@@ -896,6 +898,8 @@ Public Class ClsLibroVenta
                 Archivo.WriteLine(total)
 
             Next
+
+            UnaConexion.Close()
 
             Ok_Grabado = True
 
