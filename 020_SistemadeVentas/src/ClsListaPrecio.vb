@@ -550,8 +550,11 @@ Public Class ClsListaPrecio
             ' before.
             If Not IsDBNull(lee.Item("prelis")) Then _PreLis = Trim(lee.Item("prelis"))
             lee.Close()
+            _bd.CerrarBD()
             Return True
         Else
+            If Not IsNothing(lee) Then lee.Close()
+            _bd.CerrarBD()
             Return False
         End If
     End Function
