@@ -291,7 +291,7 @@ Public Class ClsLocales
                 MsgBox("Datos Eliminados Correctamente...", MsgBoxStyle.Information)
             End If
 
-            _isondatabase = True
+            _isondatabase = False
         End If
 
     End Function
@@ -315,7 +315,7 @@ Public Class ClsLocales
 
             End If
 
-            _isondatabase = True
+            _isondatabase = False
         End If
 
     End Function
