@@ -103,6 +103,7 @@ Public Class ClsLotes
     Public Function Grabar_Lotes()
         Dim cnn As New SqlClient.SqlConnection(StrCon)
         cnn.Open()
+        Try
         Dim Str As String
 
         Str = "Exec sp_invGrabarDetalleLotes " & _tipo
@@ -127,7 +128,9 @@ Public Class ClsLotes
         Else
             Grabar_Lotes = False
         End If
-        cnn.Close()
+        Finally
+            cnn.Close()
+        End Try
     End Function
     Public Function Eliminar_Lotes(codDoc As Integer, numDoc As Integer)
         Dim cnn As New SqlClient.SqlConnection(StrCon)
@@ -144,6 +147,7 @@ Public Class ClsLotes
     Public Function LeerSeriesLotes(codDoc As Integer, numDoc As Integer)
         Dim cnn As New SqlClient.SqlConnection(StrCon)
         cnn.Open()
+        Try
         Dim Str As String
         Dim da As SqlClient.SqlDataAdapter
         Dim ds As DataSet
@@ -163,7 +167,9 @@ Public Class ClsLotes
             LeerSeriesLotes = False
         End If
 
-        cnn.Close()
+        Finally
+            cnn.Close()
+        End Try
     End Function
     Public Function LeerSaldoLotes(codBus As String)
         Dim cnn As New SqlClient.SqlConnection(StrCon)
