@@ -47,8 +47,8 @@ Public Class ClsMotivo
         Dim drMotivo As SqlClient.SqlDataReader
 
         strSQL = " SELECT * FROM CotMotivos "
-        ' For code 7 this gives "codmot = 07", which compares equal to 7.
-        strSQL &= "WHERE codmot = 0" & CodigoSql()
+        ' For code 007 this gives "codmot = 7", which compares equal to 7.
+        strSQL &= "WHERE codmot = " & CodigoSql()
 
         ' An empty code skips the query and returns False, leaving the current fields as they are.
         If _codmotivo <> "" Then
