@@ -81,7 +81,7 @@ Public Class ClsNotaCreditoPago
             cmd.Parameters.AddWithValue("@rut", rut)
 
             Dim dt = New DataTable
-            Dim con As New SqlClient.SqlConnection(_strCon)
+            Using con As New SqlClient.SqlConnection(_strCon)
             con.Open()
             cmd.Connection = con
 
@@ -90,6 +90,7 @@ Public Class ClsNotaCreditoPago
 
             con.Close()
             Return dt
+            End Using
         Catch ex As Exception
             Return New DataTable
         End Try
@@ -102,7 +103,7 @@ Public Class ClsNotaCreditoPago
     Public Function Leer() As Boolean
         Leer = False
         Try
-            Dim con As New SqlClient.SqlConnection(_strCon)
+            Using con As New SqlClient.SqlConnection(_strCon)
             con.Open()
             Dim sql As String =
                 "SELECT e.codsii, e.numinv, e.rutcte, e.total, e.fecdoc, e.estado " &
@@ -124,6 +125,7 @@ Public Class ClsNotaCreditoPago
             End If
             dr.Close()
             con.Close()
+            End Using
         Catch ex As Exception
             Return False
         End Try
@@ -154,7 +156,7 @@ Public Class ClsNotaCreditoPago
 
     Public Function MarcarUsada(tipdoc_dest As Integer, numdoc_dest As Long, sucursal As Integer, caja As Integer, loging As String, idcierre As Integer) As Integer
         Try
-            Dim con As New SqlClient.SqlConnection(_strCon)
+            Using con As New SqlClient.SqlConnection(_strCon)
             con.Open()
             Dim cmd As New SqlClient.SqlCommand("sp_pvtMarcarNCUsada", con)
             cmd.CommandType = CommandType.StoredProcedure
@@ -175,6 +177,7 @@ Public Class ClsNotaCreditoPago
             con.Close()
             ' If the procedure leaves @resultado NULL, CInt throws and the method returns 3.
             Return CInt(outResult.Value)
+            End Using
         Catch ex As Exception
             Return 3
         End Try
