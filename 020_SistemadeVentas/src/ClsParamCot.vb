@@ -518,16 +518,16 @@ Public Class ClsParamCot
         ' manoobra get no such replacement, so a comma in those throws.
         sql = sql & "       ,margen = " & NumeroSql(_margen.ToString.Replace(",", "."))
         sql = sql & "       ,maxdesclin = " & NumeroSql(_maxdesclin.ToString.Replace(",", "."))
-        ' ToString on Nothing throws NullReferenceException. cambiaprecio has no default, unlike
-        ' margen, maxdesclin and maxdescuento, so it must be loaded by Leer or set before Grabar.
-        sql = sql & "       ,cambiaprecio = " & NumeroSql(_cambiaprecio.ToString.Replace(",", "."))
+        ' cambiaprecio has no default, unlike margen, maxdesclin and maxdescuento; when it is
+        ' Nothing, Replace returns Nothing and NumeroSql writes 0.
+        sql = sql & "       ,cambiaprecio = " & NumeroSql(Replace(_cambiaprecio, ",", "."))
         sql = sql & "       ,maxdescuento = " & NumeroSql(_maxdescuento.ToString.Replace(",", "."))
-        ' observacion, ultactualizacion and dias_val are also dereferenced with ToString, so they
-        ' must not be Nothing here. Doubling single quotes keeps a value like O'Brien inside the
+        ' observacion, ultactualizacion and dias_val are written as empty strings when Nothing.
+        ' Doubling single quotes keeps a value like O'Brien inside the
         ' string literal.
-        sql = sql & "       ,coment= '" & Replace(_observacion.ToString, "'", "''") & "'"
-        sql = sql & "       ,ultactualizacion = '" & Replace(_ultactualizacion.ToString, "'", "''") & "'"
-        sql = sql & "       ,dias_val = '" & Replace(_dias_val.ToString, "'", "''") & "'"
+        sql = sql & "       ,coment= '" & Replace(_observacion, "'", "''") & "'"
+        sql = sql & "       ,ultactualizacion = '" & Replace(_ultactualizacion, "'", "''") & "'"
+        sql = sql & "       ,dias_val = '" & Replace(_dias_val, "'", "''") & "'"
         ' cot_obli and mod_nven are Integers, so the "0" prefix only pads the digits. 1 becomes 01
         ' and -1 becomes 0-1, and SQL Server evaluates both to the original number.
         sql = sql & "       ,cot_obli = 0" & _cot_obli.ToString
@@ -558,8 +558,7 @@ Public Class ClsParamCot
         sql = sql & "       ,conceptoFecha = " & _conceptoFecha
         sql = sql & "       ,canaltNotaPedido = " & _canaltNotaPedido
         sql = sql & "       ,series_lotes = " & _serieslotes
-        ' stocknp is loaded by Leer but not included in this UPDATE, so changes to it are not
-        ' saved.
+        sql = sql & "       ,stocknp = '" & Replace(_stocknp, "'", "''") & "'"
         _bd.EjecutarSQL(sql, False, True)
         _isondatabase = True
         Return True
