@@ -149,8 +149,8 @@ Public Class ClsParametrosCon
 
     ''' <summary>
     ''' Held as text. Setting Fecha converts the Date to a string in the current culture's format,
-    ''' and reading it converts back. Grabar writes that same text, so SQL Server must accept that
-    ''' format.
+    ''' and reading it converts back. Grabar writes that same text into the varchar column, and
+    ''' Leer reads it back as written.
     ''' </summary>
     Private _fecha As String
 
@@ -515,6 +515,7 @@ Public Class ClsParametrosCon
 
     Private _bd As BD
     Private _isondatabase As Boolean
+    Private _periodoEnBd As Boolean
 
     ''' <summary>
     ''' All reads and writes go through the BD built from this connection string.
@@ -642,11 +643,11 @@ Public Class ClsParametrosCon
                     _cred_proporcional = rs("cred_proporcional")
                 End If
                 resultado = True
-                rs.Close()
-                ' The connection is closed here, after a row has been read.
-                _bd.CerrarBD()
                 _isondatabase = True
             End If
+            rs.Close()
+            ' The connection is closed here, whether or not a row was read.
+            _bd.CerrarBD()
         End If
         Return resultado
     End Function
@@ -777,13 +778,12 @@ Public Class ClsParametrosCon
             If Not IsDBNull(rs("mes11")) Then _mes11 = rs("mes11")
             If Not IsDBNull(rs("mes12")) Then _mes12 = rs("mes12")
 
-            ' This flag is shared with Leer, and here it records whether a ConPeriodos row exists
-            ' for the year. Calling Leer in between changes the branch Grabar_Periodo takes, so
-            ' each save must follow its own read.
-            _isondatabase = True
+            ' This flag records whether a ConPeriodos row exists for the year. It is kept apart
+            ' from the one Leer sets, and picks the branch Grabar_Periodo takes.
+            _periodoEnBd = True
             resultado = True
         Else
-            _isondatabase = False
+            _periodoEnBd = False
             resultado = False
         End If
         ' Closes the reader. The connection held by _bd is not closed here.
@@ -800,12 +800,12 @@ Public Class ClsParametrosCon
     Public Function Grabar_Periodo() As Boolean
         ' 20180124 control de periodo
         'Esta función direcciona por un lado al update o al insert
-        'según _isondatabase
+        'según _periodoEnBd
 
         Dim resultado As Boolean
         Dim sql As String
 
-        If _isondatabase Then
+        If _periodoEnBd Then
 
             sql = " UPDATE ConPeriodos "
             ' Each month flag is written as 1 or 0, in the same order as the columns.
@@ -876,10 +876,10 @@ Public Class ClsParametrosCon
         End If
 
         ' The statement text is the same for update and insert, apart from the branch chosen by
-        ' _isondatabase.
+        ' _periodoEnBd.
         resultado = _bd.EjecutarSQL(sql, False, True)
-        _isondatabase = True
-        Return True
+        If resultado Then _periodoEnBd = True
+        Return resultado
 
     End Function
 
