@@ -886,6 +886,9 @@ Public Class ClsPedido
         _imp_variable = 0
         _imp_base = 0
     End Sub
+    Private Shared Function SqlTexto(ByVal valor As String) As String
+        Return If(valor, "").Replace("'", "''")
+    End Function
     Public Function Leer() As Boolean
         If IsNumeric(_numdoc) = False Then
             _numdoc = 0
@@ -966,11 +969,11 @@ Public Class ClsPedido
                     _numTraspaso = Trim(resultado("numTraspaso"))
                 End If
 
-                If resultado.HasColumn("oportunidad") Then
+                If resultado.HasColumn("oportunidad") AndAlso IsDBNull(resultado("oportunidad")) = False Then
                     _idOportunidad = resultado("oportunidad")
                 End If
 
-                If resultado.HasColumn("destinoBoleta") Then
+                If resultado.HasColumn("destinoBoleta") AndAlso IsDBNull(resultado("destinoBoleta")) = False Then
                     _destinoBoleta = resultado("destinoBoleta")
                 End If
 
@@ -1238,15 +1241,15 @@ Public Class ClsPedido
         Sql += ", " & Trim(_numdoc)
         Sql += ", 0" & Trim(_cotizacion)
         Sql += ", '" & Trim(_fecha_ingreso) & "'"
-        Sql += ", '" & Trim(_orden_compra) & "'"
+        Sql += ", '" & SqlTexto(Trim(_orden_compra)) & "'"
         Sql += ", " & Trim(_cliente)
         Sql += ", " & Trim(_sucursal)
         Sql += ", 0" & Trim(_contacto)
-        Sql += ", '" & Trim(_dir_despacho) & "'"
-        Sql += ", '" & Trim(_plazo_entrega) & "'"
+        Sql += ", '" & SqlTexto(Trim(_dir_despacho)) & "'"
+        Sql += ", '" & SqlTexto(Trim(_plazo_entrega)) & "'"
         Sql += ", " & Trim(_vendedor)
         Sql += ", 0" & Trim(_analisis)
-        Sql += ", '" & Trim(_comentarios) & "'"
+        Sql += ", '" & SqlTexto(Trim(_comentarios)) & "'"
         Sql += ", '" & Trim(_cod_articulo) & "'"
         Sql += ", 0" & Trim(_cantidad)
         Sql += ", 0" & Trim(_moneda)
@@ -1263,8 +1266,8 @@ Public Class ClsPedido
         Sql += ", 0" & Trim(_codloc)
         Sql += ", 0" & Trim(_costo)
         Sql += ", 0" & Trim(_codbod)
-        Sql += ", '" & Trim(_com_des) & "'"
-        Sql += ", '" & Trim(_ciu_des) & "'"
+        Sql += ", '" & SqlTexto(Trim(_com_des)) & "'"
+        Sql += ", '" & SqlTexto(Trim(_ciu_des)) & "'"
         Sql += ", 0" & Trim(_exento)
         Sql += ", 0" & Trim(_mon_iva).F2_FormattedValue()
         Sql += ", 0" & Trim(_mon_exento).F2_FormattedValue()
@@ -1291,7 +1294,7 @@ Public Class ClsPedido
             Sql += ", 0"
         End If
         Sql += ", 0" & _idOportunidad
-        Sql += ", '" & Trim(_url) & "'"
+        Sql += ", '" & SqlTexto(Trim(_url)) & "'"
         Sql += ", " & _destinoBoleta
 
         If _bd.EjecutarSQL(Sql, nuevo, mostrarmsg) Then
@@ -1360,12 +1363,10 @@ Public Class ClsPedido
         Borrar = False
         If _isondatabase Then
             Sql = "sp_CotNotaPedido_Del " & Trim(_coddoc) & "," & Trim(_numdoc) & ", '" & login_id & "', " & (_tipo_eliminacion)
-            _bd.EjecutarSQL(Sql, False, True)
-
-            Borrar = True
+            Borrar = _bd.EjecutarSQL(Sql, False, True)
         End If
 
-        _isondatabase = True
+        If Borrar Then _isondatabase = False
         Return Borrar
     End Function
     Public Function MarcaImpreso() As Boolean
@@ -1409,7 +1410,7 @@ Public Class ClsPedido
 
         DR = _bd.obtenerDatos(Sql, 180)
 
-        If DR.Read Then
+        If IsNothing(DR) = False AndAlso DR.Read Then
             If IsDBNull(DR("numdoc")) = False Then _numdoc = DR("numdoc")
             UltimoDocto = True
         Else
@@ -1417,7 +1418,7 @@ Public Class ClsPedido
 
         End If
 
-        DR.Close()
+        If IsNothing(DR) = False Then DR.Close()
         _bd.CerrarBD()
 
     End Function
@@ -1578,22 +1579,22 @@ Public Class ClsPedido
     Public Function Lista_Cotizaciones(filtro As Dictionary(Of String, String), Optional ByRef sw As String = "") As DataSet
         Dim Sql As String
         Sql = "  sp_cotListadoCotizaciones"
-        Sql += " '" & filtro("CodDoc") & "'"
-        Sql += ", '" & filtro("FecIni") & "'"
-        Sql += ", '" & filtro("FecFin") & "'"
-        Sql += ", '" & filtro("Rut") & "'"
-        Sql += ", '" & filtro("Estado") & "'"
-        Sql += ", '" & filtro("Fecha_Validez") & "'"
-        Sql += ", " & filtro("analisis")
-        Sql += ", " & filtro("unineg")
-        Sql += ", " & filtro("codloc")
-        Sql += ", " & filtro("tipoVenta")
+        Sql += " '" & SqlTexto(filtro("CodDoc")) & "'"
+        Sql += ", '" & SqlTexto(filtro("FecIni")) & "'"
+        Sql += ", '" & SqlTexto(filtro("FecFin")) & "'"
+        Sql += ", '" & SqlTexto(filtro("Rut")) & "'"
+        Sql += ", '" & SqlTexto(filtro("Estado")) & "'"
+        Sql += ", '" & SqlTexto(filtro("Fecha_Validez")) & "'"
+        Sql += ", '" & SqlTexto(filtro("analisis")) & "'"
+        Sql += ", '" & SqlTexto(filtro("unineg")) & "'"
+        Sql += ", '" & SqlTexto(filtro("codloc")) & "'"
+        Sql += ", '" & SqlTexto(filtro("tipoVenta")) & "'"
         Sql += ", '" & login_id & "'"
-        Sql += ", '" & filtro("login") & "'"
-        Sql += ", '" & filtro("numCotizacion") & "'"
-        Sql += ", '" & filtro("numPedido") & "'"
-        Sql += ", '" & filtro("Vendedor") & "'"
-        Sql += ", '" & filtro("EstadoFiltro") & "'"
+        Sql += ", '" & SqlTexto(filtro("login")) & "'"
+        Sql += ", '" & SqlTexto(filtro("numCotizacion")) & "'"
+        Sql += ", '" & SqlTexto(filtro("numPedido")) & "'"
+        Sql += ", '" & SqlTexto(filtro("Vendedor")) & "'"
+        Sql += ", '" & SqlTexto(filtro("EstadoFiltro")) & "'"
 
         _bd.SetSentencia(Sql)
         If sw = "" Then
@@ -1689,6 +1690,8 @@ Public Class ClsPedido
                 respuesta = respuesta + Chr(13) + Chr(10) + DR("numdoc").ToString
             End If
         End While
+        DR.Close()
+        _bd.CerrarBD()
 
         Return respuesta
     End Function
@@ -1886,21 +1889,21 @@ Public Class ClsPedido
         Dim sql As String
 
         sql = "   UPDATE CotNOTAPEDIDO "
-        sql = sql & "  SET vale = " & vale
+        sql = sql & "  SET vale = '" & SqlTexto(vale) & "'"
         sql = sql & "  ,fechavale = '" & fechavale & "'"
-        sql = sql & "  ,balanza = " & idbalanza
+        sql = sql & "  ,balanza = '" & SqlTexto(idbalanza) & "'"
         sql = sql & "    WHERE coddoc = 2 AND NUMDOC = " & numdoc
         sql += " INSERT INTO  PvtVales(vale, dtvale,local, np, monto, idbalanza,xml,host,codigobarras,loging) VALUES "
         sql += "("
-        sql = sql & " " & vale
+        sql = sql & " '" & SqlTexto(vale) & "'"
         sql = sql & " ,'" & fechavale & "'"
         sql = sql & " ," & local
         sql = sql & " ," & numdoc
         sql = sql & " ," & precio
-        sql = sql & " ,'" & idbalanza & "'"
-        sql = sql & " ,'" & xml & "'"
-        sql = sql & " ,'" & host & "'"
-        sql = sql & " ,'" & codigobarras & "'"
+        sql = sql & " ,'" & SqlTexto(idbalanza) & "'"
+        sql = sql & " ,'" & SqlTexto(xml) & "'"
+        sql = sql & " ,'" & SqlTexto(host) & "'"
+        sql = sql & " ,'" & SqlTexto(codigobarras) & "'"
         sql = sql & " ,'" & login_id & "'"
         sql += ")"
         Grabar_vALE = _bd.EjecutarSQL(sql, False, True)
@@ -2010,7 +2013,7 @@ Public Class ClsPedido
                 OrdenEnUso = True
             End If
         End If
-        DR.Close()
+        If IsNothing(DR) = False Then DR.Close()
 
         _bd.CerrarBD()
 
@@ -2071,7 +2074,7 @@ Public Class ClsPedido
         sql &= " FROM cotNotaPedidoDetalle"
         sql &= " LEFT OUTER JOIN CotNpPicking on cotNotaPedidoDetalle.idlinea = CotNpPicking.idlinea"
         sql = sql & " WHERE cotNotaPedidoDetalle.idlinea =  '" & idlineaDetalle & "'"
-        sql &= " GROUP BY cotNotaPedidoDetalle.cantidad, CotNpPicking.cantidad"
+        sql &= " GROUP BY cotNotaPedidoDetalle.cantidad"
 
         DR = _bd.obtenerDatos(sql, 180)
 
