@@ -115,8 +115,10 @@ Public Class ClsPerfilesModulos
         If _isondatabase = True Then
             sqlstr = "exec sp_venPermisos_Del " & LiteralSQL(Trim(_codPM))
             _bd.EjecutarSQL(sqlstr, False, True)
+            Borrar_PM = True
         End If
-        _isondatabase = True
+        ' The flag is left alone: it also says whether the profile itself is stored, which
+        ' Grabar_Perfil reads when FrmPerfiles saves the profile again after its permissions.
     End Function
 
 #End Region
@@ -191,7 +193,7 @@ Public Class ClsPerfilesModulos
             sqlstr = "exec sp_venPerfiles_Del " & LiteralSQL(Trim(_codP))
             _bd.EjecutarSQL(sqlstr, False, True)
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
 
 #End Region
@@ -201,6 +203,8 @@ Public Class ClsPerfilesModulos
     '--------------------------------------------------'
 
 #Region "Codigo Seccion"
+
+    Private _isondatabaseM As Boolean
 
     Private _codM As String
 
@@ -234,10 +238,10 @@ Public Class ClsPerfilesModulos
         If dr.Read Then
             If Not IsDBNull(dr("CodModulo")) Then _codM = Trim(dr("CodModulo"))
             If Not IsDBNull(dr("Nombre")) Then _NombreM = Trim(dr("Nombre"))
-            _isondatabase = True
+            _isondatabaseM = True
             LeerModulo = True
         Else
-            _isondatabase = False
+            _isondatabaseM = False
             LeerModulo = False
         End If
         dr.Close()
@@ -248,13 +252,13 @@ Public Class ClsPerfilesModulos
         Dim sqlstr As String
         rpta = MsgBox("Desea Grabar ...?", MsgBoxStyle.YesNo)
         If rpta = vbYes Then
-            If _isondatabase = False Then
+            If _isondatabaseM = False Then
                 sqlstr = "exec sp_venModulos_Ins " & LiteralSQL(UCase(Trim(_codM))) & ", '" & Replace(UCase(Trim(_NombreM)), "'", "''") & "'"
             Else
                 sqlstr = "exec sp_venModulos_Up " & LiteralSQL(UCase(Trim(_codM))) & ", '" & Replace(UCase(Trim(_NombreM)), "'", "''") & "'"
             End If
             _bd.EjecutarSQL(sqlstr, False, True)
-            _isondatabase = True
+            _isondatabaseM = True
             Grabar_Modulo = True
         End If
     End Function
