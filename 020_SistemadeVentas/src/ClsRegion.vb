@@ -102,7 +102,9 @@ Public Class ClsRegion
             dataAdapter.Fill(dataTableData)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-
+            salida = False
+        Finally
+            Conn2.Close()
         End Try
         Return salida
     End Function
@@ -131,6 +133,8 @@ Public Class ClsRegion
         Catch ex As Exception
             MessageBox.Show(ex.Message)
 
+        Finally
+            Conn2.Close()
         End Try
         Return salida
     End Function
@@ -157,7 +161,9 @@ Public Class ClsRegion
             dataAdapter.Fill(dataTableData)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-
+            salida = False
+        Finally
+            Conn2.Close()
         End Try
         Return salida
     End Function
