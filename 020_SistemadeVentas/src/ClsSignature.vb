@@ -116,7 +116,7 @@ Public Class ClsSignature
 
             Dim Sql As String = "sp_VenLibro_Electronico " & Mes.ToString & ", " & unParametro.año.ToString
 
-            Dim oConexion2 As SqlConnection = New SqlConnection(StrCon)
+            Using oConexion2 As SqlConnection = New SqlConnection(StrCon)
 
             Dim oDataAdapter2 As SqlDataAdapter = New SqlDataAdapter
             Dim oDataSet2 As DataSet = New DataSet
@@ -180,6 +180,7 @@ Public Class ClsSignature
                 sw.WriteLine(xMntTotal)
 
             Next
+            End Using
 
 
             ' Resp only becomes True after every row has been written. An exception leaves a
@@ -273,7 +274,7 @@ Public Class ClsSignature
 
             Dim Sql As String = "sp_VenLibro_Electronico " & Mes.ToString & ", " & unParametro.año.ToString
 
-            Dim oConexion2 As SqlConnection = New SqlConnection(StrCon)
+            Using oConexion2 As SqlConnection = New SqlConnection(StrCon)
 
             Dim oDataAdapter2 As SqlDataAdapter = New SqlDataAdapter
             Dim oDataSet2 As DataSet = New DataSet
@@ -327,6 +328,7 @@ Public Class ClsSignature
                 sw.WriteLine(xMntTotal)
 
             Next
+            End Using
 
 
             Resp = True
