@@ -29,8 +29,8 @@ Public Class ClsSignatureDocto
         If Microsoft.VisualBasic.Right$(sDirPath, 1) <> "\" Then sDirPath = sDirPath & "\"
         If Len(Dir$(sDirPath, vbDirectory)) = 0 Then
             Call MakeSureDirectoryPathExists(sDirPath)
-            Create_Directory = Len(Dir$(sDirPath, vbDirectory)) = 0
         End If
+        Create_Directory = Len(Dir$(sDirPath, vbDirectory)) <> 0
     End Function
 
     ''' <summary>
@@ -277,7 +277,7 @@ Public Class ClsSignatureDocto
                         End If
 
                         codigoart = codigobus.PadRight(35, " ")
-                        nombreart = (fila.Cells("nomart").Value.ToString + " " + fila.Cells("glolin").Value.ToString()).PadRight(80).Replace("^", "")
+                        nombreart = (fila.Cells("nomart").Value.ToString + " " + fila.Cells("glolin").Value.ToString()).Replace("^", "").PadRight(80)
                         ' Only an exact ",0000" decimal part is removed. "12,0000" becomes
                         ' "000000000000000012", while "12,5000" keeps its comma and decimals.
                         cantidadart = fila.Cells("cantidad").Value.ToString.Replace(",0000", "").PadLeft(18, "0")
@@ -450,6 +450,7 @@ Public Class ClsSignatureDocto
                        "Mensaje de Error: " & exc.Message
 
             bCreoArchivo = False
+            MsgBox(strError, MsgBoxStyle.Critical, "")
 
         Finally
 
