@@ -300,9 +300,10 @@ Public Class ClsSyncMaestros
     Public Shared Function NumeroJson(valor As String) As String
         If String.IsNullOrWhiteSpace(valor) Then Return "0"
         Dim numero As Double
-        ' Validation uses the current culture, and the trimmed input is returned as written, not
-        ' reformatted.
-        If Double.TryParse(valor, numero) Then Return valor.Trim()
+        ' Input already in invariant form is returned trimmed, as written; text valid only in the
+        ' current culture is reformatted with a dot and no group separators.
+        If Double.TryParse(valor, NumberStyles.Float, CultureInfo.InvariantCulture, numero) Then Return valor.Trim()
+        If Double.TryParse(valor, numero) Then Return numero.ToString("R", CultureInfo.InvariantCulture)
         Return "0"
     End Function
 
