@@ -67,7 +67,7 @@ Public Class ClsUtilpvt
     End Sub
 
     Sub Cutter(ByVal Impresora As String)
-        Dim s As String = ChrW(CInt(&H1B)) & "p" & ChrW(0) & "@@"
+        Dim s As String = ChrW(CInt(&H1D)) & "V" & ChrW(0)
 
         Dim _printer As String = Impresora
         ClsUtilpvt.PrintRaw(_printer, s)
@@ -88,14 +88,17 @@ Public Class ClsUtilpvt
         'Print the document
         Dim dwWritten As Integer
         Try
-            OpenPrinter(printerName, hPrinter, 0)
-            StartDocPrinter(hPrinter, 1, di)
-            StartPagePrinter(hPrinter)
-            WritePrinter(hPrinter, pBytes, sz, dwWritten)
-            EndPagePrinter(hPrinter)
-            EndDocPrinter(hPrinter)
+            If Not OpenPrinter(printerName, hPrinter, 0) Then Return False
+            Dim ok As Boolean = False
+            If StartDocPrinter(hPrinter, 1, di) Then
+                If StartPagePrinter(hPrinter) Then
+                    ok = WritePrinter(hPrinter, pBytes, sz, dwWritten)
+                    EndPagePrinter(hPrinter)
+                End If
+                EndDocPrinter(hPrinter)
+            End If
             ClosePrinter(hPrinter)
-            Return True
+            Return ok
         Catch ex As Exception
             MsgBox("Error occurred: " & ex.ToString)
             Return False
