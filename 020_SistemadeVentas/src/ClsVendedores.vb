@@ -115,7 +115,7 @@ Public Class ClsVendedores
                 Borrar = True
                 MsgBox("Datos Eliminados Correctamente...", MsgBoxStyle.Information)
             End If
-            _isondatabase = True
+            _isondatabase = False
         End If
     End Function
 
@@ -278,7 +278,6 @@ Public Class ClsVendedores
         sqlstr = sqlstr & " SELECT 'FALSE';"
         sqlstr = sqlstr & " END"
         Dim dr As SqlDataReader = _bd.obtenerDatos(sqlstr, 180)
-        codigo = CStr(0)
         If dr.Read Then
             If dr(0).ToString = "TRUE" Then
                 PermisoSuper = True
