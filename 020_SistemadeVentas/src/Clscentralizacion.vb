@@ -81,10 +81,10 @@ Public Class Clscentralizacion
         Dim Rs As SqlClient.SqlDataReader
         Try
             Str = " SELECT rut FROM pagodocumentos "
-            Str &= "WHERE (comprocontable = " & _ncompro
-            Str &= "AND   tipocontable = " & _tcompro & ")"
-            Str &= "OR    (comprocontable2 = " & _ncompro
-            Str &= "AND   tipocontable2 = " & _tcompro & ")"
+            Str &= "WHERE (comprocontable = " & CLng(_ncompro)
+            Str &= "AND   tipocontable = " & CLng(_tcompro) & ")"
+            Str &= "OR    (comprocontable2 = " & CLng(_ncompro)
+            Str &= "AND   tipocontable2 = " & CLng(_tcompro) & ")"
 
             Rs = _bd.obtenerDatos(Str)
             If Rs.Read Then
@@ -94,7 +94,7 @@ Public Class Clscentralizacion
             End If
             Rs.Close()
         Catch ex As Exception
-            Return False
+            Throw
         End Try
     End Function
     Public Function BuscaUltimoCompro(tipo As Integer) As Integer
@@ -102,15 +102,11 @@ Public Class Clscentralizacion
         Dim Rs As SqlClient.SqlDataReader = Nothing
         Dim comprocontable, comprocontable2, comprocontable3, comprocontable4, comprocontable5 As Integer
         Try
-            Str = " SELECT     MAX(pagodocumentos.comprocontable) AS compro1, MAX(pagodocumentos.comprocontable2) AS compro2, MAX(pagodocumentos.comprocontable3) AS compro3,     "
-            Str &= " MAX(Anticipos.comprocontable) AS compro4, MAX(Anticipos.comprocontable3) AS compro5"
-            Str &= " FROM         Anticipos CROSS JOIN"
-            Str &= " pagodocumentos"
-            Str &= " WHERE  pagodocumentos.tipocontable = " & tipo
-            Str &= " OR     pagodocumentos.tipocontable2 = " & tipo
-            Str &= " OR     pagodocumentos.tipocontable3 = " & tipo
-            Str &= " OR     Anticipos.tipocontable = " & tipo
-            Str &= " OR     Anticipos.tipocontable3 = " & tipo
+            Str = " SELECT (SELECT MAX(comprocontable) FROM pagodocumentos WHERE tipocontable = " & tipo & ") AS compro1,"
+            Str &= " (SELECT MAX(comprocontable2) FROM pagodocumentos WHERE tipocontable2 = " & tipo & ") AS compro2,"
+            Str &= " (SELECT MAX(comprocontable3) FROM pagodocumentos WHERE tipocontable3 = " & tipo & ") AS compro3,"
+            Str &= " (SELECT MAX(comprocontable) FROM Anticipos WHERE tipocontable = " & tipo & ") AS compro4,"
+            Str &= " (SELECT MAX(comprocontable3) FROM Anticipos WHERE tipocontable3 = " & tipo & ") AS compro5"
             Rs = _bd.obtenerDatos(Str)
 
             If Rs.Read Then
@@ -140,7 +136,7 @@ Public Class Clscentralizacion
                 ElseIf comprocontable5 > comprocontable And comprocontable5 > comprocontable2 And comprocontable5 > comprocontable3 And comprocontable5 > comprocontable4 Then
                     BuscaUltimoCompro = comprocontable5
                 Else
-                    BuscaUltimoCompro = 1
+                    BuscaUltimoCompro = Math.Max(1, Math.Max(comprocontable, Math.Max(comprocontable2, Math.Max(comprocontable3, Math.Max(comprocontable4, comprocontable5)))))
                 End If
             Else
                 BuscaUltimoCompro = 0
@@ -148,7 +144,7 @@ Public Class Clscentralizacion
             Rs.Close()
         Catch ex As Exception
             BuscaUltimoCompro = 0
-            Rs.Close()
+            If Rs IsNot Nothing Then Rs.Close()
             MsgBox(ex.Message)
         End Try
     End Function
@@ -156,9 +152,9 @@ Public Class Clscentralizacion
         Dim Str As String
         Try
             Str = "UPDATE pagodocumentos SET cdeposito = 's' "
-            Str &= ", comprocontable3 = " & _ncompro
-            Str &= ", fechacontable3 = '" & _fcompro & "'"
-            Str &= ", tipocontable3 = " & _tcompro
+            Str &= ", comprocontable3 = " & CLng(_ncompro)
+            Str &= ", fechacontable3 = '" & _fcompro.Replace("'", "''") & "'"
+            Str &= ", tipocontable3 = " & CLng(_tcompro)
             Str &= " WHERE dbo.pagodocumentos.fechadep <= CONVERT(DATETIME,'" & fechafin & "',105)"
             Str &= " AND   dbo.pagodocumentos.fechadep >= CONVERT(DATETIME,'" & fechaini & "',105)"
             Str &= " AND  (dbo.pagodocumentos.cdeposito = 'n') "
@@ -166,9 +162,9 @@ Public Class Clscentralizacion
             Str &= " AND  (dbo.pagodocumentos.foliodep > 0) "
             Str &= "; "
             Str &= "UPDATE anticipos SET cdeposito = 's' "
-            Str &= ", comprocontable3 = " & _ncompro
-            Str &= ", fechacontable3 = '" & _fcompro & "'"
-            Str &= ", tipocontable3 = " & _tcompro
+            Str &= ", comprocontable3 = " & CLng(_ncompro)
+            Str &= ", fechacontable3 = '" & _fcompro.Replace("'", "''") & "'"
+            Str &= ", tipocontable3 = " & CLng(_tcompro)
             Str &= " WHERE dbo.anticipos.fechadep <= CONVERT(DATETIME,'" & fechafin & "',105)"
             Str &= " AND   dbo.anticipos.fechadep >= CONVERT(DATETIME,'" & fechaini & "',105)"
             Str &= " AND (Anticipos.foliodep > 0) "
@@ -190,16 +186,16 @@ Public Class Clscentralizacion
                 Str &= "'" & fechaini & "'"
                 Str &= ",'" & fechafin & "'"
                 Str &= ", " & tipo
-                Str &= ", " & ncompro
-                Str &= ", '" & fcompro & " '"
-                Str &= ", " & tcompro
+                Str &= ", " & CLng(ncompro)
+                Str &= ", '" & fcompro.Replace("'", "''") & " '"
+                Str &= ", " & CLng(tcompro)
 
             Else
                 Str = "UPDATE pagodocumentos "
                 Str &= " SET cexcedente = 's' "
-                Str &= ", comprocontable2 = " & _ncompro
-                Str &= ", fechacontable2 = '" & _fcompro & "'"
-                Str &= ", tipocontable2 = " & _tcompro
+                Str &= ", comprocontable2 = " & CLng(_ncompro)
+                Str &= ", fechacontable2 = '" & _fcompro.Replace("'", "''") & "'"
+                Str &= ", tipocontable2 = " & CLng(_tcompro)
                 Str &= " WHERE dbo.pagodocumentos.fechapago <= CONVERT(DATETIME,'" & fechafin & "',105)"
                 Str &= " AND   dbo.pagodocumentos.fechapago >= CONVERT(DATETIME,'" & fechaini & "',105)"
                 Str &= " AND   dbo.pagodocumentos.tippag IN (2) "
@@ -216,8 +212,8 @@ Public Class Clscentralizacion
         Dim Str As String
         Try
             Str = "sp_Descentralizacion "
-            Str &= _tcompro
-            Str &= ", " & _ncompro
+            Str &= CLng(_tcompro)
+            Str &= ", " & CLng(_ncompro)
             Str &= ", " & periodo
             _bd.EjecutarSQL(Str, False, True)
             Return True
