@@ -365,13 +365,12 @@ Public Class ClscyvDetalle
         Sql += ",  " & IIf(IsNothing(_item), 0, _item)
         Sql += ",  " & IIf(IsNothing(_tipo_Docto), 0, _tipo_Docto)
         Sql += ",  " & IIf(IsNothing(_num_Docto), 0, _num_Docto)
-        ' The date goes in quotes as the current culture's default text for a Date, so the server
-        ' has to read that format.
-        Sql &= ", '" & _vencimiento & "'"
+        ' The date goes in quotes in the unambiguous yyyyMMdd form, or as NULL when it is unset.
+        Sql &= ", " & FechaSql(_vencimiento)
         Sql += ",  " & IIf(IsNothing(_analisis), 0, _analisis)
         Sql += ",  " & IIf(IsNothing(_uni_Negocio), 0, _uni_Negocio)
         Sql += ",  " & IIf(IsNothing(_moneda), 0, _moneda)
-        Sql += ",  " & IIf(IsNothing(_tasa_Cambio), 0, _tasa_Cambio)
+        Sql += ",  " & IIf(IsNothing(_tasa_Cambio), 0, _tasa_Cambio.ToString(Globalization.CultureInfo.InvariantCulture))
         ' The leading zero keeps the argument numeric and non-empty; Grupo 5 is sent as "05",
         ' which the server reads as 5, and Grupo 0 as "00".
         Sql &= ",  0" & _grupo
@@ -379,15 +378,20 @@ Public Class ClscyvDetalle
         ' Both the creating and the modifying user columns receive login_id; the Loging and Logmod
         ' values set on this object are not sent.
         Sql &= ", '" & Replace(login_id, "'", "''") & "'"
-        Sql &= ", '" & _fecing & "'"
+        Sql &= ", " & FechaSql(_fecing)
         Sql &= ", '" & Replace(login_id, "'", "''") & "'"
-        Sql &= ", '" & _fecmod & "'"
+        Sql &= ", " & FechaSql(_fecmod)
         ' The statement runs on the BD object created from this instance's connection string.
         Me._bd.EjecutarSQL(Sql, False, True)
         ' Grabar returns True whenever EjecutarSQL returns.
         status = True
 
         Return status
+    End Function
+
+    Private Function FechaSql(ByVal fecha As Date) As String
+        If fecha = Date.MinValue Then Return "NULL"
+        Return "'" & fecha.ToString("yyyyMMdd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'"
     End Function
 
 #End Region
