@@ -111,12 +111,10 @@ Public Class Cobradores
             Query = " DELETE cobCobradores "
             Query += " WHERE  codcob = " & ValorSql(_codcob)
 
-            _bd.EjecutarSQL(Query, False, True)
-
-            resp = True
+            resp = _bd.EjecutarSQL(Query, False, True)
         End If
 
-        _isondatabase = True
+        If resp Then _isondatabase = False
         Return resp
 
     End Function
