@@ -44,8 +44,11 @@ Public Class DatosExportacion
             cn.Open()
             Dim Tablas As New DataSet
             Dim adp As New SqlDataAdapter(strsql, cn)
-            adp.Fill(Tablas, "Tablas")
-            cn.Close()
+            Try
+                adp.Fill(Tablas, "Tablas")
+            Finally
+                cn.Close()
+            End Try
             With CmbCodModVenta
                 .DisplayMember = "descripcion"
                 .ValueMember = "codigo"
@@ -164,8 +167,11 @@ Public Class DatosExportacion
             Dim da As New SqlDataAdapter(strsql, cn)
             da.SelectCommand.Parameters.AddWithValue("@codsii", codsii)
             da.SelectCommand.Parameters.AddWithValue("@numinv", numinv)
-            da.Fill(tabla)
-            cn.Close()
+            Try
+                da.Fill(tabla)
+            Finally
+                cn.Close()
+            End Try
 
             ' When there is no saved row for this invoice, every combo keeps its first item and
             ' the inputs keep their current values.
@@ -229,6 +235,7 @@ Public Class DatosExportacion
         cms.Connection = cn
 
         cn.Open()
+        Try
 
         Dim strsql As String = ""
 
@@ -313,7 +320,11 @@ Public Class DatosExportacion
         cms.Parameters.AddWithValue("@Sello", Me.TxtSello.Text)
         cms.ExecuteNonQuery()
 
-        cn.Close()
+        Finally
+            cn.Close()
+            cms.Dispose()
+            cn.Dispose()
+        End Try
 
     End Sub
 
@@ -368,9 +379,14 @@ Public Class DatosExportacion
         If rut.Length >= 0 Then
             TxtRutCiaTrasnp.Text = rut(0).ToString
         End If
-        ' The remaining text must convert with CInt, so it has to be plain digits, with no dots or
-        ' spaces, and fit in an Integer.
-        Dim Rut_Sin_Dv As Integer = CInt(TxtRutCiaTrasnp.Text)
+        ' The remaining text, with any dots removed, must parse as an Integer. Otherwise the field
+        ' keeps what the user typed and no check digit is added.
+        Dim Rut_Sin_Dv As Integer
+        If Not Integer.TryParse(TxtRutCiaTrasnp.Text.Replace(".", ""), Rut_Sin_Dv) Then
+            TxtRutCiaTrasnp.Text = RutCLiente
+            RutCompleto = RutCLiente
+            Exit Function
+        End If
         Dim Rut_Original As Integer = Rut_Sin_Dv
 
         ' Walks the digits from the right with weights 2 to 7, then back to 2. For 12345678 the
