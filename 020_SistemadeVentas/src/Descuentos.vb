@@ -129,7 +129,7 @@ Public Class Descuentos
             Borrar = True
         End If
 
-        _isondatabase = True
+        _isondatabase = False
 
     End Function
 
