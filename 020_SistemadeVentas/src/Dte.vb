@@ -104,7 +104,7 @@ Public Class Dte
 
         Try
             Dim sql As String = ""
-            Dim Cn As New SqlClient.SqlConnection(StrCon)
+            Using Cn As New SqlClient.SqlConnection(StrCon)
             Cn.Open()
 
             ' Rows are keyed by codsii and folioinicial; loading the same range again only
@@ -118,7 +118,7 @@ Public Class Dte
             sql += "  UPDATE VenDteFolios set archivo=@archivo where  codsii=@codsii and folioinicial=@folioinicial "
             sql += "  END"
 
-            Dim comand As New SqlClient.SqlCommand(sql, Cn)
+            Using comand As New SqlClient.SqlCommand(sql, Cn)
             With comand
                 .Parameters.Add(New SqlClient.SqlParameter("@codsii", SqlDbType.Int)).Value = codsii
                 .Parameters.Add(New SqlClient.SqlParameter("@folioinicial", SqlDbType.BigInt)).Value = desdes
@@ -127,6 +127,8 @@ Public Class Dte
                 .Parameters.Add(New SqlClient.SqlParameter("@nombre", SqlDbType.VarChar)).Value = System.IO.Path.GetFileName(xmlstr)
             End With
             Dim cantidadRegistrosAfectados As Integer = comand.ExecuteNonQuery()
+            End Using
+            End Using
         Catch ex As Exception
             Log(dirdellog, $"ERROR – {"CARGA DOCUMENTACION " & ex.Message}", ex.StackTrace, True, MessageBoxIcon.Asterisk, "Cuadro de Mensaje", False)
         End Try
@@ -178,7 +180,7 @@ Public Class Dte
         Try
             Dim sql As String = ""
             Dim Ds As New DataSet()
-            Dim Cn As New SqlClient.SqlConnection(StrCon)
+            Using Cn As New SqlClient.SqlConnection(StrCon)
             Dim Da As New SqlClient.SqlDataAdapter(sql, Cn)
             Cn.Open()
             sql = "  SELECT * from VenDteFolios "
@@ -215,6 +217,7 @@ Public Class Dte
                     foliosdt.Rows.Add(rutempresa, row(0), row(1), row(2))
                 End If
             Next
+            End Using
         Catch ex As Exception
             Log(dirdellog, $"ERROR – {"CARGA DOCUMENTACION " & ex.Message}", ex.StackTrace, True, MessageBoxIcon.Asterisk, "Cuadro de Mensaje", False)
         End Try
