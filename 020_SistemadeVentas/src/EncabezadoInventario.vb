@@ -1422,7 +1422,7 @@ Public Class EncabezadoInventario
         sentencia = sentencia & ",0" & desori
         sentencia = sentencia & ",0" & _totimpadi.Replace(",", ".")
         sentencia += ", 0" & IIf(nuevo, 1, 0)
-        _bd.EjecutarSQL(sentencia, False, True)
+        If Not _bd.EjecutarSQL(sentencia, False, True) Then Return False
         _isondatabase = True
         Return True
     End Function
@@ -1444,8 +1444,7 @@ Public Class EncabezadoInventario
         sentencia = sentencia & "," & _numinv
         sentencia = sentencia & ",0" & _codbod
         sentencia = sentencia & ",0" & _boddes
-        _bd.EjecutarSQL(sentencia, False, True)
-        resp = True
+        resp = _bd.EjecutarSQL(sentencia, False, True)
         Return resp
     End Function
 
@@ -1474,7 +1473,7 @@ Public Class EncabezadoInventario
         Dim sentencia As String = "exec sp_InvBuscaSolicitudenConsumo "
         sentencia += _numsol
 
-        If codigodoc <> "" Then
+        If _numsol <> "" Then
             Dim dr As SqlClient.SqlDataReader
             dr = _bd.obtenerDatos(sentencia, 180)
             If dr.Read Then
@@ -1610,8 +1609,8 @@ Public Class EncabezadoInventario
 
     Public Function LeerKit() As Boolean
         Dim sentencia As String = "select * from invkitencabezado "
-        sentencia += codigodoc
-        sentencia = sentencia & ", " & _numinv
+        sentencia += " where coddoc = " & codigodoc
+        sentencia = sentencia & " and numinv = " & _numinv
 
         If _numinv <> "" Then
 
@@ -1796,7 +1795,6 @@ Public Class EncabezadoInventario
         End If
 
         flag = _bd.EjecutarSQL(sentencia, False, True)
-        flag = True
 
         Return flag
     End Function
