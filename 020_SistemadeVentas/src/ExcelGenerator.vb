@@ -59,8 +59,6 @@ Public Class ExcelGenerator
                 libro.SaveAs(saveFileDialog1.FileName)
             End If
 
-            excelApp.Quit()
-
             ' Returns True even when the user cancels the save dialog.
             Return True
 
@@ -72,6 +70,8 @@ Public Class ExcelGenerator
         Finally
             ' Liberar la referencia al objeto de Excel
             If excelApp IsNot Nothing Then
+                excelApp.DisplayAlerts = False
+                excelApp.Quit()
                 ' Releases the COM reference to Excel whether or not the export succeeded.
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(excelApp)
             End If
