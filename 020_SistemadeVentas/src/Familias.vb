@@ -344,7 +344,7 @@ Public Class Familias
             NotificarSync("delete")
             res = True
         End If
-        _isondatabase = True
+        _isondatabase = False
         Return res
     End Function
 
