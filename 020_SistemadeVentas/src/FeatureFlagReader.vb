@@ -7,6 +7,7 @@ Public Class FeatureFlagReader
     Private Shared ReadOnly _lock As New Object()
     Private Shared _ultimaLectura As DateTime = DateTime.MinValue
     Private Shared _valorCache As String = "NO"
+    Private Shared _nombreCache As String = Nothing
 
     ''' <summary>
     ''' Returns True only when the stored value, trimmed and upper-cased, is "SI". A missing row, a
@@ -14,9 +15,9 @@ Public Class FeatureFlagReader
     ''' </summary>
     Public Shared Function EstaActivo(nombreFlag As String) As Boolean
         SyncLock _lock
-            ' Within 60 seconds of the last successful read, the cached answer is returned without
-            ' touching the database.
-            If (DateTime.Now - _ultimaLectura).TotalSeconds < CacheSegundos Then
+            ' Within 60 seconds of the last successful read of the same flag, the cached answer is
+            ' returned without touching the database.
+            If String.Equals(_nombreCache, nombreFlag) AndAlso (DateTime.Now - _ultimaLectura).TotalSeconds < CacheSegundos Then
                 Return _valorCache = "SI"
             End If
 
@@ -30,12 +31,14 @@ Public Class FeatureFlagReader
                         Dim resultado = TryCast(cmd.ExecuteScalar(), String)
                         _valorCache = If(resultado, "NO").Trim().ToUpper()
                         _ultimaLectura = DateTime.Now
+                        _nombreCache = nombreFlag
                     End Using
                 End Using
             Catch
                 ' _ultimaLectura is left unchanged here, so after a failure the next call queries
                 ' the database again instead of waiting out the cache.
                 _valorCache = "NO"
+                _nombreCache = Nothing
             End Try
 
             Return _valorCache = "SI"
