@@ -15,7 +15,7 @@ Public Class Form2
             For Each row As DataGridViewRow In dgv.Rows
                 For Each c As DataGridViewCell In row.Cells
                     If c.Visible Then
-                        If c.Value.ToString.Length > 0 Then
+                        If c.Value IsNot Nothing AndAlso c.Value.ToString.Length > 0 Then
 
                             list.Add(c)
                         End If
