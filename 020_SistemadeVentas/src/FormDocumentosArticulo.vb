@@ -47,8 +47,11 @@ Public Class FormDocumentosArticulo
 
             da.SelectCommand.CommandText = strSQL
             da.SelectCommand.Parameters.AddWithValue("@codigo", codigoarticulo)
-            da.Fill(ds, "Tablas")
-            Conector.Close()
+            Try
+                da.Fill(ds, "Tablas")
+            Finally
+                Conector.Close()
+            End Try
             Dim existe As String = ""
 
             For Each F As DataRow In ds.Tables(0).Rows
@@ -78,7 +81,7 @@ Public Class FormDocumentosArticulo
                 Dim row As New GridRow(rowcargar)
                 DgvDocumentacion.PrimaryGrid.Rows.Add(row)
 
-                row = DgvDocumentacion.PrimaryGrid.LastOnScreenRow
+                row = CType(DgvDocumentacion.PrimaryGrid.Rows(DgvDocumentacion.PrimaryGrid.Rows.Count - 1), GridRow)
                 ' The icon is chosen from the stored file name alone, so no file needs to exist on
                 ' disk.
                 If F("nombre_archivo") <> "" Then
@@ -263,7 +266,7 @@ Public Class FormDocumentosArticulo
 
             Dim openDlg As OpenFileDialog = New OpenFileDialog
             openDlg.ValidateNames = True
-            openDlg.Multiselect = True
+            openDlg.Multiselect = False
             openDlg.Title = "Seleccione un Archivo Inferior o Igual a 10 Mb"
             result = openDlg.ShowDialog()
             If result = DialogResult.OK Then
@@ -289,7 +292,7 @@ Public Class FormDocumentosArticulo
             ' This connects straight to the archive catalog, so the statements below use the table
             ' name without a database prefix.
             Dim strDBConnect As String = ("Data Source=" & mi_Servidor & ";Initial Catalog=" & bdempresa & "_ARCHIVOS" & ";Persist Security Info=False;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=40")
-            Dim Conector As New SqlClient.SqlConnection(strDBConnect)
+            Using Conector As New SqlClient.SqlConnection(strDBConnect)
             Dim strSQL As String = ""
             Dim Id As Long
             Conector.Open()
@@ -332,6 +335,7 @@ Public Class FormDocumentosArticulo
             End If
 
             Conector.Close()
+            End Using
 
             CargaDocumentacion()
 
