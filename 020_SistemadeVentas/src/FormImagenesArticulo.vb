@@ -97,6 +97,7 @@ Public Class FormImagenesArticulo
                 da.SelectCommand.Parameters.AddWithValue("@codbus", codigoarticulo)
                 dtfiles = New DataTable
                 da.Fill(dtfiles)
+                cn.Close()
                 Dim sqlupdate As String
                 sqlupdate = ""
                 Dim streamImagen As New MemoryStream
@@ -204,6 +205,7 @@ Public Class FormImagenesArticulo
                 da.SelectCommand.Parameters.AddWithValue("@codbus", codigoarticulo)
                 dtfiles = New DataTable
                 da.Fill(dtfiles)
+                cn.Close()
                 Dim sqlupdate As String
                 sqlupdate = ""
                 Dim streamImagen As New MemoryStream
@@ -503,6 +505,7 @@ Public Class FormImagenesArticulo
         Dim BR As New BinaryReader(FS)
         ' The 10 MB limit checked before this call keeps the length well inside the range of CInt.
         data = BR.ReadBytes(CInt(numBytes))
+        BR.Close()
         Return data
     End Function
 
@@ -706,6 +709,7 @@ Public Class FormImagenesArticulo
                         da.SelectCommand.CommandText = sqltext
                         da.SelectCommand.Parameters.AddWithValue("@id", idarchivo)
                         da.SelectCommand.ExecuteNonQuery()
+                        cn.Close()
                         CargaDocumentacion(False, False, True)
                     End If
 
@@ -723,6 +727,7 @@ Public Class FormImagenesArticulo
                     da.SelectCommand.CommandText = sqltext
                     da.SelectCommand.Parameters.AddWithValue("@id", idarchivo)
                     da.SelectCommand.ExecuteNonQuery()
+                    cn.Close()
                     CargaDocumentacion(False, False)
                     CType(Owner, FrmMaestroArticulos).CArgaImagen()
                 End If
@@ -764,6 +769,7 @@ Public Class FormImagenesArticulo
             da.SelectCommand.CommandText = sqltext
             da.SelectCommand.Parameters.AddWithValue("@codbus", codigoarticulo)
             da.SelectCommand.ExecuteNonQuery()
+            cn.Close()
             CType(Owner, FrmMaestroArticulos).CArgaImagen()
         Catch ex As Exception
             Log(dirdellog, $"ERROR – {"AL ELIMINAR DOCUMENTO" & ex.Message}", ex.StackTrace, True, MessageBoxIcon.Information, "Cuadro de Mensaje", False)
