@@ -4,6 +4,7 @@ Public Class FrmAccesoWeb
     Dim oConexión As New ClsConexión
     Dim Cls_Utiles As New Cls_Utiles
     Dim unaMoneda As Monedas
+    Dim AñoCargado As Integer = 2009
 
     Private Sub FrmAccesoWeb_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
@@ -29,13 +30,15 @@ Public Class FrmAccesoWeb
         Mes = DateTimePicker1.Value.Month
         Ano = DateTimePicker1.Value.Year
 
-        ' Load already opened the 2009 pages, so only other years navigate again.
-        If Ano <> 2009 Then
+        ' Only navigate again when the loaded pages belong to another year.
+        If Ano <> AñoCargado Then
             mipagina = "http://www.sii.cl/pagina/valores/uf/uf" + CStr(Ano) + ".htm"
             WebBrowser1.Navigate(mipagina)
 
             mipagina = "http://www.sii.cl/pagina/valores/dolar/dolar" + CStr(Ano) + ".htm"
             WebBrowser2.Navigate(mipagina)
+            EsperarCarga()
+            AñoCargado = Ano
         End If
 
         Dim col1 As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
@@ -56,6 +59,12 @@ Public Class FrmAccesoWeb
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If AñoCargado <> 2009 Then
+            WebBrowser1.Navigate("http://www.sii.cl/pagina/valores/uf/uf2009.htm")
+            WebBrowser2.Navigate("http://www.sii.cl/pagina/valores/dolar/dolar2009.htm")
+            EsperarCarga()
+            AñoCargado = 2009
+        End If
         Dim col1 As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
         Dim col2 As HtmlElementCollection = Me.WebBrowser2.Document.GetElementsByTagName("td")
         Dim T_uf As Integer
@@ -139,13 +148,23 @@ Public Class FrmAccesoWeb
     End Sub
 
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
-        ' Either page finishing enables both buttons.
-        Button1.Enabled = True
-        Button2.Enabled = True
+        ' The buttons are enabled only once both pages have finished.
+        Dim listo As Boolean = WebBrowser1.ReadyState = WebBrowserReadyState.Complete AndAlso WebBrowser2.ReadyState = WebBrowserReadyState.Complete
+        Button1.Enabled = listo
+        Button2.Enabled = listo
     End Sub
 
     Private Sub WebBrowser2_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser2.DocumentCompleted
-        Button1.Enabled = True
-        Button2.Enabled = True
+        Dim listo As Boolean = WebBrowser1.ReadyState = WebBrowserReadyState.Complete AndAlso WebBrowser2.ReadyState = WebBrowserReadyState.Complete
+        Button1.Enabled = listo
+        Button2.Enabled = listo
+    End Sub
+
+    Private Sub EsperarCarga()
+        Button1.Enabled = False
+        Button2.Enabled = False
+        Do While WebBrowser1.IsBusy OrElse WebBrowser2.IsBusy OrElse WebBrowser1.ReadyState <> WebBrowserReadyState.Complete OrElse WebBrowser2.ReadyState <> WebBrowserReadyState.Complete
+            Application.DoEvents()
+        Loop
     End Sub
 End Class
