@@ -76,7 +76,7 @@ Public Class FrmAdicional_LineaDetalle
             TxtPorAdicional.Enabled = sololectura = False
             TxtPorc_desc.Enabled = sololectura = False
             TxtMont_desc.Enabled = sololectura = False
-            TxtCant_alt.Enabled = sololectura = False
+            TxtMonAdicional.Enabled = sololectura = False
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -93,6 +93,7 @@ Public Class FrmAdicional_LineaDetalle
         Try
             ' Over the cap, the previous accepted percent from Tag is restored, clamped to the
             ' maximum if it too exceeds it. If there is no Tag, 0 is used.
+            If TxtPorc_desc.Text.Trim = "" Then TxtPorc_desc.Text = 0
             If CDec(TxtPorc_desc.Text) > maximo_descuento Then
                 Alerta_Msgbox("Maximo descuento excedido", "Alerta")
                 If IsNothing((TxtPorc_desc.Tag)) Then
@@ -123,6 +124,12 @@ Public Class FrmAdicional_LineaDetalle
             monto = Math.Round(monto, 3)
             ' The percent follows the amount typed. With pretot 200 and an amount of 25, the
             ' percent is 12.5.
+            If (CDbl(TxtMont_desc.Text) / pretot) * 100 > maximo_descuento Then
+                Alerta_Msgbox("Maximo descuento excedido", "Alerta")
+                TxtMont_desc.Text = TxtMont_desc.Tag
+                TxtPorc_desc.Text = TxtPorc_desc.Tag
+                Exit Try
+            End If
             TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
         Catch ex As Exception
         End Try
@@ -251,7 +258,7 @@ Public Class FrmAdicional_LineaDetalle
     ''' </summary>
     Private Sub FrmAdicional_LineaDetalle_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         If TxtMont_desc.Tag <> TxtMont_desc.Text And TxtMont_desc.Tag <> TxtMont_desc.Text Then
-            adicional_detalle("porcdescuento") = CDec((CDbl(TxtMont_desc.Text) / pretot) * 100)
+            adicional_detalle("porcdescuento") = If(pretot = 0, 0D, CDec((CDbl(TxtMont_desc.Text) / pretot) * 100))
             adicional_detalle("descuento") = CDec(TxtMont_desc.Text)
             TxtPorc_desc.Text = adicional_detalle("porcdescuento")
             TxtPorc_desc.Tag = TxtPorc_desc.Text
@@ -259,6 +266,8 @@ Public Class FrmAdicional_LineaDetalle
         End If
         If TxtCant_alt.Text.Trim = "" Then TxtCant_alt.Value = 0
         adicional_detalle("canalt") = CDec(TxtCant_alt.Text)
+        adicional_detalle("porcadicional") = If(TxtPorAdicional.Text.Trim = "", 0D, CDec(TxtPorAdicional.Text))
+        adicional_detalle("adicional") = If(TxtMonAdicional.Text.Trim = "", 0D, CDec(TxtMonAdicional.Text))
         ' The business unit is stored as 0 when none is selected, which is the same convention as
         ' codana.
         adicional_detalle("codcen") = IIf(IsNothing(CmbCodUni.SelectedValue), 0, CmbCodUni.SelectedValue)
