@@ -122,10 +122,13 @@ Public Class FrmAdicional_LineaDetalleCot
             ' The percentage is rebuilt from the rounded amount so both fields agree. Example:
             ' pretot 999 at 10% gives 99.9, which rounds to 100 under moneda 1, so the percentage
             ' becomes 10.01001.
-            TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
+            If CDbl(pretot) <> 0 Then
+                TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
+            End If
 
         Catch ex As Exception
-
+            TxtPorc_desc.Text = TxtPorc_desc.Tag
+            TxtMont_desc.Text = TxtMont_desc.Tag
         End Try
     End Sub
 
@@ -135,11 +138,16 @@ Public Class FrmAdicional_LineaDetalleCot
             Dim montdesc, mondesc As Double
             mondesc = Convert.ToDouble(TxtMont_desc.Text)
             mondesc = Math.Round(montdesc, 3)
+            If (CDbl(TxtMont_desc.Text) / pretot) * 100 > maximo_descuento Then
+                Alerta_Msgbox("Maximo descuento excedido", "Alerta")
+                TxtMont_desc.Text = TxtMont_desc.Tag
+            End If
             ' The amount is the source and the percentage follows. Example: 150 of 3000 gives 5.
             TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
 
         Catch ex As Exception
-
+            TxtMont_desc.Text = TxtMont_desc.Tag
+            TxtPorc_desc.Text = TxtPorc_desc.Tag
         End Try
     End Sub
 
