@@ -26,6 +26,7 @@ Public Class FrmAdicional_LineaDetallePro
         ' sololectura must be set before the form loads, as it is read only here.
         CmbDirdes.Enabled = Not sololectura
         dtpFecEnt.Enabled = Not sololectura
+        dtpFecTer.Enabled = Not sololectura
         Button1.Enabled = Not sololectura
     End Sub
 
@@ -40,7 +41,7 @@ Public Class FrmAdicional_LineaDetallePro
     Private Sub FrmAdicional_LineaDetalle_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         adicional_detalle("fecha_entrega") = dtpFecEnt.Value
         adicional_detalle("fecha_termino") = dtpFecTer.Value
-        adicional_detalle("dirdes") = CmbDirdes.SelectedValue
+        If CmbDirdes.DataSource IsNot Nothing Then adicional_detalle("dirdes") = CmbDirdes.SelectedValue
         CType(Me.Owner, FrmNotaPedido).actualiza_Fechaslinea()
     End Sub
 
