@@ -480,7 +480,7 @@ Friend Class FrmAutoservicioPrincipal
             '--------------------------------------------------------------
             ' Restablecer vista a principal
             '--------------------------------------------------------------
-            If Me.Controls.Contains(Me.Vistas(AutoServicioConstantes.EnumIdVista.VISTA_CARGANDO).Propiedades.ObtenerControl) Then
+            If Me.paBody.Controls.Contains(Me.Vistas(AutoServicioConstantes.EnumIdVista.VISTA_CARGANDO).Propiedades.ObtenerControl) Then
 
                 ' Limpiar vistas
                 Await Me.LimpiarTodasVistas()
