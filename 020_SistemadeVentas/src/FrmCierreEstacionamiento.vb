@@ -203,7 +203,7 @@ Public Class FrmCierreEstacionamiento
             report("HoraDesde") = HORA_DESDE
             report("HoraHasta") = HORA_HASTA
             report("Caja") = nombreCaja
-            report("Sucursal") = 0
+            report("Sucursal") = sucursalDefault
             report("UnidadNegocio") = UNIDAD_NEGOCIO
             report("Operador") = CmbOperador.Text
 
