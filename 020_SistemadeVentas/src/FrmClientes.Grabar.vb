@@ -37,6 +37,8 @@ Partial Public Class FrmClientes
         Catch ex As Exception
             Log(dirdellog, $"ERROR – ‘{"Problemas al Consultar Código de Ubicación " & ex.Message}’", ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
             Exit Try
+        Finally
+            conn_Maestro.Close()
         End Try
 
         Return comuna
@@ -160,7 +162,7 @@ Partial Public Class FrmClientes
                     If TxtCiudad.Text = "" Then FaltanDatos &= LabelX9.Text & vbCrLf : Validaciones = False
                 End If
             End If
-            If CmbMedpag.Text = "" Then FaltanDatos &= LabelX9.Text & vbCrLf : Validaciones = False
+            If CmbMedpag.Text = "" Then FaltanDatos &= "Medio de Pago" + vbCrLf : Validaciones = False
         End If
         If desdevale = True Then
             If txtFoncte1.Text = "" Then FaltanDatos &= "Fono " + vbCrLf : Validaciones = False
@@ -510,6 +512,7 @@ Partial Public Class FrmClientes
                 If txtRutcte.Text <> "" And unCliente.rutcte <> txtRutcte.Text Then Consulta()
 
             Catch ex As Exception
+                Log(dirdellog, "Cargar cliente seleccionado: " & ex.Message, Me.Name, True, MessageBoxIcon.Exclamation, "Alerta", False)
             End Try
         End If
     End Sub
