@@ -632,6 +632,8 @@ Partial Public Class FrmClientes
 
             If Filas <= 1 Then
                 MsgBox("No hay información por exportar a Excel", MsgBoxStyle.Information, "Reporte Notas de Pedido")
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
             Else
 
 
@@ -693,6 +695,10 @@ Partial Public Class FrmClientes
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "Error al exportar a Excel")
+            If xlApp IsNot Nothing Then
+                xlApp.DisplayAlerts = False
+                xlApp.Quit()
+            End If
             ' False is returned only on an exception. The empty-grid case still returns True.
             Return False
         End Try

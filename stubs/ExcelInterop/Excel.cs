@@ -50,6 +50,9 @@ namespace Microsoft.Office.Interop.Excel
             }
         }
 
+        /// <summary>The stand-in asks nothing, so there is no alert to turn off.</summary>
+        public bool DisplayAlerts { get; set; }
+
         public void Quit()
         {
             workbooks.CloseAll();
