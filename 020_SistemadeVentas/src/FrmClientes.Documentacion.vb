@@ -49,6 +49,7 @@ Partial Public Class FrmClientes
             swSql += " ORDER BY id"
             daDocumentacion.SelectCommand.CommandText = swSql
             daDocumentacion.Fill(dsDocumentacion, "Tablas")
+            cnDocumentacion.Close()
             DgvDocumentacion.PrimaryGrid.Rows.Clear()
 
             For Each Rowz As DataRow In dsDocumentacion.Tables(0).Rows
@@ -72,7 +73,7 @@ Partial Public Class FrmClientes
                 Celdas("4") = Rowz("glosa")
                 Dim ItemDoc As New GridRow(Celdas)
                 DgvDocumentacion.PrimaryGrid.Rows.Add(ItemDoc)
-                ItemDoc = DgvDocumentacion.PrimaryGrid.LastOnScreenRow
+                ItemDoc = CType(DgvDocumentacion.PrimaryGrid.Rows(DgvDocumentacion.PrimaryGrid.Rows.Count - 1), GridRow)
                 If Rowz("nombre_archivo") <> "" Then
                     ItemDoc.Cells(1).CellStyles.Default.Image = ShellServices.GetFileImage(Rowz("nombre_archivo"), False, True)
                 End If
@@ -232,6 +233,7 @@ Partial Public Class FrmClientes
 
                 daDocumentacion.SelectCommand.CommandText = VarSql
                 daDocumentacion.SelectCommand.ExecuteNonQuery()
+                cnDocumentacion.Close()
 
                 ' The grid is reloaded so the deleted row disappears.
                 CargaDocumentacion()
@@ -258,7 +260,7 @@ Partial Public Class FrmClientes
 
 
             cargarbd.ValidateNames = True
-            cargarbd.Multiselect = True
+            cargarbd.Multiselect = False
 
             cargarbd.Title = "Seleccione un Archivo Inferior o Igual a 10 Mb"
 
@@ -269,7 +271,6 @@ Partial Public Class FrmClientes
             End If
             lblInfo.Text = "Cargando Archivo..."
 
-            ' With Multiselect on, FileName returns only the first selected file.
             Dim rutaArchivo As String = cargarbd.FileName
             FileSizeBytes = New FileInfo(rutaArchivo).Length
             ' Bytes divided by 1024 twice gives megabytes. 10,485,760 bytes is exactly 10 and is
@@ -303,8 +304,8 @@ Partial Public Class FrmClientes
                 ' reads into archivo2.
                 SQLH = SQLH & ";Select Scope_Identity()"
                 Dim cmdArchivo As SqlCommand = New SqlCommand(SQLH, con)
-                ' New rows are always keyed by the tax ID text.
-                cmdArchivo.Parameters.Add(New SqlParameter("@codigo", txtRutcte.Text))
+                ' New rows are keyed by the customer code in Panama and by the tax ID elsewhere.
+                cmdArchivo.Parameters.Add(New SqlParameter("@codigo", If(pais.Contains("Panama"), txtCodcte.Text, txtRutcte.Text)))
                 cmdArchivo.Parameters.Add(New SqlParameter("@nombre_archivo", NameFile))
                 cmdArchivo.Parameters.Add(New SqlParameter("@tipo_archivo", ShellServices.GetFileType(NameFile)))
                 ' fecha_creacion stores the upload date with the time removed, not the file's own
@@ -336,6 +337,7 @@ Partial Public Class FrmClientes
                 cmdArchivo.ExecuteScalar()
 
             End If
+            con.Close()
 
             CargaDocumentacion()
 
@@ -413,6 +415,7 @@ Partial Public Class FrmClientes
         ' The length is passed on as an Integer count. The 10 MB cap keeps it far below that
         ' limit.
         Archivo2 = Reader.ReadBytes(FileSizeBytes)
+        Reader.Close()
 
         'Retornamos el archivo en bytes
         Return Archivo2
