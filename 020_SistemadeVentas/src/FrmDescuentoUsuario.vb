@@ -31,7 +31,7 @@ Public Class FrmDescuentoUsuario
 
         If TxtPorDescuento.Value > 0 Then
             TxtPorDescuento.Enabled = True
-            TxtMontoDesc.Enabled = True
+            TxtMontoDesc.Enabled = False
         Else
 
             If TxtMontoDesc.Value > 0 Then
