@@ -663,9 +663,9 @@ Public Class FrmDescuentosEstacionamiento
     Private Function ReglaSeleccionada() As Long
         '   Obtiene el ID de la regla seleccionada en la grilla.
         ' Lee la celda oculta "id_descuento" de la fila activa.
-        If Me.DgvReglas.CurrentRow Is Nothing Then
-            ' With no current row a notice is shown and 0 is returned. Every caller treats 0 as
-            ' "nothing selected" and stops.
+        If Me.DgvReglas.CurrentRow Is Nothing OrElse Not Me.DgvReglas.CurrentRow.Selected Then
+            ' With no current row, or one that is not selected, a notice is shown and 0 is
+            ' returned. Every caller treats 0 as "nothing selected" and stops.
             Me.MostrarAviso(TXT_SIN_REGLAS)
             Return 0
         End If
