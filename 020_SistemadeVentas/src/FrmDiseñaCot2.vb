@@ -25,7 +25,7 @@ Public Class FrmDiseñaCot2
         AddHandler StiOptions.Engine.GlobalEvents.ClosingDesigner, AddressOf GlobalEvents_ClosingReportInDesigner 'Agrega Evento de Cierre
     End Sub
     ''' <summary>
-    ''' Returns Nothing when the row is missing or cannot be loaded. cargar_reporte takes Nothing to
+    ''' Returns Nothing when the row is missing; other errors are raised. cargar_reporte takes Nothing to
     ''' mean there is no stored template.
     ''' </summary>
     Private Function Obtener_Reporte() As StiReport
@@ -42,13 +42,14 @@ Public Class FrmDiseñaCot2
             Dim dsArchivos As New DataSet
             cmd.Fill(dsArchivos, "Archivos")
 
-            ' With no matching row, Rows(0) throws and the catch returns Nothing.
+            ' With no matching row there is no stored template.
+            If dsArchivos.Tables("Archivos").Rows.Count = 0 Then Return Nothing
             Dim img As Byte() = CType(dsArchivos.Tables("Archivos").Rows(0).Item("archivo"), Byte())
             rep.Load(img)
             Return rep
 
         Catch ex As Exception
-            Return Nothing
+            Throw
 
         End Try
 
@@ -64,7 +65,7 @@ Public Class FrmDiseñaCot2
         ' Processed keeps the designer from writing a file, so the template goes to the database
         ' instead.
         e.Processed = True
-        Guardar_reporte()
+        If Guardar_reporte() Then fecha_cambio = StiRibbonDesignerControl1.Report.ReportChanged
         ' Agrega este codigo  
     End Sub
     ''' <summary>
@@ -96,7 +97,7 @@ Public Class FrmDiseñaCot2
 
             array = ms.ToArray
             Buffer = ms.ToArray
-            Dim cn As New SqlConnection(Str_Conexion)
+            Using cn As New SqlConnection(Str_Conexion)
             Dim sSQL As String = "insert into VenFormatos (nombre_archivo,archivo) values(@nombre, @FileData)"
             Dim cmd As New SqlCommand(sSQL, cn)
             Dim objParam As SqlParameter = New SqlParameter("@nombre", "plantillacot")
@@ -111,7 +112,9 @@ Public Class FrmDiseñaCot2
             Dim res As IAsyncResult = cmd.BeginExecuteNonQuery 'execution asynchronously 
             While Not (res.IsCompleted) 'the while loop will ending by end false
             End While
+            cmd.EndExecuteNonQuery(res)
             cn.Close()
+            End Using
 
 
         Catch ex As Exception
@@ -125,11 +128,11 @@ Public Class FrmDiseñaCot2
     End Function
 
     ''' <summary>
-    ''' Writes the designer's report over the stored template. Errors are shown and True is still
+    ''' Writes the designer's report over the stored template. Errors are shown and False is
     ''' returned.
     ''' </summary>
     Private Function Guardar_reporte() As Boolean
-        Dim grabo As Boolean = True
+        Dim grabo As Boolean = False
         Try
 
 
@@ -146,7 +149,7 @@ Public Class FrmDiseñaCot2
 
             array = ms.ToArray
             Buffer = ms.ToArray
-            Dim cn As New SqlConnection(Str_Conexion)
+            Using cn As New SqlConnection(Str_Conexion)
             Dim sSQL As String = "insert into Archivos (nombre_archivo,archivo) values(@nombre, @FileData)"
             ' Only rows named 'plantillacot' change. With no such row nothing is written and no
             ' error is raised.
@@ -162,7 +165,10 @@ Public Class FrmDiseñaCot2
             Dim res As IAsyncResult = cmd.BeginExecuteNonQuery 'execution asynchronously 
             While Not (res.IsCompleted) 'the while loop will ending by end false
             End While
+            cmd.EndExecuteNonQuery(res)
+            grabo = True
             cn.Close()
+            End Using
 
 
         Catch ex As Exception
@@ -183,7 +189,13 @@ Public Class FrmDiseñaCot2
         Me.Text = "Diseñador de Cotización"
 
         Dim rep As New StiReport
-        rep = Obtener_Reporte()
+        Try
+            rep = Obtener_Reporte()
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString)
+            Me.Close()
+            Exit Sub
+        End Try
         If IsNothing(rep) Then
             Dim resp As Integer
             resp = PreguntaSimple_Msgbox("No existe Formato desea Restaurar uno por default", "Confirmación", MessageBoxIcon.Warning)
@@ -191,7 +203,15 @@ Public Class FrmDiseñaCot2
             If resp = MsgBoxResult.Yes Then
                 Restaurar_reporte()
                 ' Reload from the database so the designer edits the stored copy, not the file.
-                rep = Obtener_Reporte()
+                Try
+                    rep = Obtener_Reporte()
+                Catch ex As Exception
+                    MessageBox.Show(ex.ToString)
+                End Try
+                If IsNothing(rep) Then
+                    Me.Close()
+                    Exit Sub
+                End If
             Else
                 Me.Close()
                 Exit Sub
@@ -216,6 +236,11 @@ Public Class FrmDiseñaCot2
         rep.ReportName = "Cotizacion"
         StiRibbonDesignerControl1.Report = rep
         StiRibbonDesignerControl1.Show()
+    End Sub
+    Private Sub FrmDiseñaCot2_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        RemoveHandler StiOptions.Engine.GlobalEvents.SavingReportInDesigner, AddressOf GlobalEvents_SavingReportInDesigner
+        RemoveHandler StiOptions.Engine.GlobalEvents.LoadingReportInDesigner, AddressOf GlobalEvents_LoadingReportInDesigner
+        RemoveHandler StiOptions.Engine.GlobalEvents.ClosingDesigner, AddressOf GlobalEvents_ClosingReportInDesigner
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Show()
