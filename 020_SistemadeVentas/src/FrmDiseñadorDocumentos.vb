@@ -34,6 +34,12 @@ Public Class FrmDiseñadorDocumentos
         AddHandler Stimulsoft.Report.StiOptions.Engine.GlobalEvents.ClosingDesigner, New CancelEventHandler(AddressOf GlobalEvents_ClosingReportInDesigner)
     End Sub
 
+    Private Sub FrmDiseñadorDocumentos_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        RemoveHandler Stimulsoft.Report.StiOptions.Engine.GlobalEvents.SavingReportInDesigner, New Stimulsoft.Report.Design.StiSavingObjectEventHandler(AddressOf GlobalEvents_SavingReportInDesigner)
+        RemoveHandler Stimulsoft.Report.StiOptions.Engine.GlobalEvents.LoadingReportInDesigner, New Stimulsoft.Report.Design.StiLoadingObjectEventHandler(AddressOf GlobalEvents_LoadingReportInDesigner)
+        RemoveHandler Stimulsoft.Report.StiOptions.Engine.GlobalEvents.ClosingDesigner, New CancelEventHandler(AddressOf GlobalEvents_ClosingReportInDesigner)
+    End Sub
+
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Show()
 
@@ -341,12 +347,15 @@ Public Class FrmDiseñadorDocumentos
             cmd.Parameters.Add(New SqlParameter("@FileData", data))
 
             cn.Open()
-            cmd.ExecuteNonQuery()
-
-            cn.Close()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                cn.Close()
+            End Try
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString())
+            result = False
         End Try
         Return result
     End Function
