@@ -42,6 +42,19 @@ namespace MivaVio.Tests
         }
 
         [Fact]
+        public void DeclinedRefundIsNotReportedAsApproved()
+        {
+            using (var terminal = new PtyTerminal(Terminal))
+            {
+                Assert.True(new PuertosCOM().ConecctionPort(terminal.HostPort).Item1);
+
+                Assert.True(new Refund().SendRefund("999", false).Sent);
+
+                Assert.Equal((false, "No existe transaccion para anular", "102"), new ReadingData().RecibingData());
+            }
+        }
+
+        [Fact]
         public void SaleAndCloseThroughTheCallsOfTheTerminalDialogReturnParsedReplies()
         {
             using (var terminal = new PtyTerminal(Terminal))
