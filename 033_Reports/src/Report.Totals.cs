@@ -43,10 +43,10 @@ namespace Reports {
         
         public string Text203_GetValue_End(Stimulsoft.Report.Components.StiComponent sender) {
             // Sum1 is sales, Sum2 is cost and Sum3 is the divisor sales, matching the expression
-            // above. The casts are to decimal, so a group whose sales add up to zero makes this
-            // division throw instead of printing a value. The trailing "\r\n" matches the line
-            // break that ends the stored expression.
-            return Text203.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 1), Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text203_Sum1)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text203_Sum2)).GetValue(), typeof(decimal), true)))) / ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text203_Sum3)).GetValue(), typeof(decimal), true)))), "") + "\r\n")));
+            // above. A group whose sales add up to zero prints an empty string, and the division
+            // is skipped. The trailing "\r\n" matches the line break that ends the stored
+            // expression.
+            return Text203.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 1), ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text203_Sum3)).GetValue(), typeof(decimal), true))) == 0 ? "" : Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text203_Sum1)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text203_Sum2)).GetValue(), typeof(decimal), true)))) / ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text203_Sum3)).GetValue(), typeof(decimal), true)))), "") + "\r\n")));
         }
         
         public void Text211__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e) {
@@ -64,9 +64,9 @@ namespace Reports {
         
         public string Text211_GetValue_End(Stimulsoft.Report.Components.StiComponent sender) {
             // Sum1 is MARGEN, Sum2 is sales and Sum3 is discount. The subtraction is grouped
-            // before the division. A group where discount equals sales leaves a zero decimal
-            // divisor, and the division throws.
-            return Text211.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 0), Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text211_Sum1)).GetValue(), typeof(decimal), true))) / (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text211_Sum2)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text211_Sum3)).GetValue(), typeof(decimal), true)))))), "") + "\r\n")));
+            // before the division. A group where discount equals sales prints an empty string,
+            // and the division is skipped.
+            return Text211.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 0), (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text211_Sum2)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text211_Sum3)).GetValue(), typeof(decimal), true)))) == 0 ? "" : Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text211_Sum1)).GetValue(), typeof(decimal), true))) / (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text211_Sum2)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text211_Sum3)).GetValue(), typeof(decimal), true)))))), "") + "\r\n")));
         }
         
         public void Text208__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e) {
