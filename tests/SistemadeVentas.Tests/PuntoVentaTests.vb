@@ -115,6 +115,18 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
+    Public Sub FormaPago_NuevaConCuentaContable_GrabaLaCuentaComoSeDio()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmFormaPago")
+            frm.Show()
+            DocumentosTests.Campo(frm, "TxtNombre").Text = "cheque a fecha"
+            DocumentosTests.Campo(frm, "TxtCuenta").Text = "1101003"
+            Assert.True(frm.Grabar())
+            Assert.Equal("1101003", DocumentosTests.Valor(bd, "SELECT ctacontable FROM cobFormasPago WHERE codpag = 3"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ParametrosPuntoVenta_GrabadosYLeidos()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmParametrosPuntoVenta")
