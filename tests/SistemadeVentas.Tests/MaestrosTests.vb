@@ -197,6 +197,19 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Bodega_BorradaYGrabadaOtraVez_QuedaGrabada()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim bodega = bd.Nuevo("Bodega")
+            bodega.codbod = "2" : bodega.nombod = "BODEGA SUR" : bodega.CodSuc = 1
+            Assert.True(bodega.Grabar())
+            Assert.True(bodega.Borrar())
+            Assert.True(bodega.Grabar())
+            Assert.Equal("BODEGA SUR", DocumentosTests.Valor(bd, "SELECT nombod FROM InvBodega WHERE codbod = 2"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Analisis_TiposYCodigosAltaEdicionBajaYEnUso()
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmAnalisis")
