@@ -119,6 +119,19 @@ Public Class ClientesTests
     End Sub
 
     <Fact>
+    Public Sub UnContactoLeido_GrabaSuDireccionCambiada()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim contacto = bd.Nuevo("ClsContactos")
+            contacto.rutcte = "77111222" : contacto.codsuc = "2" : contacto.codcon = "1"
+            Assert.True(contacto.Leer(1))
+            contacto.dircon = "Av. Matta 1010"
+            Assert.True(contacto.Grabar())
+            Assert.Equal("Av. Matta 1010", Convert.ToString(Valor(bd, "SELECT dircon FROM conContactos WHERE rutcte = 77111222 AND codsuc = 2 AND codcon = 1")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LasDireccionesDeDespacho_SeAgreganEditanYBorran()
         Using bd As New BaseDemo()
             GrillasDocumentosTests.EnHiloSta(
