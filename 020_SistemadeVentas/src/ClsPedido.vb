@@ -1639,7 +1639,7 @@ Public Class ClsPedido
         sql += ", '" & filtro("login") & "'"
         sql += ", " & filtro("Vendedor")
         sql += ", " & filtro("numPedido")
-        sql += ", '" & filtro("numOrdenCompra") & "'"
+        sql += ", '" & SqlTexto(filtro("numOrdenCompra")) & "'"
         If sw = "" Then
             _bd.SetSentencia(sql)
             Lista_Pedidos = _bd.ObtenerDataset
