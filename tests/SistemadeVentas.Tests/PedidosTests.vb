@@ -250,6 +250,44 @@ Public Class PedidosTests
     End Sub
 
     <Fact>
+    Public Sub Consolidacion_DosVecesConCantidadesDistintas_ElSaldoRestaLasDos()
+        Using bd As New BaseDemo()
+            Dim f = Abrir(bd, "FrmConsolidacionPedidos")
+            Dim dgv As DataGridView = Control(f, "DgvLineas")
+            Dim linea = Function() dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("numdoc").Value = "201")
+            ' 3 of the order's 5 hammers, then 1 more: 1 is left
+            linea().Cells("consolidar").Value = 3D
+            Assert.Equal(1, f.GetType().GetMethod("Consolidar").Invoke(f, Nothing))
+            f.GetType().GetMethod("Cargar").Invoke(f, Nothing)
+            linea().Cells("consolidar").Value = 1D
+            Assert.Equal(1, f.GetType().GetMethod("Consolidar").Invoke(f, Nothing))
+            f.GetType().GetMethod("Cargar").Invoke(f, Nothing)
+            Assert.Equal(1D, linea().Cells("saldo").Value)
+            Assert.Equal(4D, linea().Cells("picking").Value)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Pedido_DireccionConApostrofo_SeGrabaTalCual()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' The header as a web shop's order brings it, its shipping address as the customer wrote it.
+            bd.Variable("StrCon") = bd.StrCon
+            bd.Variable("login_id") = "DEMO"
+            Dim pedido = bd.Nuevo("ClsPedido")
+            pedido.coddoc = "2" : pedido.numdoc = "900"
+            pedido.fecha_ingreso = Today.ToString("yyyyMMdd") : pedido.FechaValidez = Today.ToString("yyyyMMdd") : pedido.fechatermino = Today.ToString("yyyyMMdd")
+            pedido.cliente = "77111222" : pedido.sucursal = 1 : pedido.vendedor = "0" : pedido.orden_compra = "0"
+            pedido.dir_despacho = "Av. O'Higgins 1234" : pedido.com_des = "O'Higgins" : pedido.ciu_des = "Rancagua"
+            pedido.plazoentrega = "" : pedido.comentarios = "" : pedido.listaprecio = "1" : pedido.tipoVenta = "0"
+            pedido.precio = "11900" : pedido.mon_iva = "1900" : pedido.mon_exento = "0" : pedido.totimpadi = "0"
+            pedido.descuentoglo = "0" : pedido.cantidad_dias = "0" : pedido.poriva = "19" : pedido.utm = "0" : pedido.estado = "0"
+            Assert.True(pedido.Grabar(True), String.Join(" | ", avisos.Textos))
+            Assert.Equal("Av. O'Higgins 1234|O'Higgins", Valor(bd, "SELECT dir_des + '|' + com_des FROM cotNotaPedido WHERE coddoc = 2 AND numdoc = 900"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ImportarPedidos_UnPedidoPorOrdenDeCompraYRechazaLaYaUsada()
         Using bd As New BaseDemo()
             Dim archivo = Path.GetTempFileName()
