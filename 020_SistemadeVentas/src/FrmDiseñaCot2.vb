@@ -260,10 +260,11 @@ Public Class FrmDiseñaCot2
 
             Select Case resultado
                 Case MsgBoxResult.Yes
-                    Guardar_reporte()
+                    If Not Guardar_reporte() Then e.Cancel = True
                     ' Si
                 Case MsgBoxResult.Cancel
-                    ' Cancel keeps the designer open. Yes saves and then lets it close.
+                    ' Cancel keeps the designer open. Yes saves and then lets it close, unless the
+                    ' save fails.
                     e.Cancel = True
                     ' Cancelar
                 Case MsgBoxResult.No
