@@ -143,7 +143,9 @@ Public Class FrmAdicional_LineaDetalleCot
                 TxtMont_desc.Text = TxtMont_desc.Tag
             End If
             ' The amount is the source and the percentage follows. Example: 150 of 3000 gives 5.
-            TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
+            If CDbl(pretot) <> 0 Then
+                TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
+            End If
 
         Catch ex As Exception
             TxtMont_desc.Text = TxtMont_desc.Tag
@@ -292,7 +294,7 @@ Public Class FrmAdicional_LineaDetalleCot
     ''' </summary>
     Private Sub FrmAdicional_LineaDetalle_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         If TxtMont_desc.Tag <> TxtMont_desc.Text And TxtMont_desc.Tag <> TxtMont_desc.Text Then
-            adicional_detalle.Item("porcdescuento") = Convert.ToDecimal((CDbl(TxtMont_desc.Text) / pretot) * 100)
+            adicional_detalle.Item("porcdescuento") = If(CDbl(pretot) = 0, 0D, Convert.ToDecimal((CDbl(TxtMont_desc.Text) / pretot) * 100))
             adicional_detalle.Item("descuento") = Convert.ToDecimal(TxtMont_desc.Text)
             TxtPorc_desc.Text = adicional_detalle.Item("porcdescuento")
             TxtPorc_desc.Tag = TxtPorc_desc.Text
