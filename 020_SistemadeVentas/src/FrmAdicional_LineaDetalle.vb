@@ -113,7 +113,7 @@ Public Class FrmAdicional_LineaDetalle
             ' rounded amount so both agree. With pretot 200 and 15%, the amount is 30.000 and the
             ' percent 15.
             TxtMont_desc.Text = Math.Round((pretot * (porc / 100)), 3)
-            TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
+            If pretot <> 0 Then TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
         Catch ex As Exception
         End Try
     End Sub
@@ -130,7 +130,7 @@ Public Class FrmAdicional_LineaDetalle
                 TxtPorc_desc.Text = TxtPorc_desc.Tag
                 Exit Try
             End If
-            TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
+            If pretot <> 0 Then TxtPorc_desc.Text = (CDbl(TxtMont_desc.Text) / pretot) * 100
         Catch ex As Exception
         End Try
 
