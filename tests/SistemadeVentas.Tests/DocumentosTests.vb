@@ -40,6 +40,40 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub DialogoDeUnaLinea_UnDescuentoEnMontoSobreElMaximoNoSeAplica()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            frm.AgregarArticulo("0101001", 2D)
+            Assert.Equal("20000", Campo(frm, "TxtNeto").Text)
+            ' the parameters allow 10% off a line; 10000 off its 20000 typed as an amount, then the amount box left
+            frm.losParam.Max_desc_lineal = "10"
+            ' (after the answering timer's tick, so that it answers the alert the amount may raise)
+            Dim escrito = False
+            Dim netoAlDejarElMonto = ""
+            avisos.Respuestas("FrmAdicional_LineaDetalle") = Sub(f)
+                                                                 If escrito Then Return
+                                                                 escrito = True
+                                                                 f.BeginInvoke(New Action(
+                                                                     Sub()
+                                                                         Campo(f, "TxtMont_desc").Text = "10000"
+                                                                         For Each evento In {"TxtMont_desc_Validating", "TxtMont_desc_Validated"}
+                                                                             f.GetType().GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, New ComponentModel.CancelEventArgs()})
+                                                                         Next
+                                                                         netoAlDejarElMonto = Campo(frm, "TxtNeto").Text
+                                                                         f.Close()
+                                                                     End Sub))
+                                                             End Sub
+            frm.GetType().GetMethod("DgvDetalle_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.DataGridViewCellEventArgs(0, 0)})
+            Assert.Contains(avisos.Textos, Function(t) t.Contains("Maximo descuento excedido"))
+            Assert.Equal("20000", netoAlDejarElMonto)
+            Assert.Equal("20000", Campo(frm, "TxtNeto").Text)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Nuevo_TrasElDialogoDeUnaLinea_LaGrillaVaciaTomaLasLineasDelSiguiente()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
