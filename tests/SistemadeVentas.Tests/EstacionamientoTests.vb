@@ -353,6 +353,20 @@ Public Class EstacionamientoTests
     End Sub
 
     <Fact>
+    Public Sub DescuentosEstacionamiento_TrasRecargarLaListaSinElegirReglaNoCambiaSuEstado()
+        Using bd As New BaseDemo()
+            Dim form = CType(bd.Formulario("FrmDescuentosEstacionamiento"), Form)
+            bd.Variable("idContrato") = 1
+            Assert.Equal("", Contestando(Sub() form.Show()))
+            ' The branch chosen reloads the list of its rules (the demo's one) and leaves none selected.
+            CObj(form.Controls.Find("CmbSucursal", True).First()).SelectedValue = 1
+            Assert.Contains("No hay reglas de descuento", Ejecutar(form, "BtnCambiarEstado_Click"))
+            Assert.True(Convert.ToBoolean(Valor(bd, "SELECT activo FROM venEstacionamientoDescuentos WHERE id_sucursal = 1")))
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Grilla_ImprimirValeReimprimeLaPatenteYElTicketDeLaEstadia()
         Dim carpeta = Path.Combine(Path.GetTempPath(), "spool-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(carpeta)
