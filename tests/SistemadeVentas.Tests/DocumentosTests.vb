@@ -74,6 +74,40 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub DialogoDeUnaLinea_SinTotalAceptaUnPorcentajeDeDescuento()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = Abrir(bd, "1")
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            ' a line of quantity 0, its total 0; 5% typed in its dialog (10% allowed) and the box left
+            frm.AgregarArticulo("0101001", 0D)
+            frm.losParam.Max_desc_lineal = "10"
+            Dim escrito = False
+            Dim fallo As Exception = Nothing
+            avisos.Respuestas("FrmAdicional_LineaDetalle") = Sub(f)
+                                                                 If escrito Then Return
+                                                                 escrito = True
+                                                                 f.BeginInvoke(New Action(
+                                                                     Sub()
+                                                                         Try
+                                                                             Campo(f, "TxtPorc_desc").Text = "5"
+                                                                             For Each evento In {"TxtPorc_desc_Validating", "TxtMont_desc_Validated"}
+                                                                                 f.GetType().GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, New ComponentModel.CancelEventArgs()})
+                                                                             Next
+                                                                         Catch ex As Exception
+                                                                             fallo = ex
+                                                                         End Try
+                                                                         f.Close()
+                                                                     End Sub))
+                                                             End Sub
+            frm.GetType().GetMethod("DgvDetalle_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.DataGridViewCellEventArgs(0, 0)})
+            Assert.Null(fallo)
+            Assert.Equal("0", Campo(frm, "TxtNeto").Text)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Nuevo_TrasElDialogoDeUnaLinea_LaGrillaVaciaTomaLasLineasDelSiguiente()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
