@@ -2307,7 +2307,7 @@ Public Class Clientes
         ' Cleared before the read so an unknown commune leaves "" instead of the previous name.
         _nomcom = ""
 
-        If IsDBNull(dr) Then
+        If IsNothing(dr) Then
             Return Nothing
         End If
 
