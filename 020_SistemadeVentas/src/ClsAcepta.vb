@@ -952,7 +952,7 @@ Public Class ClsAcepta
             ' The office name is cut to 20 characters.
             dato84 = unRegistro.oficina_sii.PadRight(20).Substring(0, 20).Trim
             Dim cad_fecha As Date = Date.Parse(unRegistro.fecha_resol)
-            dato85 = cad_fecha.ToString("yyyy-dd-MM")
+            dato85 = cad_fecha.ToString("yyyy-MM-dd")
             ' The resolution number is left-padded with zeros to three digits. 5 becomes "005" and
             ' 80 becomes "080", while longer numbers pass unchanged.
             dato86 = unRegistro.numero_resol.ToString.PadLeft(3).Replace(" ", "0")
@@ -1580,7 +1580,7 @@ Public Class ClsAcepta
 
             dato53 = dato52.ToString("s")
             dato54 = unRegistro.oficina_sii.PadRight(20).Substring(0, 20).Trim
-            dato55 = Date.Parse(unRegistro.fecha_resol_bol).ToString("yyyy-dd-MM")
+            dato55 = Date.Parse(unRegistro.fecha_resol_bol).ToString("yyyy-MM-dd")
             dato56 = unRegistro.numero_resol_bol.ToString.PadLeft(3).Replace(" ", "0")
             dato57 = unRegistro.rut_firmante 'RUT FIRMANTE ELECTRONICO
 
@@ -2041,7 +2041,7 @@ Public Class ClsAcepta
 
             dato50 = dato49.ToString("s")
             dato51 = unRegistro.oficina_sii.PadRight(20).Substring(0, 20).Trim
-            dato52 = Date.Parse(unRegistro.fecha_resol_bol).ToString("yyyy-dd-MM")
+            dato52 = Date.Parse(unRegistro.fecha_resol_bol).ToString("yyyy-MM-dd")
             dato53 = unRegistro.numero_resol_bol.ToString.PadLeft(3).Replace(" ", "0")
             dato54 = unRegistro.rut_firmante 'RUT FIRMANTE ELECTRONICO
 
