@@ -272,6 +272,27 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Monedas_AyudaSinResultados_EscapeLaCierraSinElegir()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("codigomon") = ""
+            Dim ayuda = Abrir(bd, "ayuMonedas")
+            Dim grilla = CType(ayuda.Controls.Find("dgvAyuda", True)(0), DataGridView)
+            Dim metodo = Function(nombre As String) ayuda.GetType().GetMethod(nombre, BindingFlags.NonPublic Or BindingFlags.Instance)
+            ' A name no currency has, typed over the list and searched with Enter; then typed again over the empty list.
+            grilla.CurrentCell = grilla.Rows(0).Cells(1)
+            For Each letra In {"X"c, "Z"c}
+                metodo("dgvAyuda_KeyPress").Invoke(ayuda, {grilla, New KeyPressEventArgs(letra)})
+                Assert.Equal(CStr(letra), ayuda.Controls.Find("txtBuscar", True)(0).Text)
+                metodo("txtBuscar_KeyPress").Invoke(ayuda, {Nothing, New KeyPressEventArgs(ChrW(13))})
+                Assert.Equal(0, grilla.Rows.Count)
+            Next
+            metodo("dgvAyuda_KeyDown").Invoke(ayuda, {grilla, New KeyEventArgs(Keys.Escape)})
+            Assert.False(ayuda.Visible)
+            Assert.Equal("", bd.Variable("codigomon"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Vendedores_CajeroSupervisorTarjetaYEnUso()
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmVendedores")
