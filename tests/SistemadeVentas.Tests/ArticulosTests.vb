@@ -313,6 +313,20 @@ Public Class ArticulosTests
     End Sub
 
     <Fact>
+    Public Sub Articulo_BorradoYGrabadoOtraVez_QuedaConSuNombreAlternativo()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim art = bd.Nuevo("Articulos")
+            art.codbus = "0101002"
+            Assert.True(art.Leer(False))
+            art.Borrar()
+            art.nomart2 = "ALTERNATIVO"
+            Assert.True(art.Grabar())
+            Assert.Equal("ALTERNATIVO", Valor(bd, "SELECT nomart2 FROM InvArticulos WHERE codfam = '01' AND codsub = '01' AND codart = '002'"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ListaPrecioHistorico_PrecioAnteriorYActual()
         Using bd As New BaseDemo()
             Dim frm = bd.Formulario("FrmListaPrecioHistorico")
