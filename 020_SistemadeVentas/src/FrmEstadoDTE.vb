@@ -14,7 +14,10 @@ Public Class FrmEstadoDTE
         Dim estado As String = GetHTML_url("http://emisor.example/v01/DOCUMENTO?k=CLAVE_DE_ACCESO")
         ' Only Tables(0) is bound. An empty reply, as returned on a WebException, produces a
         ' DataSet with no tables.
-        DataGridViewX1.DataSource = ConvertHTMLTablesToDataSet(estado).Tables(0)
+        Dim ds As DataSet = ConvertHTMLTablesToDataSet(estado)
+        If ds.Tables.Count > 0 Then
+            DataGridViewX1.DataSource = ds.Tables(0)
+        End If
 
     End Sub
 
@@ -69,7 +72,7 @@ Public Class FrmEstadoDTE
                 'Se ciclan todos las etiquetas de encabezado con sus cabeceras para generar las columnas del DataSet.
                 For Each HeaderMatch As Match In MatchesHeader
 
-                    If (Not dt.Columns.Contains(HeaderMatch.Groups(1).ToString())) Then
+                    If (Not dt.Columns.Contains(HeaderMatch.Groups(1).ToString().Replace("&nbsp;", ""))) Then
                         'Es posible que una columna repetida en el HTML solo se agregue una vez en el DataSet
                         dt.Columns.Add(HeaderMatch.Groups(1).ToString.Replace("&nbsp;", ""))
                     End If
@@ -77,7 +80,7 @@ Public Class FrmEstadoDTE
             Else
 
                 'Si no se tienen encabezados entonces solo se agrega el número de columns sin nombre
-                For iCount As Integer = 1 To Regex.Matches(Regex.Matches(Regex.Matches(Table.Value, TableExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline).ToString, RowExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline).ToString, ColumnExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline).Count
+                For iCount As Integer = 1 To Regex.Matches(Regex.Matches(Regex.Matches(Table.Value, TableExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline)(0).ToString, RowExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline)(0).ToString, ColumnExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline).Count
                     dt.Columns.Add("Column " & iCount)
                 Next
 
@@ -158,7 +161,7 @@ Public Class FrmEstadoDTE
             dt = New DataTable()
 
             ' Si la tabla tiene encabezados la primera fila se determina como el nombre de las columnas
-            If Table.Value.Contains("<th") Then
+            If Regex.IsMatch(Table.Value, HeaderExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline) Then
                 ' Si se tienen encabezados se marca la variable como verdadera
                 IsHeader = True
 
@@ -249,14 +252,16 @@ Public Class FrmEstadoDTE
             sOutput.Close()
 
             ''INSTANCIO EL WEBRESPONSE
-            Dim objResponse As WebResponse = objRequest.GetResponse()
+            Using objResponse As WebResponse = objRequest.GetResponse()
 
-            ''CON EL STREAMREADER LEO EL STREAM Y DEVUELVO EL SOURCE
-            Dim sr As New IO.StreamReader(objResponse.GetResponseStream())
+                ''CON EL STREAMREADER LEO EL STREAM Y DEVUELVO EL SOURCE
+                Using sr As New IO.StreamReader(objResponse.GetResponseStream())
 
-            ' StreamReader decodes as UTF-8 unless the body starts with a byte order mark. The
-            ' charset in the response header is not consulted.
-            Return sr.ReadToEnd()
+                    ' StreamReader decodes as UTF-8 unless the body starts with a byte order mark. The
+                    ' charset in the response header is not consulted.
+                    Return sr.ReadToEnd()
+                End Using
+            End Using
 
         Catch ex As WebException
             ' Connection failures and HTTP error statuses raise WebException and yield "". Any
