@@ -2,6 +2,7 @@ Public Class FrmInfoAdicional
     Dim uncliente As New Clientes(StrCon)
     Dim losParam As New ParametrosVen(StrCon)
     Dim unUsuario As New Usuarios(StrCon)
+    Private fecVenBase As Nullable(Of Date)
 
     Private Sub EmisionFactura_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -31,9 +32,10 @@ Public Class FrmInfoAdicional
             ' The loaded giro is kept in Tag so that ButtonX1_Click can tell whether the user
             ' changed it.
             TxtGircte.Tag = TxtGircte.Text
-            ' The due date is the picker's current value plus the customer's payment term in days.
+            ' The due date is the picker's value before the first lookup plus the customer's payment term in days.
             ' For example, a plapag of 30 moves it 30 days later.
-            dtpFecVen.Value = dtpFecVen.Value.AddDays(CInt(uncliente.plapag))
+            If Not fecVenBase.HasValue Then fecVenBase = dtpFecVen.Value
+            dtpFecVen.Value = fecVenBase.Value.AddDays(CInt(uncliente.plapag))
 
             unUsuario.login = login_id
             unUsuario.Leer_ParamUsuario()
