@@ -181,6 +181,13 @@ Public Class FrmIngresoSupervisor
             secstr.AppendChar(e.KeyChar)
             TextBoxX1.AppendText("*")
             e.Handled = True
+        ElseIf e.KeyChar = ControlChars.Back Then
+            If secstr.Length > 0 Then secstr.RemoveAt(secstr.Length - 1)
+            TextBoxX1.Text = New String(ChrW(42), secstr.Length)
+            TextBoxX1.SelectionStart = TextBoxX1.TextLength
+            e.Handled = True
+        ElseIf e.KeyChar <> ControlChars.Cr Then
+            e.Handled = True
         End If
 
         If e.KeyChar = ControlChars.Cr Then
