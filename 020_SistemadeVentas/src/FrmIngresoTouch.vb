@@ -12,7 +12,7 @@ Public Class FrmIngresoTouch
     End Sub
 
     Private Function securetostring(value As Security.SecureString) As String
-        Dim ptr As Integer = Runtime.InteropServices.Marshal.SecureStringToBSTR(value)
+        Dim ptr As IntPtr = Runtime.InteropServices.Marshal.SecureStringToBSTR(value)
         Try
             Return Runtime.InteropServices.Marshal.PtrToStringBSTR(ptr)
         Catch ex As Exception
@@ -45,6 +45,7 @@ Public Class FrmIngresoTouch
         Try
             If keyData = Keys.Escape Then
                 Tag = 0
+                Ingreso.Text = Nothing
                 Me.Close()
                 Return True
             End If
