@@ -425,6 +425,15 @@ Partial Public Class FrmMenuPrincipal
             Return False
         Else
 
+            ' A call made while a worker is still running cancels that worker instead of starting
+            ' a new one, before any dialog is shown. bw must be non-null before the first call.
+            If bw.IsBusy Then
+                bw.CancelAsync()
+                cancelarExport = True
+                button.Text = "Exportar"
+                Return False
+            End If
+
             SaveFileDialog1Exportacion.FileName = myName & ".csv"
             If SaveFileDialog1Exportacion.ShowDialog() = DialogResult.OK Then
                 ' The path is stored per grid name, so exporting the same grid again overwrites
@@ -435,16 +444,6 @@ Partial Public Class FrmMenuPrincipal
                 ' True is returned only when the dialog is cancelled. Every other path returns
                 ' False.
                 Return True
-            End If
-
-            ' A call made while a worker is still running cancels that worker instead of starting
-            ' a new one, even though the path above has already been stored. bw must be non-null
-            ' before the first call.
-            If bw.IsBusy Then
-                bw.CancelAsync()
-                cancelarExport = True
-                button.Text = "Exportar"
-                Return False
             End If
 
             If bw.IsBusy Then
