@@ -276,6 +276,7 @@ Partial Public Class FrmMenuPrincipal
                 LblInfoGuia.Tag = LblInfoGuia.Text
                 LblInfoPedidos.Tag = LblInfoPedidos.Text
                 LblInfoVal.Tag = LblInfoVal.Text
+                LblInfoListadoCierre.Tag = LblInfoListadoCierre.Text
                 ' ''REPORTAJE 3
                 textprogreso = ""
                 Select Case reporteexport
@@ -407,6 +408,7 @@ Partial Public Class FrmMenuPrincipal
             Try
                 Dim i As Integer
                 For i = 0 To dGV.Rows.Count - 1
+                    If bw.CancellationPending Then Exit For
                     ' Progress is reported once per row through code 3.
                     textprogreso = i & " de " & (dGV.RowCount - 1)
                     bw.ReportProgress(3)
@@ -438,14 +440,14 @@ Partial Public Class FrmMenuPrincipal
                                     End If
 
 
-                                    If column.Name = "fecha_Ingreso" OrElse column.Name = "fecha_Validez" Then
+                                    If (column.Name = "fecha_Ingreso" OrElse column.Name = "fecha_Validez") AndAlso valor <> "" Then
                                         ' These columns are rewritten as short dates in the
                                         ' current culture, so their values must convert to Date.
                                         Dim fech As Date = CDate(valor)
                                         valor = fech.ToShortDateString
                                     End If
 
-                                    If column.Name = "fecdoc" OrElse column.Name = "fecven" Then
+                                    If (column.Name = "fecdoc" OrElse column.Name = "fecven") AndAlso valor <> "" Then
                                         Dim fech As Date = CDate(valor)
                                         valor = fech.ToShortDateString
                                     End If
@@ -482,7 +484,7 @@ Partial Public Class FrmMenuPrincipal
             End Try
             stWriter.Close()
             ' The path is quoted so file names with spaces reach Excel as one argument.
-            Process.Start("EXCEL.EXE", """" & filename & """")
+            If Not bw.CancellationPending Then Process.Start("EXCEL.EXE", """" & filename & """")
 
         Catch ex2 As Exception
 
