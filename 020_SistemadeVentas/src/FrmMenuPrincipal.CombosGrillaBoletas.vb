@@ -194,7 +194,7 @@ Partial Public Class FrmMenuPrincipal
             .Visible = True
             .ReadOnly = True
             .HeaderText = "Neto"
-            .DisplayIndex = 14
+            .DisplayIndex = 17
             .DefaultCellStyle.Format = "N0"
             .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
@@ -302,7 +302,7 @@ Partial Public Class FrmMenuPrincipal
                 End If
             End Using
         Catch ex As Exception
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Source), Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Warning, "Alerta", False)
+            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Message), Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Warning, "Alerta", False)
         End Try
     End Sub
     Private Sub BtnDocumentosporEmitir_Click(sender As Object, e As EventArgs) Handles BtnDocumentosporEmitir.Click
