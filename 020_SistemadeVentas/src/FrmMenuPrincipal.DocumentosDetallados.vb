@@ -37,9 +37,9 @@ Partial Public Class FrmMenuPrincipal
 
         Try
             Dim SQL As String = " SELECT 0 as [idUniNeg], 'TODOS' AS [descripcion] "
-            ' Only active business units are listed. This query has no ORDER BY, so the row order
-            ' is not fixed.
-            SQL += " UNION SELECT [idUniNeg], [descripcion] FROM [conUnidadNegocio] WHERE activo = 1"
+            ' Only active business units are listed. Rows are ordered by id, so the entry with
+            ' code 0 comes first.
+            SQL += " UNION SELECT [idUniNeg], [descripcion] FROM [conUnidadNegocio] WHERE activo = 1 ORDER BY [idUniNeg]"
             Using oConSIP As New SqlConnection(StrCon)
                 oConSIP.Open()
                 Dim da As New SqlDataAdapter(SQL, oConSIP)
