@@ -162,7 +162,7 @@ Partial Public Class FrmMenuPrincipal
 
         ' One tab serves all three dispatch note lists, and its Tag holds the kind shown. If the
         ' same kind is already visible, the tab is only brought forward and its filters are kept.
-        If SuperTabItemGuias.Visible And SuperTabItemGuias.Tag.ToString = tip Then
+        If SuperTabItemGuias.Visible AndAlso SuperTabItemGuias.Tag.ToString = tip Then
             SuperTabControl1.SelectedTab = SuperTabItemGuias
         Else
             CmbTipoGUIA.SelectedIndex = 0
@@ -291,6 +291,7 @@ Partial Public Class FrmMenuPrincipal
 
         ' Tag layout read back by the search above: (0) group type, (1) coddoc, (2) folio. Slots 3
         ' and 4 are not set here.
+        ReDim DocumentosId(4)
         DocumentosId(0) = IIf(grudoc = 10, 1, 2)   'grupo
         DocumentosId(1) = coddoc
         DocumentosId(2) = folio
@@ -351,6 +352,7 @@ Partial Public Class FrmMenuPrincipal
                 End If
             Next
         End If
+        ReDim ColIngresoBoleta(4)
         If np = True Then
             ' For a sales note the stored type is always 2, and coddocNP stands in for codsii.
             ' Callers pass grudoc 1 or 2, and both give TipoDoc 2 in the search above, which is
