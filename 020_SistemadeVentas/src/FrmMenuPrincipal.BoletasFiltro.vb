@@ -172,7 +172,7 @@ Partial Public Class FrmMenuPrincipal
 
         ' The existing tab is reused only when it is visible and its Tag is "0", the value set
         ' below after a load.
-        If Me.SuperTabItemBoletas.Visible = True And Me.SuperTabItemBoletas.Tag.ToString = "0" Then
+        If Me.SuperTabItemBoletas.Visible = True AndAlso Me.SuperTabItemBoletas.Tag.ToString = "0" Then
             Me.SuperTabControl1.SelectedTab = Me.SuperTabItemBoletas
         Else
             CmbValeEstado.SelectedIndex = 0
@@ -482,7 +482,7 @@ Partial Public Class FrmMenuPrincipal
                 ' table in the production database.
                 Dim sql As String = $"SELECT dte_xml, dte_xml_url FROM xmlventas_{rutempresa} WHERE tipo_sii = {CLng(Val(nomsii))} AND numdoc = {CLng(Val(CODSII))}"
 
-                Dim rdrXml As SqlDataReader = bdProduccion.obtenerDatos(sql, 180)
+                Using rdrXml As SqlDataReader = bdProduccion.obtenerDatos(sql, 180)
 
                 If rdrXml IsNot Nothing AndAlso rdrXml.Read() Then
                     Dim xmlData As Byte() = TryCast(rdrXml("dte_xml"), Byte())
@@ -514,6 +514,7 @@ Partial Public Class FrmMenuPrincipal
                     ExecuteCommand($"start iexplore ""{rutaTemp}""")
 
                 End If
+                End Using
 
             Catch ex As Exception
                 MsgBox("Estimado usuario el XML no esta disponible en este momento.")
