@@ -280,6 +280,7 @@ Partial Public Class FrmMenuPrincipal
                     If Not ValidaCulture() Then
                         modoexit = 1
                         Me.Close()
+                        Exit Sub
                     End If
                 Else
 
