@@ -668,12 +668,13 @@ Partial Public Class FrmMenuPrincipal
         Try
             While True
 
-                Dim pipe As NamedPipeServerStream = New NamedPipeServerStream(name, PipeDirection.InOut)
+                Using pipe As NamedPipeServerStream = New NamedPipeServerStream(name, PipeDirection.InOut)
                 pipe.WaitForConnection()
                 Dim r As New StreamReader(pipe)
                 Dim w As New StreamWriter(pipe)
                 w.AutoFlush = True
                 Dim texto As String = r.ReadLine
+                If texto Is Nothing Then Continue While
                 msg = texto
                 pipeok = False
                 resppipe = ""
@@ -718,6 +719,7 @@ Partial Public Class FrmMenuPrincipal
                 ' fresh server stream under the same name.
                 pipe.Disconnect()
                 pipe.Close()
+                End Using
             End While
         Catch ex As Exception
             Log(dirdellog, "ERROR – ‘" & "INTEGRACIÓN" & ex.Message, Me.Name & " " & ex.StackTrace.ToString, Not True, MessageBoxIcon.Exclamation)
