@@ -40,7 +40,7 @@ Partial Public Class FrmMenuPrincipal
                     Dim hasta As String = dtmsg(6)
                     pipeok = True
                     ' desde and hasta are strings compared with a number, so they are converted to
-                    ' numbers here. Text that isn't numeric throws, the empty Catch swallows it,
+                    ' numbers here. Text that isn't numeric throws, the Catch shows the error,
                     ' and nothing opens.
                     If desde > 0 And hasta > 0 Then
                         Me.AbrirRegistroBoleta(tip, desde, hasta)
@@ -55,7 +55,7 @@ Partial Public Class FrmMenuPrincipal
                         End Select
                     End If
                 Catch ex As Exception
-
+                    Alerta_Msgbox(ex.Message, "Alerta")
                 End Try
 
         End Select
@@ -84,7 +84,7 @@ Partial Public Class FrmMenuPrincipal
 
             End Select
 
-            Dim pipeClient As New System.IO.Pipes.NamedPipeClientStream(".", objectName, System.IO.Pipes.PipeDirection.InOut, System.IO.Pipes.PipeOptions.None)
+            Using pipeClient As New System.IO.Pipes.NamedPipeClientStream(".", objectName, System.IO.Pipes.PipeDirection.InOut, System.IO.Pipes.PipeOptions.None)
 
 
             If pipeClient.IsConnected = False Then
@@ -119,6 +119,7 @@ Partial Public Class FrmMenuPrincipal
             End If
 
             pipeClient.Close()
+            End Using
         Catch ex As Exception
             Alerta_Msgbox(ex.Message, "Alerta")
         End Try
@@ -145,6 +146,7 @@ Partial Public Class FrmMenuPrincipal
         enc.num_documento = dtmsg(6)
         If enc.Leer = False Then
             GeneraDTEFACTURACOMPRA = False
+            loForm.Dispose()
             Exit Function
         End If
         loForm.desdcompra = True
@@ -297,6 +299,7 @@ Partial Public Class FrmMenuPrincipal
         If resp Then
             EnviarRespuestaProceso("CON", "COMPRAOK")
         End If
+        loForm.Dispose()
 
 
     End Function
@@ -306,6 +309,7 @@ Partial Public Class FrmMenuPrincipal
     ''' </summary>
     Private Function GeneraDTEMasivo()
         Dim loForm As New FrmDocumentos
+        Dim Lista As New List(Of String)
         Try
             ' Showing and then hiding the form runs its load logic, and zero opacity keeps it from
             ' appearing on screen.
@@ -317,7 +321,6 @@ Partial Public Class FrmMenuPrincipal
             loForm.visiblefrom = False
             loForm.Show()
 
-            Dim Lista As New List(Of String)
             GeneraDTEMasivo = False
             loForm.Hide()
 
@@ -358,7 +361,11 @@ Partial Public Class FrmMenuPrincipal
             End If
             loForm.Close()
             loForm.Dispose()
-        Catch
+        Catch ex As Exception
+            If Lista.Count > 0 Then
+                Info_Msgbox("Documento(s) Emitido(s) Correctamente" + vbCrLf + Join(Lista.ToArray(), vbCrLf), "Información")
+            End If
+            Alerta_Msgbox(ex.Message, "Alerta")
         Finally
             loForm.Close()
             loForm.Dispose()
