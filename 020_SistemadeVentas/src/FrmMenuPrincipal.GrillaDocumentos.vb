@@ -168,7 +168,7 @@ Partial Public Class FrmMenuPrincipal
             BtnEmitirDte.Tag = 1
             GeneraDTEMasivo()
         Catch ex As Exception
-
+            Alerta_Msgbox(ex.Message, "Alerta")
         Finally
             ' Also runs on the early exit and on failure, so Tag is 0 after every click.
             BtnEmitirDte.Tag = 0
