@@ -272,10 +272,9 @@ Partial Public Class FrmMenuPrincipal
                         obj = dt.Compute("Sum(total) + 0 ", "1=1")
                         total = Convert.ToDouble(obj)
 
-                        ' The Total shown is neto + iva; exento and the summed total column are
-                        ' left out. For example, exento 100, neto 1000 and iva 190 show Total
-                        ' 1190.
-                        total = neto + iva
+                        ' The Total shown is exento + neto + iva. For example, exento 100,
+                        ' neto 1000 and iva 190 show Total 1290.
+                        total = exento + neto + iva
 
                         ' And evaluates both sides, so ParametrosVen must be set for every tipo
                         ' other than 3. Only tipo 4 without decimals rounds to 0 places, e.g.
