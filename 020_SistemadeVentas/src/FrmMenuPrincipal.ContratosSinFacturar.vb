@@ -84,7 +84,7 @@ Partial Public Class FrmMenuPrincipal
                     ' The rate row is matched only by day, currency code and year. The filter is a
                     ' DataTable.Select expression, so the column names dia, codmon and año must
                     ' match that table exactly.
-                    Dim condval As String = "dia=" & grillarow.Cells("dia").Value.ToString &
+                    Dim condval As String = "dia=" & fechaemision.Day.ToString &
                     " and codmon=" & grillarow.Cells("moneda").Value.ToString &
                     " and año=" & anio.ToString
 
@@ -572,6 +572,7 @@ Partial Public Class FrmMenuPrincipal
                 If Frm.Tag = 0 Then
                     Frm.Show()
                     Frm.Activate()
+                    Exit Sub
                 End If
             End If
         Next
