@@ -37,8 +37,9 @@ Partial Public Class FrmMenuPrincipal
                             Dim orden As New List(Of Ecommerce.Orders)
                             Dim aux As New Ecommerce.CountOrder()
 
-                            ' The order count from the first pass is kept as the baseline; any
-                            ' later count that differs from it sends the fetch back to page 1.
+                            ' The order count is kept as the baseline; any later count that
+                            ' differs from it sends the fetch back to page 1 and becomes the new
+                            ' baseline.
                             aux = o.GetCountOrders(config._login, config._auth)
                             If Not Primer Then
                                 cant_ant = aux.Count
@@ -47,6 +48,7 @@ Partial Public Class FrmMenuPrincipal
                             Dim Actual = aux.Count
                             If cant_ant <> Actual Then
                                 page = 1
+                                cant_ant = Actual
                             End If
                             ' One page is fetched per pass. The page number advances after a
                             ' non-empty page and returns to 1 after an empty one, so the pages are
@@ -189,7 +191,7 @@ Partial Public Class FrmMenuPrincipal
             ' The sleep runs on every pass, including disabled, unconfigured and failed ones.
             ' Stopping can therefore wait up to one full delay.
             Threading.Thread.Sleep(ParametrosVentas.Ecomdelay)
-            If BackgroundWorker3.CancellationPending Then Exit While
+            If BackgroundWorker4.CancellationPending Then Exit While
         End While
     End Sub
     Private Function NuevoIdLinea() As String
@@ -296,7 +298,7 @@ Partial Public Class FrmMenuPrincipal
         Dim codBarraEst = bd.obtenerValor(sql).ToString
         If String.IsNullOrWhiteSpace(codBarraEst) Then
             Info_Msgbox("Debe seleccionar un articulo en parametros", "Entrada de patentes")
-            Me.Close()
+            Exit Sub
         End If
         ' The gross price comes from the first price range of the parking article set in
         ' parameters.
@@ -305,9 +307,9 @@ Partial Public Class FrmMenuPrincipal
 
         ' When parsing fails or the query returns nothing, valor stays 0.
         Decimal.TryParse(bd.obtenerValor(sql).ToString, valor)
-        If IsNothing(valor) Then
+        If valor = 0 Then
             Info_Msgbox("El articulo no tiene valor bruto asignado", "Entrada de patentes")
-            Me.Close()
+            Exit Sub
         End If
 
         ' The helper gets one quoted argument with the fields separated by "|": name, connection
@@ -466,6 +468,7 @@ Partial Public Class FrmMenuPrincipal
             End If
 
         Catch ex As Exception
+            Info_Msgbox(ex.Message, "Grilla Estacionamiento")
         Finally
             flag1 = False
         End Try
