@@ -108,6 +108,7 @@ Partial Public Class FrmMenuPrincipal
     Private Sub bntCambioDestino_Click(sender As Object, e As EventArgs) Handles bntCambioDestino.Click
         Dim registrosActualizados As Integer = 0
         Dim ok1 As Boolean = False
+        Dim registrosFallidos As Integer = 0
 
         FrmCambioDestino.ShowDialog()
         ' Nothing is updated unless cambioDestinoNP is True after the dialog closes.
@@ -123,20 +124,21 @@ Partial Public Class FrmMenuPrincipal
                         registrosActualizados += 1
                         ok1 = True
                     Else
-                        ok1 = False
+                        registrosFallidos += 1
                     End If
                 End If
 
             Next
 
-            ' ok1 holds the result of the last checked row only. With no checked rows it stays
-            ' False and the error message is shown, while registrosActualizados still counts every
-            ' success.
-            If ok1 Then
+            ' ok1 is True when any checked row was updated, and registrosFallidos counts the rows
+            ' that failed. With no checked rows ok1 stays False and the error message is shown,
+            ' while registrosActualizados still counts every success.
+            If ok1 AndAlso registrosFallidos = 0 Then
                 MessageBoxEx.Show("Se cambiaron " & registrosActualizados & " documentos correctamente", "Guardar", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Filtrar_Cot(2)
             Else
                 MessageBoxEx.Show("Error al guardar", "Guardar", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                If registrosActualizados > 0 Then Filtrar_Cot(2)
             End If
         End If
     End Sub
