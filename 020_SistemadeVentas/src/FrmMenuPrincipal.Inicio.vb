@@ -75,7 +75,7 @@ Partial Public Class FrmMenuPrincipal
     Public Sub ConfigurarRegionalPanama()
         ' Unlike the Chile variant, this always runs. It also sets 24-hour times with empty AM/PM
         ' designators.
-        Dim script As String = "Set-WinUserLanguageList es-PA -Force;Set-Culture es-PA;$RegPath = 'HKCU:\Control Panel\International';Set-ItemProperty -Path $RegPath -Name sShortDate -Value 'dd/MM/yyyy';Set-ItemProperty -Path $RegPath -Name sLongDate -Value 'dddd, dd 'de' MMMM 'de' yyyy';Set-ItemProperty -Path $RegPath -Name sShortTime -Value 'HH:mm';Set-ItemProperty -Path $RegPath -Name sTimeFormat -Value 'HH:mm:ss';Set-ItemProperty -Path $RegPath -Name s1159 -Value '';Set-ItemProperty -Path $RegPath -Name s2359 -Value '';Set-ItemProperty -Path $RegPath -Name sCurrency -Value 'B/.';Set-ItemProperty -Path $RegPath -Name sMonDecimalSep -Value '.';Set-ItemProperty -Path $RegPath -Name sMonGrouping -Value '3;0';Set-ItemProperty -Path $RegPath -Name sMonThousandSep -Value ',';"
+        Dim script As String = "Set-WinUserLanguageList es-PA -Force;Set-Culture es-PA;$RegPath = 'HKCU:\Control Panel\International';Set-ItemProperty -Path $RegPath -Name sShortDate -Value 'dd/MM/yyyy';Set-ItemProperty -Path $RegPath -Name sLongDate -Value 'dddd, dd ''de'' MMMM ''de'' yyyy';Set-ItemProperty -Path $RegPath -Name sShortTime -Value 'HH:mm';Set-ItemProperty -Path $RegPath -Name sTimeFormat -Value 'HH:mm:ss';Set-ItemProperty -Path $RegPath -Name s1159 -Value '';Set-ItemProperty -Path $RegPath -Name s2359 -Value '';Set-ItemProperty -Path $RegPath -Name sCurrency -Value 'B/.';Set-ItemProperty -Path $RegPath -Name sMonDecimalSep -Value '.';Set-ItemProperty -Path $RegPath -Name sMonGrouping -Value '3;0';Set-ItemProperty -Path $RegPath -Name sMonThousandSep -Value ',';"
         EjecutarScriptPowerShell(script)
     End Sub
 
@@ -117,7 +117,7 @@ Partial Public Class FrmMenuPrincipal
             ' Si no puede leer el registro, continuar con la configuración
         End Try
 
-        EjecutarScriptPowerShell("Set-WinUserLanguageList es-CL -Force;Set-Culture es-CL;$RegPath = 'HKCU:\Control Panel\International';Set-ItemProperty -Path $RegPath -Name sShortDate -Value 'dd/MM/yyyy';Set-ItemProperty -Path $RegPath -Name sLongDate -Value 'dddd, dd 'de' MMMM 'de' yyyy';Set-ItemProperty -Path $RegPath -Name sTimeFormat -Value 'HH:mm:ss';Set-ItemProperty -Path $RegPath -Name sCurrency -Value '$';Set-ItemProperty -Path $RegPath -Name sMonDecimalSep -Value ',';Set-ItemProperty -Path $RegPath -Name sMonGrouping -Value '3;0';Set-ItemProperty -Path $RegPath -Name sMonThousandSep -Value '.';")
+        EjecutarScriptPowerShell("Set-WinUserLanguageList es-CL -Force;Set-Culture es-CL;$RegPath = 'HKCU:\Control Panel\International';Set-ItemProperty -Path $RegPath -Name sShortDate -Value 'dd/MM/yyyy';Set-ItemProperty -Path $RegPath -Name sLongDate -Value 'dddd, dd ''de'' MMMM ''de'' yyyy';Set-ItemProperty -Path $RegPath -Name sTimeFormat -Value 'HH:mm:ss';Set-ItemProperty -Path $RegPath -Name sCurrency -Value '$';Set-ItemProperty -Path $RegPath -Name sMonDecimalSep -Value ',';Set-ItemProperty -Path $RegPath -Name sMonGrouping -Value '3;0';Set-ItemProperty -Path $RegPath -Name sMonThousandSep -Value '.';")
     End Sub
 
     Private Sub RevisarEstadoBackGrounWorker3()
@@ -162,6 +162,7 @@ Partial Public Class FrmMenuPrincipal
             myconex.Close()
             Return True
         Catch ex As Exception
+            myconex.Close()
             Return False
         End Try
     End Function
@@ -172,11 +173,12 @@ Partial Public Class FrmMenuPrincipal
     ''' returns an empty string instead.
     ''' </summary>
     Private Function obtenerToken(ByVal idContrato As Integer, ByVal login As String) As String
+        Dim myconex As SqlConnection = Nothing
         Try
             Dim cnx As String = "Data Source=" & mi_Servidor & ";Initial Catalog=PELDAREX;Persist Security Info=False;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=5"
             Dim sql As String = "SELECT token FROM ObusToken WHERE contrato = @idcontrato AND usuario = @idusuario"
 
-            Dim myconex As New SqlConnection(cnx)
+            myconex = New SqlConnection(cnx)
             myconex.Open()
 
             Dim comando As New SqlCommand(sql, myconex)
@@ -193,6 +195,7 @@ Partial Public Class FrmMenuPrincipal
 
             Return token
         Catch ex As Exception
+            If myconex IsNot Nothing Then myconex.Close()
             Return String.Empty
         End Try
     End Function
@@ -538,6 +541,7 @@ Partial Public Class FrmMenuPrincipal
             myconex.Close()
             Return True
         Catch ex As Exception
+            myconex.Close()
             Return False
         End Try
     End Function
@@ -568,6 +572,7 @@ Partial Public Class FrmMenuPrincipal
             myconex.Close()
             Return True
         Catch ex As Exception
+            myconex.Close()
             Return False
         End Try
     End Function
