@@ -121,6 +121,7 @@ Partial Public Class FrmMenuPrincipal
         If IsNumeric(txtDocumRecibNumDoc.Text) Then documento = Convert.ToInt64(txtDocumRecibNumDoc.Text)
 
         Dim dvSeguro As String = txtDocumRecibDv.Text.Replace("'", "''")
+        Dim rutSeguro As String = txtDocumRecibRut.Text.Replace("'", "''")
 
         Dim consulta_sql = String.Format("SELECT C.rut_dv, D.alias_doc, C.tipo_sii, C.numdoc, " & vbCrLf &
                                          "          CONVERT(VARCHAR,C.fecha_emision,103) AS fecha_emision, " & vbCrLf &
@@ -142,7 +143,7 @@ Partial Public Class FrmMenuPrincipal
                                          "            AND (rut_dv = '{5}-{6}' OR '{7}-{8}'='-')" & vbCrLf &
                                          "            AND (C.numdoc = {9} OR {10} = 0)" & vbCrLf &
                                          "        ",
-                                         My.DTE.Estructuras.Empresa.mdlEmpresa.Rut, desdeRango, hastaRango, cmbDocumRecibCodsii.SelectedValue, cmbDocumRecibCodsii.SelectedValue, txtDocumRecibRut.Text, dvSeguro, txtDocumRecibRut.Text, dvSeguro, documento, documento)
+                                         My.DTE.Estructuras.Empresa.mdlEmpresa.Rut, desdeRango, hastaRango, cmbDocumRecibCodsii.SelectedValue, cmbDocumRecibCodsii.SelectedValue, rutSeguro, dvSeguro, rutSeguro, dvSeguro, documento, documento)
 
         Dim estado_acuse As String = If(cmbEstadoAcuse.SelectedValue IsNot Nothing, cmbEstadoAcuse.SelectedValue.ToString(), "")
 
@@ -212,7 +213,7 @@ Partial Public Class FrmMenuPrincipal
             Try
                 Dim consulta = String.Format("SELECT dte_xml, dte_xml_url FROM xmlcompras_{0} " &
                                         "WHERE tipo_sii = {1} AND numdoc = {2} AND rut_dv = '{3}'", rutempresa, codsii, folio, rut.Replace("'", "''"))
-                Dim rdExiste As SqlDataReader = cbd.obtenerDatos(consulta, 180)
+                Using rdExiste As SqlDataReader = cbd.obtenerDatos(consulta, 180)
 
                 If rdExiste IsNot Nothing AndAlso rdExiste.Read Then
 
@@ -249,11 +250,14 @@ Partial Public Class FrmMenuPrincipal
                     ExecuteCommand(String.Format("start iexplore ""{0}""", rutaArchivo))
 
                 End If
+                End Using
 
             Catch ex As Exception
 
                 MsgBox("Estimado usuario el XML no esta disponible en este momento.")
 
+            Finally
+                cbd.Dispose()
             End Try
 
         End If
@@ -364,7 +368,7 @@ Partial Public Class FrmMenuPrincipal
                 Runtime.InteropServices.Marshal.FinalReleaseComObject(excel_sheet)
                 Runtime.InteropServices.Marshal.FinalReleaseComObject(excel_app)
             Catch ex As Exception
-                MsgBox(ex)
+                MsgBox(ex.Message)
             End Try
         End Try
     End Sub
