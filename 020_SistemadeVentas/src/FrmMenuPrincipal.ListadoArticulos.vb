@@ -259,9 +259,10 @@ Partial Public Class FrmMenuPrincipal
                 .DisplayMember = "nombod"
                 .ValueMember = "codbod"
             End With
-            cn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Sub
 
@@ -284,9 +285,10 @@ Partial Public Class FrmMenuPrincipal
                 .DisplayMember = "nomfam"
                 .ValueMember = "codfam"
             End With
-            cn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Sub
 
@@ -344,9 +346,10 @@ Partial Public Class FrmMenuPrincipal
                 .DisplayMember = "nomlis"
                 .ValueMember = "codlis"
             End With
-            cn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Sub
     Private Sub CargaComboCaracteristica()
@@ -366,9 +369,10 @@ Partial Public Class FrmMenuPrincipal
                 .DisplayMember = "descripcion"
                 .ValueMember = "codigo"
             End With
-            cn.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Sub
 
