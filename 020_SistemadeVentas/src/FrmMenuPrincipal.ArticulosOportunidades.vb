@@ -488,6 +488,13 @@ Partial Public Class FrmMenuPrincipal
             Application.DoEvents()
 
             Dim dsListadoOportunidades As DataSet = ListadoOportunidad(filtro)
+            If dsListadoOportunidades Is Nothing Then
+                BtnEliminaOportunidad.Enabled = False
+                btnEstadoOpor.Enabled = False
+                btnActividadOpor.Enabled = False
+                btnCotizaOpor.Enabled = False
+                Exit Sub
+            End If
             If dsListadoOportunidades.Tables.Count > 0 Then
 
                 dgvListaOportunidades.DataSource = dsListadoOportunidades.Tables(0)
