@@ -46,9 +46,10 @@ Partial Public Class FrmMenuPrincipal
                     Info_Msgbox(CStr(HayEliminados) & " Registro Eliminado. " & CStr(HayFallido) & " Fallidos", "Información")
                 ElseIf (HayEliminados = 0 Or HayEliminados > 1) And HayFallido = 1 Then
                     Info_Msgbox(CStr(HayEliminados) & " Registros Eliminados. " & CStr(HayFallido) & " Fallido", "Información")
-                ElseIf (HayFallido = 0 Or HayFallido > 1) And HayEliminados > 0 Then
+                ElseIf HayEliminados > 0 Or HayFallido > 0 Then
                     Info_Msgbox(CStr(HayEliminados) & " Registros Eliminados. " & CStr(HayFallido) & " Fallidos", "Información")
                 End If
+                Filtrar_Oportunidades()
             End If
         Catch ex As Exception
             Alerta_Msgbox(ex.Message, "Alerta")
@@ -219,7 +220,7 @@ Partial Public Class FrmMenuPrincipal
                 Info_Msgbox(CStr(HayModificados) & " Registro Modificado. " & CStr(HayFallido) & " Fallidos", "Información")
             ElseIf (HayModificados = 0 Or HayModificados > 1) And HayFallido = 1 Then
                 Info_Msgbox(CStr(HayModificados) & " Registros Modificados. " & CStr(HayFallido) & " Fallido", "Información")
-            ElseIf (HayFallido = 0 Or HayFallido > 1) And HayModificados > 0 Then
+            ElseIf HayModificados > 0 Or HayFallido > 0 Then
                 Info_Msgbox(CStr(HayModificados) & " Registros Modificados. " & CStr(HayFallido) & " Fallidos", "Información")
             End If
             Filtrar_Actividades()
@@ -299,7 +300,7 @@ Partial Public Class FrmMenuPrincipal
                     Info_Msgbox(CStr(HayEliminados) & " Registro Eliminado. " & CStr(HayFallido) & " Fallidos", "Información")
                 ElseIf (HayEliminados = 0 Or HayEliminados > 1) And HayFallido = 1 Then
                     Info_Msgbox(CStr(HayEliminados) & " Registros Eliminados. " & CStr(HayFallido) & " Fallido", "Información")
-                ElseIf (HayFallido = 0 Or HayFallido > 1) And HayEliminados > 0 Then
+                ElseIf HayEliminados > 0 Or HayFallido > 0 Then
                     Info_Msgbox(CStr(HayEliminados) & " Registros Eliminados. " & CStr(HayFallido) & " Fallidos", "Información")
                 End If
                 Filtrar_Actividades()
@@ -475,14 +476,13 @@ Partial Public Class FrmMenuPrincipal
             dataset = ListadoConvertidas(filtro)
 
             ' ListadoConvertidas returns Nothing when no table comes back or when its Catch runs.
-            ' Reading Tables then raises into this method's Catch, which gives a second alert.
-            If dataset.Tables.Count > 0 Then
+            ' In that case the grid is left empty and no formatting is applied.
+            If dataset IsNot Nothing AndAlso dataset.Tables.Count > 0 Then
                 Me.DgvListaConvertidas.DataSource = dataset.Tables(0)
                 SuperTabControl1.SelectedTab = SuperTabItemConvertidas
 
+                FormatGridConvertidas()
             End If
-
-            FormatGridConvertidas()
 
         Catch ex As Exception
             Alerta_Msgbox(ex.Message, "Alerta")
