@@ -184,7 +184,7 @@ Partial Public Class FrmMenuPrincipal
         datos_lookup = False
         codigodoc = 1
         ayuDoctosCot.ShowDialog()
-        ayuDocumentos.Dispose()
+        ayuDoctosCot.Dispose()
         If datos_lookup = True Then
             txtIdCotización.Text = numerodoc
             If txtIdCotización.Text = "" Then Exit Sub
@@ -252,9 +252,9 @@ Partial Public Class FrmMenuPrincipal
             Dim param As New ParametrosVen(StrCon)
             If param.Leer() Then
                 If param.woocomhabilitar Then
-                    ' The credentials tested here are those held by the form's ParametrosVen. The
-                    ' request itself uses the values just read.
-                    If Me.ParametrosVen.woocom_comsumerkey <> "" And Me.ParametrosVen.woocom_comsumersecret <> "" And Me.ParametrosVen.woocom_dominio <> "" Then
+                    ' The credentials tested here are the values just read, which the request
+                    ' itself also uses.
+                    If param.woocom_comsumerkey <> "" And param.woocom_comsumersecret <> "" And param.woocom_dominio <> "" Then
 
                         Try
                             Dim config As New ExternalClass.Woocommerce.Config(param.woocom_comsumerkey, param.woocom_comsumersecret, param.woocom_dominio)
@@ -416,14 +416,17 @@ Partial Public Class FrmMenuPrincipal
                             ' The pause between polls comes from the parameters and is in
                             ' milliseconds, as Thread.Sleep takes them.
                             System.Threading.Thread.Sleep(param.woocom_delay)
-                            ' The loop stops only when BackgroundWorker3 has a cancellation
+                            ' The loop stops only when this worker has a cancellation
                             ' pending, or when an exception is caught below.
-                            If BackgroundWorker3.CancellationPending Then
+                            If BackgroundWorker5_WooCommerce.CancellationPending Then
                                 Exit While
                             End If
                         Catch ex As Exception
-                            ' Any failure during a pass ends the loop for good. Nothing restarts
-                            ' the worker from here.
+                            ' Any failure during a pass is logged and ends the loop for good.
+                            ' Nothing restarts the worker from here.
+                            Dim ParamLog As String = "al importar pedidos WooCommerce " & ex.Message
+                            Dim Detalles As String = Name + " " + ex.StackTrace.ToString
+                            Log(dirdellog, String.Format("ERROR – ‘{0}’", ParamLog), Detalles, False, MessageBoxIcon.Exclamation, "Alerta", False)
                             Exit While
                         End Try
 
@@ -462,7 +465,7 @@ Partial Public Class FrmMenuPrincipal
 
             tagprincipal(0) = CStr(Rowsel.Cells("id").Value)
             abrirdoc = True
-            Dim newdoc As New FrmOportunidad
+            Dim newdoc As FrmOportunidad
             ' If a FrmOportunidad for the same id is already open, that instance is shown instead
             ' of a new one.
             For i = 0 To Application.OpenForms.Count - 1
@@ -477,6 +480,7 @@ Partial Public Class FrmMenuPrincipal
             newdoc = New FrmOportunidad
             newdoc.Tag = tagprincipal
             newdoc.ShowDialog()
+            newdoc.Dispose()
             ' Only the opportunities list is refreshed afterwards. The converted list is left as
             ' it is.
             If oportunidad Then Filtrar_Oportunidades()
