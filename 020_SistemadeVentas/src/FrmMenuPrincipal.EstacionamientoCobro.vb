@@ -47,6 +47,7 @@ Partial Public Class FrmMenuPrincipal
                     Threading.Thread.Sleep(3000)
                     modoexit = 1
                     Application.Exit()
+                    Exit While
                 End If
 
                 Threading.Thread.Sleep(3000)
@@ -61,7 +62,7 @@ Partial Public Class FrmMenuPrincipal
     ''--------------------------- ESTACIONAMIENTO --------------------------------------
     ''----------------------------------------------------------------------------------
     Private Sub dgvEstacionamiento_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvEstacionamiento.CellClick
-        If dgvEstacionamiento.CurrentRow.Index <> -1 Then
+        If dgvEstacionamiento.CurrentRow IsNot Nothing AndAlso dgvEstacionamiento.CurrentRow.Index <> -1 Then
             If Not IsDBNull(dgvEstacionamiento.CurrentRow.Cells(dgvEstacionamientoSalida.Index).Value) Then
                 BtnCobrarEst.Enabled = False
                 BtnGenerarDeuda.Enabled = False
@@ -170,7 +171,7 @@ Partial Public Class FrmMenuPrincipal
                     Dim fechaEntrada As String = entrada.ToString("yyyyMMdd HH:mm:ss")
                     Dim updateEst As String = $"UPDATE venEstacionamiento SET salida = '{fechaSalida}', usuarioSal = '{usuarioSal}', estadia = {estadia}, monto = 0, numBoleta = 0 WHERE codEstacionamiento = {codestacionamiento}"
                     Dim insertDeuda As String = $"INSERT INTO VenEstacionamientoDeuda (codEstacionamiento, codBar, patente, entrada, salida, usuarioSal, estadia, monto) VALUES ({codestacionamiento}, '{codBarra}', '{patente}', '{fechaEntrada}', '{fechaSalida}', '{usuarioSal}', {estadia}, {monto})"
-                    If Not Cn.EjecutarSQL(updateEst, False, True) OrElse Not Cn.EjecutarSQL(insertDeuda, False, True) Then cant_errores += 1
+                    If Not Cn.EjecutarSQL($"SET XACT_ABORT ON; BEGIN TRAN; {updateEst}; {insertDeuda}; COMMIT TRAN; SET XACT_ABORT OFF;", False, True) Then cant_errores += 1
                 Next
 
                 Cn.Dispose()
@@ -317,6 +318,7 @@ Partial Public Class FrmMenuPrincipal
         Dim params = New List(Of SqlClient.SqlParameter)
         params.Add(New SqlClient.SqlParameter("@rut", My.DTE.Estructuras.Empresa.mdlEmpresa.Rut))
         BD.EjecutaQuery($"EXEC sp_venActualizarEstadosVenDte '{My.DTE.Estructuras.Empresa.mdlEmpresa.Rut.ToString.Replace("'", "''")}'")
+        BD.Dispose()
 
         Filtrar_Documentos()
     End Sub
