@@ -66,7 +66,7 @@ Partial Public Class FrmMenuPrincipal
             strCodArt = "SELECT TOP(1) ISNULL(valorBruto1,0)  FROM venListaDetalleRango WHERE codbus=(SELECT TOP(1) estArticulo FROM venParametros)"
             'Rescata el valor bruto del articulo
             Decimal.TryParse(bdEmpresa.obtenerValor(strCodArt).ToString(), valorBruto1)
-            If IsNothing(valorBruto1) Then
+            If valorBruto1 = 0 Then
                 Info_Msgbox("El articulo no tiene valor bruto asignado", "Salida de patentes")
                 Return False
             End If
