@@ -32,8 +32,8 @@ Partial Public Class FrmMenuPrincipal
     Private Function comprobar_registro() As Boolean
         unRegistro = New Registro(StrCon)
 
-        ' A True result from Leer is what triggers the registration prompt here.
-        If unRegistro.Leer() Then
+        ' A False result from Leer is what triggers the registration prompt here.
+        If Not unRegistro.Leer() Then
             MessageBoxEx.Show("Debe registrar Datos de Empresa", "Alerta", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             FrmRegistro.ShowDialog()
             ' ShowDialog is modal, so this second read runs only after the registration form has
