@@ -146,7 +146,7 @@ Partial Public Class FrmMenuPrincipal
         End If
 
         ' Mostrar el formulario de selección de opciones
-        Dim formulario As New FrmSeleccionRechazo()
+        Using formulario As New FrmSeleccionRechazo()
         ' ShowDialog blocks until the selection form closes, and only OK continues.
         Dim resultadoFormulario As DialogResult = formulario.ShowDialog()
 
@@ -192,6 +192,7 @@ Partial Public Class FrmMenuPrincipal
         dgvDocumRecib.Invalidate()  ' Forzar redibujo
         dgvDocumRecib.Update()  ' Asegurarse de que se actualice la vista
 
+        End Using
     End Sub
 
 End Class
