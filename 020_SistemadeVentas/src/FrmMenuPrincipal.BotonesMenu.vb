@@ -87,9 +87,12 @@ Partial Public Class FrmMenuPrincipal
             ' when there are no policy errors.
             System.Net.ServicePointManager.ServerCertificateValidationCallback = Function(s As Object, certificate As X509Certificate, chain As X509Chain, errores As SslPolicyErrors) errores = SslPolicyErrors.None
 
-            correo.Send(email)
-            correo.Dispose()
-            email.Dispose()
+            Try
+                correo.Send(email)
+            Finally
+                correo.Dispose()
+                email.Dispose()
+            End Try
         Catch ex As Exception
             BackgroundWorkerEnviarLog.ReportProgress(3)
             Exit Sub
@@ -105,11 +108,13 @@ Partial Public Class FrmMenuPrincipal
         Try
             Dim website As System.Net.HttpWebRequest =
             System.Net.HttpWebRequest.Create("http://icanhazip.com/")
-            Dim webresponse As System.Net.HttpWebResponse = website.GetResponse()
-            Dim dataStream As Stream = webresponse.GetResponseStream()
-            Dim reader As New StreamReader(dataStream)
-            Dim responseFromServer As String = reader.ReadToEnd()
-            Return responseFromServer
+            Using webresponse As System.Net.HttpWebResponse = website.GetResponse()
+                Dim dataStream As Stream = webresponse.GetResponseStream()
+                Using reader As New StreamReader(dataStream)
+                    Dim responseFromServer As String = reader.ReadToEnd()
+                    Return responseFromServer
+                End Using
+            End Using
         Catch ex As Exception
             Return ""
         End Try
@@ -226,7 +231,7 @@ Partial Public Class FrmMenuPrincipal
             Dim cont As Integer = 0
             ' FrmDocumentos windows are told apart by their Tag, a String array whose element 0 is
             ' 1 for documents and 2 for dispatch notes. A FrmDocumentos with no Tag makes this
-            ' throw, and the empty Catch then opens nothing.
+            ' throw, and the Catch then reports the error without opening a window.
             For Each frm As Form In Application.OpenForms
                 If frm.Name = "FrmDocumentos" Then
                     arr = frm.Tag
@@ -241,6 +246,7 @@ Partial Public Class FrmMenuPrincipal
                 formX.WindowState = FormWindowState.Normal
 
             Else
+                ReDim arr(3)
                 arr(0) = 1
                 Dim frmD As New FrmDocumentos
                 frmD.Tag = arr
@@ -249,7 +255,7 @@ Partial Public Class FrmMenuPrincipal
                 frmD.NuevoDocumento()
             End If
         Catch ex As Exception
-
+            Alerta_Msgbox(ex.Message, "Alerta")
         End Try
     End Sub
 
@@ -272,6 +278,7 @@ Partial Public Class FrmMenuPrincipal
                     End If
                 End If
             Next
+            ReDim arr(3)
             arr(0) = 2
             If Not IsNothing(formX) Then
                 formX.Show()
@@ -287,7 +294,7 @@ Partial Public Class FrmMenuPrincipal
                 frmD.NuevoDocumento()
             End If
         Catch ex As Exception
-
+            Alerta_Msgbox(ex.Message, "Alerta")
         End Try
     End Sub
 
