@@ -62,6 +62,7 @@ Public Class FrmMenuSoltaRix
         Dim frmSoltarix As New Frm_Soltarix(104, 0, 0, "", "", False, True, 0, "", StrCon, PuertoCom)
 
         Dim result = frmSoltarix.ReturnResponse()
+        frmSoltarix.Dispose()
         If Me.InvokeRequired Then
             ' Invocar en el hilo principal
             Me.Invoke(Sub() ActualizarUI(result))
