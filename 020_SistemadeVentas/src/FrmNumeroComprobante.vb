@@ -47,6 +47,14 @@ Public Class FrmNumeroComprobante
         ' An empty box or Cancel leaves 0 for the caller.
         retornoInteger = 0
         If TxtNumDocto.Text <> "" Then
+            Dim folio As Long
+            If Not Long.TryParse(TxtNumDocto.Text, folio) Then
+                Me.TopMost = False
+                Alerta_Msgbox("Folio no válido", "Alerta")
+                Me.TopMost = True
+                TxtNumDocto.Focus()
+                Exit Sub
+            End If
             'Si existe el Comprobante
             Dim reg As Boolean
             reg = Comprobante.LeerComprobante(Comprobante.tipo, TxtNumDocto.Text, periodo)
@@ -60,7 +68,6 @@ Public Class FrmNumeroComprobante
                 BuscaCorrelativo()
                 TxtNumDocto.Focus()
             Else
-                ' CLng throws on non-numeric text.
                 retornoInteger = CLng(TxtNumDocto.Text)
                 Me.Close()
             End If
