@@ -29,7 +29,7 @@ Public Class FrmNumeroComprobanteDup
     Private Sub CargaComboTiposComprobante()
         Dim oConexion As New ClsConexión
         Dim strSQL As String
-        Dim con As New SqlConnection(StrCon)
+        Using con As New SqlConnection(StrCon)
         con.Open()
         strSQL = "SELECT descripcion,codigo FROM conTipoComprobante ORDER BY codigo"
         Dim cmd As New SqlCommand(strSQL, con)
@@ -52,6 +52,7 @@ Public Class FrmNumeroComprobanteDup
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
+        End Using
 
     End Sub
 
