@@ -59,7 +59,7 @@ Public Class FrmNumeroDocto
     Private Sub BtnAceptar_Click(sender As Object, e As EventArgs) Handles BtnAceptar.Click
         ' Only forward skips are limited. With a proposal of 101 and tolerance 5, typing 107 (a
         ' skip of 6) is rejected and 101 is restored.
-        If parametros.tolerancia > 0 Then
+        If parametros.tolerancia > 0 AndAlso IsNumeric(TxtNumDocto.Text) Then
             If CInt(TxtNumDocto.Text) > CInt(TxtNumDocto.Tag) Then
                 Dim num As Integer = CInt(TxtNumDocto.Text) - CInt(TxtNumDocto.Tag)
                 If num > parametros.tolerancia Then
