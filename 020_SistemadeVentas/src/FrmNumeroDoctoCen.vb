@@ -50,7 +50,16 @@ Public Class FrmNumeroDoctoCen
     Private Sub BtnAceptar_Click(sender As Object, e As EventArgs) Handles BtnAceptar.Click
         ' A number above the proposal is a skip; tolerance 0 allows any skip. Example: proposal
         ' 101, tolerance 5, typed 107 gives difference 6, which is rejected and reset to 101.
-        If TxtNumDocto.Text <> "" AndAlso CInt(TxtNumDocto.Text) > CInt(TxtNumDocto.Tag) Then
+        Dim numDocto As Integer
+        If TxtNumDocto.Text <> "" AndAlso Not Integer.TryParse(TxtNumDocto.Text, numDocto) Then
+            Me.TopMost = False
+            MessageBoxEx.Show("Folio " & TxtNumDocto.Text & " no es válido")
+            TxtNumDocto.Text = TxtNumDocto.Tag
+            Me.TopMost = True
+            Button2.Focus()
+            Exit Sub
+        End If
+        If TxtNumDocto.Text <> "" AndAlso numDocto > CInt(TxtNumDocto.Tag) Then
             If parametros.tolerancia = 0 Then
 
 
