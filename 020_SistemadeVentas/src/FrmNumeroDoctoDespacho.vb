@@ -102,6 +102,8 @@ Partial Public Class FrmNumeroDoctoDespacho
                 TxtNumDocto.Tag = TxtNumDocto.Text
             Else
                 folio = ""
+                TxtNumDocto.Clear()
+                TxtNumDocto.Tag = ""
             End If
         Else
             If unEncabezado.UltimoDocto() Then
@@ -109,6 +111,8 @@ Partial Public Class FrmNumeroDoctoDespacho
                 TxtNumDocto.Tag = TxtNumDocto.Text
             Else
                 folio = ""
+                TxtNumDocto.Clear()
+                TxtNumDocto.Tag = ""
             End If
         End If
 
@@ -116,7 +120,9 @@ Partial Public Class FrmNumeroDoctoDespacho
 
     Private Sub BtnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click
         '-----------------------------------------------------------------Tolerancia---------------------------------------------------------------------------
-        If parametrosven.tolerancia > 0 Then
+        Dim numDocto As Int32
+        Dim numBase As Int32
+        If parametrosven.tolerancia > 0 AndAlso Integer.TryParse(TxtNumDocto.Text, numDocto) AndAlso Integer.TryParse(CStr(TxtNumDocto.Tag), numBase) Then
             If CInt(TxtNumDocto.Text) > CInt(TxtNumDocto.Tag) Then
                 ' If 121 was proposed and tolerancia is 5, then 126 passes and 127 (difference 6)
                 ' is rejected. Numbers below the proposal are not limited here.
