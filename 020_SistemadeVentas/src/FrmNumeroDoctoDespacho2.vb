@@ -59,11 +59,12 @@ Public Class FrmNumeroDoctoDespacho2
 
         ' Only numbers above the proposal are limited; lower ones go straight to the in-use check.
         ' With proposal 1001 and tolerance 5, 1006 passes and 1007 is rejected.
-        If parametrosven.tolerancia > 0 AndAlso TxtNumDocto.Text <> "" Then
+        Dim numeroDocto As Integer
+        If parametrosven.tolerancia > 0 AndAlso TxtNumDocto.Text <> "" AndAlso Integer.TryParse(TxtNumDocto.Text, numeroDocto) Then
 
-            If CInt(TxtNumDocto.Text) > CInt(TxtNumDocto.Tag) Then
+            If numeroDocto > CInt(TxtNumDocto.Tag) Then
 
-                Dim diferencia = CInt(TxtNumDocto.Text) - CInt(TxtNumDocto.Tag)
+                Dim diferencia = numeroDocto - CInt(TxtNumDocto.Tag)
 
                 If diferencia > parametrosven.tolerancia Then
                     ' TopMost is dropped so the message is not hidden behind this dialog.
