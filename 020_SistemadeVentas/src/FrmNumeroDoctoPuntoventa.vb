@@ -37,6 +37,7 @@ Public Class FrmNumeroDoctoPuntoventa
                 TxtNumDocto.Text = unEncabezado.numinv + 1
                 ' The Tag keeps the suggested number as the baseline for the tolerance check.
                 TxtNumDocto.Tag = TxtNumDocto.Text
+                TxtNumDoctoHasta.Text = TxtNumDocto.Text
             Else
                 folio = ""
             End If
@@ -57,6 +58,7 @@ Public Class FrmNumeroDoctoPuntoventa
 
         ' Resetting this lets TextChanged again copy the start number into the end field.
         fincambio = False
+        TxtNumDoctoHasta.Tag = TxtNumDoctoHasta.Text
     End Sub
 
     Private Sub BtnAceptar_Click(sender As Object, e As EventArgs)
@@ -107,6 +109,7 @@ Public Class FrmNumeroDoctoPuntoventa
     Private Sub TxtNumDocto_TextChanged(sender As Object, e As EventArgs) Handles TxtNumDocto.TextChanged
         If fincambio = False Then
             TxtNumDoctoHasta.Text = TxtNumDocto.Text
+            TxtNumDoctoHasta.Tag = TxtNumDoctoHasta.Text
         End If
     End Sub
 
