@@ -16,7 +16,7 @@ Public Class FrmNumeroFactura
 
     Private Sub CargaComboDoctos()
         oConexión.BDD_("ventas")
-        Dim cn As New SqlConnection(StrCon)
+        Using cn As New SqlConnection(StrCon)
         cn.Open()
         Dim sentencia As String
         ' Only types whose codsii is between 30 and 34 inclusive are listed, sorted by name.
@@ -41,6 +41,7 @@ Public Class FrmNumeroFactura
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
+        End Using
     End Sub
 
     Private Sub BuscaCorrelativo()
