@@ -394,6 +394,7 @@ Public Class FrmPosAutoServicio
             End If
 
         Catch ex As Exception
+            Elog("Error al imprimir comprobante: " & ex.Message)
             Return
         Finally
             RemoveHandler pd.PrintPage, AddressOf PrintDocument1_PrintPage
@@ -407,7 +408,9 @@ Public Class FrmPosAutoServicio
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs)
         ' The whole voucher is drawn as one string on a single page. HasMorePages is never set, so
         ' text past the page edge is cut off.
-        e.Graphics.DrawString(printField, New Font("consolas", 7, FontStyle.Regular), New SolidBrush(Color.Black), 1, 9)
+        Using fuente As New Font("consolas", 7, FontStyle.Regular), brocha As New SolidBrush(Color.Black)
+            e.Graphics.DrawString(printField, fuente, brocha, 1, 9)
+        End Using
     End Sub
 
     ''' <summary>
@@ -418,7 +421,7 @@ Public Class FrmPosAutoServicio
     Private Sub GuardarIngresoBoleta(codbus As String, cantidad As Integer, valorBruto As Decimal, codEstacionamiento As String, respuestaCrudaTbk As String)
         Try
             Dim folio As String = ""
-            Dim boleta2 As New FrmIngresoBoleta
+            Using boleta2 As New FrmIngresoBoleta
 
             boleta2.frmVale_Load(boleta2, New EventArgs)
 
@@ -435,6 +438,7 @@ Public Class FrmPosAutoServicio
             Else
                 MsgBox("FrmEstacionamientoSalida(136): Estimado usuario ha ocurrido un error al crear boleta. Por favor, comunique al administrador.")
             End If
+            End Using
         Catch ex As Exception
             Elog("Error al abrir ingreso boleta: " & ex.Message)
         End Try
@@ -448,6 +452,7 @@ Public Class FrmPosAutoServicio
         ' terminar procesos
         ' disparar token
         cancellationTokenSource.Cancel()
+        cancelacionCierre.Cancel()
     End Sub
 
     Private Sub FrmPosAutoServicio_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
@@ -513,6 +518,7 @@ Public Class FrmPosAutoServicio
 
 #Region "Poll_Loop"
     Private pollingFlag As Boolean = False
+    Private cancelacionCierre As New CancellationTokenSource()
 #End Region
 
 #Region "Estados"
@@ -540,7 +546,7 @@ Public Class FrmPosAutoServicio
     ''' </summary>
     Private ResetToquesLogo As New Task(Sub()
                                             Try
-                                                While True
+                                                While Not cancelacionCierre.IsCancellationRequested
                                                     toquesLogo = 0
                                                     Thread.Sleep(5000)
                                                 End While
@@ -556,14 +562,15 @@ Public Class FrmPosAutoServicio
     ''' while a poll is running, and GestionarPago waits on it.
     ''' </summary>
     Private TbkStatus As New Task(Sub()
-                                      While True
+                                      While Not cancelacionCierre.IsCancellationRequested
                                           pollingFlag = False
 
                                           Thread.Sleep(5000)
+                                          Dim tbk As PosTbk = Nothing
                                           Try
                                               If estadoVentana = PosAutoSerEstado.Reposo Then
                                                   pollingFlag = True
-                                                  Dim tbk = New PosTbk(puertoTransbank, TipoEquipoTbk.Verifone, 3000)
+                                                  tbk = New PosTbk(puertoTransbank, TipoEquipoTbk.Verifone, 3000)
                                                   Dim tbkOn = tbk.Poll(3).GetAwaiter.GetResult
                                                   If tbkOn Then
                                                       Me.Invoke(New cambioVista(Sub()
@@ -579,6 +586,9 @@ Public Class FrmPosAutoServicio
                                                   tbk = Nothing
                                               End If
                                           Catch ex As Exception
+                                              Console.WriteLine("Error con tarea estado TBK." & ex.Message)
+                                          Finally
+                                              If tbk IsNot Nothing Then tbk.Dispose()
                                           End Try
                                       End While
 
@@ -607,10 +617,10 @@ Public Class FrmPosAutoServicio
             ManejadorVistas(panelOperacionTbk)
             ' By now ManejadorVistas has moved the state out of Reposo, so TbkStatus starts no new
             ' poll. This only waits out a poll already in progress on the terminal port. Until the
-            ' first Await this Async Sub runs on the UI thread, so the screen does not respond
-            ' while it sleeps.
+            ' first Await this Async Sub runs on the UI thread; the wait yields, so the screen
+            ' keeps responding while it waits.
             While pollingFlag
-                Thread.Sleep(3000)
+                Await Task.Delay(3000)
             End While
             tbkAutoServicio = New ClsVentaTbkAutoServicio(puertoTransbank, timeOutTransbank, panelDetallePago1.MontoTotal, panelOperacionTbk.lblMensaje)
 
@@ -651,6 +661,7 @@ Public Class FrmPosAutoServicio
             ImprimirDirecto()
 
         Catch ex As Exception
+            Elog("Error en operación de cobro: " & ex.Message)
 
         Finally
             ' 5.- segurece eliminar op cobro tbk
