@@ -41,6 +41,7 @@ Public Class FrmPtbk
     Dim logstrenvio, logstr As String
     Dim dicdatos As New Dictionary(Of String, String)
     Dim procesocompleto As Boolean
+    Dim recibido As String = ""
 
     ''' <summary>
     ''' Indica si el aviso de error de timeout se ver / no se ver (Por defecto se ve).
@@ -331,7 +332,11 @@ Public Class FrmPtbk
         Thread.Sleep(100)
         Dim sp As SerialPort = CType(sender, SerialPort)
         If sp.IsOpen Then
-            Dim mensaje As String = sp.ReadExisting()
+            recibido &= sp.ReadExisting()
+            ' A frame that has its STX but not yet its ETX waits for the next read.
+            If recibido.Contains(Chr(2)) AndAlso Not recibido.Contains(Chr(3)) Then Exit Sub
+            Dim mensaje As String = recibido
+            recibido = ""
 
             Select Case mensaje
                 Case Chr(6)
@@ -377,9 +382,9 @@ Public Class FrmPtbk
                 If Not IsNothing(reeplazado) Then
                     If reeplazado.Length > 3 Then
                         Dim datosrecibidos() As String = reeplazado.Split("|"c)
-                        ' The first field is compared as received; a leading ACK is removed from
-                        ' it only in the branch below.
-                        If datosrecibidos(0).Trim = "0900" Then
+                        ' The first field is compared without a leading ACK; the branch below also
+                        ' removes it before reading the code.
+                        If datosrecibidos(0).Replace(Chr(6), "").Trim = "0900" Then
                             intermedio = datosrecibidos(1).Trim
                             BackgroundWorker1.ReportProgress(8)
                             Log(dirdellog, String.Format("MENSAJES INTERMEDIOS – ‘{0}’", mensaje), String.Empty, False, MessageBoxIcon.Information, "Cuadro de Mensaje")
@@ -511,9 +516,15 @@ Public Class FrmPtbk
             mydata(i) = System.Text.Encoding.ASCII.GetBytes(COMMANDO.Substring(i, 1))(0)
         Next
 
-        ' Reopens the port if it was closed, for example after a failed start; if Open throws
-        ' here, the caller gets the exception.
-        If Not SerialPort1.IsOpen Then SerialPort1.Open()
+        ' Reopens the port if it was closed, for example after a failed start; if Open fails
+        ' here, the error is logged and nothing is written.
+        If Not SerialPort1.IsOpen Then
+            Try
+                SerialPort1.Open()
+            Catch ex As Exception
+                Log(dirdellog, String.Format("Error – ‘{0}’", NameOf(EnviarDatos)) & ex.Message, ex.StackTrace, False, MessageBoxIcon.Exclamation, "Error")
+            End Try
+        End If
         If SerialPort1.IsOpen Then
             SerialPort1.Write(mydata, 0, mydata.Length)
             Log(dirdellog, String.Format("ENVIO – ‘{0}’", CStr(COMMANDO)), String.Empty, False, MessageBoxIcon.Information, "Cuadro de Mensaje")
@@ -772,7 +783,7 @@ Public Class FrmPtbk
                         Label3.Text = dicmensajes(CInt(intermedio))
                 End Select
             End If
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", dicmensajes(CInt(intermedio))), String.Empty, False, MessageBoxIcon.Information, "Cuadro de Mensaje")
+            If dicmensajes.ContainsKey(CInt(intermedio)) Then Log(dirdellog, String.Format("ERROR – ‘{0}’", dicmensajes(CInt(intermedio))), String.Empty, False, MessageBoxIcon.Information, "Cuadro de Mensaje")
 
 
         End If
