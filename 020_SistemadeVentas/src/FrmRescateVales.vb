@@ -26,7 +26,7 @@ Public Class FrmRescateVales
     Dim numvale As Long
     ''' <summary>
     ''' Holds the two-character scale id as a string. It and xmlname are set just before GuardarNP
-    ''' and read inside it; BackgroundWorker2 also assigns idbalanza.
+    ''' and read inside it.
     ''' </summary>
     Dim idbalanza
     Private Ini As CIniClass
@@ -220,9 +220,9 @@ Public Class FrmRescateVales
     End Function
 
     ''' <summary>
-    ''' Saves one voucher as a sales order under the shared folio lock. Returns True only when the
-    ''' voucher record is stored at the end; any other outcome returns False and the caller keeps
-    ''' the file.
+    ''' Saves one voucher as a sales order under the shared folio lock. Returns True when the
+    ''' voucher record is stored at the end or was already recorded; any other outcome returns
+    ''' False and the caller keeps the file.
     ''' </summary>
     Private Function GuardarNP(ds As DataSet, archivoxml As String) As Boolean
         Try
@@ -238,7 +238,7 @@ Public Class FrmRescateVales
             Dim vale As Long
             Dim codigob As String
 
-            Dim numvale As Long = CType(dr("NroVale"), Long)
+            numvale = CType(dr("NroVale"), Long)
             Dim fecha As String = CStr(dr("FechayHora"))
             Dim dd = fecha.Substring(0, 2)
             Dim mm = fecha.Substring(2, 2)
@@ -258,11 +258,10 @@ Public Class FrmRescateVales
 
             Dim numvaleci As Long = numvale
             ' A voucher already recorded for this number, date, local and scale is logged with
-            ' code 4 and not saved again. Its file is not deleted, because the caller deletes only
-            ' on True.
+            ' code 4 and not saved again. True is returned so the caller deletes its file.
             If Pedidos.LeeVale(numvale, dfecnp, CInt(mi_Local), idbalanza) Then
                 AgregaLog(4, numvaleci, "   FECHA :" & dfecnp.ToString & "   LOCAL :" & mi_Local & "    ID BALANZA :" & idbalanza)
-                Return False
+                Return True
             End If
 
             dt = ds.Tables(1)
@@ -407,7 +406,7 @@ Public Class FrmRescateVales
             ' abandon the voucher, and a failure with pkregistro False ends the retries at once.
             Dim ok As Boolean = False
             Dim intentos As Integer = 0
-            Dim GoodIva As Boolean = True
+            Dim GoodIva As Boolean = False
             While Not ok
                 If Pedidos.UltimoDocto Then
                     folionp = (CDbl(Pedidos.numdoc) + 1).ToString
@@ -448,6 +447,7 @@ Public Class FrmRescateVales
                             Dim codplu As String = CStr(FilaVale("CodigoPLU"))
                             codplu = CInt(codplu)
                             Dim res As Boolean = unarticulo.LeerBus(codplu, 0)
+                            If Not res Then Continue For
                             Pedidos.nomart = unarticulo.nomart
                             Pedidos.numlin = FilaVale("NroItem")
                             Pedidos.cod_articulo = unarticulo.codbus
@@ -515,7 +515,7 @@ Public Class FrmRescateVales
                 ' the check digit is then taken over the first 12 only.
                 Dim codigobarra As String = idbalanza & numvale.ToString.PadLeft(4, "0"c) & total.ToString.PadLeft(6, "0"c)
                 codigobarra &= ChecksumEAN13(codigobarra)
-                ' Only a stored voucher row makes GuardarNP return True, and that is what lets the
+                ' A stored voucher row makes GuardarNP return True, and that is what lets the
                 ' caller delete the XML file.
                 If Pedidos.Grabar_vALE(numvale, dfecnp, idbalanza, xmlname, CInt(mi_Local), codigobarra) Then
                     vale = numvale
@@ -554,6 +554,10 @@ Public Class FrmRescateVales
     ''' </summary>
     Private Sub AgregaLog(coderror As Integer, vale As Long, textoerror As String)
         Try
+            If DgvErrores.InvokeRequired Then
+                DgvErrores.BeginInvoke(New Action(Sub() AgregaLog(coderror, vale, textoerror)))
+                Return
+            End If
             Select Case coderror
                 Case 1
                     DgvErrores.Rows.Add(Now.ToString, vale, "CANTIDAD EN CERO", coderror)
@@ -631,9 +635,8 @@ Public Class FrmRescateVales
                             Dim partes As String() = line.Split(";"c)
                             If partes.Length > 0 Then
                                 Dim patharchivocomando As String = partes(0)
-                                ' A line without ";" throws here. The Catch at the end of the loop
-                                ' logs it with code 5, and the scan is retried after 500 ms.
-                                Dim unip As String = partes(1)
+                                ' A line without ";" leaves unip empty.
+                                Dim unip As String = If(partes.Length > 1, partes(1), "")
                                 Dim subpartes As String() = patharchivocomando.Split("."c)
                                 If subpartes.Length = 4 Then
                                     contador += 1
@@ -791,7 +794,7 @@ Public Class FrmRescateVales
     ''' </summary>
     Private Sub GeneraGrid()
         If Me.Visible Then
-            Dim conexion As New SqlConnection(StrCon)
+            Using conexion As New SqlConnection(StrCon)
 
             conexion.Open()
             Dim SqlConsultaPro As String = ""
@@ -804,6 +807,7 @@ Public Class FrmRescateVales
             For Each Fila As DataRow In ds_Pro.Tables(0).Rows
                 DataGridViewX1.Rows.Add(Fila("vale"), Fila("np"), Fila("dtvale"), Fila("fecing"), Fila("codigobarras"))
             Next
+            End Using
         End If
 
     End Sub
@@ -991,7 +995,7 @@ Public Class FrmRescateVales
                         ' Fecha is read with the day at characters 2-3, the month at 4-5 and the
                         ' two-digit year at 6-7.
                         Dim dfecha As Date = DateSerial(sfecha.Substring(6, 2), sfecha.Substring(4, 2), sfecha.Substring(2, 2))
-                        idbalanza = CStr(dra("Barras").ToString).Substring(0, 2)
+                        Dim idbalanza As String = CStr(dra("Barras").ToString).Substring(0, 2)
                         Dim numvale = dra("NVale").ToString.PadLeft(4, "0"c)
                         ' The file name is the first two characters of Barras plus the voucher
                         ' number padded to 4 digits. BackgroundWorker1 takes the scale id back
@@ -1020,7 +1024,7 @@ Public Class FrmRescateVales
                             Dim filadv As DataRow
                             filadv = dellevale.NewRow
                             filadv("NroVale") = dra("NVale")
-                            filadv("CodigoVendedor") = dra("NVale")
+                            filadv("CodigoVendedor") = dra("Vendedor")
                             Dim dia As String = dfecha.Date.Day.ToString.PadLeft(2, "0"c)
                             Dim mes As String = dfecha.Date.Month.ToString.PadLeft(2, "0"c)
                             Dim ano As String = dfecha.Date.Year.ToString.Substring(2, 2)
@@ -1176,20 +1180,24 @@ Public Class FrmRescateVales
 
     Private Sub EjecutaProcedimiento(procedimiento As String, ParamArray valores() As Object)
         Try
-            Dim nombres As New List(Of String)
-            Using cn As New SqlConnection(StrCon)
-                Dim cmd As New SqlCommand("", cn)
-                For i As Integer = 0 To valores.Length - 1
-                    nombres.Add("@p" & i)
-                    cmd.Parameters.AddWithValue("@p" & i, Convert.ToString(valores(i)))
-                Next
-                cmd.CommandText = "EXEC " & procedimiento & " " & String.Join(",", nombres)
-                cn.Open()
-                cmd.ExecuteNonQuery()
-            End Using
+            EjecutaInsercion(procedimiento, valores)
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    Private Sub EjecutaInsercion(procedimiento As String, ParamArray valores() As Object)
+        Dim nombres As New List(Of String)
+        Using cn As New SqlConnection(StrCon)
+            Dim cmd As New SqlCommand("", cn)
+            For i As Integer = 0 To valores.Length - 1
+                nombres.Add("@p" & i)
+                cmd.Parameters.AddWithValue("@p" & i, Convert.ToString(valores(i)))
+            Next
+            cmd.CommandText = "EXEC " & procedimiento & " " & String.Join(",", nombres)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
     End Sub
 
     ''' <summary>
@@ -1286,7 +1294,7 @@ Public Class FrmRescateVales
                     If fila("ping") And Not fila("leyendo") And Not fila("enviandoE") And fila("idprocesoE") = 0 And Not fila("enviandoD") And fila("idprocesoD") = 0 Then
                         Dim idproceso As Integer = enviaComando(CStr(fila("ip")), "RDF 51")
                         fila("idprocesoE") = idproceso
-                        fila("enviandoE") = True
+                        fila("enviandoE") = idproceso <> 0
                     End If
                 Next
 
@@ -1338,7 +1346,7 @@ Public Class FrmRescateVales
                                     ' top bit set comes back negative. A .52.DAT line must be at
                                     ' least 349 characters long and a .51.DAT line at least 728.
                                     If archivoDat.FullName.Contains(String.Format("{0}", fila("ip"))) And archivoDat.FullName.Contains(".52.DAT") Then
-                                        EjecutaProcedimiento("sp_pvtValesTwsEncabezadoInserta",
+                                        EjecutaInsercion("sp_pvtValesTwsEncabezadoInserta",
                                                              archivoDat.Name,
                                                              linea.Substring(336, 13),
                                                              linea.Substring(4, 4),
@@ -1370,7 +1378,7 @@ Public Class FrmRescateVales
                                         Else
                                             marca = "1"
                                         End If
-                                        EjecutaProcedimiento("sp_pvtValesTwsDetalleInserta",
+                                        EjecutaInsercion("sp_pvtValesTwsDetalleInserta",
                                                              archivoDat.Name,
                                                              "",
                                                              linea.Substring(0, 4),
