@@ -1,6 +1,7 @@
 /*
  * Stand-in for the Windows API calls that 020 declares and Mono lacks (kernel32 profile strings,
- * imagehlp MakeSureDirectoryPathExists, user32 ShowWindow/ShowWindowAsync, winspool raw printing).
+ * imagehlp MakeSureDirectoryPathExists, user32 ShowWindow/ShowWindowAsync/DestroyIcon, winspool raw
+ * printing).
  * The program's App.config maps those DLL names here with Mono dllmap entries.
  * Paths arrive in Windows form: backslashes become slashes and a drive letter is dropped, as
  * MONO_IOMAP=all does for the managed side. A printer is a device: a raw print job is appended to
@@ -265,6 +266,12 @@ int ShowWindow(void *hwnd, int cmd)
 int ShowWindowAsync(void *hwnd, int cmd)
 {
     return ShowWindow(hwnd, cmd);
+}
+
+/* Mono's Bitmap.GetHicon gives a libgdiplus image, not a Windows icon; it is left alone. */
+int DestroyIcon(void *icon)
+{
+    return icon != NULL;
 }
 
 /* winspool: the W functions take UTF-16 strings. */
