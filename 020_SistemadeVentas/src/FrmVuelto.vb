@@ -12,9 +12,15 @@ Public Class FrmVuelto
             Task.Run(New Action(Sub()
                                     Threading.Thread.Sleep(5000)
                                     If cerrado = False Then
-                                        Invoke(New Action(Sub()
-                                                              Close()
-                                                          End Sub))
+                                        Try
+                                            Invoke(New Action(Sub()
+                                                                  If cerrado = False Then
+                                                                      Close()
+                                                                  End If
+                                                              End Sub))
+                                        Catch ex As ObjectDisposedException
+                                        Catch ex As InvalidOperationException
+                                        End Try
                                     End If
                                 End Sub))
 
