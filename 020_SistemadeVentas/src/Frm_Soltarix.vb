@@ -367,8 +367,8 @@ Public Class Frm_Soltarix
         End Select
     End Sub
 
-    Private Sub SoltarixForm_Closed(sender As Object, e As FormClosedEventArgs)
-        Invoke(Sub()
+    Private Sub SoltarixForm_Closed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim cleanup As Action = Sub()
                    Try
                        Try
                            If serialPort IsNot Nothing Then
@@ -390,7 +390,8 @@ Public Class Frm_Soltarix
                        End Try
                    Catch ex As Exception
                    End Try
-               End Sub)
+               End Sub
+        cleanup()
     End Sub
 
     ''' <summary>
@@ -662,12 +663,12 @@ Public Class Frm_Soltarix
                             response.Item2 = lastVoucherResponse.SaleType.ToString
                             response.Item3 = lastVoucherResponse.CardType
                             response.Item4 = lastVoucherResponse.ResponseMessage
-                            SendMessages(17)
+                            SendMessages(14)
 
                             Closed = True
 
                         Else
-                            SendMessages(18)
+                            SendMessages(15)
 
                             Closed = True
                         End If
@@ -681,7 +682,7 @@ Public Class Frm_Soltarix
                             voucherType = "Anulación de Venta"
 
                             voucher = refundResponse.OperationId.ToString
-                            SendMessages(53)
+                            SendMessages(17)
 
                             response.Item1 = refundResponse.OperationId.ToString
                             response.Item2 = refundResponse.FunctionCode.ToString
@@ -690,7 +691,7 @@ Public Class Frm_Soltarix
 
                             Closed = True
                         Else
-                            SendMessages(54)
+                            SendMessages(18)
 
                             Closed = True
                         End If
