@@ -99,11 +99,12 @@ Public Class KlapConf
                 _isondatabase = False
                 retorno = False
             End If
-            rs.Close()
-            _bd.CerrarBD()
 		Catch ex As Exception
             MsgBox("Error al leer configuración de Klap: " & ex.Message, MsgBoxStyle.Exclamation, "Error")
             retorno = False
+		Finally
+            If rs IsNot Nothing Then rs.Close()
+            _bd.CerrarBD()
 		End Try
 
 		Return retorno
@@ -125,6 +126,7 @@ Public Class KlapConf
                 sSQL &= "       ,origen = " & _origen
                 sSQL &= "       ,supplierKey = '" & _supplierKey.Replace("'", "''") & "'"
                 sSQL &= "       ,idTerminal = '" & Replace(_idTerminal, "'", "''") & "'"
+                sSQL &= " WHERE  idTerminal = '" & Replace(_idTerminal, "'", "''") & "'"
 
             Else
                 sSQL = " INSERT INTO priKlapConf (token, origen, idTerminal, supplierKey) "
