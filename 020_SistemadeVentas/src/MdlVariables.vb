@@ -372,7 +372,7 @@ Module MdlVariables
         If MostrarMsgBox Then
             ' Processes pending window messages before the modal box blocks the UI thread.
             Application.DoEvents()
-            MessageBoxEx.Show(sMsg, titulo, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBoxEx.Show(sMsg, titulo, MessageBoxButtons.OK, TipoDeMsgBox)
         End If
 
 
@@ -854,13 +854,14 @@ Module MdlVariables
         Fecha_Server = CDate(Date.Now().ToString())
         Try
             Dim Fecha As Date
-            Dim conn As New SqlClient.SqlConnection(StrCon)
+            Using conn As New SqlClient.SqlConnection(StrCon)
             conn.Open()
             Dim cmd As New SqlClient.SqlCommand("Select GetDate()", conn)
             Fecha = cmd.ExecuteScalar()
             Fecha_Server = Fecha
             FechaSrv = Fecha
             conn.Close()
+            End Using
         Catch e As Exception
         End Try
     End Function
@@ -970,6 +971,9 @@ Module MdlVariables
         Dim p As New Process
         p.StartInfo = ps
         p.Start()
+        p.BeginOutputReadLine()
+        AddHandler p.Exited, Sub(sender, e) p.Dispose()
+        p.EnableRaisingEvents = True
     End Sub
 
     Public Sub Elog(ByVal log As String)
@@ -992,7 +996,7 @@ Module MdlVariables
         Dim fpatente As String = ""
         If IsNothing(patente) Then
             fpatente = ""
-        ElseIf (patente.Length > 6) Then
+        ElseIf (patente.Trim().Length > 6) Then
             fpatente = patente.Trim().Substring(0, 6).ToUpper()
         ElseIf patente.Trim().Length < 6 Then
             fpatente = ""
@@ -1477,6 +1481,7 @@ Module MdlVariables
             Dim estado As String
             consulta = "SELECT estado_sii FROM venDTE WHERE codsii = @codsii AND numinv = @numinv"
             conn = New SqlClient.SqlConnection(StrCon)
+            Using conn
             Dim cmd2 = New SqlClient.SqlCommand(consulta, conn)
             conn.Close()
             conn.Open()
@@ -1490,6 +1495,7 @@ Module MdlVariables
 
 
             conn.Close()
+            End Using
 
             Return estado
 
