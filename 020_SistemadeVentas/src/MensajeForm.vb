@@ -69,7 +69,7 @@ Public Class MensajeForm
             Console.Beep(2000, 100)
         Catch ex As Exception
             Log(dirdellog, $"Error – ‘{"Reingrese codigo"}’", ex.StackTrace, True, MessageBoxIcon.Exclamation, "Alerta", False)
-            Close()
+            BeginInvoke(New MethodInvoker(AddressOf Close))
         End Try
     End Sub
 End Class
