@@ -551,8 +551,8 @@ Public Class ParamPuntoVenta
 
     ''' <summary>
     ''' True when the branch already has a payment with this operation id for another document. A
-    ''' row counts only when both tipdoc and numdoc differ. For example, with CODSII 33 and NUMDOC
-    ''' 100, a row with tipdoc 39 and numdoc 100 is not counted.
+    ''' row counts when tipdoc or numdoc differs. For example, with CODSII 33 and NUMDOC
+    ''' 100, a row with tipdoc 39 and numdoc 100 is counted.
     ''' </summary>
     Public Function IdOperacionEnUso(ByVal CODSII As Integer, ByVal NUMDOC As Long,
                                      ByVal Sucursal As Integer,
@@ -562,8 +562,8 @@ Public Class ParamPuntoVenta
 
         Dim strSQL As String = "SELECT top 1 tipdoc,numdoc FROM [pvtPagos] WHERE sucursal = '" & Sucursal & "'"
         strSQL &= " AND idoperacion=" & idoperacion
-        strSQL &= " AND tipdoc <>" & (CODSII)
-        strSQL &= " AND numdoc <>" & (NUMDOC)
+        strSQL &= " AND NOT (tipdoc =" & (CODSII)
+        strSQL &= " AND numdoc =" & (NUMDOC) & ")"
 
         Dim rsopr As SqlDataReader = _bd.obtenerDatos(strSQL,180)
         If rsopr.Read() Then
