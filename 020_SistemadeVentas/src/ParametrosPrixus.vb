@@ -168,7 +168,7 @@ Public Class ParametrosPrixus
             fecha_server = DateTime.Now
             Return fecha_server
         End Try
-        fecha_server = DateTime.Now
+        If fecha_server = "" Then fecha_server = DateTime.Now
         Return fecha_server
     End Function
     Function Grabar() As Boolean
