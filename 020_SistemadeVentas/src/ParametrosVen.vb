@@ -1392,7 +1392,7 @@ Public Class ParametrosVen
             strSql = strSql & "       ,venderbajocostomargen"
             strSql = strSql & "       ,posItem"
             strSql = strSql & "       ,articulorestringido"
-            strSql = strSql & "       ,_mensaje_restringido"
+            strSql = strSql & "       ,mensaje_restringido"
             strSql = strSql & "       ,permitirDecimales"
             strSql = strSql & "       ,bloqueo_emision_pago_electronico"
             strSql = strSql & "       ,mostrar_costos_ventas"
@@ -1539,6 +1539,7 @@ Public Class ParametrosVen
             strSql = strSql & "         ," & _actualizaPrecioAuto
             strSql = strSql & "         ," & _grabarCotExedeCredito
             strSql = strSql & "         ," & _permiteCorrMonto
+            strSql = strSql & "         ,DEFAULT"
             strSql = strSql & "         ," & _obtenerChilePYMES
             strSql = strSql & " )"
         End If
@@ -1763,7 +1764,7 @@ Public Class ParametrosVen
             fecha_server = DateTime.Now
             Return fecha_server
         End Try
-        fecha_server = DateTime.Now
+        If fecha_server = "" Then fecha_server = DateTime.Now
         Return fecha_server
     End Function
     Public Function Leer_Periodo() As Boolean
@@ -1772,6 +1773,10 @@ Public Class ParametrosVen
         Dim strSql As String
         strSql = " SELECT * FROM VenPeriodos WHERE año = " & _año
         reader = _bd.obtenerDatos(strSql, 180)
+        If reader Is Nothing Then
+            _bd.CerrarBD()
+            Return False
+        End If
 
         If reader.Read Then
             If Not IsDBNull(reader("mes01")) Then _mes01 = reader("mes01")
@@ -1855,9 +1860,9 @@ Public Class ParametrosVen
             strSql = strSql & ",          '" & DateAndTime.Now.ToShortDateString & "'"
             strSql = strSql & " )"
         End If
-        _bd.EjecutarSQL(strSql, False, True)
-        _isondatabase = True
-        Return True
+        Dim resp As Boolean = _bd.EjecutarSQL(strSql, False, True)
+        If resp Then _isondatabase = True
+        Return resp
     End Function
     Public Function ValidarColumna(reader As Common.DbDataReader, nombreColumna As String) As Boolean
         reader.GetSchemaTable().DefaultView.RowFilter = "ColumnName= '" & nombreColumna & "'"
