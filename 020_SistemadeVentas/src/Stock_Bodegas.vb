@@ -110,6 +110,8 @@ Public Class Stock_Bodegas
             Catch ex As Exception
                 ' The SQL text is logged with the error message.
                 Log(dirdellog, String.Format("Error – ‘{0}’", Me.Name & " " & ex.Message), sql, True, MessageBoxIcon.Exclamation, "Error Grilla")
+            Finally
+                cn.Dispose()
             End Try
 
         Else
