@@ -306,7 +306,7 @@ Public Class SubFamilias
             NotificarSync("delete")
             Borrar = True
         End If
-        _isondatabase = True
+        _isondatabase = False
 
     End Function
 
@@ -322,6 +322,7 @@ Public Class SubFamilias
         If Not String.IsNullOrEmpty(_codfam) Then
 
             strSQL = strSQL & " WHERE codsub = '" & TextoSQL(_codsub) & "'"
+            strSQL = strSQL & " AND codfam = '" & TextoSQL(_codfam) & "'"
 
         Else
             strSQL = strSQL & " WHERE nomsub = '" & TextoSQL(_nomsub) & "'"
