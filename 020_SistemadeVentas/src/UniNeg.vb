@@ -162,7 +162,7 @@ Public Class UniNeg
 
         End If
 
-        _isondatabase = True
+        _isondatabase = False
 
     End Function
 
