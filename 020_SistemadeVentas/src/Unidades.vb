@@ -152,6 +152,8 @@ Public Class Unidades
             End With
         Catch ex As Exception
             Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Source), ex.StackTrace.ToString, True, MessageBoxIcon.Warning, "Alerta", False)
+        Finally
+            conex.Dispose()
         End Try
     End Function
 
@@ -212,7 +214,7 @@ Public Class Unidades
             deleted = True
         End If
 
-        Me._isondatabase = True
+        Me._isondatabase = False
         Return deleted
     End Function
 
