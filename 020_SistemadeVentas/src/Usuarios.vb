@@ -2239,6 +2239,7 @@ Public Class Usuarios
 
         rs = _bd.obtenerDatos(strSql, 180)
 
+        Try
         If rs.Read Then
             _nomusu = CStr(rs("nombre"))
             _cargo = CStr(rs("cargo"))
@@ -2254,8 +2255,10 @@ Public Class Usuarios
             Leer = False
         End If
 
-        rs.Close()
-        _bd.CerrarBD()
+        Finally
+            rs.Close()
+            _bd.CerrarBD()
+        End Try
     End Function
 
     Function Leer_Perfil() As Boolean
@@ -2776,11 +2779,9 @@ Public Class Usuarios
 
         End If
 
-        _bd.EjecutarSQL(strSql, False, True)
+        Grabar = _bd.EjecutarSQL(strSql, False, True)
 
-        _isondatabase = True
-
-        Grabar = True
+        If Grabar Then _isondatabase = True
 
     End Function
 
@@ -3408,7 +3409,7 @@ Public Class Usuarios
             _bd.EjecutarSQL(strSql, False, True)
             Borrar = True
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
 
     Function Borrar_Perfil() As Boolean
@@ -3420,7 +3421,7 @@ Public Class Usuarios
         _bd.EjecutarSQL(strSql, False, True)
         Borrar_Perfil = True
 
-        _isondatabase = True
+        _isondatabase = False
     End Function
 
     Public Function Leer_ParamUsuario() As Boolean
@@ -3442,7 +3443,6 @@ Public Class Usuarios
             Leer_ParamUsuario = True
         Else
             _codven = 0
-            _isondatabase = False
             Leer_ParamUsuario = False
         End If
         rs.Close()
@@ -3457,7 +3457,7 @@ Public Class Usuarios
 
         strSql = " SELECT COALESCE(MIN(PRI.perfilVen),0) as codigo,COALESCE(MIN(PER.Nivel),0) AS nivel FROM  " &
               "          PRIXUS.dbo.Usuarios AS PRI INNER JOIN"
-        strSql = strSql & "              venPerfiles AS PER ON PRI.perfilVen = PER.Codigo WHERE LOGIN='" & EscaparTexto(login_id) & "'"
+        strSql = strSql & "              venPerfiles AS PER ON PRI.perfilVen = PER.Codigo WHERE LOGIN='" & EscaparTexto(login_id) & "' HAVING COUNT(*) > 0"
 
         rs = _bd.obtenerDatos(strSql, 180)
         If rs.Read Then
@@ -3491,7 +3491,6 @@ Public Class Usuarios
         If rs.Read Then
             Leer_Hijo = True
         Else
-            _isondatabase = False
             Leer_Hijo = False
         End If
         rs.Close()
