@@ -66,7 +66,6 @@ Public Class Zona
             strsql = strsql & " VALUES (" & _id & ", '" & _nombre.Replace("'", "''") & "', " & _activo & ")"
         End If
         If _bd.EjecutarSQL(strsql, False, True) = False Then
-            _isondatabase = False
             Grabar = False
         Else
             _isondatabase = True
@@ -78,9 +77,8 @@ Public Class Zona
         If _isondatabase = True Then
             strsql = " DELETE RestZonas "
             strsql = strsql & " WHERE  id = " & _id
-            _bd.EjecutarSQL(strsql, False, True)
-            Borrar = True
+            Borrar = _bd.EjecutarSQL(strsql, False, True)
         End If
-        _isondatabase = True
+        _isondatabase = _isondatabase AndAlso Not Borrar
     End Function
 End Class
