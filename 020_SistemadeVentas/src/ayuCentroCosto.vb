@@ -75,7 +75,7 @@ Public Class ayuCentroCosto
 
     Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim fila As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim Valor As Integer = dgvAyuda.CurrentCell.ColumnIndex
+        Dim Valor As Integer = If(dgvAyuda.CurrentCell Is Nothing, CInt(Val(colum)), dgvAyuda.CurrentCell.ColumnIndex)
 
         Select Case e.KeyChar
             ' Any printable ASCII key opens the search box with that key already typed.
@@ -135,6 +135,7 @@ Public Class ayuCentroCosto
             Dim dsCDB As New DataSet
             dCDB.Fill(dsCDB)
             dgvAyuda.DataSource = dsCDB.Tables(0)
+            FormatGrid()
             Pn_Buscar.Visible = False
             ' Focus goes back to the grid so the next key can open another search or pick a row.
             dgvAyuda.Focus()
@@ -154,7 +155,7 @@ Public Class ayuCentroCosto
     End Sub
 
     Private Sub dgvAyuda_KeyDown(sender As Object, e As KeyEventArgs) Handles dgvAyuda.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso dgvAyuda.CurrentRow IsNot Nothing Then
             Dim fila As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
             MdlVariables.codigocen = fila.Cells(0).Value
             Me.Close()
