@@ -143,7 +143,7 @@ Public Class ayuClientes
                         SQLString += " ORDER BY rutcte"
 
 
-                    Case 3 'Buscar por el NOMBRE
+                    Case Else 'Buscar por el NOMBRE
                         SQLString = "SELECT RTRIM(CONVERT(char, rutcte)) + '-' + RTRIM(CONVERT(char, digcte)) as RUT,"
                         SQLString += " rutcte,digcte, nomcte, status"
                         SQLString += " FROM conCtacte"
@@ -185,6 +185,8 @@ Public Class ayuClientes
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            EvtaNoCnx.Dispose()
         End Try
 
     End Sub
