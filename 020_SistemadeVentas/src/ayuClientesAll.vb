@@ -92,6 +92,8 @@ Public Class ayuClientesAll
             FormatGrid()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
 
     End Sub
@@ -180,6 +182,8 @@ Public Class ayuClientesAll
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 
