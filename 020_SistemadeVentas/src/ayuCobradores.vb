@@ -65,6 +65,8 @@ Public Class ayuCobradores
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 
@@ -138,6 +140,8 @@ Public Class ayuCobradores
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 
