@@ -82,6 +82,7 @@ Public Class ayuComprobantes
 
         If Not validar_coneccion(Me.Text, Me.Name + " " + sender.ToString) Then
             Me.Close()
+            Exit Sub
         End If
         ' Without a Tag the type is "0"; tags(0) is converted to Integer, so a non-numeric first
         ' element throws here.
@@ -122,6 +123,7 @@ Public Class ayuComprobantes
     Private Sub dgvAyuda_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         Dim row As DataGridViewRow
 
+        If e.RowIndex < 0 Then Exit Sub
         row = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
 
         ' Cells(0) and Cells(1) are the first two columns of the result set, not of DisplayIndex,
@@ -153,7 +155,7 @@ Public Class ayuComprobantes
             Dim glosa As String = ""
 
             Select Case Colname
-                Case "Numero"
+                Case "numero"
                     numero = Trim(txtBuscar.Text)
                 Case "fecha"
                     fecha = Trim(txtBuscar.Text)
@@ -185,6 +187,7 @@ Public Class ayuComprobantes
             End If
             cnn.Close()
         Catch ex As Exception
+            cnn.Close()
             MsgBox(ex.Message)
         End Try
 
