@@ -103,6 +103,8 @@ Public Class ayuDoctosCliente
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -182,7 +184,7 @@ Public Class ayuDoctosCliente
 
                 Select Case colum
                     Case 0
-                        sql = "exec sp_cotNotaPedido_Sel_All 2, @buscar, 0, 0, 0, '', 0"
+                        sql = "exec sp_cotNotaPedido_Sel_All @codigodoc, @buscar, @codigocte, 0, 0, '', 0"
                     Case 2
 
                     Case 4
@@ -225,6 +227,8 @@ Public Class ayuDoctosCliente
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            con.Close()
         End Try
     End Sub
 
