@@ -106,10 +106,9 @@ Public Class ayuDoctosContratos
         per = unUsuario.perfil
 
         Me.txtBuscar.Text = ""
-        ' FILTRAR must run before FormatGrid, since the named columns only exist once the grid is
-        ' bound.
+        ' FILTRAR binds the grid and then formats it, since the named columns only exist once the
+        ' grid is bound.
         Me.FILTRAR()
-        Me.FormatGrid()
 
     End Sub
 
@@ -231,6 +230,7 @@ Public Class ayuDoctosContratos
             ' appear first.
             Ds.Tables(0).DefaultView.Sort = "numdoc DESC"
             Me.dgvAyuda.DataSource = Ds.Tables(0)
+            Me.FormatGrid()
 
             'El dgv hereda el contenido del dataset
             'Configuramos el panel de busqueda 
@@ -241,6 +241,8 @@ Public Class ayuDoctosContratos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
 
     End Sub
