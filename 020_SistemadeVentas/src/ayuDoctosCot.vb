@@ -112,7 +112,7 @@ Public Class ayuDoctosCot
         ' FormatGrid must run after FILTRAR, because it looks up columns by name and they only
         ' exist once the grid has a data source.
         FILTRAR()
-        FormatGrid()
+        If dgvAyuda.DataSource IsNot Nothing Then FormatGrid()
     End Sub
 
     Private Sub dgvAyuda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
@@ -147,6 +147,7 @@ Public Class ayuDoctosCot
 
     Private Sub dgvAyuda_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         Dim row As DataGridViewRow
+        If e.RowIndex < 0 Then Exit Sub
         row = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' A blank numdoc leaves datos_lookup unchanged, yet the form still closes.
         If row.Cells("numdoc").Value.ToString <> "" Then
@@ -216,6 +217,8 @@ Public Class ayuDoctosCot
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 
