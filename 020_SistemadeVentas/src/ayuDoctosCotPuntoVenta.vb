@@ -162,6 +162,7 @@ Public Class ayuDoctosCotPuntoVenta
     'Cambie de Click por doble_Click, para darle fluides en los formularios hijos
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         Dim fila As DataGridViewRow
+        If e.RowIndex < 0 Then Exit Sub
         fila = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' The form closes even when numdoc is empty, and in that case neither numerodoc nor
         ' datos_lookup is set.
@@ -243,6 +244,8 @@ Public Class ayuDoctosCotPuntoVenta
             cns.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cns.Dispose()
         End Try
     End Sub
 
