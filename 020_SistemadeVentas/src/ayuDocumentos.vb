@@ -103,7 +103,8 @@ Public Class ayuDocumentos
 
     Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim SELECT_ROW As DataGridViewRow = Me.dgvAyuda.CurrentRow
-        colum = Me.dgvAyuda.CurrentCell.ColumnIndex
+        ' On an empty grid there is no current cell, so the last searched column is kept.
+        If Me.dgvAyuda.CurrentCell IsNot Nothing Then colum = Me.dgvAyuda.CurrentCell.ColumnIndex
         Select Case colum
             ' Indices 0 to 2 are numinv, rutcte and nomcte in the SELECT order, the only three
             ' columns FILTRAR knows how to search.
@@ -122,6 +123,7 @@ Public Class ayuDocumentos
 
 #Region "FILTRAR"
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
+        If e.RowIndex < 0 OrElse Me.dgvAyuda.CurrentRow Is Nothing Then Exit Sub
         Dim r As DataGridViewRow = Me.dgvAyuda.Rows(Me.dgvAyuda.CurrentRow.Index)
         ' Cell 0 is numinv, handed back to the caller through numerodoc and numerodoc2.
         numerodoc = r.Cells(0).Value
@@ -212,6 +214,8 @@ Public Class ayuDocumentos
             End Select
         Catch ex As Exception
             Log(dirdellog, String.Format("ERROR – ‘{0}’", "Error al Cargar Datos ", Me.Name), ex.StackTrace, True, MessageBoxIcon.Exclamation, "Error Conexión ", False)
+        Finally
+            SQLconex.Dispose()
         End Try
 
     End Sub
