@@ -121,6 +121,7 @@ Public Class ayuDocumentosContrato
 
     Private Sub dgvAyuda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim fila As DataGridViewRow = dgvAyuda.CurrentRow
+        If dgvAyuda.CurrentCell Is Nothing Then Exit Sub
         Dim ncol As Integer = dgvAyuda.CurrentCell.ColumnIndex
         colum = ncol
 
@@ -143,7 +144,8 @@ Public Class ayuDocumentosContrato
 
     Private Sub dgvAyuda_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         Dim fila As DataGridViewRow
-        fila = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+        If e.RowIndex < 0 Then Exit Sub
+        fila = dgvAyuda.Rows(e.RowIndex)
         ' Cells(0) is the first column of the data table. DisplayIndex and user reordering do not
         ' change it, so this always reads the bound first field.
         MdlVariables.numerodoc = fila.Cells(0).Value
@@ -198,6 +200,8 @@ Public Class ayuDocumentosContrato
             End If
         Catch ex As Exception
             Log(MdlVariables.dirdellog, String.Format("ERROR – ‘{0}’", "Error al Cargar Datos " & Me.Name), ex.StackTrace, True, MessageBoxIcon.Error, "Error Conexión ")
+        Finally
+            sqlcon.Dispose()
         End Try
     End Sub
 
