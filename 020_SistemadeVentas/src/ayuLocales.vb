@@ -71,6 +71,8 @@ Public Class ayuLocales
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Dispose()
         End Try
 
     End Sub
@@ -150,6 +152,8 @@ Public Class ayuLocales
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Dispose()
         End Try
     End Sub
 
@@ -166,8 +170,10 @@ Public Class ayuLocales
     Private Sub dgvAyuda_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dgvAyuda.KeyDown
         ' Escape does not cancel. Like Enter, it returns the code of the current row.
         If e.KeyCode = Windows.Forms.Keys.Enter Or e.KeyCode = Windows.Forms.Keys.Escape Then
-            Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            codigoloc = row.Cells(0).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                codigoloc = row.Cells(0).Value
+            End If
             Me.Close()
         End If
     End Sub
