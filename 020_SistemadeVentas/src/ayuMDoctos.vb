@@ -90,6 +90,8 @@ Public Class ayuMDoctos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Dispose()
         End Try
 
     End Sub
@@ -142,7 +144,7 @@ Public Class ayuMDoctos
             cnn.Open()
             ' Same group restriction as the load, so a filtered list stays within the current
             ' group. The search clause is appended with AND.
-            comando = "SELECT coddoc, nomdoc, folact, codsii FROM VenDocumentos WHERE GruDoc = 0 " & MdlVariables.grupodoc
+            comando = "SELECT coddoc, nomdoc, folact, codsii FROM VenDocumentos WHERE GruDoc = 0" & MdlVariables.grupodoc & " "
 
             Dim sqlcmd As SqlCommand
             Dim dta As SqlDataAdapter
@@ -181,6 +183,8 @@ Public Class ayuMDoctos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Dispose()
         End Try
     End Sub
 
