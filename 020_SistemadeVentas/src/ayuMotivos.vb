@@ -55,12 +55,14 @@ Public Class ayuMotivos
       Con.Close()
     Catch ex As Exception
       MsgBox(ex.Message)
+    Finally
+      Con.Close()
     End Try
   End Sub
   Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
     Dim dgF As DataGridViewRow
     dgF = dgvAyuda.CurrentRow
-    Dim dgC As Integer = dgvAyuda.CurrentCell.ColumnIndex
+    Dim dgC As Integer = If(dgvAyuda.CurrentCell Is Nothing, CInt(colum), dgvAyuda.CurrentCell.ColumnIndex)
     ' Only printable ASCII from space to tilde opens the search box; Enter, Escape and accented
     ' letters fall through. The key seeds the box and the caret goes after it so typing continues.
     Select Case e.KeyChar
@@ -74,6 +76,7 @@ Public Class ayuMotivos
   End Sub
   Dim colum As String
   Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
+    If e.RowIndex < 0 Then Exit Sub
     Dim dgF As DataGridViewRow
     dgF = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
     ' Cells(0) follows column index, not display order, so dragging columns does not change the
@@ -118,6 +121,8 @@ Public Class ayuMotivos
       Con.Close()
     Catch ex As Exception
       MsgBox(ex.Message)
+    Finally
+      Con.Close()
     End Try
   End Sub
   Private Sub txtBuscar_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtBuscar.KeyPress
