@@ -68,6 +68,7 @@ Public Class ayuNP_Ref
             cn.Close()
             cn.Dispose()
         Catch ex As Exception
+            cn.Dispose()
             Log(dirdellog, String.Format("ERROR – ‘{0}’", "Error al Cargar Datos ", Me.Name), ex.StackTrace, True, MessageBoxIcon.Exclamation, "Error Conexión ", False)
         End Try
 
@@ -75,7 +76,7 @@ Public Class ayuNP_Ref
 
     Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim fila As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim columna As Integer = dgvAyuda.CurrentCell.ColumnIndex
+        Dim columna As Integer = If(dgvAyuda.CurrentCell Is Nothing, CInt(colum), dgvAyuda.CurrentCell.ColumnIndex)
         colum = columna
 
         ' Only columns 0 to 2 start a search. Any printable ASCII key, from space to tilde, opens
@@ -97,8 +98,9 @@ Public Class ayuNP_Ref
     End Sub
 
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
-        If IsNothing(dgvAyuda.CurrentRow.Index) Then
+        If IsNothing(dgvAyuda.CurrentRow) Then
             Me.Close()
+            Exit Sub
         End If
         Dim fila As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' Column 0 holds the order number after loading and numinv after a search. Both variables
@@ -145,6 +147,7 @@ Public Class ayuNP_Ref
                 Case 2
                     cadenasql = cadenasql & " AND conCtacte.nomcte like '%' + @buscar + '%'"
                 Case Else
+                    cn.Dispose()
                     Exit Sub
             End Select
             Dim da As New SqlClient.SqlDataAdapter(cadenasql, cn)
@@ -177,6 +180,7 @@ Public Class ayuNP_Ref
             End If
 
         Catch ex As Exception
+            cn.Dispose()
             Log(dirdellog, String.Format("ERROR – ‘{0}’", "Error al Cargar Datos ", Me.Name), ex.StackTrace, True, MessageBoxIcon.Exclamation, "Error Conexión ", False)
         End Try
     End Sub
