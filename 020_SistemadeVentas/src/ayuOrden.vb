@@ -65,6 +65,8 @@ Public Class ayuOrden
       Con.Close()
     Catch ex As Exception
       MsgBox(ex.Message)
+    Finally
+      Con.Close()
     End Try
   End Sub
   Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
@@ -137,6 +139,8 @@ Public Class ayuOrden
       Con.Close()
     Catch ex As Exception
       MsgBox(ex.Message)
+    Finally
+      Con.Close()
     End Try
   End Sub
   Private Sub txtBuscar_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtBuscar.KeyPress
