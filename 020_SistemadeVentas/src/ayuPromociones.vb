@@ -42,8 +42,6 @@ Public Class ayuPromociones
 
         dgvAyuda.Focus()
 
-        tipo = 1
-
         ' Minimum and maximum both equal the current size, so the window cannot be resized.
         Me.MinimumSize = Me.Size
         Me.MaximumSize = Me.Size
@@ -156,7 +154,7 @@ Public Class ayuPromociones
             ' Printable ASCII and Backspace typed on the grid are redirected to a search box
             ' chosen by the current column.
             Case " "c To "~"c, ChrW(Keys.Back)
-                Dim txt As New TextBoxX
+                Dim txt As TextBoxX = Nothing
 
                 Select Case Columna
                     Case 0 : txt = TxtbusId
@@ -192,12 +190,12 @@ Public Class ayuPromociones
 
     Sub FILTRAR()
 
+        Dim objSqlConnection As SqlConnection = Nothing
         Try
 
             Dim sSQL As String
             Dim objDataSet As DataSet
 
-            Dim objSqlConnection As SqlConnection
             Dim objSqlDataAdapter As SqlDataAdapter
 
             LblInfo.Text = "Cargando..."
@@ -289,6 +287,8 @@ Public Class ayuPromociones
             Log(dirdellog, String.Format("ERROR – ‘{0}’", "Problemas al Obtener Datos " & excepcion.Message), excepcion.StackTrace, True, MessageBoxIcon.Exclamation, "Error", False)
             ' Any query error closes the window after logging.
             Me.Close()
+        Finally
+            If objSqlConnection IsNot Nothing Then objSqlConnection.Dispose()
         End Try
     End Sub
 
@@ -355,7 +355,7 @@ Public Class ayuPromociones
     Private Sub Editar()
         Try
 
-            If IsNothing(dgvAyuda.CurrentRow) AndAlso IsNothing(dgvAyuda.CurrentRow.Cells("ficha").Value) Then Exit Sub
+            If IsNothing(dgvAyuda.CurrentRow) OrElse IsNothing(dgvAyuda.CurrentRow.Cells("idpromocion").Value) Then Exit Sub
 
             Dim Fila As DataGridViewRow
             Dim FilaIndex As Integer, Columna As Integer
@@ -416,10 +416,10 @@ Public Class ayuPromociones
 
     Private Sub Eliminar()
 
+        Dim objSqlConnection As SqlConnection = Nothing
         Try
-            If IsNothing(dgvAyuda.CurrentRow) AndAlso IsNothing(dgvAyuda.CurrentRow.Cells("idPromocion").Value) Then Exit Sub
+            If IsNothing(dgvAyuda.CurrentRow) OrElse IsNothing(dgvAyuda.CurrentRow.Cells("idPromocion").Value) Then Exit Sub
 
-            Dim objSqlConnection As SqlConnection
             Dim objSqlCommand As SqlCommand
             Dim sSQL As String
 
@@ -478,6 +478,8 @@ Public Class ayuPromociones
 
         Catch ex As Exception
             Log(dirdellog, String.Format("ERROR– ‘{0}’", " al Eliminar Registro " & ex.Message), ex.StackTrace, True, MessageBoxIcon.Exclamation, "", False)
+        Finally
+            If objSqlConnection IsNot Nothing Then objSqlConnection.Dispose()
         End Try
 
     End Sub
