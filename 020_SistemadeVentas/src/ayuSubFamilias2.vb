@@ -42,7 +42,7 @@ Public Class ayuSubFamilias2
         End With
         With Me.dgvAyuda.Columns.Item("codsub")
             .Width = 70
-            .HeaderText = "Código Familia"
+            .HeaderText = "Código SubFamilia"
         End With
         With Me.dgvAyuda.Columns.Item("nomsub")
             .Width = 210
@@ -62,7 +62,7 @@ Public Class ayuSubFamilias2
     ''' Double-click hands back the current row's codes in codigofam and codigosub, then closes.
     ''' </summary>
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
-        If IsNothing(dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)) Then Exit Sub
+        If IsNothing(dgvAyuda.CurrentRow) Then Exit Sub
         With dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
             codigofam = .Cells("codfam").Value.ToString.Trim
             codigosub = .Cells("codsub").Value.ToString.Trim
@@ -125,18 +125,19 @@ Public Class ayuSubFamilias2
             End If
             condicion &= "   order by invfamilia.codfam"
 
-            Dim cnn As New SqlClient.SqlConnection(StrCon)
-            cnn.Open()
-            Dim dataadapter As New SqlClient.SqlDataAdapter(condicion, cnn)
-            ' Wrapping in % makes this a contains match. Typing "AB" matches "XABY".
-            dataadapter.SelectCommand.Parameters.AddWithValue("@buscar", "%" & txtBuscar.Text.Trim & "%")
-            Dim datatable As New DataTable
-            dataadapter.Fill(datatable)
-            dgvAyuda.DataSource = datatable
+            Using cnn As New SqlClient.SqlConnection(StrCon)
+                cnn.Open()
+                Dim dataadapter As New SqlClient.SqlDataAdapter(condicion, cnn)
+                ' Wrapping in % makes this a contains match. Typing "AB" matches "XABY".
+                dataadapter.SelectCommand.Parameters.AddWithValue("@buscar", "%" & txtBuscar.Text.Trim & "%")
+                Dim datatable As New DataTable
+                dataadapter.Fill(datatable)
+                dgvAyuda.DataSource = datatable
 
-            Pn_Buscar.Visible = False
-            dgvAyuda.Focus()
-            cnn.Close()
+                Pn_Buscar.Visible = False
+                dgvAyuda.Focus()
+                cnn.Close()
+            End Using
             FormatGrid()
 
         Catch ex As Exception
@@ -156,6 +157,7 @@ Public Class ayuSubFamilias2
 
         ' Enter chooses the current row, the same as a double-click.
         If e.KeyCode = Keys.Enter Then
+            If IsNothing(dgvAyuda.CurrentRow) Then Exit Sub
 
             With dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
                 codigofam = .Cells("codfam").Value.ToString.Trim
