@@ -64,6 +64,8 @@ Public Class ayuSucursales
             cn2.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn2.Close()
         End Try
     End Sub
 
@@ -128,11 +130,14 @@ Public Class ayuSucursales
             Dim ds As New DataSet
             da.Fill(ds)
             dgvAyuda.DataSource = ds.Tables(0)
+            FormatGrid()
             Pn_Buscar.Visible = False
             dgvAyuda.Focus()
             cn2.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn2.Close()
         End Try
     End Sub
 
