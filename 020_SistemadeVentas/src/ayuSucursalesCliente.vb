@@ -62,12 +62,14 @@ Public Class ayuSucursalesCliente
             cn2.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn2.Close()
         End Try
     End Sub
 
     Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim Fila As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim columna As Integer = Me.dgvAyuda.CurrentCell.ColumnIndex
+        Dim columna As Integer = If(Me.dgvAyuda.CurrentCell Is Nothing, CInt(colum), Me.dgvAyuda.CurrentCell.ColumnIndex)
         Select Case e.KeyChar
             ' A printable ASCII key opens the search box with that character, and the caret goes
             ' after it so typing continues.
@@ -142,6 +144,8 @@ Public Class ayuSucursalesCliente
             cn2.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn2.Close()
         End Try
     End Sub
 
@@ -161,8 +165,10 @@ Public Class ayuSucursalesCliente
         ' Enter and Escape both return the current row's code and close.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
             Dim row As DataGridViewRow
-            row = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            codigosuc = row.Cells(0).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                row = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                codigosuc = row.Cells(0).Value
+            End If
             Me.Close()
         End If
     End Sub
