@@ -77,13 +77,15 @@ Public Class ayuUbicacion
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 
 #Region "GRID: Seleccionar de la grilla"
     Private Sub dgvAyuda_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim row As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim ColumnActual = dgvAyuda.CurrentCell.ColumnIndex
+        Dim ColumnActual = If(dgvAyuda.CurrentCell Is Nothing, CInt(colum), dgvAyuda.CurrentCell.ColumnIndex)
 
         Select Case e.KeyChar
 
@@ -100,6 +102,7 @@ Public Class ayuUbicacion
 
     End Sub
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
+        If Me.dgvAyuda.CurrentRow Is Nothing Then Exit Sub
         Dim fila As DataGridViewRow = dgvAyuda.Rows(Me.dgvAyuda.CurrentRow.Index)
 
         ' Cells(0) follows the column Index, not the display order, so it stays codigo after the
@@ -112,8 +115,9 @@ Public Class ayuUbicacion
 
     Sub FILTRAR()
         Dim sql As String = ""
+        Dim cn As SqlClient.SqlConnection = Nothing
         Try
-            Dim cn As New SqlClient.SqlConnection(StrCon)
+            cn = New SqlClient.SqlConnection(StrCon)
             cn.Open()
 
             ' A blank search reloads every location, but without the bodega column.
@@ -149,6 +153,8 @@ Public Class ayuUbicacion
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If cn IsNot Nothing Then cn.Dispose()
         End Try
     End Sub
 
@@ -165,6 +171,7 @@ Public Class ayuUbicacion
 
         ' Enter and Escape both store the current row's code before closing.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
+            If Me.dgvAyuda.CurrentRow Is Nothing Then Me.Close() : Exit Sub
             Dim fila As DataGridViewRow = dgvAyuda.Rows(Me.dgvAyuda.CurrentRow.Index)
 
             retornoString = fila.Cells(0).Value
