@@ -129,11 +129,14 @@ Public Class ayuUnidades
             DS = New DataSet
             DaSql.Fill(DS)
             dgvAyuda.DataSource = DS.Tables(0)
+            FormatGrid()
             Me.Pn_Buscar.Visible = False
             dgvAyuda.Focus()
             sConexion.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            sConexion.Close()
         End Try
 
     End Sub
