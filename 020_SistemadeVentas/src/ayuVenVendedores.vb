@@ -74,7 +74,11 @@ Public Class ayuVenVendedores
         Dim rowAyuda As DataGridViewRow
         Dim columActiva As Integer
         rowAyuda = dgvAyuda.CurrentRow
-        columActiva = dgvAyuda.CurrentCell.ColumnIndex
+        If dgvAyuda.CurrentCell Is Nothing Then
+            columActiva = colum
+        Else
+            columActiva = dgvAyuda.CurrentCell.ColumnIndex
+        End If
         Select Case e.KeyChar
             ' Only printable ASCII starts a search. Enter and Escape are handled in KeyDown.
             Case Chr(32) To Chr(126)
@@ -115,17 +119,19 @@ Public Class ayuVenVendedores
         Try
             cn.Open()
             If Trim(txtBuscar.Text) = "" Then
-                sqlstring = "SELECT codven, nomven FROM VenVendedores"
+                sqlstring = "SELECT codven, rtrim(nomven) as nomven FROM VenVendedores"
+                If activos Then sqlstring += " WHERE deshabilitado = 0"
             Else
                 Select Case colum
                     Case 0
-                        sqlstring = "SELECT codven, nomven FROM VenVendedores "
+                        sqlstring = "SELECT codven, rtrim(nomven) as nomven FROM VenVendedores "
                         ' Matches the text anywhere in the value, so "AN" finds "JUAN".
                         sqlstring = sqlstring + "WHERE codven LIKE '%' + @buscar + '%'"
                     Case 1
-                        sqlstring = "SELECT codven, nomven FROM VenVendedores "
+                        sqlstring = "SELECT codven, rtrim(nomven) as nomven FROM VenVendedores "
                         sqlstring = sqlstring + "WHERE nomven LIKE '%' + @buscar + '%'"
                 End Select
+                If activos Then sqlstring += " AND deshabilitado = 0"
             End If
 
             cms = New SqlClient.SqlCommand(sqlstring, cn)
@@ -136,6 +142,7 @@ Public Class ayuVenVendedores
             Ds = New DataSet
             da.Fill(Ds)
             dgvAyuda.DataSource = Ds.Tables(0)
+            FormatGrid()
             Pn_Buscar.Visible = False
             dgvAyuda.Focus()
             cn.Close()
@@ -156,10 +163,12 @@ Public Class ayuVenVendedores
     Private Sub dgvAyuda_KeyDown(sender As Object, e As KeyEventArgs) Handles dgvAyuda.KeyDown
         ' Escape hands back the current row too, the same as Enter.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
-            Dim rowAyuda As DataGridViewRow
-            rowAyuda = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            Sistema_de_Ventas.MdlVariables.codigoven = rowAyuda.Cells(0).Value
-            Sistema_de_Ventas.MdlVariables.nomven = rowAyuda.Cells(1).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                Dim rowAyuda As DataGridViewRow
+                rowAyuda = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                Sistema_de_Ventas.MdlVariables.codigoven = rowAyuda.Cells(0).Value
+                Sistema_de_Ventas.MdlVariables.nomven = rowAyuda.Cells(1).Value
+            End If
             Me.Close()
         End If
     End Sub
