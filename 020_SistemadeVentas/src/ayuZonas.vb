@@ -69,13 +69,15 @@ Public Class ayuZonas
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Sub
 
 #Region "GRID: Seleccionar de la grilla"
     Private Sub dgvAyuda_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim row As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim ColumnActual = dgvAyuda.CurrentCell.ColumnIndex
+        Dim ColumnActual = If(dgvAyuda.CurrentCell Is Nothing, colum, CStr(dgvAyuda.CurrentCell.ColumnIndex))
 
         Select Case e.KeyChar
 
@@ -94,6 +96,7 @@ Public Class ayuZonas
 
     End Sub
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
+        If dgvAyuda.CurrentRow Is Nothing Then Exit Sub
         Dim fila As DataGridViewRow = dgvAyuda.Rows(Me.dgvAyuda.CurrentRow.Index)
 
         ' Cells(0) follows the column Index, not the display order, so it stays the code even if
@@ -106,8 +109,9 @@ Public Class ayuZonas
 
     Sub FILTRAR()
         Dim sql As String = ""
+        Dim cn As SqlClient.SqlConnection = Nothing
         Try
-            Dim cn As New SqlClient.SqlConnection(StrCon)
+            cn = New SqlClient.SqlConnection(StrCon)
             cn.Open()
 
             If Trim(txtBuscar.Text) = "" Then
@@ -141,6 +145,8 @@ Public Class ayuZonas
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Sub
 
@@ -156,9 +162,11 @@ Public Class ayuZonas
     Private Sub dgvAyuda_KeyDown(sender As Object, e As KeyEventArgs) Handles dgvAyuda.KeyDown
 
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
-            Dim fila As DataGridViewRow = dgvAyuda.Rows(Me.dgvAyuda.CurrentRow.Index)
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                Dim fila As DataGridViewRow = dgvAyuda.Rows(Me.dgvAyuda.CurrentRow.Index)
 
-            codigoZona = fila.Cells(0).Value
+                codigoZona = fila.Cells(0).Value
+            End If
 
             Me.Close()
         End If
