@@ -135,6 +135,8 @@ Public NotInheritable Class clsAwsDte
                     If IO.File.Exists(localFilePath) Then
                         IO.File.Delete(localFilePath)
                     End If
+                    Dim tempDir As String = IO.Path.GetDirectoryName(localFilePath)
+                    If IO.Directory.Exists(tempDir) Then IO.Directory.Delete(tempDir, True)
                 Catch
                 End Try
             End If
@@ -178,7 +180,7 @@ Public NotInheritable Class clsAwsDte
     End Function
 
     Private Shared Function SaveTempFile(bytesData As Byte(), baseName As String, ext As String) As String
-        Dim tempDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dte_pdf417")
+        Dim tempDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dte_pdf417", Guid.NewGuid().ToString())
         IO.Directory.CreateDirectory(tempDir)
 
         Dim filePath As String = IO.Path.Combine(tempDir, baseName & ext)
