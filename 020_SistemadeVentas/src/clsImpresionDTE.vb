@@ -165,20 +165,21 @@ Public Class clsImpresionDTE
             End If
 
             ' Asignar vuelto y renderizar POS1
-            If reportPOS50 IsNot Nothing AndAlso formatos = 2 Then
-                reportPOS50.RegData(dataSet)
-                reportPOS50.CacheAllData = True
-                AsignarVuelto(reportPOS50, vuelto)
-                reportPOS50.Render(False)
-                If modalidad = 2 Then ImprimeManual(reportPOS50, impresora)
-                ' When both POS templates exist, POS50 is previewed together with POS80 in one
-                ' viewer below, not on its own. When printing, each is sent separately to the same
-                ' printer.
-                If reportPOS80 Is Nothing AndAlso modalidad = 0 Then VistaPrevia(reportPOS50)
+            If formatos = 2 Then
+                If reportPOS50 IsNot Nothing Then
+                    reportPOS50.RegData(dataSet)
+                    reportPOS50.CacheAllData = True
+                    AsignarVuelto(reportPOS50, vuelto)
+                    reportPOS50.Render(False)
+                    If modalidad = 2 Then ImprimeManual(reportPOS50, impresora)
+                    ' When both POS templates exist, POS50 is previewed together with POS80 in one
+                    ' viewer below, not on its own. When printing, each is sent separately to the same
+                    ' printer.
+                    If reportPOS80 Is Nothing AndAlso modalidad = 0 Then VistaPrevia(reportPOS50)
+                End If
 
-                Dim listReport As New List(Of StiReport) From {
-                    reportPOS50
-                }
+                Dim listReport As New List(Of StiReport)
+                If reportPOS50 IsNot Nothing Then listReport.Add(reportPOS50)
 
 
                 ' Asignar vuelto y renderizar POS2
@@ -478,18 +479,20 @@ Public Class clsImpresionDTE
                 End Select
             End If
 
-            If Not IsNothing(reportPOS50) And formato = 2 Then
-                reportPOS50.RegData(dataSet)
-                If Not reportPOS50.Dictionary.Variables.Contains("Vuelto") Then
-                    reportPOS50.Dictionary.Variables.Add("Vuelto", 0)
+            If formato = 2 Then
+                If Not IsNothing(reportPOS50) Then
+                    reportPOS50.RegData(dataSet)
+                    If Not reportPOS50.Dictionary.Variables.Contains("Vuelto") Then
+                        reportPOS50.Dictionary.Variables.Add("Vuelto", 0)
+                    End If
+                    reportPOS50.Dictionary.Variables("Vuelto").ValueObject = vuelto
+                    reportPOS50.CacheAllData = True
+                    reportPOS50.Render(False)
+                    If modalidadLocal = 2 Then ImprimeManual(reportPOS50, impresoraLocal)
+                    If IsNothing(reportPOS80) And modalidadLocal = 0 Then VistaPrevia(reportPOS50)
                 End If
-                reportPOS50.Dictionary.Variables("Vuelto").ValueObject = vuelto
-                reportPOS50.CacheAllData = True
-                reportPOS50.Render(False)
-                If modalidadLocal = 2 Then ImprimeManual(reportPOS50, impresoraLocal)
-                If IsNothing(reportPOS80) And modalidadLocal = 0 Then VistaPrevia(reportPOS50)
                 Dim listReport As New List(Of StiReport)
-                listReport.Add(reportPOS50)
+                If Not IsNothing(reportPOS50) Then listReport.Add(reportPOS50)
                 If Not IsNothing(reportPOS80) Then
                     reportPOS80.RegData(dataSet)
                     If Not reportPOS80.Dictionary.Variables.Contains("Vuelto") Then
@@ -542,6 +545,7 @@ Public Class clsImpresionDTE
             If origen = enumOrigen.puntoVenta Then
                 impresora = Seccion(2)
                 Integer.TryParse(Seccion(3), formatos)
+                formatos += 1
             Else
                 impresora = Seccion(0)
                 Integer.TryParse(Seccion(1), formatos)
