@@ -123,7 +123,7 @@ Public Class Cls_Utiles
             End Select
             Return dvfinal
         Catch ex As Exception
-            Return 0
+            Return Nothing
         End Try
     End Function
     Public Function GenerateHashMD5(ByVal input As String) As String
@@ -327,8 +327,9 @@ Public Class Cls_Utiles
     End Sub
 
     Private Sub ToCsV(ByVal table As DataTable, ByVal filename As String)
+        Dim sw As IO.StreamWriter = Nothing
         Try
-            Dim sw As IO.StreamWriter = File.CreateText(filename)
+            sw = File.CreateText(filename)
             Dim sb As New StringBuilder()
             Dim sep As String = ""
             For Each col As DataColumn In table.Columns
@@ -348,7 +349,9 @@ Public Class Cls_Utiles
             Next
             sw.Close()
         Catch ex As Exception
-
+            Alerta_Msgbox(ex.Message, "Alerta")
+        Finally
+            If Not sw Is Nothing Then sw.Close()
         End Try
     End Sub
     Public Function Imprimir_Listado(ByVal Reporte As String, ByVal Titulo As String)
@@ -407,7 +410,7 @@ Public Class Cls_Utiles
                 End If
             End If
 
-            filename = SaveFileDialog1.FileName
+            If filename = "" Then filename = SaveFileDialog1.FileName
 
             Dim strHeader As String
             Dim strDelimiter As String
@@ -493,7 +496,13 @@ Public Class Cls_Utiles
         s = ""
         t = Grid.RowCount - 1
         col = Grid.ColumnCount - 1
-        archivo = New StreamWriter("D:\PRUEBA.txt")
+        SaveFileDialog1.DefaultExt = "txt"
+        SaveFileDialog1.Filter = "Text files (*.txt)|*.txt"
+        If SaveFileDialog1.ShowDialog <> DialogResult.OK OrElse SaveFileDialog1.FileName = "" Then
+            Return False
+        End If
+        archivo = New StreamWriter(SaveFileDialog1.FileName)
+        Try
         ReDim widthh(col)
 
         '---le damos un ancho mínimo 0 a cada columna
@@ -512,7 +521,7 @@ Public Class Cls_Utiles
                     str = CStr(Grid.CurrentRow.Cells(dato).Value)
                 End If
 
-                Dim len As Integer = str.Length
+                Dim len As Integer = If(str, "").Length
                 If len > widthh(q) Then
                     widthh(q) = len
                 End If
@@ -532,7 +541,7 @@ Public Class Cls_Utiles
                     Else
                         str = CStr(Grid.CurrentRow.Cells(dato).Value)
                     End If
-                    Dim len As Integer = str.Length
+                    Dim len As Integer = If(str, "").Length
                     Do While len < widthh(q)
                         str = str & " "
                         len = len + 1
@@ -543,7 +552,10 @@ Public Class Cls_Utiles
             End If
         Next
         archivo.Flush()
-        archivo.Close()
+        Finally
+            archivo.Close()
+        End Try
+        Return True
     End Function
 
     Private Function ToTable(ByVal dataGridView As DataGridView, ByVal tableName As String) As DataTable
@@ -606,7 +618,7 @@ Public Class Cls_Utiles
                     End If
                 Next
             Else
-                Dim colCount As Integer = Regex.Matches(Regex.Matches(Regex.Matches(tmatch.Value, TableExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline).ToString(), RowExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline).ToString(), ColumnExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline).Count
+                Dim colCount As Integer = Regex.Matches(Regex.Match(tmatch.Value, RowExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline).Value, ColumnExpression, RegexOptions.IgnoreCase Or RegexOptions.Multiline Or RegexOptions.Singleline).Count
                 ' No hay encabezados, así que crea tantas columnas como se encuentren en el primer fila.
                 For i As Integer = 1 To colCount
                     dt.Columns.Add("Column " & i)
@@ -653,7 +665,7 @@ Public Class Cls_Utiles
         Return ds
     End Function
     Public Function Validar_Mail(ByVal sEmail As String) As Boolean
-        Dim esValido As Boolean = System.Text.RegularExpressions.Regex.IsMatch(sEmail, "[0-9a-zA-Z]([-.\w]*[0-9a-zA-Z_+])*@([0-9a-zA-Z][-\w]*[0-9a-zA-Z]\.)+[a-zA-Z]{2,9}$")
+        Dim esValido As Boolean = System.Text.RegularExpressions.Regex.IsMatch(sEmail, "^[0-9a-zA-Z]([-.\w]*[0-9a-zA-Z_+])*@([0-9a-zA-Z][-\w]*[0-9a-zA-Z]\.)+[a-zA-Z]{2,9}$")
         Return esValido
     End Function
 End Class
