@@ -409,14 +409,13 @@ Public Class Clscancelaciones
             ' This adds to the stored amount instead of replacing it, so calling update twice adds
             ' the amount twice. Every row matching serie, banco, ndcto, tipondcto and rut is
             ' increased, and none changes if nothing matches.
-            sSQL = sSQL & " monto = monto + " & _monto
+            sSQL = sSQL & " monto = monto + " & _monto.ToString(System.Globalization.CultureInfo.InvariantCulture)
             sSQL = sSQL & " WHERE serie = '" & SqlTexto(_serie) & "' "
             sSQL = sSQL & " AND banco = " & SqlNumero(_banco)
             sSQL = sSQL & " AND ndcto = " & _ndocumento
             sSQL = sSQL & " AND tipondcto = " & _tipo
             sSQL = sSQL & " AND rut = " & _rut
-            _bd.EjecutarSQL(sSQL, False, True)
-            update = True
+            update = _bd.EjecutarSQL(sSQL, False, True)
             _bd.CerrarBD()
         Catch ex As Exception
             _bd.CerrarBD()
@@ -435,7 +434,9 @@ Public Class Clscancelaciones
             sSQL = sSQL & " WHERE id = " & SqlNumero(_id)
             _bd.EjecutarSQL(sSQL, False, True)
             updatefpago = True
+            _bd.CerrarBD()
         Catch ex As Exception
+            _bd.CerrarBD()
             updatefpago = False
         End Try
     End Function
@@ -491,7 +492,9 @@ Public Class Clscancelaciones
             sSQL = sSQL & ", '" & _fecha & "' "
             _bd.EjecutarSQL(sSQL, False, True)
             Borrar = True
+            _bd.CerrarBD()
         Catch ex As Exception
+            _bd.CerrarBD()
             Borrar = False
         End Try
     End Function
@@ -661,6 +664,7 @@ Public Class Clscancelaciones
             MarcaCentralizacionPagos = _bd.EjecutarSQL(sSQL, False, True)
             _bd.CerrarBD()
         Catch ex As Exception
+            _bd.CerrarBD()
             MarcaCentralizacionPagos = False
         End Try
     End Function
