@@ -41,6 +41,7 @@ Class ctlActivo
 
         End With
 
+        AddHandler f.FormClosed, AddressOf f_FormClosed
         f.Show()
 
 
@@ -52,6 +53,10 @@ Class ctlActivo
 
         richTextBox.AppendText(controlActivo)
 
+    End Sub
+    Private Sub f_FormClosed(sender As Object, e As FormClosedEventArgs)
+        TT.Stop()
+        TT.Dispose()
     End Sub
 
     Private Function controlActivo() As String
@@ -85,7 +90,7 @@ Class ctlActivo
     Private Function CargarIdContrato_IdEmpresa() As Boolean
         Try
             Dim conStr = "Data Source=" & mi_Servidor & ";Initial Catalog=Master;Persist Security Info=False;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=5"
-            Dim sql As New SqlConnection(conStr)
+            Using sql As New SqlConnection(conStr)
             Dim cSql As String = _
                     "SELECT id_contrato, id_empresa  " & _
                     "FROM PELDAREX.DBO.Empresas where rut = @rut"
@@ -103,6 +108,7 @@ Class ctlActivo
             End If
             sql.Close()
             Return True
+            End Using
         Catch ex As Exception
             ' Any failure, including the 5-second connect timeout, is reported only as False.
             Return False
