@@ -394,10 +394,9 @@ Partial Public Class FrmMenuPrincipal
                 .DataSource = Nothing
                 Application.DoEvents()
                 Dim ds As DataSet = ListadoActividad(filtro)
-                If ds.Tables.Count > 0 Then
+                If ds IsNot Nothing AndAlso ds.Tables.Count > 0 Then
                     .DataSource = ds.Tables(0)
                     SuperTabControl1.SelectedTab = SuperTabItemActividades
-                End If
 
                 ' The selection column is unbound and is inserted after binding, so it is not part
                 ' of the procedure's table. Its values are the strings "1" and "0".
@@ -412,6 +411,7 @@ Partial Public Class FrmMenuPrincipal
                 ' FormatGridActividades looks up the check column and the procedure's columns by
                 ' name, so it must run after both exist.
                 FormatGridActividades()
+                End If
 
             End With
             ' Every reload starts with all check boxes cleared, so the actions that need a
