@@ -75,12 +75,14 @@ Public Class paAutoServicioCaptadoraVale
                                                             ' condition false on later ticks, so the event is
                                                             ' raised once per activation.
                                                             If estadoInicializado AndAlso Propiedades.VistaActiva AndAlso estadoTiempoAgotado Then
-                                                                Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
-                                                                Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_TIEMPO_AGOTADO
-                                                                ' The loop runs off the UI thread, so the event is
-                                                                ' marshalled to it for the handlers.
+                                                                ' The loop runs off the UI thread, so the check, the
+                                                                ' state change and the event are marshalled to it.
                                                                 Me.Invoke(New MethodInvoker(Sub()
-                                                                                                RaiseEvent NotificarTermino(Me)
+                                                                                                If Propiedades.Estado = AutoServicioConstantes.EnumEstado.INICIALIZADO AndAlso Propiedades.VistaActiva AndAlso Propiedades.MomentoActivacion.AddMilliseconds(Propiedades.VistaManifiesto.TiempoActividad) < Now() Then
+                                                                                                    Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
+                                                                                                    Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_TIEMPO_AGOTADO
+                                                                                                    RaiseEvent NotificarTermino(Me)
+                                                                                                End If
                                                                                             End Sub))
                                                             End If
                                                         End While
@@ -113,6 +115,10 @@ Public Class paAutoServicioCaptadoraVale
 
     Private _tiempoAgotadoTask As Task
     Private _mantenerFocoTask As Task
+
+    Private Sub paAutoServicioCaptadoraVale_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        _cancellationTokenSource.Cancel()
+    End Sub
 #Region "Event"
 
     Private Sub PrixusRoundedButton1_Click(sender As Object, e As EventArgs) Handles PrixusRoundedButton1.Click
