@@ -29,12 +29,13 @@ Public Class paAutoServicioDetallesCompra
                                                                      ' purchase already paid or cancelled never also
                                                                      ' times out.
                                                                      If flujoInicializado AndAlso Propiedades.VistaActiva AndAlso tiempoAgotado Then
-                                                                         Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
-                                                                         Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_TIEMPO_AGOTADO
-                                                                         ' The loop runs off the UI thread, so the event is
-                                                                         ' raised through Invoke and its handlers run on the
-                                                                         ' UI thread.
+                                                                         ' The loop runs off the UI thread, so the state is
+                                                                         ' checked again and set, and the event raised, through
+                                                                         ' Invoke; its handlers run on the UI thread.
                                                                          Me.Invoke(Sub()
+                                                                                       If Propiedades.Estado <> AutoServicioConstantes.EnumEstado.INICIALIZADO Then Return
+                                                                                       Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
+                                                                                       Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_TIEMPO_AGOTADO
                                                                                        RaiseEvent NotificarTermino(Me)
                                                                                    End Sub)
                                                                      End If
