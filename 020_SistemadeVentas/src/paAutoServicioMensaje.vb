@@ -103,12 +103,15 @@ Public Class paAutoServicioMensaje
                                                         ' Setting TIEMPO_AGOTADO before raising the event
                                                         ' stops it from firing again on the next second.
                                                         If condicion1 AndAlso Propiedades.VistaActiva AndAlso condicion2 Then
-                                                            Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
-                                                            Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_MENU_PRINCIPAL
-                                                            ' This loop runs off the UI thread, so the event is
-                                                            ' marshalled to the control's thread. The loop waits
-                                                            ' until the handlers return.
+                                                            ' This loop runs off the UI thread, so the state check,
+                                                            ' the update and the event are marshalled to the
+                                                            ' control's thread. The loop waits until the handlers
+                                                            ' return.
                                                             Invoke(Sub()
+                                                                       If Propiedades.Estado <> AutoServicioConstantes.EnumEstado.INICIALIZADO OrElse Not Propiedades.VistaActiva OrElse
+                                                                           Propiedades.MomentoActivacion.AddMilliseconds(Propiedades.VistaManifiesto.TiempoActividad) >= Now Then Return
+                                                                       Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
+                                                                       Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_MENU_PRINCIPAL
                                                                        RaiseEvent NotificarTermino(Me)
                                                                    End Sub)
                                                         End If
