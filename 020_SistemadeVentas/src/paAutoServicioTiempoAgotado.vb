@@ -27,13 +27,15 @@ Public Class paAutoServicioTiempoAgotado
                                                                        Dim tiempoLimite As DateTime = Propiedades.MomentoActivacion.AddMilliseconds(Propiedades.VistaManifiesto.TiempoActividad)
                                                                        Dim tiempoExpirado As Boolean = tiempoLimite < Now
                                                                        If estado AndAlso Propiedades.VistaActiva AndAlso tiempoExpirado Then
-                                                                           Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
-                                                                           Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_MENU_PRINCIPAL
-                                                                           ' This loop runs on a worker thread, so the event is
-                                                                           ' raised on the UI thread, where its handlers can
-                                                                           ' touch controls.
+                                                                           ' This loop runs on a worker thread, so the state is
+                                                                           ' checked again and set, and the event is raised, on
+                                                                           ' the UI thread, where its handlers can touch controls.
                                                                            Me.Invoke(New MethodInvoker(Sub()
-                                                                                                           RaiseEvent NotificarTermino(Me)
+                                                                                                           If Propiedades.Estado = AutoServicioConstantes.EnumEstado.INICIALIZADO Then
+                                                                                                               Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
+                                                                                                               Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_MENU_PRINCIPAL
+                                                                                                               RaiseEvent NotificarTermino(Me)
+                                                                                                           End If
                                                                                                        End Sub))
                                                                        End If
                                                                    End While
