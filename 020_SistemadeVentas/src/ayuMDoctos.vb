@@ -101,7 +101,7 @@ Public Class ayuMDoctos
     Private Sub dgvAyuda_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
 
         Dim row As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim col As Integer = dgvAyuda.CurrentCell.ColumnIndex
+        Dim col As Integer = If(dgvAyuda.CurrentCell Is Nothing, CInt(colum), dgvAyuda.CurrentCell.ColumnIndex)
 
         ' Only the code and description columns (0 and 1) start a search, since FILTRAR can filter
         ' only on coddoc and nomdoc. Typing in folact or codsii does nothing.

@@ -72,7 +72,7 @@ Public Class ayuOrden
   Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
     Dim dgF As DataGridViewRow
     dgF = dgvAyuda.CurrentRow
-    Dim dgC As Integer = dgvAyuda.CurrentCell.ColumnIndex
+    Dim dgC As Integer = If(dgvAyuda.CurrentCell Is Nothing, CInt(colum), dgvAyuda.CurrentCell.ColumnIndex)
     colum = dgC
     ' colum is set for any column, but only the first three open the search box, matching the
     ' three filter slots in FILTRAR.

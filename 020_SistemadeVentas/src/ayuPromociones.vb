@@ -145,7 +145,7 @@ Public Class ayuPromociones
         Fila = dgvAyuda.CurrentRow
         ' ColumnIndex is the position in the result set (tipodesc, then ESTADO, then the table's
         ' own columns), not the DisplayIndex set in FormatGrid.
-        Columna = dgvAyuda.CurrentCell.ColumnIndex
+        Columna = If(dgvAyuda.CurrentCell Is Nothing, CInt(colum), dgvAyuda.CurrentCell.ColumnIndex)
         colum = Columna
 
         Select Case e.KeyChar

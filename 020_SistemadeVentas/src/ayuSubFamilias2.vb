@@ -75,14 +75,14 @@ Public Class ayuSubFamilias2
     Private Sub dgvAyuda_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
 
         Dim row As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim col As Integer = dgvAyuda.CurrentCell.ColumnIndex
+        Dim col As Integer = If(dgvAyuda.CurrentCell Is Nothing, -1, dgvAyuda.CurrentCell.ColumnIndex)
 
 
         ' Only printable ASCII from space to tilde opens the search box. Enter, arrows and control
         ' keys keep their grid behaviour.
         If e.KeyChar >= " "c AndAlso e.KeyChar <= "~"c Then
             ' Remembers which column the user was in, so FILTRAR knows which field to match.
-            colum = Me.dgvAyuda.Columns(Me.dgvAyuda.CurrentCell.ColumnIndex).Name
+            If col >= 0 Then colum = Me.dgvAyuda.Columns(col).Name
 
             Pn_Buscar.Visible = True
             txtBuscar.Text = e.KeyChar

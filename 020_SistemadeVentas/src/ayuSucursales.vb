@@ -71,7 +71,7 @@ Public Class ayuSucursales
 
     Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim Fila As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim columna As Integer = Me.dgvAyuda.CurrentCell.ColumnIndex
+        Dim columna As Integer = If(Me.dgvAyuda.CurrentCell Is Nothing, CInt(colum), Me.dgvAyuda.CurrentCell.ColumnIndex)
         Select Case e.KeyChar
             ' Any printable ASCII key opens the search box seeded with that character.
             ' SelectionStart = 1 puts the caret after it, so further typing appends.
