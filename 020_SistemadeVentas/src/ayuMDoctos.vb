@@ -200,8 +200,10 @@ Public Class ayuMDoctos
     Private Sub dgvAyuda_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dgvAyuda.KeyDown
         ' Escape returns the current row's code just like Enter. It does not cancel.
         If e.KeyCode = Windows.Forms.Keys.Enter Or e.KeyCode = Windows.Forms.Keys.Escape Then
-            Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            codigodoc = row.Cells(0).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                codigodoc = row.Cells(0).Value
+            End If
             Me.Close()
         End If
     End Sub

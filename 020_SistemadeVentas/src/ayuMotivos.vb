@@ -135,9 +135,11 @@ Public Class ayuMotivos
   Private Sub dgvAyuda_KeyDown(sender As Object, e As KeyEventArgs) Handles dgvAyuda.KeyDown
     ' Escape does not cancel; it returns the current code just like Enter.
     If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
-      Dim dgF As DataGridViewRow
-      dgF = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-      codigobod = dgF.Cells(0).Value
+      If dgvAyuda.CurrentRow IsNot Nothing Then
+        Dim dgF As DataGridViewRow
+        dgF = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+        codigobod = dgF.Cells(0).Value
+      End If
       Me.Close()
 
     End If

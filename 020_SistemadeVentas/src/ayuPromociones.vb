@@ -548,7 +548,7 @@ Public Class ayuPromociones
 
     Private Sub Aceptar()
         ' Only picker mode returns a value; it hands back idpromocion through retornoInteger.
-        If tipo = 2 Then
+        If tipo = 2 AndAlso dgvAyuda.CurrentRow IsNot Nothing Then
             If Not IsNothing(dgvAyuda.CurrentRow.Cells("idpromocion").Value) Then
                 retornoInteger = dgvAyuda.CurrentRow.Cells("idpromocion").Value
                 Me.Close()

@@ -157,8 +157,10 @@ Public Class ayuSucursales
         ' Enter and Escape both return the current row's code and close.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
             Dim row As DataGridViewRow
-            row = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            codigosuc = row.Cells(0).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                row = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                codigosuc = row.Cells(0).Value
+            End If
             Me.Close()
         End If
     End Sub
