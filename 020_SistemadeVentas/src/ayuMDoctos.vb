@@ -124,6 +124,7 @@ Public Class ayuMDoctos
 
     Private Sub dgvAyuda_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
 
+        If e.RowIndex < 0 Then Exit Sub
         Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' Cells(0) is by column index, not display order, so it stays coddoc after the user
         ' reorders columns.

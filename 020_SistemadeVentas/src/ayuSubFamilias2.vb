@@ -62,7 +62,7 @@ Public Class ayuSubFamilias2
     ''' Double-click hands back the current row's codes in codigofam and codigosub, then closes.
     ''' </summary>
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
-        If IsNothing(dgvAyuda.CurrentRow) Then Exit Sub
+        If e.RowIndex < 0 Then Exit Sub
         With dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
             codigofam = .Cells("codfam").Value.ToString.Trim
             codigosub = .Cells("codsub").Value.ToString.Trim

@@ -102,7 +102,7 @@ Public Class ayuUbicacion
 
     End Sub
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
-        If Me.dgvAyuda.CurrentRow Is Nothing Then Exit Sub
+        If e.RowIndex < 0 Then Exit Sub
         Dim fila As DataGridViewRow = dgvAyuda.Rows(Me.dgvAyuda.CurrentRow.Index)
 
         ' Cells(0) follows the column Index, not the display order, so it stays codigo after the

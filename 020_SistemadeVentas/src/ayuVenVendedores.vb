@@ -95,6 +95,7 @@ Public Class ayuVenVendedores
     End Sub
 
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim rowAyuda As DataGridViewRow
         rowAyuda = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' Cells 0 and 1 hold code and name in query order. The caller reads them from MdlVariables
