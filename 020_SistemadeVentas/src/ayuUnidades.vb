@@ -63,6 +63,8 @@ Public Class ayuUnidades
             sConexion.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            sConexion.Close()
         End Try
     End Sub
 

@@ -67,6 +67,8 @@ Public Class ayuVenVendedores
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Sub
 
@@ -149,6 +151,8 @@ Public Class ayuVenVendedores
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Close()
         End Try
 
 
