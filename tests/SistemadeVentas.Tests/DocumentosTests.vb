@@ -492,6 +492,25 @@ Public Class DocumentosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TiposDeDocumento_LaAyudaBuscaPorNombreDentroDelGrupo()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("grupodoc") = "10"
+            Dim ayuda = bd.Formulario("ayuMDoctos")
+            ayuda.Show()
+            Dim grilla As Windows.Forms.DataGridView = Campo(ayuda, "dgvAyuda")
+            Dim metodo = Function(nombre As String) ayuda.GetType().GetMethod(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            ' BOLETA typed over the name column and searched with Enter, as FrmMDocumentos' Buscar offers it
+            grilla.CurrentCell = grilla.Rows(0).Cells(1)
+            metodo("dgvAyuda_KeyPress").Invoke(ayuda, {grilla, New Windows.Forms.KeyPressEventArgs("B"c)})
+            Campo(ayuda, "txtBuscar").Text = "BOLETA"
+            metodo("txtBuscar_KeyPress").Invoke(ayuda, {Nothing, New Windows.Forms.KeyPressEventArgs(ChrW(13))})
+            Assert.Equal("BOLETA ELECTRONICA|BOLETA", String.Join("|", grilla.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells("nomdoc").Value))))
+            Assert.Empty(avisos.Textos)
+            ayuda.Close()
+        End Using
+    End Sub
+
     ' The balances of the demo screwdriver's lots, the first to expire first.
     Private Shared Function SaldosLotes(ByVal bd As BaseDemo) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
