@@ -1313,7 +1313,7 @@ Public Class FrmRescateVales
                     If fila("ping") And Not fila("leyendo") And Not fila("enviandoE") And fila("idprocesoE") = -1 And Not fila("enviandoD") And fila("idprocesoD") = 0 Then
                         Dim idproceso As Integer = enviaComando(CStr(fila("ip")), "RDF 52")
                         fila("idprocesoD") = idproceso
-                        fila("enviandoD") = True
+                        fila("enviandoD") = idproceso <> 0
                     End If
                 Next
 
