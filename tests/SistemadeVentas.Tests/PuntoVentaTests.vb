@@ -199,11 +199,15 @@ Public Class PuntoVentaTests
     Public Sub MenuTbk_UltimaVentaAnulacionTotalesYCierre_RespondidosPorElTerminal()
         Using bd As New BaseDemo(), terminal As New TerminalTbk(), avisos As New Dialogos()
             ' What each terminal dialog (FrmPtbk) shows until it closes; the void's number typed in FrmIngresoTouch.
-            Dim vistos As New List(Of String), numero = ""
+            Dim vistos As New List(Of String), numero = "", cancelar = False
             avisos.Respuestas("FrmPtbk") = Sub(f) vistos.Add(CStr(DocumentosTests.Campo(f, "Label3").Text))
             avisos.Respuestas("FrmIngresoTouch") = Sub(f)
                                                        DocumentosTests.Campo(f, "Ingreso").Text = numero
-                                                       f.Close()
+                                                       If cancelar Then
+                                                           f.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New Windows.Forms.Message(), Windows.Forms.Keys.Escape})
+                                                       Else
+                                                           f.Close()
+                                                       End If
                                                    End Sub
             Dim caja = VentaConTarjeta(bd, terminal)
             Dim menu = bd.Formulario("FrmMENUTBK")
@@ -214,6 +218,10 @@ Public Class PuntoVentaTests
                              Return vistos.LastOrDefault()
                          End Function
             Assert.Equal("COMPLETADO CORRECTAMENTE", pulsar("BtnTBKUltimaVenta", ""))
+            ' The sale's number typed and the dialog left with Escape: nothing is sent to the terminal.
+            cancelar = True
+            Assert.Null(pulsar("BtnTBKAnularVenta", "1"))
+            cancelar = False
             Assert.Equal("NO EXISTE TRANSACCIÓN PARA ANULAR", pulsar("BtnTBKAnularVenta", "9"))
             Assert.Equal("APROBADO", pulsar("BtnTBKAnularVenta", "1"))
             Assert.Equal("TRANSACCIÓN YA FUE ANULADA", pulsar("BtnTBKAnularVenta", "1"))
