@@ -15,7 +15,9 @@
 // the void of an operation number (1200 -> 1210: 00, or 04 when voided before, 05 when unknown),
 // totals (0700 -> 0710: count and amount of the sales not voided), their detail (0260 -> 0261: count,
 // amount and one voucher line a sale), the close (0500 -> 0510, which clears them) and the key load
-// (0800 -> 0810). Each request gets one reply frame at most.
+// (0800 -> 0810). Each request gets one reply frame at most. With TBK_PAUSA=<ms> in its environment, a
+// reply frame longer than 40 characters is sent in two halves that many milliseconds apart, as a long
+// reply can reach the program in two reads.
 // Usage: mono TbkTerminal.exe <pty path> [<the program's pty path>]
 using System;
 using System.Collections.Concurrent;
@@ -46,6 +48,8 @@ namespace TbkTerminal
         // The replies of the sales approved since the last close with their operation numbers, and the voided ones.
         static readonly List<(string Op, string[] Reply)> sales = new List<(string Op, string[] Reply)>();
         static readonly HashSet<string> voided = new HashSet<string>();
+
+        static readonly int pause = int.TryParse(Environment.GetEnvironmentVariable("TBK_PAUSA"), out int ms) ? ms : 0;
 
         public static int Main(string[] args)
         {
@@ -228,7 +232,13 @@ namespace TbkTerminal
             body.CopyTo(frame, 1);
             frame[frame.Length - 1] = lrc;
             Console.WriteLine("TX " + content);
-            Send(port, frame);
+            if (pause > 0 && content.Length > 40)
+            {
+                Send(port, frame.Take(frame.Length / 2).ToArray());
+                Thread.Sleep(pause);
+                Send(port, frame.Skip(frame.Length / 2).ToArray());
+            }
+            else Send(port, frame);
         }
 
         static void Send(Stream port, byte[] data)

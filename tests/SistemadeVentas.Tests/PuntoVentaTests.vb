@@ -174,6 +174,18 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
+    Public Sub BoletaTarjeta_RespuestaDelTerminalEnDosLecturas_VentaAprobadaYGrabada()
+        Using bd As New BaseDemo(), terminal As New TerminalTbk(pausa:=300), avisos As New Dialogos()
+            ' The terminal's dialog ends by itself.
+            avisos.Respuestas("FrmPtbk") = Sub(f)
+                                           End Sub
+            Dim caja = VentaConTarjeta(bd, terminal)
+            Assert.Equal("3003", DocumentosTests.Campo(caja, "txtNuminv").Text)
+            Assert.Equal("2|5355", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Promociones_UnaAplicadaSolaYDosElegidasEnFrmSeleccionDescuento()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' A second active promotion, on the family 01 of both demo articles: 500 off a unit from one unit.
@@ -491,7 +503,8 @@ Public NotInheritable Class TerminalTbk
     Public ReadOnly ConfigIni As String = Path.Combine(carpeta, "config.ini")
 
     ''' <param name="equipo">The stand-in (stubs/equipo), the integrated one with its key PUERTOGETNET.</param>
-    Public Sub New(Optional ByVal equipo As String = "TbkTerminal", Optional ByVal clave As String = "PUERTOTBK")
+    ''' <param name="pausa">The stand-in's TBK_PAUSA: its long replies in two halves that many milliseconds apart.</param>
+    Public Sub New(Optional ByVal equipo As String = "TbkTerminal", Optional ByVal clave As String = "PUERTOTBK", Optional ByVal pausa As Integer = 0)
         Directory.CreateDirectory(carpeta)
         socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & carpeta & "/pos pty,raw,echo=0,link=" & carpeta & "/equipo") With {.UseShellExecute = False})
         Dim limite = Date.Now.AddSeconds(10)
@@ -499,8 +512,10 @@ Public NotInheritable Class TerminalTbk
             Threading.Thread.Sleep(50)
         End While
         Dim raiz = BaseDemo.Raiz()
-        terminal = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(raiz, "stubs", equipo, "bin", "Debug", equipo & ".exe") & """ " & carpeta & "/equipo") With {
-                                 .UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim inicio As New ProcessStartInfo("mono", """" & Path.Combine(raiz, "stubs", equipo, "bin", "Debug", equipo & ".exe") & """ " & carpeta & "/equipo") With {
+                                 .UseShellExecute = False, .RedirectStandardOutput = True}
+        inicio.EnvironmentVariables("TBK_PAUSA") = CStr(pausa)
+        terminal = Process.Start(inicio)
         terminal.StandardOutput.ReadLine()
         File.WriteAllText(ConfigIni, "[PUNTO VENTA]" & vbLf & clave & "=" & carpeta & "/pos" & vbLf)
         Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
