@@ -617,11 +617,10 @@ Public Class ParametrosInv
             strSQL = strSQL & ",          '" & Now.ToShortDateString & "'"
             strSQL = strSQL & " )"
         End If
-        ' Exceptions from EjecutarSQL reach the caller. The flag is set only after the statement
-        ' ran without throwing.
-        _bd.EjecutarSQL(strSQL, False, True)
-        _isondatabase = True
-        Return True
+        ' The flag is set only when the statement succeeded.
+        Dim resp As Boolean = _bd.EjecutarSQL(strSQL, False, True)
+        If resp Then _isondatabase = True
+        Return resp
     End Function
     ''' <summary>
     ''' Saves manejaSerie on its own, on every row of InvParametros, apart from Grabar. Any
