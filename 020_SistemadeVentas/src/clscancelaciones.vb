@@ -473,8 +473,7 @@ Public Class Clscancelaciones
             sSQL = sSQL & ", " & SqlNumero("0" & _foliodep)
             ' Unless a caller sets a due date, the default value of FechaVencimiento is sent.
             sSQL = sSQL & ", '" & SqlTexto(Me.FechaVencimiento) & "'"
-            _bd.EjecutarSQL(sSQL, False, True)
-            Grabar = True
+            Grabar = _bd.EjecutarSQL(sSQL, False, True)
             _bd.CerrarBD()
         Catch ex As Exception
             _bd.CerrarBD()
