@@ -9,6 +9,11 @@ Public Class paAutoServicioDetallesCompra
     Private ReadOnly _cancellationTokenSource As New CancellationTokenSource
     Private ReadOnly _cancellationToken As CancellationToken
     Private _tiempoAgotadoTask As Task
+
+    Private Sub paAutoServicioDetallesCompra_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        _cancellationTokenSource.Cancel()
+    End Sub
+
     ''' <summary>
     ''' Background watchdog. It only runs when the view's activity time exceeds 5000 ms, polls once
     ''' a second, and stops only when the token is cancelled or an exception escapes the loop.

@@ -74,6 +74,11 @@ Public Class paAutoServicioMensaje
     End Sub
 
     Dim tiempoAgotadoTask As Task
+
+    Private Sub paAutoServicioMensaje_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        _cancellationTokenSource.Cancel()
+    End Sub
+
     Private Sub IniciarTareaTiempoAgotado()
         ' A running task serves every activation, because it compares against MomentoActivacion on
         ' each pass. A new task starts only when none exists or the previous one has ended or

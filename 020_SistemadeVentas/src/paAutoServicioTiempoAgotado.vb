@@ -8,6 +8,11 @@ Public Class paAutoServicioTiempoAgotado
     Public Property Propiedades As IAutoServicioVistaPropiedades Implements IAutoServicioVista.Propiedades
     Public Event NotificarTermino(vista As IAutoServicioVista) Implements IAutoServicioVista.NotificarTermino
     Private tiempoAgotadoTask As Threading.Tasks.Task
+
+    Private Sub paAutoServicioTiempoAgotado_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        _cancellationTokenSource.Cancel()
+    End Sub
+
     Private TiempoAgotadoAction As Action = New Action(Sub()
                                                            Try
                                                                ' The loop runs only when the limit is above one

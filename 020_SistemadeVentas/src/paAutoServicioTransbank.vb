@@ -31,6 +31,11 @@ Public Class paAutoServicioTransbank
     Public Event NotificarTermino As IAutoServicioVista.NotificarTerminoEventHandler Implements IAutoServicioVista.NotificarTermino
 
     Dim _tiempoAgotadoTask As Task
+
+    Private Sub paAutoServicioTransbank_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        _cancellationTokenSource.Cancel()
+    End Sub
+
     ''' <summary>
     ''' Background watcher that shows the VOLVER button once the view has been active longer than
     ''' TiempoActividad while the sale is still starting or running. With 300000 ms and activation
