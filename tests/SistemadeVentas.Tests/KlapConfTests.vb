@@ -49,4 +49,36 @@ Public Class KlapConfTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub KlapConf_GuardarUnaTerminalNoCambiaLasOtras()
+        Using bd As New BaseDemo()
+            Dim ini = Path.GetTempFileName()
+            Try
+                Dim conf As Windows.Forms.Form = bd.Formulario("FrmKlapConf")
+                bd.Variable("dirini") = ini
+                conf.Show()
+                Dim control = Function(nombre As String) conf.GetType().GetField("_" & nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(conf)
+                Dim guardar = Sub(terminal As String, token As String)
+                                  control("TxtToken").Text = token
+                                  control("TxtOrigen").Text = "7"
+                                  control("TxtIdTerminal").Text = terminal
+                                  control("TxtSupplierKey").Text = "sk"
+                                  Assert.Contains("guardada correctamente", EstacionamientoTests.Contestando(Sub() conf.GetType().GetMethod("BtnGuardar_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(conf, {Nothing, EventArgs.Empty})))
+                              End Sub
+                guardar("T1", "tok-1")
+                guardar("T2", "tok-2")
+                ' Saving T1 again updates its row only.
+                guardar("T1", "tok-3")
+                Using cn As New SqlClient.SqlConnection(bd.StrCon)
+                    cn.Open()
+                    Assert.Equal("tok-3", New SqlClient.SqlCommand("SELECT token FROM priKlapConf WHERE idTerminal = 'T1'", cn).ExecuteScalar())
+                    Assert.Equal("tok-2", New SqlClient.SqlCommand("SELECT token FROM priKlapConf WHERE idTerminal = 'T2'", cn).ExecuteScalar())
+                End Using
+                conf.Close()
+            Finally
+                File.Delete(ini)
+            End Try
+        End Using
+    End Sub
+
 End Class
