@@ -95,6 +95,7 @@ Public Class ayuCentroCosto
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         ' Cells(0) is idunineg by column index. That index stays the same when the user drags
         ' columns into a new display order.
+        If e.RowIndex < 0 Then Exit Sub
         Dim fila As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         codigocen = fila.Cells(0).Value
         Me.Close()

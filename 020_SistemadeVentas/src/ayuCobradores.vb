@@ -101,7 +101,7 @@ Public Class ayuCobradores
 
     Private Sub dgvAyuda_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         ' CurrentRow is Nothing on an empty grid, so the row count is checked first.
-        If dgvAyuda.RowCount > 0 Then
+        If dgvAyuda.RowCount > 0 AndAlso e.RowIndex >= 0 Then
             Dim dRow As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
             codigocob = dRow.Cells(0).Value
             Me.Close()

@@ -149,6 +149,7 @@ Public Class ayuDoctosCliente
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         Dim miRow As DataGridViewRow
 
+        If e.RowIndex < 0 Then Exit Sub
         miRow = Me.dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         Dim letra As String = miRow.Cells(0).Value.ToString()
         ' An empty first cell closes the form without setting numerodoc or datos_lookup.

@@ -157,6 +157,7 @@ Public Class ayuDoctosContratos
         Dim row As DataGridViewRow
 
         'Cargamos la fila en la que estamos
+        If e.RowIndex < 0 Then Exit Sub
         row = Me.dgvAyuda.Rows(Me.dgvAyuda.CurrentRow.Index)
 
         'Guardamos los datos que hemos seleccionado del datagrid

@@ -103,6 +103,7 @@ Public Class ayuLocales
     End Sub
 
     Private Sub dgvAyuda_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' Cells(0) goes by column index, not display order, so it stays codloc even if the user
         ' drags the columns around.
