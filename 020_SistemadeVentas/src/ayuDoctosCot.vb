@@ -109,10 +109,9 @@ Public Class ayuDoctosCot
         ' On load colum is still empty, so FILTRAR passes no search value and lists every document
         ' the profile and level allow.
         txtBuscar.Text = ""
-        ' FormatGrid must run after FILTRAR, because it looks up columns by name and they only
-        ' exist once the grid has a data source.
+        ' FILTRAR binds the grid and then formats it, because FormatGrid looks up columns by name
+        ' and they only exist once the grid has a data source.
         FILTRAR()
-        If dgvAyuda.DataSource IsNot Nothing Then FormatGrid()
     End Sub
 
     Private Sub dgvAyuda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
@@ -210,6 +209,7 @@ Public Class ayuDoctosCot
             ' the highest document number first.
             ds.Tables(0).DefaultView.Sort = "numdoc DESC"
             dgvAyuda.DataSource = ds.Tables(0)
+            FormatGrid()
 
             Pn_Buscar.Visible = False
             dgvAyuda.Focus()

@@ -109,10 +109,9 @@ Public Class ayuDoctosCotPuntoVenta
         per = unUsuario.perfil
 
         txtBuscar.Text = ""
-        ' FILTRAR must run before FormatGrid, because FormatGrid looks up columns by name and
-        ' those columns exist only once the query result is bound to the grid.
+        ' FILTRAR binds the grid and then formats it, because FormatGrid looks up columns by name
+        ' and those columns exist only once the query result is bound to the grid.
         FILTRAR()
-        Call FormatGrid()
     End Sub
 
     'Permite ingresar automaticamente a la caja de búsqueda al presionar teclas válidas
@@ -237,6 +236,7 @@ Public Class ayuDoctosCotPuntoVenta
             ' document number first.
             Dts_Vendedor.Tables(0).DefaultView.Sort = "numdoc DESC"
             Me.dgvAyuda.DataSource = Dts_Vendedor.Tables(0)
+            Call FormatGrid()
 
             Me.Pn_Buscar.Visible = False
             Me.dgvAyuda.Focus()
