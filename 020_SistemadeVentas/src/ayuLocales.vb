@@ -86,7 +86,7 @@ Public Class ayuLocales
     Private Sub dgvAyuda_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
 
         Dim row As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim col As Integer = dgvAyuda.CurrentCell.ColumnIndex
+        Dim col As Integer = If(dgvAyuda.CurrentCell Is Nothing, CInt(Val(colum)), dgvAyuda.CurrentCell.ColumnIndex)
 
         Select Case e.KeyChar
             Case " "c To "~"c
