@@ -69,6 +69,8 @@ Public Class ayuCentroCosto
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            EvtaNoSql.Dispose()
         End Try
 
     End Sub
@@ -144,6 +146,8 @@ Public Class ayuCentroCosto
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            EvtaNoCnx.Dispose()
         End Try
     End Sub
 
