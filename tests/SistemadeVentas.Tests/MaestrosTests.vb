@@ -293,6 +293,33 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub CentroCosto_AyudaSinResultados_BuscaDeNuevoYEligeConEnter()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("codigocen") = ""
+            Dim ayuda = Abrir(bd, "ayuCentroCosto")
+            Dim grilla = CType(ayuda.Controls.Find("dgvAyuda", True)(0), DataGridView)
+            Dim metodo = Function(nombre As String) ayuda.GetType().GetMethod(nombre, BindingFlags.NonPublic Or BindingFlags.Instance)
+            ' A name no business unit has, searched from the name column; Enter on the empty list leaves it open.
+            grilla.CurrentCell = grilla.Rows(0).Cells(1)
+            metodo("dgvAyuda_KeyPress").Invoke(ayuda, {grilla, New KeyPressEventArgs("X"c)})
+            metodo("txtBuscar_KeyPress").Invoke(ayuda, {Nothing, New KeyPressEventArgs(ChrW(13))})
+            Assert.Equal(0, grilla.Rows.Count)
+            metodo("dgvAyuda_KeyDown").Invoke(ayuda, {grilla, New KeyEventArgs(Keys.Enter)})
+            Assert.True(ayuda.Visible)
+            ' Typed again over the empty list: the name is searched again, and the list keeps its headers.
+            metodo("dgvAyuda_KeyPress").Invoke(ayuda, {grilla, New KeyPressEventArgs("S"c)})
+            ayuda.Controls.Find("txtBuscar", True)(0).Text = "SERV"
+            metodo("txtBuscar_KeyPress").Invoke(ayuda, {Nothing, New KeyPressEventArgs(ChrW(13))})
+            Assert.Equal("Nombre", grilla.Columns("descripcion").HeaderText)
+            grilla.CurrentCell = grilla.Rows(0).Cells(1)
+            metodo("dgvAyuda_KeyDown").Invoke(ayuda, {grilla, New KeyEventArgs(Keys.Enter)})
+            Assert.False(ayuda.Visible)
+            Assert.Equal("2", bd.Variable("codigocen"))
+            Assert.Empty(avisos.Textos)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Vendedores_CajeroSupervisorTarjetaYEnUso()
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmVendedores")
