@@ -187,4 +187,23 @@ Public Class ClientesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LaAyudaDeClientes_TrasUnaBusquedaSinResultadosBuscaDeNuevoPorNombre()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim ayuda = bd.Formulario("ayuClientes")
+            ayuda.Show()
+            Dim grilla = Control(ayuda, "dgvAyuda")
+            ' A name no customer has, searched from the name column; then typed again over the empty list.
+            grilla.CurrentCell = grilla.Rows(0).Cells("nomcte")
+            For Each nombre In {"XYZ", "FERRETERIA"}
+                Llamar(ayuda, "dgvAyuda_KeyPress", grilla, New Windows.Forms.KeyPressEventArgs(nombre(0)))
+                Control(ayuda, "txtBuscar").Text = nombre
+                Llamar(ayuda, "txtBuscar_KeyPress", Nothing, New Windows.Forms.KeyPressEventArgs(ChrW(13)))
+            Next
+            Assert.Equal({"FERRETERIA DOS SPA", "FERRETERIA LOS ANDES LTDA"}, CType(grilla.Rows, IEnumerable).Cast(Of Object)().Select(Function(f) CStr(f.Cells("nomcte").Value)).ToArray())
+            Assert.Empty(avisos.Textos)
+            ayuda.Close()
+        End Using
+    End Sub
+
 End Class
