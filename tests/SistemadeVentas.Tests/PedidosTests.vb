@@ -120,6 +120,31 @@ Public Class PedidosTests
     End Sub
 
     <Fact>
+    Public Sub NotaPedido_DesdeCotizacion_LaBusquedaPorNumeroListaSoloLasDelCliente()
+        Using bd As New BaseDemo()
+            Dim f = Abrir(bd, "FrmNotaPedido")
+            Control(f, "TxtRut").Text = "12345678"
+            ' Searched by number in ayuDoctosCliente: 104, pending for another client, is not offered; the client's 101 is
+            Dim halladas As New List(Of Integer)
+            Responder("ayuDoctosCliente", Sub(d)
+                                              Dim dgv As DataGridView = Control(d, "dgvAyuda")
+                                              Dim metodo = Function(nombre As String) d.GetType().GetMethod(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                              dgv.CurrentCell = dgv.Rows(0).Cells(0)
+                                              For Each numero In {"104", "101"}
+                                                  metodo("dgvAyuda_KeyPress").Invoke(d, {dgv, New KeyPressEventArgs(numero(0))})
+                                                  Control(d, "txtBuscar").Text = numero
+                                                  metodo("txtBuscar_KeyPress").Invoke(d, {Nothing, New KeyPressEventArgs(ChrW(13))})
+                                                  halladas.Add(dgv.Rows.Count)
+                                              Next
+                                              d.Close()
+                                          End Sub)
+            CType(Control(f, "BtnCotizacion"), Button).PerformClick()
+            Assert.Equal({0, 1}, halladas)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NotaPedido_TotalesConDescuentoDeLineaExentoEImpuestoAdicional()
         Using bd As New BaseDemo()
             Dim f = Abrir(bd, "FrmNotaPedido")
