@@ -228,6 +228,25 @@ Public Class EstacionamientoTests
     End Sub
 
     <Fact>
+    Public Sub GenerarDeuda_SinPrecioDelArticuloDejaLosPendientes()
+        Using bd As New BaseDemo()
+            Tarifa(bd, "KKKK88:100")
+            ' The parking article's row in the price list has no gross price yet (the column's default).
+            bd.Ejecutar("UPDATE venListaDetalleRango SET valorBruto1 = 0 WHERE codbus = 'EST'")
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    DteTests.Pulsar(menu, "btnGrillaEstacionamiento")
+                    ' Refused before the date of the debt is asked.
+                    Assert.Contains("El articulo no tiene valor bruto asignado", Ejecutar(CType(menu, Form), "BtnGenerarDeuda_Click"))
+                    menu.Dispose()
+                End Sub)
+            Assert.Equal(0L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM VenEstacionamientoDeuda WHERE patente = 'KKKK88'")))
+            Assert.Equal(1L, Convert.ToInt64(Valor(bd, "SELECT COUNT(*) FROM venEstacionamiento WHERE patente = 'KKKK88' AND salida IS NULL")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CierreEstacionamiento_ResumeLosCobrosYDescuentosDelDia()
         Using bd As New BaseDemo()
             bd.Ejecutar("INSERT INTO venEstacionamiento (codbar, patente, entrada, usuarioEnt, salida, usuarioSal, estadia, monto, montoDescuento) " &
