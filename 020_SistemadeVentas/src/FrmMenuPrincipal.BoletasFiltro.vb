@@ -423,7 +423,7 @@ Partial Public Class FrmMenuPrincipal
         Catch ex As Exception
             ' A load failure is only logged, and the menu keeps whatever entries were already
             ' added.
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Source), MyBase.Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
+            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Message), MyBase.Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
         End Try
 
     End Sub

@@ -316,7 +316,7 @@ Partial Public Class FrmMenuPrincipal
             End Using
         Catch ex As Exception
             ' A load error is logged instead of raised, and the combo is then left without data.
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Source), Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
+            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Message), Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
         End Try
     End Sub
 

@@ -283,7 +283,7 @@ Partial Public Class FrmMenuPrincipal
 
             llenaComboDestinosNP()
         Catch ex As Exception
-            MdlVariables.Log(dirdellog, "ERROR – ‘" & "al cargar combo" & ex.Source, Me.Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation)
+            MdlVariables.Log(dirdellog, "ERROR – ‘" & "al cargar combo" & ex.Message, Me.Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -325,7 +325,7 @@ Partial Public Class FrmMenuPrincipal
             End Using
 
         Catch ex As Exception
-            MdlVariables.Log(dirdellog, "ERROR – ‘" & "al cargar combo" & ex.Source, Me.Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation)
+            MdlVariables.Log(dirdellog, "ERROR – ‘" & "al cargar combo" & ex.Message, Me.Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
