@@ -195,6 +195,23 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub DocumentoYGuiaAbiertosPorElMenu_ElDocumentoSeReabreEnSuVentana()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    menu.abrirDocumento("1", "10", "1001")
+                    menu.abrirDocumento("1", "50", "2002")
+                    menu.abrirDocumento("1", "10", "1001")
+                    Dim ventanas = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.Name = "FrmDocumentos").ToList()
+                    Assert.Equal(2, ventanas.Count)
+                    ventanas.ForEach(Sub(f) f.Close())
+                    menu.Dispose()
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FacturaElectronica_DteEscritoFirmadoGuardadoEImpresoConElTimbreDeSuTed()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")

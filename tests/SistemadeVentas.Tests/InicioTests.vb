@@ -60,6 +60,14 @@ Public Class InicioTests
             ' OPEN without its fields is never answered (the window's handler fails before it), so it times out.
             Assert.Equal("ERROR TIEMPO DE ESPERA SUPERADO", linea("OPEN"))
             Assert.StartsWith("OK" & Environment.MachineName & ": ", linea("TEST"))
+            ' A client that closes without sending a line leaves the pipe serving the next one.
+            Threading.Thread.Sleep(500)
+            Using vacio As New IO.Pipes.NamedPipeClientStream(".", tuberia, IO.Pipes.PipeDirection.InOut)
+                vacio.Connect(10000)
+            End Using
+            Dim siguiente = Threading.Tasks.Task.Run(Function() linea("TEST"))
+            Assert.True(siguiente.Wait(30000), "la tubería dejó de contestar")
+            Assert.StartsWith("OK" & Environment.MachineName & ": ", siguiente.Result)
         End Using
         Directory.Delete(carpeta, True)
         Directory.Delete("/var" & carpeta, True)
