@@ -152,7 +152,7 @@ Public Class DatosExportacion
 
             End With
         Catch ex As Exception
-            Log(dirdellog, "ERROR – ‘" & "Al Cargar Combos" & ex.Source & "’", Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Warning, "Alerta", False)
+            Log(dirdellog, "ERROR – ‘" & "Al Cargar Combos" & ex.Message & "’", Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Warning, "Alerta", False)
         End Try
     End Sub
 
@@ -221,7 +221,7 @@ Public Class DatosExportacion
 
             End With
         Catch ex As Exception
-            Log(dirdellog, "ERROR – ‘" & "Al Cargar DATOS" & ex.Source & "’", Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Warning, "Alerta", False)
+            Log(dirdellog, "ERROR – ‘" & "Al Cargar DATOS" & ex.Message & "’", Name & " " & ex.StackTrace.ToString, True, MessageBoxIcon.Warning, "Alerta", False)
         End Try
 
     End Sub

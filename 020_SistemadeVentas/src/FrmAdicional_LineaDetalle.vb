@@ -247,7 +247,7 @@ Public Class FrmAdicional_LineaDetalle
             conection.Dispose()
 
         Catch ex As Exception
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Source), Me.Name & " " & ex.StackTrace.ToString, True,
+            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Message), Me.Name & " " & ex.StackTrace.ToString, True,
                 MessageBoxIcon.Warning, "Alerta", False)
         End Try
     End Sub

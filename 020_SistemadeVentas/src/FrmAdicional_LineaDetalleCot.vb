@@ -285,7 +285,7 @@ Public Class FrmAdicional_LineaDetalleCot
             condb.Dispose()
 
         Catch ex As Exception
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" + ex.Source), Me.Name + " " + ex.StackTrace.ToString, True, MessageBoxIcon.Warning, "Alerta", False)
+            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" + ex.Message), Me.Name + " " + ex.StackTrace.ToString, True, MessageBoxIcon.Warning, "Alerta", False)
         End Try
     End Sub
     ''' <summary>

@@ -87,7 +87,7 @@ Public Class FrmAdicional_LineaDetallePro
             End Using
 
         Catch ex As Exception
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" + ex.Source), Name + " " + ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
+            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" + ex.Message), Name + " " + ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
         End Try
     End Sub
     Private Sub CargaComboDespachos2()
@@ -108,7 +108,7 @@ Public Class FrmAdicional_LineaDetallePro
             End Using
 
         Catch ex As Exception
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" + ex.Source), Name + " " + ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
+            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" + ex.Message), Name + " " + ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
         End Try
     End Sub
 
@@ -139,7 +139,7 @@ Public Class FrmAdicional_LineaDetallePro
             End Using
 
         Catch ex As Exception
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" + ex.Source), Name + " " + ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
+            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" + ex.Message), Name + " " + ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
         End Try
     End Sub
 

@@ -100,7 +100,7 @@ Public Class FrmInfoAdicional
             End If
         Catch ex As Exception
             ' Errors are logged and not rethrown, so the combo is left empty.
-            Log(dirdellog, $"ERROR – ‘{"al cargar combo" & ex.Source}’", Me.Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Exclamation, "Alerta", False)
+            Log(dirdellog, $"ERROR – ‘{"al cargar combo" & ex.Message}’", Me.Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Exclamation, "Alerta", False)
         End Try
     End Sub
     Private Sub CargaComboSucursales()
@@ -127,7 +127,7 @@ Public Class FrmInfoAdicional
                     End With
                 End Using
             Catch ex As Exception
-                Log(dirdellog, $"ERROR – ‘{"al cargar combo " & ex.Source}’", Me.Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Exclamation, "Alerta", False)
+                Log(dirdellog, $"ERROR – ‘{"al cargar combo " & ex.Message}’", Me.Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Exclamation, "Alerta", False)
             End Try
         End If
     End Sub

@@ -151,7 +151,7 @@ Public Class Unidades
                 .ValueMember = "coduni"
             End With
         Catch ex As Exception
-            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Source), ex.StackTrace.ToString, True, MessageBoxIcon.Warning, "Alerta", False)
+            Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" & ex.Message), ex.StackTrace.ToString, True, MessageBoxIcon.Warning, "Alerta", False)
         Finally
             conex.Dispose()
         End Try
