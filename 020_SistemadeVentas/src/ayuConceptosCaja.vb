@@ -107,7 +107,7 @@ Public Class ayuConceptosCaja
 
   Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
     Dim currentRow As DataGridViewRow = Me.dgvAyuda.CurrentRow
-        Dim col As Integer = Me.dgvAyuda.CurrentCell.ColumnIndex
+        Dim col As Integer = If(Me.dgvAyuda.CurrentCell Is Nothing, CInt(Val(colum)), Me.dgvAyuda.CurrentCell.ColumnIndex)
         colum = col
     ' Enter picks the row. Printable keys and Backspace move focus to a search box chosen by the
     ' current column index, so typing in the grid continues in the filter.
