@@ -423,7 +423,7 @@ Public Class ayuConceptosCaja
   End Sub
 
   Private Sub Aceptar()
-    If Me.tipo = 2 Then
+    If Me.tipo = 2 AndAlso Me.dgvAyuda.CurrentRow IsNot Nothing Then
       If Not IsNothing(Me.dgvAyuda.CurrentRow.Cells(0).Value) Then
         ' The caller reads retornoInteger after the window closes.
         retornoInteger = Me.dgvAyuda.CurrentRow.Cells("codigo").Value
