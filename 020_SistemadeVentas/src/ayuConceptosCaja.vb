@@ -115,7 +115,7 @@ Public Class ayuConceptosCaja
             Case Chr(13)
                 Aceptar()
             Case Chr(32) To Chr(126), Chr(8)
-                Dim TxtBus As New TextBoxX
+                Dim TxtBus As TextBoxX = Nothing
                 Select Case col
           Case 0
             TxtBus = Me.TxtbusId
