@@ -144,6 +144,7 @@ Public Class ayuConceptosCaja
     End Sub
 
   Public Sub FILTRAR()
+        Dim conn As SqlConnection = Nothing
         Try
             Me.LblInfo.Text = "Cargando..."
             Me.Bar1.Refresh()
@@ -152,7 +153,7 @@ Public Class ayuConceptosCaja
 
             Dim sql As String = ""
             Dim ds As New DataSet
-            Dim conn As New SqlConnection(StrCon)
+            conn = New SqlConnection(StrCon)
             ' The adapter is built with empty text so parameters can be added while filters are
             ' appended. The final SQL is set just before Fill.
             Dim da As New SqlDataAdapter(sql, conn)
@@ -235,6 +236,8 @@ Public Class ayuConceptosCaja
             ' On any load failure the error is logged and the window closes.
             Log(dirdellog, String.Format("ERROR – ‘{0}’", "Problemas al Obtener Datos " & ex.Message), ex.StackTrace, True, MessageBoxIcon.Exclamation, "Error", False)
       Me.Close()
+        Finally
+            If conn IsNot Nothing Then conn.Dispose()
     End Try
 
   End Sub

@@ -80,6 +80,8 @@ Public Class ayuUsuarios
             sConexion.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            sConexion.Close()
         End Try
     End Sub
 End Class
