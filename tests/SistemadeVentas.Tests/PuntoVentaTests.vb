@@ -327,6 +327,33 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
+    Public Sub ConceptosDeCaja_AyudaSinResultados_BuscaDeNuevoYEligeConEnter()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim ayuda = bd.Formulario("ayuConceptosCaja")
+            ayuda.Show()
+            ' Picker mode, as FrmMovimientosCaja opens it (Tag 2).
+            ayuda.GetType().GetField("tipo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ayuda, 2)
+            Dim grilla = DocumentosTests.Campo(ayuda, "dgvAyuda")
+            Dim teclear = Sub(tecla As Char) ayuda.GetType().GetMethod("dgvAyuda_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ayuda, {grilla, New Windows.Forms.KeyPressEventArgs(tecla)})
+            bd.Variable("retornoInteger") = 0L
+            ' A name no concept has; a key typed over the empty list and Enter on it pick nothing and leave it open.
+            DocumentosTests.Campo(ayuda, "TxtbusDescripcion").Text = "ZZZ"
+            ayuda.FILTRAR()
+            teclear(ChrW(8))
+            teclear(ChrW(13))
+            Assert.True(ayuda.Visible)
+            ' Searched again, Enter picks the concept found.
+            DocumentosTests.Campo(ayuda, "TxtbusDescripcion").Text = "RETIRO"
+            ayuda.FILTRAR()
+            grilla.CurrentCell = grilla.Rows(0).Cells("codigo")
+            teclear(ChrW(13))
+            Assert.False(ayuda.Visible)
+            Assert.Equal(2L, bd.Variable("retornoInteger"))
+            Assert.Empty(avisos.Textos)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Promocion_NuevaGrabadaYLeidaPorCodigo_FechasAlRevesRechazada()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmPromociones")
