@@ -2,6 +2,7 @@ Public Class FrmInfoAdicional
     Dim uncliente As New Clientes(StrCon)
     Dim losParam As New ParametrosVen(StrCon)
     Dim unUsuario As New Usuarios(StrCon)
+    Private fecVenBase As Nullable(Of Date)
 
     Private Sub EmisionFactura_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -31,9 +32,10 @@ Public Class FrmInfoAdicional
             ' The loaded giro is kept in Tag so that ButtonX1_Click can tell whether the user
             ' changed it.
             TxtGircte.Tag = TxtGircte.Text
-            ' The due date is the picker's current value plus the customer's payment term in days.
+            ' The due date is the picker's value before the first lookup plus the customer's payment term in days.
             ' For example, a plapag of 30 moves it 30 days later.
-            dtpFecVen.Value = dtpFecVen.Value.AddDays(CInt(uncliente.plapag))
+            If Not fecVenBase.HasValue Then fecVenBase = dtpFecVen.Value
+            dtpFecVen.Value = fecVenBase.Value.AddDays(CInt(uncliente.plapag))
 
             unUsuario.login = login_id
             unUsuario.Leer_ParamUsuario()
@@ -98,7 +100,7 @@ Public Class FrmInfoAdicional
             End If
         Catch ex As Exception
             ' Errors are logged and not rethrown, so the combo is left empty.
-            Log(dirdellog, $"ERROR – ‘{"al cargar combo" & ex.Source}’", Me.Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Exclamation, "Alerta", False)
+            Log(dirdellog, $"ERROR – ‘{"al cargar combo" & ex.Message}’", Me.Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Exclamation, "Alerta", False)
         End Try
     End Sub
     Private Sub CargaComboSucursales()
@@ -125,7 +127,7 @@ Public Class FrmInfoAdicional
                     End With
                 End Using
             Catch ex As Exception
-                Log(dirdellog, $"ERROR – ‘{"al cargar combo " & ex.Source}’", Me.Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Exclamation, "Alerta", False)
+                Log(dirdellog, $"ERROR – ‘{"al cargar combo " & ex.Message}’", Me.Name & " " & ex.StackTrace.ToString(), True, MessageBoxIcon.Exclamation, "Alerta", False)
             End Try
         End If
     End Sub

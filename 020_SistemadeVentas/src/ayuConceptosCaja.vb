@@ -107,7 +107,7 @@ Public Class ayuConceptosCaja
 
   Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
     Dim currentRow As DataGridViewRow = Me.dgvAyuda.CurrentRow
-        Dim col As Integer = Me.dgvAyuda.CurrentCell.ColumnIndex
+        Dim col As Integer = If(Me.dgvAyuda.CurrentCell Is Nothing, CInt(Val(colum)), Me.dgvAyuda.CurrentCell.ColumnIndex)
         colum = col
     ' Enter picks the row. Printable keys and Backspace move focus to a search box chosen by the
     ' current column index, so typing in the grid continues in the filter.
@@ -115,7 +115,7 @@ Public Class ayuConceptosCaja
             Case Chr(13)
                 Aceptar()
             Case Chr(32) To Chr(126), Chr(8)
-                Dim TxtBus As New TextBoxX
+                Dim TxtBus As TextBoxX = Nothing
                 Select Case col
           Case 0
             TxtBus = Me.TxtbusId
@@ -144,6 +144,7 @@ Public Class ayuConceptosCaja
     End Sub
 
   Public Sub FILTRAR()
+        Dim conn As SqlConnection = Nothing
         Try
             Me.LblInfo.Text = "Cargando..."
             Me.Bar1.Refresh()
@@ -152,7 +153,7 @@ Public Class ayuConceptosCaja
 
             Dim sql As String = ""
             Dim ds As New DataSet
-            Dim conn As New SqlConnection(StrCon)
+            conn = New SqlConnection(StrCon)
             ' The adapter is built with empty text so parameters can be added while filters are
             ' appended. The final SQL is set just before Fill.
             Dim da As New SqlDataAdapter(sql, conn)
@@ -235,6 +236,8 @@ Public Class ayuConceptosCaja
             ' On any load failure the error is logged and the window closes.
             Log(dirdellog, String.Format("ERROR – ‘{0}’", "Problemas al Obtener Datos " & ex.Message), ex.StackTrace, True, MessageBoxIcon.Exclamation, "Error", False)
       Me.Close()
+        Finally
+            If conn IsNot Nothing Then conn.Dispose()
     End Try
 
   End Sub
@@ -423,7 +426,7 @@ Public Class ayuConceptosCaja
   End Sub
 
   Private Sub Aceptar()
-    If Me.tipo = 2 Then
+    If Me.tipo = 2 AndAlso Me.dgvAyuda.CurrentRow IsNot Nothing Then
       If Not IsNothing(Me.dgvAyuda.CurrentRow.Cells(0).Value) Then
         ' The caller reads retornoInteger after the window closes.
         retornoInteger = Me.dgvAyuda.CurrentRow.Cells("codigo").Value

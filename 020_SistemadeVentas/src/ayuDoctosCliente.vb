@@ -103,6 +103,8 @@ Public Class ayuDoctosCliente
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -147,6 +149,7 @@ Public Class ayuDoctosCliente
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         Dim miRow As DataGridViewRow
 
+        If e.RowIndex < 0 Then Exit Sub
         miRow = Me.dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         Dim letra As String = miRow.Cells(0).Value.ToString()
         ' An empty first cell closes the form without setting numerodoc or datos_lookup.
@@ -182,7 +185,7 @@ Public Class ayuDoctosCliente
 
                 Select Case colum
                     Case 0
-                        sql = "exec sp_cotNotaPedido_Sel_All 2, @buscar, 0, 0, 0, '', 0"
+                        sql = "exec sp_cotNotaPedido_Sel_All @codigodoc, @buscar, @codigocte, 0, 0, '', 0"
                     Case 2
 
                     Case 4
@@ -225,6 +228,8 @@ Public Class ayuDoctosCliente
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            con.Close()
         End Try
     End Sub
 

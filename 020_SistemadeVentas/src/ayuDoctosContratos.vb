@@ -106,10 +106,9 @@ Public Class ayuDoctosContratos
         per = unUsuario.perfil
 
         Me.txtBuscar.Text = ""
-        ' FILTRAR must run before FormatGrid, since the named columns only exist once the grid is
-        ' bound.
+        ' FILTRAR binds the grid and then formats it, since the named columns only exist once the
+        ' grid is bound.
         Me.FILTRAR()
-        Me.FormatGrid()
 
     End Sub
 
@@ -158,6 +157,7 @@ Public Class ayuDoctosContratos
         Dim row As DataGridViewRow
 
         'Cargamos la fila en la que estamos
+        If e.RowIndex < 0 Then Exit Sub
         row = Me.dgvAyuda.Rows(Me.dgvAyuda.CurrentRow.Index)
 
         'Guardamos los datos que hemos seleccionado del datagrid
@@ -231,6 +231,7 @@ Public Class ayuDoctosContratos
             ' appear first.
             Ds.Tables(0).DefaultView.Sort = "numdoc DESC"
             Me.dgvAyuda.DataSource = Ds.Tables(0)
+            Me.FormatGrid()
 
             'El dgv hereda el contenido del dataset
             'Configuramos el panel de busqueda 
@@ -241,6 +242,8 @@ Public Class ayuDoctosContratos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
 
     End Sub

@@ -109,10 +109,9 @@ Public Class ayuDoctosCot
         ' On load colum is still empty, so FILTRAR passes no search value and lists every document
         ' the profile and level allow.
         txtBuscar.Text = ""
-        ' FormatGrid must run after FILTRAR, because it looks up columns by name and they only
-        ' exist once the grid has a data source.
+        ' FILTRAR binds the grid and then formats it, because FormatGrid looks up columns by name
+        ' and they only exist once the grid has a data source.
         FILTRAR()
-        FormatGrid()
     End Sub
 
     Private Sub dgvAyuda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
@@ -147,6 +146,7 @@ Public Class ayuDoctosCot
 
     Private Sub dgvAyuda_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         Dim row As DataGridViewRow
+        If e.RowIndex < 0 Then Exit Sub
         row = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' A blank numdoc leaves datos_lookup unchanged, yet the form still closes.
         If row.Cells("numdoc").Value.ToString <> "" Then
@@ -209,6 +209,7 @@ Public Class ayuDoctosCot
             ' the highest document number first.
             ds.Tables(0).DefaultView.Sort = "numdoc DESC"
             dgvAyuda.DataSource = ds.Tables(0)
+            FormatGrid()
 
             Pn_Buscar.Visible = False
             dgvAyuda.Focus()
@@ -216,6 +217,8 @@ Public Class ayuDoctosCot
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 

@@ -109,10 +109,9 @@ Public Class ayuDoctosCotPuntoVenta
         per = unUsuario.perfil
 
         txtBuscar.Text = ""
-        ' FILTRAR must run before FormatGrid, because FormatGrid looks up columns by name and
-        ' those columns exist only once the query result is bound to the grid.
+        ' FILTRAR binds the grid and then formats it, because FormatGrid looks up columns by name
+        ' and those columns exist only once the query result is bound to the grid.
         FILTRAR()
-        Call FormatGrid()
     End Sub
 
     'Permite ingresar automaticamente a la caja de búsqueda al presionar teclas válidas
@@ -162,6 +161,7 @@ Public Class ayuDoctosCotPuntoVenta
     'Cambie de Click por doble_Click, para darle fluides en los formularios hijos
     Private Sub dgvAyuda_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
         Dim fila As DataGridViewRow
+        If e.RowIndex < 0 Then Exit Sub
         fila = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' The form closes even when numdoc is empty, and in that case neither numerodoc nor
         ' datos_lookup is set.
@@ -236,6 +236,7 @@ Public Class ayuDoctosCotPuntoVenta
             ' document number first.
             Dts_Vendedor.Tables(0).DefaultView.Sort = "numdoc DESC"
             Me.dgvAyuda.DataSource = Dts_Vendedor.Tables(0)
+            Call FormatGrid()
 
             Me.Pn_Buscar.Visible = False
             Me.dgvAyuda.Focus()
@@ -243,6 +244,8 @@ Public Class ayuDoctosCotPuntoVenta
             cns.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cns.Dispose()
         End Try
     End Sub
 

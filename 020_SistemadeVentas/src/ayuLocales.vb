@@ -71,6 +71,8 @@ Public Class ayuLocales
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Dispose()
         End Try
 
     End Sub
@@ -84,7 +86,7 @@ Public Class ayuLocales
     Private Sub dgvAyuda_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
 
         Dim row As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim col As Integer = dgvAyuda.CurrentCell.ColumnIndex
+        Dim col As Integer = If(dgvAyuda.CurrentCell Is Nothing, CInt(Val(colum)), dgvAyuda.CurrentCell.ColumnIndex)
 
         Select Case e.KeyChar
             Case " "c To "~"c
@@ -101,6 +103,7 @@ Public Class ayuLocales
     End Sub
 
     Private Sub dgvAyuda_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' Cells(0) goes by column index, not display order, so it stays codloc even if the user
         ' drags the columns around.
@@ -150,6 +153,8 @@ Public Class ayuLocales
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Dispose()
         End Try
     End Sub
 
@@ -166,8 +171,10 @@ Public Class ayuLocales
     Private Sub dgvAyuda_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dgvAyuda.KeyDown
         ' Escape does not cancel. Like Enter, it returns the code of the current row.
         If e.KeyCode = Windows.Forms.Keys.Enter Or e.KeyCode = Windows.Forms.Keys.Escape Then
-            Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            codigoloc = row.Cells(0).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                codigoloc = row.Cells(0).Value
+            End If
             Me.Close()
         End If
     End Sub

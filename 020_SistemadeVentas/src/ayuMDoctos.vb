@@ -90,6 +90,8 @@ Public Class ayuMDoctos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Dispose()
         End Try
 
     End Sub
@@ -99,7 +101,7 @@ Public Class ayuMDoctos
     Private Sub dgvAyuda_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles dgvAyuda.KeyPress
 
         Dim row As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim col As Integer = dgvAyuda.CurrentCell.ColumnIndex
+        Dim col As Integer = If(dgvAyuda.CurrentCell Is Nothing, CInt(colum), dgvAyuda.CurrentCell.ColumnIndex)
 
         ' Only the code and description columns (0 and 1) start a search, since FILTRAR can filter
         ' only on coddoc and nomdoc. Typing in folact or codsii does nothing.
@@ -122,6 +124,7 @@ Public Class ayuMDoctos
 
     Private Sub dgvAyuda_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAyuda.CellDoubleClick
 
+        If e.RowIndex < 0 Then Exit Sub
         Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
         ' Cells(0) is by column index, not display order, so it stays coddoc after the user
         ' reorders columns.
@@ -142,7 +145,7 @@ Public Class ayuMDoctos
             cnn.Open()
             ' Same group restriction as the load, so a filtered list stays within the current
             ' group. The search clause is appended with AND.
-            comando = "SELECT coddoc, nomdoc, folact, codsii FROM VenDocumentos WHERE GruDoc = 0 " & MdlVariables.grupodoc
+            comando = "SELECT coddoc, nomdoc, folact, codsii FROM VenDocumentos WHERE GruDoc = 0" & MdlVariables.grupodoc & " "
 
             Dim sqlcmd As SqlCommand
             Dim dta As SqlDataAdapter
@@ -181,6 +184,8 @@ Public Class ayuMDoctos
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cnn.Dispose()
         End Try
     End Sub
 
@@ -196,8 +201,10 @@ Public Class ayuMDoctos
     Private Sub dgvAyuda_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles dgvAyuda.KeyDown
         ' Escape returns the current row's code just like Enter. It does not cancel.
         If e.KeyCode = Windows.Forms.Keys.Enter Or e.KeyCode = Windows.Forms.Keys.Escape Then
-            Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            codigodoc = row.Cells(0).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                Dim row As DataGridViewRow = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                codigodoc = row.Cells(0).Value
+            End If
             Me.Close()
         End If
     End Sub

@@ -64,12 +64,14 @@ Public Class ayuSucursales
             cn2.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn2.Close()
         End Try
     End Sub
 
     Private Sub dgvAyuda_KeyPress(sender As Object, e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
         Dim Fila As DataGridViewRow = dgvAyuda.CurrentRow
-        Dim columna As Integer = Me.dgvAyuda.CurrentCell.ColumnIndex
+        Dim columna As Integer = If(Me.dgvAyuda.CurrentCell Is Nothing, CInt(colum), Me.dgvAyuda.CurrentCell.ColumnIndex)
         Select Case e.KeyChar
             ' Any printable ASCII key opens the search box seeded with that character.
             ' SelectionStart = 1 puts the caret after it, so further typing appends.
@@ -128,11 +130,14 @@ Public Class ayuSucursales
             Dim ds As New DataSet
             da.Fill(ds)
             dgvAyuda.DataSource = ds.Tables(0)
+            FormatGrid()
             Pn_Buscar.Visible = False
             dgvAyuda.Focus()
             cn2.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cn2.Close()
         End Try
     End Sub
 
@@ -152,8 +157,10 @@ Public Class ayuSucursales
         ' Enter and Escape both return the current row's code and close.
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
             Dim row As DataGridViewRow
-            row = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
-            codigosuc = row.Cells(0).Value
+            If dgvAyuda.CurrentRow IsNot Nothing Then
+                row = dgvAyuda.Rows(dgvAyuda.CurrentRow.Index)
+                codigosuc = row.Cells(0).Value
+            End If
             Me.Close()
         End If
     End Sub

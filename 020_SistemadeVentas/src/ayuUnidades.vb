@@ -63,6 +63,8 @@ Public Class ayuUnidades
             sConexion.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            sConexion.Close()
         End Try
     End Sub
 
@@ -129,11 +131,14 @@ Public Class ayuUnidades
             DS = New DataSet
             DaSql.Fill(DS)
             dgvAyuda.DataSource = DS.Tables(0)
+            FormatGrid()
             Me.Pn_Buscar.Visible = False
             dgvAyuda.Focus()
             sConexion.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            sConexion.Close()
         End Try
 
     End Sub

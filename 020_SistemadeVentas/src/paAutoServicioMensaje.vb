@@ -74,6 +74,11 @@ Public Class paAutoServicioMensaje
     End Sub
 
     Dim tiempoAgotadoTask As Task
+
+    Private Sub paAutoServicioMensaje_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        _cancellationTokenSource.Cancel()
+    End Sub
+
     Private Sub IniciarTareaTiempoAgotado()
         ' A running task serves every activation, because it compares against MomentoActivacion on
         ' each pass. A new task starts only when none exists or the previous one has ended or
@@ -103,12 +108,15 @@ Public Class paAutoServicioMensaje
                                                         ' Setting TIEMPO_AGOTADO before raising the event
                                                         ' stops it from firing again on the next second.
                                                         If condicion1 AndAlso Propiedades.VistaActiva AndAlso condicion2 Then
-                                                            Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
-                                                            Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_MENU_PRINCIPAL
-                                                            ' This loop runs off the UI thread, so the event is
-                                                            ' marshalled to the control's thread. The loop waits
-                                                            ' until the handlers return.
+                                                            ' This loop runs off the UI thread, so the state check,
+                                                            ' the update and the event are marshalled to the
+                                                            ' control's thread. The loop waits until the handlers
+                                                            ' return.
                                                             Invoke(Sub()
+                                                                       If Propiedades.Estado <> AutoServicioConstantes.EnumEstado.INICIALIZADO OrElse Not Propiedades.VistaActiva OrElse
+                                                                           Propiedades.MomentoActivacion.AddMilliseconds(Propiedades.VistaManifiesto.TiempoActividad) >= Now Then Return
+                                                                       Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
+                                                                       Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_MENU_PRINCIPAL
                                                                        RaiseEvent NotificarTermino(Me)
                                                                    End Sub)
                                                         End If

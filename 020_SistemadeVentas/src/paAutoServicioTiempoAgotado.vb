@@ -8,6 +8,11 @@ Public Class paAutoServicioTiempoAgotado
     Public Property Propiedades As IAutoServicioVistaPropiedades Implements IAutoServicioVista.Propiedades
     Public Event NotificarTermino(vista As IAutoServicioVista) Implements IAutoServicioVista.NotificarTermino
     Private tiempoAgotadoTask As Threading.Tasks.Task
+
+    Private Sub paAutoServicioTiempoAgotado_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        _cancellationTokenSource.Cancel()
+    End Sub
+
     Private TiempoAgotadoAction As Action = New Action(Sub()
                                                            Try
                                                                ' The loop runs only when the limit is above one
@@ -27,13 +32,15 @@ Public Class paAutoServicioTiempoAgotado
                                                                        Dim tiempoLimite As DateTime = Propiedades.MomentoActivacion.AddMilliseconds(Propiedades.VistaManifiesto.TiempoActividad)
                                                                        Dim tiempoExpirado As Boolean = tiempoLimite < Now
                                                                        If estado AndAlso Propiedades.VistaActiva AndAlso tiempoExpirado Then
-                                                                           Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
-                                                                           Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_MENU_PRINCIPAL
-                                                                           ' This loop runs on a worker thread, so the event is
-                                                                           ' raised on the UI thread, where its handlers can
-                                                                           ' touch controls.
+                                                                           ' This loop runs on a worker thread, so the state is
+                                                                           ' checked again and set, and the event is raised, on
+                                                                           ' the UI thread, where its handlers can touch controls.
                                                                            Me.Invoke(New MethodInvoker(Sub()
-                                                                                                           RaiseEvent NotificarTermino(Me)
+                                                                                                           If Propiedades.Estado = AutoServicioConstantes.EnumEstado.INICIALIZADO Then
+                                                                                                               Propiedades.Estado = AutoServicioConstantes.EnumEstado.TIEMPO_AGOTADO
+                                                                                                               Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_VISTA_MENU_PRINCIPAL
+                                                                                                               RaiseEvent NotificarTermino(Me)
+                                                                                                           End If
                                                                                                        End Sub))
                                                                        End If
                                                                    End While

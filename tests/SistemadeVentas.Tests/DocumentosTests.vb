@@ -195,6 +195,23 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub DocumentoYGuiaAbiertosPorElMenu_ElDocumentoSeReabreEnSuVentana()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Dim menu = bd.Formulario("FrmMenuPrincipal")
+                    menu.abrirDocumento("1", "10", "1001")
+                    menu.abrirDocumento("1", "50", "2002")
+                    menu.abrirDocumento("1", "10", "1001")
+                    Dim ventanas = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.Name = "FrmDocumentos").ToList()
+                    Assert.Equal(2, ventanas.Count)
+                    ventanas.ForEach(Sub(f) f.Close())
+                    menu.Dispose()
+                End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FacturaElectronica_DteEscritoFirmadoGuardadoEImpresoConElTimbreDeSuTed()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = Abrir(bd, "1")
@@ -489,6 +506,25 @@ Public Class DocumentosTests
             Campo(frm, "Cmb_TipoDocto").SelectedValue = 6
             Assert.Equal("NOTA DE DEBITO ELECTRONICA", Campo(frm, "Cmb_TipoDocto").Text)
             Assert.Equal("56", frm.Documentos.CodSII)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TiposDeDocumento_LaAyudaBuscaPorNombreDentroDelGrupo()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Variable("grupodoc") = "10"
+            Dim ayuda = bd.Formulario("ayuMDoctos")
+            ayuda.Show()
+            Dim grilla As Windows.Forms.DataGridView = Campo(ayuda, "dgvAyuda")
+            Dim metodo = Function(nombre As String) ayuda.GetType().GetMethod(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            ' BOLETA typed over the name column and searched with Enter, as FrmMDocumentos' Buscar offers it
+            grilla.CurrentCell = grilla.Rows(0).Cells(1)
+            metodo("dgvAyuda_KeyPress").Invoke(ayuda, {grilla, New Windows.Forms.KeyPressEventArgs("B"c)})
+            Campo(ayuda, "txtBuscar").Text = "BOLETA"
+            metodo("txtBuscar_KeyPress").Invoke(ayuda, {Nothing, New Windows.Forms.KeyPressEventArgs(ChrW(13))})
+            Assert.Equal("BOLETA ELECTRONICA|BOLETA", String.Join("|", grilla.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(r) CStr(r.Cells("nomdoc").Value))))
+            Assert.Empty(avisos.Textos)
+            ayuda.Close()
         End Using
     End Sub
 

@@ -174,6 +174,18 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
+    Public Sub BoletaTarjeta_RespuestaDelTerminalEnDosLecturas_VentaAprobadaYGrabada()
+        Using bd As New BaseDemo(), terminal As New TerminalTbk(pausa:=300), avisos As New Dialogos()
+            ' The terminal's dialog ends by itself.
+            avisos.Respuestas("FrmPtbk") = Sub(f)
+                                           End Sub
+            Dim caja = VentaConTarjeta(bd, terminal)
+            Assert.Equal("3003", DocumentosTests.Campo(caja, "txtNuminv").Text)
+            Assert.Equal("2|5355", DocumentosTests.Valor(bd, "SELECT CAST(tipopago AS varchar) + '|' + CAST(CAST(montopago AS int) AS varchar) FROM pvtPagos WHERE tipdoc = 39 AND numdoc = 3003"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Promociones_UnaAplicadaSolaYDosElegidasEnFrmSeleccionDescuento()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' A second active promotion, on the family 01 of both demo articles: 500 off a unit from one unit.
@@ -199,11 +211,15 @@ Public Class PuntoVentaTests
     Public Sub MenuTbk_UltimaVentaAnulacionTotalesYCierre_RespondidosPorElTerminal()
         Using bd As New BaseDemo(), terminal As New TerminalTbk(), avisos As New Dialogos()
             ' What each terminal dialog (FrmPtbk) shows until it closes; the void's number typed in FrmIngresoTouch.
-            Dim vistos As New List(Of String), numero = ""
+            Dim vistos As New List(Of String), numero = "", cancelar = False
             avisos.Respuestas("FrmPtbk") = Sub(f) vistos.Add(CStr(DocumentosTests.Campo(f, "Label3").Text))
             avisos.Respuestas("FrmIngresoTouch") = Sub(f)
                                                        DocumentosTests.Campo(f, "Ingreso").Text = numero
-                                                       f.Close()
+                                                       If cancelar Then
+                                                           f.GetType().GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New Windows.Forms.Message(), Windows.Forms.Keys.Escape})
+                                                       Else
+                                                           f.Close()
+                                                       End If
                                                    End Sub
             Dim caja = VentaConTarjeta(bd, terminal)
             Dim menu = bd.Formulario("FrmMENUTBK")
@@ -214,6 +230,10 @@ Public Class PuntoVentaTests
                              Return vistos.LastOrDefault()
                          End Function
             Assert.Equal("COMPLETADO CORRECTAMENTE", pulsar("BtnTBKUltimaVenta", ""))
+            ' The sale's number typed and the dialog left with Escape: nothing is sent to the terminal.
+            cancelar = True
+            Assert.Null(pulsar("BtnTBKAnularVenta", "1"))
+            cancelar = False
             Assert.Equal("NO EXISTE TRANSACCIÓN PARA ANULAR", pulsar("BtnTBKAnularVenta", "9"))
             Assert.Equal("APROBADO", pulsar("BtnTBKAnularVenta", "1"))
             Assert.Equal("TRANSACCIÓN YA FUE ANULADA", pulsar("BtnTBKAnularVenta", "1"))
@@ -303,6 +323,33 @@ Public Class PuntoVentaTests
             lista.GetType().GetMethod("Editar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, Nothing)
             Assert.Equal("PAGO DE LUZ", editado)
             lista.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConceptosDeCaja_AyudaSinResultados_BuscaDeNuevoYEligeConEnter()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim ayuda = bd.Formulario("ayuConceptosCaja")
+            ayuda.Show()
+            ' Picker mode, as FrmMovimientosCaja opens it (Tag 2).
+            ayuda.GetType().GetField("tipo", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ayuda, 2)
+            Dim grilla = DocumentosTests.Campo(ayuda, "dgvAyuda")
+            Dim teclear = Sub(tecla As Char) ayuda.GetType().GetMethod("dgvAyuda_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ayuda, {grilla, New Windows.Forms.KeyPressEventArgs(tecla)})
+            bd.Variable("retornoInteger") = 0L
+            ' A name no concept has; a key typed over the empty list and Enter on it pick nothing and leave it open.
+            DocumentosTests.Campo(ayuda, "TxtbusDescripcion").Text = "ZZZ"
+            ayuda.FILTRAR()
+            teclear(ChrW(8))
+            teclear(ChrW(13))
+            Assert.True(ayuda.Visible)
+            ' Searched again, Enter picks the concept found.
+            DocumentosTests.Campo(ayuda, "TxtbusDescripcion").Text = "RETIRO"
+            ayuda.FILTRAR()
+            grilla.CurrentCell = grilla.Rows(0).Cells("codigo")
+            teclear(ChrW(13))
+            Assert.False(ayuda.Visible)
+            Assert.Equal(2L, bd.Variable("retornoInteger"))
+            Assert.Empty(avisos.Textos)
         End Using
     End Sub
 
@@ -483,7 +530,8 @@ Public NotInheritable Class TerminalTbk
     Public ReadOnly ConfigIni As String = Path.Combine(carpeta, "config.ini")
 
     ''' <param name="equipo">The stand-in (stubs/equipo), the integrated one with its key PUERTOGETNET.</param>
-    Public Sub New(Optional ByVal equipo As String = "TbkTerminal", Optional ByVal clave As String = "PUERTOTBK")
+    ''' <param name="pausa">The stand-in's TBK_PAUSA: its long replies in two halves that many milliseconds apart.</param>
+    Public Sub New(Optional ByVal equipo As String = "TbkTerminal", Optional ByVal clave As String = "PUERTOTBK", Optional ByVal pausa As Integer = 0)
         Directory.CreateDirectory(carpeta)
         socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & carpeta & "/pos pty,raw,echo=0,link=" & carpeta & "/equipo") With {.UseShellExecute = False})
         Dim limite = Date.Now.AddSeconds(10)
@@ -491,8 +539,10 @@ Public NotInheritable Class TerminalTbk
             Threading.Thread.Sleep(50)
         End While
         Dim raiz = BaseDemo.Raiz()
-        terminal = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(raiz, "stubs", equipo, "bin", "Debug", equipo & ".exe") & """ " & carpeta & "/equipo") With {
-                                 .UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim inicio As New ProcessStartInfo("mono", """" & Path.Combine(raiz, "stubs", equipo, "bin", "Debug", equipo & ".exe") & """ " & carpeta & "/equipo") With {
+                                 .UseShellExecute = False, .RedirectStandardOutput = True}
+        inicio.EnvironmentVariables("TBK_PAUSA") = CStr(pausa)
+        terminal = Process.Start(inicio)
         terminal.StandardOutput.ReadLine()
         File.WriteAllText(ConfigIni, "[PUNTO VENTA]" & vbLf & clave & "=" & carpeta & "/pos" & vbLf)
         Reflection.Assembly.LoadFrom(Path.Combine(raiz, "020_SistemadeVentas", "src", "bin", "Debug", "MonoSerialEvents.dll")) _
