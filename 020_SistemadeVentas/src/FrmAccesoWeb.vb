@@ -17,7 +17,6 @@ Public Class FrmAccesoWeb
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim mipagina As String
         Dim Dim1 As String
         Dim Dim2 As String
         Dim Tabla_uf As Integer
@@ -30,16 +29,7 @@ Public Class FrmAccesoWeb
         Mes = DateTimePicker1.Value.Month
         Ano = DateTimePicker1.Value.Year
 
-        ' Only navigate again when the loaded pages belong to another year.
-        If Ano <> AñoCargado Then
-            mipagina = "http://www.sii.cl/pagina/valores/uf/uf" + CStr(Ano) + ".htm"
-            WebBrowser1.Navigate(mipagina)
-
-            mipagina = "http://www.sii.cl/pagina/valores/dolar/dolar" + CStr(Ano) + ".htm"
-            WebBrowser2.Navigate(mipagina)
-            EsperarCarga()
-            AñoCargado = Ano
-        End If
+        CargarAño(Ano)
 
         Dim col1 As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
         Dim col2 As HtmlElementCollection = Me.WebBrowser2.Document.GetElementsByTagName("td")
@@ -59,12 +49,7 @@ Public Class FrmAccesoWeb
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If AñoCargado <> 2009 Then
-            WebBrowser1.Navigate("http://www.sii.cl/pagina/valores/uf/uf2009.htm")
-            WebBrowser2.Navigate("http://www.sii.cl/pagina/valores/dolar/dolar2009.htm")
-            EsperarCarga()
-            AñoCargado = 2009
-        End If
+        CargarAño(2009)
         Dim col1 As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
         Dim col2 As HtmlElementCollection = Me.WebBrowser2.Document.GetElementsByTagName("td")
         Dim T_uf As Integer
@@ -147,24 +132,23 @@ Public Class FrmAccesoWeb
 
     End Sub
 
-    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
+    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted, WebBrowser2.DocumentCompleted
         ' The buttons are enabled only once both pages have finished.
         Dim listo As Boolean = WebBrowser1.ReadyState = WebBrowserReadyState.Complete AndAlso WebBrowser2.ReadyState = WebBrowserReadyState.Complete
         Button1.Enabled = listo
         Button2.Enabled = listo
     End Sub
 
-    Private Sub WebBrowser2_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser2.DocumentCompleted
-        Dim listo As Boolean = WebBrowser1.ReadyState = WebBrowserReadyState.Complete AndAlso WebBrowser2.ReadyState = WebBrowserReadyState.Complete
-        Button1.Enabled = listo
-        Button2.Enabled = listo
-    End Sub
-
-    Private Sub EsperarCarga()
+    ''' <summary>Opens the UF and dollar pages of the year ano, unless they are the ones loaded, and waits for both.</summary>
+    Private Sub CargarAño(ByVal ano As Integer)
+        If ano = AñoCargado Then Return
+        WebBrowser1.Navigate("http://www.sii.cl/pagina/valores/uf/uf" + CStr(ano) + ".htm")
+        WebBrowser2.Navigate("http://www.sii.cl/pagina/valores/dolar/dolar" + CStr(ano) + ".htm")
         Button1.Enabled = False
         Button2.Enabled = False
         Do While WebBrowser1.IsBusy OrElse WebBrowser2.IsBusy OrElse WebBrowser1.ReadyState <> WebBrowserReadyState.Complete OrElse WebBrowser2.ReadyState <> WebBrowserReadyState.Complete
             Application.DoEvents()
         Loop
+        AñoCargado = ano
     End Sub
 End Class
