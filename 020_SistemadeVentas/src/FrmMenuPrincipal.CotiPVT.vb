@@ -307,7 +307,7 @@ Partial Public Class FrmMenuPrincipal
         End Select
     End Sub
 
-    'Informes Estandarizados #2083
+    'Informes Estandarizados
     Private Sub AjustarAnchoRibbonBarInformes()
         ' Both the panel and the bar are suspended so the width change and the recalculation
         ' trigger a single layout pass. They are resumed in reverse order.
