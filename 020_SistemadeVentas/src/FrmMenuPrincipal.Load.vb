@@ -240,11 +240,11 @@ Partial Public Class FrmMenuPrincipal
 
 
             'Cargamos la data
-            Dim cosasv = Not ParametrosVen Is Nothing
-            Dim cosasr = Not unRegistro Is Nothing
+            Dim habiaParametrosVen = Not ParametrosVen Is Nothing
+            Dim habiaRegistro = Not unRegistro Is Nothing
             ' Read here, because the user label below shows the fixed date (fechafija) before the version check reads them.
-            If Not cosasv Then ParametrosVen = New ParametrosVen(StrCon) : ParametrosVen.Leer()
-            If Not cosasr Then unRegistro = New Registro(StrCon)
+            If Not habiaParametrosVen Then ParametrosVen = New ParametrosVen(StrCon) : ParametrosVen.Leer()
+            If Not habiaRegistro Then unRegistro = New Registro(StrCon)
             unusuario = New Usuarios(StrCon)
             IngModulos = New ClsIngModulos(StrCon)
             unEncabezado = New ClsEncabezado(StrCon)
@@ -254,7 +254,7 @@ Partial Public Class FrmMenuPrincipal
             ParametrosVentas = New ParametrosVen(StrCon)
 
             ' OrElse stops evaluation, so unRegistro.Leer runs only for a newly created Registro.
-            If cosasr OrElse unRegistro.Leer Then
+            If habiaRegistro OrElse unRegistro.Leer Then
                 Me.Text = "PRIXUS ONE VENTAS Y DISTRIBUCIÓN - " & unRegistro.empresa.ToUpper & "   " & "[ " & unRegistro.rutemp & "-" & unRegistro.digemp & " ]"
                 RibbonControl1.TitleText = "<b>" + Me.Text + "</b>"
                 nomfantasia = unRegistro.empresa
@@ -321,7 +321,7 @@ Partial Public Class FrmMenuPrincipal
                 BackgroundWorkerSensorUsuario.RunWorkerAsync()
             End If
             BackgroundWorker2.RunWorkerAsync()
-            If cosasv OrElse ParametrosVen.Leer Then
+            If habiaParametrosVen OrElse ParametrosVen.Leer Then
                 version_Sistema = ParametrosVen.version
 
                 If ParametrosVen.version <> My.Application.Info.Version.ToString Then 'valida version
