@@ -382,8 +382,8 @@ Partial Public Class FrmMenuPrincipal
             Dim dt As New DataTable
             Dim Tipo = 0
 
-            Dim daDxV As Date
-            Dim haDxV As Date
+            Dim fechaDesde As Date
+            Dim fechaHasta As Date
 
             ' When several boxes are checked, the later checks win: debt over closed over pending.
             ' 0 means all tickets.
@@ -398,8 +398,8 @@ Partial Public Class FrmMenuPrincipal
             If chEstRango.Checked Then
                 ' The custom range covers whole days, from 00:00:00 on the first day to 23:59:59
                 ' on the last.
-                daDxV = New Date(dtpEstDesde.Value.Year, dtpEstDesde.Value.Month, dtpEstDesde.Value.Day, 0, 0, 0)
-                haDxV = New Date(dtpEstHasta.Value.Year, dtpEstHasta.Value.Month, dtpEstHasta.Value.Day, 23, 59, 59)
+                fechaDesde = New Date(dtpEstDesde.Value.Year, dtpEstDesde.Value.Month, dtpEstDesde.Value.Day, 0, 0, 0)
+                fechaHasta = New Date(dtpEstHasta.Value.Year, dtpEstHasta.Value.Month, dtpEstHasta.Value.Day, 23, 59, 59)
             Else
                 Dim sFiltroPorFechas As String
                 ' Only the first checked period is used, in this order: today, yesterday, current
@@ -413,25 +413,25 @@ Partial Public Class FrmMenuPrincipal
                     Case "Hoy"
                         ' Single-day periods show only the time in the entry and exit columns,
                         ' because the date is the same on every row.
-                        daDxV = DateSerial(Year(Now), Month(Now), Now.Day)
-                        haDxV = daDxV.AddDays(1).AddSeconds(-1)
+                        fechaDesde = DateSerial(Year(Now), Month(Now), Now.Day)
+                        fechaHasta = fechaDesde.AddDays(1).AddSeconds(-1)
                         estilo.Format = "t"
                     Case "Ayer"
-                        daDxV = DateSerial(Now.AddDays(-1).Year, Now.AddDays(-1).Month, Now.AddDays(-1).Day)
-                        haDxV = daDxV.AddDays(1).AddSeconds(-1)
+                        fechaDesde = DateSerial(Now.AddDays(-1).Year, Now.AddDays(-1).Month, Now.AddDays(-1).Day)
+                        fechaHasta = fechaDesde.AddDays(1).AddSeconds(-1)
                         estilo.Format = "t"
                     Case "MesActual"
-                        daDxV = DateSerial(Now.Year, Now.Month, 1)
+                        fechaDesde = DateSerial(Now.Year, Now.Month, 1)
                         ' The month ends one second before the next month starts. March gives 1
                         ' Mar 00:00:00 to 31 Mar 23:59:59.
-                        haDxV = daDxV.AddMonths(1).AddSeconds(-1)
+                        fechaHasta = fechaDesde.AddMonths(1).AddSeconds(-1)
                     Case "MesAnterior"
-                        daDxV = DateSerial(Now.AddMonths(-1).Year, Now.AddMonths(-1).Month, 1)
-                        haDxV = daDxV.AddMonths(1).AddSeconds(-1)
+                        fechaDesde = DateSerial(Now.AddMonths(-1).Year, Now.AddMonths(-1).Month, 1)
+                        fechaHasta = fechaDesde.AddMonths(1).AddSeconds(-1)
                     Case "Todas"
-                        daDxV = DateSerial(1900, 1, 1)
+                        fechaDesde = DateSerial(1900, 1, 1)
                         ' "All" runs from 1900 to the last second of the current year.
-                        haDxV = New Date(Now.Year, 12, 31, 23, 59, 59)
+                        fechaHasta = New Date(Now.Year, 12, 31, 23, 59, 59)
                 End Select
             End If
 
@@ -445,8 +445,8 @@ Partial Public Class FrmMenuPrincipal
                     cmd.CommandType = CommandType.StoredProcedure
                     ' Allows up to 180 seconds for long date ranges.
                     cmd.CommandTimeout = 180
-                    cmd.Parameters.Add("@fecini", SqlDbType.DateTime).Value = daDxV
-                    cmd.Parameters.Add("@fecfin", SqlDbType.DateTime).Value = haDxV
+                    cmd.Parameters.Add("@fecini", SqlDbType.DateTime).Value = fechaDesde
+                    cmd.Parameters.Add("@fecfin", SqlDbType.DateTime).Value = fechaHasta
                     cmd.Parameters.Add("@tipo", SqlDbType.Int).Value = Tipo
                     cmd.Parameters.AddWithValue("@patente", txtEstPatente.Text.Trim)
                     cmd.Parameters.AddWithValue("@vale", txtEstVales.Text.Trim)
