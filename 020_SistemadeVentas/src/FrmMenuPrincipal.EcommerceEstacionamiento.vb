@@ -376,9 +376,9 @@ Partial Public Class FrmMenuPrincipal
     Private Sub FiltrarEstacionamiento(sender As Object, e As EventArgs)
         ' Re-entry guard. Switching radio buttons raises CheckedChanged on both boxes, and this
         ' blocks the nested call while a query runs. The guard is reset in Finally even on error.
-        If flag1 Then Exit Sub
+        If filtrandoEstacionamiento Then Exit Sub
         Try
-            flag1 = True
+            filtrandoEstacionamiento = True
             Dim dt As New DataTable
             Dim Tipo = 0
 
@@ -470,7 +470,7 @@ Partial Public Class FrmMenuPrincipal
         Catch ex As Exception
             Info_Msgbox(ex.Message, "Grilla Estacionamiento")
         Finally
-            flag1 = False
+            filtrandoEstacionamiento = False
         End Try
     End Sub
 

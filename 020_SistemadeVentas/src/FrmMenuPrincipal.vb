@@ -63,7 +63,7 @@ Partial Public Class FrmMenuPrincipal
     Dim ordendocumentos As Integer = 1
     Dim ordenboletas As Integer = 1
     Dim saltarfiltrocontrato As Boolean = True
-    Dim flag1 As Boolean = False
+    Dim filtrandoEstacionamiento As Boolean = False
 
 
     Public Sub New()
