@@ -254,14 +254,14 @@ Partial Public Class FrmMenuPrincipal
 
         BtnAceptar.Visible = hayChequeados
 
-        Dim chequeadosEX12 = dgvDocumRecib.Rows.Cast(Of DataGridViewRow)().
+        Dim chequeados = dgvDocumRecib.Rows.Cast(Of DataGridViewRow)().
             Where(Function(r) Not r.IsNewRow AndAlso
             If(r.Cells("CheckBoxAcuse").Value Is Nothing, False,
                If(TypeOf r.Cells("CheckBoxAcuse").Value Is Boolean,
                   CBool(r.Cells("CheckBoxAcuse").Value),
                   r.Cells("CheckBoxAcuse").Value.ToString() = "1"))).ToList()
 
-        Rechazar.Visible = chequeadosEX12.Count = 1
+        Rechazar.Visible = chequeados.Count = 1
     End Sub
 
     Private Sub dgvDocumRecib_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles dgvDocumRecib.CellValueChanged
