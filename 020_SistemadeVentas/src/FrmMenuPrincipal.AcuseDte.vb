@@ -77,14 +77,14 @@ Partial Public Class FrmMenuPrincipal
                 Next
                 ' The folder name combines the company Rut with today's date as yyyyMMdd, so every
                 ' download made on the same day for the same company shares one folder.
-                Dim carpYear = IO.Path.Combine(carpetaDte, $"DteSaldosPdfBackup_{Estructuras.Empresa.mdlEmpresa.Rut}_{Now.ToString("yyyyMMdd")}")
+                Dim carpetaBackup = IO.Path.Combine(carpetaDte, $"DteSaldosPdfBackup_{Estructuras.Empresa.mdlEmpresa.Rut}_{Now.ToString("yyyyMMdd")}")
                 ' CreateDirectory does nothing when the folder already exists, so repeated runs on
                 ' the same day reuse it.
-                IO.Directory.CreateDirectory(carpYear)
+                IO.Directory.CreateDirectory(carpetaBackup)
                 If GrillaDocumemitidos.Rows.Count > 0 Then
                     ' Explorer opens before the download starts, so the folder is already visible
                     ' while the files are being written.
-                    ExecuteCommand($"explorer {FormatPathToDos(carpYear)}")
+                    ExecuteCommand($"explorer {FormatPathToDos(carpetaBackup)}")
                 End If
 
                 ' A new source is created for each run because a cancelled CancellationTokenSource
@@ -103,7 +103,7 @@ Partial Public Class FrmMenuPrincipal
                                            Case "Cancelar PDF"
                                                Dim IdDte As Integer = DataServiceDTE.Deserialize(Of Dte)(moServiceDTE.ObtenerDte(dr.Item("Id").ToString, "fact", infoToken:=MdlVariables.token).Items.FirstOrDefault()).Id
                                                Dim DataDte = moServiceDTE.GenerarPdfDteAsync(IdDte, "fact", infoToken:=MdlVariables.token)
-                                               Dim pathEmitido As String = $"{carpYear}/N°{dr.Item("numinv").ToString}-{dr.Item("codsii").ToString}{dr.Item("origen").ToString}.pdf"
+                                               Dim pathEmitido As String = $"{carpetaBackup}/N°{dr.Item("numinv").ToString}-{dr.Item("codsii").ToString}{dr.Item("origen").ToString}.pdf"
                                                ObtenerDocPdf(pathEmitido, DataDte)
                                                ' The check comes after the file is written, so a
                                                ' cancellation lets the current document finish and
@@ -124,7 +124,7 @@ Partial Public Class FrmMenuPrincipal
                     MsgBox("Proceso de descarga de DTE cancelado por el usuario.")
                 Else
                     If GrillaDocumemitidos.Rows.Count > 0 Then
-                        MsgBox($"Descarga de DTE completada exitosamente. Por favor, dirigirse a la siguiente ruta: {carpYear}")
+                        MsgBox($"Descarga de DTE completada exitosamente. Por favor, dirigirse a la siguiente ruta: {carpetaBackup}")
                     End If
                 End If
 
