@@ -429,14 +429,14 @@ Module MdlVariables
 
             ' '/' is replaced with '-' so the short date can form part of a file name.
             Dim nombre_archivo As String = "Ventas_Log_" + DateTime.Now().ToShortDateString().ToString().Replace("/", "-") + ".log"
-            Dim sYear As String
+            Dim rutaArchivo As String
 
-            sYear = System.IO.Path.Combine(sPathName, nombre_archivo)
+            rutaArchivo = System.IO.Path.Combine(sPathName, nombre_archivo)
 
 
             ' The first entry of a day starts the file with an environment header. That header
             ' replaces sErrMsg2, so the caller's second text is not written for that entry.
-            If (Not System.IO.File.Exists(sYear)) Then
+            If (Not System.IO.File.Exists(rutaArchivo)) Then
                 sErrMsg2 = ControlChars.CrLf + "                        SISTEMA: " + Application.ProductName + " Version: " + Application.ProductVersion
 
 
@@ -456,7 +456,7 @@ Module MdlVariables
             End If
 
 
-            Dim swr As New System.IO.StreamWriter(sYear, True)
+            Dim swr As New System.IO.StreamWriter(rutaArchivo, True)
             swr.WriteLine(sLogFormat + sErrMsg1)
             ' In VB a String compared with Nothing by = is also equal when it is empty, so an
             ' empty sErrMsg2 writes no second line.
@@ -467,7 +467,7 @@ Module MdlVariables
             swr.Close()
             swr.Dispose()
             ' Set only after a successful write.
-            logfile = sYear
+            logfile = rutaArchivo
         Catch ex As Exception
         End Try
     End Sub
