@@ -397,8 +397,8 @@ Partial Public Class FrmMenuPrincipal
         codigocte = 0
         ' The helper's dialog result is taken as the chosen client code, and any value of 0 or
         ' below means nothing was picked.
-        Dim Aa = New PrixusAyudantes.AyuClientes(StrCon, "", Nothing, "0", Nothing)
-        codigocte = Aa.ShowDialog
+        Dim ayudaClientes = New PrixusAyudantes.AyuClientes(StrCon, "", Nothing, "0", Nothing)
+        codigocte = ayudaClientes.ShowDialog
 
         If codigocte > 0 Then
             IntSFRut.Value = codigocte
