@@ -543,7 +543,7 @@ Partial Public Class FrmMenuPrincipal
         Try
             Dim archivo As String = ruta & rutempresa
             Dim p As Integer
-            Dim Paraselectproceso As String
+            Dim argumentos As String
             Try
                 Dim ListarioProcess As New List(Of Process)
                 ' By name: under Mono, the name of a process that ends during a full listing cannot be read.
@@ -564,9 +564,9 @@ Partial Public Class FrmMenuPrincipal
             ' The arguments are joined with "&&&" in a fixed order: server, user, encrypted
             ' password, log file, company path, login id. An add-on must split them in that same
             ' order. Only the log path is quoted, so it stays one token if it contains spaces.
-            Paraselectproceso = mi_Servidor & "&&&" & usuario & "&&&" & passencryp & "&&&" & """" & logfile & """" & "&&&" & rutempresa & "&&&" & login_id
+            argumentos = mi_Servidor & "&&&" & usuario & "&&&" & passencryp & "&&&" & """" & logfile & """" & "&&&" & rutempresa & "&&&" & login_id
             Dim Proceso As New Process
-            Proceso = Process.Start(ruta, Paraselectproceso)
+            Proceso = Process.Start(ruta, argumentos)
         Catch ex As Exception
             MessageBoxEx.Show("Problemas Al Ejecutar Add-on " & ruta, "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
