@@ -545,7 +545,6 @@ Partial Public Class FrmMenuPrincipal
             Dim p As Integer
             Dim argumentos As String
             Try
-                Dim ListarioProcess As New List(Of Process)
                 ' By name: under Mono, the name of a process that ends during a full listing cannot be read.
                 For Each Pross As Process In Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(ruta))
                     ' A path such as "C:\Addons\Stock.exe" matches ProcessName "Stock". The
