@@ -367,9 +367,9 @@ Partial Public Class FrmMenuPrincipal
                 End If
             End If
         Next
-        Dim FrmPedidosporArticulo2 As New FrmPedidosporArticulo
-        FrmPedidosporArticulo2.tipo = 2
-        FrmPedidosporArticulo2.Show()
+        Dim NewFrmPedidosporArticulo As New FrmPedidosporArticulo
+        NewFrmPedidosporArticulo.tipo = 2
+        NewFrmPedidosporArticulo.Show()
     End Sub
 
     Private Sub ButtonItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem12.Click

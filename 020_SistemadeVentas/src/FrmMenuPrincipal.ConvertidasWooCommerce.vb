@@ -210,9 +210,9 @@ Partial Public Class FrmMenuPrincipal
                 End If
             End If
         Next
-        Dim NewFrminfVenporVendedor As New FrmPedidosporArticulo
-        NewFrminfVenporVendedor.tipo = 1
-        NewFrminfVenporVendedor.Show()
+        Dim NewFrmPedidosporArticulo As New FrmPedidosporArticulo
+        NewFrmPedidosporArticulo.tipo = 1
+        NewFrmPedidosporArticulo.Show()
     End Sub
 
     Private Sub BtnCotInfporUniNeg_Click_1(sender As Object, e As EventArgs) Handles BtnCotInfporUniNeg.Click
@@ -233,9 +233,9 @@ Partial Public Class FrmMenuPrincipal
                 End If
             End If
         Next
-        Dim NewFrminfVenporVendedor As New FrmPedidosporArticulo
-        NewFrminfVenporVendedor.tipo = 1
-        NewFrminfVenporVendedor.Show()
+        Dim NewFrmPedidosporArticulo As New FrmPedidosporArticulo
+        NewFrmPedidosporArticulo.tipo = 1
+        NewFrmPedidosporArticulo.Show()
     End Sub
     Private Sub ButtonItem24_Click_1(sender As Object, e As EventArgs) Handles ButtonItem24.Click
         Informe(4, 0)
