@@ -331,14 +331,14 @@ Partial Public Class FrmMenuPrincipal
                     Else
                         MessageBoxEx.OwnerStartPosition =
                             FormStartPosition.CenterParent
-                        Dim corec As String = MessageBoxEx.Show("Debe actualizar el Sistema. ¿Desea Descargar e Instalar Ahora?",
+                        Dim respuesta As String = MessageBoxEx.Show("Debe actualizar el Sistema. ¿Desea Descargar e Instalar Ahora?",
                                                       "Actualizar " + Me.ProductVersion +
                                                       " (Aplicación) -> " + ParametrosVen.version +
                                                       " (Servidor SQL)", MessageBoxButtons.YesNo,
                                                       MessageBoxIcon.Warning)
                         salir = True
-                        ' corec is a String holding the numeric DialogResult, so 6 means Yes.
-                        If corec = 6 Then
+                        ' respuesta is a String holding the numeric DialogResult, so 6 means Yes.
+                        If respuesta = 6 Then
                             Log(dirdellog, String.Format("INFO – ‘{0}’",
                                                          "Actualización " + Me.ProductVersion + " > " +
                                                          ParametrosVen.version), Nothing, False, MessageBoxIcon.Information,
