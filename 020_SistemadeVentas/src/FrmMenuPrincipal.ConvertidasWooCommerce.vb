@@ -338,7 +338,7 @@ Partial Public Class FrmMenuPrincipal
                                         ' derived net by, so net plus VAT always equals the order
                                         ' total.
                                         Dim montoiva As Decimal = (Pedido.precio - montoneto)
-                                        Pedido.mon_iva = CDec(montoiva)
+                                        Pedido.mon_iva = montoiva
                                         Pedido.exento = 0
                                         Pedido.mon_exento = 0
                                         Pedido.totimpadi = 0
@@ -512,7 +512,7 @@ Partial Public Class FrmMenuPrincipal
     Private Sub ButtonX25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX25.Click
         Dim objBD As New BD(StrCon)
         ' Single quotes in the company rut are doubled so it fits inside the SQL string literal.
-        Dim sql As String = String.Format("EXEC sp_venActualizarEstadosVenDte '{0}'", Replace(CStr(My.DTE.Estructuras.Empresa.mdlEmpresa.Rut), "'", "''"))
+        Dim sql As String = String.Format("EXEC sp_venActualizarEstadosVenDte '{0}'", Replace(My.DTE.Estructuras.Empresa.mdlEmpresa.Rut, "'", "''"))
         objBD.EjecutaQuery(sql)
         ' The receipts list is refilled only when its Tag is set.
         If Not IsNothing(DgvListaBoletas.Tag) Then
@@ -536,7 +536,7 @@ Partial Public Class FrmMenuPrincipal
                     .DisplayMember = "Desdocsii"
                     .ValueMember = "codsii"
                 End With
-                cmbDocFacturasPagadas.SelectedValue = CInt(0)
+                cmbDocFacturasPagadas.SelectedValue = 0
             End Using
         Catch ex As Exception
             Dim Param As String = "al cargar combo" & ex.Message
@@ -562,7 +562,7 @@ Partial Public Class FrmMenuPrincipal
                     .DisplayMember = "nompag"
                     .ValueMember = "codpag"
                 End With
-                cmbCodPagFacturasPagadas.SelectedValue = CInt(0)
+                cmbCodPagFacturasPagadas.SelectedValue = 0
             End Using
         Catch ex As Exception
             Dim Param As String = "al cargar combo" & ex.Message

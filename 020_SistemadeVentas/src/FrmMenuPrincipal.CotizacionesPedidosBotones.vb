@@ -63,7 +63,7 @@ Partial Public Class FrmMenuPrincipal
             suma = suma + (CInt(n1) * CInt(n2))
         Next
         ' suma Mod 11 is 0..10, so resultado is always 1..11. 11 maps to "0" and 10 maps to "K".
-        Dim resultado As Integer = (11 - CInt(suma Mod 11))
+        Dim resultado As Integer = (11 - (suma Mod 11))
         Select Case resultado
             Case 11
                 DvRet = "0"

@@ -511,7 +511,7 @@ Partial Public Class FrmMenuPrincipal
             If unusuario.nodo170 Then 'es responsable de venta de producto?
                 Consulta &= ", ''"
             Else
-                Consulta &= ", '" & CStr(login_id).Replace("'", "''") & "'"
+                Consulta &= ", '" & login_id.Replace("'", "''") & "'"
             End If
 
             myBD.SetSentencia(Consulta)

@@ -606,7 +606,7 @@ Partial Public Class FrmMenuPrincipal
         Dim unBaseDeDatos As New BD(StrCon)
 
         ' Single quotes are doubled so the company tax ID stays inside the SQL string literal.
-        stcSql = String.Format("EXEC sp_venActualizarEstadosVenDte '{0}'", Replace(CStr(My.DTE.Estructuras.Empresa.mdlEmpresa.Rut), "'", "''"))
+        stcSql = String.Format("EXEC sp_venActualizarEstadosVenDte '{0}'", Replace(My.DTE.Estructuras.Empresa.mdlEmpresa.Rut, "'", "''"))
         unBaseDeDatos.EjecutaQuery(stcSql)
         ' The guides grid is refreshed only if it has already been loaded, which is marked by a
         ' non-null Tag.
