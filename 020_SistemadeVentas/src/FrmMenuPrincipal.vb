@@ -129,16 +129,16 @@ Partial Public Class FrmMenuPrincipal
         If Not objCultureInfo.Name.ToUpper = "es-CL".ToUpper Then
             Alerta_Msgbox("Debe Establecer Formato Regional en Español(Chile)", "Alerta")
             Return flag
-        ElseIf objCultureInfo.NumberFormat.CurrencyDecimalSeparator <> ",".ToString Then
+        ElseIf objCultureInfo.NumberFormat.CurrencyDecimalSeparator <> "," Then
             Alerta_Msgbox("Separador Decimal de Número debe ser ',' ", "Alerta")
             Return flag
-        ElseIf objCultureInfo.NumberFormat.CurrencyGroupSeparator <> ".".ToString Then
+        ElseIf objCultureInfo.NumberFormat.CurrencyGroupSeparator <> "." Then
             Alerta_Msgbox("Separador Grupo de Número debe ser '.' ", "Alerta")
             Return flag
-        ElseIf objCultureInfo.NumberFormat.NumberDecimalSeparator <> ",".ToString Then
+        ElseIf objCultureInfo.NumberFormat.NumberDecimalSeparator <> "," Then
             Alerta_Msgbox("Separador Decimal de Moneda debe ser ',' ", "Alerta")
             Return flag
-        ElseIf objCultureInfo.NumberFormat.NumberGroupSeparator <> ".".ToString Then
+        ElseIf objCultureInfo.NumberFormat.NumberGroupSeparator <> "." Then
             Alerta_Msgbox("Separador Grupo de Moneda debe ser '.' ", "Alerta")
             Return flag
         End If
