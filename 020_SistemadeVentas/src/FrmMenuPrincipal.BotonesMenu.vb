@@ -111,8 +111,7 @@ Partial Public Class FrmMenuPrincipal
             Using webresponse As System.Net.HttpWebResponse = website.GetResponse()
                 Dim dataStream As Stream = webresponse.GetResponseStream()
                 Using reader As New StreamReader(dataStream)
-                    Dim responseFromServer As String = reader.ReadToEnd()
-                    Return responseFromServer
+                    Return reader.ReadToEnd()
                 End Using
             End Using
         Catch ex As Exception

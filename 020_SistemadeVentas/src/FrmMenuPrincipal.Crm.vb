@@ -491,7 +491,6 @@ Partial Public Class FrmMenuPrincipal
     End Sub
 
     Private Function ListadoConvertidas(filtro As Dictionary(Of String, String)) As DataSet
-        Dim Dset As DataSet
         Try
             unusuario.login = login_id
             unusuario.Leer()
@@ -516,8 +515,7 @@ Partial Public Class FrmMenuPrincipal
 
             myBD.SetSentencia(Consulta)
             If myBD.ObtenerDataset.Tables.Count > 0 Then
-                Dset = myBD.ObtenerDataset
-                Return (Dset)
+                Return myBD.ObtenerDataset
             End If
         Catch ex As Exception
             Alerta_Msgbox(ex.Message, "Alerta")

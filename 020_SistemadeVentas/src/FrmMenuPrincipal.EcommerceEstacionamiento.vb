@@ -196,8 +196,7 @@ Partial Public Class FrmMenuPrincipal
     End Sub
     Private Function NuevoIdLinea() As String
         ' The line id is the first group of a new GUID in upper case: 8 hex characters.
-        Dim valor As String = System.Guid.NewGuid().ToString().Split("-")(0).ToUpper
-        Return valor
+        Return System.Guid.NewGuid().ToString().Split("-")(0).ToUpper
     End Function
 
     Private Sub BtnIngresoArticulosMasivo_Click(sender As Object, e As EventArgs) Handles BtnCargaMasivaArt.Click
