@@ -424,11 +424,11 @@ Module MdlVariables
 
             ' Both fields are shared and rewritten on every call. Their format follows the current
             ' culture's short date.
-            sErrorTime = Date.Now().ToShortDateString().ToString().Replace("/", "")
-            sLogFormat = Date.Now().ToShortDateString().ToString().Replace("-", "/") + " " + Date.Now().ToLongTimeString().ToString() + " ==> "
+            sErrorTime = Date.Now().ToShortDateString().Replace("/", "")
+            sLogFormat = Date.Now().ToShortDateString().Replace("-", "/") + " " + Date.Now().ToLongTimeString() + " ==> "
 
             ' '/' is replaced with '-' so the short date can form part of a file name.
-            Dim nombre_archivo As String = "Ventas_Log_" + DateTime.Now().ToShortDateString().ToString().Replace("/", "-") + ".log"
+            Dim nombre_archivo As String = "Ventas_Log_" + DateTime.Now().ToShortDateString().Replace("/", "-") + ".log"
             Dim rutaArchivo As String
 
             rutaArchivo = System.IO.Path.Combine(sPathName, nombre_archivo)
