@@ -1181,11 +1181,7 @@ Module MdlVariables
                 ' AutoFlush sends the command out before ReadLine blocks for the reply. Without it
                 ' the command could sit in the buffer while both ends wait.
                 sw.AutoFlush = True
-                Dim line As String
-
-                line = comand
-
-                sw.WriteLine(line)
+                sw.WriteLine(comand)
 
                 answer = sr.ReadLine()
                 If answer Is Nothing Then
@@ -1227,7 +1223,6 @@ Module MdlVariables
             ' numeric and returns Nothing.
             Rut = Rut.Replace(".", "")
 
-            Dim _Rut As String
             Dim _Dv As String
 
             ' Input that is "0", empty, non-numeric or zero-valued leaves through Exit Function,
@@ -1270,9 +1265,7 @@ Module MdlVariables
                     _Dv = CStr(11 - (Suma Mod 11))
             End Select
 
-            _Rut = _Dv
-
-            Return _Rut
+            Return _Dv
         Catch ex As Exception
             ' The String return type turns this into "0".
             Return 0
