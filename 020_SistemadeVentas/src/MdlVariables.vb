@@ -770,12 +770,12 @@ Module MdlVariables
     Public Function Imprimir_Listado(Reporte As String, Titulo As String)
         Try
 
-            Dim appEasy As String = My.Application.Info.DirectoryPath
-            appEasy = IO.Path.Combine(appEasy, "Informes")
-            appEasy = IO.Path.Combine(appEasy, Reporte)
+            Dim rutaReporte As String = My.Application.Info.DirectoryPath
+            rutaReporte = IO.Path.Combine(rutaReporte, "Informes")
+            rutaReporte = IO.Path.Combine(rutaReporte, Reporte)
             Dim report As New Stimulsoft.Report.StiReport
 
-            report = Stimulsoft.Report.StiReport.GetReportFromAssembly(appEasy, True)
+            report = Stimulsoft.Report.StiReport.GetReportFromAssembly(rutaReporte, True)
 
             Dim DbStimul As New Stimulsoft.Report.Dictionary.StiSqlDatabase
 
@@ -1135,8 +1135,8 @@ Module MdlVariables
     Public Function ElraRaInstalled(Optional ByRef version As String = "") As Boolean
 
         Dim ret As Boolean = False
-        Dim x As Type = Type.GetTypeFromProgID("WindowsInstaller.Installer")
-        Dim installer As Object = Activator.CreateInstance(x)
+        Dim tipoInstalador As Type = Type.GetTypeFromProgID("WindowsInstaller.Installer")
+        Dim installer As Object = Activator.CreateInstance(tipoInstalador)
         Dim products As WindowsInstaller.StringList = installer.Products
 
         ' Itera en todos los productos instalados
