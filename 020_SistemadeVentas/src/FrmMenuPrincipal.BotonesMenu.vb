@@ -111,8 +111,7 @@ Partial Public Class FrmMenuPrincipal
             Using webresponse As System.Net.HttpWebResponse = website.GetResponse()
                 Dim dataStream As Stream = webresponse.GetResponseStream()
                 Using reader As New StreamReader(dataStream)
-                    Dim responseFromServer As String = reader.ReadToEnd()
-                    Return responseFromServer
+                    Return reader.ReadToEnd()
                 End Using
             End Using
         Catch ex As Exception
@@ -543,9 +542,8 @@ Partial Public Class FrmMenuPrincipal
         Try
             Dim archivo As String = ruta & rutempresa
             Dim p As Integer
-            Dim Paraselectproceso As String
+            Dim argumentos As String
             Try
-                Dim ListarioProcess As New List(Of Process)
                 ' By name: under Mono, the name of a process that ends during a full listing cannot be read.
                 For Each Pross As Process In Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(ruta))
                     ' A path such as "C:\Addons\Stock.exe" matches ProcessName "Stock". The
@@ -564,9 +562,9 @@ Partial Public Class FrmMenuPrincipal
             ' The arguments are joined with "&&&" in a fixed order: server, user, encrypted
             ' password, log file, company path, login id. An add-on must split them in that same
             ' order. Only the log path is quoted, so it stays one token if it contains spaces.
-            Paraselectproceso = mi_Servidor & "&&&" & usuario & "&&&" & passencryp & "&&&" & """" & logfile & """" & "&&&" & rutempresa & "&&&" & login_id
+            argumentos = mi_Servidor & "&&&" & usuario & "&&&" & passencryp & "&&&" & """" & logfile & """" & "&&&" & rutempresa & "&&&" & login_id
             Dim Proceso As New Process
-            Proceso = Process.Start(ruta, Paraselectproceso)
+            Proceso = Process.Start(ruta, argumentos)
         Catch ex As Exception
             MessageBoxEx.Show("Problemas Al Ejecutar Add-on " & ruta, "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try

@@ -491,7 +491,6 @@ Partial Public Class FrmMenuPrincipal
     End Sub
 
     Private Function ListadoConvertidas(filtro As Dictionary(Of String, String)) As DataSet
-        Dim Dset As DataSet
         Try
             unusuario.login = login_id
             unusuario.Leer()
@@ -511,13 +510,12 @@ Partial Public Class FrmMenuPrincipal
             If unusuario.nodo170 Then 'es responsable de venta de producto?
                 Consulta &= ", ''"
             Else
-                Consulta &= ", '" & CStr(login_id).Replace("'", "''") & "'"
+                Consulta &= ", '" & login_id.Replace("'", "''") & "'"
             End If
 
             myBD.SetSentencia(Consulta)
             If myBD.ObtenerDataset.Tables.Count > 0 Then
-                Dset = myBD.ObtenerDataset
-                Return (Dset)
+                Return myBD.ObtenerDataset
             End If
         Catch ex As Exception
             Alerta_Msgbox(ex.Message, "Alerta")
