@@ -525,16 +525,16 @@ Public Class ClsDetalle
         Dim sql As String = "exec sp_invSaldo_Art_Orden "
         sql &= _docref
         sql &= ", " & SqlTexto(_codbus)
-        Dim uaa As SqlDataReader
-        uaa = _bd.obtenerDatos(sql, 180)
-        If uaa.Read Then
-            _salcan = uaa("salcan")
+        Dim lector As SqlDataReader
+        lector = _bd.obtenerDatos(sql, 180)
+        If lector.Read Then
+            _salcan = lector("salcan")
             _isondatabase = True
-            uaa.Close()
+            lector.Close()
             Return True
         Else
             _isondatabase = False
-            uaa.Close()
+            lector.Close()
             Return False
         End If
     End Function
@@ -542,20 +542,20 @@ Public Class ClsDetalle
         Dim sql As String = "exec sp_invSaldo_Art_Bodega "
         sql &= _codbod
         sql &= ", " & SqlTexto(_codbus)
-        Dim uaa As SqlDataReader
-        uaa = _bd.obtenerDatos(sql, 180)
-        If uaa.Read Then
+        Dim lector As SqlDataReader
+        lector = _bd.obtenerDatos(sql, 180)
+        If lector.Read Then
             _saltot = 0
-            If Not IsDBNull(uaa("saltot")) Then
-                _saltot = uaa("saltot")
+            If Not IsDBNull(lector("saltot")) Then
+                _saltot = lector("saltot")
             End If
             _isondatabase = True
-            uaa.Close()
+            lector.Close()
             _bd.CerrarBD()
             Return True
         Else
             _isondatabase = False
-            uaa.Close()
+            lector.Close()
             _bd.CerrarBD()
             Return False
         End If
@@ -569,72 +569,72 @@ Public Class ClsDetalle
         sql &= " AND   numinv = " & _docref
         sql &= " AND   codbus = " & SqlTexto(_codbus)
         sql &= " AND   numlin = " & _numlinorden
-        Dim uaa As SqlDataReader
-        uaa = _bd.obtenerDatos(sql, 180)
-        If uaa.Read Then
-            If Not IsDBNull(uaa("numlin")) Then
-                _numlin = uaa("numlin")
+        Dim lector As SqlDataReader
+        lector = _bd.obtenerDatos(sql, 180)
+        If lector.Read Then
+            If Not IsDBNull(lector("numlin")) Then
+                _numlin = lector("numlin")
             End If
-            If Not IsDBNull(uaa("codfam")) Then
-                _codfam = uaa("codfam")
+            If Not IsDBNull(lector("codfam")) Then
+                _codfam = lector("codfam")
             End If
-            If Not IsDBNull(uaa("codsub")) Then
-                _codsub = uaa("codsub")
+            If Not IsDBNull(lector("codsub")) Then
+                _codsub = lector("codsub")
             End If
-            If Not IsDBNull(uaa("codart")) Then
-                _codart = uaa("codart")
+            If Not IsDBNull(lector("codart")) Then
+                _codart = lector("codart")
             End If
-            If Not IsDBNull(uaa("codbus")) Then
-                _codbus = uaa("codbus")
+            If Not IsDBNull(lector("codbus")) Then
+                _codbus = lector("codbus")
             End If
-            If Not IsDBNull(uaa("fecent")) Then
-                _fecent = uaa("fecent")
+            If Not IsDBNull(lector("fecent")) Then
+                _fecent = lector("fecent")
             End If
-            If Not IsDBNull(uaa("coduni")) Then
-                _coduni = uaa("coduni")
+            If Not IsDBNull(lector("coduni")) Then
+                _coduni = lector("coduni")
             End If
-            If Not IsDBNull(uaa("cantidad")) Then
-                _cantidad = uaa("cantidad")
+            If Not IsDBNull(lector("cantidad")) Then
+                _cantidad = lector("cantidad")
             End If
-            If Not IsDBNull(uaa("salcan")) Then
-                _salcan = uaa("salcan")
+            If Not IsDBNull(lector("salcan")) Then
+                _salcan = lector("salcan")
             End If
-            If Not IsDBNull(uaa("unialt")) Then
-                _unialt = uaa("unialt")
+            If Not IsDBNull(lector("unialt")) Then
+                _unialt = lector("unialt")
             End If
-            If Not IsDBNull(uaa("canalt")) Then
-                _canalt = uaa("canalt")
+            If Not IsDBNull(lector("canalt")) Then
+                _canalt = lector("canalt")
             End If
-            If Not IsDBNull(uaa("preuni")) Then
-                _preuni = uaa("preuni")
+            If Not IsDBNull(lector("preuni")) Then
+                _preuni = lector("preuni")
             End If
-            If Not IsDBNull(uaa("pretot")) Then
-                _pretot = uaa("pretot")
+            If Not IsDBNull(lector("pretot")) Then
+                _pretot = lector("pretot")
             End If
-            If Not IsDBNull(uaa("preuniadi")) Then
-                _preuniadi = uaa("preuniadi")
+            If Not IsDBNull(lector("preuniadi")) Then
+                _preuniadi = lector("preuniadi")
             End If
-            If Not IsDBNull(uaa("pretotadi")) Then
-                _pretotadi = uaa("pretotadi")
+            If Not IsDBNull(lector("pretotadi")) Then
+                _pretotadi = lector("pretotadi")
             End If
-            If Not IsDBNull(uaa("codbod")) Then
-                _codbod = uaa("codbod")
+            If Not IsDBNull(lector("codbod")) Then
+                _codbod = lector("codbod")
             End If
-            If Not IsDBNull(uaa("boddes")) Then
-                _boddes = uaa("boddes")
+            If Not IsDBNull(lector("boddes")) Then
+                _boddes = lector("boddes")
             End If
-            If Not IsDBNull(uaa("numlinorden")) Then
-                _numlinorden = uaa("numlinorden")
+            If Not IsDBNull(lector("numlinorden")) Then
+                _numlinorden = lector("numlinorden")
             End If
-            If Not IsDBNull(uaa("glolin")) Then
-                _glolin = uaa("glolin")
+            If Not IsDBNull(lector("glolin")) Then
+                _glolin = lector("glolin")
             End If
             _isondatabase = True
-            uaa.Close()
+            lector.Close()
             Return True
         Else
             _isondatabase = False
-            uaa.Close()
+            lector.Close()
             Return False
         End If
     End Function
@@ -645,65 +645,65 @@ Public Class ClsDetalle
         sql &= " AND   numinv = " & _numinv
         sql &= " And grudoc = " & _Grudoc
         If Not _numinv = "" Then
-            Dim uaa As SqlDataReader
-            uaa = _bd.obtenerDatos(sql, 180)
-            If uaa.Read Then
-                If Not IsDBNull(uaa("numlin")) Then
-                    _numlin = uaa("numlin")
+            Dim lector As SqlDataReader
+            lector = _bd.obtenerDatos(sql, 180)
+            If lector.Read Then
+                If Not IsDBNull(lector("numlin")) Then
+                    _numlin = lector("numlin")
                 End If
-                If Not IsDBNull(uaa("codfam")) Then
-                    _codfam = uaa("codfam")
+                If Not IsDBNull(lector("codfam")) Then
+                    _codfam = lector("codfam")
                 End If
-                If Not IsDBNull(uaa("codsub")) Then
-                    _codsub = uaa("codsub")
+                If Not IsDBNull(lector("codsub")) Then
+                    _codsub = lector("codsub")
                 End If
-                If Not IsDBNull(uaa("codart")) Then
-                    _codart = uaa("codart")
+                If Not IsDBNull(lector("codart")) Then
+                    _codart = lector("codart")
                 End If
-                If Not IsDBNull(uaa("nomart")) Then
-                    _nomart = uaa("nomart")
+                If Not IsDBNull(lector("nomart")) Then
+                    _nomart = lector("nomart")
                 End If
-                If Not IsDBNull(uaa("codbus")) Then
-                    _codbus = uaa("codbus")
+                If Not IsDBNull(lector("codbus")) Then
+                    _codbus = lector("codbus")
                 End If
-                If Not IsDBNull(uaa("fecent")) Then
-                    _fecent = uaa("fecent")
+                If Not IsDBNull(lector("fecent")) Then
+                    _fecent = lector("fecent")
                 End If
-                If Not IsDBNull(uaa("coduni")) Then
-                    _coduni = uaa("coduni")
+                If Not IsDBNull(lector("coduni")) Then
+                    _coduni = lector("coduni")
                 End If
-                If Not IsDBNull(uaa("cantidad")) Then
-                    _cantidad = uaa("cantidad")
+                If Not IsDBNull(lector("cantidad")) Then
+                    _cantidad = lector("cantidad")
                 End If
-                If Not IsDBNull(uaa("salcan")) Then
-                    _salcan = uaa("salcan")
+                If Not IsDBNull(lector("salcan")) Then
+                    _salcan = lector("salcan")
                 End If
-                If Not IsDBNull(uaa("unialt")) Then
-                    _unialt = uaa("unialt")
+                If Not IsDBNull(lector("unialt")) Then
+                    _unialt = lector("unialt")
                 End If
-                If Not IsDBNull(uaa("canalt")) Then
-                    _canalt = uaa("canalt")
+                If Not IsDBNull(lector("canalt")) Then
+                    _canalt = lector("canalt")
                 End If
-                If Not IsDBNull(uaa("preuni")) Then
-                    _preuni = uaa("preuni")
+                If Not IsDBNull(lector("preuni")) Then
+                    _preuni = lector("preuni")
                 End If
-                If Not IsDBNull(uaa("pretot")) Then
-                    _pretot = uaa("pretot")
+                If Not IsDBNull(lector("pretot")) Then
+                    _pretot = lector("pretot")
                 End If
-                If Not IsDBNull(uaa("preuniadi")) Then
-                    _preuniadi = uaa("preuniadi")
+                If Not IsDBNull(lector("preuniadi")) Then
+                    _preuniadi = lector("preuniadi")
                 End If
-                If Not IsDBNull(uaa("pretotadi")) Then
-                    _pretotadi = uaa("pretotadi")
+                If Not IsDBNull(lector("pretotadi")) Then
+                    _pretotadi = lector("pretotadi")
                 End If
-                If Not IsDBNull(uaa("codbod")) Then
-                    _codbod = uaa("codbod")
+                If Not IsDBNull(lector("codbod")) Then
+                    _codbod = lector("codbod")
                 End If
-                If Not IsDBNull(uaa("boddes")) Then
-                    _boddes = uaa("boddes")
+                If Not IsDBNull(lector("boddes")) Then
+                    _boddes = lector("boddes")
                 End If
-                If Not IsDBNull(uaa("glolin")) Then
-                    _glolin = uaa("glolin")
+                If Not IsDBNull(lector("glolin")) Then
+                    _glolin = lector("glolin")
                 End If
                 _isondatabase = True
                 Leer_Detalle = True
@@ -711,7 +711,7 @@ Public Class ClsDetalle
                 _isondatabase = False
                 Leer_Detalle = False
             End If
-            uaa.Close()
+            lector.Close()
             _bd.CerrarBD()
         End If
     End Function
@@ -723,72 +723,72 @@ Public Class ClsDetalle
         sql &= " And   numinv = " & _numinv
         sql &= " AND   numlin = " & _numlinorden
         If Not _numinv = "" Then
-            Dim uaa As SqlDataReader
-            uaa = _bd.obtenerDatos(sql, 180)
-            If uaa.Read Then
-                If Not IsDBNull(uaa("numlin")) Then
-                    _numlin = uaa("numlin")
+            Dim lector As SqlDataReader
+            lector = _bd.obtenerDatos(sql, 180)
+            If lector.Read Then
+                If Not IsDBNull(lector("numlin")) Then
+                    _numlin = lector("numlin")
                 End If
-                If Not IsDBNull(uaa("codfam")) Then
-                    _codfam = uaa("codfam")
+                If Not IsDBNull(lector("codfam")) Then
+                    _codfam = lector("codfam")
                 End If
-                If Not IsDBNull(uaa("codsub")) Then
-                    _codsub = uaa("codsub")
+                If Not IsDBNull(lector("codsub")) Then
+                    _codsub = lector("codsub")
                 End If
-                If Not IsDBNull(uaa("codart")) Then
-                    _codart = uaa("codart")
+                If Not IsDBNull(lector("codart")) Then
+                    _codart = lector("codart")
                 End If
-                If Not IsDBNull(uaa("nomart")) Then
-                    _nomart = uaa("nomart")
+                If Not IsDBNull(lector("nomart")) Then
+                    _nomart = lector("nomart")
                 End If
-                If Not IsDBNull(uaa("codbus")) Then
-                    _codbus = uaa("codbus")
+                If Not IsDBNull(lector("codbus")) Then
+                    _codbus = lector("codbus")
                 End If
-                If Not IsDBNull(uaa("fecent")) Then
-                    _fecent = uaa("fecent")
+                If Not IsDBNull(lector("fecent")) Then
+                    _fecent = lector("fecent")
                 End If
-                If Not IsDBNull(uaa("coduni")) Then
-                    _coduni = uaa("coduni")
+                If Not IsDBNull(lector("coduni")) Then
+                    _coduni = lector("coduni")
                 End If
-                If Not IsDBNull(uaa("cantidad")) Then
-                    _cantidad = uaa("cantidad")
+                If Not IsDBNull(lector("cantidad")) Then
+                    _cantidad = lector("cantidad")
                 End If
-                If Not IsDBNull(uaa("salcan")) Then
-                    _salcan = uaa("salcan")
+                If Not IsDBNull(lector("salcan")) Then
+                    _salcan = lector("salcan")
                 End If
-                If Not IsDBNull(uaa("unialt")) Then
-                    _unialt = uaa("unialt")
+                If Not IsDBNull(lector("unialt")) Then
+                    _unialt = lector("unialt")
                 End If
-                If Not IsDBNull(uaa("canalt")) Then
-                    _canalt = uaa("canalt")
+                If Not IsDBNull(lector("canalt")) Then
+                    _canalt = lector("canalt")
                 End If
-                If Not IsDBNull(uaa("preuni")) Then
-                    _preuni = uaa("preuni")
+                If Not IsDBNull(lector("preuni")) Then
+                    _preuni = lector("preuni")
                 End If
-                If Not IsDBNull(uaa("pretot")) Then
-                    _pretot = uaa("pretot")
+                If Not IsDBNull(lector("pretot")) Then
+                    _pretot = lector("pretot")
                 End If
-                If Not IsDBNull(uaa("preuniadi")) Then
-                    _preuniadi = uaa("preuniadi")
+                If Not IsDBNull(lector("preuniadi")) Then
+                    _preuniadi = lector("preuniadi")
                 End If
-                If Not IsDBNull(uaa("pretotadi")) Then
-                    _pretotadi = uaa("pretotadi")
+                If Not IsDBNull(lector("pretotadi")) Then
+                    _pretotadi = lector("pretotadi")
                 End If
-                If Not IsDBNull(uaa("codbod")) Then
-                    _codbod = uaa("codbod")
+                If Not IsDBNull(lector("codbod")) Then
+                    _codbod = lector("codbod")
                 End If
-                If Not IsDBNull(uaa("boddes")) Then
-                    _boddes = uaa("boddes")
+                If Not IsDBNull(lector("boddes")) Then
+                    _boddes = lector("boddes")
                 End If
-                If Not IsDBNull(uaa("glolin")) Then
-                    _glolin = uaa("glolin")
+                If Not IsDBNull(lector("glolin")) Then
+                    _glolin = lector("glolin")
                 End If
                 _isondatabase = True
-                uaa.Close()
+                lector.Close()
                 Return True
             Else
                 _isondatabase = False
-                uaa.Close()
+                lector.Close()
                 Return False
             End If
         End If
@@ -949,14 +949,14 @@ Public Class ClsDetalle
         sql &= " WHERE coddoc = " & codigod
         sql &= " AND   numinv = " & numdoc
         sql &= " AND   codbus = " & SqlTexto(codarti)
-        Dim uaa As SqlDataReader
-        uaa = _bd.obtenerDatos(sql, 180)
-        If uaa.Read Then
-            If Not IsDBNull(uaa("cantidad")) Then
-                stock = uaa("cantidad")
+        Dim lector As SqlDataReader
+        lector = _bd.obtenerDatos(sql, 180)
+        If lector.Read Then
+            If Not IsDBNull(lector("cantidad")) Then
+                stock = lector("cantidad")
             End If
         End If
-        uaa.Close()
+        lector.Close()
         _bd.CerrarBD()
 
         Return stock
@@ -970,14 +970,14 @@ Public Class ClsDetalle
         sql &= " WHERE coddoc = " & coddoc
         sql &= " AND   numdoc = " & numdoc
         sql &= " AND   cod_articulo = " & SqlTexto(codarti)
-        Dim uaa As SqlDataReader
-        uaa = _bd.obtenerDatos(sql, 180)
-        If uaa.Read Then
-            If Not IsDBNull(uaa("cantidad")) Then
-                stock = uaa("cantidad")
+        Dim lector As SqlDataReader
+        lector = _bd.obtenerDatos(sql, 180)
+        If lector.Read Then
+            If Not IsDBNull(lector("cantidad")) Then
+                stock = lector("cantidad")
             End If
         End If
-        uaa.Close()
+        lector.Close()
         _bd.CerrarBD()
 
         Return stock
@@ -985,18 +985,18 @@ Public Class ClsDetalle
     End Function
 
     Public Function Rescata_Costo_Referencia(ByRef tipo As Integer, ByRef numero As Integer, ByRef articulo As String) As Boolean
-        Dim uaa As SqlDataReader
+        Dim lector As SqlDataReader
         Dim sql As String
         Dim resp As Boolean = False
         sql = "sp_InvRescataCostoReferencia " & tipo & ", " & numero & ", " & SqlTexto(articulo)
-        uaa = _bd.obtenerDatos(sql, 180)
-        If uaa.Read Then
-            If Not IsDBNull(uaa("costo")) Then
-                _costo = uaa("costo")
+        lector = _bd.obtenerDatos(sql, 180)
+        If lector.Read Then
+            If Not IsDBNull(lector("costo")) Then
+                _costo = lector("costo")
             End If
             resp = True
         End If
-        uaa.Close()
+        lector.Close()
         Return resp
     End Function
     Public Function ActualizaCostoRef(ByRef tipo As Integer, ByRef numinv As Integer, ByRef articulo As String) As Double
