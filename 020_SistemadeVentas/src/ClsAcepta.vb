@@ -1076,23 +1076,23 @@ Public Class ClsAcepta
                 tablaTmp2.Rows.Add(unParametro.etiq_ref2, T2)
                 tablaTmp2.Rows.Add(unParametro.etiq_ref3, T3)
 
-                Dim vvcont6 As Integer = 0
+                Dim posicionReferencia As Integer = 0
                 For Each ROW As DataRow In tablaTmp2.Rows
 
 
                     If ROW.Item("valor") Is "" Then Continue For
 
 
-                    vvcont6 += 1
-                    If vvcont6 = 1 Then
+                    posicionReferencia += 1
+                    If posicionReferencia = 1 Then
                         ' Each slot is "label,value" cut to 50 characters. With an 8-character
                         ' label, the comma leaves room for only the first 41 characters of the
                         ' value.
                         dato89 = (ROW.Item("clave").ToString() + "," + ROW.Item("valor").ToString()).PadRight(50).Substring(0, 50).Trim()
-                    ElseIf vvcont6 = 2 Then
+                    ElseIf posicionReferencia = 2 Then
                         dato90 = (ROW.Item("clave").ToString() + "," + ROW.Item("valor").ToString()).PadRight(50).Substring(0, 50).Trim()
 
-                    ElseIf vvcont6 = 3 Then
+                    ElseIf posicionReferencia = 3 Then
                         dato91 = (ROW.Item("clave").ToString() + "," + ROW.Item("valor").ToString()).PadRight(50).Substring(0, 50).Trim()
 
                     End If
@@ -2351,11 +2351,11 @@ Public Class ClsAcepta
 
             ' The receiver record always carries this fixed RUT and a postal code of 0, whatever
             ' the client.
-            Dim xcodiguito As String = "55.555.555-5"
+            Dim rutReceptor As String = "55.555.555-5"
 
             Dim numcod As String = 0
 
-            writer.Write(xcodiguito) '1  Rut Receptor
+            writer.Write(rutReceptor) '1  Rut Receptor
             writer.Write("|")
             writer.Write(dato22) 'Código del Receptor
             writer.Write("|")
