@@ -123,7 +123,7 @@ Public Class ClsAceptaHotel
         Dim iva As String = ""
         Dim monttotal As String = ""
         Dim montopagado As String = ""
-        Dim traslosillo As String = ""
+        Dim traslado As String = ""
         Dim grabar_dere As String = ""
         Dim des_liney As String = ""
         Dim des_art As String = ""
@@ -363,20 +363,20 @@ Public Class ClsAceptaHotel
 
             swArchivo.Write(ciud_recep)
             swArchivo.WriteLine("}")
-            ' traslosillo is never assigned, so this record is always five empty fields, "||||}".
-            swArchivo.Write(traslosillo)
+            ' traslado is never assigned, so this record is always five empty fields, "||||}".
+            swArchivo.Write(traslado)
             swArchivo.Write("|")
 
-            swArchivo.Write(traslosillo)
+            swArchivo.Write(traslado)
             swArchivo.Write("|")
 
-            swArchivo.Write(traslosillo)
+            swArchivo.Write(traslado)
             swArchivo.Write("|")
 
-            swArchivo.Write(traslosillo)
+            swArchivo.Write(traslado)
             swArchivo.Write("|")
 
-            swArchivo.Write(traslosillo)
+            swArchivo.Write(traslado)
             swArchivo.WriteLine("}")
 
             ' Every "." is removed, so "1.234.567" becomes "1234567". These fields are therefore
