@@ -486,13 +486,13 @@ Public Class Cls_Utiles
     Public Function gridatxt(ByVal Grid As DataGridView) As Boolean
         Dim archivo As StreamWriter
         Dim str As String
-        Dim cadda As String
+        Dim linea As String
         Dim col As Integer
         Dim t As Integer
         Dim s As String
         Dim dato As String
-        Dim widthh() As Integer
-        cadda = ""
+        Dim anchos() As Integer
+        linea = ""
         s = ""
         t = Grid.RowCount - 1
         col = Grid.ColumnCount - 1
@@ -503,11 +503,11 @@ Public Class Cls_Utiles
         End If
         archivo = New StreamWriter(SaveFileDialog1.FileName)
         Try
-        ReDim widthh(col)
+        ReDim anchos(col)
 
         '---le damos un ancho mínimo 0 a cada columna
         For q As Integer = 0 To col
-            widthh(q) = 0
+            anchos(q) = 0
         Next
 
         For w As Integer = 0 To t
@@ -522,14 +522,14 @@ Public Class Cls_Utiles
                 End If
 
                 Dim len As Integer = If(str, "").Length
-                If len > widthh(q) Then
-                    widthh(q) = len
+                If len > anchos(q) Then
+                    anchos(q) = len
                 End If
             Next
         Next
 
         For w As Integer = 0 To t
-            cadda = ""
+            linea = ""
             Grid.CurrentCell = Grid.Rows(w).Cells(2)
 
             If IsDBNull(Grid.CurrentRow.Cells("pretot").Value) = False Then
@@ -542,13 +542,13 @@ Public Class Cls_Utiles
                         str = CStr(Grid.CurrentRow.Cells(dato).Value)
                     End If
                     Dim len As Integer = If(str, "").Length
-                    Do While len < widthh(q)
+                    Do While len < anchos(q)
                         str = str & " "
                         len = len + 1
                     Loop
-                    cadda = cadda & ";" & str
+                    linea = linea & ";" & str
                 Next
-                archivo.WriteLine(cadda)
+                archivo.WriteLine(linea)
             End If
         Next
         archivo.Flush()
