@@ -7,8 +7,8 @@ Imports System.Data.SqlClient
 ''' </summary>
 Class ctlActivo
 
-    Dim TT As System.Windows.Forms.Timer = New System.Windows.Forms.Timer
-    Private f As System.Windows.Forms.Form
+    Dim temporizador As System.Windows.Forms.Timer = New System.Windows.Forms.Timer
+    Private ventana As System.Windows.Forms.Form
     Private list As ListBox
     Private richTextBox As RichTextBox
 
@@ -17,9 +17,9 @@ Class ctlActivo
     Public Sub New(ByRef Frm As Form)
         fPadre = Frm
 
-        TT = New System.Windows.Forms.Timer()
-        TT.Interval = 20000
-        AddHandler TT.Tick, AddressOf Timer1_Tick
+        temporizador = New System.Windows.Forms.Timer()
+        temporizador.Interval = 20000
+        AddHandler temporizador.Tick, AddressOf temporizador_Tick
 
         list = New ListBox()
         richTextBox = New RichTextBox()
@@ -31,8 +31,8 @@ Class ctlActivo
 
         End With
 
-        f = New Form
-        With f
+        ventana = New Form
+        With ventana
             .Size = New Size(600, 100)
             .Text = "Control Activo"
             .Opacity = 0.75
@@ -41,22 +41,22 @@ Class ctlActivo
 
         End With
 
-        AddHandler f.FormClosed, AddressOf f_FormClosed
-        f.Show()
+        AddHandler ventana.FormClosed, AddressOf ventana_FormClosed
+        ventana.Show()
 
 
         ' The first entry appears only after the first full interval, not at construction.
-        TT.Start()
+        temporizador.Start()
 
     End Sub
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub temporizador_Tick(sender As Object, e As EventArgs)
 
         richTextBox.AppendText(controlActivo)
 
     End Sub
-    Private Sub f_FormClosed(sender As Object, e As FormClosedEventArgs)
-        TT.Stop()
-        TT.Dispose()
+    Private Sub ventana_FormClosed(sender As Object, e As FormClosedEventArgs)
+        temporizador.Stop()
+        temporizador.Dispose()
     End Sub
 
     Private Function controlActivo() As String
