@@ -77,8 +77,8 @@ Public Class Cls_Utiles
         Next
         Dim resto As Integer
         Dim dvfinal As String
-        resto = CInt(11 - (Total Mod 11))
-        Select Case CInt(resto)
+        resto = 11 - (Total Mod 11)
+        Select Case resto
             Case 11
                 dvfinal = "0"
             Case 10
@@ -115,8 +115,8 @@ Public Class Cls_Utiles
             Next
             Dim resto As Integer
             Dim dvfinal As String
-            resto = CInt(11 - (Total Mod 11))
-            Select Case CInt(resto)
+            resto = 11 - (Total Mod 11)
+            Select Case resto
                 Case 11 : dvfinal = "0"
                 Case 10 : dvfinal = "K"
                 Case Else : dvfinal = resto
@@ -559,7 +559,7 @@ Public Class Cls_Utiles
     End Function
 
     Private Function ToTable(ByVal dataGridView As DataGridView, ByVal tableName As String) As DataTable
-        Dim input As DataGridView = DirectCast(dataGridView, DataGridView)
+        Dim input As DataGridView = dataGridView
         Dim output As DataTable = New DataTable(tableName)
         For i As Integer = 0 To input.Columns.Count - 1
             output.Columns.Add(input.Columns(i).Name)
