@@ -1043,7 +1043,7 @@ Public Class ClsDetalle
             detalle.codcen = If(IsNumeric(_codcen), CInt(_codcen), 0)
             detalle.codana = If(IsNumeric(_codana), CInt(_codana), 0)
             detalle.tipImpadi = If(IsNumeric(_tip_adicional), CInt(_tip_adicional), 0)
-            detalle.saltarStock = If(IsNumeric(_saltarstock), CInt(_saltarstock), 0)
+            detalle.saltarStock = If(IsNumeric(_saltarstock), _saltarstock, 0)
 
             detalle.codloc = If(IsNumeric(_codloc), CInt(_codloc), 0)
             detalle.preunibruto = If(IsNumeric(_preunibruto), Convert.ToDecimal(_preunibruto.ToString().Replace(".", ",")), 0)
@@ -1054,11 +1054,11 @@ Public Class ClsDetalle
             detalle.impVariable = If(IsNumeric(_imp_variable), Convert.ToDecimal(_imp_variable.ToString().Replace(".", ",")), 0)
             detalle.listaPrecio = If(IsNumeric(_listaprecio), CInt(_listaprecio), 0)
             detalle.precioVar = Convert.ToInt32(If(IsNumeric(_preciovar), Convert.ToDecimal(_preciovar.ToString().Replace(".", ",")), 0))
-            detalle.tipoExento = If(IsNumeric(_tipoexento), CInt(_tipoexento), 0)
+            detalle.tipoExento = If(IsNumeric(_tipoexento), _tipoexento, 0)
             detalle.descuentoNeto = If(IsNumeric(_descuentolinealneto), Convert.ToDecimal(_descuentolinealneto.ToString().Replace(".", ",")), 0)
             detalle.descuentoGlobal = If(IsNumeric(_descuentoglobal), Convert.ToDecimal(_descuentoglobal.ToString().Replace(".", ",")), 0)
 
-            detalle.promocion = If(IsNumeric(_promocion), CInt(_promocion), 0)
+            detalle.promocion = If(IsNumeric(_promocion), _promocion, 0)
             detalle.posItem = If(Not String.IsNullOrEmpty(_pos_item), _pos_item, String.Empty)
 
             Dim det As DetalleOffline
