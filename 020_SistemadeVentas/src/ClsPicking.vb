@@ -88,7 +88,7 @@ Public Class ClsPicking
             sql = sql & ", '" & Replace(Trim(_idlinea), "'", "''") & "'"
             sql = sql & ", '" & Replace(Trim(_codbus), "'", "''") & "'"
             sql = sql & ", " & _cantidad.F2_FormattedValue
-            sql = sql & ", '" & CDate(_fecha).ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
+            sql = sql & ", '" & _fecha.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
             sql = sql & ", '" & Replace(Trim(login_id), "'", "''") & "'"
             _bd.EjecutarSQL(sql, False, True)
             Return True
