@@ -60,14 +60,14 @@ Public Class ClsUtilpvt
     End Function
 
     Sub OpenCashdrawer(ByVal Impresora As String)
-        Dim s As String = ChrW(CInt(&H1B)) & "p" & ChrW(0) & "@@"
+        Dim s As String = ChrW(&H1B) & "p" & ChrW(0) & "@@"
 
         Dim _printer As String = Impresora
         ClsUtilpvt.PrintRaw(_printer, s)
     End Sub
 
     Sub Cutter(ByVal Impresora As String)
-        Dim s As String = ChrW(CInt(&H1D)) & "V" & ChrW(0)
+        Dim s As String = ChrW(&H1D) & "V" & ChrW(0)
 
         Dim _printer As String = Impresora
         ClsUtilpvt.PrintRaw(_printer, s)
