@@ -297,7 +297,7 @@ Public Class ClsContactos
             Sql += "       ,logmod = '" & Replace(login_id, "'", "''") & "'"
             ' ToShortDateString follows the current culture, so the stored text depends on the
             ' machine's regional date format.
-            Sql += "       ,fecmod = '" & CDate(Date.Today).ToShortDateString.ToString.Trim & "'"
+            Sql += "       ,fecmod = '" & Date.Today.ToShortDateString.Trim & "'"
             Sql += " WHERE  codcon = " & ValorSql(_codcon)
             Sql += " AND rutcte = " & ValorSql(_rutcte)
             Sql += " AND codsuc = " & ValorSql(_codsuc)
@@ -336,9 +336,9 @@ Public Class ClsContactos
             ' The creation and modification user is always 'ADMIN' on insert. The loging, fecing,
             ' logmod and fecmod properties are not read.
             Sql += "         , 'ADMIN' "
-            Sql += "         ,'" & CDate(Date.Today).ToShortDateString.ToString.Trim & "'"
+            Sql += "         ,'" & Date.Today.ToShortDateString.Trim & "'"
             Sql += "         , 'ADMIN' "
-            Sql += "         ,'" & CDate(Date.Today).ToShortDateString.ToString.Trim & "'"
+            Sql += "         ,'" & Date.Today.ToShortDateString.Trim & "'"
             Sql += " )"
         End If
 
