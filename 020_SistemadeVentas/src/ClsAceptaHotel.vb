@@ -815,7 +815,7 @@ Public Class ClsAceptaHotel
         If est_arch Then
             msj_error = "Los archivos " & path_archivo_nombre_backup & " y " & vbCr & path_archivo_nombre & " se generaron satisfactoriamente."
             unEncabezado.grudoc = MdlVariables.dic_documento("GruDoc").ToString
-            unEncabezado.numinv = MdlVariables.dic_documento("Numinv").ToString.ToString
+            unEncabezado.numinv = MdlVariables.dic_documento("Numinv").ToString
             unEncabezado.coddoc = MdlVariables.dic_documento("CodDoc").ToString
             MdlVariables.codigodoc = MdlVariables.dic_documento("CodDoc").ToString
             If unEncabezado.MarcaImpreso Then
