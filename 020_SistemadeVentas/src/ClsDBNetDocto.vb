@@ -70,11 +70,11 @@ Public Class ClsDBNetDocto
         ' number padded to 10. For example, directory C:\out, RUT 76123456, CodSII 33 and number
         ' 1234 give C:\out\E076123456T033F0000001234.txt.
         rutsalida = unParametro.directorio1 + "\" + "E" + FrmDocumentos.txtRutcte.Text.PadLeft(9, "0") + "T" + Documentos.CodSII.ToString.PadLeft(3, "0") + _
-                            "F" + CType(FrmDocumentos.txtNuminv, System.Windows.Forms.TextBox).Text.ToString.PadLeft(10, "0") + ".txt"
+                            "F" + FrmDocumentos.txtNuminv.Text.PadLeft(10, "0") + ".txt"
 
         ' Answering No leaves an existing file untouched and ends without querying the database.
         If System.IO.File.Exists(rutsalida) Then
-            If (MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", CType(MsgBoxStyle.YesNo, MsgBoxStyle), Nothing) = MsgBoxResult.Yes) Then
+            If (MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", MsgBoxStyle.YesNo, Nothing) = MsgBoxResult.Yes) Then
                 confirmado = True
             Else
                 Exit Sub
@@ -97,7 +97,7 @@ Public Class ClsDBNetDocto
             Dim miAdaptadorSelect As New System.Data.SqlClient.SqlCommand(comando, miconexión)
             miAdaptadorSelect.Parameters.AddWithValue("@grudoc", FrmDocumentos.Cmb_TipoDoctoGrupo.SelectedValue)
             miAdaptadorSelect.Parameters.AddWithValue("@coddoc", FrmDocumentos.Cmb_TipoDocto.SelectedValue)
-            miAdaptadorSelect.Parameters.AddWithValue("@numinv", CType(FrmDocumentos.txtNuminv, System.Windows.Forms.TextBox).Text)
+            miAdaptadorSelect.Parameters.AddWithValue("@numinv", FrmDocumentos.txtNuminv.Text)
             adaptador = New SqlDataAdapter
             adaptador.SelectCommand = miAdaptadorSelect
             Dim dsDocto As New DataSet
@@ -107,7 +107,7 @@ Public Class ClsDBNetDocto
             Dim miAdaptadorSelect2 As New System.Data.SqlClient.SqlCommand(comando, miconexión)
             miAdaptadorSelect2.Parameters.AddWithValue("@grudoc", FrmDocumentos.Cmb_TipoDoctoGrupo.SelectedValue)
             miAdaptadorSelect2.Parameters.AddWithValue("@coddoc", FrmDocumentos.Cmb_TipoDocto.SelectedValue)
-            miAdaptadorSelect2.Parameters.AddWithValue("@numinv", CType(FrmDocumentos.txtNuminv, System.Windows.Forms.TextBox).Text)
+            miAdaptadorSelect2.Parameters.AddWithValue("@numinv", FrmDocumentos.txtNuminv.Text)
             adaptador2 = New SqlDataAdapter
             adaptador2.SelectCommand = miAdaptadorSelect2
             Dim dsDocto2 As New DataSet
@@ -125,7 +125,7 @@ Public Class ClsDBNetDocto
             Try
                 If System.IO.File.Exists(rutsalida) AndAlso Not confirmado Then
 
-                    If (MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", CType(MsgBoxStyle.YesNo, MsgBoxStyle), Nothing) = MsgBoxResult.Yes) Then
+                    If (MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", MsgBoxStyle.YesNo, Nothing) = MsgBoxResult.Yes) Then
 
                     Else
                         Exit Sub
@@ -420,14 +420,14 @@ Public Class ClsDBNetDocto
                     sError = "Los archivos " & rutsalida & " y " & vbCr & rutsalida & " se generaron satisfactoriamente."
                     ' grudoc takes the combo's display Text, while coddoc takes SelectedValue.
                     unEncabezado.grudoc = FrmDocumentos.Cmb_TipoDoctoGrupo.Text
-                    unEncabezado.numinv = CType(FrmDocumentos.txtNuminv, System.Windows.Forms.TextBox).Text
+                    unEncabezado.numinv = FrmDocumentos.txtNuminv.Text
                     unEncabezado.coddoc = FrmDocumentos.Cmb_TipoDocto.SelectedValue
                     codigodoc = FrmDocumentos.Cmb_TipoDocto.SelectedValue
                     If unEncabezado.MarcaImpreso = True Then
 
                     End If
                 End If
-                MsgBox(sError, CType(MsgBoxStyle.OkOnly, MsgBoxStyle), "Generación Archivo")
+                MsgBox(sError, MsgBoxStyle.OkOnly, "Generación Archivo")
                 sError = Nothing
             Catch exc As Exception
                 sError = exc.Message
@@ -441,7 +441,7 @@ Public Class ClsDBNetDocto
                 file.Close()
             End If
             If Not String.IsNullOrEmpty(sError) Then
-                MsgBox(sError, CType(MsgBoxStyle.OkOnly, MsgBoxStyle), "Generación Archivo")
+                MsgBox(sError, MsgBoxStyle.OkOnly, "Generación Archivo")
             End If
             miconexión.Close()
         End Try
