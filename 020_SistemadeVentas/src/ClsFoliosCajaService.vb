@@ -34,8 +34,7 @@ Public Class ClsFoliosCajaService
             If response.StatusCode = HttpStatusCode.NoContent Then
                 Return "No se encontró ningún folio disponible para la caja especificada."
             ElseIf response.IsSuccessStatusCode Then
-                Dim rpta As String = response.Content.ReadAsStringAsync().Result
-                Return rpta
+                Return response.Content.ReadAsStringAsync().Result
             Else
                 Dim errorMessage As String = response.Content.ReadAsStringAsync().Result
                 Dim message As String = ExtractMessageFromJson(errorMessage)
