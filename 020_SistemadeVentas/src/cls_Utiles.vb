@@ -193,8 +193,7 @@ Public Class Cls_Utiles
     End Function
     Public Function FechaToDate(ByVal anio As Integer, ByVal mes As Integer, ByVal dia As Integer) As String
         Try
-            Dim fec As Date = New Date(anio, mes, dia)
-            Return fec
+            Return New Date(anio, mes, dia)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -665,7 +664,6 @@ Public Class Cls_Utiles
         Return ds
     End Function
     Public Function Validar_Mail(ByVal sEmail As String) As Boolean
-        Dim esValido As Boolean = System.Text.RegularExpressions.Regex.IsMatch(sEmail, "^[0-9a-zA-Z]([-.\w]*[0-9a-zA-Z_+])*@([0-9a-zA-Z][-\w]*[0-9a-zA-Z]\.)+[a-zA-Z]{2,9}$")
-        Return esValido
+        Return System.Text.RegularExpressions.Regex.IsMatch(sEmail, "^[0-9a-zA-Z]([-.\w]*[0-9a-zA-Z_+])*@([0-9a-zA-Z][-\w]*[0-9a-zA-Z]\.)+[a-zA-Z]{2,9}$")
     End Function
 End Class
