@@ -62,15 +62,13 @@ Public Class ClsUtilpvt
     Sub OpenCashdrawer(ByVal Impresora As String)
         Dim s As String = ChrW(&H1B) & "p" & ChrW(0) & "@@"
 
-        Dim _printer As String = Impresora
-        ClsUtilpvt.PrintRaw(_printer, s)
+        ClsUtilpvt.PrintRaw(Impresora, s)
     End Sub
 
     Sub Cutter(ByVal Impresora As String)
         Dim s As String = ChrW(&H1D) & "V" & ChrW(0)
 
-        Dim _printer As String = Impresora
-        ClsUtilpvt.PrintRaw(_printer, s)
+        ClsUtilpvt.PrintRaw(Impresora, s)
     End Sub
 
     Public Shared Function PrintRaw(ByVal printerName As String, ByVal origString As String) As Boolean
