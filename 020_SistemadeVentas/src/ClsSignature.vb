@@ -139,7 +139,7 @@ Public Class ClsSignature
                 Cont = Cont + 1
                 FrmConteo.CircularProgress1.Value = Cont
                 ' The document type is zero-padded to 3 digits, so 33 becomes 033.
-                Dim xTk = miRow("codsii").ToString.PadLeft(3, "0")
+                Dim xTpoDoc = miRow("codsii").ToString.PadLeft(3, "0")
                 Dim xFol = miRow("numinv").ToString.PadLeft(10, "0")
                 ' Drops a ",0000" decimal part before padding, so "19,0000" becomes 0000000019.
                 ' Any other decimal text is kept as is.
@@ -159,7 +159,7 @@ Public Class ClsSignature
                 Dim xMntTotal = miRow("total").ToString.PadLeft(10, "0")
 
                 sw.Write("d:   ")
-                sw.Write(xTk)
+                sw.Write(xTpoDoc)
                 sw.Write("|")
                 sw.Write(xFol)
                 sw.Write("|")
@@ -294,7 +294,7 @@ Public Class ClsSignature
             For Each miRow As DataRow In oDataTable2.Rows
                 Cont = Cont + 1
                 FrmConteo.CircularProgress1.Value = Cont
-                Dim xTk = miRow("codsii").ToString.PadLeft(3, "0")
+                Dim xTpoDoc = miRow("codsii").ToString.PadLeft(3, "0")
                 Dim xFol = miRow("numinv").ToString.PadLeft(10, "0")
                 Dim xIva = miRow("poriva").ToString.Replace(",0000", "").PadLeft(10, "0")    '1.5.0
                 Dim xFecDoc = Year(miRow("fecdoc")) & "/" & Month(miRow("fecdoc")).ToString.PadLeft(2, "0") & "/" & Left(miRow("fecdoc"), 2)
@@ -307,7 +307,7 @@ Public Class ClsSignature
                 Dim xMntTotal = miRow("total").ToString.PadLeft(10, "0")
 
                 sw.Write("d:")
-                sw.Write(xTk)
+                sw.Write(xTpoDoc)
                 sw.Write("|")
                 sw.Write(xFol)
                 sw.Write("|")
