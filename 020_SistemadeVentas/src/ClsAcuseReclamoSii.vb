@@ -10,8 +10,6 @@ Public Class ClsAcuseReclamoSii
     ''' </summary>
     Public Shared Async Function RegistrarAcuseAsync(jwtToken As String, idContrato As Integer, idEmpresa As Integer, rutEmisor As String, digEmisor As String,
                                                      tipoDTE As Integer, folio As Integer, codReclamo As String) As Task(Of String)
-        Dim respuestaServicio As String
-
         ' Definir la URL del endpoint
         Dim url As String = urlApiGestion & "/dte/aceptacionreclamo"
 
@@ -47,9 +45,7 @@ Public Class ClsAcuseReclamoSii
                 ' Verificar el estado de la respuesta
                 If response.IsSuccessStatusCode Then
                     ' Leer el contenido de la respuesta
-                    respuestaServicio = Await response.Content.ReadAsStringAsync()
-
-                    Return respuestaServicio
+                    Return Await response.Content.ReadAsStringAsync()
                 Else
                     ' Leer el contenido del error
                     Dim errorContent As String = Await response.Content.ReadAsStringAsync()
