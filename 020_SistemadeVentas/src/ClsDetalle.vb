@@ -837,9 +837,9 @@ Public Class ClsDetalle
         sql &= " ," & codigodoc
         sql &= " ," & _numinv
         sql &= " ," & SqlTexto(login_id)
-        sql &= " ,'" & Date.Today.ToShortDateString.ToString.Trim & "'"
+        sql &= " ,'" & Date.Today.ToShortDateString.Trim & "'"
         sql &= " ," & SqlTexto(login_id)
-        sql &= " ,'" & Date.Today.ToShortDateString.ToString.Trim & "'"
+        sql &= " ,'" & Date.Today.ToShortDateString.Trim & "'"
         sql &= " ,0" & CInt(_codbod).ToString
         sql &= " ,0" & _boddes.Trim
         sql &= " ,0" & _numlin.Trim
