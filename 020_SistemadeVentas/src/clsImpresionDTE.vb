@@ -201,7 +201,7 @@ Public Class clsImpresionDTE
             success = True
 
         Catch ex As Exception
-            Log(dirdellog, String.Format("Error – ‘{0}’", "Al Imprimir Documentos") & ex.Message, ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Error", False)
+            Log(dirdellog, String.Format("Error – ‘{0}’", "Al Imprimir Documentos") & ex.Message, ex.StackTrace, True, MessageBoxIcon.Exclamation, "Error", False)
         End Try
         Return success
     End Function
@@ -644,7 +644,7 @@ Public Class clsImpresionDTE
             End If
             success = True
         Catch ex As Exception
-            Log(dirdellog, String.Format("Error – ‘{0}’", "Al Imprimir Documentos") & ex.Message, ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Error", False)
+            Log(dirdellog, String.Format("Error – ‘{0}’", "Al Imprimir Documentos") & ex.Message, ex.StackTrace, True, MessageBoxIcon.Exclamation, "Error", False)
         End Try
         Return success
     End Function
@@ -924,7 +924,7 @@ Public Class clsImpresionDTE
                 _formatos, _reportA4, _reportPOS50, _reportPOS80, _dataSet, CInt(origen), modalidad)
 
         Catch ex As Exception
-            Log(dirdellog, String.Format("Error – '{0}'", "Al Imprimir Documentos") & ex.Message, ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Error", False)
+            Log(dirdellog, String.Format("Error – '{0}'", "Al Imprimir Documentos") & ex.Message, ex.StackTrace, True, MessageBoxIcon.Exclamation, "Error", False)
             Return Nothing
         End Try
     End Function
