@@ -1201,7 +1201,7 @@ Public Class ClsAcepta
 
             ok = False
 
-            errordte.Add(ex.Message.ToString)
+            errordte.Add(ex.Message)
         Finally
             If (Not writer Is Nothing) Then
                 ' Close flushes whatever was buffered, so after a failure a partial file stays at
