@@ -23,7 +23,7 @@ Public Class ayuPromociones
     ''' <summary>
     ''' Set by the caller; Nuevo passes it to the new editor as datos("Tipo").
     ''' </summary>
-    Public tipovaciones As Integer
+    Public tipoPromocion As Integer
 
     Private Sub ayu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -516,7 +516,7 @@ Public Class ayuPromociones
         datos("Descripcion") = ""
         datos("Id") = ""
         datos("EdicionOK") = False
-        datos("Tipo") = tipovaciones
+        datos("Tipo") = tipoPromocion
 
         Dim frmF As New FrmPromociones
         frmF.Tag = datos
