@@ -712,7 +712,7 @@ Public Class AyuConsultaArticulosNomart
                         Case "FrmNotaPedido"
                             ' With no price list selected, code 0 is used.
                             ListaPrecio.codigo = CStr(IIf(IsNothing(DirectCast(frmorigen, FrmNotaPedido).CmbCodlis.SelectedValue), 0, DirectCast(frmorigen, FrmNotaPedido).CmbCodlis.SelectedValue))
-                            ListaPrecio.CodBus = CStr(unarticulo.codbus)
+                            ListaPrecio.CodBus = unarticulo.codbus
                             ListaPrecio.cantidad = 1
                             If ListaPrecio.TraerPrecioRango(0, 0) Then
 
@@ -720,7 +720,7 @@ Public Class AyuConsultaArticulosNomart
                             d("precio") = ListaPrecio.PreLis
                         Case "FrmDocumentos"
                             ListaPrecio.codigo = CStr(IIf(IsNothing(DirectCast(frmorigen, FrmDocumentos).CmbCodlis.SelectedValue), 0, DirectCast(frmorigen, FrmDocumentos).CmbCodlis.SelectedValue))
-                            ListaPrecio.CodBus = CStr(unarticulo.codbus)
+                            ListaPrecio.CodBus = unarticulo.codbus
                             ListaPrecio.cantidad = 1
                             If ListaPrecio.TraerPrecioRango(0, 0) Then
 
