@@ -58,17 +58,17 @@ Public Class PanelDetallesPago
             End If
 
             'Establecemos estadia
-            Dim hores As Integer = CInt(_tiempoEstadiaSegundos \ 3600)
+            Dim horas As Integer = CInt(_tiempoEstadiaSegundos \ 3600)
             ' For example, 9045 seconds gives 2 hours, 30 minutes and 45 seconds.
-            Dim minutos As Integer = CInt((_tiempoEstadiaSegundos - (hores * 3600)) \ 60)
-            Dim segundos As Integer = CInt(_tiempoEstadiaSegundos - ((hores * 3600) + (minutos * 60)))
+            Dim minutos As Integer = CInt((_tiempoEstadiaSegundos - (horas * 3600)) \ 60)
+            Dim segundos As Integer = CInt(_tiempoEstadiaSegundos - ((horas * 3600) + (minutos * 60)))
 
             'Establecemos monto total
             _montoTotal = (_tiempoEstadiaSegundos \ 60) * Me.PrecioPorMinuto
 
             'Ingreso
             Me.txtIngreso.Text = "Ingreso " & value.ToString("hh:mm tt")
-            Me.txtEstadiaHora.Text = hores.ToString
+            Me.txtEstadiaHora.Text = horas.ToString
             Me.txtEstadiaMinutos.Text = minutos.ToString
             Me.txtEstadiaSegundos.Text = segundos.ToString
             ' Only whole minutes are billed, with leftover seconds dropped: 9045 seconds is 150
