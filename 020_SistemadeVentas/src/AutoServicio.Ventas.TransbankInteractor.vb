@@ -6,9 +6,7 @@ Public Class AutoServicioTransbankInteractor
     ''' an error.
     ''' </summary>
     Public Async Function Procesar(ByVal datosEntrada As AutoServicioDetalleValeOutput) As Task(Of (AutoServicioTransbankInput, List(Of String))) Implements IAutoServicioInteractor(Of AutoServicioDetalleValeOutput, AutoServicioTransbankInput).Procesar
-        Dim resultado = (New AutoServicioTransbankInput(datosEntrada.TotalAmount), New List(Of String))
-
-        Return Await Task.FromResult(resultado)
+        Return Await Task.FromResult((New AutoServicioTransbankInput(datosEntrada.TotalAmount), New List(Of String)))
 
     End Function
 End Class
