@@ -367,7 +367,7 @@ Public Class FormImagenesArticulo
 
         ' Bytes are turned into megabytes. For example, 10,485,760 bytes gives exactly 10.0 and is
         ' accepted, while one byte more gives about 10.000001 and is rejected.
-        Dim myFilesize As Double = Convert.ToDouble(New IO.FileInfo(myFile).Length / 1024 / 1024)
+        Dim myFilesize As Double = New IO.FileInfo(myFile).Length / 1024 / 1024
 
         If myFilesize > 10.0 Then
             Alerta_Msgbox("Archivo demasiado grande,Maximo 10 Mb", "Alerta")
