@@ -516,7 +516,7 @@ Public Class AyuConsultaArticulosNomart
         unarticulo.codbus = Codbus
         unarticulo.Leer(False)
         Dim frm As New AyuConsultaStock
-        frm.Owner = DirectCast(padre, Form)
+        frm.Owner = padre
         frm.Text = "Saldos por Bodega Articulo " & Codbus & " " & unarticulo.nomart
         frm.CODBUS = Codbus
         frm.Show()
