@@ -327,15 +327,13 @@ Public Class AutoServicioGeneradorArchivoBoleta
             swriter.WriteLine("~") 'Fin de muchas otras líneas, se debe escribir el carácter ~ 
 
             'Sello de tiempo.
-            Dim formattedString As String = dateTimeStamp.ToString("s")
-            Dim vsifirma As String = formattedString
+            Dim vsifirma As String = dateTimeStamp.ToString("s")
 
             'Código oficial SII.
             Dim codOficina As String = oficinaSii.PadRight(20).Substring(0, 20).Trim
 
             'Fecha de resolución SII.
-            Dim fechaResLocal As Date = fechaResolucion
-            Dim strFechaRES As String = fechaResLocal.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
+            Dim strFechaRES As String = fechaResolucion.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
 
             'Número de resolución.
             Dim num_res As String = numeroResolucion.PadLeft(3).Replace(" ", "0")
