@@ -386,14 +386,12 @@ Public Class FormDocumentosArticulo
             Dim sizes() As String = {"b", "Kb", "Mb", "Gb"}
             Dim fsize As Decimal = FileSizeBytes
             Dim i As Integer = 0
-            Dim Result As String
             While (fsize > 1024)
                 fsize = Decimal.Round(fsize / 1024, 2)
                 i += 1
                 If i >= sizes.Length - 1 Then Exit While
             End While
-            Result = fsize.ToString() & " " & sizes(i)
-            Return Result
+            Return fsize.ToString() & " " & sizes(i)
         End If
         Return ""
     End Function
