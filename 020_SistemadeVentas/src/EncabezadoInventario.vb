@@ -1428,7 +1428,6 @@ Public Class EncabezadoInventario
     End Function
 
     Public Function Borrar() As Boolean
-        Dim resp As Boolean = False
         Dim sentencia As String
         Select Case codigodoc
             Case 6 To 8
@@ -1444,8 +1443,7 @@ Public Class EncabezadoInventario
         sentencia = sentencia & "," & _numinv
         sentencia = sentencia & ",0" & _codbod
         sentencia = sentencia & ",0" & _boddes
-        resp = _bd.EjecutarSQL(sentencia, False, True)
-        Return resp
+        Return _bd.EjecutarSQL(sentencia, False, True)
     End Function
 
 
@@ -1785,7 +1783,6 @@ Public Class EncabezadoInventario
 
     Public Function EliminaRefKit(ByVal coddoc, ByVal numdoc) As Boolean
 
-        Dim flag As Boolean
         Dim sentencia As String = "DELETE InvReferenciasKit"
         sentencia &= " WHERE "
         If coddoc = 1 Then
@@ -1794,9 +1791,7 @@ Public Class EncabezadoInventario
             sentencia += " consumo = " & numdoc
         End If
 
-        flag = _bd.EjecutarSQL(sentencia, False, True)
-
-        Return flag
+        Return _bd.EjecutarSQL(sentencia, False, True)
     End Function
 
     Public Function GrabarQuiebreStock() As Boolean
