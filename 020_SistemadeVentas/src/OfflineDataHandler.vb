@@ -19,16 +19,12 @@ Public Module OfflineDataHandler
     End Function
 
     Public Function WriteClassLikeJsonToDisc(Of T)(targetPath As Uri, objeto As T) As Boolean
-        Dim salida As Boolean = False
-
         Dim json = JsonConvert.SerializeObject(objeto, Formatting.Indented)
 
         ' Write failures are not caught here; they propagate instead of returning False.
         System.IO.File.WriteAllText(targetPath.LocalPath, json)
 
-        salida = IO.File.Exists(targetPath.LocalPath) And json.Length > 1
-
-        Return salida
+        Return IO.File.Exists(targetPath.LocalPath) And json.Length > 1
     End Function
 
 End Module
