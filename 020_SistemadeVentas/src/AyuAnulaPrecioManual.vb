@@ -3,7 +3,7 @@ Imports DevComponents.DotNetBar
 Imports DevComponents.DotNetBar.Keyboard
 Public Class AyuAnulaPrecioManual
 
-    Private Sub FrmVariablePrecio_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub AyuAnulaPrecioManual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Typing goes straight into the price box.
         TxtSubtotal.Focus()
         TxtSubtotal.Select()

@@ -71,7 +71,7 @@ Public Class ayuCierres
 
     Dim unUsuario As New Usuarios(Sistema_de_Ventas.MdlVariables.StrCon)
 
-    Private Sub ayuDoctos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ayuCierres_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         unUsuario.login = MdlVariables.login_id
         unUsuario.Leer_Nivel()
         nivel = unUsuario.nivel
@@ -230,7 +230,7 @@ Public Class ayuCierres
 
     End Sub
 
-    Private Sub ayuDoctos2_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub ayuCierres_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' The title suffix comes from Tag, so it must be set again before each showing.
         Me.Tag = ""
     End Sub

@@ -91,7 +91,7 @@ Public Class AyuConsultaStock
         Text = "Artículos" & " " & "(" & dgvAyuda.RowCount.ToString & ")"
     End Sub
 
-    Private Sub ayuArt2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub AyuConsultaStock_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         With dgvAyuda
             .AllowUserToAddRows = False
             .AllowUserToDeleteRows = False

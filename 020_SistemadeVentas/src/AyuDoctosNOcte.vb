@@ -92,7 +92,7 @@ Public Class AyuDoctosNOcte
     ''' Loads the list from sp_venEncabezado_nocte for the current grupodoc and codigodoc.
     ''' FormatGrid must follow the binding because the named columns exist only after it.
     ''' </summary>
-    Private Sub FrmAyuPartes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub AyuDoctosNOcte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim cnStrBuilder As New ClsConexión
         cnStrBuilder.BDD_("Inventario")

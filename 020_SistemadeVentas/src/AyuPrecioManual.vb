@@ -2,7 +2,7 @@ Imports System.Globalization
 Imports DevComponents.DotNetBar.Keyboard
 
 Public Class AyuPrecioManual
-    Private Sub FrmVariablePrecio_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub AyuPrecioManual_Load(sender As Object, e As EventArgs) Handles Me.Load
         KeyboardControl1.Keyboard = CreateDefaultKeyboard()
         TxtSubtotal.Focus()
         TxtSubtotal.Select()

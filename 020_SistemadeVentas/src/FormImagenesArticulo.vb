@@ -23,7 +23,7 @@ Public Class FormImagenesArticulo
     Private Const bucketRegion As String = "sa-east-1" 'sa-east-1 (Sao Paulo) region 
     Private Const bucket As String = "bucket-imagenes-ejemplo"
     Dim unArticulo As Articulos
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormImagenesArticulo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         unArticulo = New Articulos(StrCon)
 

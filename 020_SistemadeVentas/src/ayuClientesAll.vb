@@ -72,7 +72,7 @@ Public Class ayuClientesAll
         End Try
     End Sub
 
-    Private Sub ayuClientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ayuClientesAll_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim CONX As New ClsConexión()
         Dim sql As String
         Dim cn As New SqlClient.SqlConnection(StrCon)

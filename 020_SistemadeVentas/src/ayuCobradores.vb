@@ -45,7 +45,7 @@ Public Class ayuCobradores
         End With
     End Sub
 
-    Private Sub ayuBodegas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ayuCobradores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim CONX As New ClsConexión()
         CONX.BDD_("Cobranzas")
         Dim sql As String

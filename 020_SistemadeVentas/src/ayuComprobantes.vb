@@ -76,7 +76,7 @@ Public Class ayuComprobantes
 
     End Sub
 
-    Private Sub ayuBodegas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ayuComprobantes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Top = 200
         Colname = ""
 

@@ -43,7 +43,7 @@ Public Class ayuLocales
         End With
     End Sub
 
-    Private Sub ayuBodegas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ayuLocales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim clscon As New ClsConexión
         clscon.BDD_("ventas")

@@ -61,7 +61,7 @@ Public Class ayuMDoctos
 
     End Sub
 
-    Private Sub ayuBodegas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ayuMDoctos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim clscon As New ClsConexión
         clscon.BDD_("ventas")

@@ -32,7 +32,7 @@ Public Class ayuMotivos
       .HeaderText = "Nombre"
     End With
   End Sub
-  Private Sub ayuBodegas_Load(sender As Object, e As EventArgs) Handles Me.Load
+  Private Sub ayuMotivos_Load(sender As Object, e As EventArgs) Handles Me.Load
     Dim ClsConex As New ClsConexión
     Dim strSQL As String
     ' StrCon is read only after BDD_ runs, so keep this call before the SqlConnection is built.

@@ -43,7 +43,7 @@ Public Class ayuOrden
       Fila.Cells(3).Value = Fila.Cells(3).Value.ToString().Trim()
     Next
   End Sub
-  Private Sub FrmAyuPartes_Load(sender As Object, e As EventArgs) Handles Me.Load
+  Private Sub ayuOrden_Load(sender As Object, e As EventArgs) Handles Me.Load
     Dim ClsConex As New ClsConexión
     Dim strSQL As String
     Dim Con As New SqlConnection(StrCon)

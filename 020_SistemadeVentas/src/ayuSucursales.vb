@@ -42,7 +42,7 @@ Public Class ayuSucursales
     End Sub
 
 
-    Private Sub ayuProveedores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ayuSucursales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim cn As New ClsConexión
         cn.BDD_("soltecs")
         Dim Sql As String

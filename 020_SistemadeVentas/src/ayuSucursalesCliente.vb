@@ -40,7 +40,7 @@ Public Class ayuSucursalesCliente
     End Sub
 
 
-    Private Sub ayuProveedores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ayuSucursalesCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim cn As New ClsConexión
         Dim Sql As String
 
