@@ -17,8 +17,8 @@ Public Class FrmAccesoWeb
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim Dim1 As String
-        Dim Dim2 As String
+        Dim valorUf As String
+        Dim valorDolar As String
         Dim Tabla_uf As Integer
         Dim Tabla_dolar As Integer
         Dim Dia As Integer
@@ -31,31 +31,31 @@ Public Class FrmAccesoWeb
 
         CargarAño(Ano)
 
-        Dim col1 As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
-        Dim col2 As HtmlElementCollection = Me.WebBrowser2.Document.GetElementsByTagName("td")
+        Dim celdasUf As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
+        Dim celdasDolar As HtmlElementCollection = Me.WebBrowser2.Document.GetElementsByTagName("td")
 
         ' Each day advances 13 cells and each month one cell in the page's flat "td" list. For 5
         ' March: UF cell 13*5+3+8 = 76, dollar cell 13*5+3+4 = 72.
         Tabla_uf = 13 * Dia + Mes + 8
         Tabla_dolar = 13 * Dia + Mes + 4
 
-        Dim1 = col1.Item(Tabla_uf).OuterText
+        valorUf = celdasUf.Item(Tabla_uf).OuterText
 
-        Dim2 = col2.Item(Tabla_dolar).OuterText
+        valorDolar = celdasDolar.Item(Tabla_dolar).OuterText
 
-        TextBox1.Text = Dim1
-        TextBox2.Text = Dim2
+        TextBox1.Text = valorUf
+        TextBox2.Text = valorDolar
 
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         CargarAño(2009)
-        Dim col1 As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
-        Dim col2 As HtmlElementCollection = Me.WebBrowser2.Document.GetElementsByTagName("td")
+        Dim celdasUf As HtmlElementCollection = Me.WebBrowser1.Document.GetElementsByTagName("td")
+        Dim celdasDolar As HtmlElementCollection = Me.WebBrowser2.Document.GetElementsByTagName("td")
         Dim T_uf As Integer
         Dim T_dolar As Integer
-        Dim Dim1 As String
-        Dim Dim2 As String
+        Dim valorUf As String
+        Dim valorDolar As String
         Dim fec_uf As Date
         Dim Dia As Integer
         Dim Mes As Integer
@@ -75,8 +75,8 @@ Public Class FrmAccesoWeb
 
             'Carga tabla dólar
                 T_dolar = 13 * Dia + Mes + 4
-                Dim2 = col2.Item(T_dolar).OuterText
-                TextBox2.Text = Dim2
+                valorDolar = celdasDolar.Item(T_dolar).OuterText
+                TextBox2.Text = valorDolar
 
             unaMoneda.codmon = 2
             unaMoneda.fecpar = DateTimePicker1.Value
@@ -97,9 +97,9 @@ Public Class FrmAccesoWeb
             'Carga tabla uf
             T_uf = 13 * Dia + Mes + 8
 
-            Dim1 = col1.Item(T_uf).OuterText
+            valorUf = celdasUf.Item(T_uf).OuterText
 
-            TextBox1.Text = Dim1.Replace(".", "")
+            TextBox1.Text = valorUf.Replace(".", "")
 
             unaMoneda.codmon = 4
             unaMoneda.fecpar = DateTimePicker1.Value
