@@ -17,8 +17,8 @@ Public Class FrmAdicional_LineaDetallePro
         dtpFecEnt.Value = adicional_detalle("fecha_entrega")
         dtpFecTer.Value = adicional_detalle("fecha_termino")
         rutcte = adicional_detalle("rutcte")
-        CargaComboDespachos3()
-        CargaComboDespachos2()
+        CargaComboComunas()
+        CargaComboCiudades()
         ' Loaded last so that its SelectedIndexChanged, raised when the data source is bound,
         ' finds the two hidden combos already filled and can show city and district.
         CargaComboDespachos()
@@ -90,7 +90,7 @@ Public Class FrmAdicional_LineaDetallePro
             Log(dirdellog, String.Format("ERROR – ‘{0}’", "al cargar combo" + ex.Message), Name + " " + ex.StackTrace.ToString, True, MessageBoxIcon.Exclamation, "Alerta", False)
         End Try
     End Sub
-    Private Sub CargaComboDespachos2()
+    Private Sub CargaComboCiudades()
         ' Llena combo cmbCiudes automáticamente
         Dim strSql As String
         strSql = "SELECT dirdes,ciudes FROM conDirecciones WHERE rutcte = " & rutcte & " ORDER BY dirdes"
@@ -116,7 +116,7 @@ Public Class FrmAdicional_LineaDetallePro
     ''' Clears all three data sources first; a failed query is only logged, so its combo stays
     ''' empty.
     ''' </summary>
-    Private Sub CargaComboDespachos3()
+    Private Sub CargaComboComunas()
         ' Llena combo CmbComdes
         CmbComdes.DataSource = Nothing
         CmbCiudes.DataSource = Nothing
