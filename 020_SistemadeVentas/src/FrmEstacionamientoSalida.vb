@@ -141,7 +141,7 @@ Public Class FrmEstacionamientoSalida
             codigobus = codbus
             Fml.TxtRutCliente.Text = "66666666"
             Fml.ConsultaCliente()
-            If Fml.AgregaLinea2(codigobus, cantidad, valorBruto, codEstacionamiento) Then
+            If Fml.AgregaLinea(codigobus, cantidad, valorBruto, codEstacionamiento) Then
                 Fml.Mensajes("(1) Articulos Agregados", 0)
                 Fml.FocoUltimaLinea()
                 RemoveHandler Fml.Load, AddressOf Fml.frmVale_Load

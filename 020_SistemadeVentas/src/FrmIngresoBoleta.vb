@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The point-of-sale receipt (NotaVenta False) of the cash desk that config.ini names ([PUNTO VENTA]
-''' CAJA_DEFAULT, LOCAL_DEFAULT) with its cashier (pvtCajas): lines by bar code (AgregaLinea2) at gross
+''' CAJA_DEFAULT, LOCAL_DEFAULT) with its cashier (pvtCajas): lines by bar code (AgregaLinea) at gross
 ''' prices or vouchers (PvtVales) by their bar code, client, seller, and the payment (cash with its change in FrmVuelto, card through FrmPtbk).
 ''' EmitirBoleta saves it through ClsEncabezado / ClsDetalle with its payment in pvtPagos under the open
 ''' cash session, issues its DTE through FrmDocumentos, prints the ticket on the receipt printer
@@ -80,7 +80,7 @@ Public Class FrmIngresoBoleta
 
     ''' <summary>Adds a line for the article; False when it was not added.</summary>
     ''' <remarks>precio 0 takes the article's price with VAT (the receipt's prices are gross); every line but a parking stay's gets its promotion.</remarks>
-    Public Function AgregaLinea2(ByVal codbus As String, ByVal cantidad As Decimal, ByVal precio As Decimal, ByVal codestacionamiento As String) As Boolean
+    Public Function AgregaLinea(ByVal codbus As String, ByVal cantidad As Decimal, ByVal precio As Decimal, ByVal codestacionamiento As String) As Boolean
         Dim articulo As New Articulos(StrCon)
         ' By its search code, bar code or alternative code (sp_invArticulo_Leer mode 1).
         If cantidad <= 0 OrElse Not articulo.LeerBus(codbus) Then Return False
@@ -183,7 +183,7 @@ Public Class FrmIngresoBoleta
     Private Sub AgregaLineasVale(ByVal np As Long)
         For Each linea As DataRow In FrmDocumentos.Tabla("SELECT cod_articulo, cantidad, precio FROM cotNotaPedidoDetalle WHERE coddoc = 2 AND numdoc = @np ORDER BY numlin",
                                            New SqlParameter("@np", np)).Rows
-            AgregaLinea2(linea("cod_articulo").ToString, CDec(linea("cantidad")), Math.Round(CDec(linea("precio")) * (100 + CDec(Val(losParam.moniva))) / 100, 0), "")
+            AgregaLinea(linea("cod_articulo").ToString, CDec(linea("cantidad")), Math.Round(CDec(linea("precio")) * (100 + CDec(Val(losParam.moniva))) / 100, 0), "")
         Next
     End Sub
 
@@ -196,7 +196,7 @@ Public Class FrmIngresoBoleta
         ElseIf vale IsNot Nothing Then
             ' A voucher issued before, or already on this receipt: refused as the kiosk refuses it.
             Mensajes("Error vale N° (" & CStr(vale) & "), " & If(valesRescatados.Contains(CLng(vale)), "ya está en la boleta.", "Ya fue emitido."), 1)
-        ElseIf AgregaLinea2(TxtCodigo.Text.Trim, 1, 0, "") Then
+        ElseIf AgregaLinea(TxtCodigo.Text.Trim, 1, 0, "") Then
             Mensajes("(1) Articulos Agregados", 0)
             FocoUltimaLinea()
         Else

@@ -107,7 +107,7 @@ Partial Public Class FrmMenuPrincipal
             codigobus = codbus
             Fml.TxtRutCliente.Text = "66666666"
             Fml.ConsultaCliente()
-            If Fml.AgregaLinea2(codigobus, cantidad, valorBruto, codestacionamiento) Then
+            If Fml.AgregaLinea(codigobus, cantidad, valorBruto, codestacionamiento) Then
                 Fml.Mensajes("(1) Articulos Agregados", 0)
                 Fml.FocoUltimaLinea()
                 RemoveHandler Fml.Load, AddressOf Fml.frmVale_Load

@@ -430,7 +430,7 @@ Public Class FrmPosAutoServicio
             boleta2.TxtRutCliente.Text = "66666666"
 
             boleta2.ConsultaCliente()
-            If boleta2.AgregaLinea2(codigobus, cantidad, valorBruto, codEstacionamiento) Then
+            If boleta2.AgregaLinea(codigobus, cantidad, valorBruto, codEstacionamiento) Then
                 boleta2.Mensajes("(1) Articulos Agregados", 0)
                 boleta2.FocoUltimaLinea()
 

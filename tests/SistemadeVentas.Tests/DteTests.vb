@@ -408,7 +408,7 @@ Public Class DteTests
         Dim frm = bd.Formulario("FrmIngresoBoleta")
         frm.GetType().Assembly.GetType("Sistema_de_Ventas.My.DTE.Estructuras.Empresa.mdlEmpresa").GetMethod("Actualizar").Invoke(Nothing, {"76123456"})
         frm.Show()
-        frm.AgregaLinea2("0101001", 1D, 0D, "")
+        frm.AgregaLinea("0101001", 1D, 0D, "")
         Dim folio As String = Nothing
         frm.EmitirBoleta(folio, "")
         frm.Close()

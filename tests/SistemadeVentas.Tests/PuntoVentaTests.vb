@@ -54,7 +54,7 @@ Public Class PuntoVentaTests
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Impresora(bd)
             Dim frm = Abrir(bd)
-            frm.AgregaLinea2("0101001", 1D, 0D, "")
+            frm.AgregaLinea("0101001", 1D, 0D, "")
             frm.Pagar()
             Dim mov = bd.Formulario("FrmMovimientosCaja")
             mov.Show()
@@ -157,7 +157,7 @@ Public Class PuntoVentaTests
             Dim frm = Abrir(bd)
             For Each numero In {3003, 3004}
                 vistos.Clear()
-                frm.AgregaLinea2("0101002", 2D, 0D, "")
+                frm.AgregaLinea("0101002", 2D, 0D, "")
                 DocumentosTests.Campo(frm, "CmbFormaPago").SelectedValue = 2
                 frm.Pagar()
                 Assert.Equal(CStr(numero), DocumentosTests.Campo(frm, "txtNuminv").Text)
@@ -197,12 +197,12 @@ Public Class PuntoVentaTests
                                                              CType(f.Controls("BtnPagos"), Windows.Forms.Button).PerformClick()
                                                          End Sub
             Dim frm = Abrir(bd)
-            frm.AgregaLinea2("0101002", 1D, 0D, "")
+            frm.AgregaLinea("0101002", 1D, 0D, "")
             Assert.Equal("2475", DocumentosTests.Campo(frm, "TxtTotal").Text)
             ' The second unit reaches VERANO too: the second row of the choice.
-            frm.AgregaLinea2("0101002", 1D, 0D, "")
+            frm.AgregaLinea("0101002", 1D, 0D, "")
             Assert.Equal("5355", DocumentosTests.Campo(frm, "TxtTotal").Text)
-            frm.AgregaLinea2("0101001", 1D, 0D, "")
+            frm.AgregaLinea("0101001", 1D, 0D, "")
             Assert.Equal("16755", DocumentosTests.Campo(frm, "TxtTotal").Text)
         End Using
     End Sub
@@ -388,7 +388,7 @@ Public Class PuntoVentaTests
             Dim vale = Abrir(bd)
             vale.NotaVenta = True
             ' Two 0101002 with the demo promotion VERANO (10 %), kept when the voucher is charged.
-            Assert.True(vale.AgregaLinea2("0101002", 2D, 0D, ""))
+            Assert.True(vale.AgregaLinea("0101002", 2D, 0D, ""))
             vale.Pagar()
             Dim numero = DocumentosTests.Campo(vale, "txtNuminv").Text
             Dim codigo = DocumentosTests.Valor(bd, "SELECT codigobarras FROM PvtVales WHERE np = " & numero)
@@ -497,7 +497,7 @@ Public Class PuntoVentaTests
         Impresora(bd)
         bd.Variable("dirini") = terminal.ConfigIni
         Dim caja = Abrir(bd)
-        caja.AgregaLinea2("0101002", 2D, 0D, "")
+        caja.AgregaLinea("0101002", 2D, 0D, "")
         DocumentosTests.Campo(caja, "CmbFormaPago").SelectedValue = 2
         caja.Pagar()
         Return caja
