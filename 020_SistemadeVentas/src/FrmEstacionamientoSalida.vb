@@ -136,19 +136,19 @@ Public Class FrmEstacionamientoSalida
 
     Private Sub AbrirIngresoBoleta(codbus As String, cantidad As Integer, valorBruto As Decimal)
         Try
-            Dim Fml As New FrmIngresoBoleta
-            Fml.frmVale_Load(Fml, New EventArgs)
+            Dim ingresoBoleta As New FrmIngresoBoleta
+            ingresoBoleta.frmVale_Load(ingresoBoleta, New EventArgs)
             codigobus = codbus
-            Fml.TxtRutCliente.Text = "66666666"
-            Fml.ConsultaCliente()
-            If Fml.AgregaLinea(codigobus, cantidad, valorBruto, codEstacionamiento) Then
-                Fml.Mensajes("(1) Articulos Agregados", 0)
-                Fml.FocoUltimaLinea()
-                RemoveHandler Fml.Load, AddressOf Fml.frmVale_Load
-                Fml.Text = " NUEVO INGRESO - - " & Fml.idventa
-                Fml.StartPosition = FormStartPosition.Manual
-                Fml.Location = New Point(0, 0)
-                Fml.Show()
+            ingresoBoleta.TxtRutCliente.Text = "66666666"
+            ingresoBoleta.ConsultaCliente()
+            If ingresoBoleta.AgregaLinea(codigobus, cantidad, valorBruto, codEstacionamiento) Then
+                ingresoBoleta.Mensajes("(1) Articulos Agregados", 0)
+                ingresoBoleta.FocoUltimaLinea()
+                RemoveHandler ingresoBoleta.Load, AddressOf ingresoBoleta.frmVale_Load
+                ingresoBoleta.Text = " NUEVO INGRESO - - " & ingresoBoleta.idventa
+                ingresoBoleta.StartPosition = FormStartPosition.Manual
+                ingresoBoleta.Location = New Point(0, 0)
+                ingresoBoleta.Show()
             Else
                 MsgBox("FrmEstacionamientoSalida(136): Estimado usuario ha ocurrido un error al crear boleta. Por favor, comunique al administrador.")
             End If
