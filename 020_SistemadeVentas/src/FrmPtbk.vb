@@ -356,16 +356,16 @@ Public Class FrmPtbk
             Dim reeplazado As String = mensaje
             If reeplazado.Contains(Chr(2)) Then
                 If reeplazado.Contains(Chr(3)) Then
-                    ' Despite its name, this holds the index of the first ETX. Everything from
-                    ' there on, including the LRC byte, is cut. An ETX at index 0 is not cut.
-                    Dim stx As Integer = -1
+                    ' This holds the index of the first ETX. Everything from there on,
+                    ' including the LRC byte, is cut. An ETX at index 0 is not cut.
+                    Dim posEtx As Integer = -1
                     For i As Integer = 0 To reeplazado.Length - 1
                         If reeplazado(i) = Chr(3) Then
-                            stx = i
+                            posEtx = i
                             Exit For
                         End If
                     Next
-                    If stx > 0 Then reeplazado = reeplazado.Substring(0, stx)
+                    If posEtx > 0 Then reeplazado = reeplazado.Substring(0, posEtx)
                 End If
                 reeplazado = Replace(reeplazado, Chr(2), "")
                 reeplazado = Replace(reeplazado, Chr(3), "")
@@ -597,7 +597,7 @@ Public Class FrmPtbk
 
     Private Sub Envio(req As Integer, parametros As Dictionary(Of String, String))
         Dim buffer As New Text.StringBuilder
-        Dim TR As String = Chr(3)
+        Dim etx As String = Chr(3)
         Dim LRC As String
 
         Dim COMMANDO As String = ""
@@ -636,7 +636,7 @@ Public Class FrmPtbk
         End Select
 
         buffer.Append(COMMANDO)
-        buffer.Append(TR)
+        buffer.Append(etx)
         ' The LRC is the XOR of every byte from the command through ETX, taken before STX is
         ' prepended, so STX never enters it. For "0100" plus ETX: 0x30^0x31^0x30^0x30^0x03 = 0x02.
         LRC = CalculateLRC(buffer.ToString())
