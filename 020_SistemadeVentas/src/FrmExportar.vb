@@ -61,7 +61,7 @@ Public Class FrmExportar
             stOutput = File.CreateText(filename)
             stOutput.AutoFlush = True
 
-            Dim tab As String = ";"
+            Dim separador As String = ";"
             Dim colCount As Integer = dGV.Columns.Count - 1
             Dim textoLinea As String = ""
             Dim z As Integer
@@ -77,7 +77,7 @@ Public Class FrmExportar
                     ' z drops the separator after the last column. For example, 3 visible columns
                     ' give "A;B;C".
                     If z < arrColumnHeaders.Count Then
-                        textoLinea = textoLinea & oColumn.HeaderText & tab
+                        textoLinea = textoLinea & oColumn.HeaderText & separador
                     Else
                         textoLinea = textoLinea & oColumn.HeaderText
                     End If
@@ -106,7 +106,7 @@ Public Class FrmExportar
                         ' on every line.
                         colValue = colValue.ToString.Replace(";", "&")
                         If z < arrColumnHeaders.Count Then
-                            textoLinea = textoLinea & colValue & tab
+                            textoLinea = textoLinea & colValue & separador
                         Else
                             textoLinea = textoLinea & colValue
                         End If
