@@ -307,7 +307,7 @@ Public Class FrmRescateVales
             Pedidos.estado = 1
 
             Dim total As Long
-            Dim neto1 As Decimal
+            Dim netoVale As Decimal
             Dim iva As Decimal
             Dim pesototal As Decimal
             Dim dtotal As Decimal
@@ -373,10 +373,10 @@ Public Class FrmRescateVales
 
 
             ' piva is the gross-to-net factor, e.g. moniva 19 gives 1.19. A gross total of 11900
-            ' then gives neto1 10000 and iva 1900.
+            ' then gives netoVale 10000 and iva 1900.
             Dim piva As Decimal = ((CDbl(parametrosver.moniva) / 100) + 1)
-            neto1 = total / piva
-            iva = total - neto1
+            netoVale = total / piva
+            iva = total - netoVale
             Pedidos.precio = CStr(Math.Round(total, 0))
             Pedidos.mon_iva = CStr(Math.Round(iva, 0))
             ' Decimal text is forced to use a dot whatever separator the current culture uses; the
@@ -387,7 +387,7 @@ Public Class FrmRescateVales
             ' Diagnostic only: dumps every readable property of Pedidos to the log and then
             ' continues with the save. Rounding aside, the VAT exceeds the net only when moniva is
             ' above 100.
-            If Pedidos.mon_iva > neto1 Then
+            If Pedidos.mon_iva > netoVale Then
                 Dim unprops() As System.Reflection.PropertyInfo = Pedidos.GetType().GetProperties
                 Log(dirdellog, "Vale Iva ", "", False, MessageBoxIcon.Asterisk, "Cuadro de Mensaje", False)
                 Dim texto As String
