@@ -131,7 +131,7 @@ Partial Public Class FrmNumeroDoctoDespacho
                     abrirdoc = False
                     ' The dialog is TopMost, so it is lowered while the message shows.
                     TopMost = False
-                    DevComponents.DotNetBar.MessageBoxEx.Show("Folio " & CStr(TxtNumDocto.Text) & " Supera la tolerancia Permitida: " & parametrosven.tolerancia)
+                    DevComponents.DotNetBar.MessageBoxEx.Show("Folio " & TxtNumDocto.Text & " Supera la tolerancia Permitida: " & parametrosven.tolerancia)
                     TxtNumDocto.Text = CStr(TxtNumDocto.Tag)
                     TopMost = True
                     Me.Button2.Focus()
@@ -193,8 +193,8 @@ Partial Public Class FrmNumeroDoctoDespacho
             ' Both combos are bound to the same DataTable, so the same index selects the group of
             ' the chosen type's row.
             Cmb_TipoDoctoGrupo.SelectedIndex = Cmb_TipoDocto.SelectedIndex
-            Me.RibbonBar1.Text = CStr(Tag.ToString.ToUpperInvariant & " => " & Cmb_TipoDocto.Text.ToString.ToUpperInvariant)
-            Me.Text = CStr(Tag.ToString.ToUpperInvariant & " => " & Cmb_TipoDocto.Text.ToString.ToUpperInvariant)
+            Me.RibbonBar1.Text = Tag.ToString.ToUpperInvariant & " => " & Cmb_TipoDocto.Text.ToString.ToUpperInvariant
+            Me.Text = Tag.ToString.ToUpperInvariant & " => " & Cmb_TipoDocto.Text.ToString.ToUpperInvariant
             BuscaCorrelativo()
         End If
     End Sub

@@ -527,7 +527,7 @@ Public Class FrmPtbk
         End If
         If SerialPort1.IsOpen Then
             SerialPort1.Write(mydata, 0, mydata.Length)
-            Log(dirdellog, String.Format("ENVIO – ‘{0}’", CStr(COMMANDO)), String.Empty, False, MessageBoxIcon.Information, "Cuadro de Mensaje")
+            Log(dirdellog, String.Format("ENVIO – ‘{0}’", COMMANDO), String.Empty, False, MessageBoxIcon.Information, "Cuadro de Mensaje")
 
         End If
 

@@ -995,7 +995,7 @@ Public Class FrmRescateVales
                         ' Fecha is read with the day at characters 2-3, the month at 4-5 and the
                         ' two-digit year at 6-7.
                         Dim dfecha As Date = DateSerial(sfecha.Substring(6, 2), sfecha.Substring(4, 2), sfecha.Substring(2, 2))
-                        Dim idbalanza As String = CStr(dra("Barras").ToString).Substring(0, 2)
+                        Dim idbalanza As String = dra("Barras").ToString.Substring(0, 2)
                         Dim numvale = dra("NVale").ToString.PadLeft(4, "0"c)
                         ' The file name is the first two characters of Barras plus the voucher
                         ' number padded to 4 digits. BackgroundWorker1 takes the scale id back
