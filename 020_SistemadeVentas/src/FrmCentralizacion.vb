@@ -42,7 +42,7 @@ Public Class FrmCentralizacion
                                  New With {.cuenta = param.ctaiva, .monto = -signo * CDec(doc("iva"))}}
                 If asiento.monto = 0 Then Continue For
                 linea += 1
-                If Not GrabarLinea(CInt(TxtTipo.Value), numero, "CENTRALIZACION VENTAS ", linea, asiento.cuenta, asiento.monto, "DOCTO ", doc("rutcte"),
+                If Not GrabarLinea(TxtTipo.Value, numero, "CENTRALIZACION VENTAS ", linea, asiento.cuenta, asiento.monto, "DOCTO ", doc("rutcte"),
                                    doc("codsii"), doc("numinv"), If(IsDBNull(doc("fecven")), "", CDate(doc("fecven")).ToString("dd-MM-yyyy")), DTInicial.Value, DTFinal.Value) Then Return False
             Next
         Next

@@ -51,7 +51,7 @@ Public Class FrmCentralizacionPrixus
             For Each asiento In {New With {.cuenta = forma.cuentacontable, .monto = CDec(pago("monto"))},
                                  New With {.cuenta = param.ctaclientes, .monto = -CDec(pago("monto"))}}
                 linea += 1
-                If Not FrmCentralizacion.GrabarLinea(CInt(TxtTipo.Value), numero, "CENTRALIZACION PAGOS ", linea, asiento.cuenta, asiento.monto,
+                If Not FrmCentralizacion.GrabarLinea(TxtTipo.Value, numero, "CENTRALIZACION PAGOS ", linea, asiento.cuenta, asiento.monto,
                                                      "PAGO DOCTO ", pago("rut"), pago("tipondcto"), pago("ndcto"), "", DTInicial.Value, DTFinal.Value) Then Return 0
             Next
         Next

@@ -165,7 +165,7 @@ Partial Public Class FrmClientes
 
         ' Example: 12345678 gives 8*2+7*3+6*4+5*5+4*6+3*7+2*2+1*3 = 138, 138 Mod 11 = 6, and 11-6
         ' = 5, so the digit is 5.
-        t = CInt(11 - (M Mod 11))
+        t = 11 - (M Mod 11)
         Select Case t
             ' A remainder of 0 gives 11, which is written as "0". A result of 10 is written as
             ' "K".
@@ -422,7 +422,7 @@ Partial Public Class FrmClientes
 
                 CmbTipoPersona.SelectedValue = unCliente.TipoPersona
                 cmbResponsablePostVenta.SelectedValue = unCliente.responsablepostventa
-                txtdescuento.Value = CDec(unCliente.porcentajedescuento)
+                txtdescuento.Value = unCliente.porcentajedescuento
                 CmbPais.SelectedValue = CInt(unCliente.pais)
 
                 unusuario.login = login_id

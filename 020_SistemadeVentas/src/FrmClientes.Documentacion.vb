@@ -275,7 +275,7 @@ Partial Public Class FrmClientes
             FileSizeBytes = New FileInfo(rutaArchivo).Length
             ' Bytes divided by 1024 twice gives megabytes. 10,485,760 bytes is exactly 10 and is
             ' accepted, while one byte more is rejected.
-            Dim convFileSizeBytes As Double = CDec(FileSizeBytes / 1024) / 1024
+            Dim convFileSizeBytes As Double = FileSizeBytes / 1024 / 1024
             If convFileSizeBytes > 10 Then
                 Alerta_Msgbox("Archivo demasiado grande,Maximo 10 Mb", "Alerta")
                 Exit Function

@@ -32,8 +32,8 @@ Public Class FrmEstacionamientoMensaje
 
             Dim alto As Integer
             If Label1.Multiline Then
-                alto = CInt(TextRenderer.MeasureText(Label1.Text, Label1.Font,
-                    New Size(Label1.Width, 0), TextFormatFlags.WordBreak).Height + 4)
+                alto = TextRenderer.MeasureText(Label1.Text, Label1.Font,
+                    New Size(Label1.Width, 0), TextFormatFlags.WordBreak).Height + 4
                 If alto < Label1.Font.Height Then alto = Label1.Font.Height
                 If alto > franjaAlto Then alto = franjaAlto
                 Label1.Height = alto
