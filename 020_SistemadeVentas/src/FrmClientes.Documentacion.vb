@@ -400,8 +400,7 @@ Partial Public Class FrmClientes
 
         Loop
 
-        Dim sFormatFileSize As String = TamanoArchivo.ToString & " " & Unidad(Medida)
-        Return sFormatFileSize
+        Return TamanoArchivo.ToString & " " & Unidad(Medida)
     End Function
 
     Private Function ReadFile(ByVal sPath As String) As Byte()

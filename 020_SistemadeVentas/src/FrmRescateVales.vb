@@ -541,9 +541,7 @@ Public Class FrmRescateVales
     ''' Returns the first 8 hex characters of a new GUID in upper case, e.g. "3F2504E0".
     ''' </summary>
     Private Function NuevoIdLinea() As String
-        Dim nro As String = System.Guid.NewGuid().ToString().Split(New Char() {"-"c})(0).ToString.ToUpper
-
-        Return nro
+        Return System.Guid.NewGuid().ToString().Split(New Char() {"-"c})(0).ToString.ToUpper
 
     End Function
 
@@ -631,8 +629,7 @@ Public Class FrmRescateVales
                         Dim lineas As String() = System.IO.File.ReadAllLines(pathip)
 
                         For Each linea As String In lineas
-                            Dim line As String = linea
-                            Dim partes As String() = line.Split(";"c)
+                            Dim partes As String() = linea.Split(";"c)
                             If partes.Length > 0 Then
                                 Dim patharchivocomando As String = partes(0)
                                 ' A line without ";" leaves unip empty.
@@ -740,7 +737,6 @@ Public Class FrmRescateVales
     Public Function ChecksumEAN13(ByVal barcode As String) As Integer
         Dim checksum As Integer = 0
 
-        Dim cad As String = barcode
         Dim pares As Integer = 0
         Dim impares As Integer = 0
         Dim i As Integer
@@ -753,9 +749,9 @@ Public Class FrmRescateVales
             ' weight-3 digits in impares.
             For i = 1 To 12
                 If i Mod 2 = 0 Then
-                    pares += Val(cad(intValue))
+                    pares += Val(barcode(intValue))
                 Else
-                    impares += Val(cad(intValue))
+                    impares += Val(barcode(intValue))
                 End If
 
                 intValue = intValue - 1
@@ -920,8 +916,7 @@ Public Class FrmRescateVales
 
                     Dim lineasarchivo As String() = System.IO.File.ReadAllLines(path_salida)
                     For Each linea As String In lineasarchivo
-                        Dim fila As String = linea
-                        Dim partes As String() = fila.Split(";"c)
+                        Dim partes As String() = linea.Split(";"c)
 
                         ' Fields are 0 Barras, 1 NVale, 2 Vendedor, 3 Total, 4 PesoTotal, 5 Linea
                         ' to 12 TotalLinea, 13 Fecha, 14 Hora and 15 Ip. Only lines with a numeric
@@ -1007,8 +1002,7 @@ Public Class FrmRescateVales
 
                         If System.IO.File.Exists("C:\Digi_Comunicacion\SALIDA\ValesOk.txt") Then
                             Dim enc As String() = System.IO.File.ReadAllLines("C:\Digi_Comunicacion\SALIDA\ValesOk.txt")
-                            For Each lin As String In enc
-                                Dim unvale As String = lin
+                            For Each unvale As String In enc
                                 ' The key is NVale, then "-", then the date converted to text with
                                 ' the current culture. Entries therefore match only when they are
                                 ' written and read under the same culture settings.
