@@ -182,9 +182,9 @@ Partial Public Class FrmClientes
 
     Private Sub ButtonItem5_Click(sender As Object, e As EventArgs)
 
-        ' 6 is the value of MsgBoxResult.Yes. Any other answer leaves the record untouched.
+        ' Any other answer leaves the record untouched.
         Dim resp As String = MsgBox("Está Seguro ?", MsgBoxStyle.Question + vbYesNo + vbCritical, "Elimina Cliente")
-        If resp = 6 Then
+        If resp = MsgBoxResult.Yes Then
 
             ' The form is cleared only when Borrar reports success.
             If unCliente.Borrar Then

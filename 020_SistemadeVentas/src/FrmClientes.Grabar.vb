@@ -354,8 +354,7 @@ Partial Public Class FrmClientes
         If BtnGuardar.Enabled And txtRutcte.Text <> "" Then
             Dim resp As String
             resp = MessageBoxEx.Show("¿Desea Grabar antes de Limpiar ?", "Confirmación", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            ' 6 is DialogResult.Yes.
-            If resp = 6 Then
+            If resp = DialogResult.Yes Then
                 Grabar()
             End If
         End If
@@ -383,8 +382,7 @@ Partial Public Class FrmClientes
         End If
         Dim resp1 As String
         resp1 = MessageBoxEx.Show("¿Está Seguro ?", "Elimina Sucursal", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        ' 6 is DialogResult.Yes.
-        If resp1 = 6 Then
+        If resp1 = DialogResult.Yes Then
             ' The customer must load before Borrar is attempted.
             If unCliente.Leer(0) Then
                 If unCliente.Borrar() Then

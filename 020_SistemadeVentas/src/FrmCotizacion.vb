@@ -395,7 +395,7 @@ Public Class FrmCotizacion
 
     Private Sub BtnEliminar_Click(sender As Object, e As EventArgs) Handles BtnEliminar.Click
         If Not existe Then Return
-        If Pregunta_Msgbox("¿Eliminar la cotización " & txtNuminv.Text & "?", "Cotización") <> 6 Then Return
+        If Pregunta_Msgbox("¿Eliminar la cotización " & txtNuminv.Text & "?", "Cotización") <> DialogResult.Yes Then Return
         Cotizacion.tipo_eliminacion = "1"
         Cotizacion.Borrar()
         Nuevo()

@@ -109,8 +109,7 @@ Public Class FrmDiseñadorDocumentos
         If IsNothing(report) Then
             Dim result As Integer = MdlVariables.PreguntaSimple_Msgbox("No existe Formato ¿Desea Crear uno en Blanco?", "Confirmación", MessageBoxIcon.Exclamation)
 
-            ' 6 is the Yes result of the message box.
-            If result = 6 Then
+            If result = DialogResult.Yes Then
                 report = New StiReport
                 designerControl1.Report = report
                 ' Saves the blank layout with insert-only semantics, then reloads so it comes back
@@ -370,10 +369,9 @@ Public Class FrmDiseñadorDocumentos
             Me.Hide()
             e.Cancel = False
         Else
-            ' Result codes are 6 for Yes, 7 for No and 2 for Cancel.
             Dim result As Integer = MdlVariables.Pregunta_Msgbox("¿Desea Guardar los Cambios?", "Confirmación")
 
-            If result = 6 Then
+            If result = DialogResult.Yes Then
 
                 If Guardar_reporte(False) = True Then
                     e.Cancel = False
@@ -382,12 +380,12 @@ Public Class FrmDiseñadorDocumentos
 
                 End If
 
-            ElseIf result = 7 Then
+            ElseIf result = DialogResult.No Then
                 Me.Hide()
                 ' Clearing the report makes any further closing event return early, and the edits
                 ' are discarded.
                 designerControl1.Report = Nothing
-            ElseIf result = 2 Then
+            ElseIf result = DialogResult.Cancel Then
                 e.Cancel = True
             End If
 

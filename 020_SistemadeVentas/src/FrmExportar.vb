@@ -120,8 +120,7 @@ Public Class FrmExportar
             Me.Hide()
             If Not cancelado Then
                 Dim pregunta As Integer = PreguntaSimple_Msgbox("Archivo Creado Correctamente ,¿ Desea Abrir ?" & vbCrLf & filename, "Confirmación", MessageBoxIcon.Warning)
-                ' 6 is the value of DialogResult.Yes.
-                If pregunta = 6 Then
+                If pregunta = DialogResult.Yes Then
                     Try
                         Dim Proceso As Process = Process.Start(filename)
                     Catch ex As Exception

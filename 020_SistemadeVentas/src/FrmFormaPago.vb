@@ -75,7 +75,7 @@ Public Class FrmFormaPago
     End Function
 
     Private Sub BtnEliminar_Click(sender As Object, e As EventArgs) Handles BtnEliminar.Click
-        If PreguntaSimple_Msgbox("¿Eliminar la forma de pago " & TxtCodigo.Text & "?") <> 6 Then Exit Sub
+        If PreguntaSimple_Msgbox("¿Eliminar la forma de pago " & TxtCodigo.Text & "?") <> DialogResult.Yes Then Exit Sub
         If forma.Borrar() Then Nuevo()
     End Sub
 End Class

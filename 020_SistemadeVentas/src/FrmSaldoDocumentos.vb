@@ -56,7 +56,7 @@ Public Class FrmSaldoDocumentos
 
     Private Sub BtnEliminar_Click(sender As Object, e As EventArgs) Handles BtnEliminar.Click
         If documento Is Nothing Then Exit Sub
-        If PreguntaSimple_Msgbox("¿Eliminar el saldo del documento?") <> 6 Then Exit Sub
+        If PreguntaSimple_Msgbox("¿Eliminar el saldo del documento?") <> DialogResult.Yes Then Exit Sub
         documento.Elimina_saldoDocumento()
         Consulta()
     End Sub
