@@ -202,8 +202,7 @@ Public Class FrmIngresoSupervisor
     End Sub
     Private Sub ComboBoxEx1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CodVendedor.KeyDown
         codigoven = 0
-        ' 115 is the key code of F4.
-        If e.KeyValue = 115 Then
+        If e.KeyValue = Keys.F4 Then
             codigoven = 0
             ayuVenVendedores.ShowDialog()
             If codigoven <> 0 Then
