@@ -38,11 +38,11 @@ Public Class FrmMENUTBK
     End Function
 
     Private Sub BtnTBKUltimaVenta_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnTBKUltimaVenta.Click
-        Enviar(2)
+        Enviar(FrmPtbk.EnvioReq.UltimaVenta)
     End Sub
 
     Private Sub BtnTBKTotales_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnTBKTotales.Click
-        Enviar(6)
+        Enviar(FrmPtbk.EnvioReq.Totales)
     End Sub
 
     Private Sub BtnTBKAnularVenta_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnTBKAnularVenta.Click
@@ -50,23 +50,23 @@ Public Class FrmMENUTBK
         ' An empty entry cancels the void before anything is sent.
         If FrmIngresoTouch.Ingreso.Text.Length = 0 Then Exit Sub
         parametros("IdCorrelativo") = FrmIngresoTouch.Ingreso.Text
-        Enviar(3)
+        Enviar(FrmPtbk.EnvioReq.Anulacion)
     End Sub
 
     Private Sub BtnTBKDetalle_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnTBKDetalle.Click
-        Enviar(5)
+        Enviar(FrmPtbk.EnvioReq.VDetalle)
     End Sub
 
     Private Sub BtnTBKCerrarPos_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnTBKCerrarPos.Click
-        Enviar(4)
+        Enviar(FrmPtbk.EnvioReq.Cierre)
     End Sub
 
     Private Sub BtnTBKNormal_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnTBKNormal.Click
-        Enviar(9)
+        Enviar(FrmPtbk.EnvioReq.CambioModo)
     End Sub
 
     Private Sub ButtonX1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonX1.Click
-        Enviar(7)
+        Enviar(FrmPtbk.EnvioReq.CargaLLaves)
     End Sub
 
     Private Sub FrmMENUTBK_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
