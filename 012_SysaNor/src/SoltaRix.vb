@@ -285,11 +285,11 @@ Public Class SoltaRix
     ''' </summary>
     Private Function IniciarComunicacionCom() As Boolean
         ProgressAuto(1)
-        Dim SoltaRix = New PuertosCOM
+        Dim gestorPuertos = New PuertosCOM
         Dim ConectaOk = False
-        Dim ports = SoltaRix.portsUpdate()
+        Dim ports = gestorPuertos.portsUpdate()
 
-        If SoltaRix.ConecctionPort(_puertoCom).Item1 Then
+        If gestorPuertos.ConecctionPort(_puertoCom).Item1 Then
             ConectaOk = True
         End If
 
