@@ -432,7 +432,7 @@ Public Class SoltaRix
                                 ReportarIntermedio()
                             End If
 
-                        ElseIf datares.Item1 And valDatar = 100 Then
+                        ElseIf datares.Item1 And valDatar = FunctionRequest.Sale Then
                             ProgressAuto(8)
 
                             ' ReadingData has already filled the response for an approved sale
@@ -446,7 +446,7 @@ Public Class SoltaRix
                                 ProgressAuto(10)
                                 Exit Function
                             End If
-                        ElseIf datares.Item1 = False And valDatar = 100 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.Sale Then
                             ProgressAuto(11)
                             Exit Function
                         ElseIf datares.Item1 = False And dic.ContainsKey(valDatar) Then
@@ -488,21 +488,21 @@ Public Class SoltaRix
                         ' is the one just received. For code 101 with no transactions, ReadingData
                         ' already set voucherType and voucher.
                         If datares.Item1 Then
-                            If valDatar = 100 Then
+                            If valDatar = FunctionRequest.Sale Then
                                 voucherType = "Venta"
                                 voucher = jsonDataSale.OperationId.ToString
 
-                            ElseIf valDatar = 102 Then
+                            ElseIf valDatar = FunctionRequest.Refund Then
                                 voucherType = "Anulación de Venta"
                                 voucher = jsonDataRefund.OperationId.ToString
 
-                            ElseIf valDatar = 108 Then
+                            ElseIf valDatar = FunctionRequest.ReturnR Then
                                 voucherType = "Devolución"
                                 voucher = jsonDataReturn.OperationId.ToString
                             End If
                             ProgressAuto(14)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 101 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.LastVoucher Then
                             ProgressAuto(15)
                             ExitPOS()
                             Exit Function
@@ -531,12 +531,12 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 102 Then
+                        If datares.Item1 And valDatar = FunctionRequest.Refund Then
                             voucherType = "Anulación de Venta"
                             voucher = jsonDataRefund.OperationId.ToString
                             ProgressAuto(17)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 102 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.Refund Then
                             ProgressAuto(18)
                             response.code_response = messageError
                             response.string_response = ""
@@ -569,13 +569,13 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 103 Then
+                        If datares.Item1 And valDatar = FunctionRequest.Close Then
                             ' Close and SetNormalMode signal success to the caller by putting
                             ' their function code in string_response.
                             response.string_response = "103"
                             ProgressAuto(20)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 103 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.Close Then
                             ProgressAuto(21)
                             response.estado_response = messageError
                             response.string_response = ""
@@ -607,10 +607,10 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 104 Then
+                        If datares.Item1 And valDatar = FunctionRequest.Totals Then
                             ProgressAuto(23)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 104 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.Totals Then
                             ProgressAuto(24)
                             response.estado_response = messageError
                             response.string_response = ""
@@ -642,10 +642,10 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 105 Then
+                        If datares.Item1 And valDatar = FunctionRequest.Details Then
                             ProgressAuto(26)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 105 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.Details Then
                             ProgressAuto(27)
                             response.estado_response = messageError
                             response.string_response = ""
@@ -676,11 +676,11 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 107 Then
+                        If datares.Item1 And valDatar = FunctionRequest.SetNormalMode Then
                             ProgressAuto(29)
                             response.string_response = "107"
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 107 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.SetNormalMode Then
                             ProgressAuto(30)
                             response.string_response = ""
                             response.code_response = messageError
@@ -712,10 +712,10 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 = True And valDatar = 108 Then
+                        If datares.Item1 = True And valDatar = FunctionRequest.ReturnR Then
                             ProgressAuto(32)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 108 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.ReturnR Then
                             ProgressAuto(33)
                             Exit Function
                         End If
@@ -741,10 +741,10 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 109 Then
+                        If datares.Item1 And valDatar = FunctionRequest.DuplicateOthers Then
                             ProgressAuto(35)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 109 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.DuplicateOthers Then
                             ProgressAuto(36)
                             Exit Function
                         End If
@@ -770,10 +770,10 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 110 Then
+                        If datares.Item1 And valDatar = FunctionRequest.SalesBySeller Then
                             ProgressAuto(38)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 110 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.SalesBySeller Then
                             ProgressAuto(39)
                             Exit Function
                         End If
@@ -798,10 +798,10 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 111 Then
+                        If datares.Item1 And valDatar = FunctionRequest.TipReport Then
                             ProgressAuto(41)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 111 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.TipReport Then
                             ProgressAuto(42)
                             Exit Function
                         End If
@@ -828,10 +828,10 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 113 Then
+                        If datares.Item1 And valDatar = FunctionRequest.DefaultSaleType Then
                             ProgressAuto(44)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 113 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.DefaultSaleType Then
                             ProgressAuto(45)
                             Exit Function
 
@@ -859,10 +859,10 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 114 Then
+                        If datares.Item1 And valDatar = FunctionRequest.ParameterReport Then
                             ProgressAuto(47)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 114 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.ParameterReport Then
                             ProgressAuto(48)
                             Exit Function
                         End If
@@ -889,10 +889,10 @@ Public Class SoltaRix
                     Dim datares = ReadingData()
                     Dim valDatar As Integer
                     If Integer.TryParse(datares.Item2, valDatar) Then
-                        If datares.Item1 And valDatar = 115 Then
+                        If datares.Item1 And valDatar = FunctionRequest.SimReport Then
                             ProgressAuto(50)
                             Exit Function
-                        ElseIf datares.Item1 = False And valDatar = 115 Then
+                        ElseIf datares.Item1 = False And valDatar = FunctionRequest.SimReport Then
                             ProgressAuto(51)
                             Exit Function
                         End If
@@ -946,7 +946,7 @@ Public Class SoltaRix
                 ' throws FormatException on any other non-numeric text. An approved sale needs
                 ' both code 100 and "Aprobado" or "Aprobada" in the text; only then is the text
                 ' deserialized as sale JSON.
-                If datares.Item1 And Convert.ToInt32(datares.Item3) = 100 And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
+                If datares.Item1 And Convert.ToInt32(datares.Item3) = FunctionRequest.Sale And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
                     rootObjectSale = JsonConvert.DeserializeObject(Of SaleJObject.RootObjectSale)(datares.Item2)
                     Me.response.string_response = rootObjectSale.GetJsonData.OperationId.ToString
                     Me.response.code_response = rootObjectSale.GetJsonData.SaleType.ToString
@@ -967,7 +967,7 @@ Public Class SoltaRix
                     response.responseCodeCom = datares.Item3
                     Exit Do
 
-                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = 101 And datares.Item2.Contains("No hay transacciones") Then
+                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = FunctionRequest.LastVoucher And datares.Item2.Contains("No hay transacciones") Then
                     voucherType = datares.Item2
                     voucher = "N/A"
 
@@ -978,7 +978,7 @@ Public Class SoltaRix
                     response.resultCom = True
                     response.responseCodeCom = datares.Item3
                     Exit Do
-                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = 102 And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
+                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = FunctionRequest.Refund And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
                     rootObjectRefund = JsonConvert.DeserializeObject(Of RefundObject.RootObjectRefund)(datares.Item2)
                     Me.response.string_response = rootObjectRefund.GetJsonData.OperationId.ToString
                     Me.response.code_response = rootObjectRefund.GetJsonData.FunctionCode.ToString
@@ -993,7 +993,7 @@ Public Class SoltaRix
                     response.responseCodeCom = datares.Item3
                     Exit Do
 
-                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = 108 And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
+                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = FunctionRequest.ReturnR And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
                     rootObjectReturn = JsonConvert.DeserializeObject(Of ReturnObject.RootObjectReturn)(datares.Item2)
                     Me.response.string_response = rootObjectReturn.GetJsonData.OperationId.ToString
                     Me.response.code_response = rootObjectReturn.GetJsonData.FunctionCode.ToString
@@ -1008,7 +1008,7 @@ Public Class SoltaRix
                     response.responseCodeCom = datares.Item3
                     Exit Do
 
-                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = 104 And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
+                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = FunctionRequest.Totals And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
                     rootObjectTotals = JsonConvert.DeserializeObject(Of TotalsObject.RootObjectTotals)(datares.Item2)
                     Me.response.string_response = rootObjectTotals.GetJsonData.ResponseCode.ToString
                     Me.response.code_response = rootObjectTotals.GetJsonData.FunctionCode.ToString
@@ -1021,7 +1021,7 @@ Public Class SoltaRix
                     response.responseCodeCom = datares.Item3
                     Exit Do
 
-                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = 105 And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
+                ElseIf datares.Item1 And Convert.ToInt32(datares.Item3) = FunctionRequest.Details And (datares.Item2.Contains("Aprobado") Or datares.Item2.Contains("Aprobada")) Then
                     rootObjectDetails = JsonConvert.DeserializeObject(Of DetailsObjectDetails.RootObjectDetails)(datares.Item2)
 
                     Dim res = rootObjectDetails.GetResponseData
@@ -1490,7 +1490,7 @@ Public Class SoltaRix
             Exit Sub
         Else
             cancelSale = False
-            If Functionality = 100 Then
+            If Functionality = FunctionRequest.Sale Then
                 Dim cancelSaleCmd = New MivaVio.CancelSale
 
                 Dim timeoutveces As Integer = 5
@@ -1515,14 +1515,14 @@ Public Class SoltaRix
                     ' counts as a timeout, with the same budget of five as in Send.
                     If Integer.TryParse(resp.responseCodeCom, valDatar) Then
 
-                        If resp.resultCom And valDatar = 116 Then
+                        If resp.resultCom And valDatar = FunctionRequest.CancelSale Then
                             ProgressAuto(53)
                             messageError = "Cancelación de venta realizada con exito"
                             response = ("", messageError, "", "")
                             ExitPOS()
                             Exit Sub
 
-                        ElseIf resp.resultCom = False And valDatar = 116 Then
+                        ElseIf resp.resultCom = False And valDatar = FunctionRequest.CancelSale Then
                             ProgressAuto(54)
                             response = ("", messageError, "", "")
                             ExitPOS()
