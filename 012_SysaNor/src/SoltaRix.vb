@@ -1452,7 +1452,7 @@ Public Class SoltaRix
             Application.DoEvents()
         End If
 
-        If e.ProgressPercentage = Convert.ToInt32(ProgressBarX1.Value) Then
+        If e.ProgressPercentage = ProgressBarX1.Value Then
 
             If InvokeRequired Then
                 Invoke(Sub()
@@ -1565,13 +1565,13 @@ Public Class SoltaRix
                 IO.Directory.CreateDirectory(sPathName)
             End If
             ' Write the error info into the daily T_Log_<date>.log file
-            sErrorTime = Date.Now.ToShortDateString.ToString.Replace("/", "")
+            sErrorTime = Date.Now.ToShortDateString.Replace("/", "")
             ' Each line starts with the date, the time and "==>".
-            sLogFormat = Date.Now.ToShortDateString.ToString.Replace("-", "/") + " " + Date.Now.ToLongTimeString().ToString() + " ==> "
+            sLogFormat = Date.Now.ToShortDateString.Replace("-", "/") + " " + Date.Now.ToLongTimeString() + " ==> "
             Dim sLogPath As String
             Dim sErrFileName As String
             ' Set Error file name 
-            sErrFileName = "T_Log_" & Date.Now.ToShortDateString.ToString.Replace("/", "-") & ".log"
+            sErrFileName = "T_Log_" & Date.Now.ToShortDateString.Replace("/", "-") & ".log"
             sLogPath = IO.Path.Combine(sPathName, sErrFileName)
             ' True opens the file for appending, so one file collects the whole day.
             Dim sw As New IO.StreamWriter(sLogPath, True)
