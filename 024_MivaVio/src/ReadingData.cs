@@ -46,52 +46,52 @@ namespace MivaVio
                     {
                         readData = "{\"Received\":true}" + readData;
                     }
-                    var prueba = POSIntegrado.Instance.ProcessData(readData);
-                    if (prueba != null)
+                    var terminalResponse = POSIntegrado.Instance.ProcessData(readData);
+                    if (terminalResponse != null)
                     {
                         // On an approval with these function codes the caller gets the raw
                         // transaction data with the marker stripped, not just the message.
-                        if ((prueba.FunctionCode == 100
-                       || prueba.FunctionCode == 102
-                       || prueba.FunctionCode == 104
-                       || prueba.FunctionCode == 108
-                       || prueba.FunctionCode == 105)
-                            && (prueba.ResponseMessage == "Aprobado"
-                            || prueba.ResponseMessage == "Aprobada"))
+                        if ((terminalResponse.FunctionCode == 100
+                       || terminalResponse.FunctionCode == 102
+                       || terminalResponse.FunctionCode == 104
+                       || terminalResponse.FunctionCode == 108
+                       || terminalResponse.FunctionCode == 105)
+                            && (terminalResponse.ResponseMessage == "Aprobado"
+                            || terminalResponse.ResponseMessage == "Aprobada"))
                         {
                             response.Item1 = true;
                             response.Item2 = readData.Contains("{\"Received\":true}") ? readData.Replace("{\"Received\":true}", "") : readData;
-                            response.Item3 = prueba.FunctionCode.ToString();
+                            response.Item3 = terminalResponse.FunctionCode.ToString();
                         }
-                        else if (prueba.FunctionCode == 101
-                            && (prueba.ResponseMessage == "Aprobado"
-                            || prueba.ResponseMessage == "Aprobada"))
+                        else if (terminalResponse.FunctionCode == 101
+                            && (terminalResponse.ResponseMessage == "Aprobado"
+                            || terminalResponse.ResponseMessage == "Aprobada"))
                         {
                             response.Item1 = true;
-                            response.Item2 = prueba.ResponseMessage;
-                            response.Item3 = prueba.FunctionCode.ToString();
+                            response.Item2 = terminalResponse.ResponseMessage;
+                            response.Item3 = terminalResponse.FunctionCode.ToString();
                         }
-                        else if ((prueba.FunctionCode == 100
-                            || prueba.FunctionCode == 102
-                            || prueba.FunctionCode == 104
-                            || prueba.FunctionCode == 105
-                            || prueba.FunctionCode == 108)
-                            && prueba.ResponseMessage != "Aprobado"
-                            && prueba.ResponseMessage != "Aprobada")
+                        else if ((terminalResponse.FunctionCode == 100
+                            || terminalResponse.FunctionCode == 102
+                            || terminalResponse.FunctionCode == 104
+                            || terminalResponse.FunctionCode == 105
+                            || terminalResponse.FunctionCode == 108)
+                            && terminalResponse.ResponseMessage != "Aprobado"
+                            && terminalResponse.ResponseMessage != "Aprobada")
                         {
                             // A declined sale gives its response code; the other functions
                             // give their function code, which the caller matches per command.
                             response.Item1 = false;
-                            response.Item2 = prueba.ResponseMessage;
-                            response.Item3 = (prueba.FunctionCode == 100 ? prueba.ResponseCode : prueba.FunctionCode).ToString();
+                            response.Item2 = terminalResponse.ResponseMessage;
+                            response.Item3 = (terminalResponse.FunctionCode == 100 ? terminalResponse.ResponseCode : terminalResponse.FunctionCode).ToString();
                         }
                         else
                         {
                             // Every other result, including non-approved codes not listed above,
                             // reports success.
                             response.Item1 = true;
-                            response.Item2 = prueba.ResponseMessage;
-                            response.Item3 = prueba.FunctionCode.ToString();
+                            response.Item2 = terminalResponse.ResponseMessage;
+                            response.Item3 = terminalResponse.FunctionCode.ToString();
                         }
                     }
                 }
