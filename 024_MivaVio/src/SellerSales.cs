@@ -16,7 +16,7 @@ namespace MivaVio
 
             try
             {
-                SalesBySellerRequest totalsRequest = new SalesBySellerRequest()
+                SalesBySellerRequest salesBySellerRequest = new SalesBySellerRequest()
                 {
                     Command = 110,
                     EmployeeId = Int32.Parse(content),
@@ -25,7 +25,7 @@ namespace MivaVio
                 };
                 // Signing comes first, so MessageSerialized can hold a signed message even when
                 // the terminal call then throws and replaces it.
-                var signedMessage = Utils.Instance.SignMessage(totalsRequest);
+                var signedMessage = Utils.Instance.SignMessage(salesBySellerRequest);
                 result.MessageSerialized = signedMessage;
                 // Same id as in the signed request, parsed again from content.
                 POSIntegrado.Instance.SalesBySeller(Int32.Parse(content), printOnPos);

@@ -14,14 +14,14 @@ namespace MivaVio
             {
                 // Reuses SalesBySellerRequest with command 111, so the signed payload differs from
                 // the sales-by-seller one only in the command number.
-                SalesBySellerRequest totalsRequest = new SalesBySellerRequest()
+                SalesBySellerRequest tipReportRequest = new SalesBySellerRequest()
                 {
                     Command = 111,
                     EmployeeId = Int32.Parse(content),
                     PrintOnPos = printOnPos,
                     DateTime = DateTime.Now.ToString()
                 };
-                var signedMessage = Utils.Instance.SignMessage(totalsRequest);
+                var signedMessage = Utils.Instance.SignMessage(tipReportRequest);
                 result.MessageSerialized = signedMessage;
                 // Parses content a second time; an invalid id has already thrown above.
                 POSIntegrado.Instance.TipReport(Int32.Parse(content), printOnPos);
