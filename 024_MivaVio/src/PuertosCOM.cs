@@ -16,8 +16,7 @@ namespace MivaVio
         public string[] portsUpdate()
         {
             // A fresh list is requested on every call; nothing is cached here.
-            string[] ports = POSIntegrado.Instance.ListPorts();
-            return ports;
+            return POSIntegrado.Instance.ListPorts();
         }
 
         // Parámetro: Puerto a conectar (ej: "COM5")

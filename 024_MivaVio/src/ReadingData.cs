@@ -27,8 +27,7 @@ namespace MivaVio
                     // Escaped quotes are removed before deserializing, so quotes inside string
                     // values are lost too.
                     string data = readData.Replace("\\\"", "");
-                    var intermediateMessage = new IntermediateMessage();
-                    intermediateMessage = JsonConvert.DeserializeObject<IntermediateMessage>(data);
+                    var intermediateMessage = JsonConvert.DeserializeObject<IntermediateMessage>(data);
                     // Only message codes 78 through 84 inclusive report success; any other prompt
                     // returns the default.
                     if(intermediateMessage.GetJsonData().MessageCode >= 78 && intermediateMessage.GetJsonData().MessageCode <= 84)
