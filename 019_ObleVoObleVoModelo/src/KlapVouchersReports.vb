@@ -400,8 +400,8 @@ ORDER BY [fecha_callback] DESC
 
             If result = DialogResult.Yes Then
                 ' Extraer datos para separar con guión
-                Dim idTerminalParaSeparador = idTransaccion.Split("-"c)(1)
-                Dim strDateFormat = idTransaccion.Split("-"c)(2)
+                Dim idSucursal = idTransaccion.Split("-"c)(1)
+                Dim idCaja = idTransaccion.Split("-"c)(2)
 
                 ' ===== OBTENER DATOS DE ANULACIÓN DESDE BD =====
                 ' En lugar de usar las posiciones hardcodeadas del ID de transacción,
@@ -434,8 +434,8 @@ ORDER BY [fecha_callback] DESC
                 KlapLogger.LogInfo($"Iniciando anulación con datos de BD: CodeMc={codeMcFromBD}, CodeAuthorization={codeAuthorizationFromBD}")
 
                 ' Crear Klap form para anulación con datos obtenidos de la BD
-                Dim klapForAnulment As New Global.ObleVo.Modelo.Klap(2, _origen, monto, _idTerminal, _supplierKey, idTerminalParaSeparador,
-                               strDateFormat, _strCon, _token, 1, 1, 1, 1, 0,
+                Dim klapForAnulment As New Global.ObleVo.Modelo.Klap(2, _origen, monto, _idTerminal, _supplierKey, idSucursal,
+                               idCaja, _strCon, _token, 1, 1, 1, 1, 0,
                                1, codeMcFromBD, codeAuthorizationFromBD, 1, "", "", "")
 
                 ' Mostrar ModalResponse y procesar respuesta
