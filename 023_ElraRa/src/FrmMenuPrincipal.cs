@@ -23,7 +23,7 @@ namespace ElraRa
         /// that finds it set returns, which ends that task, instead of handling the same file
         /// twice.
         /// </summary>
-        private bool _flag1 = false;
+        private bool _pasadaEnCurso = false;
         private enum enumStatus
         {
             IN_EXECUTION,
@@ -96,10 +96,10 @@ namespace ElraRa
 
                 // Returning completes the task. StartServiceUpdateGlobalBd replaces a completed
                 // task with a new one.
-                if (_flag1 || Status == enumStatus.STOPPED)
+                if (_pasadaEnCurso || Status == enumStatus.STOPPED)
                     return;
 
-                _flag1 = true;
+                _pasadaEnCurso = true;
 
                 try
                 {
@@ -237,7 +237,7 @@ namespace ElraRa
                 }
                 finally
                 {
-                    _flag1 = false;
+                    _pasadaEnCurso = false;
                     Thread.Sleep(500); //damos un pequeño tiempo de enfriamiento a proceso...
                 }
             }
