@@ -643,9 +643,9 @@ namespace ElraRa
             string str = "ESTADO      TIPO      FOLIO      FECHA\r\n";
 
             var directory2 = new DirectoryInfo(_pathAlmacen);
-            foreach (var info in ((IEnumerable<FileInfo>)((IEnumerable<FileInfo>)directory2.GetFiles())
-              .OrderByDescending<FileInfo, DateTime>((Func<FileInfo, DateTime>)(p => p.LastAccessTime)))
-              .Take<FileInfo>(20).ToArray<FileInfo>())
+            foreach (var info in directory2.GetFiles()
+              .OrderByDescending(p => p.LastAccessTime)
+              .Take(20).ToArray())
             {
                 try
                 {
@@ -661,7 +661,7 @@ namespace ElraRa
                 {
                 }
             }
-            return (object)str;
+            return str;
         }
 
         private string ObtenerDteEnProceso()
