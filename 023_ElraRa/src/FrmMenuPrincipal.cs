@@ -642,20 +642,20 @@ namespace ElraRa
         {
             string str = "ESTADO      TIPO      FOLIO      FECHA\r\n";
 
-            var directory2 = new DirectoryInfo(_pathAlmacen);
-            foreach (var info in directory2.GetFiles()
+            var dirAlmacen = new DirectoryInfo(_pathAlmacen);
+            foreach (var info in dirAlmacen.GetFiles()
               .OrderByDescending(p => p.LastAccessTime)
               .Take(20).ToArray())
             {
                 try
                 {
-                    string str1 = info.Name.Split(';')[0];
-                    int.TryParse(info.Name.Split(';')[8], out int y);
-                    long.TryParse(info.Name.Split(';')[9], out long num1);
+                    string estado = info.Name.Split(';')[0];
+                    int.TryParse(info.Name.Split(';')[8], out int tipoDte);
+                    long.TryParse(info.Name.Split(';')[9], out long folio);
                     DateTime dateTime = new DateTime(int.Parse(info.Name.Split(';')[3]), int.Parse(info.Name.Split(';')[2]),
                         int.Parse(info.Name.Split(';')[1]), int.Parse(info.Name.Split(';')[4]), int.Parse(info.Name.Split(';')[5]), 0);
-                    str = str + "   " + str1.PadRight(12) + y.ToString().PadRight(10) +
-                        num1.ToString().PadRight(11) + dateTime.ToString("dd-MM-yy HH:mm") + "\r\n";
+                    str = str + "   " + estado.PadRight(12) + tipoDte.ToString().PadRight(10) +
+                        folio.ToString().PadRight(11) + dateTime.ToString("dd-MM-yy HH:mm") + "\r\n";
                 }
                 catch
                 {
@@ -667,28 +667,28 @@ namespace ElraRa
         private string ObtenerDteEnProceso()
         {
             // "0" is the answer when EnProceso is empty or its file name does not parse.
-            string empty = "0";
-            var directory1 = new DirectoryInfo(_pathEnProcesoEnvio);
-            if (directory1.GetFiles().Length != 0
-            && int.TryParse(directory1.GetFiles()[0].Name.Split(';')[2], out int parseTipoDte)
-            && long.TryParse(directory1.GetFiles()[0].Name.Split(';')[3], out long num))
+            string respuesta = "0";
+            var dirEnProceso = new DirectoryInfo(_pathEnProcesoEnvio);
+            if (dirEnProceso.GetFiles().Length != 0
+            && int.TryParse(dirEnProceso.GetFiles()[0].Name.Split(';')[2], out int tipoDte)
+            && long.TryParse(dirEnProceso.GetFiles()[0].Name.Split(';')[3], out long folio))
             {
                 try
                 {
-                    empty = string.Format("Tipo: {0} " + "Folio: {1}", parseTipoDte, num);
+                    respuesta = string.Format("Tipo: {0} " + "Folio: {1}", tipoDte, folio);
                 }
                 catch
                 {
                 }
             }
 
-            return empty;
+            return respuesta;
         }
 
         private string ObtenerCantDtePorEnviar()
         {
-            var directory1 = new DirectoryInfo(_pathPendiente);
-            return directory1.GetFiles().Length.ToString();
+            var dirPendientes = new DirectoryInfo(_pathPendiente);
+            return dirPendientes.GetFiles().Length.ToString();
         }
 
         private string ObtenerEstado()
