@@ -532,7 +532,7 @@ namespace ElraRa
 
                         object respuestaComando = command.ExecuteNonQuery();
 
-                        if (int.TryParse(respuestaComando.ToString(), out tipoDteDelArchivoPendiente))
+                        if (int.TryParse(respuestaComando.ToString(), out int respuestaBD))
                         {
                             isOk = respuestaComando.Equals(1);
                             isAbleToBreak = true;
