@@ -28,8 +28,7 @@ namespace ExternalClass.Woocommerce
             // Requests exactly one order per page, so the page number equals the order position;
             // page 3 returns the third order. An empty list means the page is past the last order.
             var jsonStr = consumer.Get("&per_page=1&page=" + page);
-            var orders = Orders.FromJson(jsonStr);
-            return orders;
+            return Orders.FromJson(jsonStr);
         }
     }
 
@@ -99,8 +98,7 @@ namespace ExternalClass.Woocommerce
             var jsonStr = consumer.Post(json);
             // The response is read as Products, which maps the id and images only, so other fields
             // in the reply are not returned to the caller.
-            var product = Products.ProductFromJson(jsonStr);
-            return product;
+            return Products.ProductFromJson(jsonStr);
         }
         /// <summary>
         /// Sends the JSON body to update the product with this id and returns the server's reply.
@@ -112,8 +110,7 @@ namespace ExternalClass.Woocommerce
             ConsumeMethods consumer = new ConsumeMethods("products/" + idProduct, consumerKey, consumerSecret, dominio);
 
             var jsonStr = consumer.Put(json);
-            var product = Products.ProductFromJson(jsonStr);
-            return product;
+            return Products.ProductFromJson(jsonStr);
         }
 
         public Products GetProduct(string consumerKey, string consumerSecret, int idProduct, string dominio)
@@ -122,8 +119,7 @@ namespace ExternalClass.Woocommerce
 
             // An empty query string requests the single product with no extra parameters.
             var jsonStr = consumer.Get("");
-            var product = Products.ProductFromJson(jsonStr);
-            return product;
+            return Products.ProductFromJson(jsonStr);
         }
 
         /// <summary>
@@ -134,8 +130,7 @@ namespace ExternalClass.Woocommerce
             ConsumeMethods consumer = new ConsumeMethods("products/" + idProduct, consumerKey, consumerSecret, dominio);
 
             var jsonStr = consumer.Delete(json);
-            var product = Products.ProductFromJson(jsonStr);
-            return product;
+            return Products.ProductFromJson(jsonStr);
         }
 
         [Newtonsoft.Json.JsonProperty("id")]
@@ -281,8 +276,7 @@ namespace ExternalClass.Woocommerce
             ConsumeMethods consumer = new ConsumeMethods("products", consumerKey, consumerSecret, dominio);
 
             var jsonStr = consumer.Get("");
-            var product = Products.FromJson(jsonStr);
-            return product;
+            return Products.FromJson(jsonStr);
         }
     }
 
