@@ -57,7 +57,7 @@ namespace PosTbkCs
         /// <param name="timeOut">Tiempo de respuesta, tiene un valor por defecto</param>
         /// <param name="tipoEquipoTbk"></param>
         public PosTbk(string portName, Enums.TipoEquipoTbk tipoEquipoTbk,
-            int timeOut = 150000)
+            int timeOut = Consts.TimeOut)
         {
             TipoEquipoTbk = tipoEquipoTbk;
             ReadTimeout = timeOut;
