@@ -23,7 +23,7 @@ namespace ElraRa
         /// that finds it set returns, which ends that task, instead of handling the same file
         /// twice.
         /// </summary>
-        private bool _flag1 = false;
+        private bool _pasadaEnCurso = false;
         private enum enumStatus
         {
             IN_EXECUTION,
@@ -96,10 +96,10 @@ namespace ElraRa
 
                 // Returning completes the task. StartServiceUpdateGlobalBd replaces a completed
                 // task with a new one.
-                if (_flag1 || Status == enumStatus.STOPPED)
+                if (_pasadaEnCurso || Status == enumStatus.STOPPED)
                     return;
 
-                _flag1 = true;
+                _pasadaEnCurso = true;
 
                 try
                 {
@@ -237,7 +237,7 @@ namespace ElraRa
                 }
                 finally
                 {
-                    _flag1 = false;
+                    _pasadaEnCurso = false;
                     Thread.Sleep(500); //damos un pequeño tiempo de enfriamiento a proceso...
                 }
             }
@@ -532,7 +532,7 @@ namespace ElraRa
 
                         object respuestaComando = command.ExecuteNonQuery();
 
-                        if (int.TryParse(respuestaComando.ToString(), out tipoDteDelArchivoPendiente))
+                        if (int.TryParse(respuestaComando.ToString(), out int respuestaBD))
                         {
                             isOk = respuestaComando.Equals(1);
                             isAbleToBreak = true;
@@ -642,53 +642,53 @@ namespace ElraRa
         {
             string str = "ESTADO      TIPO      FOLIO      FECHA\r\n";
 
-            var directory2 = new DirectoryInfo(_pathAlmacen);
-            foreach (var info in ((IEnumerable<FileInfo>)((IEnumerable<FileInfo>)directory2.GetFiles())
-              .OrderByDescending<FileInfo, DateTime>((Func<FileInfo, DateTime>)(p => p.LastAccessTime)))
-              .Take<FileInfo>(20).ToArray<FileInfo>())
+            var dirAlmacen = new DirectoryInfo(_pathAlmacen);
+            foreach (var info in dirAlmacen.GetFiles()
+              .OrderByDescending(p => p.LastAccessTime)
+              .Take(20).ToArray())
             {
                 try
                 {
-                    string str1 = info.Name.Split(';')[0];
-                    int.TryParse(info.Name.Split(';')[8], out int y);
-                    long.TryParse(info.Name.Split(';')[9], out long num1);
+                    string estado = info.Name.Split(';')[0];
+                    int.TryParse(info.Name.Split(';')[8], out int tipoDte);
+                    long.TryParse(info.Name.Split(';')[9], out long folio);
                     DateTime dateTime = new DateTime(int.Parse(info.Name.Split(';')[3]), int.Parse(info.Name.Split(';')[2]),
                         int.Parse(info.Name.Split(';')[1]), int.Parse(info.Name.Split(';')[4]), int.Parse(info.Name.Split(';')[5]), 0);
-                    str = str + "   " + str1.PadRight(12) + y.ToString().PadRight(10) +
-                        num1.ToString().PadRight(11) + dateTime.ToString("dd-MM-yy HH:mm") + "\r\n";
+                    str = str + "   " + estado.PadRight(12) + tipoDte.ToString().PadRight(10) +
+                        folio.ToString().PadRight(11) + dateTime.ToString("dd-MM-yy HH:mm") + "\r\n";
                 }
                 catch
                 {
                 }
             }
-            return (object)str;
+            return str;
         }
 
         private string ObtenerDteEnProceso()
         {
             // "0" is the answer when EnProceso is empty or its file name does not parse.
-            string empty = "0";
-            var directory1 = new DirectoryInfo(_pathEnProcesoEnvio);
-            if (directory1.GetFiles().Length != 0
-            && int.TryParse(directory1.GetFiles()[0].Name.Split(';')[2], out int parseTipoDte)
-            && long.TryParse(directory1.GetFiles()[0].Name.Split(';')[3], out long num))
+            string respuesta = "0";
+            var dirEnProceso = new DirectoryInfo(_pathEnProcesoEnvio);
+            if (dirEnProceso.GetFiles().Length != 0
+            && int.TryParse(dirEnProceso.GetFiles()[0].Name.Split(';')[2], out int tipoDte)
+            && long.TryParse(dirEnProceso.GetFiles()[0].Name.Split(';')[3], out long folio))
             {
                 try
                 {
-                    empty = string.Format("Tipo: {0} " + "Folio: {1}", parseTipoDte, num);
+                    respuesta = string.Format("Tipo: {0} " + "Folio: {1}", tipoDte, folio);
                 }
                 catch
                 {
                 }
             }
 
-            return empty;
+            return respuesta;
         }
 
         private string ObtenerCantDtePorEnviar()
         {
-            var directory1 = new DirectoryInfo(_pathPendiente);
-            return directory1.GetFiles().Length.ToString();
+            var dirPendientes = new DirectoryInfo(_pathPendiente);
+            return dirPendientes.GetFiles().Length.ToString();
         }
 
         private string ObtenerEstado()
