@@ -79,7 +79,7 @@ namespace SqlServer
             {
                 string n = "information_schema_" + parts[1].Text.ToLowerInvariant();
                 session.NeedSys(n);
-                return new List<Token> { W(n) };
+                return new List<Token> { Word(n) };
             }
             if (parts.Count >= 3 && parts[0] != null && (parts[1] == null || parts[1].Text.Equals("dbo", StringComparison.OrdinalIgnoreCase)))
             {
@@ -116,7 +116,7 @@ namespace SqlServer
             throw new TsqlException(102, "Incorrect syntax near '('.");
         }
 
-        static Token W(string text) { return new Token(TokenKind.Word, text); }
+        static Token Word(string text) { return new Token(TokenKind.Word, text); }
 
         void Functions(List<Token> t)
         {
@@ -126,26 +126,26 @@ namespace SqlServer
                 if (tk.Kind == TokenKind.Variable && tk.Text.StartsWith("@@"))
                 {
                     string v = tk.Text.Substring(2).ToUpperInvariant();
-                    if (v == "IDENTITY") t[i] = W("last_insert_rowid()");
-                    else if (v == "ROWCOUNT") t[i] = W("changes()");
-                    else if (v == "SPID") t[i] = W(session.Spid.ToString());
+                    if (v == "IDENTITY") t[i] = Word("last_insert_rowid()");
+                    else if (v == "ROWCOUNT") t[i] = Word("changes()");
+                    else if (v == "SPID") t[i] = Word(session.Spid.ToString());
                     else if (v == "VERSION") t[i] = new Token(TokenKind.String, "Microsoft SQL Server 2016 (SQLite stand-in)");
                     else if (v == "SERVERNAME") t[i] = new Token(TokenKind.String, Environment.MachineName);
-                    else t[i] = W("0");
+                    else t[i] = Word("0");
                     continue;
                 }
-                if (tk.Is("CURRENT_TIMESTAMP")) { t[i] = W("GETDATE()"); continue; }
+                if (tk.Is("CURRENT_TIMESTAMP")) { t[i] = Word("GETDATE()"); continue; }
                 if (tk.Kind != TokenKind.Word || i + 1 >= t.Count || !t[i + 1].IsOp("(")) continue;
                 if (i > 0 && t[i - 1].IsOp(".")) continue;
                 string f = tk.Text.ToUpperInvariant();
                 int open = i + 1;
                 switch (f)
                 {
-                    case "ISNULL": t[i] = W("IFNULL"); break;
-                    case "LEFT": case "RIGHT": t[i] = W("__" + f.ToLowerInvariant()); break;
-                    case "COUNT_BIG": t[i] = W("COUNT"); break;
+                    case "ISNULL": t[i] = Word("IFNULL"); break;
+                    case "LEFT": case "RIGHT": t[i] = Word("__" + f.ToLowerInvariant()); break;
+                    case "COUNT_BIG": t[i] = Word("COUNT"); break;
                     case "SCOPE_IDENTITY":
-                        t[i] = W("last_insert_rowid"); break;
+                        t[i] = Word("last_insert_rowid"); break;
                     case "DATEADD": case "DATEDIFF": case "DATEPART": case "DATENAME":
                         if (t[open + 1].Kind == TokenKind.Word) t[open + 1] = new Token(TokenKind.String, t[open + 1].Text);
                         break;
@@ -161,7 +161,7 @@ namespace SqlServer
                         string type = string.Concat(t.Skip(open + 1).Take(comma - open - 1).Select(x => x.Text));
                         t.RemoveRange(open + 1, comma - open - 1);
                         t.Insert(open + 1, new Token(TokenKind.String, type));
-                        t[i] = W("__convert");
+                        t[i] = Word("__convert");
                         DateCollation(t, open, type);
                         break;
                     }
@@ -180,7 +180,7 @@ namespace SqlServer
                         var expr = t.GetRange(open + 1, asAt - open - 1);
                         t.RemoveRange(open + 1, asAt - open - 1);
                         t.InsertRange(open + 1, new[] { new Token(TokenKind.String, type), new Token(TokenKind.Op, ",") }.Concat(expr));
-                        t[i] = W("__convert");
+                        t[i] = Word("__convert");
                         DateCollation(t, open, type);
                         break;
                     }
@@ -192,7 +192,7 @@ namespace SqlServer
                         string schema = parts.Count >= 3 ? session.Schema(parts[0]) : null;
                         string master = (schema == null ? "" : "\"" + schema + "\".") + "sqlite_master";
                         t.RemoveRange(i, close - i + 1);
-                        t.Insert(i, W("(SELECT rowid FROM " + master + " WHERE name = " + new Token(TokenKind.String, parts[parts.Count - 1]).Sql()
+                        t.Insert(i, Word("(SELECT rowid FROM " + master + " WHERE name = " + new Token(TokenKind.String, parts[parts.Count - 1]).Sql()
                             + " COLLATE NOCASE AND type IN ('table','view'))"));
                         break;
                     }
@@ -205,7 +205,7 @@ namespace SqlServer
         {
             if (!Values.IsDateType(type)) return;
             int close = Close(t, open);
-            t.InsertRange(close + 1, new[] { W("COLLATE"), W("DT") });
+            t.InsertRange(close + 1, new[] { Word("COLLATE"), Word("DT") });
         }
 
         // ---- TOP n / TOP (n) ----
@@ -238,7 +238,7 @@ namespace SqlServer
                     else if (t[j].IsOp(")") && --depth < 0) { at = j; break; }
                     else if (depth == 0 && t[j].IsOp(";")) { at = j; break; }
                 }
-                t.Insert(at, W("LIMIT"));
+                t.Insert(at, Word("LIMIT"));
                 t.InsertRange(at + 1, count);
             }
         }
@@ -321,9 +321,9 @@ namespace SqlServer
             }
             var tail = t.GetRange(from, t.Count - from);
             t.RemoveRange(from, t.Count - from);
-            t.Add(W("WHERE rowid IN (SELECT " + targetText + ".rowid"));
+            t.Add(Word("WHERE rowid IN (SELECT " + targetText + ".rowid"));
             t.AddRange(tail);
-            t.Add(W(")"));
+            t.Add(Word(")"));
         }
 
         // ---- expression tree: string + becomes __add(a, b) ----

@@ -306,9 +306,9 @@ namespace SqlServer
             }
             if (s.Condition != null)
             {
-                var cond = new List<Token> { W("SELECT"), W("CASE"), W("WHEN") };
+                var cond = new List<Token> { Word("SELECT"), Word("CASE"), Word("WHEN") };
                 cond.AddRange(s.Condition);
-                cond.AddRange(new[] { W("THEN"), W("1"), W("ELSE"), W("0"), W("END") });
+                cond.AddRange(new[] { Word("THEN"), Word("1"), Word("ELSE"), Word("0"), Word("END") });
                 var rs = Query(rewriter.Rewrite(cond), scope, out _);
                 bool yes = rs != null && rs.Rows.Count > 0 && Convert.ToInt64(rs.Rows[0][0]) == 1;
                 if (yes) { if (s.Then != null) Execute(s.Then, scope, output); }
@@ -358,7 +358,7 @@ namespace SqlServer
             }
         }
 
-        static Token W(string s) { return new Token(TokenKind.Word, s); }
+        static Token Word(string s) { return new Token(TokenKind.Word, s); }
 
         /// <summary>Runs a DML statement or query and hands its rows or row count to the client.</summary>
         void Send(List<Token> t, Scope scope, IOutput output)
@@ -398,7 +398,7 @@ namespace SqlServer
 
         object Eval(List<Token> expr, Scope scope)
         {
-            var q = new List<Token> { W("SELECT") };
+            var q = new List<Token> { Word("SELECT") };
             q.AddRange(expr);
             var rs = Query(rewriter.Rewrite(q), scope, out _, false);
             return rs.Rows.Count == 0 ? null : rs.Rows[0][0];
