@@ -1,5 +1,5 @@
-// Stand-in for the plate-reader (LPR) camera programs that 020 starts from its parking tab ("LPR Entrada" starts
-// Estacionamiento/LprEntrada/PeldarexZktecoLprEntrada.exe, "LPR Salida" .../LprSalida/PeldarexZktecoLprSalida.exe).
+// Stand-in for the plate-reader (LPR) camera programs that 020 starts from its parking tab ("Lector Entrada" starts
+// Estacionamiento/LprEntrada/PeldarexZktecoLprEntrada.exe, "Lector Salida" .../LprSalida/PeldarexZktecoLprSalida.exe).
 // The camera and its programs are not here: this window only shows what the program was started with, the one
 // argument "company|connection string|config.ini|login id[|gross value]", one field a line.
 using System;
