@@ -100,21 +100,21 @@ Partial Public Class FrmMenuPrincipal
 
     Private Sub AbrirIngresoBoleta(codbus As String, cantidad As Integer, valorBruto As Decimal)
         Try
-            Dim Fml As New FrmIngresoBoleta
+            Dim ingresoBoleta As New FrmIngresoBoleta
 
 
-            Fml.frmVale_Load(Fml, New EventArgs)        ' Carga esturcutra Dgv del Formulario de Ventas
+            ingresoBoleta.frmVale_Load(ingresoBoleta, New EventArgs)        ' Carga esturcutra Dgv del Formulario de Ventas
             codigobus = codbus
-            Fml.TxtRutCliente.Text = "66666666"
-            Fml.ConsultaCliente()
-            If Fml.AgregaLinea(codigobus, cantidad, valorBruto, codestacionamiento) Then
-                Fml.Mensajes("(1) Articulos Agregados", 0)
-                Fml.FocoUltimaLinea()
-                RemoveHandler Fml.Load, AddressOf Fml.frmVale_Load
-                Fml.Text = " NUEVO INGRESO - - " & Fml.idventa
-                Fml.StartPosition = FormStartPosition.Manual
-                Fml.Location = New Point(0, 0)
-                Fml.Show()
+            ingresoBoleta.TxtRutCliente.Text = "66666666"
+            ingresoBoleta.ConsultaCliente()
+            If ingresoBoleta.AgregaLinea(codigobus, cantidad, valorBruto, codestacionamiento) Then
+                ingresoBoleta.Mensajes("(1) Articulos Agregados", 0)
+                ingresoBoleta.FocoUltimaLinea()
+                RemoveHandler ingresoBoleta.Load, AddressOf ingresoBoleta.frmVale_Load
+                ingresoBoleta.Text = " NUEVO INGRESO - - " & ingresoBoleta.idventa
+                ingresoBoleta.StartPosition = FormStartPosition.Manual
+                ingresoBoleta.Location = New Point(0, 0)
+                ingresoBoleta.Show()
             Else
                 MsgBox("FrmEstacionamientoSalida(136): Estimado usuario ha ocurrido un error al crear boleta. Por favor, comunique al administrador.")
             End If
@@ -196,7 +196,7 @@ Partial Public Class FrmMenuPrincipal
             End If
 
             If Not IsDBNull(DgvListadoArt.CurrentRow.Cells("codbus").Value) Then
-                Dim Fml As New FrmMaestroArticulos
+                Dim ingresoBoleta As New FrmMaestroArticulos
                 Dim art = New Articulos(StrCon)
                 art.codbus = DgvListadoArt.CurrentRow.Cells("codbus").Value.ToString
                 If art.Leer(False) Then
@@ -204,13 +204,13 @@ Partial Public Class FrmMenuPrincipal
                     codigofam = art.codfam
                     codigosub = art.codsub
                     codigobus = DgvListadoArt.CurrentRow.Cells("codbus").Value.ToString
-                    Fml.Show()
-                    Fml.TxtCodSub.Text = art.codsub
-                    Fml.TxtCodFam.Text = art.codfam
-                    Fml.TxtCodArt.Text = art.codart
-                    Fml.ConsultaFam()
-                    Fml.ConsultaSub()
-                    Fml.Consulta("", False)
+                    ingresoBoleta.Show()
+                    ingresoBoleta.TxtCodSub.Text = art.codsub
+                    ingresoBoleta.TxtCodFam.Text = art.codfam
+                    ingresoBoleta.TxtCodArt.Text = art.codart
+                    ingresoBoleta.ConsultaFam()
+                    ingresoBoleta.ConsultaSub()
+                    ingresoBoleta.Consulta("", False)
                 Else
                     MsgBox("Estimado usuario ha ocurrido un error para mostrar el articulo. Por favor, ingrese desde el maestro Articulos.")
                 End If
