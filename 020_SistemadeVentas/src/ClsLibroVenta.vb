@@ -110,7 +110,7 @@ Public Class ClsLibroVenta
         If System.IO.File.Exists(Path) Then
 
             ' 6 is the Yes result; any other answer returns without touching the existing file.
-            If MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", MsgBoxStyle.YesNo) <> 6 Then
+            If MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
 
                 Exit Sub
 
@@ -387,7 +387,7 @@ Public Class ClsLibroVenta
 
         If System.IO.File.Exists(Path) Then
 
-            If MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", MsgBoxStyle.YesNo) <> 6 Then
+            If MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
 
                 Exit Sub
 
@@ -774,7 +774,7 @@ Public Class ClsLibroVenta
 
         If System.IO.File.Exists(Path) Then
 
-            If MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", MsgBoxStyle.YesNo) <> 6 Then
+            If MsgBox("Archivo Existente. ¿ Desea Sobreescribirlo ?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
 
                 Exit Sub
 

@@ -662,8 +662,8 @@ Public Class FormImagenesArticulo
         Try
             Dim resp As Integer
             resp = PreguntaSimple_Msgbox("¿Esta Seguro?", "Confirmación", MessageBoxIcon.Warning)
-            ' 6 is the value of Yes in DialogResult. Any other answer leaves everything unchanged.
-            If resp = 6 Then
+            ' Any other answer leaves everything unchanged.
+            If resp = DialogResult.Yes Then
                 If ecommerce Then
 
                     Dim ruta_archvivo_actual As String = "Inventario/articulos/imagenes/" & rutempresa & "/" & codigoarticulo & "/"

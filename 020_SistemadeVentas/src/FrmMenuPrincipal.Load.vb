@@ -337,8 +337,8 @@ Partial Public Class FrmMenuPrincipal
                                                       " (Servidor SQL)", MessageBoxButtons.YesNo,
                                                       MessageBoxIcon.Warning)
                         salir = True
-                        ' respuesta is a String holding the numeric DialogResult, so 6 means Yes.
-                        If respuesta = 6 Then
+                        ' respuesta is a String holding the numeric DialogResult.
+                        If respuesta = DialogResult.Yes Then
                             Log(dirdellog, String.Format("INFO – ‘{0}’",
                                                          "Actualización " + Me.ProductVersion + " > " +
                                                          ParametrosVen.version), Nothing, False, MessageBoxIcon.Information,
