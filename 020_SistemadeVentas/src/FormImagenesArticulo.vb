@@ -23,7 +23,7 @@ Public Class FormImagenesArticulo
     Private Const bucketRegion As String = "sa-east-1" 'sa-east-1 (Sao Paulo) region 
     Private Const bucket As String = "bucket-imagenes-ejemplo"
     Dim unArticulo As Articulos
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormImagenesArticulo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         unArticulo = New Articulos(StrCon)
 
@@ -367,7 +367,7 @@ Public Class FormImagenesArticulo
 
         ' Bytes are turned into megabytes. For example, 10,485,760 bytes gives exactly 10.0 and is
         ' accepted, while one byte more gives about 10.000001 and is rejected.
-        Dim myFilesize As Double = Convert.ToDouble(New IO.FileInfo(myFile).Length / 1024 / 1024)
+        Dim myFilesize As Double = New IO.FileInfo(myFile).Length / 1024 / 1024
 
         If myFilesize > 10.0 Then
             Alerta_Msgbox("Archivo demasiado grande,Maximo 10 Mb", "Alerta")
@@ -662,8 +662,8 @@ Public Class FormImagenesArticulo
         Try
             Dim resp As Integer
             resp = PreguntaSimple_Msgbox("¿Esta Seguro?", "Confirmación", MessageBoxIcon.Warning)
-            ' 6 is the value of Yes in DialogResult. Any other answer leaves everything unchanged.
-            If resp = 6 Then
+            ' Any other answer leaves everything unchanged.
+            If resp = DialogResult.Yes Then
                 If ecommerce Then
 
                     Dim ruta_archvivo_actual As String = "Inventario/articulos/imagenes/" & rutempresa & "/" & codigoarticulo & "/"

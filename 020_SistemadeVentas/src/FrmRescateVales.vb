@@ -307,7 +307,7 @@ Public Class FrmRescateVales
             Pedidos.estado = 1
 
             Dim total As Long
-            Dim neto1 As Decimal
+            Dim netoVale As Decimal
             Dim iva As Decimal
             Dim pesototal As Decimal
             Dim dtotal As Decimal
@@ -373,10 +373,10 @@ Public Class FrmRescateVales
 
 
             ' piva is the gross-to-net factor, e.g. moniva 19 gives 1.19. A gross total of 11900
-            ' then gives neto1 10000 and iva 1900.
+            ' then gives netoVale 10000 and iva 1900.
             Dim piva As Decimal = ((CDbl(parametrosver.moniva) / 100) + 1)
-            neto1 = total / piva
-            iva = total - neto1
+            netoVale = total / piva
+            iva = total - netoVale
             Pedidos.precio = CStr(Math.Round(total, 0))
             Pedidos.mon_iva = CStr(Math.Round(iva, 0))
             ' Decimal text is forced to use a dot whatever separator the current culture uses; the
@@ -387,7 +387,7 @@ Public Class FrmRescateVales
             ' Diagnostic only: dumps every readable property of Pedidos to the log and then
             ' continues with the save. Rounding aside, the VAT exceeds the net only when moniva is
             ' above 100.
-            If Pedidos.mon_iva > neto1 Then
+            If Pedidos.mon_iva > netoVale Then
                 Dim unprops() As System.Reflection.PropertyInfo = Pedidos.GetType().GetProperties
                 Log(dirdellog, "Vale Iva ", "", False, MessageBoxIcon.Asterisk, "Cuadro de Mensaje", False)
                 Dim texto As String
@@ -541,9 +541,7 @@ Public Class FrmRescateVales
     ''' Returns the first 8 hex characters of a new GUID in upper case, e.g. "3F2504E0".
     ''' </summary>
     Private Function NuevoIdLinea() As String
-        Dim nro As String = System.Guid.NewGuid().ToString().Split(New Char() {"-"c})(0).ToString.ToUpper
-
-        Return nro
+        Return System.Guid.NewGuid().ToString().Split(New Char() {"-"c})(0).ToString.ToUpper
 
     End Function
 
@@ -631,8 +629,7 @@ Public Class FrmRescateVales
                         Dim lineas As String() = System.IO.File.ReadAllLines(pathip)
 
                         For Each linea As String In lineas
-                            Dim line As String = linea
-                            Dim partes As String() = line.Split(";"c)
+                            Dim partes As String() = linea.Split(";"c)
                             If partes.Length > 0 Then
                                 Dim patharchivocomando As String = partes(0)
                                 ' A line without ";" leaves unip empty.
@@ -740,7 +737,6 @@ Public Class FrmRescateVales
     Public Function ChecksumEAN13(ByVal barcode As String) As Integer
         Dim checksum As Integer = 0
 
-        Dim cad As String = barcode
         Dim pares As Integer = 0
         Dim impares As Integer = 0
         Dim i As Integer
@@ -753,9 +749,9 @@ Public Class FrmRescateVales
             ' weight-3 digits in impares.
             For i = 1 To 12
                 If i Mod 2 = 0 Then
-                    pares += Val(cad(intValue))
+                    pares += Val(barcode(intValue))
                 Else
-                    impares += Val(cad(intValue))
+                    impares += Val(barcode(intValue))
                 End If
 
                 intValue = intValue - 1
@@ -920,8 +916,7 @@ Public Class FrmRescateVales
 
                     Dim lineasarchivo As String() = System.IO.File.ReadAllLines(path_salida)
                     For Each linea As String In lineasarchivo
-                        Dim fila As String = linea
-                        Dim partes As String() = fila.Split(";"c)
+                        Dim partes As String() = linea.Split(";"c)
 
                         ' Fields are 0 Barras, 1 NVale, 2 Vendedor, 3 Total, 4 PesoTotal, 5 Linea
                         ' to 12 TotalLinea, 13 Fecha, 14 Hora and 15 Ip. Only lines with a numeric
@@ -995,7 +990,7 @@ Public Class FrmRescateVales
                         ' Fecha is read with the day at characters 2-3, the month at 4-5 and the
                         ' two-digit year at 6-7.
                         Dim dfecha As Date = DateSerial(sfecha.Substring(6, 2), sfecha.Substring(4, 2), sfecha.Substring(2, 2))
-                        Dim idbalanza As String = CStr(dra("Barras").ToString).Substring(0, 2)
+                        Dim idbalanza As String = dra("Barras").ToString.Substring(0, 2)
                         Dim numvale = dra("NVale").ToString.PadLeft(4, "0"c)
                         ' The file name is the first two characters of Barras plus the voucher
                         ' number padded to 4 digits. BackgroundWorker1 takes the scale id back
@@ -1007,8 +1002,7 @@ Public Class FrmRescateVales
 
                         If System.IO.File.Exists("C:\Digi_Comunicacion\SALIDA\ValesOk.txt") Then
                             Dim enc As String() = System.IO.File.ReadAllLines("C:\Digi_Comunicacion\SALIDA\ValesOk.txt")
-                            For Each lin As String In enc
-                                Dim unvale As String = lin
+                            For Each unvale As String In enc
                                 ' The key is NVale, then "-", then the date converted to text with
                                 ' the current culture. Entries therefore match only when they are
                                 ' written and read under the same culture settings.

@@ -424,19 +424,19 @@ Module MdlVariables
 
             ' Both fields are shared and rewritten on every call. Their format follows the current
             ' culture's short date.
-            sErrorTime = Date.Now().ToShortDateString().ToString().Replace("/", "")
-            sLogFormat = Date.Now().ToShortDateString().ToString().Replace("-", "/") + " " + Date.Now().ToLongTimeString().ToString() + " ==> "
+            sErrorTime = Date.Now().ToShortDateString().Replace("/", "")
+            sLogFormat = Date.Now().ToShortDateString().Replace("-", "/") + " " + Date.Now().ToLongTimeString() + " ==> "
 
             ' '/' is replaced with '-' so the short date can form part of a file name.
-            Dim nombre_archivo As String = "Ventas_Log_" + DateTime.Now().ToShortDateString().ToString().Replace("/", "-") + ".log"
-            Dim sYear As String
+            Dim nombre_archivo As String = "Ventas_Log_" + DateTime.Now().ToShortDateString().Replace("/", "-") + ".log"
+            Dim rutaArchivo As String
 
-            sYear = System.IO.Path.Combine(sPathName, nombre_archivo)
+            rutaArchivo = System.IO.Path.Combine(sPathName, nombre_archivo)
 
 
             ' The first entry of a day starts the file with an environment header. That header
             ' replaces sErrMsg2, so the caller's second text is not written for that entry.
-            If (Not System.IO.File.Exists(sYear)) Then
+            If (Not System.IO.File.Exists(rutaArchivo)) Then
                 sErrMsg2 = ControlChars.CrLf + "                        SISTEMA: " + Application.ProductName + " Version: " + Application.ProductVersion
 
 
@@ -456,7 +456,7 @@ Module MdlVariables
             End If
 
 
-            Dim swr As New System.IO.StreamWriter(sYear, True)
+            Dim swr As New System.IO.StreamWriter(rutaArchivo, True)
             swr.WriteLine(sLogFormat + sErrMsg1)
             ' In VB a String compared with Nothing by = is also equal when it is empty, so an
             ' empty sErrMsg2 writes no second line.
@@ -467,7 +467,7 @@ Module MdlVariables
             swr.Close()
             swr.Dispose()
             ' Set only after a successful write.
-            logfile = sYear
+            logfile = rutaArchivo
         Catch ex As Exception
         End Try
     End Sub
@@ -770,12 +770,12 @@ Module MdlVariables
     Public Function Imprimir_Listado(Reporte As String, Titulo As String)
         Try
 
-            Dim appEasy As String = My.Application.Info.DirectoryPath
-            appEasy = IO.Path.Combine(appEasy, "Informes")
-            appEasy = IO.Path.Combine(appEasy, Reporte)
+            Dim rutaReporte As String = My.Application.Info.DirectoryPath
+            rutaReporte = IO.Path.Combine(rutaReporte, "Informes")
+            rutaReporte = IO.Path.Combine(rutaReporte, Reporte)
             Dim report As New Stimulsoft.Report.StiReport
 
-            report = Stimulsoft.Report.StiReport.GetReportFromAssembly(appEasy, True)
+            report = Stimulsoft.Report.StiReport.GetReportFromAssembly(rutaReporte, True)
 
             Dim DbStimul As New Stimulsoft.Report.Dictionary.StiSqlDatabase
 
@@ -1135,8 +1135,8 @@ Module MdlVariables
     Public Function ElraRaInstalled(Optional ByRef version As String = "") As Boolean
 
         Dim ret As Boolean = False
-        Dim x As Type = Type.GetTypeFromProgID("WindowsInstaller.Installer")
-        Dim installer As Object = Activator.CreateInstance(x)
+        Dim tipoInstalador As Type = Type.GetTypeFromProgID("WindowsInstaller.Installer")
+        Dim installer As Object = Activator.CreateInstance(tipoInstalador)
         Dim products As WindowsInstaller.StringList = installer.Products
 
         ' Itera en todos los productos instalados
@@ -1181,11 +1181,7 @@ Module MdlVariables
                 ' AutoFlush sends the command out before ReadLine blocks for the reply. Without it
                 ' the command could sit in the buffer while both ends wait.
                 sw.AutoFlush = True
-                Dim line As String
-
-                line = comand
-
-                sw.WriteLine(line)
+                sw.WriteLine(comand)
 
                 answer = sr.ReadLine()
                 If answer Is Nothing Then
@@ -1227,7 +1223,6 @@ Module MdlVariables
             ' numeric and returns Nothing.
             Rut = Rut.Replace(".", "")
 
-            Dim _Rut As String
             Dim _Dv As String
 
             ' Input that is "0", empty, non-numeric or zero-valued leaves through Exit Function,
@@ -1270,9 +1265,7 @@ Module MdlVariables
                     _Dv = CStr(11 - (Suma Mod 11))
             End Select
 
-            _Rut = _Dv
-
-            Return _Rut
+            Return _Dv
         Catch ex As Exception
             ' The String return type turns this into "0".
             Return 0

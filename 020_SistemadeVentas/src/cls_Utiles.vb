@@ -77,8 +77,8 @@ Public Class Cls_Utiles
         Next
         Dim resto As Integer
         Dim dvfinal As String
-        resto = CInt(11 - (Total Mod 11))
-        Select Case CInt(resto)
+        resto = 11 - (Total Mod 11)
+        Select Case resto
             Case 11
                 dvfinal = "0"
             Case 10
@@ -115,8 +115,8 @@ Public Class Cls_Utiles
             Next
             Dim resto As Integer
             Dim dvfinal As String
-            resto = CInt(11 - (Total Mod 11))
-            Select Case CInt(resto)
+            resto = 11 - (Total Mod 11)
+            Select Case resto
                 Case 11 : dvfinal = "0"
                 Case 10 : dvfinal = "K"
                 Case Else : dvfinal = resto
@@ -193,8 +193,7 @@ Public Class Cls_Utiles
     End Function
     Public Function FechaToDate(ByVal anio As Integer, ByVal mes As Integer, ByVal dia As Integer) As String
         Try
-            Dim fec As Date = New Date(anio, mes, dia)
-            Return fec
+            Return New Date(anio, mes, dia)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -486,13 +485,13 @@ Public Class Cls_Utiles
     Public Function gridatxt(ByVal Grid As DataGridView) As Boolean
         Dim archivo As StreamWriter
         Dim str As String
-        Dim cadda As String
+        Dim linea As String
         Dim col As Integer
         Dim t As Integer
         Dim s As String
         Dim dato As String
-        Dim widthh() As Integer
-        cadda = ""
+        Dim anchos() As Integer
+        linea = ""
         s = ""
         t = Grid.RowCount - 1
         col = Grid.ColumnCount - 1
@@ -503,11 +502,11 @@ Public Class Cls_Utiles
         End If
         archivo = New StreamWriter(SaveFileDialog1.FileName)
         Try
-        ReDim widthh(col)
+        ReDim anchos(col)
 
         '---le damos un ancho mínimo 0 a cada columna
         For q As Integer = 0 To col
-            widthh(q) = 0
+            anchos(q) = 0
         Next
 
         For w As Integer = 0 To t
@@ -522,14 +521,14 @@ Public Class Cls_Utiles
                 End If
 
                 Dim len As Integer = If(str, "").Length
-                If len > widthh(q) Then
-                    widthh(q) = len
+                If len > anchos(q) Then
+                    anchos(q) = len
                 End If
             Next
         Next
 
         For w As Integer = 0 To t
-            cadda = ""
+            linea = ""
             Grid.CurrentCell = Grid.Rows(w).Cells(2)
 
             If IsDBNull(Grid.CurrentRow.Cells("pretot").Value) = False Then
@@ -542,13 +541,13 @@ Public Class Cls_Utiles
                         str = CStr(Grid.CurrentRow.Cells(dato).Value)
                     End If
                     Dim len As Integer = If(str, "").Length
-                    Do While len < widthh(q)
+                    Do While len < anchos(q)
                         str = str & " "
                         len = len + 1
                     Loop
-                    cadda = cadda & ";" & str
+                    linea = linea & ";" & str
                 Next
-                archivo.WriteLine(cadda)
+                archivo.WriteLine(linea)
             End If
         Next
         archivo.Flush()
@@ -559,7 +558,7 @@ Public Class Cls_Utiles
     End Function
 
     Private Function ToTable(ByVal dataGridView As DataGridView, ByVal tableName As String) As DataTable
-        Dim input As DataGridView = DirectCast(dataGridView, DataGridView)
+        Dim input As DataGridView = dataGridView
         Dim output As DataTable = New DataTable(tableName)
         For i As Integer = 0 To input.Columns.Count - 1
             output.Columns.Add(input.Columns(i).Name)
@@ -665,7 +664,6 @@ Public Class Cls_Utiles
         Return ds
     End Function
     Public Function Validar_Mail(ByVal sEmail As String) As Boolean
-        Dim esValido As Boolean = System.Text.RegularExpressions.Regex.IsMatch(sEmail, "^[0-9a-zA-Z]([-.\w]*[0-9a-zA-Z_+])*@([0-9a-zA-Z][-\w]*[0-9a-zA-Z]\.)+[a-zA-Z]{2,9}$")
-        Return esValido
+        Return System.Text.RegularExpressions.Regex.IsMatch(sEmail, "^[0-9a-zA-Z]([-.\w]*[0-9a-zA-Z_+])*@([0-9a-zA-Z][-\w]*[0-9a-zA-Z]\.)+[a-zA-Z]{2,9}$")
     End Function
 End Class
