@@ -116,7 +116,7 @@ namespace SqlServer
             throw new TsqlException(102, "Incorrect syntax near '('.");
         }
 
-        static Token Word(string text) { return new Token(TokenKind.Word, text); }
+        internal static Token Word(string text) { return new Token(TokenKind.Word, text); }
 
         void Functions(List<Token> t)
         {

@@ -306,9 +306,9 @@ namespace SqlServer
             }
             if (s.Condition != null)
             {
-                var cond = new List<Token> { Word("SELECT"), Word("CASE"), Word("WHEN") };
+                var cond = new List<Token> { Rewriter.Word("SELECT"), Rewriter.Word("CASE"), Rewriter.Word("WHEN") };
                 cond.AddRange(s.Condition);
-                cond.AddRange(new[] { Word("THEN"), Word("1"), Word("ELSE"), Word("0"), Word("END") });
+                cond.AddRange(new[] { Rewriter.Word("THEN"), Rewriter.Word("1"), Rewriter.Word("ELSE"), Rewriter.Word("0"), Rewriter.Word("END") });
                 var rs = Query(rewriter.Rewrite(cond), scope, out _);
                 bool yes = rs != null && rs.Rows.Count > 0 && Convert.ToInt64(rs.Rows[0][0]) == 1;
                 if (yes) { if (s.Then != null) Execute(s.Then, scope, output); }
@@ -358,8 +358,6 @@ namespace SqlServer
             }
         }
 
-        static Token Word(string s) { return new Token(TokenKind.Word, s); }
-
         /// <summary>Runs a DML statement or query and hands its rows or row count to the client.</summary>
         void Send(List<Token> t, Scope scope, IOutput output)
         {
@@ -398,7 +396,7 @@ namespace SqlServer
 
         object Eval(List<Token> expr, Scope scope)
         {
-            var q = new List<Token> { Word("SELECT") };
+            var q = new List<Token> { Rewriter.Word("SELECT") };
             q.AddRange(expr);
             var rs = Query(rewriter.Rewrite(q), scope, out _, false);
             return rs.Rows.Count == 0 ? null : rs.Rows[0][0];
