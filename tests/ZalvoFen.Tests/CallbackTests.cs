@@ -67,6 +67,26 @@ namespace ZalvoFen.Tests
         }
 
         [Fact]
+        public void CallbackWithAnotherTokenIsRejectedWhenATokenIsConfigured()
+        {
+            KlapConfig.Instance.CallbackSecret = "token-comercio";
+            try
+            {
+                var otro = KlapCallbackHandler.ProcessCallback(Callback("7-T01-004").ToString(), "token-anterior");
+                var mismo = KlapCallbackHandler.ProcessCallback(Callback("7-T01-005").ToString(), "token-comercio");
+
+                Assert.False(otro.Success);
+                Assert.Equal(0, Rows("7-T01-004"));
+                Assert.True(mismo.Success, mismo.ErrorMessage);
+                Assert.Equal(1, Rows("7-T01-005"));
+            }
+            finally
+            {
+                KlapConfig.Instance.CallbackSecret = null;
+            }
+        }
+
+        [Fact]
         public void MalformedCallbacksAreRejectedAndNotStored()
         {
             var missing = Callback("7-T01-003");

@@ -29,8 +29,8 @@ namespace ZalvoFen.Cliente
 
                 KlapLogger.LogInfo($"Procesando callback [RequestId={requestId}]");
 
-                // 1. Validar token (header Callback-Token)
-                if (!KlapSignature.ValidateCallbackToken(jsonPayload, callbackToken))
+                // 1. Validar token (header Callback-Token) contra KlapConfig.CallbackSecret
+                if (!KlapSignature.ValidateCallbackToken(jsonPayload, callbackToken, KlapConfig.Instance.CallbackSecret))
                 {
                     KlapLogger.LogWarning($"Validación de token fallida [RequestId={requestId}]");
                     return new CallbackProcessResult("Validación de token fallida");

@@ -11,14 +11,14 @@ namespace ZalvoFen.Cliente
     public static class KlapSignature
     {
         /// <summary>
-        /// Valida el token de callback (header Callback-Token)
+        /// Valida el token de callback (header Callback-Token) contra el token esperado
         /// </summary>
-        public static bool ValidateCallbackToken(string callbackPayload, string expectedToken)
+        public static bool ValidateCallbackToken(string callbackPayload, string callbackToken, string expectedToken)
         {
-            // Si se espera token, el payload no debe estar vacío
+            // Si se espera token, el payload no debe estar vacío y el token recibido debe ser el esperado
             if (!string.IsNullOrWhiteSpace(expectedToken))
             {
-                return !string.IsNullOrWhiteSpace(callbackPayload);
+                return !string.IsNullOrWhiteSpace(callbackPayload) && callbackToken == expectedToken;
             }
 
             // Sin token, el payload debe ser JSON válido
