@@ -194,7 +194,7 @@ namespace PosTbkCs
                         Console.WriteLine("Out (Hex): " + Utils.ToHexString(pooling));
                         Console.WriteLine("Out (ASCII): " + pooling);
                         Write(pooling);
-                        await BaseStream.ReadAsync(ackByte, 0, 1);
+                        await Task.Run(() => BaseStream.Read(ackByte, 0, 1)); // Read respeta ReadTimeout; ReadAsync no
                         result = Utils.CheckACK(ackByte[0]);
                         if (IsOpen) Close();
                     }
