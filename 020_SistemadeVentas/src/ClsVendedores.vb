@@ -269,7 +269,7 @@ Public Class ClsVendedores
     Function PermisoSuper(ByVal ingreso As String) As Boolean
         Dim sqlstr As String
         PermisoSuper = False
-        sqlstr = "  IF (SELECT HASHBYTES('SHA1', " & LiteralSQL(ingreso) & ")) = (SELECT  keysupervisor FROM VENVENDEDORES WHERE codven=" & LiteralSQL(codigo) & ")"
+        sqlstr = "  IF (SELECT HASHBYTES('SHA1', @ingreso)) = (SELECT  keysupervisor FROM VENVENDEDORES WHERE codven=@codigo)"
         sqlstr = sqlstr & " BEGIN"
         sqlstr = sqlstr & " SELECT 'TRUE';"
         sqlstr = sqlstr & " END "
@@ -277,15 +277,19 @@ Public Class ClsVendedores
         sqlstr = sqlstr & " BEGIN "
         sqlstr = sqlstr & " SELECT 'FALSE';"
         sqlstr = sqlstr & " END"
-        Dim dr As SqlDataReader = _bd.obtenerDatos(sqlstr, 180)
-        If dr.Read Then
-            If dr(0).ToString = "TRUE" Then
+        ' The key goes as varchar, as the literal did: HASHBYTES hashes its bytes, and the stored keys are
+        ' hashes of the single-byte text.
+        Dim parametros As New List(Of SqlParameter) From {
+            New SqlParameter("@ingreso", SqlDbType.VarChar) With {.Value = ingreso},
+            New SqlParameter("@codigo", codigo)}
+        Dim valor As Object = _bd.obtenerValor(sqlstr, parametros, CommandType.Text)
+        If valor IsNot Nothing Then
+            If valor.ToString = "TRUE" Then
                 PermisoSuper = True
             End If
         Else
             _isondatabase = False
         End If
-        dr.Close()
         _bd.CerrarBD()
     End Function
 
