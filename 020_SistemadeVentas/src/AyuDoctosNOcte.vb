@@ -146,7 +146,8 @@ Public Class AyuDoctosNOcte
     End Sub
 
     ''' <summary>
-    ''' Reloads the list, hides the search box and gives focus back to the grid.
+    ''' Reloads the list, keeps the rows whose searched column holds the search text, hides the search
+    ''' box and gives focus back to the grid.
     ''' </summary>
     Sub FILTRAR()
 
@@ -184,6 +185,9 @@ Public Class AyuDoctosNOcte
             DataSet = New DataSet()
 
             adaptador.Fill(DataSet)
+            ' The procedure takes no search text, so its rows are filtered here on the column the search began in.
+            If Trim(txtBuscar.Text) <> "" Then DataSet.Tables(0).DefaultView.RowFilter = String.Format("Convert([{0}], 'System.String') LIKE '%{1}%'",
+                DataSet.Tables(0).Columns(CInt(colum)).ColumnName, Replace(Trim(txtBuscar.Text), "'", "''"))
 
             dgvAyuda.DataSource = DataSet.Tables(0)
             FormatGrid()

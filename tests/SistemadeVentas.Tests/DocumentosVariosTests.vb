@@ -39,6 +39,25 @@ Public Class DocumentosVariosTests
     End Sub
 
     <Fact>
+    Public Sub DoctosPendientes_BuscarUnNumero_SoloSuDocumento()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' Two pending documents as the look-up's procedure lists them.
+            bd.Ejecutar("CREATE PROCEDURE sp_venEncabezado_nocte @grupodoc int, @codigodoc int AS SELECT 501 AS numinv, GETDATE() AS fecdoc, 1 AS codbod, 2 AS boddes, 'TRASPASO' AS glosa UNION ALL SELECT 502, GETDATE(), 1, 2, 'AJUSTE'")
+            bd.Variable("grupodoc") = "50" : bd.Variable("codigodoc") = "1"
+            Dim frm = bd.Formulario("AyuDoctosNOcte")
+            frm.Show()
+            Dim grilla As Windows.Forms.DataGridView = DocumentosTests.Campo(frm, "dgvAyuda")
+            Assert.Equal(2, grilla.Rows.Count)
+            ' "5" typed on the number column opens the search with it; "502" then Enter.
+            grilla.CurrentCell = grilla.Rows(0).Cells("numinv")
+            frm.GetType().GetMethod("dgvAyuda_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.KeyPressEventArgs("5"c)})
+            DocumentosTests.Campo(frm, "txtBuscar").Text = "502"
+            frm.GetType().GetMethod("txtBuscar_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.KeyPressEventArgs(ChrW(Windows.Forms.Keys.Enter))})
+            Assert.Equal({"502"}, grilla.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Select(Function(f) f.Cells("numinv").Value.ToString()).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FacturarGuias_SinGuiaElegida_NoGraba()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmFacturarGuiasDespacho")
