@@ -142,7 +142,8 @@ Public Class AyuNotasCredito
         nc.nc_tipdoc = 61
         nc.nc_numdoc = folio
 
-        If Not nc.Leer() Then
+        ' A note of another client is not found for this one.
+        If Not nc.Leer() OrElse nc.nc_rut <> RutCliente Then
             Alerta_Msgbox("Nota de Crédito no encontrada.", "Alerta")
             Return False
         End If

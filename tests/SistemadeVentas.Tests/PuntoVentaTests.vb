@@ -477,6 +477,26 @@ Public Class PuntoVentaTests
         Return condicion()
     End Function
 
+    <Fact>
+    Public Sub NotaCredito_FolioDeOtroCliente_NoSeleccionadaYLaDelClienteSi()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' Credit note 7001 of DISTRIBUIDORA SUR and 7002 of FERRETERIA LOS ANDES; the procedure lists a client's own.
+            bd.Ejecutar("INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, fecdoc, rutcte, total) VALUES (10, 3, 61, 7001, GETDATE(), 96555444, 11900)")
+            bd.Ejecutar("INSERT INTO venEncabezado (grudoc, coddoc, codsii, numinv, fecdoc, rutcte, total) VALUES (10, 3, 61, 7002, GETDATE(), 77111222, 5950)")
+            bd.Ejecutar("CREATE PROCEDURE sp_pvtBuscarNCDisponibles @rut int AS SELECT numinv, fecdoc, total FROM venEncabezado WHERE codsii = 61 AND rutcte = @rut")
+            Dim frm = bd.Formulario("AyuNotasCredito")
+            frm.RutCliente = 77111222L
+            frm.Show()
+            For Each folio In {7001, 7002}
+                ' The folio typed in the filter box, then Enter.
+                DocumentosTests.Campo(frm, "txtFolioFiltro").Value = folio
+                frm.GetType().GetMethod("txtFolioFiltro_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.Enter)})
+                Assert.Equal(folio = 7002, CBool(frm.NCSeleccionada))
+            Next
+            Assert.Equal(7002L, CLng(frm.NCNumDoc))
+        End Using
+    End Sub
+
     ''' <summary>A code typed or read by the scanner into the cash desk's code box, then Enter.</summary>
     Private Shared Sub Leer(ByVal frm As Object, ByVal codigo As String)
         DocumentosTests.Campo(frm, "TxtCodigo").Text = codigo
