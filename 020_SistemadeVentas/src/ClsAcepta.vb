@@ -32,8 +32,8 @@ Public Class ClsAcepta
     ''' </summary>
     Public PDGVReferencias As DataGridView
     ''' <summary>
-    ''' This class never creates this list. The caller must assign it before ArchivoFACTURA runs, or
-    ''' the line in the Catch that adds the message throws itself.
+    ''' This class never creates this list. The caller must assign it before ArchivoFACTURA or
+    ''' ArchivoExportacion runs, or the line in the Catch that adds the message throws itself.
     ''' </summary>
     Public errordte As List(Of String)
     Public hideerror As Boolean = False
@@ -1200,6 +1200,7 @@ Public Class ClsAcepta
             mensaje_ex = ex.StackTrace
 
             ok = False
+            ArchivoFACTURA = False
 
             errordte.Add(ex.Message)
         Finally
@@ -3106,6 +3107,8 @@ Public Class ClsAcepta
             mensaje_ex = ex.StackTrace
 
             ok = False
+
+            errordte.Add(ex.Message)
         Finally
             If (Not writer Is Nothing) Then
                 writer.Close()

@@ -38,6 +38,18 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub Acepta_FacturaSinSusFechas_ArchivoFallidoDevuelveFalse()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim escritor = bd.Formulario("ClsAcepta")
+            escritor.errordte = New List(Of String)
+            ' An invoice's data without its issue and due dates: the file cannot be written whole.
+            bd.Variable("dic_documento") = New Dictionary(Of String, String) From {{"GruDoc", "10"}, {"CodDoc", "1"}, {"CodPag", "1"}}
+            Assert.False(CBool(escritor.ArchivoFACTURA(False, IO.Path.Combine(Datos(bd), "E77111222T33F1.txt"))))
+            Assert.Single(escritor.errordte)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Offline_FacturaFirmadaSinEnviar_SuArchivoEnLosPendientesDeElraRa()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' As config.ini [DTE_PELDAREX] OFFLINE=1 and ElraRa's folder and key (DTE_OFFLINE_CARPETA, DTE_OFFLINE_CLAVE) give it.
