@@ -679,8 +679,9 @@ Public Class ClsAceptaHotel
             swArchivo.WriteLine("~")
 
             Dim NomVen As String
-            ' NomVen falls back to "INDEFINIDO" when no collector is found.
-            If unCobrador.Leer(unCobrador.codcob) Then
+            ' The client's collector, as in ClsAcepta. NomVen falls back to "INDEFINIDO" when no collector is found.
+            unCobrador.codcob = unCliente.cobrador
+            If unCobrador.Leer() Then
                 NomVen = unCobrador.nomcob
             Else
                 NomVen = "INDEFINIDO"
