@@ -101,14 +101,12 @@ Public Class ClsChilePymesService
                     If respuesta.IsSuccessStatusCode Then
                         Dim cuerpo As String = Await respuesta.Content.ReadAsStringAsync().ConfigureAwait(False)
                         resultado = Interpretar(cuerpo)
+                        ' Only a successful answer is cached. A non-success status, failures and
+                        ' cancellations are not cached and are retried on the next call.
+                        cache.TryAdd(rut, resultado)
                     End If
                 End Using
             End Using
-
-            ' Reached only if no exception was thrown, so a non-success status also caches an
-            ' empty result for this ID. Failures and cancellations are not cached and are retried
-            ' on the next call.
-            cache.TryAdd(rut, resultado)
         Catch ex As OperationCanceledException
         Catch ex As Exception
             ' HttpClient timeouts arrive as OperationCanceledException and end in the catch above
