@@ -98,10 +98,9 @@ Public Class FrmExportar
                 z = 1
                 For Each oColumn As DataGridViewColumn In arrColumnHeaders
                     If oColumn.Visible Then
-                        ' Empty cells are set to "" in the grid itself, not only in the output.
-                        If IsDBNull(dGV.Rows(j).Cells(oColumn.Index).Value) Then dGV.Rows(j).Cells(oColumn.Index).Value = ""
-                        If IsNothing(dGV.Rows(j).Cells(oColumn.Index).Value) Then dGV.Rows(j).Cells(oColumn.Index).Value = ""
-                        Dim colValue As String = dGV.Rows(j).Cells(oColumn.Index).Value
+                        ' Empty cells are written as "", and the grid keeps its own value.
+                        Dim colValue As String = ""
+                        If Not IsDBNull(dGV.Rows(j).Cells(oColumn.Index).Value) AndAlso Not IsNothing(dGV.Rows(j).Cells(oColumn.Index).Value) Then colValue = dGV.Rows(j).Cells(oColumn.Index).Value
                         ' Values are not quoted, so ";" becomes "&" to keep the same column count
                         ' on every line.
                         colValue = colValue.ToString.Replace(";", "&")

@@ -176,6 +176,30 @@ Public Class ClientesTests
     End Sub
 
     <Fact>
+    Public Sub ElListadoDeClientes_SeExportaConSuCreditoVacioYLaGrillaLoConserva()
+        Dim archivo = IO.Path.GetTempFileName()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(
+                Sub()
+                    Using avisos As New Dialogos()
+                        ' Listado Clientes: the demo clients have no maximum credit (NULL in a decimal column).
+                        Dim frm = Abrir(bd)
+                        Llamar(frm, "Genera_Grid_Extendido", 0)
+                        Dim grilla = Control(frm, "dgvdetalle")
+                        Dim exportar = bd.Formulario("FrmExportar")
+                        Control(exportar, "SaveFileDialog1").FileName = archivo
+                        Llamar(exportar, "ToCsV", grilla, archivo)
+                        Assert.IsType(Of DBNull)(grilla.Rows(0).Cells("credito_maximo").Value)
+                    End Using
+                End Sub)
+        End Using
+        Dim lineas = IO.File.ReadAllLines(archivo)
+        IO.File.Delete(archivo)
+        Assert.Equal(6, lineas.Count(Function(l) l.Trim(";"c) <> ""))
+        Assert.Contains(lineas, Function(l) l.StartsWith("77111222;6;C001;FERRETERIA LOS ANDES LTDA;") AndAlso l.EndsWith(";;0"))
+    End Sub
+
+    <Fact>
     Public Sub LaAyudaDeClientes_FormateaSusColumnasPorNombreSinAviso()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim ayuda = bd.Formulario("ayuClientes")
