@@ -507,7 +507,6 @@ Partial Public Class FrmMenuPrincipal
     End Sub
 
     Public Function GridAExcel(ByVal migrid As System.Windows.Forms.DataGridView) As Boolean
-        migrid = dgvexcel
         ' Code 1 is reported before writing starts so the labels show that the file is being
         ' generated.
         bw.ReportProgress(1)
