@@ -196,7 +196,7 @@ Partial Public Class FrmMenuPrincipal
             End If
 
             If Not IsDBNull(DgvListadoArt.CurrentRow.Cells("codbus").Value) Then
-                Dim ingresoBoleta As New FrmMaestroArticulos
+                Dim maestroArticulos As New FrmMaestroArticulos
                 Dim art = New Articulos(StrCon)
                 art.codbus = DgvListadoArt.CurrentRow.Cells("codbus").Value.ToString
                 If art.Leer(False) Then
@@ -204,13 +204,13 @@ Partial Public Class FrmMenuPrincipal
                     codigofam = art.codfam
                     codigosub = art.codsub
                     codigobus = DgvListadoArt.CurrentRow.Cells("codbus").Value.ToString
-                    ingresoBoleta.Show()
-                    ingresoBoleta.TxtCodSub.Text = art.codsub
-                    ingresoBoleta.TxtCodFam.Text = art.codfam
-                    ingresoBoleta.TxtCodArt.Text = art.codart
-                    ingresoBoleta.ConsultaFam()
-                    ingresoBoleta.ConsultaSub()
-                    ingresoBoleta.Consulta("", False)
+                    maestroArticulos.Show()
+                    maestroArticulos.TxtCodSub.Text = art.codsub
+                    maestroArticulos.TxtCodFam.Text = art.codfam
+                    maestroArticulos.TxtCodArt.Text = art.codart
+                    maestroArticulos.ConsultaFam()
+                    maestroArticulos.ConsultaSub()
+                    maestroArticulos.Consulta("", False)
                 Else
                     MsgBox("Estimado usuario ha ocurrido un error para mostrar el articulo. Por favor, ingrese desde el maestro Articulos.")
                 End If
