@@ -97,6 +97,7 @@ Partial Public Class FrmMenuPrincipal
 
 
     Private Sub DgvListaContratos_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DgvListaContratos.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         If IsNumeric(DgvListaContratos.CurrentRow.Cells("numdoc").Value) = True Then
             Dim numeroCont As Long = DgvListaContratos.CurrentRow.Cells("numdoc").Value
             For Each f As Form In My.Application.OpenForms

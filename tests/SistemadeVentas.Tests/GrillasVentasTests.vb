@@ -112,4 +112,23 @@ Public Class GrillasVentasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ContratosFacturados_DobleClicEnElEncabezadoDelFolio_NoAbreNada()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(Sub()
+                Dim menu = bd.Formulario("FrmMenuPrincipal")
+                Dim campos = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+                ' The invoiced contracts (tipo 4), the current cell on contract 2's invoice folio; a
+                ' double click on the folio column's header (row -1) is on no row.
+                Dim filtro As New Collections.Generic.Dictionary(Of String, String)
+                filtro("tipo") = 4 : filtro("FecIni") = DateSerial(1900, 1, 1) : filtro("FecFin") = DateSerial(9999, 12, 31)
+                Dim grilla = menu.GetType().GetProperty("DgvListaContratos", campos).GetValue(menu)
+                grilla.DataSource = bd.Nuevo("ClsContrato").Lista_Contratos(filtro, "").Tables(0)
+                grilla.CurrentCell = grilla.Rows(0).Cells("numinv")
+                menu.GetType().GetMethod("DgvListaContratos_CellDoubleClick", campos).Invoke(menu, {grilla, New Windows.Forms.DataGridViewCellEventArgs(grilla.Columns("numinv").Index, -1)})
+                Assert.Empty(Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(f) f.Name = "FrmIngresoContrato" OrElse f.Name = "FrmDocumentos"))
+            End Sub)
+        End Using
+    End Sub
+
 End Class
