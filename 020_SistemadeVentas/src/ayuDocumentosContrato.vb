@@ -13,7 +13,7 @@ Public Class ayuDocumentosContrato
     Inherits DevComponents.DotNetBar.Office2007Form
     ''' <summary>
     ''' Holds the column index of the last key typed in the grid. FILTRAR reads it to decide which
-    ''' cell to select after reloading.
+    ''' column the search text filters and which cell to select after reloading.
     ''' </summary>
     Dim colum As String
     Dim nivel As Integer = 0
@@ -172,6 +172,8 @@ Public Class ayuDocumentosContrato
             dataAdapter = New SqlClient.SqlDataAdapter(ssql, sqlcon)
             dataSet = New DataSet
             dataAdapter.Fill(dataSet)
+            ' The search text keeps the rows whose value in the column typed over contains it.
+            If txtBuscar.Text.Trim <> "" Then dataSet.Tables(0).DefaultView.RowFilter = "CONVERT([" & dataSet.Tables(0).Columns(CInt(colum)).ColumnName & "], 'System.String') LIKE '%" & txtBuscar.Text.Trim.Replace("'", "''") & "%'"
 
             ' Only the first result set of the procedure is shown.
             dgvAyuda.DataSource = dataSet.Tables(0)

@@ -56,6 +56,27 @@ Public Class ContratosTests
     End Sub
 
     <Fact>
+    Public Sub BuscarContrato_ElNumeroTecleadoFiltraLaLista()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' A user whose sales profile has a numeric code, as the lookup reads it (Integer).
+            bd.Ejecutar("UPDATE PRIXUS.dbo.Usuarios SET perfilVen = '0' WHERE login = 'DEMO'")
+            Dim ayuda As Form = bd.Formulario("ayuDocumentosContrato")
+            ayuda.Tag = "CONTRATOS"
+            ayuda.Show()
+            Dim grilla As DataGridView = Control(ayuda, "dgvAyuda")
+            Assert.Equal(2, grilla.Rows.Count)
+            ' "2" typed over the number column and searched with Enter: only contract 2 is left.
+            grilla.CurrentCell = grilla.Rows(0).Cells("numdoc")
+            Dim metodo = Function(nombre As String) ayuda.GetType().GetMethod(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            metodo("dgvAyuda_KeyPress").Invoke(ayuda, {grilla, New KeyPressEventArgs("2"c)})
+            metodo("txtBuscar_KeyPress").Invoke(ayuda, {Nothing, New KeyPressEventArgs(ChrW(13))})
+            Assert.Equal(1, grilla.Rows.Count)
+            Assert.Equal("2", grilla.Rows(0).Cells("numdoc").Value.ToString())
+            Assert.Empty(avisos.Textos)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ContratoSinCliente_RechazadoSinGrabar()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim f As Form = bd.Formulario("FrmIngresoContrato")
