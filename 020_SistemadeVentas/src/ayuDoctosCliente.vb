@@ -187,7 +187,7 @@ Public Class ayuDoctosCliente
                     Case 0
                         sql = "exec sp_cotNotaPedido_Sel_All @codigodoc, @buscar, @codigocte, 0, 0, '', 0"
                     Case 2
-
+                        sql = "exec sp_cotNotaPedido_Sel_All @codigodoc, 0, @buscar, 0, 0, '', 0"
                     Case 4
                         sql = "exec sp_cotNotaPedido_Sel_All 2, 0,@codigocte,@buscar, 0, '', 0"
                     Case 5

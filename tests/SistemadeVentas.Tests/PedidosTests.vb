@@ -145,6 +145,31 @@ Public Class PedidosTests
     End Sub
 
     <Fact>
+    Public Sub NotaPedido_DesdeCotizacion_LaBusquedaPorRutListaLasDelRut()
+        Using bd As New BaseDemo()
+            Dim f = Abrir(bd, "FrmNotaPedido")
+            Control(f, "TxtRut").Text = "12345678"
+            ' Searched by Rut (the third column) in ayuDoctosCliente: the client's pending quote 101, and no error box
+            Dim halladas As Integer = -1
+            Dim avisos As String = Nothing
+            Responder("ayuDoctosCliente", Sub(d)
+                                              Dim dgv As DataGridView = Control(d, "dgvAyuda")
+                                              Dim metodo = Function(nombre As String) d.GetType().GetMethod(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                              dgv.CurrentCell = dgv.Rows(0).Cells(2)
+                                              metodo("dgvAyuda_KeyPress").Invoke(d, {dgv, New KeyPressEventArgs("1"c)})
+                                              Control(d, "txtBuscar").Text = "12345678"
+                                              avisos = EstacionamientoTests.Contestando(Sub() metodo("txtBuscar_KeyPress").Invoke(d, {Nothing, New KeyPressEventArgs(ChrW(13))}))
+                                              halladas = dgv.Rows.Count
+                                              d.Close()
+                                          End Sub)
+            CType(Control(f, "BtnCotizacion"), Button).PerformClick()
+            Assert.Equal("", avisos)
+            Assert.Equal(1, halladas)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NotaPedido_TotalesConDescuentoDeLineaExentoEImpuestoAdicional()
         Using bd As New BaseDemo()
             Dim f = Abrir(bd, "FrmNotaPedido")
