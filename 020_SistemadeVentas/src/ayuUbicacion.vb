@@ -137,6 +137,11 @@ Public Class ayuUbicacion
                         sql = " SELECT [codigo],[descripcion] FROM [dbo].[invUbicaciones] "
                         sql &= "WHERE descripcion LIKE '%' + @buscar + '%'"
 
+                    Case 2
+                        ' Bodega matches the text the load query shows, code dash name.
+                        sql = " SELECT U.[codigo], U.[descripcion] FROM [dbo].[invUbicaciones] U JOIN invBodega B ON B.codbod = U.codbod "
+                        sql &= "WHERE CONVERT(VARCHAR(50), B.codbod) + '-' + B.nombod LIKE '%' + @buscar + '%'"
+
                 End Select
 
             End If

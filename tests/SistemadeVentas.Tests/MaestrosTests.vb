@@ -272,6 +272,24 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Ubicaciones_AyudaBuscaPorBodega()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            bd.Ejecutar("INSERT INTO InvBodega (codbod, nombod, tipo, codSuc) VALUES (2, 'BODEGA NORTE', 1, 1)")
+            bd.Ejecutar("UPDATE invUbicaciones SET codbod = 2 WHERE codigo = 'B-02'")
+            Dim ayuda = Abrir(bd, "ayuUbicacion")
+            Dim grilla = CType(ayuda.Controls.Find("dgvAyuda", True)(0), DataGridView)
+            Dim metodo = Function(nombre As String) ayuda.GetType().GetMethod(nombre, BindingFlags.NonPublic Or BindingFlags.Instance)
+            ' NORTE typed over the Bodega column (the third) and searched with Enter: only the location kept there.
+            grilla.CurrentCell = grilla.Rows(0).Cells("bodega")
+            metodo("dgvAyuda_KeyPress").Invoke(ayuda, {grilla, New KeyPressEventArgs("N"c)})
+            ayuda.Controls.Find("txtBuscar", True)(0).Text = "NORTE"
+            metodo("txtBuscar_KeyPress").Invoke(ayuda, {Nothing, New KeyPressEventArgs(ChrW(13))})
+            Assert.Empty(avisos.Textos)
+            Assert.Equal({"B-02"}, grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("codigo").Value)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Monedas_AyudaSinResultados_EscapeLaCierraSinElegir()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             bd.Variable("codigomon") = ""
