@@ -13,9 +13,10 @@ Public Class FrmProxyConfig
         ' port included.
         strSQL = "SELECT [proxy_activado],[proxy_ip],[proxy_puerto],[proxy_user],[proxy_pass] "
         strSQL = strSQL + " FROM([Prixus].[dbo].[Parametros])"
-        Dim cn As SqlConnection
+        Dim cn As New SqlConnection(StrCon)
         Dim cmd As SqlCommand = New SqlCommand(strSQL, cn)
         Dim reader As SqlDataReader
+        cn.Open()
         reader = cmd.ExecuteReader()
 
         Dim ret_ip As String
@@ -42,6 +43,7 @@ Public Class FrmProxyConfig
 
 
         End If
+        cn.Close()
 
     End Sub
 End Class

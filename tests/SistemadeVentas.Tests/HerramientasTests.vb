@@ -28,6 +28,19 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub ConfiguracionProxy_SeAbreLeyendoLosParametros()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("ALTER TABLE PELDAREX.dbo.Parametros ADD proxy_activado varchar(10) NULL, proxy_ip varchar(50) NULL, proxy_puerto varchar(10) NULL, proxy_user varchar(50) NULL, proxy_pass varchar(50) NULL")
+            bd.Ejecutar("UPDATE PELDAREX.dbo.Parametros SET proxy_activado = '1', proxy_ip = '10.0.0.1', proxy_puerto = '3128'")
+            Dim frm As Windows.Forms.Form = bd.Formulario("FrmProxyConfig")
+            frm.Show()
+            Assert.False(frm.IsDisposed)
+            Assert.True(frm.Visible)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Parametros_LoGrabadoEsLoQueLeeElProximoInicio()
         Using bd As New BaseDemo()
             Dim frm = bd.Formulario("FrmParametros")
