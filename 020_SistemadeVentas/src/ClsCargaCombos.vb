@@ -37,15 +37,15 @@ Public Class ClsCargaCombos
     Public Function Vendedores(ByVal cmb As ComboBox) As Boolean
         Try
             Dim strSQL As String
-            strSQL = " SELECT     tipoAnalisis, codigoAnalisis, descripcion, ctacontable"
-            strSQL += " FROM conAnalisis"
+            strSQL = " SELECT     codven, nomven"
+            strSQL += " FROM venVendedores"
             _bd.SetSentencia(strSQL)
             Dim ds As DataSet = _bd.ObtenerDataset()
             If ds.Tables.Count >= 1 Then
                 With cmb
                     .DataSource = ds.Tables(0)
-                    .DisplayMember = "descripcion"
-                    .ValueMember = "codigoAnalisis"
+                    .DisplayMember = "nomven"
+                    .ValueMember = "codven"
                 End With
             End If
             Return True

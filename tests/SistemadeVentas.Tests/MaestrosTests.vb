@@ -352,4 +352,15 @@ Public Class MaestrosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Vendedores_ElComboDeVendedoresListaLosVendedores()
+        Using bd As New BaseDemo()
+            Dim cmb As New ComboBox()
+            Assert.True(bd.Formulario("ClsCargaCombos").Vendedores(cmb))
+            Dim tabla = CType(cmb.DataSource, Data.DataTable)
+            Assert.Contains("PEDRO SOTO", tabla.Rows.Cast(Of Data.DataRow)().Select(Function(r) CStr(r(cmb.DisplayMember))))
+            Assert.Equal("2", CStr(tabla.Select("nomven = 'PEDRO SOTO'")(0)(cmb.ValueMember)))
+        End Using
+    End Sub
+
 End Class
