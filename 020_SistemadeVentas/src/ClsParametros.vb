@@ -86,8 +86,8 @@ Public Class ClsParametro
     Public Function Grabar() As Boolean
         Try
             Dim strSQLUpdate As String
-            ' There is no WHERE clause, so every row of Parametros is set to these values.
-            strSQLUpdate = " UPDATE Parametros "
+            ' There is no WHERE clause, so every row of cobParametros is set to these values.
+            strSQLUpdate = " UPDATE cobParametros "
             ' fechaincorp is saved as quoted text in whatever format the string holds. Nothing
             ' here parses or checks it as a date.
             strSQLUpdate = strSQLUpdate & " SET fechaincorp = '" & Replace(_fechaincorp, "'", "''") & "'"

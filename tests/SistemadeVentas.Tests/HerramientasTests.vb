@@ -59,6 +59,24 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub ParametrosDeCuentas_LoGrabadoEsLoQueLeeLaProximaLectura()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("CREATE TABLE cobParametros (fechaincorp varchar(10), codconciliacion int, ctaexcedentes int, ctacliente int, corredeposito int, contaAuto int, cenxdetalle varchar(1), permitirDecimales bit)")
+            bd.Ejecutar("INSERT INTO cobParametros VALUES ('01/01/2020', 1, 1101, 1102, 0, 0, 'N', 0)")
+            bd.Variable("StrCon") = bd.StrCon
+            Dim par = bd.Nuevo("ClsParametro")
+            Assert.True(par.Leer())
+            par.fechaincorp = "01/03/2026"
+            par.ctacliente = 1105
+            EstacionamientoTests.Contestando(Sub() par.Grabar())
+            Dim otro = bd.Nuevo("ClsParametro")
+            Assert.True(otro.Leer())
+            Assert.Equal("01/03/2026", otro.fechaincorp)
+            Assert.Equal(1105, otro.ctacliente)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Parametros_CorreoGrabadoCifradoSeLeeAlAbrirDeNuevo()
         Using bd As New BaseDemo()
             Dim frm = bd.Formulario("FrmParametros")
