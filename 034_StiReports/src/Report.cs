@@ -147,9 +147,9 @@ namespace StiReports
 		}
 
 		/// <summary>
-		/// Text379_Sum2 is fed here, while Text379_Sum1 and _Sum3 are fed in
-		/// GroupHeaderBand15__Rendering. The three parts of that box therefore take rows from
-		/// different band events.
+		/// Text379_Sum2 is fed here too, but GroupHeaderBand15__Rendering feeds all three parts of
+		/// that box, and Text379 restarts with each GroupHeaderBand15 group, so only that band's rows
+		/// reach it.
 		/// </summary>
 		public void GroupHeaderBand10__Rendering(object sender, EventArgs e)
 		{
@@ -242,8 +242,8 @@ namespace StiReports
 		}
 
 		/// <summary>
-		/// Text379 has only _Sum1 and _Sum3 here. Its _Sum2 is filled in
-		/// GroupHeaderBand10__Rendering.
+		/// Text379's three parts are all fed here, so its cost part takes the same rows as its sale
+		/// part.
 		/// </summary>
 		public void GroupHeaderBand15__Rendering(object sender, EventArgs e)
 		{
@@ -258,6 +258,7 @@ namespace StiReports
 			this.Text378_Sum2.CalcItem(this.sp_venMargenVentas.totalcosto);
 			this.Text378_Sum3.CalcItem(this.sp_venMargenVentas.precioventa);
 			this.Text379_Sum1.CalcItem(this.sp_venMargenVentas.precioventa);
+			this.Text379_Sum2.CalcItem(this.sp_venMargenVentas.totalcosto);
 			this.Text379_Sum3.CalcItem(this.sp_venMargenVentas.totalcosto);
 		}
 
