@@ -76,7 +76,7 @@ CREATE TABLE Usuarios (
     perfilPostventa int NOT NULL DEFAULT 0
 )
 GO
-INSERT INTO Usuarios (login, nombre, rutCliente, ADMIN, superADM, perfilVen) VALUES ('DEMO', 'Usuario Demo', 76123456, 1, 0, 'ADMIN')
+INSERT INTO Usuarios (login, nombre, rutCliente, ADMIN, superADM, perfilVen) VALUES ('DEMO', 'Usuario Demo', 76123456, 1, 0, '1')
 GO
 -- Session of a user on a PC (contrato = Empresas.id_contrato): the program closes when its row
 -- is gone or names another host.

@@ -226,7 +226,7 @@ CREATE TABLE venPermisos (
     PRIMARY KEY (CodPerfil, CodModulo)
 )
 GO
-INSERT INTO venPerfiles (Codigo, Nombre) VALUES ('ADMIN', 'ADMINISTRADOR')
+INSERT INTO venPerfiles (Codigo, Nombre, maestro) VALUES ('1', 'ADMINISTRADOR', 1)
 GO
 INSERT INTO venModulos (CodModulo, Nombre) VALUES
     ('NODO001', 'NODO001'),
@@ -429,7 +429,7 @@ GO
 -- The administrator profile may use every option. NODO138 (exports refused) and NODO171 (own
 -- sales only) are restrictions, so they stay off.
 INSERT INTO venPermisos (CodPerfil, CodModulo, Lectura, Graba, Elimina)
-SELECT 'ADMIN', CodModulo, 'S', 'S', 'S' FROM venModulos WHERE CodModulo NOT IN ('NODO138', 'NODO171')
+SELECT '1', CodModulo, 'S', 'S', 'S' FROM venModulos WHERE CodModulo NOT IN ('NODO138', 'NODO171')
 GO
 -- The flags of a login's profile (Prixus.dbo.Usuarios.perfilVen), one column per option after
 -- five columns about the user: ClsIngModulos.Leer reads option n at ordinal n + 4.

@@ -187,7 +187,8 @@ Public Class ayuDoctosCliente
                     Case 0
                         sql = "exec sp_cotNotaPedido_Sel_All @codigodoc, @buscar, @codigocte, 0, 0, '', 0"
                     Case 2
-                        sql = "exec sp_cotNotaPedido_Sel_All @codigodoc, 0, @buscar, 0, 0, '', 0"
+                        ' The list holds the order's client only: another Rut lists nothing.
+                        sql = "DECLARE @rut int = CASE WHEN @buscar = @codigocte THEN @codigocte ELSE -1 END; exec sp_cotNotaPedido_Sel_All @codigodoc, 0, @rut, 0, 0, '', 0"
                     Case 4
                         sql = "exec sp_cotNotaPedido_Sel_All 2, 0,@codigocte,@buscar, 0, '', 0"
                     Case 5

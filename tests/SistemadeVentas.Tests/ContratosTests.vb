@@ -58,8 +58,6 @@ Public Class ContratosTests
     <Fact>
     Public Sub BuscarContrato_ElNumeroTecleadoFiltraLaLista()
         Using bd As New BaseDemo(), avisos As New Dialogos()
-            ' A user whose sales profile has a numeric code, as the lookup reads it (Integer).
-            bd.Ejecutar("UPDATE PRIXUS.dbo.Usuarios SET perfilVen = '0' WHERE login = 'DEMO'")
             Dim ayuda As Form = bd.Formulario("ayuDocumentosContrato")
             ayuda.Tag = "CONTRATOS"
             ayuda.Show()

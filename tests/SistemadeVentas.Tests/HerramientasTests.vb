@@ -229,7 +229,7 @@ Public Class HerramientasTests
             Dim frm = bd.Formulario("FrmUsuarios")
             frm.Show()
             Control(frm, "TxtNombre").Text = "Sin Login"
-            Control(frm, "CmbPerfil").SelectedValue = "ADMIN"
+            Control(frm, "CmbPerfil").SelectedValue = "1"
             ResponderSi()
             Control(frm, "BtnGrabar").PerformClick()
             frm.Close()
