@@ -5,6 +5,11 @@
 -- database is built (GETDATE()), because the grids open filtered to today.
 USE Prixus_76123456
 GO
+-- Profile 0: Usuarios.Leer_Perfil_Simple and Leer_CRM read the profile by number, and a profile
+-- code that is not a number, or none, is read as 0. nivel 1 = sees every user of the company.
+IF NOT EXISTS (SELECT 1 FROM venPerfiles WHERE Codigo = '0')
+    INSERT INTO venPerfiles (Codigo, Nombre, nivel, maestro) VALUES ('0', 'ADMINISTRADOR', 1, 1)
+GO
 -- Profiles below a profile (users' filter of level 2).
 CREATE TABLE venPerfilesHijos (
     CodigoPer varchar(20) NOT NULL,
