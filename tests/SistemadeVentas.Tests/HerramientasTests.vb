@@ -28,6 +28,19 @@ Public Class HerramientasTests
     End Sub
 
     <Fact>
+    Public Sub ConfiguracionProxy_SeAbreLeyendoLosParametros()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("ALTER TABLE PELDAREX.dbo.Parametros ADD proxy_activado varchar(10) NULL, proxy_ip varchar(50) NULL, proxy_puerto varchar(10) NULL, proxy_user varchar(50) NULL, proxy_pass varchar(50) NULL")
+            bd.Ejecutar("UPDATE PELDAREX.dbo.Parametros SET proxy_activado = '1', proxy_ip = '10.0.0.1', proxy_puerto = '3128'")
+            Dim frm As Windows.Forms.Form = bd.Formulario("FrmProxyConfig")
+            frm.Show()
+            Assert.False(frm.IsDisposed)
+            Assert.True(frm.Visible)
+            frm.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Parametros_LoGrabadoEsLoQueLeeElProximoInicio()
         Using bd As New BaseDemo()
             Dim frm = bd.Formulario("FrmParametros")
@@ -55,6 +68,24 @@ Public Class HerramientasTests
             Dim con = bd.Nuevo("ClsParametrosCon")
             con.Leer()
             Assert.Equal(11, con.Mes)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ParametrosDeCuentas_LoGrabadoEsLoQueLeeLaProximaLectura()
+        Using bd As New BaseDemo()
+            bd.Ejecutar("CREATE TABLE cobParametros (fechaincorp varchar(10), codconciliacion int, ctaexcedentes int, ctacliente int, corredeposito int, contaAuto int, cenxdetalle varchar(1), permitirDecimales bit)")
+            bd.Ejecutar("INSERT INTO cobParametros VALUES ('01/01/2020', 1, 1101, 1102, 0, 0, 'N', 0)")
+            bd.Variable("StrCon") = bd.StrCon
+            Dim par = bd.Nuevo("ClsParametro")
+            Assert.True(par.Leer())
+            par.fechaincorp = "01/03/2026"
+            par.ctacliente = 1105
+            EstacionamientoTests.Contestando(Sub() par.Grabar())
+            Dim otro = bd.Nuevo("ClsParametro")
+            Assert.True(otro.Leer())
+            Assert.Equal("01/03/2026", otro.fechaincorp)
+            Assert.Equal(1105, otro.ctacliente)
         End Using
     End Sub
 
@@ -198,7 +229,7 @@ Public Class HerramientasTests
             Dim frm = bd.Formulario("FrmUsuarios")
             frm.Show()
             Control(frm, "TxtNombre").Text = "Sin Login"
-            Control(frm, "CmbPerfil").SelectedValue = "ADMIN"
+            Control(frm, "CmbPerfil").SelectedValue = "1"
             ResponderSi()
             Control(frm, "BtnGrabar").PerformClick()
             frm.Close()
