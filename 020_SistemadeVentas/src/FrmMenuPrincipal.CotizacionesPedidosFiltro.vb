@@ -336,6 +336,7 @@ Partial Public Class FrmMenuPrincipal
 
             DgvListaCotizaciones.BackgroundColor = Color.White
             DgvListaCotizaciones.DataSource = Nothing
+            DgvListaCotizaciones.Columns.Clear()
             LblInfoCot.Text = "Cargando Datos Espere un Momento ... "
 
             ' Forces the cleared grid and loading text to paint before the blocking query.
@@ -439,6 +440,7 @@ Partial Public Class FrmMenuPrincipal
 
             DgvListaPedidos.BackgroundColor = Color.White
             DgvListaPedidos.DataSource = Nothing
+            DgvListaPedidos.Columns.Clear()
             DgvListaPedidos.Tag = 0
             LblInfoPedidos.Text = "Cargando Datos Espere un Momento ... "
 

@@ -69,6 +69,25 @@ Public Class GrillasVentasTests
     End Sub
 
     <Fact>
+    Public Sub Pedidos_FiltrarDosVeces_UnaColumnaDeImpresion()
+        Using bd As New BaseDemo()
+            GrillasDocumentosTests.EnHiloSta(Sub()
+                Dim menu = bd.Formulario("FrmMenuPrincipal")
+                Dim campos = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+                For Each campo In {"unusuario:Usuarios", "myBD:BD", "unEncabezadoCot:ClsPedido", "ParametrosVen:ParametrosVen"}
+                    menu.GetType().GetField(campo.Split(":"c)(0), campos).SetValue(menu, bd.Nuevo(campo.Split(":"c)(1)))
+                Next
+                ' The user opens the issued orders and filters them again; the rebound grid keeps one print button column.
+                Dim llamar = Sub(metodo As String, args() As Object) menu.GetType().GetMethod(metodo, campos).Invoke(menu, args)
+                llamar("llenaComboDestinosNP", Nothing) : llamar("BtnPedidosEmitidos_ClickEvento", Nothing)
+                llamar("BtnFiltrarPed_Click_1", {Nothing, EventArgs.Empty})
+                Dim grilla As Windows.Forms.DataGridView = menu.GetType().GetProperty("DgvListaPedidos", campos).GetValue(menu)
+                Assert.Equal(1, grilla.Columns.Cast(Of Windows.Forms.DataGridViewColumn)().Count(Function(c) c.Name = "BotonWeb"))
+            End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CotizacionesPuntoVenta_DobleClicAbreLaCotizacion()
         Using bd As New BaseDemo()
             GrillasDocumentosTests.EnHiloSta(Sub()
