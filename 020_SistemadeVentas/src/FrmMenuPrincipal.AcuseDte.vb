@@ -101,7 +101,10 @@ Partial Public Class FrmMenuPrincipal
                                        ' PDF". Any other caption ends it before the next document.
                                        Select Case .btnSaldoDocDescarPdf.Text
                                            Case "Cancelar PDF"
-                                               Dim IdDte As Integer = DataServiceDTE.Deserialize(Of Dte)(moServiceDTE.ObtenerDte(dr.Item("Id").ToString, "fact", infoToken:=MdlVariables.token).Items.FirstOrDefault()).Id
+                                               ' A document the service does not hold is left out, as in the emitted documents' download.
+                                               Dim item = moServiceDTE.ObtenerDte(dr.Item("Id").ToString, "fact", infoToken:=MdlVariables.token).Items.FirstOrDefault()
+                                               If item Is Nothing Then Continue For
+                                               Dim IdDte As Integer = DataServiceDTE.Deserialize(Of Dte)(item).Id
                                                Dim DataDte = moServiceDTE.GenerarPdfDteAsync(IdDte, "fact", infoToken:=MdlVariables.token)
                                                Dim pathEmitido As String = $"{carpetaBackup}/N°{dr.Item("numinv").ToString}-{dr.Item("codsii").ToString}{dr.Item("origen").ToString}.pdf"
                                                ObtenerDocPdf(pathEmitido, DataDte)

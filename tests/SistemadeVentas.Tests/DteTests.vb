@@ -176,7 +176,8 @@ Public Class DteTests
                                        Assert.Equal("PLAZOS", Campo(principal, "cmbCondicionFacturasPagadas").Text)
                                        Dim grilla As New Data.DataTable
                                        grilla.Columns.Add("codsii") : grilla.Columns.Add("numinv") : grilla.Columns.Add("origen")
-                                       grilla.Rows.Add("33", "1004", "") : grilla.Rows.Add("33", "1005", "")
+                                       ' 1003 was never emitted: the service does not hold it, and the download goes on past it.
+                                       grilla.Rows.Add("33", "1004", "") : grilla.Rows.Add("33", "1003", "") : grilla.Rows.Add("33", "1005", "")
                                        Campo(principal, "dgvFacturasPagadas").DataSource = grilla
                                        ' The button reads "Cancelar PDF" while the download runs and again "Descargar PDF" once its message is closed.
                                        Dim boton = Pulsar(principal, "btnSaldoDocDescarPdf")
