@@ -166,7 +166,7 @@ Public Class Analisis
             Borrar = True
 
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
     Function BorrarTipo() As Boolean
         Dim sqlstr As String

@@ -210,6 +210,19 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Analisis_BorradoYGrabadoOtraVez_QuedaGrabado()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim analisis = bd.Nuevo("Analisis")
+            analisis.tipo = "1" : analisis.codana = "3" : analisis.nomana = "WEB"
+            Assert.True(analisis.Grabar())
+            Assert.True(analisis.Borrar())
+            Assert.True(analisis.Grabar())
+            Assert.Equal("WEB", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '3'"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Analisis_TiposYCodigosAltaEdicionBajaYEnUso()
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmAnalisis")
