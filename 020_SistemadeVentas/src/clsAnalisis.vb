@@ -177,7 +177,7 @@ Public Class Analisis
             BorrarTipo = True
 
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
     Function Uso() As String
         Dim sqlstr As String

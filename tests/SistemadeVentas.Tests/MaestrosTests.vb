@@ -219,6 +219,12 @@ Public Class MaestrosTests
             Assert.True(analisis.Borrar())
             Assert.True(analisis.Grabar())
             Assert.Equal("WEB", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '3'"))
+            Dim tipo = bd.Nuevo("Analisis")
+            tipo.tipo = "2" : tipo.nomana = "COMPRAS"
+            Assert.True(tipo.GrabarTipo())
+            Assert.True(tipo.BorrarTipo())
+            Assert.True(tipo.GrabarTipo())
+            Assert.Equal("COMPRAS", DocumentosTests.Valor(bd, "SELECT descripcion FROM conTipoAnalisis WHERE tipoanalisis = '2'"))
         End Using
     End Sub
 
