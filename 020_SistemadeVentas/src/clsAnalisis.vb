@@ -333,7 +333,7 @@ Public Class AnalisisVenta
             Borrar = True
 
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
     Function Uso() As String
         Dim sqlstr As String

@@ -225,6 +225,12 @@ Public Class MaestrosTests
             Assert.True(tipo.BorrarTipo())
             Assert.True(tipo.GrabarTipo())
             Assert.Equal("COMPRAS", DocumentosTests.Valor(bd, "SELECT descripcion FROM conTipoAnalisis WHERE tipoanalisis = '2'"))
+            Dim venta = bd.Nuevo("AnalisisVenta")
+            venta.codana = "4" : venta.nomana = "TIENDA"
+            Assert.True(venta.Grabar())
+            Assert.True(venta.Borrar())
+            Assert.True(venta.Grabar())
+            Assert.Equal("TIENDA", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '4'"))
         End Using
     End Sub
 
