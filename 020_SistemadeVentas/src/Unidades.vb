@@ -189,7 +189,7 @@ Public Class Unidades
             Query += " )"
         End If
 
-        Me._bd.EjecutarSQL(Query, False, True)
+        If Not Me._bd.EjecutarSQL(Query, False, True) Then Return False
         ' After a save the record counts as stored, so calling again updates it.
         Me._isondatabase = True
         Return True

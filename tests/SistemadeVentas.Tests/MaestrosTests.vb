@@ -87,6 +87,18 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Unidades_CodigoGrabadoSinLeerlo_GrabarDevuelveFalse()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim unidad = bd.Nuevo("Unidades")
+            unidad.coduni = "1" : unidad.nomuni = "CAJA"
+            Dim grabada As Boolean = True
+            Assert.Contains("PRIMARY KEY", EstacionamientoTests.Contestando(Sub() grabada = unidad.Grabar()))
+            Assert.False(grabada)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnidadesDeNegocio_AltaEdicionBajaYEnUso()
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmCentroCosto")
