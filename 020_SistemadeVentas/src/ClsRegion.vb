@@ -83,6 +83,9 @@ Public Class ClsRegion
         End Set
     End Property
 
+    ''' <summary>The table the last CargaCombo method filled (regions, cities or districts).</summary>
+    Public Property Tabla As DataTable
+
     Public Function CargaComboRegion() As Boolean
         Dim salida As Boolean = True
         oConexión.BDD_("alremex")
@@ -100,6 +103,7 @@ Public Class ClsRegion
             '-- llena el DataTable
             dataTableData = New DataTable("Region")
             dataAdapter.Fill(dataTableData)
+            Tabla = dataTableData
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             salida = False

@@ -247,6 +247,18 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Regiones_CargaCombo_DejaLaTablaLeida()
+        Using bd As New BaseDemo()
+            bd.Formulario("ClsConexión")
+            Dim region = bd.Nuevo("ClsRegion")
+            bd.Ejecutar("CREATE TABLE Region (Id int, Region varchar(50))")
+            bd.Ejecutar("INSERT INTO Region VALUES (13, 'METROPOLITANA')")
+            Assert.True(region.CargaComboRegion())
+            Assert.Equal("METROPOLITANA", region.Tabla.Rows(0)("Region"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Analisis_TiposYCodigosAltaEdicionBajaYEnUso()
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmAnalisis")
