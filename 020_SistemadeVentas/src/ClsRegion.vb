@@ -134,9 +134,10 @@ Public Class ClsRegion
             '-- llena el DataTable
             dataTableData = New DataTable("Ciudad")
             dataAdapter.Fill(dataTableData)
+            Tabla = dataTableData
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-
+            salida = False
         Finally
             Conn2.Close()
         End Try
@@ -163,6 +164,7 @@ Public Class ClsRegion
             '-- llena el DataTable
             dataTableData = New DataTable("Comuna")
             dataAdapter.Fill(dataTableData)
+            Tabla = dataTableData
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             salida = False

@@ -247,7 +247,7 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
-    Public Sub Regiones_CargaCombo_DejaLaTablaLeida()
+    Public Sub RegionesYCiudades_CargaCombo_DejaLaTablaLeidaYFallaSinTabla()
         Using bd As New BaseDemo()
             bd.Formulario("ClsConexión")
             Dim region = bd.Nuevo("ClsRegion")
@@ -255,6 +255,14 @@ Public Class MaestrosTests
             bd.Ejecutar("INSERT INTO Region VALUES (13, 'METROPOLITANA')")
             Assert.True(region.CargaComboRegion())
             Assert.Equal("METROPOLITANA", region.Tabla.Rows(0)("Region"))
+            Dim cargada As Boolean = True
+            Assert.Contains("Ciudad", EstacionamientoTests.Contestando(Sub() cargada = region.CargaComboCiudad()))
+            Assert.False(cargada)
+            bd.Ejecutar("CREATE TABLE Ciudad (Id int, Id_Region int, Ciudad varchar(50))")
+            bd.Ejecutar("INSERT INTO Ciudad VALUES (1, 13, 'SANTIAGO')")
+            region.Id_Region = "13"
+            Assert.True(region.CargaComboCiudad())
+            Assert.Equal("SANTIAGO", region.Tabla.Rows(0)("Ciudad"))
         End Using
     End Sub
 
