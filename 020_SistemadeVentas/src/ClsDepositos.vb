@@ -309,6 +309,7 @@ Public Class ClsDepositos
         End Try
     End Function
 
+    ''' <summary>Documents of the deposit; -1 when the query fails.</summary>
     Public Function Doctos_Deposito() As Integer
 
         Try
@@ -324,6 +325,7 @@ Public Class ClsDepositos
             End If
             rs.Close()
         Catch ex As Exception
+            Doctos_Deposito = -1
         End Try
     End Function
 

@@ -126,6 +126,17 @@ Public Class DocumentosVariosTests
     End Sub
 
     <Fact>
+    Public Sub Depositos_ConsultaDeDocumentosFallida_DevuelveMenosUno()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim deposito = bd.Nuevo("ClsDepositos")
+            Dim cantidad As Integer = 0
+            EstacionamientoTests.Contestando(Sub() cantidad = deposito.Doctos_Deposito())
+            Assert.Equal(-1, cantidad)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Cancelaciones_PagoDeLaMitad_SaldoBajaYUnPagoMayorLoDejaNegativo()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' As the payments grid opens it on exempt invoice 501 (total 50000, balance 20000).
