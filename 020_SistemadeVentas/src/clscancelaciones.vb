@@ -324,7 +324,7 @@ Public Class Clscancelaciones
             _sql = _sql & ", numerodep = '" & SqlTexto(_numerodep) & "' "
             _sql = _sql & ", fechadep = '" & _fechadep & "' "
             _sql = _sql & ", cdeposito = '" & SqlTexto(_cdeposito) & "' "
-            _sql = _sql & ", depositado = '" & SqlTexto(_cdeposito) & "' "
+            _sql = _sql & ", foliodep = " & SqlNumero("0" & _foliodep)
             _sql = _sql & " where id_anticipo = " & _id_excedente
             actualiza_anticipo = _bd.EjecutarSQL(_sql, False, True)
             _bd.CerrarBD()

@@ -162,6 +162,19 @@ Public Class DocumentosVariosTests
     End Sub
 
     <Fact>
+    Public Sub Cancelaciones_PagoConAnticipoDepositado_GuardaElFolioDelDeposito()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            bd.Ejecutar("CREATE TABLE anticipos (id_anticipo int, bancodep int, numerodep varchar(50), fechadep datetime, cdeposito varchar(1), foliodep int)")
+            bd.Ejecutar("INSERT INTO anticipos (id_anticipo, foliodep) VALUES (5, 0)")
+            Dim pago = bd.Nuevo("Clscancelaciones")
+            pago.id_excedente = 5 : pago.bancodep = 1 : pago.numerodep = "880" : pago.fechadep = Today : pago.cdeposito = "n" : pago.foliodep = "7"
+            EstacionamientoTests.Contestando(Sub() pago.pago_con_anticipo())
+            Assert.Equal("7", DocumentosTests.Valor(bd, "SELECT foliodep FROM anticipos WHERE id_anticipo = 5"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Centralizacion_DelDia_ComprobanteCuadradoYDescentralizarloDesmarca()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' The ribbon opens the default instances, whose dates the marking procedures read.
