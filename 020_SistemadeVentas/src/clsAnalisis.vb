@@ -130,7 +130,7 @@ Public Class Analisis
             sqlstr += "         ," & ValorSql(_ctacontable)
             sqlstr += " )"
         End If
-        _bd.EjecutarSQL(sqlstr, False, True)
+        If Not _bd.EjecutarSQL(sqlstr, False, True) Then Return False
         ' After a save the object counts as stored, so a second call updates the row it just
         ' wrote.
         _isondatabase = True
@@ -150,7 +150,7 @@ Public Class Analisis
             sqlstr += " )"
         End If
         ' After this, further calls update the same type row instead of inserting again.
-        _bd.EjecutarSQL(sqlstr, False, True)
+        If Not _bd.EjecutarSQL(sqlstr, False, True) Then Return False
         _isondatabase = True
         Return True
     End Function
@@ -319,7 +319,7 @@ Public Class AnalisisVenta
             sqlstr += "         ," & ValorSql(_item)
             sqlstr += " )"
         End If
-        _bd.EjecutarSQL(sqlstr, False, True)
+        If Not _bd.EjecutarSQL(sqlstr, False, True) Then Return False
         _isondatabase = True
         Return True
     End Function
