@@ -130,7 +130,7 @@ Public Class Analisis
             sqlstr += "         ," & ValorSql(_ctacontable)
             sqlstr += " )"
         End If
-        _bd.EjecutarSQL(sqlstr, False, True)
+        If Not _bd.EjecutarSQL(sqlstr, False, True) Then Return False
         ' After a save the object counts as stored, so a second call updates the row it just
         ' wrote.
         _isondatabase = True
@@ -150,7 +150,7 @@ Public Class Analisis
             sqlstr += " )"
         End If
         ' After this, further calls update the same type row instead of inserting again.
-        _bd.EjecutarSQL(sqlstr, False, True)
+        If Not _bd.EjecutarSQL(sqlstr, False, True) Then Return False
         _isondatabase = True
         Return True
     End Function
@@ -166,7 +166,7 @@ Public Class Analisis
             Borrar = True
 
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
     Function BorrarTipo() As Boolean
         Dim sqlstr As String
@@ -177,7 +177,7 @@ Public Class Analisis
             BorrarTipo = True
 
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
     Function Uso() As String
         Dim sqlstr As String
@@ -319,7 +319,7 @@ Public Class AnalisisVenta
             sqlstr += "         ," & ValorSql(_item)
             sqlstr += " )"
         End If
-        _bd.EjecutarSQL(sqlstr, False, True)
+        If Not _bd.EjecutarSQL(sqlstr, False, True) Then Return False
         _isondatabase = True
         Return True
     End Function
@@ -333,7 +333,7 @@ Public Class AnalisisVenta
             Borrar = True
 
         End If
-        _isondatabase = True
+        _isondatabase = False
     End Function
     Function Uso() As String
         Dim sqlstr As String

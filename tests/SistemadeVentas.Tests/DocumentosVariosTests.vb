@@ -126,6 +126,17 @@ Public Class DocumentosVariosTests
     End Sub
 
     <Fact>
+    Public Sub Depositos_ConsultaDeDocumentosFallida_DevuelveMenosUno()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim deposito = bd.Nuevo("ClsDepositos")
+            Dim cantidad As Integer = 0
+            EstacionamientoTests.Contestando(Sub() cantidad = deposito.Doctos_Deposito())
+            Assert.Equal(-1, cantidad)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Cancelaciones_PagoDeLaMitad_SaldoBajaYUnPagoMayorLoDejaNegativo()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' As the payments grid opens it on exempt invoice 501 (total 50000, balance 20000).
@@ -147,6 +158,19 @@ Public Class DocumentosVariosTests
             Assert.True(frm.Grabar())
             Assert.Equal("-5000", DocumentosTests.Valor(bd, "SELECT CAST(saldodocumento AS int) FROM venEncabezado WHERE codsii = 34 AND numinv = 501"))
             Assert.Equal("25000|2", DocumentosTests.Valor(bd, "SELECT CAST(CAST(SUM(monto) AS int) AS varchar) + '|' + CAST(COUNT(*) AS varchar) FROM pagodocumentos WHERE ndcto = 501 AND tipondcto = 34 AND rut = 96555444"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cancelaciones_PagoConAnticipoDepositado_GuardaElFolioDelDeposito()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            bd.Ejecutar("CREATE TABLE anticipos (id_anticipo int, bancodep int, numerodep varchar(50), fechadep datetime, cdeposito varchar(1), foliodep int)")
+            bd.Ejecutar("INSERT INTO anticipos (id_anticipo, foliodep) VALUES (5, 0)")
+            Dim pago = bd.Nuevo("Clscancelaciones")
+            pago.id_excedente = 5 : pago.bancodep = 1 : pago.numerodep = "880" : pago.fechadep = Today : pago.cdeposito = "n" : pago.foliodep = "7"
+            EstacionamientoTests.Contestando(Sub() pago.pago_con_anticipo())
+            Assert.Equal("7", DocumentosTests.Valor(bd, "SELECT foliodep FROM anticipos WHERE id_anticipo = 5"))
         End Using
     End Sub
 
