@@ -546,7 +546,9 @@ Public Class ClsAcepta
 
                     dato59 = "" 'Porcentaje de descuento del ítem opcional
 
-                    Dim des As String
+                    ' Set on each row: a loop local declared without a value keeps the previous
+                    ' row's discount when this row's cell is empty.
+                    Dim des As String = Nothing
                     If IsNothing(detalle.Cells.Item("descuento").Value) Then
                         detalle.Cells.Item("descuento").Value = 0
                     Else

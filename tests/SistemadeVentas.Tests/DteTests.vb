@@ -50,6 +50,32 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub Acepta_LineaSinDescuentoTrasUnaConDescuento_NoLlevaElDescuentoAnterior()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim frm = bd.Formulario("FrmDocumentos")
+            frm.Tag = New String() {"1", Nothing, Nothing, Nothing}
+            frm.Show()
+            frm.Carga_tipo_doc(True)
+            frm.NuevoDocumento()
+            Campo(frm, "Cmb_TipoDocto").SelectedValue = 1
+            Campo(frm, "txtRutcte").Text = "77111222"
+            frm.Consulta_Cte(False)
+            frm.AgregarArticulo("0101001", 1D) : frm.AgregarArticulo("0101002", 1D)
+            Campo(frm, "txtNuminv").Text = "1009"
+            Assert.True(frm.copiar_datos())
+            ' The first line with a discount of 5, the second with its discount cell empty.
+            Dim lineas = CType(bd.Variable("dgvdetalle_g"), Windows.Forms.DataGridView).Rows
+            lineas(0).Cells("descuento").Value = 5 : lineas(1).Cells("descuento").Value = Nothing
+            Dim archivo = IO.Path.Combine(Datos(bd), "E77111222T33F1009.txt")
+            Dim escritor = bd.Formulario("ClsAcepta")
+            escritor.errordte = New List(Of String)
+            escritor.ArchivoFACTURA(False, archivo)
+            Dim descuentos = IO.File.ReadAllLines(archivo).Where(Function(l) l.StartsWith("INT1|")).Select(Function(l) l.Split("|"c)(11))
+            Assert.Equal({"5", ""}, descuentos.ToArray())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Offline_FacturaFirmadaSinEnviar_SuArchivoEnLosPendientesDeElraRa()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' As config.ini [DTE_PELDAREX] OFFLINE=1 and ElraRa's folder and key (DTE_OFFLINE_CARPETA, DTE_OFFLINE_CLAVE) give it.
