@@ -680,9 +680,8 @@ Public Class ClsComisiones
     End Function
 
     ''' <summary>
-    ''' The WHERE clause matches on numdoc alone, so every item row of that document gets the same
-    ''' values, including cod_articulo, nomart and the totals. fechaingreso, loging and fecing are
-    ''' left as they were.
+    ''' Updates the one row whose id LeerComisiones (or the caller) set; the other item rows of the
+    ''' document stay as they were. fechaingreso, loging and fecing are left as they were.
     ''' </summary>
     Function ActualizarComision() As Boolean
         Dim rc As Boolean
@@ -706,7 +705,7 @@ Public Class ClsComisiones
         sql = sql + " ,logmod = '" & Replace(login_id, "'", "''") & "' "
         ' fecmod comes from the object, not the clock, so the caller sets it before calling.
         sql = sql + " ,fecmod =  '" & _fecmod & "' "
-        sql = sql + " WHERE numdoc=" & _numdoc
+        sql = sql + " WHERE id=" & _id
         rc = _bd.EjecutarSQL(sql, False, True)
         Return rc
     End Function

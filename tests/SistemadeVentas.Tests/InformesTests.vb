@@ -398,6 +398,23 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub Comisiones_ActualizarUnaLineaDelPedido_NoTocaLasDemas()
+        Using bd As New BaseDemo()
+            For Each articulo In {"0101001", "0101002"}
+                bd.Ejecutar("INSERT INTO venComisionesPaso (idpc, vendedor, numdoc, cod_articulo, cantventas) VALUES ('PC', 1, 201, '" & articulo & "', 1)")
+            Next
+            Dim comision = bd.Nuevo("ClsComisiones")
+            bd.Variable("StrCon") = bd.StrCon
+            comision.numdoc = 201
+            Assert.True(comision.LeerComisiones())
+            comision.cantventas = 3 : comision.fecmod = Now
+            comision.ActualizarComision()
+            Assert.Equal("3", DteTests.Valor(bd, "SELECT cantventas FROM venComisionesPaso WHERE cod_articulo = '0101001'"))
+            Assert.Equal("1", DteTests.Valor(bd, "SELECT cantventas FROM venComisionesPaso WHERE cod_articulo = '0101002'"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ValesPorVendedor_ListaLosValesDelVendedor()
         Using bd As New BaseDemo()
             Dim f = bd.Formulario("FrmPvtValesVendedor")
