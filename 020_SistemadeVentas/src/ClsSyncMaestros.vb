@@ -16,7 +16,7 @@ Imports System.Threading
 Public Class ClsSyncMaestros
     ''' <summary>
     ''' Worst case per Notificar call is three sends of up to 15 s each plus waits of 500 and 1000
-    ''' ms, about 46.5 s on the calling thread.
+    ''' ms, about 46.5 s on the pool thread that sends it.
     ''' </summary>
     Private Const MAX_REINTENTOS As Integer = 3
     Private Const ESPERA_BASE_MS As Integer = 500
@@ -180,9 +180,10 @@ Public Class ClsSyncMaestros
         End Try
     End Function
 
-    ''' <summary>Publica el maestro al central. Devuelve False ante cualquier falla:
-    ''' el llamador sigue su flujo local sin preocuparse por el envio (best effort).
-    ''' Los rechazos se registran en el log con su estado y detalle.</summary>
+    ''' <summary>Publica el maestro al central en un hilo del pool. Devuelve False si no
+    ''' se publica (rol, URL o token) y True si el envio quedo en curso: el llamador sigue
+    ''' su flujo local sin esperarlo (best effort). Las fallas y los rechazos del envio se
+    ''' registran en el log con su estado y detalle.</summary>
     Public Shared Function Notificar(entidad As String, cuerpoJson As String) As Boolean
         Try
             Dim rol As Integer = ObtenerRol()
@@ -211,22 +212,27 @@ Public Class ClsSyncMaestros
             ' same send. A new call with an identical body gets a new key.
             Dim idempotencyKey As String = Guid.NewGuid().ToString()
 
-            For intento As Integer = 1 To MAX_REINTENTOS
-                Try
-                    ' A False (a rejection) returns at once; only exceptions, such as timeouts,
-                    ' network errors or transient codes, reach the retry.
-                    Return EnviarPost(url, cuerpoJson, idempotencyKey)
-                Catch ex As Exception
-                    If intento < MAX_REINTENTOS Then
-                        ' Linear backoff: 500 ms after the first failure, 1000 ms after the
-                        ' second, no wait after the last.
-                        Thread.Sleep(ESPERA_BASE_MS * intento)
-                    Else
-                        Log(dirdellog, "[SYNC] " & entidad & " no se pudo notificar tras " & MAX_REINTENTOS & " intentos: " & ex.Message, Nothing, False, MessageBoxIcon.Asterisk, "Cuadro de Mensaje", False)
-                    End If
-                End Try
-            Next
-            Return False
+            ' The sends and waits run on a pool thread, so the caller's save does not wait for the
+            ' central.
+            Task.Run(Function()
+                For intento As Integer = 1 To MAX_REINTENTOS
+                    Try
+                        ' A False (a rejection) returns at once; only exceptions, such as timeouts,
+                        ' network errors or transient codes, reach the retry.
+                        Return EnviarPost(url, cuerpoJson, idempotencyKey)
+                    Catch ex As Exception
+                        If intento < MAX_REINTENTOS Then
+                            ' Linear backoff: 500 ms after the first failure, 1000 ms after the
+                            ' second, no wait after the last.
+                            Thread.Sleep(ESPERA_BASE_MS * intento)
+                        Else
+                            Log(dirdellog, "[SYNC] " & entidad & " no se pudo notificar tras " & MAX_REINTENTOS & " intentos: " & ex.Message, Nothing, False, MessageBoxIcon.Asterisk, "Cuadro de Mensaje", False)
+                        End If
+                    End Try
+                Next
+                Return False
+            End Function)
+            Return True
         Catch ex As Exception
             ' Logging is wrapped so a failing log cannot throw out of a best-effort call.
             Try
@@ -253,8 +259,8 @@ Public Class ClsSyncMaestros
             peticion.Headers.Add("Idempotency-Key", idempotencyKey)
             peticion.Content = New StringContent(cuerpoJson, Encoding.UTF8, "application/json")
 
-            ' Blocks the calling thread. The 15 s client timeout surfaces as an exception and is
-            ' retried by Notificar.
+            ' Blocks its thread, Notificar's pool thread. The 15 s client timeout surfaces as an
+            ' exception and is retried by Notificar.
             Dim respuesta As HttpResponseMessage = _httpClient.SendAsync(peticion).GetAwaiter().GetResult()
             If respuesta.IsSuccessStatusCode Then Return True
 

@@ -53,6 +53,26 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Familias_CentralQueNoResponde_LaGrabacionNoLoEspera()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmFamilia")
+            ' This base as the central (PriSyncConfig EsMaestro = 1), publishing to a server that takes the connection and never answers.
+            form.GetType().Assembly.GetType("Sistema_de_Ventas.ClsSyncMaestros").GetField("_rolCache", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, 1)
+            Dim central As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            central.Start()
+            Dim url = bd.Variable("urlApiSync")
+            bd.Variable("urlApiSync") = "http://127.0.0.1:" & CType(central.LocalEndpoint, Net.IPEndPoint).Port
+            bd.Variable("token") = "demo"
+            Dim reloj = Diagnostics.Stopwatch.StartNew()
+            Pulsar(form, "BtnGrabar", "TxtCodigo=02", "TxtNombre=PINTURAS")
+            Assert.InRange(reloj.Elapsed.TotalSeconds, 0, 10)
+            bd.Variable("urlApiSync") = url : bd.Variable("token") = Nothing
+            central.Stop()
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SubFamilias_AltaEdicionBajaYEnUso()
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmSubFamilia")
