@@ -175,13 +175,17 @@ Public Class paAutoServicioTransbank
     End Sub
     Private Async Function TerminarProceso() As Task
 
-        Dim printSuccess = PosTbkCs.Utils.ExtractPrintField(_tbk.rawResponse, DatosSalida.RespuestaImpresion)
+        ' VOLVER (CancelOperation) has released the terminal and reported the end already. With no
+        ' terminal while still PROCESANDO, creating it threw: that is reported as not approved.
+        If _tbk Is Nothing AndAlso Propiedades.Estado <> AutoServicioConstantes.EnumEstado.PROCESANDO Then Return
+
+        Dim printSuccess = _tbk IsNot Nothing AndAlso PosTbkCs.Utils.ExtractPrintField(_tbk.rawResponse, DatosSalida.RespuestaImpresion)
 
         ' Only an approved sale whose print data was extracted ends without errors; the terminal's
         ' own errors come first in the list.
-        If _tbk.Estado <> AutoServicioTbk.EstadoTbk.APROBADO Then
+        If _tbk Is Nothing OrElse _tbk.Estado <> AutoServicioTbk.EstadoTbk.APROBADO Then
 
-            Propiedades.Errores.AddRange(_tbk.Errores)
+            If _tbk IsNot Nothing Then Propiedades.Errores.AddRange(_tbk.Errores)
             Propiedades.Errores.Add("Operación NO APROBADA.")
             Propiedades.Estado = AutoServicioConstantes.EnumEstado.TERMINO_CON_ERRORES
             Propiedades.PostAccion = AutoServicioConstantes.EnumPostAccion.MOSTRAR_ERRORES

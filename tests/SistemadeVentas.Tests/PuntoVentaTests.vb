@@ -467,6 +467,21 @@ Public Class PuntoVentaTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AutoServicio_TerminalSinPuerto_PagoTerminaConErrores()
+        Using bd As New BaseDemo()
+            Dim apariencia = bd.Formulario("AutoServicioVistaApariencia")
+            Dim tipo = apariencia.GetType().Assembly.GetType("Sistema_de_Ventas.paAutoServicioTransbank")
+            ' The payment view on a terminal with no port name: creating the terminal throws.
+            Dim vista = Activator.CreateInstance(tipo, {apariencia, "", "777", [Enum].ToObject(tipo.GetConstructors()(0).GetParameters()(3).ParameterType, 0), 1000})
+            For Each metodo In {"ProcesarDatosEntrada", "TerminarProceso"}
+                CType(tipo.GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(vista, Nothing), Task).Wait()
+            Next
+            Assert.Equal("TERMINO_CON_ERRORES", vista.Propiedades.Estado.ToString())
+            Assert.Contains("Operación NO APROBADA.", CType(vista.Propiedades.Errores, List(Of String)))
+        End Using
+    End Sub
+
     ''' <summary>Pumps the message loop until the condition holds (True) or 30 seconds pass (False).</summary>
     Private Shared Function Esperar(ByVal condicion As Func(Of Boolean)) As Boolean
         Dim limite = Date.Now.AddSeconds(30)
