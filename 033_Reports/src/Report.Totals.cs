@@ -151,8 +151,8 @@ namespace Reports {
         }
         
         public string Text220_GetValue_End(Stimulsoft.Report.Components.StiComponent sender) {
-            // A family with zero summed sales makes this decimal division throw.
-            return Text220.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 1), Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text220_Sum1)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text220_Sum2)).GetValue(), typeof(decimal), true)))) / ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text220_Sum3)).GetValue(), typeof(decimal), true)))), "") + "\r\n")));
+            // A family with zero summed sales prints an empty string, and the division is skipped.
+            return Text220.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 1), ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text220_Sum3)).GetValue(), typeof(decimal), true))) == 0 ? "" : Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text220_Sum1)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text220_Sum2)).GetValue(), typeof(decimal), true)))) / ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text220_Sum3)).GetValue(), typeof(decimal), true)))), "") + "\r\n")));
         }
         
         public void Text232__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e) {
@@ -166,8 +166,8 @@ namespace Reports {
         
         public string Text232_GetValue_End(Stimulsoft.Report.Components.StiComponent sender) {
             // This is shown only when Calculo is 0. The result is Sum1 / (Sum2 - Sum3), and a zero
-            // divisor makes the decimal division throw.
-            return Text232.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 0), Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text232_Sum1)).GetValue(), typeof(decimal), true))) / (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text232_Sum2)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text232_Sum3)).GetValue(), typeof(decimal), true)))))), "") + "\r\n")));
+            // divisor prints an empty string.
+            return Text232.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 0), (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text232_Sum2)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text232_Sum3)).GetValue(), typeof(decimal), true)))) == 0 ? "" : Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text232_Sum1)).GetValue(), typeof(decimal), true))) / (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text232_Sum2)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text232_Sum3)).GetValue(), typeof(decimal), true)))))), "") + "\r\n")));
         }
         
         public void Text217__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e) {
@@ -248,8 +248,8 @@ namespace Reports {
         }
         
         public string Text279_GetValue_End(Stimulsoft.Report.Components.StiComponent sender) {
-            // If the summed sales for the whole report are zero, this decimal division throws.
-            return Text279.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 1), Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text279_Sum1)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text279_Sum2)).GetValue(), typeof(decimal), true)))) / ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text279_Sum3)).GetValue(), typeof(decimal), true)))), "") + "\r\n")));
+            // If the summed sales for the whole report are zero, an empty string is printed.
+            return Text279.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 1), ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text279_Sum3)).GetValue(), typeof(decimal), true))) == 0 ? "" : Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text279_Sum1)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text279_Sum2)).GetValue(), typeof(decimal), true)))) / ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text279_Sum3)).GetValue(), typeof(decimal), true)))), "") + "\r\n")));
         }
         
         public void Text292__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e) {
@@ -263,8 +263,8 @@ namespace Reports {
         
         public string Text292_GetValue_End(Stimulsoft.Report.Components.StiComponent sender) {
             // This is shown only when Calculo is 0. The result is Sum1 / (Sum2 - Sum3), and a zero
-            // divisor throws.
-            return Text292.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 0), Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text292_Sum1)).GetValue(), typeof(decimal), true))) / (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text292_Sum2)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text292_Sum3)).GetValue(), typeof(decimal), true)))))), "") + "\r\n")));
+            // divisor prints an empty string.
+            return Text292.TextFormat.Format(base.CheckExcelValue(sender, (IIF((Calculo == 0), (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text292_Sum2)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text292_Sum3)).GetValue(), typeof(decimal), true)))) == 0 ? "" : Format("{0:0,00%}", (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text292_Sum1)).GetValue(), typeof(decimal), true))) / (((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text292_Sum2)).GetValue(), typeof(decimal), true))) - ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(Text292_Sum3)).GetValue(), typeof(decimal), true)))))), "") + "\r\n")));
         }
         
         /// <summary>
