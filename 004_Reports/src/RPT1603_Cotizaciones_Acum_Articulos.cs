@@ -733,13 +733,13 @@ namespace Reports
 			/// <summary>
 			///             dataset "descuento", type "M"
 			/// </summary>
-			public virtual int descuento
+			public virtual decimal descuento
 			{
-				// Unlike subtotal, descuento is an M column exposed as int. Line-level discount
-				// amounts are available unrounded in descuento1 as decimal.
+				// Like subtotal, descuento is an M column exposed as decimal, so a fractional
+				// discount comes through unrounded, as descuento1 does for the lines.
 				get
 				{
-					return ((int)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiDataSource)(this))["descuento"], typeof(int), true)));
+					return ((decimal)(Stimulsoft.Report.StiReport.ChangeType(((Stimulsoft.Report.Dictionary.StiDataSource)(this))["descuento"], typeof(decimal), true)));
 				}
 			}
 

@@ -456,7 +456,7 @@ namespace Reports
             new Stimulsoft.Report.Dictionary.StiDataColumn("impreso", "impreso", "impreso", typeof(string)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("listaprecio", "listaprecio", "listaprecio", typeof(int)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("subtotal", "subtotal", "subtotal", typeof(decimal)),
-            new Stimulsoft.Report.Dictionary.StiDataColumn("descuento", "descuento", "descuento", typeof(int)),
+            new Stimulsoft.Report.Dictionary.StiDataColumn("descuento", "descuento", "descuento", typeof(decimal)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("poriva", "poriva", "poriva", typeof(decimal)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("loging", "loging", "loging", typeof(string)),
             new Stimulsoft.Report.Dictionary.StiDataColumn("fecing", "fecing", "fecing", typeof(System.DateTime)),
