@@ -83,6 +83,9 @@ Public Class ClsRegion
         End Set
     End Property
 
+    ''' <summary>The table the last CargaCombo method filled (regions, cities or districts).</summary>
+    Public Property Tabla As DataTable
+
     Public Function CargaComboRegion() As Boolean
         Dim salida As Boolean = True
         oConexión.BDD_("alremex")
@@ -100,6 +103,7 @@ Public Class ClsRegion
             '-- llena el DataTable
             dataTableData = New DataTable("Region")
             dataAdapter.Fill(dataTableData)
+            Tabla = dataTableData
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             salida = False
@@ -130,9 +134,10 @@ Public Class ClsRegion
             '-- llena el DataTable
             dataTableData = New DataTable("Ciudad")
             dataAdapter.Fill(dataTableData)
+            Tabla = dataTableData
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-
+            salida = False
         Finally
             Conn2.Close()
         End Try
@@ -159,6 +164,7 @@ Public Class ClsRegion
             '-- llena el DataTable
             dataTableData = New DataTable("Comuna")
             dataAdapter.Fill(dataTableData)
+            Tabla = dataTableData
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             salida = False

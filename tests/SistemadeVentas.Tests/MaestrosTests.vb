@@ -53,6 +53,26 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Familias_CentralQueNoResponde_LaGrabacionNoLoEspera()
+        Using bd As New BaseDemo()
+            Dim form = Abrir(bd, "FrmFamilia")
+            ' This base as the central (PriSyncConfig EsMaestro = 1), publishing to a server that takes the connection and never answers.
+            form.GetType().Assembly.GetType("Sistema_de_Ventas.ClsSyncMaestros").GetField("_rolCache", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, 1)
+            Dim central As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            central.Start()
+            Dim url = bd.Variable("urlApiSync")
+            bd.Variable("urlApiSync") = "http://127.0.0.1:" & CType(central.LocalEndpoint, Net.IPEndPoint).Port
+            bd.Variable("token") = "demo"
+            Dim reloj = Diagnostics.Stopwatch.StartNew()
+            Pulsar(form, "BtnGrabar", "TxtCodigo=02", "TxtNombre=PINTURAS")
+            Assert.InRange(reloj.Elapsed.TotalSeconds, 0, 10)
+            bd.Variable("urlApiSync") = url : bd.Variable("token") = Nothing
+            central.Stop()
+            form.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SubFamilias_AltaEdicionBajaYEnUso()
         Using bd As New BaseDemo()
             Dim form = Abrir(bd, "FrmSubFamilia")
@@ -83,6 +103,18 @@ Public Class MaestrosTests
             Assert.Contains("Sistema de Inventario", Pulsar(form, "BtnEliminar", "TxtCodigo=1"))
             Pulsar(form, "BtnEliminar", "TxtCodigo=3")
             Assert.False(unidad.Leer())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Unidades_CodigoGrabadoSinLeerlo_GrabarDevuelveFalse()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim unidad = bd.Nuevo("Unidades")
+            unidad.coduni = "1" : unidad.nomuni = "CAJA"
+            Dim grabada As Boolean = True
+            Assert.Contains("PRIMARY KEY", EstacionamientoTests.Contestando(Sub() grabada = unidad.Grabar()))
+            Assert.False(grabada)
         End Using
     End Sub
 
@@ -206,6 +238,51 @@ Public Class MaestrosTests
             Assert.True(bodega.Borrar())
             Assert.True(bodega.Grabar())
             Assert.Equal("BODEGA SUR", DocumentosTests.Valor(bd, "SELECT nombod FROM InvBodega WHERE codbod = 2"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Analisis_BorradoYGrabadoOtraVez_QuedaGrabado()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim analisis = bd.Nuevo("Analisis")
+            analisis.tipo = "1" : analisis.codana = "3" : analisis.nomana = "WEB"
+            Assert.True(analisis.Grabar())
+            Assert.True(analisis.Borrar())
+            Assert.True(analisis.Grabar())
+            Assert.Equal("WEB", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '3'"))
+            Dim tipo = bd.Nuevo("Analisis")
+            tipo.tipo = "2" : tipo.nomana = "COMPRAS"
+            Assert.True(tipo.GrabarTipo())
+            Assert.True(tipo.BorrarTipo())
+            Assert.True(tipo.GrabarTipo())
+            Assert.Equal("COMPRAS", DocumentosTests.Valor(bd, "SELECT descripcion FROM conTipoAnalisis WHERE tipoanalisis = '2'"))
+            Dim venta = bd.Nuevo("AnalisisVenta")
+            venta.codana = "4" : venta.nomana = "TIENDA"
+            Assert.True(venta.Grabar())
+            Assert.True(venta.Borrar())
+            Assert.True(venta.Grabar())
+            Assert.Equal("TIENDA", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '4'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RegionesYCiudades_CargaCombo_DejaLaTablaLeidaYFallaSinTabla()
+        Using bd As New BaseDemo()
+            bd.Formulario("ClsConexión")
+            Dim region = bd.Nuevo("ClsRegion")
+            bd.Ejecutar("CREATE TABLE Region (Id int, Region varchar(50))")
+            bd.Ejecutar("INSERT INTO Region VALUES (13, 'METROPOLITANA')")
+            Assert.True(region.CargaComboRegion())
+            Assert.Equal("METROPOLITANA", region.Tabla.Rows(0)("Region"))
+            Dim cargada As Boolean = True
+            Assert.Contains("Ciudad", EstacionamientoTests.Contestando(Sub() cargada = region.CargaComboCiudad()))
+            Assert.False(cargada)
+            bd.Ejecutar("CREATE TABLE Ciudad (Id int, Id_Region int, Ciudad varchar(50))")
+            bd.Ejecutar("INSERT INTO Ciudad VALUES (1, 13, 'SANTIAGO')")
+            region.Id_Region = "13"
+            Assert.True(region.CargaComboCiudad())
+            Assert.Equal("SANTIAGO", region.Tabla.Rows(0)("Ciudad"))
         End Using
     End Sub
 
