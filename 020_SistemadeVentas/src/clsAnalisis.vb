@@ -104,7 +104,8 @@ Public Class Analisis
             If Not IsDBNull(sqlreader("codigoAnalisis")) Then _codana = sqlreader("codigoAnalisis")
             If Not IsDBNull(sqlreader("descripcion")) Then _nomana = sqlreader("descripcion")
             If Not IsDBNull(sqlreader("ctacontable")) Then _ctacontable = sqlreader("ctacontable")
-
+            _tipo = sqlreader("tipoAnalisis")
+            _isondatabase = True
             LeerNombre = True
         End If
         sqlreader.Close()

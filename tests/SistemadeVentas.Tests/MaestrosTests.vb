@@ -267,6 +267,20 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Analisis_LeidoPorNombreEnOtroTipo_GrabaSuPropiaFila()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            bd.Ejecutar("INSERT INTO conAnalisis (tipoAnalisis, codigoAnalisis, descripcion) VALUES ('2', '1', 'BODEGA')")
+            Dim analisis = bd.Nuevo("Analisis")
+            Assert.True(analisis.LeerNombre("BODEGA"))
+            analisis.nomana = "BODEGA NORTE"
+            Assert.True(analisis.Grabar())
+            Assert.Equal("BODEGA NORTE", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE tipoAnalisis = '2'"))
+            Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM conAnalisis WHERE codigoAnalisis = '1'"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RegionesYCiudades_CargaCombo_DejaLaTablaLeidaYFallaSinTabla()
         Using bd As New BaseDemo()
             bd.Formulario("ClsConexión")
