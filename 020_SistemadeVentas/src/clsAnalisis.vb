@@ -159,10 +159,11 @@ Public Class Analisis
     Function Borrar() As Boolean
         Dim sqlstr As String
         If _isondatabase Then
-            ' Deletes by code alone, so rows with this code under every type are removed. Returns
-            ' False when the object is not marked as stored.
+            ' Deletes the row of this code and type, the same pair Leer looks up. Returns False
+            ' when the object is not marked as stored.
             sqlstr = " DELETE conAnalisis "
             sqlstr += " WHERE  codigoAnalisis = " & ValorSql(_codana)
+            sqlstr += " AND  tipoanalisis = " & ValorSql(_tipo)
             _bd.EjecutarSQL(sqlstr, False, True)
             Borrar = True
 

@@ -267,7 +267,7 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
-    Public Sub Analisis_LeidoPorNombreEnOtroTipo_GrabaSuPropiaFila()
+    Public Sub Analisis_LeidoPorNombreEnOtroTipo_GrabaYBorraSoloSuFila()
         Using bd As New BaseDemo()
             bd.Variable("StrCon") = bd.StrCon
             bd.Ejecutar("INSERT INTO conAnalisis (tipoAnalisis, codigoAnalisis, descripcion) VALUES ('2', '1', 'BODEGA')")
@@ -277,6 +277,8 @@ Public Class MaestrosTests
             Assert.True(analisis.Grabar())
             Assert.Equal("BODEGA NORTE", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE tipoAnalisis = '2'"))
             Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM conAnalisis WHERE codigoAnalisis = '1'"))
+            Assert.True(analisis.Borrar())
+            Assert.Equal("MESON", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '1'"))
         End Using
     End Sub
 
