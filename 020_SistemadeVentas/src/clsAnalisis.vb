@@ -294,6 +294,7 @@ Public Class AnalisisVenta
             If Not IsDBNull(sqlreader("descripcion")) Then _nomana = sqlreader("descripcion")
             If Not IsDBNull(sqlreader("ctacontable")) Then _ctacontable = sqlreader("ctacontable")
             If Not IsDBNull(sqlreader("item")) Then _item = sqlreader("item")
+            _isondatabase = True
             LeerNombre = True
         End If
         sqlreader.Close()

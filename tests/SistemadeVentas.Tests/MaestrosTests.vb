@@ -283,6 +283,18 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub AnalisisVenta_LeidoPorNombreOGrabadoSinCodigo_ActualizaSuFila()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim venta = bd.Nuevo("AnalisisVenta")
+            Assert.True(venta.LeerNombre("TERRENO"))
+            venta.nomana = "TERRENO SUR"
+            EstacionamientoTests.Contestando(Sub() venta.Grabar())
+            Assert.Equal("TERRENO SUR", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '2'"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RegionesYCiudades_CargaCombo_DejaLaTablaLeidaYFallaSinTabla()
         Using bd As New BaseDemo()
             bd.Formulario("ClsConexión")
