@@ -314,9 +314,10 @@ Public Class AnalisisVenta
             sqlstr += "                   ,ctacontable "
             sqlstr += "                   ,item "
             sqlstr += ")"
-            ' With sincod the new code is computed inside the INSERT as the current maximum plus
-            ' one. If the maximum is 41, the row gets 42 while _codana is left unchanged.
-            sqlstr += " VALUES ( 1," & IIf(sincod, "(SELECT MAX(codigoAnalisis)+1 FROM conAnalisis)", ValorSql(_codana))
+            ' With sincod the new code is the current maximum plus one, read into _codana before the
+            ' INSERT: if the maximum is 41, the row gets 42 and the next Grabar updates that row.
+            If sincod Then _codana = _bd.obtenerValor("SELECT MAX(codigoAnalisis)+1 FROM conAnalisis")
+            sqlstr += " VALUES ( 1," & ValorSql(_codana)
             sqlstr += "         ,'" & Replace(_nomana, "'", "''") & "'"
             sqlstr += "         ," & ValorSql(_ctacontable)
             sqlstr += "         ," & ValorSql(_item)

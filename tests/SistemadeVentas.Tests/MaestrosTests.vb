@@ -291,6 +291,12 @@ Public Class MaestrosTests
             venta.nomana = "TERRENO SUR"
             EstacionamientoTests.Contestando(Sub() venta.Grabar())
             Assert.Equal("TERRENO SUR", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '2'"))
+            Dim nueva = bd.Nuevo("AnalisisVenta")
+            nueva.nomana = "TIENDA"
+            Assert.True(nueva.Grabar(True))
+            nueva.nomana = "TIENDA WEB"
+            Assert.True(nueva.Grabar())
+            Assert.Equal("TIENDA WEB", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '3'"))
         End Using
     End Sub
 
