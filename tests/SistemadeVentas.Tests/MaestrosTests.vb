@@ -267,6 +267,40 @@ Public Class MaestrosTests
     End Sub
 
     <Fact>
+    Public Sub Analisis_LeidoPorNombreEnOtroTipo_GrabaYBorraSoloSuFila()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            bd.Ejecutar("INSERT INTO conAnalisis (tipoAnalisis, codigoAnalisis, descripcion) VALUES ('2', '1', 'BODEGA')")
+            Dim analisis = bd.Nuevo("Analisis")
+            Assert.True(analisis.LeerNombre("BODEGA"))
+            analisis.nomana = "BODEGA NORTE"
+            Assert.True(analisis.Grabar())
+            Assert.Equal("BODEGA NORTE", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE tipoAnalisis = '2'"))
+            Assert.Equal("2", DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM conAnalisis WHERE codigoAnalisis = '1'"))
+            Assert.True(analisis.Borrar())
+            Assert.Equal("MESON", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '1'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnalisisVenta_LeidoPorNombreOGrabadoSinCodigo_ActualizaSuFila()
+        Using bd As New BaseDemo()
+            bd.Variable("StrCon") = bd.StrCon
+            Dim venta = bd.Nuevo("AnalisisVenta")
+            Assert.True(venta.LeerNombre("TERRENO"))
+            venta.nomana = "TERRENO SUR"
+            EstacionamientoTests.Contestando(Sub() venta.Grabar())
+            Assert.Equal("TERRENO SUR", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '2'"))
+            Dim nueva = bd.Nuevo("AnalisisVenta")
+            nueva.nomana = "TIENDA"
+            Assert.True(nueva.Grabar(True))
+            nueva.nomana = "TIENDA WEB"
+            Assert.True(nueva.Grabar())
+            Assert.Equal("TIENDA WEB", DocumentosTests.Valor(bd, "SELECT descripcion FROM conAnalisis WHERE codigoAnalisis = '3'"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RegionesYCiudades_CargaCombo_DejaLaTablaLeidaYFallaSinTabla()
         Using bd As New BaseDemo()
             bd.Formulario("ClsConexión")
