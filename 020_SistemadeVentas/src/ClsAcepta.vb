@@ -2695,7 +2695,7 @@ Public Class ClsAcepta
                         dato59 = detalle.Cells.Item("preunipar").Value.ToString.Replace(".", "").Replace(",", ".")
                     End If
 
-                    dato59 = detalle.Cells.Item("preuni").Value.ToString.Replace(",", ".")  'Precio unitario del item adaptado a 18 enteros y 6 decimales.
+                    'Precio unitario del item adaptado a 18 enteros y 6 decimales.
                     dato59 = dato59.Replace(".0000", "")
 
 

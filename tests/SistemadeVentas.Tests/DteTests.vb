@@ -76,6 +76,18 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub AceptaExportacion_EnMonedaExtranjera_EscribeElPrecioEnEsaMoneda()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim grilla = Exportacion(bd)
+            ' A document in another currency: its unit price (preunipar) and line amount (pretotpar) in that currency.
+            bd.Variable("dic_documento")("Moneda") = "2"
+            grilla.Columns.Add("pretotpar", "pretotpar")
+            grilla.Rows(0).Cells("preunipar").Value = 7 : grilla.Rows(0).Cells("pretotpar").Value = 14
+            Assert.Equal("7", LineaExportacion(bd)(6))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Offline_FacturaFirmadaSinEnviar_SuArchivoEnLosPendientesDeElraRa()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' As config.ini [DTE_PELDAREX] OFFLINE=1 and ElraRa's folder and key (DTE_OFFLINE_CARPETA, DTE_OFFLINE_CLAVE) give it.
@@ -627,6 +639,33 @@ Public Class DteTests
         Assert.True(frm.GenerarDTE(False, False, False, False))
         frm.Close()
     End Sub
+
+    ''' <summary>An export invoice (110) of two 0101001, saved and copied for the DTE writers; the lines they read.</summary>
+    Private Shared Function Exportacion(ByVal bd As BaseDemo) As Windows.Forms.DataGridView
+        Dim frm = bd.Formulario("FrmDocumentos")
+        frm.Tag = New String() {"1", Nothing, Nothing, Nothing}
+        frm.Show()
+        frm.Carga_tipo_doc(True)
+        frm.NuevoDocumento()
+        Campo(frm, "Cmb_TipoDocto").SelectedValue = 8
+        Campo(frm, "txtRutcte").Text = "96555444"
+        frm.Consulta_Cte(False)
+        frm.AgregarArticulo("0101001", 2D)
+        Campo(frm, "txtNuminv").Text = "1"
+        Assert.True(frm.Grabar())
+        Assert.True(frm.copiar_datos())
+        Return bd.Variable("dgvdetalle_g")
+    End Function
+
+    ''' <summary>The first item record of the export file ClsAcepta writes from the copied document.</summary>
+    Private Shared Function LineaExportacion(ByVal bd As BaseDemo) As String()
+        Dim archivo = IO.Path.Combine(Datos(bd), "E96555444T110F1.txt")
+        Dim escritor = bd.Formulario("ClsAcepta")
+        escritor.errordte = New List(Of String)
+        escritor.ArchivoExportacion(False, archivo)
+        Assert.Empty(escritor.errordte)
+        Return IO.File.ReadAllLines(archivo).First(Function(l) l.StartsWith("INT1|")).TrimEnd("}"c).Split("|"c)
+    End Function
 
     Friend Shared Function Valor(ByVal bd As BaseDemo, ByVal sql As String) As String
         Using cn As New Data.SqlClient.SqlConnection(bd.StrCon)
