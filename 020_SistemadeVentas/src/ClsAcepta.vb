@@ -2719,12 +2719,6 @@ Public Class ClsAcepta
 
                         dato65 = detalle.Cells.Item("pretotpar").Value.ToString.Replace(".", "").Replace(",", ".")
                     End If
-                    ' The amount written is the unit price times the quantity, rounded to two
-                    ' decimals: 12.345 × 2 gives 24.69. The Replace calls that follow expect a
-                    ' comma decimal mark from the current culture. "24,69" becomes "24.69", but
-                    ' "24.69" would become "2469".
-                    dato65 = Math.Round(detalle.Cells.Item("preuni").Value * detalle.Cells.Item("cantidad").Value, 2)
-                    dato65 = dato65.ToString.Replace(".", "").Replace(",", ".")
 
                     ' The short description repeats the item code, so rows without a search code
                     ' send it empty.

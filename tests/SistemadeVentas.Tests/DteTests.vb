@@ -88,6 +88,16 @@ Public Class DteTests
     End Sub
 
     <Fact>
+    Public Sub AceptaExportacion_LineaConDescuento_MontoEsElTotalDeLaLinea()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim linea = Exportacion(bd).Rows(0)
+            ' A discount of 100 on the line: its total is the two at their price less 100, as the screen computes it.
+            linea.Cells("descuento").Value = 100 : linea.Cells("pretot").Value = 2 * linea.Cells("preuni").Value - 100
+            Assert.Equal(CStr(linea.Cells("pretot").Value), LineaExportacion(bd)(7))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Offline_FacturaFirmadaSinEnviar_SuArchivoEnLosPendientesDeElraRa()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             ' As config.ini [DTE_PELDAREX] OFFLINE=1 and ElraRa's folder and key (DTE_OFFLINE_CARPETA, DTE_OFFLINE_CLAVE) give it.
