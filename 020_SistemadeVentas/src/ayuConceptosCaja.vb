@@ -323,7 +323,7 @@ Public Class ayuConceptosCaja
       Exit Sub
     End If
         Dim currentRow As DataGridViewRow = Me.dgvAyuda.CurrentRow
-        ' Row and column are saved so the same cell can be selected again after the list reloads.
+        ' Row and column are saved so the same cell can be selected again after the list reloads, when the reloaded list still reaches that row.
         Dim idFila As Integer = currentRow.Index
         Dim idcolumna As Integer = Me.dgvAyuda.CurrentCell.ColumnIndex
 
@@ -347,7 +347,7 @@ Public Class ayuConceptosCaja
             If datos("EdicionOK") Then
                 FILTRAR()
                 Me.dgvAyuda.Focus()
-                If Me.dgvAyuda.RowCount >= 1 Then
+                If Me.dgvAyuda.RowCount > idFila Then
                     Me.dgvAyuda.CurrentCell = Me.dgvAyuda.Rows(idFila).Cells(idcolumna)
                     Me.dgvAyuda.Rows(idFila).Selected = True
 

@@ -354,6 +354,27 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
+    Public Sub ConceptosDeCaja_EdicionQueSaleDelFiltro_ListaRecargadaSinError()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim lista = bd.Formulario("ayuConceptosCaja")
+            lista.Show()
+            ' "DE" finds APORTE DE CAJA and RETIRO DE EFECTIVO; the lower one renamed leaves one row after the reload.
+            DocumentosTests.Campo(lista, "TxtbusDescripcion").Text = "DE"
+            lista.FILTRAR()
+            Dim grilla = DocumentosTests.Campo(lista, "dgvAyuda")
+            Assert.Equal(2, grilla.RowCount)
+            avisos.Respuestas("FrmClasificacionConceptos") = Sub(f)
+                                                                 DocumentosTests.Campo(f, "TxtDescripcion").Text = "retiro"
+                                                                 Assert.True(CObj(f).Grabar())
+                                                                 f.Close()
+                                                             End Sub
+            grilla.CurrentCell = grilla.Rows(1).Cells("codigo")
+            lista.GetType().GetMethod("Editar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, Nothing)
+            Assert.Equal(1, grilla.RowCount)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Promocion_NuevaGrabadaYLeidaPorCodigo_FechasAlRevesRechazada()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmPromociones")
