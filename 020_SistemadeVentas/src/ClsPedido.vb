@@ -1354,7 +1354,8 @@ Public Class ClsPedido
 
 
         Grabar_Detalle = _bd.EjecutarSQL(Sql, False, True)
-        _isondatabase = Grabar_Detalle
+        ' A line that fails leaves the saved header in place, so Borrar can still delete it.
+        If Grabar_Detalle Then _isondatabase = True
 
     End Function
     Public Function Borrar() As Boolean

@@ -526,6 +526,12 @@ Public Class FrmRescateVales
                 End If
 
             End If
+            ' A detail line or the voucher record that failed after the header was saved deletes
+            ' that order again, so the kept file does not make a second order on the next scan.
+            If Not GuardarNP Then
+                Pedidos.tipo_eliminacion = "1"
+                Pedidos.Borrar()
+            End If
 
 
         Catch ex As Exception

@@ -441,6 +441,32 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
+    Public Sub ValeDeBalanza_LineaQueNoSeGraba_NoDejaNotaDeVenta()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' PLU 42 of the scales is the demo article 0101002; the fields as BackgroundWorker1_DoWork sets them.
+            bd.Ejecutar("UPDATE InvArticulos SET codalt = '42' WHERE codbus = '0101002'")
+            Dim frm = bd.Formulario("FrmRescateVales")
+            Dim fijar = Sub(campo As String, valor As Object) frm.GetType().GetField(campo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, valor)
+            Dim parametros = bd.Nuevo("ParametrosVen")
+            parametros.Leer()
+            fijar("parametrosver", parametros)
+            fijar("Pedidos", bd.Nuevo("ClsPedido"))
+            fijar("unarticulo", bd.Nuevo("Articulos"))
+            fijar("unImpAdi", bd.Nuevo("ClsImpuestos"))
+            For Each campo In {"mi_Local", "mi_bodega", "UniNeg", "idbalanza"}
+                fijar(campo, "1")
+            Next
+            ' Voucher 42 whose two lines carry the same item number: the second line is not saved.
+            Dim linea = "<Producto><NroItem>1</NroItem><CodigoPLU>42</CodigoPLU><Eliminado>0</Eliminado><Cantidad>1</Cantidad><Peso>0</Peso><PrecioPorKilo>2990</PrecioPorKilo><PrecioVenta>2990</PrecioVenta></Producto>"
+            Dim vale As New DataSet
+            vale.ReadXml(New IO.StringReader("<Vales><DetalleVale><NroVale>42</NroVale><CodigoVendedor>1</CodigoVendedor><FechayHora>" & Date.Today.ToString("ddMMyy") & "0900</FechayHora></DetalleVale>" & linea & linea & "</Vales>"))
+            Dim pedidos = DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM cotNotaPedido")
+            Assert.False(frm.GetType().GetMethod("GuardarNP", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {vale, "010042.xml"}))
+            Assert.Equal(pedidos, DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM cotNotaPedido"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AutoServicio_ValeLeidoPagadoConTarjeta_BoletaEmitida()
         ' The kiosk moves between its views on pool threads; the screens of earlier tests may still hold the pool's first ones.
         Threading.ThreadPool.SetMinThreads(64, 64)
