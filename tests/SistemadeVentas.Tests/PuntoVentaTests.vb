@@ -354,6 +354,27 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
+    Public Sub ConceptosDeCaja_EdicionQueSaleDelFiltro_ListaRecargadaSinError()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            Dim lista = bd.Formulario("ayuConceptosCaja")
+            lista.Show()
+            ' "DE" finds APORTE DE CAJA and RETIRO DE EFECTIVO; the lower one renamed leaves one row after the reload.
+            DocumentosTests.Campo(lista, "TxtbusDescripcion").Text = "DE"
+            lista.FILTRAR()
+            Dim grilla = DocumentosTests.Campo(lista, "dgvAyuda")
+            Assert.Equal(2, grilla.RowCount)
+            avisos.Respuestas("FrmClasificacionConceptos") = Sub(f)
+                                                                 DocumentosTests.Campo(f, "TxtDescripcion").Text = "retiro"
+                                                                 Assert.True(CObj(f).Grabar())
+                                                                 f.Close()
+                                                             End Sub
+            grilla.CurrentCell = grilla.Rows(1).Cells("codigo")
+            lista.GetType().GetMethod("Editar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lista, Nothing)
+            Assert.Equal(1, grilla.RowCount)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Promocion_NuevaGrabadaYLeidaPorCodigo_FechasAlRevesRechazada()
         Using bd As New BaseDemo(), avisos As New Dialogos()
             Dim frm = bd.Formulario("FrmPromociones")
@@ -416,6 +437,32 @@ Public Class PuntoVentaTests
             ' A scale's voucher is saved with estado 1 but no document invoiced it yet: it is still pending.
             bd.Ejecutar("UPDATE cotNotaPedido SET estado = 1 WHERE coddoc = 2 AND numdoc = 201")
             Assert.True(caja.RescatarVale("2000000070011"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ValeDeBalanza_LineaQueNoSeGraba_NoDejaNotaDeVenta()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' PLU 42 of the scales is the demo article 0101002; the fields as BackgroundWorker1_DoWork sets them.
+            bd.Ejecutar("UPDATE InvArticulos SET codalt = '42' WHERE codbus = '0101002'")
+            Dim frm = bd.Formulario("FrmRescateVales")
+            Dim fijar = Sub(campo As String, valor As Object) frm.GetType().GetField(campo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, valor)
+            Dim parametros = bd.Nuevo("ParametrosVen")
+            parametros.Leer()
+            fijar("parametrosver", parametros)
+            fijar("Pedidos", bd.Nuevo("ClsPedido"))
+            fijar("unarticulo", bd.Nuevo("Articulos"))
+            fijar("unImpAdi", bd.Nuevo("ClsImpuestos"))
+            For Each campo In {"mi_Local", "mi_bodega", "UniNeg", "idbalanza"}
+                fijar(campo, "1")
+            Next
+            ' Voucher 42 whose two lines carry the same item number: the second line is not saved.
+            Dim linea = "<Producto><NroItem>1</NroItem><CodigoPLU>42</CodigoPLU><Eliminado>0</Eliminado><Cantidad>1</Cantidad><Peso>0</Peso><PrecioPorKilo>2990</PrecioPorKilo><PrecioVenta>2990</PrecioVenta></Producto>"
+            Dim vale As New DataSet
+            vale.ReadXml(New IO.StringReader("<Vales><DetalleVale><NroVale>42</NroVale><CodigoVendedor>1</CodigoVendedor><FechayHora>" & Date.Today.ToString("ddMMyy") & "0900</FechayHora></DetalleVale>" & linea & linea & "</Vales>"))
+            Dim pedidos = DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM cotNotaPedido")
+            Assert.False(frm.GetType().GetMethod("GuardarNP", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {vale, "010042.xml"}))
+            Assert.Equal(pedidos, DocumentosTests.Valor(bd, "SELECT COUNT(*) FROM cotNotaPedido"))
         End Using
     End Sub
 
