@@ -281,8 +281,8 @@ Public Class ClsComprobante
         sql = sql & ", '" & Replace(_glosa, "'", "''") & "'"
         sql = sql & ",  " & _linea
         sql = sql & ",  " & _cuenta
-        sql = sql & ",  0" & _debe
-        sql = sql & ",  0" & _haber
+        sql = sql & ",  0" & Replace(_debe, ",", ".")
+        sql = sql & ",  0" & Replace(_haber, ",", ".")
         sql = sql & ", '" & Replace(_glosa_linea, "'", "''") & "'"
         sql = sql & ",  " & _ctacte.Replace(".", "")
         sql += ",  " & IIf(IsNothing(_item), 0, _item)
@@ -341,8 +341,8 @@ Public Class ClsComprobante
         sql = sql & ", '" & _fecha & "'"
         sql = sql & ", '" & Replace(_glosa, "'", "''") & "'"
         sql = sql & ",  " & _cuenta
-        sql = sql & ",  0" & _debe
-        sql = sql & ",  0" & _haber
+        sql = sql & ",  0" & Replace(_debe, ",", ".")
+        sql = sql & ",  0" & Replace(_haber, ",", ".")
         sql = sql & ", '" & Replace(_glosa_linea, "'", "''") & "'"
         sql = sql & ",  " & _ctacte.Replace(".", "")
         sql += ",  " & IIf(IsNothing(_item), 0, _item)

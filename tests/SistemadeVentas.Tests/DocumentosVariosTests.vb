@@ -211,6 +211,20 @@ Public Class DocumentosVariosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ComprobanteCaja_MontoConComaDecimal_SeGrabaCompleto()
+        Using bd As New BaseDemo(), avisos As New Dialogos()
+            ' 1500.5 as CStr gives it under es-CL, "1500,5".
+            bd.Variable("StrCon") = bd.StrCon
+            Dim compro = bd.Nuevo("ClsComprobante")
+            compro.tipo = "3" : compro.clasificacion = "0" : compro.numero = "9" : compro.fecha = Today.ToString("dd-MM-yyyy")
+            compro.glosa = "CAJA" : compro.linea = "1" : compro.cuenta = "1101001" : compro.debe = CStr(1500.5D) : compro.haber = "0"
+            compro.glosa_linea = "PAGO" : compro.ctacte = "96555444" : compro.vencimiento = "" : compro.sistema = "VEN"
+            Assert.True(compro.GrabarComprobanteCaja(), String.Join(" | ", avisos.Textos))
+            Assert.Equal("15005|0", DocumentosTests.Valor(bd, "SELECT CAST(CAST(debe * 10 AS int) AS varchar) + '|' + CAST(CAST(haber AS int) AS varchar) FROM conComprobantes WHERE numero = 9"))
+        End Using
+    End Sub
+
     ' The form's default instance (My.Forms), with the program's globals set as its start sets them.
     Private Shared Function Predeterminado(ByVal bd As BaseDemo, ByVal nombre As String) As Object
         CType(bd.Formulario(nombre), IDisposable).Dispose()
