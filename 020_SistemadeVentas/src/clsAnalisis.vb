@@ -104,7 +104,8 @@ Public Class Analisis
             If Not IsDBNull(sqlreader("codigoAnalisis")) Then _codana = sqlreader("codigoAnalisis")
             If Not IsDBNull(sqlreader("descripcion")) Then _nomana = sqlreader("descripcion")
             If Not IsDBNull(sqlreader("ctacontable")) Then _ctacontable = sqlreader("ctacontable")
-
+            _tipo = sqlreader("tipoAnalisis")
+            _isondatabase = True
             LeerNombre = True
         End If
         sqlreader.Close()
@@ -158,10 +159,11 @@ Public Class Analisis
     Function Borrar() As Boolean
         Dim sqlstr As String
         If _isondatabase Then
-            ' Deletes by code alone, so rows with this code under every type are removed. Returns
-            ' False when the object is not marked as stored.
+            ' Deletes the row of this code and type, the same pair Leer looks up. Returns False
+            ' when the object is not marked as stored.
             sqlstr = " DELETE conAnalisis "
             sqlstr += " WHERE  codigoAnalisis = " & ValorSql(_codana)
+            sqlstr += " AND  tipoanalisis = " & ValorSql(_tipo)
             _bd.EjecutarSQL(sqlstr, False, True)
             Borrar = True
 
@@ -292,6 +294,7 @@ Public Class AnalisisVenta
             If Not IsDBNull(sqlreader("descripcion")) Then _nomana = sqlreader("descripcion")
             If Not IsDBNull(sqlreader("ctacontable")) Then _ctacontable = sqlreader("ctacontable")
             If Not IsDBNull(sqlreader("item")) Then _item = sqlreader("item")
+            _isondatabase = True
             LeerNombre = True
         End If
         sqlreader.Close()
@@ -311,9 +314,10 @@ Public Class AnalisisVenta
             sqlstr += "                   ,ctacontable "
             sqlstr += "                   ,item "
             sqlstr += ")"
-            ' With sincod the new code is computed inside the INSERT as the current maximum plus
-            ' one. If the maximum is 41, the row gets 42 while _codana is left unchanged.
-            sqlstr += " VALUES ( 1," & IIf(sincod, "(SELECT MAX(codigoAnalisis)+1 FROM conAnalisis)", ValorSql(_codana))
+            ' With sincod the new code is the current maximum plus one, read into _codana before the
+            ' INSERT: if the maximum is 41, the row gets 42 and the next Grabar updates that row.
+            If sincod Then _codana = _bd.obtenerValor("SELECT MAX(codigoAnalisis)+1 FROM conAnalisis")
+            sqlstr += " VALUES ( 1," & ValorSql(_codana)
             sqlstr += "         ,'" & Replace(_nomana, "'", "''") & "'"
             sqlstr += "         ," & ValorSql(_ctacontable)
             sqlstr += "         ," & ValorSql(_item)
